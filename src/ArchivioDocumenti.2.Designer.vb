@@ -1,0 +1,50 @@
+Partial Class ArchivioDocumenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MnuDDTConPrezzi As ToolStripMenuItem
+    Friend WithEvents txtNumDocRicevuto As TextBox
+    Friend WithEvents lblRifDoc As Label
+    Friend WithEvents LinkAnnullaFiltro As LinkLabel
+    Friend WithEvents cmbOperatore As ComboBox
+    Friend WithEvents lblCercaPerUtente As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents txtPostazioneVendita As TextBox
+    Friend WithEvents lblNomeCassaCorrente As LinkLabel
+    Friend WithEvents opzDataFattFornitore As RadioButton
+    Friend WithEvents ContextMenuTipoFattura As ContextMenuStrip
+    Friend WithEvents MnuFattImmediata As ToolStripMenuItem
+    Friend WithEvents MnuFattAccompagnatoria As ToolStripMenuItem
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents opzVisDocGenerati As CheckBox
+    Friend WithEvents opzFiltraOrdiniNonEvasi As CheckBox
+    Friend WithEvents opzSaldateENonSaldate As RadioButton
+    Friend WithEvents opzDaSaldare As RadioButton
+    Friend WithEvents opzSaldate As RadioButton
+    Public WithEvents Panel2 As Panel
+    Friend WithEvents lnkcancellaCentriCosto As LinkLabel
+    Friend WithEvents btnCentriDiCosto As Button
+    Friend WithEvents cmbCentriDiCosto As ComboBox
+    Friend WithEvents lnk_CancellaFiltroMagAssociaot As LinkLabel
+    Friend WithEvents cmbMagazzino As ComboBox
+    Friend WithEvents chkNominativoInDestinazione As CheckBox
+    Friend WithEvents MnuDDT_TentataVendita As ToolStripMenuItem
+    Friend WithEvents panelPulsanti As Panel
+    Friend WithEvents PanelStampe As Panel
+    Friend WithEvents MnuDDT_TentataVendita2 As ToolStripMenuItem
+    Friend WithEvents ContextMenuFattAcc As ContextMenuStrip
+    Friend WithEvents ToolStripMenuClassic As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuPartAperte As ToolStripMenuItem
+    Friend WithEvents LinkLabelCausale As LinkLabel
+    Friend WithEvents cmbCausale As ComboBox
+    Friend WithEvents opzUgualeNUM As RadioButton
+    Friend WithEvents opzCheContieneNUM As RadioButton
+    Friend WithEvents opzCheiniziaPerNUM As RadioButton
+    Friend WithEvents ContextMenuTipoFattacquisto As ContextMenuStrip
+    Friend WithEvents ToolStripMenuFattCaricoMagazzino As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuFattDDtAcquisto As ToolStripMenuItem
+    Friend WithEvents txtIDAnagr As TextBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents lblPercRicavo As Label
+    Friend WithEvents pan_Costi_Ricavi As Panel
+    Friend WithEvents btnApriDlgAnagrafica As Button
+End Class

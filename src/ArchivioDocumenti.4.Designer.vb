@@ -1,0 +1,51 @@
+Partial Class ArchivioDocumenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lnkReimpostaStatoXML As LinkLabel
+    Friend WithEvents MnuFattImmediataRaggr As ToolStripMenuItem
+    Friend WithEvents MnuFattAccompagnatoriaRaggr As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents DataGridViewTextBoxColumn39 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn40 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn41 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn42 As DataGridViewTextBoxColumn
+    Friend WithEvents btnReportPdf As Button
+    Friend WithEvents btnInviaMail As Button
+    Friend WithEvents btnGeneraFattAcq As Button
+    Friend WithEvents btnFattPA As Button
+    Friend WithEvents btnGeneraDDT As Button
+    Friend WithEvents btnAnteprimaStampa As Button
+    Friend WithEvents btnDuplica As Button
+    Friend WithEvents btnStampaElenco As Button
+    Friend WithEvents btnModifica As Button
+    Friend WithEvents btnChiudi As Button
+    Friend WithEvents btnNuovo As Button
+    Friend WithEvents btnElimina As Button
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents btn_Help As Button
+    Friend WithEvents delLibero1 As LinkLabel
+    Friend WithEvents Label16 As Label
+    Friend WithEvents btnLibero1 As Button
+    Friend WithEvents txtLibero1 As TextBox
+    Friend WithEvents btnLibero3 As Button
+    Friend WithEvents btnLibero2 As Button
+    Friend WithEvents txtLibero3 As TextBox
+    Friend WithEvents delLibero3 As LinkLabel
+    Friend WithEvents txtLibero2 As TextBox
+    Friend WithEvents delLibero2 As LinkLabel
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label17 As Label
+    Friend WithEvents FlowPanelFiltri As FlowLayoutPanel
+    Friend WithEvents panCausaleTrasporto As Panel
+    Friend WithEvents mnu_CausaleTrasporto As LinkLabel
+    Friend WithEvents panDocPerAgente As Panel
+    Friend WithEvents mnu_DocPerAgente As LinkLabel
+    Friend WithEvents panVociLibere As Panel
+    Friend WithEvents mnu_VociLibere As LinkLabel
+    Friend WithEvents PanCentroDiCosto As Panel
+    Friend WithEvents mnu_CentrodiCosto As LinkLabel
+    Friend WithEvents panStatoPagamento As Panel
+    Friend WithEvents mnu_StatoPagamento As LinkLabel
+    Friend WithEvents panUtentePostazione As Panel
+    Friend WithEvents mnu_UtentePostazione As LinkLabel
+End Class

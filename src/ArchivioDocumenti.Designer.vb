@@ -1,0 +1,57 @@
+Partial Class ArchivioDocumenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents dgElenco As System.Windows.Forms.DataGridView
+    Friend WithEvents CognomeAgenteDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents NomeAgenteDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PanelTotali As System.Windows.Forms.Panel
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblTotaleCosto As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents lblTotaleRicavo As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents lblTotImponibile As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lblTotIVA As System.Windows.Forms.Label
+    Friend WithEvents lblTotIvato As System.Windows.Forms.Label
+    Friend WithEvents lblTotaleFatt As System.Windows.Forms.Label
+    Friend WithEvents lblNumDoc As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents opzAnno As System.Windows.Forms.RadioButton
+    Friend WithEvents panDateRicerca As System.Windows.Forms.Panel
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents dteDataFine As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dteDataInizio As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtNumDoc As System.Windows.Forms.TextBox
+    Friend WithEvents cmbAnno1 As System.Windows.Forms.ComboBox
+    Friend WithEvents btnClienti As System.Windows.Forms.Button
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents opzGiornoCorr As System.Windows.Forms.RadioButton
+    Friend WithEvents opzMeseCorrente As System.Windows.Forms.RadioButton
+    Friend WithEvents opzDate As System.Windows.Forms.RadioButton
+    Friend WithEvents opzAdOggi As System.Windows.Forms.RadioButton
+    Friend WithEvents LineShape1 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents DescrizioneDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ContextMenuNuovo As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents PercRitAccontoDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDFatturaDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SocietàCLDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnGeneraFatt As System.Windows.Forms.Button
+    Friend WithEvents PivaCL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CodiceFiscaleCL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IndirizzoCLDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CittàCLDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ProvinciaCLDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CapCLDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents panPeriodo As System.Windows.Forms.Panel
+    Friend WithEvents ShapeContainer4 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents PanAnagrafica As System.Windows.Forms.Panel
+    Friend WithEvents cmbTipoDoc As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbOrdinaPer As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ContextMenuAnteprimaDDT As ContextMenuStrip
+    Friend WithEvents MnuDDTClassicoSenzaPrezzi As ToolStripMenuItem
+End Class

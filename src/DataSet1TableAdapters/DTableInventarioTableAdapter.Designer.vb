@@ -1,0 +1,10 @@
+Namespace DataSet1TableAdapters
+
+    Public Class DTableInventarioTableAdapter
+
+        Public Sub New()
+        End Sub
+
+    End Class
+
+End Namespace

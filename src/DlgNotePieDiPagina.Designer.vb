@@ -1,0 +1,286 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class DlgNotePieDiPagina
+    Inherits System.Windows.Forms.Form
+
+    'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Richiesto da Progettazione Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
+    'Può essere modificata in Progettazione Windows Form.  
+    'Non modificarla mediante l'editor del codice.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(DlgNotePieDiPagina))
+        Me.dgGrid = New System.Windows.Forms.DataGridView()
+        Me.IDNotePieDiagina = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.VociNotePieDiPagina = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.txtID = New System.Windows.Forms.TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.txtDescrizione = New System.Windows.Forms.TextBox()
+        Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.btnNuovo = New System.Windows.Forms.Button()
+        Me.btnInserisci = New System.Windows.Forms.Button()
+        Me.btnDel = New System.Windows.Forms.Button()
+        Me.btnEsci = New System.Windows.Forms.Button()
+        Me.btnInsert = New System.Windows.Forms.Button()
+        Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        CType(Me.dgGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Panel3.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'dgGrid
+        '
+        Me.dgGrid.AllowUserToAddRows = False
+        Me.dgGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.dgGrid.BackgroundColor = System.Drawing.Color.WhiteSmoke
+        Me.dgGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.IDNotePieDiagina, Me.VociNotePieDiPagina})
+        Me.dgGrid.GridColor = System.Drawing.Color.LightSteelBlue
+        Me.dgGrid.Location = New System.Drawing.Point(2, 2)
+        Me.dgGrid.MultiSelect = False
+        Me.dgGrid.Name = "dgGrid"
+        Me.dgGrid.ReadOnly = True
+        Me.dgGrid.RowHeadersVisible = False
+        Me.dgGrid.RowHeadersWidth = 4
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.PaleTurquoise
+        Me.dgGrid.RowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.dgGrid.RowTemplate.DefaultCellStyle.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.dgGrid.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.dgGrid.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.Blue
+        Me.dgGrid.RowTemplate.Height = 20
+        Me.dgGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
+        Me.dgGrid.Size = New System.Drawing.Size(460, 310)
+        Me.dgGrid.TabIndex = 134
+        '
+        'IDNotePieDiagina
+        '
+        Me.IDNotePieDiagina.DataPropertyName = "IDNotePieDiagina"
+        Me.IDNotePieDiagina.HeaderText = "IDNotePieDiagina"
+        Me.IDNotePieDiagina.MinimumWidth = 2
+        Me.IDNotePieDiagina.Name = "IDNotePieDiagina"
+        Me.IDNotePieDiagina.ReadOnly = True
+        Me.IDNotePieDiagina.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.IDNotePieDiagina.Visible = False
+        Me.IDNotePieDiagina.Width = 2
+        '
+        'VociNotePieDiPagina
+        '
+        Me.VociNotePieDiPagina.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.VociNotePieDiPagina.DataPropertyName = "VociNotePieDiPagina"
+        Me.VociNotePieDiPagina.HeaderText = "Descrizione"
+        Me.VociNotePieDiPagina.Name = "VociNotePieDiPagina"
+        Me.VociNotePieDiPagina.ReadOnly = True
+        '
+        'txtID
+        '
+        Me.txtID.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.txtID.Location = New System.Drawing.Point(91, 5)
+        Me.txtID.Name = "txtID"
+        Me.txtID.Size = New System.Drawing.Size(28, 22)
+        Me.txtID.TabIndex = 127
+        Me.txtID.Visible = False
+        '
+        'Label1
+        '
+        Me.Label1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(8, 315)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(66, 13)
+        Me.Label1.TabIndex = 3
+        Me.Label1.Text = "Descrizione"
+        '
+        'txtDescrizione
+        '
+        Me.txtDescrizione.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtDescrizione.Location = New System.Drawing.Point(2, 331)
+        Me.txtDescrizione.Multiline = True
+        Me.txtDescrizione.Name = "txtDescrizione"
+        Me.txtDescrizione.Size = New System.Drawing.Size(460, 55)
+        Me.txtDescrizione.TabIndex = 0
+        '
+        'Panel3
+        '
+        Me.Panel3.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel3.BackColor = System.Drawing.Color.FromArgb(CType(CType(44, Byte), Integer), CType(CType(149, Byte), Integer), CType(CType(207, Byte), Integer))
+        Me.Panel3.Controls.Add(Me.btnNuovo)
+        Me.Panel3.Controls.Add(Me.btnInserisci)
+        Me.Panel3.Controls.Add(Me.btnDel)
+        Me.Panel3.Controls.Add(Me.btnEsci)
+        Me.Panel3.Controls.Add(Me.btnInsert)
+        Me.Panel3.Controls.Add(Me.txtID)
+        Me.Panel3.Location = New System.Drawing.Point(7, 393)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(450, 41)
+        Me.Panel3.TabIndex = 140
+        '
+        'btnNuovo
+        '
+        Me.btnNuovo.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnNuovo.BackColor = System.Drawing.Color.GhostWhite
+        Me.btnNuovo.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btnNuovo.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnNuovo.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnNuovo.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnNuovo.ForeColor = System.Drawing.Color.Black
+        Me.btnNuovo.Image = My.Resources.Resources.w10_add_22px
+        Me.btnNuovo.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnNuovo.Location = New System.Drawing.Point(122, 5)
+        Me.btnNuovo.Name = "btnNuovo"
+        Me.btnNuovo.Size = New System.Drawing.Size(81, 30)
+        Me.btnNuovo.TabIndex = 8
+        Me.btnNuovo.Text = "Nuovo"
+        Me.btnNuovo.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnNuovo.UseVisualStyleBackColor = False
+        '
+        'btnInserisci
+        '
+        Me.btnInserisci.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnInserisci.BackColor = System.Drawing.Color.GhostWhite
+        Me.btnInserisci.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btnInserisci.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnInserisci.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnInserisci.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnInserisci.ForeColor = System.Drawing.Color.Black
+        Me.btnInserisci.Image = My.Resources.Resources.w10_checkmark_22px
+        Me.btnInserisci.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnInserisci.Location = New System.Drawing.Point(4, 5)
+        Me.btnInserisci.Name = "btnInserisci"
+        Me.btnInserisci.Size = New System.Drawing.Size(81, 30)
+        Me.btnInserisci.TabIndex = 7
+        Me.btnInserisci.Text = "Scegli"
+        Me.btnInserisci.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnInserisci.UseVisualStyleBackColor = False
+        '
+        'btnDel
+        '
+        Me.btnDel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnDel.BackColor = System.Drawing.Color.GhostWhite
+        Me.btnDel.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btnDel.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnDel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnDel.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnDel.ForeColor = System.Drawing.Color.Black
+        Me.btnDel.Image = My.Resources.Resources.w10_trash_22px
+        Me.btnDel.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnDel.Location = New System.Drawing.Point(284, 5)
+        Me.btnDel.Name = "btnDel"
+        Me.btnDel.Size = New System.Drawing.Size(81, 30)
+        Me.btnDel.TabIndex = 3
+        Me.btnDel.Text = "Elimina"
+        Me.btnDel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnDel.UseVisualStyleBackColor = False
+        '
+        'btnEsci
+        '
+        Me.btnEsci.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnEsci.BackColor = System.Drawing.Color.GhostWhite
+        Me.btnEsci.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btnEsci.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnEsci.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnEsci.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnEsci.ForeColor = System.Drawing.Color.Black
+        Me.btnEsci.Image = My.Resources.Resources.w10_exit_22px
+        Me.btnEsci.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnEsci.Location = New System.Drawing.Point(365, 5)
+        Me.btnEsci.Name = "btnEsci"
+        Me.btnEsci.Size = New System.Drawing.Size(81, 30)
+        Me.btnEsci.TabIndex = 1
+        Me.btnEsci.Text = "Esci"
+        Me.btnEsci.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnEsci.UseVisualStyleBackColor = False
+        '
+        'btnInsert
+        '
+        Me.btnInsert.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnInsert.BackColor = System.Drawing.Color.GhostWhite
+        Me.btnInsert.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btnInsert.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnInsert.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnInsert.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnInsert.ForeColor = System.Drawing.Color.Black
+        Me.btnInsert.Image = My.Resources.Resources.w10_save_22px
+        Me.btnInsert.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnInsert.Location = New System.Drawing.Point(203, 5)
+        Me.btnInsert.Name = "btnInsert"
+        Me.btnInsert.Size = New System.Drawing.Size(81, 30)
+        Me.btnInsert.TabIndex = 2
+        Me.btnInsert.Text = "Salva"
+        Me.btnInsert.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnInsert.UseVisualStyleBackColor = False
+        '
+        'DataGridViewTextBoxColumn1
+        '
+        Me.DataGridViewTextBoxColumn1.DataPropertyName = "IDNotePieDiagina"
+        Me.DataGridViewTextBoxColumn1.HeaderText = "IDNotePieDiagina"
+        Me.DataGridViewTextBoxColumn1.MinimumWidth = 2
+        Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DataGridViewTextBoxColumn1.Visible = False
+        Me.DataGridViewTextBoxColumn1.Width = 2
+        '
+        'DataGridViewTextBoxColumn2
+        '
+        Me.DataGridViewTextBoxColumn2.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.DataGridViewTextBoxColumn2.DataPropertyName = "VociNotePieDiPagina"
+        Me.DataGridViewTextBoxColumn2.HeaderText = "Descrizione"
+        Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
+        '
+        'DlgNotePieDiPagina
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.GhostWhite
+        Me.ClientSize = New System.Drawing.Size(464, 441)
+        Me.Controls.Add(Me.Panel3)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.dgGrid)
+        Me.Controls.Add(Me.txtDescrizione)
+        Me.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "DlgNotePieDiPagina"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Voci Note Piè Di Pagina"
+        CType(Me.dgGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Panel3.ResumeLayout(False)
+        Me.Panel3.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents dgGrid As DataGridView
+    Friend WithEvents txtID As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents txtDescrizione As TextBox
+    Friend WithEvents IDNotePieDiagina As DataGridViewTextBoxColumn
+    Friend WithEvents VociNotePieDiPagina As DataGridViewTextBoxColumn
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents btnNuovo As Button
+    Friend WithEvents btnInserisci As Button
+    Friend WithEvents btnDel As Button
+    Friend WithEvents btnEsci As Button
+    Friend WithEvents btnInsert As Button
+    Friend WithEvents DataGridViewTextBoxColumn1 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As DataGridViewTextBoxColumn
+End Class

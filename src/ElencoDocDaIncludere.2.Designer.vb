@@ -1,0 +1,51 @@
+Partial Class ElencoDocDaIncludere
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblDDTNonInclusi As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents txtNumDoc As TextBox
+    Friend WithEvents txtIDAnagrafica As TextBox
+    Friend WithEvents btnSelNominativo As Button
+    Friend WithEvents SplitContainer1 As SplitContainer
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents panDateRicerca As Panel
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents lnkOggi1 As LinkLabel
+    Friend WithEvents dteDataFine As DateTimePicker
+    Friend WithEvents dteDataInizio As DateTimePicker
+    Friend WithEvents opzAnno As RadioButton
+    Friend WithEvents cmbAnno1 As ComboBox
+    Friend WithEvents opzAdOggi As RadioButton
+    Friend WithEvents opzDate As RadioButton
+    Friend WithEvents LinkSelTutto As LinkLabel
+    Friend WithEvents dgDoc As DataGridView
+    Friend WithEvents dgDettegli As DataGridView
+    Friend WithEvents opzMeseCorrente As RadioButton
+    Friend WithEvents cmbTipoDoc As ComboBox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents lblNominativo As Label
+    Friend WithEvents txtNumFattForn As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents opzVisDocGenerati As CheckBox
+    Friend WithEvents opzFiltraOrdiniNonEvasi As CheckBox
+    Friend WithEvents txtNumDDTForn As TextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents LnkDeselezionaTutto As LinkLabel
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents grp_SelezionaDocConNUmSeriale As GroupBox
+    Friend WithEvents txtFiltraDocConNUmSeriale As TextBox
+    Friend WithEvents btnCercaSerialeNelDOc As Button
+    Friend WithEvents lnkAnnullaFIltroSeriale As LinkLabel
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents DataGridViewTextBoxColumn1 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,51 @@
+Partial Class Elenco_Articoli
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lnkConfermaSelezionati As System.Windows.Forms.LinkLabel
+    Friend WithEvents DataSet1 As GalsaNor.DataSet1
+    Friend WithEvents ContextMenuEsporta As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents MnuEsportaSelezionati As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuEsportaFiltrati As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents btnImpostaCaratteriInDG As System.Windows.Forms.Button
+    Friend WithEvents btnMostraNascondiCOlonneInDG As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lnkDeseleziona As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnEtichette As System.Windows.Forms.Button
+    Friend WithEvents ContextMenuStampaEtichette As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents MnuStampA4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStampPerEtichette As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents txtArtFiltrati As System.Windows.Forms.TextBox
+    Friend WithEvents txtArtSelezionati As System.Windows.Forms.TextBox
+    Friend WithEvents txtNumArticoliRegistrati As System.Windows.Forms.TextBox
+    Friend WithEvents txtGiacTotaleArt As System.Windows.Forms.TextBox
+    Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents LineShape2 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape1 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape3 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents DataGridViewTextBoxColumn25 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn26 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lnkDeselezionaTutti As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn27 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnChiudi As System.Windows.Forms.Button
+    Friend WithEvents btnElimina As System.Windows.Forms.Button
+    Friend WithEvents btnConferma As System.Windows.Forms.Button
+    Friend WithEvents btnEsportaArticoli As System.Windows.Forms.Button
+    Friend WithEvents btnPreviewStampa As System.Windows.Forms.Button
+    Friend WithEvents btnCopiaInArchivi As System.Windows.Forms.Button
+    Friend WithEvents txtCodArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents lblDescr As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cmbCategoria As System.Windows.Forms.ComboBox
+    Friend WithEvents txtStrCodArt As System.Windows.Forms.TextBox
+    Friend WithEvents txtBarcode As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents opzCheiniziaPerDescr As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCheContieneDescr As System.Windows.Forms.RadioButton
+    Friend WithEvents txtIDCategoria As System.Windows.Forms.TextBox
+    Friend WithEvents txtDescrizione As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,50 @@
+Partial Class Elenco_Articoli
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents lnkGeneraBarcode As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkAggiornaDatiProdotto As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkAggiornaListini As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkAggiornaGiacenze As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkAggPrezziArtCompsto As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkAggUltimoFornitore As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkRicalcolaCostoArtAssemblato As System.Windows.Forms.LinkLabel
+    Friend WithEvents opzPosizionatiRiga As System.Windows.Forms.RadioButton
+    Friend WithEvents opzVisAssemblati As System.Windows.Forms.CheckBox
+    Friend WithEvents cmbTipologiaArticolo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents LinkAnnulla As System.Windows.Forms.LinkLabel
+    Friend WithEvents panOpzFiltraCodArt As System.Windows.Forms.Panel
+    Friend WithEvents opzUgualeACodArt As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCheContieneCodArt As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCheIniziaPerCodArt As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents opzCheContieneBarcode As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCheIniziaPerBarcode As System.Windows.Forms.RadioButton
+    Friend WithEvents chkMostraPrezziListino As System.Windows.Forms.CheckBox
+    Friend WithEvents cmbListino As System.Windows.Forms.ComboBox
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents cmbMarca As System.Windows.Forms.ComboBox
+    Friend WithEvents PanAnagrafica As System.Windows.Forms.Panel
+    Friend WithEvents btnClienti As System.Windows.Forms.Button
+    Friend WithEvents btnApriDlgAnagrafica As System.Windows.Forms.Button
+    Friend WithEvents txtCercaXNominativo As System.Windows.Forms.TextBox
+    Friend WithEvents txtIDFornitore As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents PanRicerche As System.Windows.Forms.Panel
+    Friend WithEvents MnuUltimoFocus As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ImpostaComeUltimoFocusToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataGridViewTextBoxColumn28 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn29 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn30 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn31 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn32 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn33 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CopiaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IncollaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataGridViewTextBoxColumn34 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn35 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents chkProdottiECommerce As System.Windows.Forms.CheckBox
+    Friend WithEvents chkFiltraInTempoReale As System.Windows.Forms.CheckBox
+    Friend WithEvents chkArtBackup As System.Windows.Forms.CheckBox
+End Class

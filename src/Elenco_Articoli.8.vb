@@ -1,0 +1,41 @@
+Imports System.Data.SqlClient
+Imports ClosedXML.Excel
+Imports System.Threading.Tasks
+Imports System.Data.OleDb
+
+Partial Public Class Elenco_Articoli
+    Inherits System.Windows.Forms.Form
+
+
+    Private Async Sub LoadData(ByVal Sql As String, Optional ByVal condiz1 As String = Nothing, Optional ByVal condiz2 As String = Nothing)
+
+        Try
+
+            Me.dgArticolo.AutoGenerateColumns = False
+            Dim DT As New DataTable
+            DT = cl._DataTable(Sql, DB_connessione.GetConnectionString)
+
+            Me.dgArticolo.DataSource = Await Task.Run(Function() DT)
+
+            If DSElencoArticoli Is Nothing Then DSElencoArticoli = New DataSet()
+            DSElencoArticoli.Tables.Clear()
+            DSElencoArticoli.Tables.Add(DT)
+
+            txtArtFiltrati.Text = FormatNumber(Me.dgArticolo.RowCount.ToString, 0)
+
+            If Me.chkAttivaPaginazione.Checked Then
+                CountRows("SELECT COUNT(*) AS CONTA FROM ARTICOLI A WHERE A.IDArticolo > 0 " & condiz1 & " " & condiz2, "")
+            End If
+            _DTArticoli = DT
+
+            _CalcQtaEValoreMagazzino()
+
+        Catch ex As Exception
+            MessageBox.Show($"Errore durante il caricamento dei dati: {ex.Message}", "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+
+
+    End Sub
+
+
+End Class

@@ -1,0 +1,272 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Elenco_ServerSMTP
+    Inherits System.Windows.Forms.Form
+
+    'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Richiesto da Progettazione Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
+    'Può essere modificata in Progettazione Windows Form.  
+    'Non modificarla nell'editor del codice.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Elenco_ServerSMTP))
+        Me.dgGrid = New System.Windows.Forms.DataGridView()
+        Me.IDServer_ = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Smtp_ = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Selezionato_ = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.txtDescrizione = New System.Windows.Forms.TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.txtID = New System.Windows.Forms.TextBox()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.btnNuovo = New System.Windows.Forms.Button()
+        Me.btnOK = New System.Windows.Forms.Button()
+        Me.btnDel = New System.Windows.Forms.Button()
+        Me.btnEsci = New System.Windows.Forms.Button()
+        Me.btnInsert = New System.Windows.Forms.Button()
+        CType(Me.dgGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Panel2.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'dgGrid
+        '
+        Me.dgGrid.AllowUserToAddRows = False
+        Me.dgGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.dgGrid.BackgroundColor = System.Drawing.Color.WhiteSmoke
+        Me.dgGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.IDServer_, Me.Smtp_, Me.Selezionato_})
+        Me.dgGrid.GridColor = System.Drawing.Color.LightSteelBlue
+        Me.dgGrid.Location = New System.Drawing.Point(2, 1)
+        Me.dgGrid.MultiSelect = False
+        Me.dgGrid.Name = "dgGrid"
+        Me.dgGrid.RowHeadersVisible = False
+        Me.dgGrid.RowHeadersWidth = 4
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.PaleTurquoise
+        Me.dgGrid.RowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.dgGrid.RowTemplate.DefaultCellStyle.BackColor = System.Drawing.Color.GhostWhite
+        Me.dgGrid.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.dgGrid.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.Blue
+        Me.dgGrid.RowTemplate.Height = 18
+        Me.dgGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgGrid.Size = New System.Drawing.Size(460, 301)
+        Me.dgGrid.TabIndex = 129
+        '
+        'IDServer_
+        '
+        Me.IDServer_.DataPropertyName = "IDServer"
+        Me.IDServer_.HeaderText = "IDServer"
+        Me.IDServer_.Name = "IDServer_"
+        Me.IDServer_.Visible = False
+        '
+        'Smtp_
+        '
+        Me.Smtp_.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.Smtp_.DataPropertyName = "Smtp"
+        Me.Smtp_.HeaderText = "Server SMTP"
+        Me.Smtp_.Name = "Smtp_"
+        Me.Smtp_.ReadOnly = True
+        '
+        'Selezionato_
+        '
+        Me.Selezionato_.DataPropertyName = "Selezionato"
+        Me.Selezionato_.HeaderText = "Predefinito"
+        Me.Selezionato_.Name = "Selezionato_"
+        Me.Selezionato_.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.Selezionato_.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
+        Me.Selezionato_.Visible = False
+        Me.Selezionato_.Width = 60
+        '
+        'txtDescrizione
+        '
+        Me.txtDescrizione.AcceptsReturn = True
+        Me.txtDescrizione.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtDescrizione.Location = New System.Drawing.Point(7, 321)
+        Me.txtDescrizione.Name = "txtDescrizione"
+        Me.txtDescrizione.Size = New System.Drawing.Size(447, 22)
+        Me.txtDescrizione.TabIndex = 131
+        '
+        'Label1
+        '
+        Me.Label1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(9, 305)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(69, 13)
+        Me.Label1.TabIndex = 132
+        Me.Label1.Text = "Server SMTP"
+        '
+        'txtID
+        '
+        Me.txtID.Location = New System.Drawing.Point(91, 5)
+        Me.txtID.Name = "txtID"
+        Me.txtID.Size = New System.Drawing.Size(17, 22)
+        Me.txtID.TabIndex = 134
+        Me.txtID.Visible = False
+        '
+        'Panel2
+        '
+        Me.Panel2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel2.BackColor = System.Drawing.Color.FromArgb(CType(CType(44, Byte), Integer), CType(CType(149, Byte), Integer), CType(CType(207, Byte), Integer))
+        Me.Panel2.Controls.Add(Me.btnNuovo)
+        Me.Panel2.Controls.Add(Me.txtID)
+        Me.Panel2.Controls.Add(Me.btnOK)
+        Me.Panel2.Controls.Add(Me.btnDel)
+        Me.Panel2.Controls.Add(Me.btnEsci)
+        Me.Panel2.Controls.Add(Me.btnInsert)
+        Me.Panel2.Location = New System.Drawing.Point(3, 349)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(460, 41)
+        Me.Panel2.TabIndex = 139
+        '
+        'btnNuovo
+        '
+        Me.btnNuovo.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnNuovo.BackColor = System.Drawing.Color.GhostWhite
+        Me.btnNuovo.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btnNuovo.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnNuovo.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnNuovo.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnNuovo.ForeColor = System.Drawing.Color.Black
+        Me.btnNuovo.Image = My.Resources.Resources.w10_add_22px
+        Me.btnNuovo.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnNuovo.Location = New System.Drawing.Point(132, 5)
+        Me.btnNuovo.Name = "btnNuovo"
+        Me.btnNuovo.Size = New System.Drawing.Size(81, 30)
+        Me.btnNuovo.TabIndex = 8
+        Me.btnNuovo.Text = "Nuovo"
+        Me.btnNuovo.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnNuovo.UseVisualStyleBackColor = False
+        '
+        'btnOK
+        '
+        Me.btnOK.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnOK.BackColor = System.Drawing.Color.GhostWhite
+        Me.btnOK.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btnOK.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnOK.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnOK.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnOK.ForeColor = System.Drawing.Color.Black
+        Me.btnOK.Image = My.Resources.Resources.w10_checkmark_22px
+        Me.btnOK.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnOK.Location = New System.Drawing.Point(4, 5)
+        Me.btnOK.Name = "btnOK"
+        Me.btnOK.Size = New System.Drawing.Size(81, 30)
+        Me.btnOK.TabIndex = 7
+        Me.btnOK.Text = "Scegli"
+        Me.btnOK.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnOK.UseVisualStyleBackColor = False
+        '
+        'btnDel
+        '
+        Me.btnDel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnDel.BackColor = System.Drawing.Color.GhostWhite
+        Me.btnDel.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btnDel.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnDel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnDel.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnDel.ForeColor = System.Drawing.Color.Black
+        Me.btnDel.Image = My.Resources.Resources.w10_trash_22px
+        Me.btnDel.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnDel.Location = New System.Drawing.Point(294, 5)
+        Me.btnDel.Name = "btnDel"
+        Me.btnDel.Size = New System.Drawing.Size(81, 30)
+        Me.btnDel.TabIndex = 3
+        Me.btnDel.Text = "Elimina"
+        Me.btnDel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnDel.UseVisualStyleBackColor = False
+        '
+        'btnEsci
+        '
+        Me.btnEsci.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnEsci.BackColor = System.Drawing.Color.GhostWhite
+        Me.btnEsci.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btnEsci.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnEsci.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnEsci.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnEsci.ForeColor = System.Drawing.Color.Black
+        Me.btnEsci.Image = My.Resources.Resources.w10_exit_22px
+        Me.btnEsci.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnEsci.Location = New System.Drawing.Point(375, 5)
+        Me.btnEsci.Name = "btnEsci"
+        Me.btnEsci.Size = New System.Drawing.Size(81, 30)
+        Me.btnEsci.TabIndex = 1
+        Me.btnEsci.Text = "Esci"
+        Me.btnEsci.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnEsci.UseVisualStyleBackColor = False
+        '
+        'btnInsert
+        '
+        Me.btnInsert.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnInsert.BackColor = System.Drawing.Color.GhostWhite
+        Me.btnInsert.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btnInsert.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnInsert.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnInsert.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnInsert.ForeColor = System.Drawing.Color.Black
+        Me.btnInsert.Image = My.Resources.Resources.w10_save_22px
+        Me.btnInsert.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnInsert.Location = New System.Drawing.Point(213, 5)
+        Me.btnInsert.Name = "btnInsert"
+        Me.btnInsert.Size = New System.Drawing.Size(81, 30)
+        Me.btnInsert.TabIndex = 2
+        Me.btnInsert.Text = "Salva"
+        Me.btnInsert.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnInsert.UseVisualStyleBackColor = False
+        '
+        'Elenco_ServerSMTP
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.GhostWhite
+        Me.ClientSize = New System.Drawing.Size(466, 395)
+        Me.Controls.Add(Me.Panel2)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.txtDescrizione)
+        Me.Controls.Add(Me.dgGrid)
+        Me.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "Elenco_ServerSMTP"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Elenco Server SMTP"
+        CType(Me.dgGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel2.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents dgGrid As DataGridView
+    Friend WithEvents txtDescrizione As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents txtID As TextBox
+    Friend WithEvents IDServer_ As DataGridViewTextBoxColumn
+    Friend WithEvents Smtp_ As DataGridViewTextBoxColumn
+    Friend WithEvents Selezionato_ As DataGridViewCheckBoxColumn
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents btnNuovo As Button
+    Friend WithEvents btnOK As Button
+    Friend WithEvents btnDel As Button
+    Friend WithEvents btnEsci As Button
+    Friend WithEvents btnInsert As Button
+End Class

@@ -1,0 +1,56 @@
+Partial Class Form_Agenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SaldatoDataGridViewCheckBoxColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents EntrataDataGridViewCheckBoxColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents UscitaDataGridViewCheckBoxColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DescrizioneDocDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewLinkColumn
+    Friend WithEvents IDFatturaDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents NumeroDocumentoDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ImportoDocumentoDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDClienteDataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents RagSocialeDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lnkAnnullaBanca As System.Windows.Forms.LinkLabel
+    Friend WithEvents cmbBanca As System.Windows.Forms.ComboBox
+    Friend WithEvents btnBanca As System.Windows.Forms.Button
+    Friend WithEvents txtBIC As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn24 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn25 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lblRicerca As System.Windows.Forms.Label
+    Friend WithEvents btnElencoComuni As System.Windows.Forms.Button
+    Friend WithEvents txtNazione As System.Windows.Forms.TextBox
+    Friend WithEvents txtCittà As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents cmbTipologiaSoggetto As System.Windows.Forms.ComboBox
+    Friend WithEvents groupPersonaFisica As System.Windows.Forms.GroupBox
+    Friend WithEvents btnLuogoDiNascita As System.Windows.Forms.Button
+    Friend WithEvents txtNome As System.Windows.Forms.TextBox
+    Friend WithEvents txtCognome As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents cmbStatoCivile As System.Windows.Forms.ComboBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents dteDataDiNascita As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtDataNascita As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents cmbNaturaGiuridica As System.Windows.Forms.ComboBox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents LinkRicavaCF As System.Windows.Forms.LinkLabel
+    Friend WithEvents TabProvvigioni As System.Windows.Forms.TabPage
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtProvviggione As System.Windows.Forms.TextBox
+End Class

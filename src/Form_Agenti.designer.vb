@@ -1,0 +1,50 @@
+Partial Class Form_Agenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents txtRicerca As TextBox
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents TabAnagrafica As TabPage
+    Friend WithEvents txtIDAgente As TextBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents btnStato As Button
+    Friend WithEvents Label36 As Label
+    Friend WithEvents txtRifPersona As TextBox
+    Friend WithEvents txtCodAnagrafica As TextBox
+    Friend WithEvents txtCellulareF As TextBox
+    Friend WithEvents txtSitoWebF As TextBox
+    Friend WithEvents txtEmailF As TextBox
+    Friend WithEvents txtFaxF As TextBox
+    Friend WithEvents txtTelefonoF As TextBox
+    Friend WithEvents txtPrF As TextBox
+    Friend WithEvents txtCapF As TextBox
+    Friend WithEvents txtIndirizzoF As TextBox
+    Friend WithEvents txtPIVAF As TextBox
+    Friend WithEvents txtRagSocialeF As TextBox
+    Friend WithEvents TabInfo As TabPage
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label26 As Label
+    Friend WithEvents Label42 As Label
+    Friend WithEvents txtScontoArt3 As TextBox
+    Friend WithEvents txtScontoArt2 As TextBox
+    Friend WithEvents txtScontoArt1 As TextBox
+    Friend WithEvents txtNoteGeneriche As TextBox
+    Friend WithEvents Label35 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents txtIBAN As TextBox
+    Friend WithEvents Label21 As Label
+    Friend WithEvents txtCCNum As TextBox
+    Friend WithEvents Label20 As Label
+    Friend WithEvents txtCAB As TextBox
+    Friend WithEvents Label19 As Label
+    Friend WithEvents txtABI As TextBox
+    Friend WithEvents Label18 As Label
+    Friend WithEvents txtCIN As TextBox
+    Friend WithEvents TabDocumenti As TabPage
+    Friend WithEvents IDFatturaDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents NumeroDocumentoDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents IDFornitoreDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents DataDocumentoDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents AnnoDocumentoDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents DescrizioneDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+End Class

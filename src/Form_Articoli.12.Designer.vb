@@ -1,0 +1,50 @@
+Partial Class Form_Articoli
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label68 As Label
+    Friend WithEvents txtTotQtaRichiesta As TextBox
+    Friend WithEvents Label38 As Label
+    Friend WithEvents txtTotImportoNC As TextBox
+    Friend WithEvents btnStampaDistinta As Button
+    Friend WithEvents btnQtaDaProdurre As Button
+    Friend WithEvents dgElementiArtAss As DataGridView
+    Friend WithEvents opzScaricaInProdElemSeriali As CheckBox
+    Friend WithEvents btnMovimSerialiLotti As Button
+    Friend WithEvents btnVisDettLottoSeriale As Button
+    Friend WithEvents dgCostiFornitori As DataGridView
+    Friend WithEvents Label76 As Label
+    Friend WithEvents txtPeso As TextBox
+    Friend WithEvents cmbUmPeso As ComboBox
+    Friend WithEvents Label77 As Label
+    Friend WithEvents btnTipoDiTaglia As Button
+    Friend WithEvents Label78 As Label
+    Friend WithEvents cmbTipoDiTaglia As ComboBox
+    Friend WithEvents TabTaglieEColori As TabPage
+    Friend WithEvents dgTaglieEColori As DataGridView
+    Friend WithEvents Button7 As Button
+    Friend WithEvents Button6 As Button
+    Friend WithEvents Button4 As Button
+    Friend WithEvents cmbTipologiaArticolo As ComboBox
+    Friend WithEvents Button8 As Button
+    Friend WithEvents txtIDTaglia As TextBox
+    Friend WithEvents opzVisFornitori As CheckBox
+    Friend WithEvents opzRaggruppaPerDataScad As CheckBox
+    Friend WithEvents btnViewUM2 As Button
+    Friend WithEvents ToolTip2 As ToolTip
+    Friend WithEvents GroupBox8 As GroupBox
+    Friend WithEvents Label70 As Label
+    Friend WithEvents lnkGeneraBarcode As LinkLabel
+    Friend WithEvents TabBarcode As TabPage
+    Friend WithEvents GroupBox9 As GroupBox
+    Friend WithEvents Panel17 As Panel
+    Friend WithEvents dgBarcodeAssociati As DataGridView
+    Friend WithEvents GroupBox10 As GroupBox
+    Friend WithEvents Panel18 As Panel
+    Friend WithEvents Label86 As Label
+    Friend WithEvents btnAggiungiBarcode As Button
+    Friend WithEvents txtInsNumPezziBarcode As TextBox
+    Friend WithEvents Label88 As Label
+    Friend WithEvents txtInsBarcode As TextBox
+    Friend WithEvents Label87 As Label
+    Friend WithEvents txtBarcode As TextBox
+End Class

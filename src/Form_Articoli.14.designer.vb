@@ -1,0 +1,57 @@
+Partial Class Form_Articoli
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblQtaScaricataPerSpostamento As System.Windows.Forms.Label
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents lblQtaScaricataVenduta As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents lblQtaCaricataAcquistata As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents chkMostraIvatiSkVenditeEAcq As System.Windows.Forms.CheckBox
+    Friend WithEvents opzEDMeseCorrente As System.Windows.Forms.RadioButton
+    Friend WithEvents panED_DataRicerca As System.Windows.Forms.Panel
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents ED_DataFine As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ED_DataInizio As System.Windows.Forms.DateTimePicker
+    Friend WithEvents opzEDCercaPerDate As System.Windows.Forms.RadioButton
+    Friend WithEvents opzEDFinoAdOggi As System.Windows.Forms.RadioButton
+    Friend WithEvents opzEDGiornoCorr As System.Windows.Forms.RadioButton
+    Friend WithEvents opzInsPrzIvato As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents dgListiniPrezzi As DataGridView
+    Friend WithEvents ContextMenuStampaEtichette As ContextMenuStrip
+    Friend WithEvents MnuStampA4 As ToolStripMenuItem
+    Friend WithEvents MnuStampPerEtichette As ToolStripMenuItem
+    Friend WithEvents lblRicercaPer As Label
+    Friend WithEvents PanRicerca As Panel
+    Friend WithEvents Label97 As Label
+    Friend WithEvents txtQtaPerConfez As TextBox
+    Friend WithEvents Panel5 As Panel
+    Friend WithEvents chkAbilitaGestColli As CheckBox
+    Friend WithEvents lblQtaCaricataPerRettifica_Art As Label
+    Friend WithEvents lblQtaCaricataPerSpostamento_Art As Label
+    Friend WithEvents lblQtaCaricataAcquistata_Art As Label
+    Friend WithEvents lblTotaleCosto_Art As Label
+    Friend WithEvents Label102 As Label
+    Friend WithEvents lblTotVenduto As Label
+    Friend WithEvents lblQtaScaricataPerRettifica_Art As Label
+    Friend WithEvents lblQtaScaricataVenduta_Art As Label
+    Friend WithEvents Panel19 As Panel
+    Friend WithEvents txtQtàImpegnata As TextBox
+    Friend WithEvents Label23 As Label
+    Friend WithEvents btnPrevious As Button
+    Friend WithEvents btnFirst As Button
+    Friend WithEvents btnNext As Button
+    Friend WithEvents btnLast As Button
+    Friend WithEvents txtPosRec As TextBox
+    Friend WithEvents pan_qtaXColli As Panel
+    Friend WithEvents pan_gestminFatt As Panel
+    Friend WithEvents chkAbilitaGestMinFatt As CheckBox
+    Friend WithEvents Label24 As Label
+    Friend WithEvents txtMIsuraMinimFatt As TextBox
+    Friend WithEvents Label42 As Label
+    Friend WithEvents lblInfoCOndizPag As Label
+    Friend WithEvents DataGridViewImageColumn2 As DataGridViewImageColumn
+    Friend WithEvents btnReimpostaSchede As Button
+End Class

@@ -1,0 +1,55 @@
+Partial Class Form_Articoli
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabPanello As System.Windows.Forms.TabControl
+    Friend WithEvents TabInfo As System.Windows.Forms.TabPage
+    Friend WithEvents Panel0 As System.Windows.Forms.Panel
+    Friend WithEvents txtRicerca As System.Windows.Forms.TextBox
+    Friend WithEvents UnitàMisuraDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDCodiceIvaDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FornitoreDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDArticoloDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CodiceArticoloDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Categoria As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DescrizioneDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDArticoloDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CodiceArticoloDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CategoriaDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DescrizioneDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents UMDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CodiceArticolo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Descrizione As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AliquotaIVADataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TabStatistiche As System.Windows.Forms.TabPage
+    Friend WithEvents txtIDArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents txtDescrizione As System.Windows.Forms.TextBox
+    Friend WithEvents cmbCodiceIVA As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbUmDimensione As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtQtàMinima As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TabProduzione As System.Windows.Forms.TabPage
+    Friend WithEvents lblNumArt As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents btnRicalcola As System.Windows.Forms.Button
+    Friend WithEvents btnEliminaComp As System.Windows.Forms.Button
+    Friend WithEvents IDProduzioneDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DescrizioneComDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents btnSelArticoli As System.Windows.Forms.Button
+    Friend WithEvents txtCodArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents cmbCat As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btnViewUM As System.Windows.Forms.Button
+    Friend WithEvents btnViewCat As System.Windows.Forms.Button
+    Friend WithEvents opzProdottoSfuso As System.Windows.Forms.CheckBox
+    Friend WithEvents dteDataIns As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TabCosti As System.Windows.Forms.TabPage
+End Class

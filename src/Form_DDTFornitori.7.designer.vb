@@ -1,0 +1,56 @@
+Partial Class Form_DDTFornitori
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents txtPeso As System.Windows.Forms.TextBox
+    Friend WithEvents btnVettore As System.Windows.Forms.Button
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents txtNumColli As System.Windows.Forms.TextBox
+    Friend WithEvents TabMagazziniBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents TabTipoContoBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents lblMsgBarcode As System.Windows.Forms.Label
+    Friend WithEvents TabIndirizzi As System.Windows.Forms.TabPage
+    Friend WithEvents dgDocInclusi As System.Windows.Forms.DataGridView
+    Friend WithEvents Label19 As Label
+    Friend WithEvents txtIDTipoDoc As TextBox
+    Friend WithEvents txtPrz4Dec As TextBox
+    Friend WithEvents lblRegNuovo As LinkLabel
+    Friend WithEvents txtNomInModifica As TextBox
+    Friend WithEvents txtValoreCella As TextBox
+    Friend WithEvents txtDataScadenza As MaskedTextBox
+    Friend WithEvents txtDgModifica As TextBox
+    Friend WithEvents txtPrezzoIvato As TextBox
+    Friend WithEvents dteOra As DateTimePicker
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents lnkApriSkFornitore As LinkLabel
+    Friend WithEvents lblTipologiaNominativo As Label
+    Friend WithEvents txtIDTipologiaSoggetto As TextBox
+    Friend WithEvents Label26 As Label
+    Friend WithEvents txtTipoContatto As TextBox
+    Friend WithEvents btnNazioneD As Button
+    Friend WithEvents cmbNazione_D As TextBox
+    Friend WithEvents txtCittà_D As TextBox
+    Friend WithEvents btnComuneD1 As Button
+    Friend WithEvents Label55 As Label
+    Friend WithEvents LinkRicavaCF As LinkLabel
+    Friend WithEvents Label58 As Label
+    Friend WithEvents txtCF_D As TextBox
+    Friend WithEvents Label57 As Label
+    Friend WithEvents txtPIVA_D As TextBox
+    Friend WithEvents Label56 As Label
+    Friend WithEvents Label53 As Label
+    Friend WithEvents Label54 As Label
+    Friend WithEvents txtProvincia_D As TextBox
+    Friend WithEvents txtCap_D As TextBox
+    Friend WithEvents Label52 As Label
+    Friend WithEvents txtIndirizzo_D As TextBox
+    Friend WithEvents Label51 As Label
+    Friend WithEvents txtRagSoc_D As TextBox
+    Friend WithEvents lbl_IIntestazioneSKIndirizzi As Label
+    Friend WithEvents lnkcancellaCentriCosto As LinkLabel
+    Friend WithEvents btnCentriDiCosto As Button
+    Friend WithEvents lblCentriDiCosto As Label
+    Friend WithEvents cmbCentriDiCosto As ComboBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents txtAcconto As TextBox
+End Class

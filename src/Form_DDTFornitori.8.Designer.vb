@@ -1,0 +1,56 @@
+Partial Class Form_DDTFornitori
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Cancel_Button As System.Windows.Forms.Button
+    Friend WithEvents btnRegistra As System.Windows.Forms.Button
+    Friend WithEvents TabAllegati As System.Windows.Forms.TabPage
+    Friend WithEvents lnk_ApriCartellaPredef As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnk_visPathPredefinito As System.Windows.Forms.LinkLabel
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents dgFileAllegati As System.Windows.Forms.DataGridView
+    Friend WithEvents col_IDallegato As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_Percorso As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_NomeFile As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_NomeTabella As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_IDTabella As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_ExpInFattPA As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents txtFocusSu As System.Windows.Forms.TextBox
+    Friend WithEvents btnEtichette As System.Windows.Forms.Button
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents pan_AggiornaDatiAnagrafici As System.Windows.Forms.Panel
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents lnk_AggiornaDatiAnagrafica As System.Windows.Forms.LinkLabel
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents btnOraAttuale As System.Windows.Forms.Button
+    Friend WithEvents ContextMenuStampaEtichette As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents MnuStampA4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStampPerEtichette As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Twain32 As Saraff.Twain.Twain32
+    Friend WithEvents btnApriDlgAnagrafica As Button
+    Friend WithEvents txtDescrArticolo As TextBox
+    Friend WithEvents btnApriDlgArticolo As Button
+    Friend WithEvents MenuDettagli As ContextMenuStrip
+    Friend WithEvents MnuInfo2 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents MnuImpostaColonne As ToolStripMenuItem
+    Friend WithEvents MnuElimina As ToolStripMenuItem
+    Friend WithEvents MnuGiascenzaPerMagazzino As ToolStripMenuItem
+    Friend WithEvents MnuGiacenzaVarianti As ToolStripMenuItem
+    Friend WithEvents MnuApriArticolo As ToolStripMenuItem
+    Friend WithEvents MnuSpostaRigaSu As ToolStripMenuItem
+    Friend WithEvents MnuSpostaRigaGiù As ToolStripMenuItem
+    Friend WithEvents btnAnteprimaStampa As Button
+    Friend WithEvents btnHelp As Button
+    Friend WithEvents btnColonne As Button
+    Friend WithEvents btnSpostaRigaSu As Button
+    Friend WithEvents btnSpostaRigaGiù As Button
+    Friend WithEvents btnInsRigaVuota As Button
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Panel5 As Panel
+End Class

@@ -1,0 +1,54 @@
+Partial Class Form_Documenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnComuneD2 As System.Windows.Forms.Button
+    Friend WithEvents txtCittà_D As System.Windows.Forms.TextBox
+    Friend WithEvents txtCittà_D2 As System.Windows.Forms.TextBox
+    Friend WithEvents opzInsPrzIvato As System.Windows.Forms.CheckBox
+    Friend WithEvents lmk_AnnullaSpesaAggintiva As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnPagamento As System.Windows.Forms.Button
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents opzMovimentaMagazzino As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripIncludiDoc As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents MnuIncludiDDT As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuIncludiPrev As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuIncludiOrdine As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents TabPageNote As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnNotePièDiPagina As System.Windows.Forms.Button
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents btnNoteDoc As System.Windows.Forms.Button
+    Friend WithEvents txtNoteGeneriche As System.Windows.Forms.TextBox
+    Friend WithEvents btnNazioneD As System.Windows.Forms.Button
+    Friend WithEvents cmbNazione_D As System.Windows.Forms.TextBox
+    Friend WithEvents btnNazioneD2 As System.Windows.Forms.Button
+    Friend WithEvents cmbNazione_D2 As System.Windows.Forms.TextBox
+    Friend WithEvents TabellaCodiciIvaBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents TabMagazziniBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents TabTipoContoBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents lblMsgBarcode As System.Windows.Forms.Label
+    Friend WithEvents txtIDTipoDoc As System.Windows.Forms.TextBox
+    Friend WithEvents MnuIncludiOrdineAlFornitore As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuNoPreviewDDT As ContextMenuStrip
+    Friend WithEvents MnuDDTSenzaPrezziNoPreview As ToolStripMenuItem
+    Friend WithEvents MnuDDTConPrezziNoPreview As ToolStripMenuItem
+    Friend WithEvents ContextMenuAnteprimaDDT As ContextMenuStrip
+    Friend WithEvents MnuDDTClassicoSenzaPrezzi As ToolStripMenuItem
+    Friend WithEvents MnuDDTConPrezzi As ToolStripMenuItem
+    Friend WithEvents lblTipologiaNominativo As Label
+    Friend WithEvents txtIDTipologiaSoggetto As TextBox
+    Friend WithEvents Label26 As Label
+    Friend WithEvents txtTipoContatto As TextBox
+    Friend WithEvents btnOraAttuale As Button
+    Friend WithEvents btnRifFattura As Button
+    Friend WithEvents MnuIncludiFattura As ToolStripMenuItem
+    Friend WithEvents MnuIncludiFatturaProforma As ToolStripMenuItem
+    Friend WithEvents txtPrz4Dec As TextBox
+    Friend WithEvents txtNumerazAnno As TextBox
+    Friend WithEvents txtValoreCella As TextBox
+    Friend WithEvents txtNomInModifica As TextBox
+    Friend WithEvents txtSpesa As TextBox
+End Class

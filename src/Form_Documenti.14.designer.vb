@@ -1,0 +1,51 @@
+Partial Class Form_Documenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtCapCaricatore As System.Windows.Forms.TextBox
+    Friend WithEvents txtRagSocCaricatore As System.Windows.Forms.TextBox
+    Friend WithEvents txtProvCaricatore As System.Windows.Forms.TextBox
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents txtIndirizzoCommittente As System.Windows.Forms.TextBox
+    Friend WithEvents txtCOmuneCommittente As System.Windows.Forms.TextBox
+    Friend WithEvents btnCommittente As System.Windows.Forms.Button
+    Friend WithEvents txtCapCommittente As System.Windows.Forms.TextBox
+    Friend WithEvents txtRagSocCommittente As System.Windows.Forms.TextBox
+    Friend WithEvents txtProvCommittente As System.Windows.Forms.TextBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents txtComuneLuogoScarico As System.Windows.Forms.TextBox
+    Friend WithEvents txtCapLuogoScarico As System.Windows.Forms.TextBox
+    Friend WithEvents txtProvLuogoScarico As System.Windows.Forms.TextBox
+    Friend WithEvents lnkPuliscacampidatiCompilatore As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkPulisciCampivettore As System.Windows.Forms.LinkLabel
+    Friend WithEvents opzStampaSchedaTrasporto As System.Windows.Forms.CheckBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents btnVettore As System.Windows.Forms.Button
+    Friend WithEvents txtVettore As System.Windows.Forms.TextBox
+    Friend WithEvents lnkCaricaDatiDestinazioneInLuogoScarico As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents txtIndirizzoVettore As System.Windows.Forms.TextBox
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents txtTelVettore As System.Windows.Forms.TextBox
+    Friend WithEvents txtPivaVettore As System.Windows.Forms.TextBox
+    Friend WithEvents txtComuneVettore As System.Windows.Forms.TextBox
+    Friend WithEvents txtCapVettore As System.Windows.Forms.TextBox
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents txtProvinciaVettore As System.Windows.Forms.TextBox
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents LineShape1 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lblAvvisoTipoReport As System.Windows.Forms.Label
+    Friend WithEvents lnkCaricaDatiLuogoCaRICO As System.Windows.Forms.LinkLabel
+    Friend WithEvents txtPrezzoIvato As System.Windows.Forms.TextBox
+    Friend WithEvents dteOra As System.Windows.Forms.DateTimePicker
+    Friend WithEvents linkModDataSaldoDoc As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents txtDataSaldoDoc As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents panInfoPagDoc As System.Windows.Forms.Panel
+    Friend WithEvents opzDocSaldato As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class Form_Documenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents panIntestazione As System.Windows.Forms.Panel
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents lblListino As System.Windows.Forms.Label
+    Friend WithEvents txtIDAnagrafica As System.Windows.Forms.TextBox
+    Friend WithEvents DataDoc As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btnNumerazione As System.Windows.Forms.Button
+    Friend WithEvents txtNumDoc As System.Windows.Forms.TextBox
+    Friend WithEvents btnClienti As System.Windows.Forms.Button
+    Friend WithEvents cmbListino As System.Windows.Forms.ComboBox
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents btnNuovo As System.Windows.Forms.Button
+    Friend WithEvents txtIDDoc As System.Windows.Forms.TextBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents txtTotIvato As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotIVA As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtTotImponibile As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtNettoAPagare As System.Windows.Forms.TextBox
+    Friend WithEvents lblNettoAPagare As System.Windows.Forms.Label
+    Friend WithEvents txtRitAccontoSuImp As System.Windows.Forms.TextBox
+    Friend WithEvents lblRitAccontoSuImpon As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabDettagliDocumento As System.Windows.Forms.TabPage
+    Friend WithEvents TabIntestazione As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageSpedizioni As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageScadenzePag As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageProvvigioni As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageDocInclusi As System.Windows.Forms.TabPage
+    Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents btnArticoliCLiente As System.Windows.Forms.Button
+    Friend WithEvents btnInsServizi As System.Windows.Forms.Button
+    Friend WithEvents btnInsManuale As System.Windows.Forms.Button
+    Friend WithEvents btnSpeseC As System.Windows.Forms.Button
+    Friend WithEvents btnElimina As System.Windows.Forms.Button
+    Friend WithEvents pannelloInsRapido As System.Windows.Forms.Panel
+    Friend WithEvents txtIDArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents lblPrezzo As System.Windows.Forms.Label
+    Friend WithEvents txtPrezzo As System.Windows.Forms.TextBox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents txtQta As System.Windows.Forms.TextBox
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtCodArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents cmbMagazzino As System.Windows.Forms.ComboBox
+End Class

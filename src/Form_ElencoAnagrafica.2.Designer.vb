@@ -1,0 +1,56 @@
+Partial Class Form_ElencoAnagrafica
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ClienteDataGridViewCheckBoxColumn As DataGridViewCheckBoxColumn
+    Friend WithEvents FornitoreDataGridViewCheckBoxColumn As DataGridViewCheckBoxColumn
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents IDClienteDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents SocietàCLDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents IndirizzoCLDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents CittàCLDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents ProvinciaCLDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents PivaCLDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents CodiceFiscaleCLDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents ListinoDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents CapCLDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents TelefonoCLDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents CellulareCLDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents FaxCLDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents EmailCLDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents SitoWebCLDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents txtCercaXPIva As TextBox
+    Friend WithEvents txtCercaCodCliente As TextBox
+    Friend WithEvents txtCercaXRagSociale As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents lblCodArt As Label
+    Friend WithEvents CodiceClienteDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As DataGridViewTextBoxColumn
+    Friend WithEvents Label46 As Label
+    Friend WithEvents cmbTipoContatto As ComboBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents txtCercaPerComune As TextBox
+    Friend WithEvents opzCheContieneDescr As RadioButton
+    Friend WithEvents opzCheiniziaPerDescr As RadioButton
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents ContextMenuRicerca As ContextMenuStrip
+    Friend WithEvents MnuCliente As ToolStripMenuItem
+    Friend WithEvents MnuFornitore As ToolStripMenuItem
+    Friend WithEvents MnuAgente As ToolStripMenuItem
+    Friend WithEvents ANAGRAFICABindingSource As BindingSource
+    Friend WithEvents dgElencoNominativi As DataGridView
+    Friend WithEvents Label4 As Label
+    Friend WithEvents cmbCategCliente As ComboBox
+    Friend WithEvents LinkLabel1 As LinkLabel
+    Friend WithEvents DataSet1 As DataSet1
+    Friend WithEvents DTDettPagamentiBindingSource As BindingSource
+    Friend WithEvents lnkDimCarattere As LinkLabel
+    Friend WithEvents Panel2 As Panel
+End Class

@@ -1,0 +1,352 @@
+Partial Public Class Form_ElencoAnagrafica
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' The combo's index, not its text, chooses the kind of record. Customers and suppliers share
+    ''' NuovoInAnagrafica and differ only in the type code 1 or 2.
+    ''' </summary>
+    Private Sub btnNewCliente_Click(sender As Object, e As EventArgs) Handles btnNewCliente.Click
+        '-- Apre una nuova scheda contatto
+
+        intIDTipoContatto = Convert.ToInt32(cmbTipoContatto.SelectedIndex)
+
+        '-> Seleziono il tipo di Contatto da aprire
+        Select Case intIDTipoContatto
+
+            Case 1
+                '-> Cliente
+
+                Me.Cursor = Cursors.WaitCursor
+                AperturaForm.NuovoInAnagrafica(Me, 1)
+                Me.Cursor = Cursors.Default
+
+            Case 2
+                '-> Fornitore
+
+                Me.Cursor = Cursors.WaitCursor
+                AperturaForm.NuovoInAnagrafica(Me, 2)
+                Me.Cursor = Cursors.Default
+
+            Case 3
+                '-> Agente
+
+                AperturaForm.NuovoAgenteInAnagrafica(Me)
+
+            Case 4
+                '-> Coadiutore
+                MessageBox.Show("Funzione non ancora disponibile")
+                ' Leaves before FiltraRecord, so the list is not reloaded for this type.
+                Exit Sub
+            ' Index 0, or -1 when nothing is chosen, shows the context menu instead of opening a
+            ' record.
+            Case Else
+                Call VisMenuCOntext()
+        End Select
+
+        ' Reloads the grid after every case except 4.
+        FiltraRecord()
+
+    End Sub
+
+    Private Sub btnExport_Click(sender As Object, e As EventArgs) Handles btnExport.Click
+        '-> Export Dati
+
+        EsportaDati()
+
+    End Sub
+
+
+    Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
+        '-> Bottone di Selezione del Nominativo
+
+        SelezionaVoce()
+
+    End Sub
+
+
+    Private Sub btnElimina_Click(sender As Object, e As EventArgs) Handles btnElimina.Click
+        '*****************************************
+        '*** Cancellazione di più nominativi   ***
+        '***  in un'unica soluzione            ***
+        '*****************************************
+        Try
+
+            ' An empty grid has nothing to delete.
+            If dgElencoNominativi.RowCount = 0 Then
+                Exit Sub
+            End If
+
+            Dim intIDAnagrafica As Integer
+
+            '-> Azzero la Collection
+            CollectionClientiSelect.Clear()
+
+            ' IDs are gathered first so the confirmation can state how many rows are affected. For
+            ' example, three selected rows give "Procedere con l'eliminazione delle 3 voci
+            ' selezionate?".
+            For Each RowElencoNominativi As DataGridViewRow In dgElencoNominativi.SelectedRows
+                '-> Colleziona gli elemnti selezionati
+                intIDAnagrafica = RowElencoNominativi.Cells("IDAnagrafica_").Value
+                '*** Aggiunge il record alla collection
+                CollectionClientiSelect.Add(intIDAnagrafica)
+            Next
+
+            '-- Controllo di non aver selezionato il totale vuoto
+            If CollectionClientiSelect.Count = 0 Then Exit Sub
+
+            ' With one row, intIDAnagrafica still holds the ID read in the loop, which is that
+            ' row's ID and is what gets deleted below.
+            If CollectionClientiSelect.Count = 1 Then
+                '*******************************************************************************
+                '*** Assume che l'utente abbia selezionato un solo record da eliminare       ***
+                '*** ed, in tale situazione gli pone il messaggio di sicurezza sulla         ***
+                '*** cancellazione del record corrente e non del gruppo selezionato (anche  ***
+                '*** se potrebbe accadere che ne abbia selezionato solo uno).               ***
+                '*******************************************************************************
+                If MessageBox.Show("Eliminare il record corrente?", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                    '-> Verifico se tutti gli elementi selezionati possono essere cancellati
+                    If ConsentiEliminazione() = False Then
+                        Exit Sub
+                    End If
+                    '*** Effettua la Rimozione del Nominativo Selezionato
+                    EliminaNominativo(intIDAnagrafica)
+                    FiltraRecord()
+
+                Else
+                    CollectionClientiSelect.Clear()
+                    Exit Sub
+                End If
+
+            Else
+
+                '*******************************************************************************
+                '*** Visualizza un messaggio relativo alle n voci selezionate.         ***
+                '*******************************************************************************
+                If MessageBox.Show("Procedere con l'eliminazione delle " & CollectionClientiSelect.Count & " voci selezionate?", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                    '-> Verifico se tutti gli elementi selezionati possono essere cancellati
+                    If ConsentiEliminazione() = False Then
+                        Exit Sub
+                    End If
+                    '*** Effettua la Rimozione dei Nominativi Selezionati
+                    For Each RowElencoNominativi As Integer In CollectionClientiSelect
+                        ' Each ID is removed in turn, and the grid is reloaded once after the loop
+                        ' rather than after each row.
+                        EliminaNominativo(RowElencoNominativi)
+                    Next
+                    FiltraRecord()
+
+                Else
+                    CollectionClientiSelect.Clear()
+                    Exit Sub
+                End If
+            End If
+
+            '-> Svuoto l'array
+            CollectionClientiSelect.Clear()
+
+        Catch ex As Exception
+            ' Any failure while collecting, checking or deleting is reported with the handler's
+            ' name.
+            MessageBox.Show("Errore in: Sub btnElimina_Click" & ControlChars.CrLf & ex.Message)
+        End Try
+
+    End Sub
+
+    Private Sub btnAnteprimaStampa_Click(sender As Object, e As EventArgs) Handles btnAnteprimaStampa.Click
+
+        '-> Opzione Singola
+        Dim ReportNominativi As New StampaContatti()
+        ReportNominativi.FIltraNuovoReport(_strFiltriReport)
+        ' Shown modeless, so the list stays usable while the preview is open.
+        ReportNominativi.Show()
+
+    End Sub
+
+    Private Sub btnArticoliAssociati_Click(sender As Object, e As EventArgs) Handles btnArticoliAssociati.Click
+        '-> Mostra gli articoli associati all'anagrafica selezionata
+        Dim myFormSelPagin As FormSelTipoStampaPag
+
+        If Me.dgElencoNominativi.RowCount = 0 Then
+            Exit Sub
+        End If
+
+        myFormSelPagin = New FormSelTipoStampaPag()
+        myFormSelPagin.Owner = Me
+        ' Tells the dialog which form opened it, using this form's Name.
+        myFormSelPagin.FormChiamante = Me.Name
+        myFormSelPagin.ShowDialog(Me)
+
+    End Sub
+
+    Private Sub btnInviaEmail_Click(sender As Object, e As EventArgs) Handles btnInviaEmail.Click
+        '*************************************************************************
+        '*** Apre il Form per l'invio delle email agli indirizzi selezionati   ***
+        '***  nel NomNominativo.                                                ***
+        '*************************************************************************
+        Dim MyfrmMsgEmail As frmInviaEmail
+        Dim strIndirizzi As String
+        Dim stremailDaAggiungere As String
+        Dim intCnt As Integer '-> Conta i record processati
+
+
+        ' Needs at least one row, plus privilege 25 for the connected user; otherwise nothing
+        ' opens.
+        If Me.dgElencoNominativi.RowCount = 0 Then Exit Sub
+        '-> Verifica i Privilegi per poter inviare delle email dal programma
+        If Mod_SQL_UTENTI.verificaPrivilegi(25, VariabiliGlobali.intIDUtenteConnesso) = False Then
+            '-> Utente senza Privilegi
+            Exit Sub
+        End If
+
+        MyfrmMsgEmail = New frmInviaEmail()
+        MyfrmMsgEmail.Owner = Me
+
+        strIndirizzi = ""
+        intCnt = 0
+
+        ' Only selected rows contribute addresses, in the order SelectedRows returns them.
+        For Each RowDaStampare As DataGridViewRow In Me.dgElencoNominativi.SelectedRows
+
+            ' A row is taken when its address is non-empty or passes ValidaEmail, because the two
+            ' tests are joined with OrElse.
+            stremailDaAggiungere = RowDaStampare.Cells("col_Email").Value
+            '-> Aggiunta Email per il controllo
+            If VerificaLunghezzaNulla.Len2(stremailDaAggiungere) <> 0 OrElse ModVerificaURL_Email.ValidaEmail(stremailDaAggiungere) Then
+                ' intCnt works as a flag: only the first accepted address goes to the recipient
+                ' box, and later ones collect in strIndirizzi, skipping any already contained.
+                ' Example: rows a, b, b give txtDestinatario "a; " and txtCCN "b; ".
+                If intCnt = 0 Then
+                    'Agiunge al Box Destinatario il primo indirizzo delle email dei contatti selezionati (Bug2601)
+                    MyfrmMsgEmail.txtDestinatario.Text = stremailDaAggiungere & "; "
+
+                    intCnt = intCnt + 1
+
+                Else
+                    If strIndirizzi.Contains(stremailDaAggiungere) = False Then
+                        strIndirizzi = strIndirizzi & stremailDaAggiungere & "; "
+                    End If
+                End If
+
+            End If
+
+        Next
+        '-> Ritorna le email tornate valide
+        MyfrmMsgEmail.txtCCN.Text = strIndirizzi
+        '-> Visualizza il form per l'invio Email
+        MyfrmMsgEmail.ShowDialog()
+
+    End Sub
+
+    Private Sub btnCopiaInArchivi_Click(sender As Object, e As EventArgs) Handles btnCopiaInArchivi.Click
+
+        If Me.dgElencoNominativi.RowCount = 0 Then Exit Sub
+
+        '-> Copia uno dei record selezionati in archivio.
+
+        '-> Azzero la Collection
+        CollectionClientiSelect.Clear()
+
+        ' Every selected ID is collected, and the whole collection is passed with the "Anagrafica"
+        ' label to visCopiaInArchivi.
+        For Each RowDaStampare As DataGridViewRow In Me.dgElencoNominativi.SelectedRows
+
+            Dim intIDAnagrafica As Integer
+            intIDAnagrafica = RowDaStampare.Cells("IDAnagrafica_").Value
+            '-> Seleziono solo il testo del Nominativo che mi interessa
+            '*** Aggiunge il record alla collection
+            CollectionClientiSelect.Add(intIDAnagrafica)
+        Next
+
+        '-> Copia il Record in Archivio.
+        AperturaForm.visCopiaInArchivi(Me, "Anagrafica", CollectionClientiSelect)
+
+    End Sub
+
+    Private Sub Cancel_Button_Click(sender As Object, e As EventArgs) Handles Cancel_Button.Click
+        ' Resets the global choice only when no contact was picked, so an earlier selection
+        ' survives cancelling.
+        If VoceSelezionata = False Then
+            VariabiliGlobali.intElementoSel = 0
+        End If
+        ' Setting DialogResult before Close makes a ShowDialog caller receive Cancel.
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Reloads the list on every click of the check box.
+    ''' </summary>
+    Private Sub chkNominativiConTesseraPunti_Click(sender As Object, e As EventArgs) Handles chkNominativiConTesseraPunti.Click
+        '-> Filtra i record contenenti le tessere fedelta e i GG messi a disposizione
+        FiltraRecord()
+
+    End Sub
+
+    Private Sub lnkAggiornaGarsavia_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkAggiornaGarsavia.LinkClicked
+        '-> Aprirà il Form per l'aggiornamento dell'elenco Marchi Vietato in base a quelli selezionati sulla Tabelle 'Piani Garsavia' (Impostato da anagrafica cliente)
+        Dim frmAggiornaGarsaviaCliente As Form_AggiornaGarsaviaClienti
+        Dim intIDAnagrafica As Integer
+
+        If Me.dgElencoNominativi.RowCount = 0 Then
+            Exit Sub
+        End If
+
+        ' Compares the displayed text exactly, so only the "Cliente" entry allows credit updates.
+        ' The combo then gets focus so the user can change it.
+        If Me.cmbTipoContatto.Text <> "Cliente" Then
+            MessageBox.Show("Selezionare il tipo contatto Cliente per aggiornare il Garsavia.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Me.cmbTipoContatto.Focus()
+            Exit Sub
+        End If
+
+        '-> Azzero la Collection
+        CollectionClientiDaEsportare.Clear()
+
+        For Each row As DataGridViewRow In Me.dgElencoNominativi.SelectedRows
+            ' CInt turns the cell value into the Integer stored in the collection.
+            intIDAnagrafica = CInt(row.Cells("IDAnagrafica_").Value)
+            CollectionClientiDaEsportare.Add(intIDAnagrafica)
+        Next
+
+        frmAggiornaGarsaviaCliente = New Form_AggiornaGarsaviaClienti
+        frmAggiornaGarsaviaCliente.Owner = Me
+        ' The dialog receives the filled collection, which is cleared again the next time either
+        ' link is used.
+        frmAggiornaGarsaviaCliente.CollElemSelezionati = CollectionClientiDaEsportare
+        frmAggiornaGarsaviaCliente.ShowDialog()
+
+    End Sub
+
+    Private Sub lnkAssociaListino_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkAssociaListino.LinkClicked
+        '-> Aprirà il Form per l'associazione dei clienti al Listino.
+        Dim frmAssociaListino As Form_AssociaListino
+        Dim IDAnagrafica As Integer
+
+        If Me.dgElencoNominativi.RowCount = 0 Then
+            Exit Sub
+        End If
+
+        ' Applies the same customer-only rule as the credit link, checked on the combo text.
+        If Me.cmbTipoContatto.Text <> "Cliente" Then
+            MessageBox.Show("Selezionare il tipo contatto Cliente per aggiornare il Garsavia.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Me.cmbTipoContatto.Focus()
+            Exit Sub
+        End If
+
+        '-> Azzero la Collection
+        CollectionClientiDaEsportare.Clear()
+
+        For Each row As DataGridViewRow In Me.dgElencoNominativi.SelectedRows
+            IDAnagrafica = CInt(row.Cells("IDAnagrafica_").Value)
+            CollectionClientiDaEsportare.Add(IDAnagrafica)
+        Next
+
+        frmAssociaListino = New Form_AssociaListino
+        frmAssociaListino.Owner = Me
+        ' Hands the selected customer IDs to the price-list dialog, which is shown modally.
+        frmAssociaListino.CollElemSelezionati = CollectionClientiDaEsportare
+        frmAssociaListino.ShowDialog()
+
+    End Sub
+
+End Class

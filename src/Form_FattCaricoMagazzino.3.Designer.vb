@@ -1,0 +1,51 @@
+Partial Class Form_FattCaricoMagazzino
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel8 As Panel
+    Friend WithEvents LabelNominativo As Label
+    Friend WithEvents txtIDFornitore As TextBox
+    Friend WithEvents dteDataRegDoc As DateTimePicker
+    Friend WithEvents txtNumDoc As TextBox
+    Friend WithEvents btnVisFornitori As Button
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents txtTotIvato As TextBox
+    Friend WithEvents txtTotIVA As TextBox
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents txtTotImponibile As TextBox
+    Friend WithEvents Label21 As Label
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents opzInsPrzIvato As CheckBox
+    Friend WithEvents opzMovimentaMagazzino As CheckBox
+    Friend WithEvents opzAggPrzForn As CheckBox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents lblNumFattForn As Label
+    Friend WithEvents txtNumFatt As TextBox
+    Friend WithEvents lblDataFattura As Label
+    Friend WithEvents dteDataFattura As DateTimePicker
+    Friend WithEvents TabPageDocInclusi As TabPage
+    Friend WithEvents GroupBox5 As GroupBox
+    Friend WithEvents GroupBox4 As GroupBox
+    Friend WithEvents Panel10 As Panel
+    Friend WithEvents TabPageScadenzePag As TabPage
+    Friend WithEvents grp_InsLiberoPag As GroupBox
+    Friend WithEvents GroupBox8 As GroupBox
+    Friend WithEvents btnPagamento As Button
+    Friend WithEvents cmbPagamento As ComboBox
+    Friend WithEvents dgRatePagamenti As DataGridView
+    Friend WithEvents TabPageSpedizioni As TabPage
+    Friend WithEvents GroupBox11 As GroupBox
+    Friend WithEvents cmbNotePieDiPagina As ComboBox
+    Friend WithEvents btnNotePièDiPagina As Button
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label17 As Label
+    Friend WithEvents btnNoteDoc As Button
+    Friend WithEvents txtNoteGeneriche As TextBox
+    Friend WithEvents TabDettagliDocumento As TabPage
+    Friend WithEvents dgDettagli As DataGridView
+    Friend WithEvents TabControl2 As TabControl
+    Friend WithEvents TabPageInserimento As TabPage
+    Friend WithEvents txtIDArticolo As TextBox
+    Friend WithEvents lblPrezzo As Label
+End Class

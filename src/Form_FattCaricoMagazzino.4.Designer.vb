@@ -1,0 +1,51 @@
+Partial Class Form_FattCaricoMagazzino
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtPrezzo As System.Windows.Forms.TextBox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents txtQta As System.Windows.Forms.TextBox
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents txtBarcode As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtCodArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents cmbMagazzino As System.Windows.Forms.ComboBox
+    Friend WithEvents btnNumerazione As System.Windows.Forms.Button
+    Friend WithEvents cmbNr2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents TabPageSpeseSconti As System.Windows.Forms.TabPage
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtScontoTot As System.Windows.Forms.TextBox
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabMagazziniBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents TabTipoContoBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents lblMsgBarcode As System.Windows.Forms.Label
+    Friend WithEvents TabIndirizzi As System.Windows.Forms.TabPage
+    Friend WithEvents txtPrz4Dec As System.Windows.Forms.TextBox
+    Friend WithEvents dgDocInclusi As System.Windows.Forms.DataGridView
+    Friend WithEvents ToolStrip2 As ToolStrip
+    Friend WithEvents ToolStripDropDownButton1 As ToolStripDropDownButton
+    Friend WithEvents MnuOrdineAlFornitore As ToolStripMenuItem
+    Friend WithEvents MnuRegDDTDaFornitore As ToolStripMenuItem
+    Friend WithEvents txtNomInModifica As TextBox
+    Friend WithEvents lblRegNuovo As LinkLabel
+    Friend WithEvents txtPrezzoIvato As TextBox
+    Friend WithEvents dteOra As DateTimePicker
+    Friend WithEvents Mnu_IncludiFattCaricoMag As ToolStripMenuItem
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents lnkApriSkFornitore As LinkLabel
+    Friend WithEvents lblTipologiaNominativo As Label
+    Friend WithEvents txtIDTipologiaSoggetto As TextBox
+    Friend WithEvents Label26 As Label
+    Friend WithEvents txtTipoContatto As TextBox
+    Friend WithEvents btnNazioneD As Button
+    Friend WithEvents cmbNazione_D As TextBox
+    Friend WithEvents txtCittà_D As TextBox
+    Friend WithEvents btnComuneD1 As Button
+    Friend WithEvents Label55 As Label
+    Friend WithEvents LinkRicavaCF As LinkLabel
+    Friend WithEvents Label58 As Label
+    Friend WithEvents txtCF_D As TextBox
+    Friend WithEvents Label57 As Label
+End Class

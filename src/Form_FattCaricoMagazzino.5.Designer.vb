@@ -1,0 +1,56 @@
+Partial Class Form_FattCaricoMagazzino
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtPIVA_D As TextBox
+    Friend WithEvents Label56 As Label
+    Friend WithEvents Label53 As Label
+    Friend WithEvents Label54 As Label
+    Friend WithEvents txtProvincia_D As TextBox
+    Friend WithEvents txtCap_D As TextBox
+    Friend WithEvents Label52 As Label
+    Friend WithEvents txtIndirizzo_D As TextBox
+    Friend WithEvents Label51 As Label
+    Friend WithEvents txtRagSoc_D As TextBox
+    Friend WithEvents lbl_IIntestazioneSKIndirizzi As Label
+    Friend WithEvents lnkcancellaCentriCosto As LinkLabel
+    Friend WithEvents btnCentriDiCosto As Button
+    Friend WithEvents lblCentriDiCosto As Label
+    Friend WithEvents cmbCentriDiCosto As ComboBox
+    Friend WithEvents TabAllegati As TabPage
+    Friend WithEvents lnk_ApriCartellaPredef As LinkLabel
+    Friend WithEvents lnk_visPathPredefinito As LinkLabel
+    Friend WithEvents SplitContainer2 As SplitContainer
+    Friend WithEvents dgFileAllegati As DataGridView
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents WebBrowser1 As WebBrowser
+    Friend WithEvents OpenFileDialog1 As OpenFileDialog
+    Friend WithEvents col_IDallegato As DataGridViewTextBoxColumn
+    Friend WithEvents col_Percorso As DataGridViewTextBoxColumn
+    Friend WithEvents col_NomeFile As DataGridViewTextBoxColumn
+    Friend WithEvents col_NomeTabella As DataGridViewTextBoxColumn
+    Friend WithEvents col_IDTabella As DataGridViewTextBoxColumn
+    Friend WithEvents col_ExpInFattPA As DataGridViewCheckBoxColumn
+    Friend WithEvents txtFocusSu As TextBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents pan_AggiornaDatiAnagrafici As Panel
+    Friend WithEvents Label9 As Label
+    Friend WithEvents lnk_AggiornaDatiAnagrafica As LinkLabel
+    Friend WithEvents txtBancaAzienda As TextBox
+    Friend WithEvents txtIDBancaNs As TextBox
+    Friend WithEvents btnBanca As Button
+    Friend WithEvents lblBancaRifAzienda As Label
+    Friend WithEvents ContextMenuStampaEtichette As ContextMenuStrip
+    Friend WithEvents MnuStampA4 As ToolStripMenuItem
+    Friend WithEvents MnuStampPerEtichette As ToolStripMenuItem
+    Friend WithEvents Twain32 As Saraff.Twain.Twain32
+    Friend WithEvents btnApriDlgAnagrafica As Button
+    Friend WithEvents txtDescrArticolo As TextBox
+    Friend WithEvents btnApriDlgArticolo As Button
+    Friend WithEvents MenuDettagli As ContextMenuStrip
+    Friend WithEvents MnuInfo2 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents MnuImpostaColonne As ToolStripMenuItem
+    Friend WithEvents MnuElimina As ToolStripMenuItem
+    Friend WithEvents MnuGiascenzaPerMagazzino As ToolStripMenuItem
+    Friend WithEvents MnuGiacenzaVarianti As ToolStripMenuItem
+End Class

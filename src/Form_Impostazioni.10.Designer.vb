@@ -1,0 +1,56 @@
+Partial Class Form_Impostazioni
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtUmPredef As System.Windows.Forms.TextBox
+    Friend WithEvents btnElencoUm As System.Windows.Forms.Button
+    Friend WithEvents Label119 As System.Windows.Forms.Label
+    Friend WithEvents lnkPulisciUMPredef As System.Windows.Forms.LinkLabel
+    Friend WithEvents txtIDUMPredef As System.Windows.Forms.TextBox
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents Label170 As System.Windows.Forms.Label
+    Friend WithEvents txtCodIBAN As System.Windows.Forms.TextBox
+    Friend WithEvents btnBanca As System.Windows.Forms.Button
+    Friend WithEvents Label171 As System.Windows.Forms.Label
+    Friend WithEvents txtBanca As System.Windows.Forms.TextBox
+    Friend WithEvents TabImpostazioniDoc As TabPage
+    Friend WithEvents dgElencoDoc As DataGridView
+    Friend WithEvents btnHelp As Button
+    Friend WithEvents opzPreventiviVenditaMod4 As CheckBox
+    Friend WithEvents opzOrdiniVenditaMod4 As CheckBox
+    Friend WithEvents opzStampaCodiceAgente As CheckBox
+    Friend WithEvents opzDDTMod4 As CheckBox
+    Friend WithEvents lblInfoLogopiePagina As Label
+    Friend WithEvents txtPathLogoPiePagina As TextBox
+    Friend WithEvents imgLogoPieModRep4 As PictureBox
+    Friend WithEvents frecciaMod4 As Label
+    Friend WithEvents opzModReport4 As RadioButton
+    Friend WithEvents opzStampaRatePagInFatt As CheckBox
+    Friend WithEvents frecciaMod2 As Label
+    Friend WithEvents frecciaMod1 As Label
+    Friend WithEvents lblAvvisoTipoReport As Label
+    Friend WithEvents opzReportPredefColCategoria As RadioButton
+    Friend WithEvents opzReportPredef As RadioButton
+    Friend WithEvents Label100 As Label
+    Friend WithEvents opzIvaPerCassa As CheckBox
+    Friend WithEvents txtAliqIvaPredef As TextBox
+    Friend WithEvents txtIDCodIva As TextBox
+    Friend WithEvents col_IDTipoDocumento As DataGridViewTextBoxColumn
+    Friend WithEvents col_Descrizione As DataGridViewTextBoxColumn
+    Friend WithEvents txtRowsEnter As TextBox
+    Friend WithEvents opzReportConNoteEstese As CheckBox
+    Friend WithEvents chkStampaDestinazione As CheckBox
+    Friend WithEvents opzReportFattAccPA As CheckBox
+    Friend WithEvents opzStampaCodiceCliente As CheckBox
+    Friend WithEvents Label23 As Label
+    Friend WithEvents cmbNumDecimaliColli As ComboBox
+    Friend WithEvents Label24 As Label
+    Friend WithEvents cmbNumDecimaliSconti As ComboBox
+    Friend WithEvents txtPercRicaricoMinimo As TextBox
+    Friend WithEvents Label25 As Label
+    Friend WithEvents opzPercRicaricoMinimo As CheckBox
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents chkMaxInventario As CheckBox
+    Friend WithEvents chkMaxMovimentiArticoli As CheckBox
+    Friend WithEvents chkMaxElencoArticoli As CheckBox
+    Friend WithEvents chkMaxRicercaArticoli As CheckBox
+End Class

@@ -1,0 +1,50 @@
+Partial Class Form_Impostazioni
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkMaxDocAcquisti As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMaxDocVendita As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMaxArchivioDoc As System.Windows.Forms.CheckBox
+    Friend WithEvents FattAccEN As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel20 As System.Windows.Forms.Panel
+    Friend WithEvents chkGenOrdineArtSottoscorta As System.Windows.Forms.CheckBox
+    Friend WithEvents chkModalitàTouch As System.Windows.Forms.CheckBox
+    Friend WithEvents chkStampaPrevDC As System.Windows.Forms.CheckBox
+    Friend WithEvents chkStampaCodiceFornitore As System.Windows.Forms.CheckBox
+    Friend WithEvents opzOrdiniNoPrz As System.Windows.Forms.CheckBox
+    Friend WithEvents PanGestIntestazDoc As System.Windows.Forms.Panel
+    Friend WithEvents txtIntestazioneDocStampa As System.Windows.Forms.TextBox
+    Friend WithEvents lblIntestDocStampa As System.Windows.Forms.Label
+    Friend WithEvents lnk_ImpPredefIntestazione As System.Windows.Forms.LinkLabel
+    Friend WithEvents chkSalvaModifDocSenzaConferma As System.Windows.Forms.CheckBox
+    Friend WithEvents opzVisColNumColli As System.Windows.Forms.CheckBox
+    Friend WithEvents lblListinoPredef As System.Windows.Forms.Label
+    Friend WithEvents btnGestReparti As System.Windows.Forms.Button
+    Friend WithEvents pan_RegCassa As System.Windows.Forms.Panel
+    Friend WithEvents Label183 As System.Windows.Forms.Label
+    Friend WithEvents txtIDCassa As System.Windows.Forms.TextBox
+    Friend WithEvents cmbModRegCassa As System.Windows.Forms.ComboBox
+    Friend WithEvents Label182 As System.Windows.Forms.Label
+    Friend WithEvents Label181 As System.Windows.Forms.Label
+    Friend WithEvents cmbPortaCom As System.Windows.Forms.ComboBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents txtCodAttivazioneECR As System.Windows.Forms.TextBox
+    Friend WithEvents txtPercorsoECR As System.Windows.Forms.TextBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents btnPathFileScontrino As System.Windows.Forms.Button
+    Friend WithEvents chk_AggPrzAcq As System.Windows.Forms.CheckBox
+    Friend WithEvents opzMOstraSkInteroVB As System.Windows.Forms.CheckBox
+    Friend WithEvents lnkCancPagPredVB As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnPagPredefVB As System.Windows.Forms.Button
+    Friend WithEvents lblPagPredefVB As System.Windows.Forms.Label
+    Friend WithEvents cmbPagPredefVB As System.Windows.Forms.ComboBox
+    Friend WithEvents opzNascondiDataProdLotto As System.Windows.Forms.CheckBox
+    Friend WithEvents opzNascondiDataScadLotto As System.Windows.Forms.CheckBox
+    Friend WithEvents pan_opzRegFattFornitore As System.Windows.Forms.Panel
+    Friend WithEvents Label175 As System.Windows.Forms.Label
+    Friend WithEvents del_noteAggiuntive As System.Windows.Forms.LinkLabel
+    Friend WithEvents bitNonVisTotIvatiInStampa As System.Windows.Forms.CheckBox
+    Friend WithEvents btnNoteGenerali As System.Windows.Forms.Button
+    Friend WithEvents txtNotePredefPiePagina As System.Windows.Forms.TextBox
+    Friend WithEvents lblInsNoteAggiuntive As System.Windows.Forms.Label
+    Friend WithEvents txtNoteGenPredef As System.Windows.Forms.TextBox
+End Class

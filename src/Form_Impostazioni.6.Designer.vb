@@ -1,0 +1,56 @@
+Partial Class Form_Impostazioni
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents TabImpostazioneListini As System.Windows.Forms.TabPage
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents dgListiniPrezzi As System.Windows.Forms.DataGridView
+    Friend WithEvents TabImpostazioni As System.Windows.Forms.TabPage
+    Friend WithEvents txtPercorsoFilePDF As System.Windows.Forms.TextBox
+    Friend WithEvents txtRitAcconto As System.Windows.Forms.TextBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents cmbNumDecTotDoc As System.Windows.Forms.ComboBox
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents cmbNumDecimaliQta As System.Windows.Forms.ComboBox
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents cmbNumDecPrezzi As System.Windows.Forms.ComboBox
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents opzAvvisaQtaInferiore As System.Windows.Forms.CheckBox
+    Friend WithEvents btnSalvaPathPDF As System.Windows.Forms.Button
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents TabAnagrafica As System.Windows.Forms.TabPage
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents txtAmministratore As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtAttività As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtPIVA As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtNumCCIAA As System.Windows.Forms.TextBox
+    Friend WithEvents lblCF As System.Windows.Forms.Label
+    Friend WithEvents txtCF As System.Windows.Forms.TextBox
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents txtFax_Sede2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTelefono_Sede2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents txtProvincia_Sede2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents txtCittà_Sede2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents txtCap_Sede2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents txtIndirizzo_Sede2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtFax_Sede1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtTelefono_Sede1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+End Class

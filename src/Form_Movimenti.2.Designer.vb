@@ -1,0 +1,50 @@
+Partial Class Form_Movimenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents opzGiornoCorr As System.Windows.Forms.RadioButton
+    Friend WithEvents opzMeseCorrente As System.Windows.Forms.RadioButton
+    Friend WithEvents opzAdOggi As System.Windows.Forms.RadioButton
+    Friend WithEvents opzDate As System.Windows.Forms.RadioButton
+    Friend WithEvents panDateRicerca As System.Windows.Forms.Panel
+    Friend WithEvents EticDataFine As System.Windows.Forms.Label
+    Friend WithEvents eticDataInizio As System.Windows.Forms.Label
+    Friend WithEvents dteDataFine As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dteDataInizio As System.Windows.Forms.DateTimePicker
+    Friend WithEvents opzAnno As System.Windows.Forms.RadioButton
+    Friend WithEvents cmbAnno1 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblDescrizione As System.Windows.Forms.Label
+    Friend WithEvents txtDescrizione As System.Windows.Forms.TextBox
+    Friend WithEvents lblCodArt As System.Windows.Forms.Label
+    Friend WithEvents txtCodArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents dgMovimenti As System.Windows.Forms.DataGridView
+    Friend WithEvents opzInsPrzIvato As System.Windows.Forms.CheckBox
+    Friend WithEvents IDFornitoreDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SocietàFDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SocietàCLDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtBarcode As System.Windows.Forms.TextBox
+    Friend WithEvents PrezzoAcquisto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents opzCheiniziaPer_SerialeLotto As System.Windows.Forms.RadioButton
+    Friend WithEvents opzUgualeA_SerialeLotto As System.Windows.Forms.RadioButton
+    Friend WithEvents opzMostraComponProdottoFinito As System.Windows.Forms.CheckBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtLottoSeriale As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents cmbCategoria As System.Windows.Forms.ComboBox
+    Friend WithEvents opzVisualizzaNotaInStampa As System.Windows.Forms.CheckBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtNOteMovimento As System.Windows.Forms.TextBox
+    Friend WithEvents opzCaricoEScarico As System.Windows.Forms.RadioButton
+    Friend WithEvents opzSoloScarico As System.Windows.Forms.RadioButton
+    Friend WithEvents opzSoloCarico As System.Windows.Forms.RadioButton
+    Friend WithEvents panOpzFiltraDescrizione As System.Windows.Forms.Panel
+    Friend WithEvents opzUgualeDescr As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCheContieneDescr As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCheiniziaPerDescr As System.Windows.Forms.RadioButton
+    Friend WithEvents panOpzFiltraCodArt As System.Windows.Forms.Panel
+    Friend WithEvents opzUgualeACodArt As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCheContieneCodArt As System.Windows.Forms.RadioButton
+End Class

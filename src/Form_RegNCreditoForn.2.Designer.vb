@@ -1,0 +1,55 @@
+Partial Class Form_RegNCreditoForn
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblCliente As Label
+    Friend WithEvents txtNumFatt As TextBox
+    Friend WithEvents lblNumNotaAcc As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Label41 As Label
+    Friend WithEvents txtIDFattura As TextBox
+    Friend WithEvents btnFornitori As Button
+    Friend WithEvents txtIDFornitore As TextBox
+    Friend WithEvents txtNumDoc As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents dteDataFattura As DateTimePicker
+    Friend WithEvents Label79 As Label
+    Friend WithEvents dteDataRegDoc As DateTimePicker
+    Friend WithEvents TabSchede As TabControl
+    Friend WithEvents TabDettagliDocumento As TabPage
+    Friend WithEvents TabScadenze As TabPage
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents btnPagamento As Button
+    Friend WithEvents cmbPagamento As ComboBox
+    Friend WithEvents dgRatePagamenti As DataGridView
+    Friend WithEvents Panel5 As Panel
+    Friend WithEvents lblImporto As Label
+    Friend WithEvents txtImporto As TextBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents txtDescrizione As TextBox
+    Friend WithEvents btnDescIVA As Button
+    Friend WithEvents cmbIVA As ComboBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents dgDettagli As DataGridView
+    Friend WithEvents opzInsPrzIvato As CheckBox
+    Friend WithEvents btnElimina As Button
+    Friend WithEvents txtNotaDescrizione As TextBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents txtTotIvato As TextBox
+    Friend WithEvents txtTotIVA As TextBox
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents txtTotImponibile As TextBox
+    Friend WithEvents Label21 As Label
+    Friend WithEvents Panel6 As Panel
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents txtSaldato As TextBox
+    Friend WithEvents txtDaSaldare As TextBox
+    Friend WithEvents opzPagato As CheckBox
+    Friend WithEvents txtNettoAPagare As TextBox
+    Friend WithEvents lblNettoAPagare As Label
+End Class

@@ -1,0 +1,65 @@
+Partial Class Form_RegNCreditoForn
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridViewTextBoxColumn35 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn36 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn37 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn38 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn39 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn40 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn41 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn42 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn43 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn44 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn45 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn46 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn47 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn48 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn49 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn50 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn51 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn52 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn53 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn54 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn55 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDRiga As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDRegFattura As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_Importo4Dec As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_Importo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDCodIva As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AliquotaIVA As System.Windows.Forms.DataGridViewLinkColumn
+    Friend WithEvents Descrizione As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TotImponibile As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TotImposta As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDTipoConto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colTipoConto As System.Windows.Forms.DataGridViewLinkColumn
+    Friend WithEvents CalcRitAcconto As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents col_IDDocIncluso As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_IDTipoDocIncluso As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colStornaInFattura As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents colRifFattura As System.Windows.Forms.DataGridViewLinkColumn
+    Friend WithEvents btnAggiungiAlDoc As System.Windows.Forms.Button
+    Friend WithEvents btnHelp As System.Windows.Forms.Button
+    Friend WithEvents btnRegistra As System.Windows.Forms.Button
+    Friend WithEvents Cancel_Button As System.Windows.Forms.Button
+    Friend WithEvents btnNuovo As System.Windows.Forms.Button
+    Friend WithEvents btnSpostaRigaSu As System.Windows.Forms.Button
+    Friend WithEvents btnSpostaRigaGiù As System.Windows.Forms.Button
+    Friend WithEvents btnAggiungiPagamento As System.Windows.Forms.Button
+    Friend WithEvents btnEliminaPagamento As System.Windows.Forms.Button
+    Friend WithEvents btnModificaPagamento As System.Windows.Forms.Button
+    Friend WithEvents Label115 As System.Windows.Forms.Label
+    Friend WithEvents btnInsModPagDaElenco As System.Windows.Forms.Button
+    Friend WithEvents btnRicalcolaScadenza As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents btnEscludiSelezionato As System.Windows.Forms.Button
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents IDRifDoc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDDocIncl As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDTipoDocIncl As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents RagioneSociale As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DescrizioneDocumento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents NumDocIncluso As System.Windows.Forms.DataGridViewTextBoxColumn
+
+End Class

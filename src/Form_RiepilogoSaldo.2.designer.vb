@@ -1,0 +1,55 @@
+Partial Class Form_RiepilogoSaldo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents opzDate As System.Windows.Forms.RadioButton
+    Friend WithEvents opzSaldateENonSaldate As System.Windows.Forms.RadioButton
+    Friend WithEvents opzDaSaldare As System.Windows.Forms.RadioButton
+    Friend WithEvents opzSaldate As System.Windows.Forms.RadioButton
+    Friend WithEvents opzAdOggi As System.Windows.Forms.RadioButton
+    Friend WithEvents DescrizioneDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDFatturaDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ContextMenuRicerca As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents MnuFornitori As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuNumDOc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtNumFattFornitore As System.Windows.Forms.TextBox
+    Friend WithEvents dgSaldoFatture As System.Windows.Forms.DataGridView
+    Friend WithEvents lblDate As System.Windows.Forms.Label
+    Friend WithEvents opzDateSaldo As System.Windows.Forms.RadioButton
+    Friend WithEvents cmbOrdinaPer As System.Windows.Forms.ComboBox
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents cmbCategNominativo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents DataSet1 As GalsaNor.DataSet1
+    Friend WithEvents DTDettPagamentiBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents cmbModPagamento As System.Windows.Forms.ComboBox
+    Friend WithEvents lblNumDocRicevuto As System.Windows.Forms.Label
+    Friend WithEvents txtNumDocumento As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lnkAnnullaFiltroModPag As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnCategNominativo As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnApriDlgAnagrafica As System.Windows.Forms.Button
+    Friend WithEvents txtCercaXNominativo As System.Windows.Forms.TextBox
+    Friend WithEvents txtIDAnagr As System.Windows.Forms.TextBox
+    Friend WithEvents btnClienti As System.Windows.Forms.Button
+    Friend WithEvents panTotali As System.Windows.Forms.Panel
+    Friend WithEvents grpTipoPag As System.Windows.Forms.GroupBox
+    Friend WithEvents opzTuttiDoc As System.Windows.Forms.RadioButton
+    Friend WithEvents opzPagInUscita As System.Windows.Forms.RadioButton
+End Class

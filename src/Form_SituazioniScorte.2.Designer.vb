@@ -1,0 +1,57 @@
+Partial Class Form_SituazioniScorte
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents dgSituazioneScorte As System.Windows.Forms.DataGridView
+    Friend WithEvents panQtaCaricare As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtQtaDaCar As System.Windows.Forms.TextBox
+    Friend WithEvents btnSeleziona As System.Windows.Forms.Button
+    Friend WithEvents txtDescrizione As System.Windows.Forms.TextBox
+    Friend WithEvents lblDescrizione As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents cmbStatoScorte As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtNumRecord As System.Windows.Forms.TextBox
+    Friend WithEvents cmbMagazzino As System.Windows.Forms.ComboBox
+    Friend WithEvents opzCheContieneDescr As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCheiniziaPerDescr As System.Windows.Forms.RadioButton
+    Friend WithEvents txtIDFornitore As System.Windows.Forms.TextBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents btnCLose As System.Windows.Forms.Button
+    Friend WithEvents btnStampa As System.Windows.Forms.Button
+    Friend WithEvents btnCreaOrdineAlFornitore As System.Windows.Forms.Button
+    Friend WithEvents btnApriDlgAnagrafica As System.Windows.Forms.Button
+    Friend WithEvents txtFornitore As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents PanRicerche As System.Windows.Forms.Panel
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents txtCodArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents panOpzFiltraCodArt As System.Windows.Forms.Panel
+    Friend WithEvents opzUgualeACodArt As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCheContieneCodArt As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCheIniziaPerCodArt As System.Windows.Forms.RadioButton
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lnkRimuoviFiltroFornitore As System.Windows.Forms.LinkLabel
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Label6 As Label
+    Friend WithEvents lnkDeselezionaTutti As LinkLabel
+    Friend WithEvents Label3 As Label
+    Friend WithEvents lnkDeseleziona As LinkLabel
+    Friend WithEvents Label4 As Label
+    Friend WithEvents lnkConfermaSelezionati As LinkLabel
+End Class

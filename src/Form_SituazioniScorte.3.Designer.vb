@@ -1,0 +1,62 @@
+Partial Class Form_SituazioniScorte
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lnkSeleziona As LinkLabel
+    Friend WithEvents Label7 As Label
+    Friend WithEvents LinkCancBarcode As LinkLabel
+    Friend WithEvents txtBarcode As TextBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents DataGridViewTextBoxColumn16 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn17 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn18 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn19 As DataGridViewTextBoxColumn
+    Friend WithEvents lblDaOrdinare As Label
+    Friend WithEvents DataGridViewTextBoxColumn20 As DataGridViewTextBoxColumn
+    Friend WithEvents ContextMenuStampa As ContextMenuStrip
+    Friend WithEvents MnuStampaSelezionati As ToolStripMenuItem
+    Friend WithEvents MnuStampaVisualizzati As ToolStripMenuItem
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents TabSituazione As TabPage
+    Friend WithEvents TabAndamento As TabPage
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents Label9 As Label
+    Friend WithEvents LinkCancBarcode2 As LinkLabel
+    Friend WithEvents txtBarcode2 As TextBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents lnkRimuoviFiltroFornitore2 As LinkLabel
+    Friend WithEvents Panel5 As Panel
+    Friend WithEvents opzUgualeACodArt2 As RadioButton
+    Friend WithEvents opzCheContieneCodArt2 As RadioButton
+    Friend WithEvents opzCheIniziaPerCodArt2 As RadioButton
+    Friend WithEvents txtIDFornitore2 As TextBox
+    Friend WithEvents btnApriDlgAnagrafica2 As Button
+    Friend WithEvents Panel6 As Panel
+    Friend WithEvents opzCheiniziaPerDescr2 As RadioButton
+    Friend WithEvents opzCheContieneDescr2 As RadioButton
+    Friend WithEvents txtFornitore2 As TextBox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents txtCodArticolo2 As TextBox
+    Friend WithEvents txtDescrizione2 As TextBox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Label17 As Label
+    Friend WithEvents dgAndamentoScorte As DataGridView
+    Friend WithEvents panDateRicerca As Panel
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents dteDataFine As DateTimePicker
+    Friend WithEvents dteDataInizio As DateTimePicker
+    Friend WithEvents opzDate As RadioButton
+    Friend WithEvents opzAdOggi As RadioButton
+    Friend WithEvents DataGridViewTextBoxColumn22 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn25 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn27 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn28 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn29 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn30 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn31 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn32 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn33 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn34 As DataGridViewTextBoxColumn
+
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmSituazioneAssegni
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents btnStampa As System.Windows.Forms.Button
+    Friend WithEvents btnElimina As System.Windows.Forms.Button
+    Friend WithEvents dgPagamenti As System.Windows.Forms.DataGridView
+    Friend WithEvents btnStatoPagamento As System.Windows.Forms.Button
+    Friend WithEvents DataRataDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ImportoRataDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AccontoDataGridViewTextBoxColumn As DataGridViewCheckBoxColumn
+    Friend WithEvents opzDaIncassare As System.Windows.Forms.RadioButton
+    Friend WithEvents opzIncassati As System.Windows.Forms.RadioButton
+    Friend WithEvents opzAdOggi As System.Windows.Forms.RadioButton
+    Friend WithEvents opzDate As System.Windows.Forms.RadioButton
+    Friend WithEvents opzDateScadenza As System.Windows.Forms.RadioButton
+    Friend WithEvents IDFatturaDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents RagSocialeDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDFornitoreDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents opzDateSaldo As System.Windows.Forms.RadioButton
+    Friend WithEvents lblDate As System.Windows.Forms.Label
+    Friend WithEvents cmbOrdinaPer As System.Windows.Forms.ComboBox
+    Friend WithEvents btnApriDoc As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents cmbTipoPagamento As System.Windows.Forms.ComboBox
+    Friend WithEvents opzTutti As System.Windows.Forms.RadioButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents opzDateVersamentoAssegni As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCliente As System.Windows.Forms.RadioButton
+    Friend WithEvents opzFornitore As System.Windows.Forms.RadioButton
+    Friend WithEvents opzClienti_Fornitori As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents lblTotImportoAssegniAvere As System.Windows.Forms.Label
+    Friend WithEvents lblTotAssegniIncassatiAvere As System.Windows.Forms.Label
+    Friend WithEvents lblAssegniDaIncassareAvere As System.Windows.Forms.Label
+    Friend WithEvents lblTotImportoAssegniDare As System.Windows.Forms.Label
+    Friend WithEvents lblTotAssegniIncassatiDare As System.Windows.Forms.Label
+    Friend WithEvents lblAssegniDaIncassareDare As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PanAnagrafica As Panel
+    Friend WithEvents btnApriDlgAnagrafica As Button
+End Class

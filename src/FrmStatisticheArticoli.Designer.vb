@@ -1,0 +1,55 @@
+Partial Class FrmStatisticheArticoli
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents panDateRicerca As Panel
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents dteDataFine As DateTimePicker
+    Friend WithEvents dteDataInizio As DateTimePicker
+    Friend WithEvents opzGiornoCorr As RadioButton
+    Friend WithEvents opzMeseCorrente As RadioButton
+    Friend WithEvents opzDate As RadioButton
+    Friend WithEvents Label2 As Label
+    Friend WithEvents txtDescrizione As TextBox
+    Friend WithEvents opzCheContieneDescr As RadioButton
+    Friend WithEvents opzCheiniziaPerDescr As RadioButton
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents dgStatistiche As DataGridView
+    Friend WithEvents cmbCategoria As ComboBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Tot__Acquistato As DataGridViewTextBoxColumn
+    Friend WithEvents Tot__Venduto As DataGridViewTextBoxColumn
+    Friend WithEvents opzInsPrzIvato As CheckBox
+    Friend WithEvents btnFornitore As Button
+    Friend WithEvents lblCliente As Label
+    Friend WithEvents panVisNumArticolo As Panel
+    Friend WithEvents Label8 As Label
+    Friend WithEvents txtNumArt As TextBox
+    Friend WithEvents DTStatisticheVenditaBindingSource As BindingSource
+    Friend WithEvents DataSet1 As DataSet1
+    Friend WithEvents txtIDcategoria As TextBox
+    Friend WithEvents opzRaggruppaDati As CheckBox
+    Friend WithEvents txtCOdArt As TextBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents opzCheContieneCodArt As RadioButton
+    Friend WithEvents opzCheiniziaPerCodArt As RadioButton
+    Friend WithEvents Panel5 As Panel
+    Friend WithEvents cmbMagazzino As ComboBox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents cmbOrdinaPer As ComboBox
+    Friend WithEvents opzAdOggi As RadioButton
+    Friend WithEvents chkVisIPrimi As CheckBox
+    Friend WithEvents Panel6 As Panel
+    Friend WithEvents opzVendutoEAcquistato As RadioButton
+    Friend WithEvents opzAcquistato As RadioButton
+    Friend WithEvents opzVenduto As RadioButton
+    Friend WithEvents btnCliente As Button
+    Friend WithEvents cmbCliente As ComboBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents panPeriodo As Panel
+    Friend WithEvents Panel8 As Panel
+    Friend WithEvents txtLottoSeriale As TextBox
+    Friend WithEvents Label17 As Label
+End Class

@@ -1,0 +1,56 @@
+Partial Class Frm_Inventario
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents panDateRicerca As System.Windows.Forms.Panel
+    Friend WithEvents dteDataFine As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cmbAnno1 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblDescrizione As System.Windows.Forms.Label
+    Friend WithEvents txtDescrizione As System.Windows.Forms.TextBox
+    Friend WithEvents lblCliente As System.Windows.Forms.Label
+    Friend WithEvents cmbCategoria As System.Windows.Forms.ComboBox
+    Friend WithEvents lblCodArt As System.Windows.Forms.Label
+    Friend WithEvents txtCodArticolo As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblTotFiltrati As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtBarcode As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtIndicePrzBase As System.Windows.Forms.TextBox
+    Friend WithEvents txtIDCategoria As System.Windows.Forms.TextBox
+    Friend WithEvents lblTotArticoli As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents opzInsPrzIvato As System.Windows.Forms.CheckBox
+    Friend WithEvents lblDate As System.Windows.Forms.Label
+    Friend WithEvents txtFiltraPeriodo As System.Windows.Forms.TextBox
+    Friend WithEvents panOpzFiltraDescrizione As System.Windows.Forms.Panel
+    Friend WithEvents opzUgualeDescr As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCheContieneDescr As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCheiniziaPerDescr As System.Windows.Forms.RadioButton
+    Friend WithEvents panOpzFiltraCodArt As System.Windows.Forms.Panel
+    Friend WithEvents opzUgualeACodArt As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCheContieneCodArt As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCheIniziaPerCodArt As System.Windows.Forms.RadioButton
+    Friend WithEvents LinkAnnulla As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents cmbTipologiaArticolo As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBoxVisLotti As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxVisTaglie As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents lblTipoInventario As System.Windows.Forms.Label
+    Friend WithEvents cmbTipoInventario As System.Windows.Forms.ComboBox
+    Friend WithEvents lblLabelTotale As System.Windows.Forms.Label
+    Friend WithEvents cmbMagazzino As System.Windows.Forms.ComboBox
+    Friend WithEvents pan_ValCOstoEffettivo As System.Windows.Forms.Panel
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents lblTotCostoEffettivo As System.Windows.Forms.Label
+    Friend WithEvents lblTotale As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cmbFiltraGiacenza As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbValorizzazione As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,50 @@
+Partial Class InsArticoliManuale
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label1 As Label
+    Friend WithEvents txtDescrizione As TextBox
+    Friend WithEvents cmbCodiceIVA As ComboBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents lblPrzVenIvaCompr As Label
+    Friend WithEvents txtPrzVenditaIVATO As TextBox
+    Friend WithEvents lblPrzV As Label
+    Friend WithEvents txtPrezzoVendita As TextBox
+    Friend WithEvents cmbUM As ComboBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label64 As Label
+    Friend WithEvents Label65 As Label
+    Friend WithEvents Label66 As Label
+    Friend WithEvents txtScontoAcq3 As TextBox
+    Friend WithEvents txtScontoAcq2 As TextBox
+    Friend WithEvents txtScontoAcq1 As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents txtCodArticolo As TextBox
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Label27 As Label
+    Friend WithEvents txtQtà As TextBox
+    Friend WithEvents txtNumDoc As TextBox
+    Friend WithEvents btnViewUM As Button
+    Friend WithEvents cmbCategoria As ComboBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents btnDescIVA As Button
+    Friend WithEvents btnViewCat As Button
+    Friend WithEvents txtIDCLiente As TextBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents txtPrzVen4Dec As TextBox
+    Friend WithEvents opzNota As CheckBox
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents Label7 As Label
+    Friend WithEvents txtPrzAcqIvaIncl As TextBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents txtPrzAcqIvaEscl As TextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents txtPrzAcq4Dec As TextBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents txtScontoAcq4 As TextBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents txtScontoAcq5 As TextBox
+    Friend WithEvents chkGestisciCosti As CheckBox
+    Friend WithEvents btnAnnulla As Button
+    Friend WithEvents btnAggiungiInDoc As Button
+    Friend WithEvents GroupBox1 As GroupBox
+End Class

@@ -1,0 +1,50 @@
+Partial Class PannelloPrincipale
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnInvioSuPrestashop As System.Windows.Forms.Button
+    Friend WithEvents btnOrdiniWeb As System.Windows.Forms.Button
+    Friend WithEvents btnSincronizzaTraSedi As System.Windows.Forms.Button
+    Friend WithEvents AggiornaCategorieToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents AggiornaAliquoteToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents btnGestioneUtenti As System.Windows.Forms.Button
+    Friend WithEvents btnPlanning As System.Windows.Forms.Button
+    Friend WithEvents MnuPromemoria As System.Windows.Forms.Button
+    Friend WithEvents PanelTestata As System.Windows.Forms.Panel
+    Friend WithEvents MetroLabel56 As System.Windows.Forms.Label
+    Friend WithEvents btnRichiestaPerRinnovo As System.Windows.Forms.Button
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents lblMsgServizioScaduto As System.Windows.Forms.Label
+    Friend WithEvents lblDataScadRinnovo As System.Windows.Forms.Label
+    Friend WithEvents lblUtentecorrente As System.Windows.Forms.Label
+    Friend WithEvents lblAziendaCorrente As System.Windows.Forms.Label
+    Friend WithEvents lblNomeArchivio As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents panScadAggiornamenti As System.Windows.Forms.Panel
+    Friend WithEvents ImageListTabControl As System.Windows.Forms.ImageList
+    Friend WithEvents TabPage_Tabelle As System.Windows.Forms.TabPage
+    Friend WithEvents TipoDEstinazione As System.Windows.Forms.Button
+    Friend WithEvents StatiToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents CausaleTrasportoToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents CategorieClienteFornitoriToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents ListiniToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents MagazziniToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents MnuTaglie As System.Windows.Forms.Button
+    Friend WithEvents CategorieToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents ClientiToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents CodiciIVAToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents SpedizioneToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents UnitàDiMisuraToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents MnuColori As System.Windows.Forms.Button
+    Friend WithEvents PortoToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents PagamentoToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents MnuEsportaPerDATEV As System.Windows.Forms.Button
+    Friend WithEvents OrigineDatabaseToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents MnuInvioEmail As System.Windows.Forms.Button
+    Friend WithEvents GuidaToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents mnuCalcolaCF As System.Windows.Forms.Button
+    Friend WithEvents MnuCercaAggiornamento As System.Windows.Forms.Button
+    Friend WithEvents ImportaDatiInExcelToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents MnuGeneraFattDaDDT As System.Windows.Forms.Button
+    Friend WithEvents btnNotaAddebito As System.Windows.Forms.Button
+End Class

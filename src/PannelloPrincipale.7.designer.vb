@@ -1,0 +1,52 @@
+Partial Class PannelloPrincipale
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MnuGeneraFattDaPrev As System.Windows.Forms.Button
+    Friend WithEvents MnuDocResoDalCliente As System.Windows.Forms.Button
+    Friend WithEvents MnuImportaFIleXMLFatture As System.Windows.Forms.Button
+    Friend WithEvents MnuDocResoAFornitore As System.Windows.Forms.Button
+    Friend WithEvents MnuRegFattPagAlFornitore As System.Windows.Forms.Button
+    Friend WithEvents MnuNotaAccreditoDaFornitore As System.Windows.Forms.Button
+    Friend WithEvents btnDDTAcqDaFornitore As System.Windows.Forms.Button
+    Friend WithEvents btnRegFattCaricoMag As System.Windows.Forms.Button
+    Friend WithEvents btnInventario As System.Windows.Forms.Button
+    Friend WithEvents MnuArtInEsaurimento As System.Windows.Forms.Button
+    Friend WithEvents Mnu_Statistiche As System.Windows.Forms.Button
+    Friend WithEvents ImportaDatiInEscelToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents btnElencoMovimenti As System.Windows.Forms.Button
+    Friend WithEvents btnArticoli As System.Windows.Forms.Button
+    Friend WithEvents MnuElencoProvvigioni As System.Windows.Forms.Button
+    Friend WithEvents MnuGestPartite As System.Windows.Forms.Button
+    Friend WithEvents TimerDissolvenza As System.Windows.Forms.Timer
+    Friend WithEvents TimerAggiornamenti As System.Windows.Forms.Timer
+    Friend WithEvents TimerVerificaLicenza As System.Windows.Forms.Timer
+    Friend WithEvents TimerScadAssist As System.Windows.Forms.Timer
+    Friend WithEvents TimerOrdiniWeb As System.Windows.Forms.Timer
+    Friend WithEvents lblDemo As System.Windows.Forms.Label
+    Friend WithEvents MnuElencoArticoli As System.Windows.Forms.Button
+    Friend WithEvents btnOrdiniAcqAlFornitore As System.Windows.Forms.Button
+    Friend WithEvents lblNomeVersioneSelezionata As System.Windows.Forms.Label
+    Friend WithEvents btnCambiaVersione As System.Windows.Forms.Button
+    Friend WithEvents panelTastiDocClienti As System.Windows.Forms.Panel
+    Friend WithEvents btnVisAllButtonDocClienti As System.Windows.Forms.Button
+    Friend WithEvents panelTastiDocFornitori As System.Windows.Forms.Panel
+    Friend WithEvents btnVisAllButtonDocFornitori As System.Windows.Forms.Button
+    Friend WithEvents panelTastiDocContabilità As System.Windows.Forms.Panel
+    Friend WithEvents btnVisAllButtonContabilità As System.Windows.Forms.Button
+    Friend WithEvents panelTastiTabelle As System.Windows.Forms.Panel
+    Friend WithEvents btnVisAllButtonTabelle As System.Windows.Forms.Button
+    Friend WithEvents panelTastiUtilità As System.Windows.Forms.Panel
+    Friend WithEvents btnVisAllButtonUtilità As System.Windows.Forms.Button
+    Friend WithEvents PanelBtSinistro As System.Windows.Forms.Panel
+    Friend WithEvents BtnSottocategorie As System.Windows.Forms.Button
+    Friend WithEvents BtnMarche As System.Windows.Forms.Button
+    Friend WithEvents AssociaAiClientiGliUtimiArticoliVendutiToolStripMenuItem As System.Windows.Forms.Button
+    Friend WithEvents panelTastiPagamenti As System.Windows.Forms.Panel
+    Friend WithEvents btnVisAllButtonPagamenti As System.Windows.Forms.Button
+    Friend WithEvents panelTastiArticoli As Panel
+    Friend WithEvents btnVisAllButtonArticoli As Button
+    Friend WithEvents btnStampaEtichette As Button
+    Friend WithEvents btnMovCaricoNonFiscale As Button
+    Friend WithEvents MnuDocSpostamentoMerce As Button
+    Friend WithEvents DocDiScaricoNonFiscaleToolStripMenuItem As Button
+End Class

@@ -1,0 +1,57 @@
+Partial Class PrimaNotaContabile
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Esportato As DataGridViewCheckBoxColumn
+    Friend WithEvents _Tipodoc As DataGridViewTextBoxColumn
+    Friend WithEvents ColTipoPagamento As DataGridViewTextBoxColumn
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents btnAnteprimaStampa As Button
+    Friend WithEvents btnToolPDF As Button
+    Friend WithEvents btnExpSelezionati As Button
+    Friend WithEvents btnVisDocumento As Button
+    Friend WithEvents btnToolChiudi As Button
+    Friend WithEvents btnNuovoMovContabile As Button
+    Friend WithEvents btnToolElimina As Button
+    Friend WithEvents DataGridViewTextBoxColumn1 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn17 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn18 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn19 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn20 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn21 As DataGridViewTextBoxColumn
+    Friend WithEvents btnNuovoGiroconto As Button
+    Friend WithEvents btnVisPrimaNota As Button
+    Friend WithEvents btnExpFiltrati As Button
+    Friend WithEvents pan_StatoPag As Panel
+    Friend WithEvents FlowPanelFiltri As FlowLayoutPanel
+    Friend WithEvents pan_TipoConto As Panel
+    Friend WithEvents txtIDConto As TextBox
+    Friend WithEvents lblErr As Label
+    Friend WithEvents Label101 As Label
+    Friend WithEvents btnApriDlgConti As Button
+    Friend WithEvents btnApriElenco As Button
+    Friend WithEvents txtDescrizione As TextBox
+    Friend WithEvents Label24 As Label
+    Friend WithEvents txtConto As TextBox
+    Friend WithEvents Label25 As Label
+    Friend WithEvents lnkDelFiltroTipoConto As LinkLabel
+    Friend WithEvents pan_Nominativo As Panel
+    Friend WithEvents lnkDelFiltroNominativi As LinkLabel
+    Friend WithEvents mnu_ClienteFornitore As LinkLabel
+    Friend WithEvents btnApriDlgAnagrafica As Button
+    Friend WithEvents txtIDAnagr As TextBox
+End Class

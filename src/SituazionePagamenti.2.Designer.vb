@@ -1,0 +1,55 @@
+Partial Class SituazionePagamenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents btnStampa As Button
+    Friend WithEvents btnChiudi As Button
+    Friend WithEvents btnElimina As Button
+    Friend WithEvents dgPagamenti As DataGridView
+    Friend WithEvents btnStatoPagamento As Button
+    Friend WithEvents DataRataDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents ImportoRataDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents AccontoDataGridViewTextBoxColumn As DataGridViewCheckBoxColumn
+    Friend WithEvents opzSaldateENonSaldate As RadioButton
+    Friend WithEvents opzDaSaldare As RadioButton
+    Friend WithEvents opzSaldate As RadioButton
+    Friend WithEvents opzAdOggi As RadioButton
+    Friend WithEvents opzDate As RadioButton
+    Friend WithEvents opzDateScadenza As RadioButton
+    Friend WithEvents IDFatturaDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents RagSocialeDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents IDFornitoreDataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+    Friend WithEvents opzDateSaldo As RadioButton
+    Friend WithEvents lblDate As Label
+    Friend WithEvents cmbOrdinaPer As ComboBox
+    Friend WithEvents btnApriDoc As Button
+    Friend WithEvents Label7 As Label
+    Friend WithEvents cmbTipoPagamento As ComboBox
+    Friend WithEvents opzEscludiAcconti As RadioButton
+    Friend WithEvents opzSoloAcconti As RadioButton
+    Friend WithEvents opzIncludiAcconti As RadioButton
+    Friend WithEvents lnk_AnnullaTipoPagamento As LinkLabel
+    Friend WithEvents opzTuttiDoc As RadioButton
+    Friend WithEvents opzPagInUscita As RadioButton
+    Friend WithEvents opzPagInEntrata As RadioButton
+    Friend WithEvents DataGridViewTextBoxColumn1 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As DataGridViewTextBoxColumn
+    Friend WithEvents Panel5 As Panel
+    Friend WithEvents DataGridViewTextBoxColumn17 As DataGridViewTextBoxColumn
+    Friend WithEvents PanAnagrafica As Panel
+    Friend WithEvents btnApriDlgAnagrafica As Button
+End Class

@@ -1,0 +1,66 @@
+Partial Class VBTouch_Screen
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtIndirizzo_D As System.Windows.Forms.TextBox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents txtRagSoc_D As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtBancaAzienda As System.Windows.Forms.TextBox
+    Friend WithEvents txtIDBancaNs As System.Windows.Forms.TextBox
+    Friend WithEvents btnBanca As System.Windows.Forms.Button
+    Friend WithEvents lblBancaRifAzienda As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents btnPagamento As System.Windows.Forms.Button
+    Friend WithEvents cmbPagamento As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnPagRapido4 As System.Windows.Forms.Button
+    Friend WithEvents btnPagRapido3 As System.Windows.Forms.Button
+    Friend WithEvents btnPagRapido2 As System.Windows.Forms.Button
+    Friend WithEvents btnPagRapido1 As System.Windows.Forms.Button
+    Friend WithEvents panelInsScadenzeEPagamenti As System.Windows.Forms.GroupBox
+    Friend WithEvents dgRatePagamenti As System.Windows.Forms.DataGridView
+    Friend WithEvents dgIDPagamento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgIDDocumento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgIDModPagamento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgDataRata As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgDataPagamento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgImportoRata As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgTipoPagamento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgDescrizionePagamento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgAcconto As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents dgSaldato As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents dgEntrata As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents dgUscita As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents dgTipoDocumento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgDescrizioneDoc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgNumeroDocumento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgImportoDocumento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgIDAnagrafica As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgIDFornitore As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgRagSociale As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgDataFattura As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgAccreditoInConto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgTipoConto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgBloccato As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents dgImportoSaldato As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgImportoResiduo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgIDBancaNominativo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgIDBancaAzienda As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgDescrBancaAzienda As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgDescrbancaNominativo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgNote As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColDataVersAssegni As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColAssegnoIncassato As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents colRibaEmessa As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtTotImportoRate As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtAcconto As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotImportoPagamento As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridViewTextBoxColumn48 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn49 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn50 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn51 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn52 As System.Windows.Forms.DataGridViewTextBoxColumn
+
+End Class

@@ -1,0 +1,63 @@
+Partial Class VBTouch_Screen
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtIDTipologiaSoggetto As System.Windows.Forms.TextBox
+    Friend WithEvents txtTipoContatto As System.Windows.Forms.TextBox
+    Friend WithEvents txtDgModifica As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotIVA As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtTotImponibile As System.Windows.Forms.TextBox
+    Friend WithEvents txtValoreCella As System.Windows.Forms.TextBox
+    Friend WithEvents MenuDettagli As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents MnuInfo2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuImpostaColonne As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuElimina As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuGiascenzaPerMagazzino As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuGiacenzaVarianti As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuApriArticolo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSpostaRigaSu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSpostaRigaGiù As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents lblPrezzo As System.Windows.Forms.Label
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnDown As System.Windows.Forms.Button
+    Friend WithEvents btnUp As System.Windows.Forms.Button
+    Friend WithEvents btnSchedaNote As System.Windows.Forms.Button
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents txtContante As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtResto As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents panCostiERicavi As System.Windows.Forms.Panel
+    Friend WithEvents lnkAssociaTasti As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblOperatore As System.Windows.Forms.Label
+    Friend WithEvents cmbMagazzino As System.Windows.Forms.ComboBox
+    Friend WithEvents txtDisplay As System.Windows.Forms.Label
+    Friend WithEvents txtDisplayDescr As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtBarcode As System.Windows.Forms.TextBox
+    Friend WithEvents LabelTotaleivato As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents lblNumPezzi As System.Windows.Forms.Label
+    Friend WithEvents lblScontoTot As System.Windows.Forms.Label
+    Friend WithEvents lblTotIvato As System.Windows.Forms.Label
+    Friend WithEvents cmbNr2 As System.Windows.Forms.Label
+    Friend WithEvents txtNumerazAnno As System.Windows.Forms.Label
+    Friend WithEvents txtNumDoc As System.Windows.Forms.Label
+    Friend WithEvents txtCliente As System.Windows.Forms.Label
+    Friend WithEvents chkAbilitaScritturaInDg As System.Windows.Forms.CheckBox
+    Friend WithEvents btnCOnfig As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents btnCalc_X As System.Windows.Forms.Button
+    Friend WithEvents btnRep3 As System.Windows.Forms.Button
+    Friend WithEvents btnRep2 As System.Windows.Forms.Button
+    Friend WithEvents btnRep1 As System.Windows.Forms.Button
+    Friend WithEvents txtQtaRep As System.Windows.Forms.TextBox
+    Friend WithEvents txtXDisplay As System.Windows.Forms.TextBox
+    Friend WithEvents Splitter1 As System.Windows.Forms.Splitter
+    Friend WithEvents Splitter2 As System.Windows.Forms.Splitter
+
+End Class

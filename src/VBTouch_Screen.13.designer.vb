@@ -1,0 +1,66 @@
+Partial Class VBTouch_Screen
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SplitContainerVB As System.Windows.Forms.SplitContainer
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents DataGridViewTextBoxColumn74 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn75 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents btnAggiornaDatiAnagrafici As System.Windows.Forms.Button
+    Friend WithEvents btnAcconto As System.Windows.Forms.Button
+    Friend WithEvents btnAggiungiPagamento As System.Windows.Forms.Button
+    Friend WithEvents btnEliminaPagamento As System.Windows.Forms.Button
+    Friend WithEvents btnModificaPagamento As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label115 As System.Windows.Forms.Label
+    Friend WithEvents btnInsModPagDaElenco As System.Windows.Forms.Button
+    Friend WithEvents btnGeneraOrdineSottoscorta As System.Windows.Forms.Button
+    Friend WithEvents TimerSottoscorta As System.Windows.Forms.Timer
+    Friend WithEvents DataGridViewTextBoxColumn76 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents checkClienteLibero As System.Windows.Forms.CheckBox
+    Friend WithEvents txtClienteManuale As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridViewTextBoxColumn77 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn78 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn79 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtCodTesseraPunti As System.Windows.Forms.TextBox
+    Friend WithEvents lblTesseraPunti As System.Windows.Forms.Label
+    Friend WithEvents txtDisplayPunti As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents lblInfoDettPunti As System.Windows.Forms.Label
+    Friend WithEvents btnDettaglioPunti As System.Windows.Forms.Button
+    Friend WithEvents IDRiga As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Col_nPos As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colIDBuono As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDDocumento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents NumDoc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Quantità As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CodArticolo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents categoria As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Descrizione As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Taglia As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Colore As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents UnitàM As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AliquotaIVA As System.Windows.Forms.DataGridViewLinkColumn
+    Friend WithEvents Listino As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ModListino As System.Windows.Forms.DataGridViewLinkColumn
+    Friend WithEvents PrzUnit4dec As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PrzIvaEscl As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PrzIvaIncl As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Sconto1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Sconto2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Sconto3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Sconto4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Sconto5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PrzUnitScontato As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PrzUnitScontatoIvato As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TotaleImponibile As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TotaleImposta As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDarticolo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDCodIva As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Anno As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IDCategorie As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Importo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ImportoIvato As System.Windows.Forms.DataGridViewTextBoxColumn
+
+End Class

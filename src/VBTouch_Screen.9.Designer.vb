@@ -1,0 +1,57 @@
+Partial Class VBTouch_Screen
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataSet1 As DataSet1
+    Friend WithEvents btnAbbuono As System.Windows.Forms.Button
+    Friend WithEvents btnSubtotaleScontrino As System.Windows.Forms.Button
+    Friend WithEvents btnInsManuale As System.Windows.Forms.Button
+    Friend WithEvents btnStampa As System.Windows.Forms.Button
+    Friend WithEvents FlowLayoutPanelArt As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents btnCfg15 As System.Windows.Forms.Button
+    Friend WithEvents btnCfg14 As System.Windows.Forms.Button
+    Friend WithEvents btnCfg13 As System.Windows.Forms.Button
+    Friend WithEvents btnCfg12 As System.Windows.Forms.Button
+    Friend WithEvents btnCfg11 As System.Windows.Forms.Button
+    Friend WithEvents btnCfg10 As System.Windows.Forms.Button
+    Friend WithEvents btnCfg09 As System.Windows.Forms.Button
+    Friend WithEvents btnCfg08 As System.Windows.Forms.Button
+    Friend WithEvents btnCfg07 As System.Windows.Forms.Button
+    Friend WithEvents btnCfg06 As System.Windows.Forms.Button
+    Friend WithEvents btnCfg05 As System.Windows.Forms.Button
+    Friend WithEvents btnCfg04 As System.Windows.Forms.Button
+    Friend WithEvents btnCfg03 As System.Windows.Forms.Button
+    Friend WithEvents btnCfg02 As System.Windows.Forms.Button
+    Friend WithEvents btnCfg01 As System.Windows.Forms.Button
+    Friend WithEvents FlowLayoutPanelCateg As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents TabConfigurazione As System.Windows.Forms.TabControl
+    Friend WithEvents TabProdotti As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageDatiCliente As System.Windows.Forms.TabPage
+    Friend WithEvents TabDatiPagamento As System.Windows.Forms.TabPage
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents txtPEC As System.Windows.Forms.TextBox
+    Friend WithEvents txtCodiceDestinatario As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtCodNazione_Committente As System.Windows.Forms.TextBox
+    Friend WithEvents Label99 As System.Windows.Forms.Label
+    Friend WithEvents pan_AggiornaDatiAnagrafici As System.Windows.Forms.Panel
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents lnk_AggiornaDatiAnagrafica As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkApriSkDestinatario As System.Windows.Forms.LinkLabel
+    Friend WithEvents opzIvaSospesa As System.Windows.Forms.CheckBox
+    Friend WithEvents btnNazioneD As System.Windows.Forms.Button
+    Friend WithEvents cmbNazione_D As System.Windows.Forms.TextBox
+    Friend WithEvents txtCittà_D As System.Windows.Forms.TextBox
+    Friend WithEvents btnComuneD1 As System.Windows.Forms.Button
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents LinkRicavaCF As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents txtCF_D As System.Windows.Forms.TextBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents txtPIVA_D As System.Windows.Forms.TextBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents txtProvincia_D As System.Windows.Forms.TextBox
+    Friend WithEvents txtCap_D As System.Windows.Forms.TextBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,293 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class dlgArticoli
+    Inherits System.Windows.Forms.Form
+
+    'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Richiesto da Progettazione Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
+    'Può essere modificata in Progettazione Windows Form.  
+    'Non modificarla mai nell'editor del codice.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(dlgArticoli))
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.dgElenco = New System.Windows.Forms.DataGridView()
+        Me.txtCercaXDescr = New System.Windows.Forms.TextBox()
+        Me.panModFiltroDlgAnagrafica = New System.Windows.Forms.Panel()
+        Me.opzCheContieneDescr = New System.Windows.Forms.RadioButton()
+        Me.opzCheiniziaPerDescr = New System.Windows.Forms.RadioButton()
+        Me.chkDisancora = New System.Windows.Forms.CheckBox()
+        Me.btnConferma = New System.Windows.Forms.Button()
+        Me.btnChiudi = New System.Windows.Forms.Button()
+        Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DataGridViewTextBoxColumn4 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.IDArticolo = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.CodiceArticolo = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Barcode = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Descrizione = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Panel1.SuspendLayout()
+        CType(Me.dgElenco, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.panModFiltroDlgAnagrafica.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Panel1
+        '
+        Me.Panel1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel1.Controls.Add(Me.dgElenco)
+        Me.Panel1.Location = New System.Drawing.Point(2, 25)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(415, 217)
+        Me.Panel1.TabIndex = 1
+        '
+        'dgElenco
+        '
+        Me.dgElenco.AllowUserToAddRows = False
+        Me.dgElenco.AllowUserToDeleteRows = False
+        Me.dgElenco.BackgroundColor = System.Drawing.Color.White
+        Me.dgElenco.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.IDArticolo, Me.CodiceArticolo, Me.Barcode, Me.Descrizione})
+        Me.dgElenco.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.dgElenco.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.dgElenco.GridColor = System.Drawing.Color.White
+        Me.dgElenco.Location = New System.Drawing.Point(0, 0)
+        Me.dgElenco.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.dgElenco.MultiSelect = False
+        Me.dgElenco.Name = "dgElenco"
+        Me.dgElenco.ReadOnly = True
+        Me.dgElenco.RowHeadersVisible = False
+        Me.dgElenco.RowHeadersWidth = 4
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.WhiteSmoke
+        DataGridViewCellStyle1.SelectionBackColor = System.Drawing.Color.Yellow
+        DataGridViewCellStyle1.SelectionForeColor = System.Drawing.Color.Blue
+        Me.dgElenco.RowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.dgElenco.RowTemplate.DefaultCellStyle.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.dgElenco.RowTemplate.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.Yellow
+        Me.dgElenco.RowTemplate.DefaultCellStyle.SelectionForeColor = System.Drawing.Color.Blue
+        Me.dgElenco.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgElenco.Size = New System.Drawing.Size(415, 217)
+        Me.dgElenco.TabIndex = 1
+        '
+        'txtCercaXDescr
+        '
+        Me.txtCercaXDescr.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtCercaXDescr.Font = New System.Drawing.Font("Segoe UI", 8.25!)
+        Me.txtCercaXDescr.Location = New System.Drawing.Point(0, 0)
+        Me.txtCercaXDescr.Name = "txtCercaXDescr"
+        Me.txtCercaXDescr.Size = New System.Drawing.Size(418, 22)
+        Me.txtCercaXDescr.TabIndex = 0
+        '
+        'panModFiltroDlgAnagrafica
+        '
+        Me.panModFiltroDlgAnagrafica.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.panModFiltroDlgAnagrafica.Controls.Add(Me.opzCheContieneDescr)
+        Me.panModFiltroDlgAnagrafica.Controls.Add(Me.opzCheiniziaPerDescr)
+        Me.panModFiltroDlgAnagrafica.Location = New System.Drawing.Point(4, 248)
+        Me.panModFiltroDlgAnagrafica.Name = "panModFiltroDlgAnagrafica"
+        Me.panModFiltroDlgAnagrafica.Size = New System.Drawing.Size(199, 22)
+        Me.panModFiltroDlgAnagrafica.TabIndex = 746
+        '
+        'opzCheContieneDescr
+        '
+        Me.opzCheContieneDescr.AutoSize = True
+        Me.opzCheContieneDescr.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.opzCheContieneDescr.Font = New System.Drawing.Font("Segoe UI", 8.25!)
+        Me.opzCheContieneDescr.Location = New System.Drawing.Point(103, 3)
+        Me.opzCheContieneDescr.Name = "opzCheContieneDescr"
+        Me.opzCheContieneDescr.Size = New System.Drawing.Size(91, 17)
+        Me.opzCheContieneDescr.TabIndex = 666
+        Me.opzCheContieneDescr.Text = "che contiene"
+        Me.opzCheContieneDescr.UseVisualStyleBackColor = True
+        '
+        'opzCheiniziaPerDescr
+        '
+        Me.opzCheiniziaPerDescr.AutoSize = True
+        Me.opzCheiniziaPerDescr.Checked = True
+        Me.opzCheiniziaPerDescr.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.opzCheiniziaPerDescr.Font = New System.Drawing.Font("Segoe UI", 8.25!)
+        Me.opzCheiniziaPerDescr.Location = New System.Drawing.Point(4, 3)
+        Me.opzCheiniziaPerDescr.Name = "opzCheiniziaPerDescr"
+        Me.opzCheiniziaPerDescr.Size = New System.Drawing.Size(93, 17)
+        Me.opzCheiniziaPerDescr.TabIndex = 665
+        Me.opzCheiniziaPerDescr.TabStop = True
+        Me.opzCheiniziaPerDescr.Text = "che inizia per"
+        Me.opzCheiniziaPerDescr.UseVisualStyleBackColor = True
+        '
+        'chkDisancora
+        '
+        Me.chkDisancora.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.chkDisancora.AutoSize = True
+        Me.chkDisancora.BackColor = System.Drawing.Color.Yellow
+        Me.chkDisancora.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.chkDisancora.Font = New System.Drawing.Font("Segoe UI", 8.25!)
+        Me.chkDisancora.Location = New System.Drawing.Point(8, 274)
+        Me.chkDisancora.Name = "chkDisancora"
+        Me.chkDisancora.Size = New System.Drawing.Size(77, 17)
+        Me.chkDisancora.TabIndex = 747
+        Me.chkDisancora.Text = "Disancora"
+        Me.chkDisancora.UseVisualStyleBackColor = False
+        '
+        'btnConferma
+        '
+        Me.btnConferma.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnConferma.BackColor = System.Drawing.Color.GhostWhite
+        Me.btnConferma.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btnConferma.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnConferma.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnConferma.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnConferma.ForeColor = System.Drawing.Color.Black
+        Me.btnConferma.Image = My.Resources.Resources.w10_checkmark_22px
+        Me.btnConferma.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnConferma.Location = New System.Drawing.Point(242, 280)
+        Me.btnConferma.Name = "btnConferma"
+        Me.btnConferma.Size = New System.Drawing.Size(85, 30)
+        Me.btnConferma.TabIndex = 755
+        Me.btnConferma.Text = "Scegli"
+        Me.btnConferma.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnConferma.UseVisualStyleBackColor = False
+        '
+        'btnChiudi
+        '
+        Me.btnChiudi.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnChiudi.BackColor = System.Drawing.Color.GhostWhite
+        Me.btnChiudi.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btnChiudi.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.btnChiudi.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnChiudi.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnChiudi.ForeColor = System.Drawing.Color.Black
+        Me.btnChiudi.Image = My.Resources.Resources.w10_exit_22px
+        Me.btnChiudi.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnChiudi.Location = New System.Drawing.Point(327, 280)
+        Me.btnChiudi.Name = "btnChiudi"
+        Me.btnChiudi.Size = New System.Drawing.Size(85, 30)
+        Me.btnChiudi.TabIndex = 754
+        Me.btnChiudi.Text = "Esci"
+        Me.btnChiudi.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnChiudi.UseVisualStyleBackColor = False
+        '
+        'DataGridViewTextBoxColumn1
+        '
+        Me.DataGridViewTextBoxColumn1.DataPropertyName = "IDArticolo"
+        Me.DataGridViewTextBoxColumn1.HeaderText = "ID"
+        Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.Visible = False
+        Me.DataGridViewTextBoxColumn1.Width = 60
+        '
+        'DataGridViewTextBoxColumn2
+        '
+        Me.DataGridViewTextBoxColumn2.DataPropertyName = "CodiceArticolo"
+        Me.DataGridViewTextBoxColumn2.HeaderText = "Cod.Articolo"
+        Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
+        Me.DataGridViewTextBoxColumn2.Visible = False
+        '
+        'DataGridViewTextBoxColumn3
+        '
+        Me.DataGridViewTextBoxColumn3.DataPropertyName = "Barcode"
+        Me.DataGridViewTextBoxColumn3.HeaderText = "Barcode"
+        Me.DataGridViewTextBoxColumn3.Name = "DataGridViewTextBoxColumn3"
+        Me.DataGridViewTextBoxColumn3.Visible = False
+        '
+        'DataGridViewTextBoxColumn4
+        '
+        Me.DataGridViewTextBoxColumn4.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.DataGridViewTextBoxColumn4.DataPropertyName = "Descrizione"
+        Me.DataGridViewTextBoxColumn4.HeaderText = "Descrizione"
+        Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
+        '
+        'IDArticolo
+        '
+        Me.IDArticolo.DataPropertyName = "IDArticolo"
+        Me.IDArticolo.HeaderText = "ID"
+        Me.IDArticolo.Name = "IDArticolo"
+        Me.IDArticolo.ReadOnly = True
+        Me.IDArticolo.Visible = False
+        Me.IDArticolo.Width = 60
+        '
+        'CodiceArticolo
+        '
+        Me.CodiceArticolo.DataPropertyName = "CodiceArticolo"
+        Me.CodiceArticolo.HeaderText = "Cod.Articolo"
+        Me.CodiceArticolo.Name = "CodiceArticolo"
+        Me.CodiceArticolo.ReadOnly = True
+        Me.CodiceArticolo.Visible = False
+        '
+        'Barcode
+        '
+        Me.Barcode.DataPropertyName = "Barcode"
+        Me.Barcode.HeaderText = "Barcode"
+        Me.Barcode.Name = "Barcode"
+        Me.Barcode.ReadOnly = True
+        Me.Barcode.Visible = False
+        '
+        'Descrizione
+        '
+        Me.Descrizione.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.Descrizione.DataPropertyName = "Descrizione"
+        Me.Descrizione.HeaderText = "Descrizione"
+        Me.Descrizione.Name = "Descrizione"
+        Me.Descrizione.ReadOnly = True
+        '
+        'dlgArticoli
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.LightGray
+        Me.ClientSize = New System.Drawing.Size(418, 319)
+        Me.Controls.Add(Me.btnConferma)
+        Me.Controls.Add(Me.btnChiudi)
+        Me.Controls.Add(Me.chkDisancora)
+        Me.Controls.Add(Me.panModFiltroDlgAnagrafica)
+        Me.Controls.Add(Me.txtCercaXDescr)
+        Me.Controls.Add(Me.Panel1)
+        Me.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Location = New System.Drawing.Point(10, 20)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "dlgArticoli"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.Text = "Articoli"
+        Me.Panel1.ResumeLayout(False)
+        CType(Me.dgElenco, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.panModFiltroDlgAnagrafica.ResumeLayout(False)
+        Me.panModFiltroDlgAnagrafica.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents dgElenco As System.Windows.Forms.DataGridView
+    Friend WithEvents txtCercaXDescr As System.Windows.Forms.TextBox
+    Friend WithEvents IDArticolo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CodiceArticolo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Barcode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Descrizione As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents panModFiltroDlgAnagrafica As System.Windows.Forms.Panel
+    Friend WithEvents opzCheContieneDescr As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCheiniziaPerDescr As System.Windows.Forms.RadioButton
+    Friend WithEvents chkDisancora As System.Windows.Forms.CheckBox
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnConferma As System.Windows.Forms.Button
+    Friend WithEvents btnChiudi As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,3 @@
+Public Class frmInfoPrestashop
+
+End Class

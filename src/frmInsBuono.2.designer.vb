@@ -1,0 +1,55 @@
+Partial Class frmInsBuono
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents txtIDAnagrafica As TextBox
+    Friend WithEvents btnClienti As Button
+    Friend WithEvents txtNome As TextBox
+    Friend WithEvents txtCognome As TextBox
+    Friend WithEvents Label40 As Label
+    Friend WithEvents txtIndirizzoCL As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents txtCittà As TextBox
+    Friend WithEvents btnElencoComuni As Button
+    Friend WithEvents txtCAPCL As TextBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents txtPrCL As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents txtCellulareCL As TextBox
+    Friend WithEvents Cellulare As Label
+    Friend WithEvents txtEmailCL As TextBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents btnEsci As Button
+    Friend WithEvents DataGridViewTextBoxColumn1 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As DataGridViewTextBoxColumn
+    Friend WithEvents btnNuovo As Button
+    Friend WithEvents Label44 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents cmbTipologiaSoggetto As ComboBox
+    Friend WithEvents txtRagSocialeCL As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents lnk_visAnagrConUgualeCF_piva As Label
+    Friend WithEvents lblErrCF As Label
+    Friend WithEvents lnk_visAnagrConUgualeCF_piva1 As Label
+    Friend WithEvents lblErrPiva As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents txtPIVACL As TextBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents txtCFCL As TextBox
+    Friend WithEvents txtPEC As TextBox
+    Friend WithEvents txtCodUfficioPA As TextBox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Label72 As Label
+    Friend WithEvents txtNazione As TextBox
+    Friend WithEvents btnStato As Button
+    Friend WithEvents Label39 As Label
+    Friend WithEvents panAltreInfo As Panel
+    Friend WithEvents lnkAltreInfo As LinkLabel
+End Class

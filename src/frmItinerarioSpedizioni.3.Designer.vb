@@ -1,0 +1,57 @@
+Partial Class frmItinerarioSpedizioni
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtTipoVeicolo As System.Windows.Forms.TextBox
+    Friend WithEvents txtTarga As System.Windows.Forms.TextBox
+    Friend WithEvents txtcognome As System.Windows.Forms.TextBox
+    Friend WithEvents lnkcancellaDestinazione As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkcancellaCognome As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkcancellaTipoVeicolo As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkcancellaTarga As System.Windows.Forms.LinkLabel
+    Friend WithEvents txtVettore As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnVettore As System.Windows.Forms.Button
+    Friend WithEvents lnkcancellaVettore As System.Windows.Forms.LinkLabel
+    Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn18 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lnkDelTipoRimorchio As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkDeltargaRimorchio As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtTipoRimorchio As System.Windows.Forms.TextBox
+    Friend WithEvents txtTargaRimorchio As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridViewTextBoxColumn19 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cmbOrdinaPer As System.Windows.Forms.ComboBox
+    Friend WithEvents DataGridViewTextBoxColumn20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents txtCompensoA As System.Windows.Forms.TextBox
+    Friend WithEvents txtDaSaldareAutista As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents txtAccontoAutista As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents opzCancFiltroCompensi As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCompDaSaldare As System.Windows.Forms.RadioButton
+    Friend WithEvents opzCompensiSaldati As System.Windows.Forms.RadioButton
+    Friend WithEvents DataGridViewTextBoxColumn22 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_Id As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colVisualizza As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents colDelete As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents col_numeroViaggio As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_DataPartenza As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_DataArrivo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_LuogoPartenza As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_Destinazione As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_TariffaApplicata As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_Acconto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents col_Padroncino As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

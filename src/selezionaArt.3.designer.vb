@@ -1,0 +1,49 @@
+Partial Class selezionaArt
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridViewTextBoxColumn21 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn22 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn23 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn24 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn25 As DataGridViewTextBoxColumn
+    Friend WithEvents txtDescrizione As TextBox
+    Friend WithEvents txtCodArticolo As TextBox
+    Friend WithEvents lblDescr As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents txtBarcode As TextBox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents cmbCategoria As ComboBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents txtIDCategoria As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents opzCombinaFiltri As CheckBox
+    Friend WithEvents lblInsArticoloInOrdine As LinkLabel
+    Friend WithEvents cbsottoscorta As CheckBox
+    Friend WithEvents txtCodArticoloSost As TextBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents cmbTipologiaArticolo As ComboBox
+    Friend WithEvents Label28 As Label
+    Friend WithEvents LinkAnnulla As LinkLabel
+    Friend WithEvents chkChiudiDopoInserimento As CheckBox
+    Friend WithEvents opzCheInizianoPer As RadioButton
+    Friend WithEvents opzCheContengono As RadioButton
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents chkInsManualeValori As CheckBox
+    Friend WithEvents DataGridViewTextBoxColumn26 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn27 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn28 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn29 As DataGridViewTextBoxColumn
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents Label7 As Label
+    Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents LineShape1 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents ShapeContainer2 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents LineShape4 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape3 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape2 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents opzUgualeACodArt As RadioButton
+    Friend WithEvents chkSoloDisponibili As CheckBox
+    Friend WithEvents LineShape5 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents cbkPulisciCaselleDopoInserimento As CheckBox
+    Friend WithEvents cmbFornitore As ComboBox
+End Class
