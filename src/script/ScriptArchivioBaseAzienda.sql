@@ -1,0 +1,2540 @@
+-- Base archive of a company: the tables the program's code reads and writes, in their plainest form.
+-- Run by MyApplication.EseguiScriptSQL after its CREATE DATABASE / USE header, split on GO lines.
+
+CREATE TABLE [dbo].[TabFormati] (
+    [IDFormato] int IDENTITY(1,1) NOT NULL,
+    [Peso] Decimal(18, 5) NULL,
+    [UmPeso] nvarchar(50) NULL,
+    [Altezza] Decimal(18, 5) NULL,
+    [Lunghezza] Decimal(18, 5) NULL,
+    [Profondità] Decimal(18, 5) NULL,
+    [Diametro] Decimal(18, 5) NULL,
+    [UmDimensione] nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabFormatiPerArticolo] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [IDArticolo] int NULL,
+    [IDFormato] Int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabUSB_Backup] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [nameDriveUSBBackup] nvarchar(50) NULL,
+    [ServBackupAttivo] bit NULL,
+    [connStringBackup] nvarchar(300) NULL,
+    [paramFilterBackup] nvarchar(100) NULL,
+    [USB_PC_LICENSE_INSERT] nvarchar(200) NULL,
+    [USB_INSERT_OK] bit NULL
+)
+GO
+
+CREATE TABLE [dbo].[PianoConti_B] (
+    [ID_B] INT NULL,
+    [LivelloB] nvarchar(200) NULL,
+    [ID_A] nvarchar(10) NULL
+)
+GO
+
+CREATE TABLE [dbo].[PianoConti_C] (
+    [ID_C] INT NULL,
+    [LivelloC] nvarchar(200) NULL,
+    [ID_B] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[PianoConti_D] (
+    [ID_D] INT NULL,
+    [LivelloD] nvarchar(200) NULL,
+    [ID_C] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[Tab_TipoConto] (
+    [IDTipoConto] INT IDENTITY(1,1) NOT NULL,
+    [CodConto] nvarchar(20) NULL,
+    [CodConto1] nvarchar(20) NULL,
+    [CodConto2] nvarchar(20) NULL,
+    [Descrizione] nvarchar(200) NULL,
+    [SezioneBilancio] nvarchar(20) NULL,
+    [Tipologia] nvarchar(20) NULL,
+    [A] nvarchar(20) NULL,
+    [B] nvarchar(20) NULL,
+    [C] nvarchar(20) NULL,
+    [D] nvarchar(20) NULL,
+    [Visibile] bit NULL,
+    [IDTipoContoOld] int NULL,
+    [CodContropartita] nvarchar(20) NULL,
+    [IDAssoc] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabLibroGiornale] (
+    [IDMastrino] INT IDENTITY(1,1) NOT NULL,
+    [Tipologia] nvarchar(20) NULL,
+    [IDCausale] int NULL,
+    [NProgr] int NULL,
+    [Anno] int NULL,
+    [DataReg] datetime NULL,
+    [IDAnagrafica] int NULL,
+    [IDConto] int NULL,
+    [CodConto] nvarchar(20) NULL,
+    [DescrizioneConto] nvarchar(50) NULL,
+    [Dare] numeric(18, 6) NULL,
+    [Avere] numeric(18, 6) NULL,
+    [DescrizioneMovimento] nvarchar(200) NULL,
+    [IDDocumento] int NULL,
+    [DataDoc] datetime NULL,
+    [RagioneSociale] nvarchar(300) NULL,
+    [SezioneBilancio] nvarchar(20) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabContiPredefiniti] (
+    [IDAssoc] INT IDENTITY(1,1) NOT NULL,
+    [IDConto] int NULL,
+    [CodConto] nvarchar(20) NULL,
+    [DescrizioneConto] nvarchar(50) NULL,
+    [Tipologia] nvarchar(20) NULL,
+    [OperazioneAssociata] nvarchar(100) NULL,
+    [SezioneBilancio] nvarchar(20) NULL,
+    [TipoMastrino] nvarchar(10) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabMarketing] (
+    [IDMarketing] int IDENTITY(1,1) NOT NULL,
+    [Descrizione_Servizio] nvarchar(50) NULL,
+    [Tipo_Servizio] nvarchar(50) NULL,
+    [URL_Servizio] nvarchar(max) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabDocumenti] (
+    [IDDocumento] int IDENTITY(1,1) NOT NULL,
+    [IDAzienda] int NULL,
+    [TipoDocumento] int NULL,
+    [CodDocumento] nvarchar(50) NULL,
+    [IDAnagrafica] int NULL,
+    [TipoContatto] int NULL,
+    [IDTipologiaNominativo] int NULL,
+    [RagSociale_Nominativo] nvarchar(300) NULL,
+    [Indirizzo] nvarchar(50) NULL,
+    [Città] nvarchar(50) NULL,
+    [Provincia] nvarchar(10) NULL,
+    [Cap] nvarchar(10) NULL,
+    [Nazione] nvarchar(50) NULL,
+    [Piva] nvarchar(50) NULL,
+    [CodiceFiscale] nvarchar(50) NULL,
+    [Denominazione_D2] nvarchar(300) NULL,
+    [Indirizzo_D2] nvarchar(200) NULL,
+    [Città_D2] nvarchar(50) NULL,
+    [Provincia_D2] nvarchar(10) NULL,
+    [Cap_D2] nvarchar(10) NULL,
+    [Nazione_D2] nvarchar(50) NULL,
+    [IDDestinazione] int NULL,
+    [NumeroDocumento] int NULL,
+    [NumSec] nvarchar(50) NULL,
+    [Numerazione] nvarchar(50) NULL,
+    [AnnoDocumento] int NULL,
+    [DataDocumento] datetime NULL,
+    [ModalitàPagamento] nvarchar(50) NULL,
+    [SpedizioneMezzo] nvarchar(50) NULL,
+    [CausaleTrasporto] nvarchar(50) NULL,
+    [Porto] nvarchar(50) NULL,
+    [Vettore] nvarchar(50) NULL,
+    [ColliAspetto] nvarchar(50) NULL,
+    [ColliNum] nvarchar(10) NULL,
+    [Sconto] real NULL,
+    [TotaleImponibile] money NULL,
+    [TotaleIVA] money NULL,
+    [TotaleIvato] money NULL,
+    [NettoAPagare] money NULL,
+    [Peso] nchar(10) NULL,
+    [NoteGeneriche] nvarchar(max) NULL,
+    [DataTrasporto] datetime NULL,
+    [OraTrasporto] nvarchar(10) NULL,
+    [IDModPagamento] int NULL,
+    [IDUtente] int NULL,
+    [IDAgente] int NULL,
+    [IDSpesaDoc] int NULL,
+    [DescrizioneSpesa] nvarchar(100) NULL,
+    [AliqIVASpesa] decimal(18, 2) NULL,
+    [PrezzoSpesa] money NULL,
+    [NotePieDiPagina] nvarchar(max) NULL,
+    [TotaleCosto] money NULL,
+    [TotaleRicavo] money NULL,
+    [percRitAcconto] real NULL,
+    [percSuImponRitAcc] real NULL,
+    [RitAcconto] real NULL,
+    [Contante] real NULL,
+    [Resto] real NULL,
+    [TotaleSaldato] money NULL,
+    [TotaleSaldoResiduo] money NULL,
+    [Esportato] bit NULL,
+    [Acconto] money NULL,
+    [Pagato] bit NULL,
+    [DescrizioneDoc] nvarchar(300) NULL,
+    [StatoDocumento] nvarchar(300) NULL,
+    [IDDocGenerato] int NULL,
+    [IDTipoDocGenerato] int NULL,
+    [NumFattFornitore] nvarchar(50) NULL,
+    [DataFattFornitore] datetime NULL,
+    [NumDDT] nvarchar(50) NULL,
+    [DataDDT] datetime NULL,
+    [IDCassa] nvarchar(50) NULL,
+    [Ora] nvarchar(20) NULL,
+    [ScontrinoEmesso] bit NULL,
+    [IndirizzoCL] nvarchar(50) NULL,
+    [CittàCL] nvarchar(50) NULL,
+    [ProvinciaCL] nvarchar(10) NULL,
+    [CapCL] nvarchar(10) NULL,
+    [PivaCL] nvarchar(50) NULL,
+    [CodiceFiscaleCL] nvarchar(50) NULL,
+    [EmessaFattura] bit NULL,
+    [NumeroIDFattura] int NULL,
+    [DataFattura] nvarchar(50) NULL,
+    [SincrWMS] int NULL,
+    [DescrizioneLavori] nvarchar(500) NULL,
+    [Segnalazioni] nvarchar(500) NULL,
+    [ListaDanni] nvarchar(500) NULL,
+    [SpesaPreventivo] nvarchar(500) NULL,
+    [OrdineWeb] bit NULL,
+    [IDOrdineWeb] int NULL,
+    [OrdineWebImportato] bit NULL,
+    [NumAllgatiWeb] int NULL,
+    [AllegatoImportato] bit NULL,
+    [ComandaOrdWeb] bit NULL,
+    [UrgenteOrdWeb] bit NULL,
+    [OriginaliOrdWeb] bit NULL,
+    [NonUrgenteOrdWeb] bit NULL,
+    [PreventivoOrdWeb] bit NULL,
+    [DiConcorrenzaOrdWeb] bit NULL,
+    [IDBanca] int NULL,
+    [DocEmesso] bit NULL,
+    [IDMagazzino] int NULL,
+    [IDAnagrAssociato] int NULL,
+    [TotaleVenduto] money NULL,
+    [PercRicavo] decimal(18,3) NULL,
+    [DocConPrzIvati] bit NULL,
+    [Libero1] nvarchar(500) NULL,
+    [Libero2] nvarchar(500) NULL,
+    [Libero3] nvarchar(500) NULL,
+    [DocStampato] bit NULL,
+    [CodNominativoCommittente] nvarchar(50) NULL,
+    [DataSaldoDoc] datetime NULL,
+    [RifOrdine] nvarchar(50) NULL,
+    [IvaPerCassa] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TabDocumenti' AND COLUMN_NAME = 'IDCentroDiCosto') NULL,
+    [IDCentroDiCosto] int NULL,
+    [IvaSospesa] bit NULL,
+    [IDcategoriaCliente] int NULL,
+    [Evaso] bit NULL,
+    [IDTipologiaNom] int NULL,
+    [RagSociale_Nom] nvarchar(255) NULL,
+    [Prov] nvarchar(255) NULL,
+    [IDDest] int NULL,
+    [Coll] nvarchar(255) NULL,
+    [Scontr] nvarchar(255) NULL,
+    [IDD] int NULL,
+    [ID] int NULL,
+    [Na] nvarchar(255) NULL,
+    [Provincia_] nvarchar(255) NULL,
+    [An] nvarchar(255) NULL,
+    [T] nvarchar(255) NULL,
+    [IDMo] int NULL,
+    [Prez] nvarchar(255) NULL,
+    [percSuImponR] real NULL,
+    [IDTipoDocGener] int NULL,
+    [IDCas] int NULL,
+    [IvaPer] nvarchar(255) NULL,
+    [Provin] nvarchar(255) NULL,
+    [CausaleTraspo] nvarchar(255) NULL,
+    [I] nvarchar(255) NULL,
+    [Pr] nvarchar(255) NULL,
+    [percSuImpo] real NULL,
+    [Esportat] nvarchar(255) NULL,
+    [IDTipoDocGene] int NULL,
+    [IvaPerC] nvarchar(255) NULL,
+    [TotaleSaldoResiduoPositivo] money NULL,
+    [TotaleSaldoResiduoNegativo] money NULL
+)
+GO
+
+CREATE TABLE [dbo].[AZIENDA] (
+    [IDAzienda] int NULL,
+    [Denominazione] nvarchar(255) NULL,
+    [Telefono1] nvarchar(50) NULL,
+    [Telefono2] nvarchar(50) NULL,
+    [Fax] nvarchar(50) NULL,
+    [Email] nvarchar(50) NULL,
+    [SitoWeb] nvarchar(50) NULL,
+    [Indirizzo] nvarchar(200) NULL,
+    [Città] nvarchar(50) NULL,
+    [Provincia] nvarchar(50) NULL,
+    [Cap] nvarchar(50) NULL,
+    [IndirizzoSO] nvarchar(200) NULL,
+    [CittàSO] nvarchar(50) NULL,
+    [ProvinciaSO] nvarchar(50) NULL,
+    [CapSO] nvarchar(50) NULL,
+    [Telefono1SO] nvarchar(50) NULL,
+    [Telefono2SO] nvarchar(50) NULL,
+    [FaxSO] nvarchar(50) NULL,
+    [Indirizzo_Sede2] nvarchar(200) NULL,
+    [Città_Sede2] nvarchar(50) NULL,
+    [Provincia_Sede2] nvarchar(50) NULL,
+    [Cap_Sede2] nvarchar(50) NULL,
+    [Telefono_Sede2] nvarchar(50) NULL,
+    [Fax_Sede2] nvarchar(50) NULL,
+    [BLOBData] image NULL,
+    [PartitaIVA] nvarchar(50) NULL,
+    [CodiceFiscale] nvarchar(50) NULL,
+    [NumCCIAA] nvarchar(50) NULL,
+    [Settore] nvarchar(50) NULL,
+    [Amministratore] nvarchar(200) NULL,
+    [IDBancaPredef] int NULL,
+    [NomeBanca] nvarchar(200) NULL,
+    [CodIBAN] nvarchar(50) NULL,
+    [CodCIN] nvarchar(10) NULL,
+    [CodABI] nvarchar(10) NULL,
+    [CodCAB] nvarchar(10) NULL,
+    [NumeroCC] nvarchar(50) NULL,
+    [CodBIC] nvarchar(50) NULL,
+    [Homebanking] nvarchar(50) NULL,
+    [PathFileLogo] nvarchar(200) NULL,
+    [CapitaleSociale] nvarchar(100) NULL,
+    [PECAziendale] nvarchar(200) NULL,
+    [ProvUfficioREA] nvarchar(10) NULL,
+    [CodRegimeFiscale] nvarchar(50) NULL,
+    [DescrRegimeFiscale] nvarchar(200) NULL,
+    [SocioUnico] bit NULL,
+    [InLiquidazione] bit NULL,
+    [SerHdPCServer] nvarchar(50) NULL,
+    [PathFileBackupLocale] nvarchar(500) NULL,
+    [PathFIleBackupPredef] nvarchar(500) NULL,
+    [LastBackup] nvarchar(50) NULL,
+    [ServPrestaShop] int NULL,
+    [CodAzienda] nvarchar(50) NULL,
+    [Username_Mail] nvarchar(50)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'AZIENDA' AND COLUMN_NAME = 'Password_Mail') NULL,
+    [Password_Mail] nvarchar(50)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'AZIENDA' AND COLUMN_NAME = 'Porta_Servizio_Mail') NULL,
+    [Porta_Servizio_Mail] nvarchar(50)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'AZIENDA' AND COLUMN_NAME = 'SSL_Mail') NULL,
+    [SSL_Mail] bit NULL,
+    [Nazione] nvarchar(50) IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'AZIENDA' AND COLUMN_NAME = 'CodStato') NULL,
+    [CodStato] nvarchar(10) NULL,
+    [PathDB] nvarchar(300)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'AZIENDA' AND COLUMN_NAME = 'NomeArchivio') NULL,
+    [NomeArchivio] nvarchar(50) NULL,
+    [IvaPerCassa] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TabDocumenti' AND COLUMN_NAME = 'IvaPerCassa') NULL
+)
+GO
+
+CREATE TABLE [dbo].[ANAGRAFICA] (
+    [IDAnagrafica] int IDENTITY(1,1) NOT NULL,
+    [Codice] nvarchar(50) NULL,
+    [TipoContatto] int NULL,
+    [IDTipologia] int NULL,
+    [IDAzienda] int NULL,
+    [IDNaturaGiuridica] int NULL,
+    [DescrizioneNominativo] nvarchar(300) NULL,
+    [RiferimentoPersona] nvarchar(300) NULL,
+    [RagSociale] nvarchar(255) NULL,
+    [Cognome] nvarchar(250) NULL,
+    [Nome] nvarchar(250) NULL,
+    [DataDiNascita] nvarchar(10) NULL,
+    [ComuneNascita] nvarchar(50) NULL,
+    [IDStatoCivile] nvarchar(50) NULL,
+    [Piva] nvarchar(50) NULL,
+    [CodiceFiscale] nvarchar(50) NULL,
+    [Indirizzo] nvarchar(100) NULL,
+    [Cap] nvarchar(50) NULL,
+    [Città] nvarchar(50) NULL,
+    [Provincia] nvarchar(50) NULL,
+    [Telefono] nvarchar(50) NULL,
+    [Telefono2] nvarchar(50) NULL,
+    [Cellulare] nvarchar(50) NULL,
+    [Fax] nvarchar(50) NULL,
+    [Email] nvarchar(50) NULL,
+    [SitoWeb] nvarchar(50) NULL,
+    [Listino] int NULL,
+    [IDCodiceIVA] int NULL,
+    [SelezionataIVA] bit NULL,
+    [DescrizioneIVA] nvarchar(50) NULL,
+    [IDBanca] int NULL,
+    [Banca] nvarchar(50) NULL,
+    [ABI] nvarchar(10) NULL,
+    [CAB] nvarchar(10) NULL,
+    [CCNum] nvarchar(50) NULL,
+    [CIN] nvarchar(10) NULL,
+    [IBAN] nvarchar(50) NULL,
+    [IDModPagamento] int NULL,
+    [Note] nvarchar(max) NULL,
+    [IDAgenteAssociato] int NULL,
+    [Provvigione] real NULL,
+    [Affidabilita] nvarchar(50) NULL,
+    [CreditoIniziale] money NULL,
+    [TotaleFatturato] money NULL,
+    [TotalePagato] money NULL,
+    [TotaleDaPagare] money NULL,
+    [Garsavia] money NULL,
+    [Nazione] nvarchar(50) NULL,
+    [Sconto] real NULL,
+    [PasswordWeb] nvarchar(50) NULL,
+    [Sconto1] real NULL,
+    [Sconto2] real NULL,
+    [Sconto3] real NULL,
+    [IDDestinazionePred] int NULL,
+    [IDSpedizionaAMezzo] int NULL,
+    [IDPorto] int NULL,
+    [IDVettore] int NULL,
+    [CodCategProvv] nvarchar(50) NULL,
+    [TipoCalcoloProvv] nvarchar(50) NULL,
+    [TargaVettore] nvarchar(20) NULL,
+    [PEC] nvarchar(300) NULL,
+    [bitClientePA] bit NULL,
+    [DataUltimoDoc] date NULL,
+    [EscludiInPartitario] bit NULL,
+    [bitAttivaGarsavia] bit NULL,
+    [TotPunti] int NULL,
+    [TotCreditoRaggiunto] decimal(18, 0) NULL,
+    [CodTesseraPunti] nvarchar(100) NULL,
+    [bitCliente] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'ANAGRAFICA' AND COLUMN_NAME = 'bitFornitore') NULL,
+    [bitFornitore] bit NULL,
+    [CodCentroDiCosto] nvarchar(30) NULL,
+    [CodUfficioPA] nvarchar(20) NULL,
+    [bitDisabilita] bit NULL,
+    [IvaSospesa] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TabDocumenti' AND COLUMN_NAME = 'IvaSospesa') NULL,
+    [IDcategoriaCliente] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti' AND COLUMN_NAME = 'IDcategoriaCliente') NULL,
+    [ModDataProdLotto] int NULL,
+    [IDNaturaGiurid] int NULL,
+    [DataD] datetime NULL,
+    [IDCodi] int NULL,
+    [IDV] int NULL,
+    [IvaSospes] nvarchar(255) NULL,
+    [TipoCalcol] nvarchar(255) NULL,
+    [Prov] nvarchar(255) NULL,
+    [List] nvarchar(255) NULL,
+    [C] nvarchar(255) NULL,
+    [Credito] nvarchar(255) NULL,
+    [IDDest] int NULL,
+    [ID] int NULL,
+    [Te] nvarchar(255) NULL,
+    [D] nvarchar(255) NULL,
+    [IDAgen] int NULL,
+    [TotaleP] money NULL,
+    [Sco] nvarchar(255) NULL,
+    [bit] bit NULL,
+    [CodUf] nvarchar(255) NULL,
+    [P] nvarchar(255) NULL,
+    [RagSoci] nvarchar(255) NULL,
+    [CodiceFisc] nvarchar(255) NULL,
+    [Affid] nvarchar(255) NULL,
+    [Naz] nvarchar(255) NULL,
+    [IDSpedi] int NULL,
+    [IDca] int NULL,
+    [DescrizioneNominativoANAGRAFICA] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[Tab_SkTrasporto] (
+    [IDSkTrasporto] int NULL,
+    [IDDocumento] int NULL,
+    [StampaSk] bit NULL,
+    [RagSocVettore] nvarchar(300) NULL,
+    [IndirizzoVettore] nvarchar(300) NULL,
+    [ComuneVettore] nvarchar(300) NULL,
+    [CapVettore] nvarchar(10) NULL,
+    [PrVettore] nvarchar(10) NULL,
+    [PivaVettore] nvarchar(30) NULL,
+    [TelVettore] nvarchar(30) NULL,
+    [RagSocCommittente] nvarchar(300) NULL,
+    [IndirizzoCommittente] nvarchar(300) NULL,
+    [ComuneCommittente] nvarchar(300) NULL,
+    [CapCommittente] nvarchar(10) NULL,
+    [PrCommittente] nvarchar(10) NULL,
+    [PivaCommittente] nvarchar(30) NULL,
+    [TelCommittente] nvarchar(30) NULL,
+    [RagSocCaricatore] nvarchar(300) NULL,
+    [IndirizzoCaricatore] nvarchar(300) NULL,
+    [ComuneCaricatore] nvarchar(300) NULL,
+    [CapCaricatore] nvarchar(10) NULL,
+    [PrCaricatore] nvarchar(10) NULL,
+    [PivaCaricatore] nvarchar(30) NULL,
+    [TelCaricatore] nvarchar(30) NULL,
+    [RagSocProprietario] nvarchar(300) NULL,
+    [IndirizzoProprietario] nvarchar(300) NULL,
+    [ComuneProprietario] nvarchar(300) NULL,
+    [CapProprietario] nvarchar(10) NULL,
+    [PrProprietario] nvarchar(10) NULL,
+    [PivaProprietario] nvarchar(30) NULL,
+    [TelProprietario] nvarchar(30) NULL,
+    [NominativoCompilatore] nvarchar(300) NULL,
+    [IndirizzoLuogocarico] nvarchar(300) NULL,
+    [ComuneLuogoCarico] nvarchar(300) NULL,
+    [CapLuogoCarico] nvarchar(10) NULL,
+    [PrLuogocarico] nvarchar(10) NULL,
+    [IndirizzoLuogoScarico] nvarchar(300) NULL,
+    [ComuneLuogoScarico] nvarchar(300) NULL,
+    [CapLuogoScarico] nvarchar(10) NULL,
+    [PrLuogoScarico] nvarchar(10) NULL,
+    [TargaVettore] nvarchar(20) NULL
+)
+GO
+
+CREATE TABLE [dbo].[ARTICOLI] (
+    [IDArticolo] int IDENTITY(1,1) NOT NULL,
+    [IDAzienda] int NULL,
+    [CodiceArticolo] nvarchar(50) NULL,
+    [CodiceArtSostituito] nvarchar(50) NULL,
+    [CodiceFornitore] nvarchar(50) NULL,
+    [IDcategorie] int NULL,
+    [Descrizione] nvarchar(500) NULL,
+    [UM] nvarchar(50) NULL,
+    [IDCodiceIva] int NULL,
+    [IDAnagraficaFornitore] int NULL,
+    [PrezzoFornitore] money NULL,
+    [EcoContributo] money NULL,
+    [CostoMedio] money NULL,
+    [Barcode] nvarchar(50) NULL,
+    [NoteArticolo] nvarchar(max) NULL,
+    [QtàMinima] real NULL,
+    [QtàDisponibile] real NULL,
+    [Assemblato] bit NULL,
+    [Foto] image NULL,
+    [selezionato] bit NULL,
+    [ProdottoSfuso] bit NULL,
+    [Finitura] nvarchar(50) NULL,
+    [CodFinitura] nvarchar(50) NULL,
+    [Misure] nvarchar(50) NULL,
+    [Provvigione] real NULL,
+    [Sc1Art] real NULL,
+    [Sc2Art] real NULL,
+    [Sc3Art] real NULL,
+    [IDContoAcquisti] int NULL,
+    [IDContoVendita] int NULL,
+    [CampoLibero1] nvarchar(200) NULL,
+    [CampoLibero2] nvarchar(200) NULL,
+    [PrezzoFornitoreIvato] money NULL,
+    [IDTipologiaArticolo] int NULL,
+    [UltimoFornitore] nvarchar(300) NULL,
+    [AliquotaIva] decimal(18, 2) NULL,
+    [ArticoloWebOrdini] bit NULL,
+    [CodiceMultiplo] nvarchar(50) NULL,
+    [TempConsegnaOrdWeb] nvarchar(50) NULL,
+    [CostoEffettivo] money NULL,
+    [ImportoProvvigione] money NULL,
+    [SoggDetrFiscale] bit NULL,
+    [ScaricaPrzListinoConDetrFisc] bit NULL,
+    [PercDetrFiscale] real NULL,
+    [QtàPerConfezione] real NULL,
+    [GestQtaPerConfezione] bit NULL,
+    [QtàImpegnata] real NULL,
+    [MisuraMinimFatt] real NULL,
+    [CalcPrzFInaleXMisuraMinFatt] bit NULL,
+    [Marca] nvarchar(300) NULL,
+    [IDSottocategoria] int NULL,
+    [Collezione] nvarchar(100) NULL,
+    [IDMagazzinoAssociato] int NULL,
+    [QtàRiordino] real NULL,
+    [Sc4Art] decimal(18, 6) NULL,
+    [Sc5Art] decimal(18, 6) NULL,
+    [DescrizioneLunga] nvarchar(max) NULL,
+    [DescrizioneBreve] nvarchar(max) NULL,
+    [NomeProdotto] nvarchar(max) NULL,
+    [id_attribute_group_color] int NULL,
+    [id_attribute_group_size] int NULL,
+    [nomeGroupAttribColor] nvarchar(200) NULL,
+    [nomeGroupAttribSize] nvarchar(200) NULL,
+    [IDCategoriaColore] int NULL,
+    [colBACK] bit NULL,
+    [Contrassegna] bit NULL,
+    [CodRDM] nvarchar(30) NULL,
+    [ScaricoMagazzinoConConversioneUM] bit NULL,
+    [PesoUnitarioGrammi] decimal(18, 3) NULL,
+    [FattoreConversioneScarico] decimal(18, 6) NULL,
+    [PsECommerce] bit NULL,
+    [Altezza] decimal(18,5) NULL,
+    [Lunghezza] decimal(18,5) NULL,
+    [Profondità] decimal(18,5) NULL,
+    [Diametro] decimal(18,5) NULL,
+    [DataUltimoCarico] date NULL,
+    [QtàOrdinata] real NULL,
+    [PathFileImmagine] nvarchar(max) NULL,
+    [Peso] real NULL,
+    [UMPeso] nvarchar(50) NULL,
+    [IDTaglia] int NULL,
+    [NomeFileImmagine] nvarchar(max) NULL,
+    [select_S3R3NF0JB12863R] bit NULL,
+    [select_S2RBNX0JC75024X] bit NULL,
+    [select_S5SVNF0R237368T] bit NULL,
+    [PSCodRifPadreCombin] nvarchar(max) NULL,
+    [IDCategoriaECommerce] int NULL,
+    [CategoriaEcommerce] nvarchar(max) NULL,
+    [SincronizzaEComm] bit NULL,
+    [QtàM] decimal(18,4) NULL,
+    [F] nvarchar(255) NULL,
+    [CodF] nvarchar(255) NULL,
+    [PathFileImmag] nvarchar(255) NULL,
+    [NomeFileImmag] nvarchar(255) NULL,
+    [ScaricaPrzList] nvarchar(255) NULL,
+    [MisuraM] nvarchar(255) NULL,
+    [CalcPrzFInaleXMisuraM] nvarchar(255) NULL,
+    [IDMagazz] int NULL,
+    [PSCodRifPadreComb] nvarchar(255) NULL,
+    [S] nvarchar(255) NULL,
+    [ArticoloWebOrd] nvarchar(255) NULL,
+    [QtàRiord] decimal(18,4) NULL,
+    [Descriz] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[ARTICOLI_POS_VB] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [IDCategoria] int NULL,
+    [IDArticolo] int NULL,
+    [IDCodIva] int NULL,
+    [AliqIva] real NULL,
+    [categoria] nvarchar(50) NULL,
+    [bitCategPos] bit NULL,
+    [bitArticoloPos] bit NULL,
+    [DescrBtn] nvarchar(50) NULL,
+    [IDPulsante] int NULL,
+    [bitPrezzoDaListino] bit NULL,
+    [prezzo] real NULL,
+    [prezzoIvato] real NULL,
+    [Listino1] decimal(18, 6) NULL,
+    [Listino2] decimal(18, 6) NULL,
+    [Listino3] decimal(18, 6) NULL,
+    [Listino4] decimal(18, 6) NULL,
+    [Listino5] decimal(18, 6) NULL,
+    [Listino6] decimal(18, 6) NULL,
+    [Listino7] decimal(18, 6) NULL,
+    [Listino8] decimal(18, 6) NULL,
+    [Listino9] decimal(18, 6) NULL,
+    [Listino10] decimal(18, 6) NULL,
+    [IDArticoloOld] int NULL,
+    [IDAzienda] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabCategoriaProvvigione] (
+    [IDCategProvv] int IDENTITY(1,1) NOT NULL,
+    [CodCategProvv] nvarchar(50) NULL,
+    [DescrizioneCategProvv] nvarchar(200) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabCategoriaDettProvvigione] (
+    [IDDettCateg] int IDENTITY(1,1) NOT NULL,
+    [CodCateg] nvarchar(50) NULL,
+    [CalcoloProvvSu] nvarchar(100) NULL,
+    [TipoCalcolo] nvarchar(100) NULL,
+    [CondizioneProvvig] nvarchar(100) NULL,
+    [ValTotImportoCondiz] money NULL,
+    [ValScontoRigaCondiz] real NULL,
+    [PercProvvigDaApplicare] real NULL,
+    [IDCategoriaArt] int NULL,
+    [Abilitato] bit NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabPlanning] (
+    [IDPlanning] int IDENTITY(1,1) NOT NULL,
+    [Data] datetime NULL,
+    [OraInizio] nvarchar(10) NULL,
+    [OraFine] nvarchar(10) NULL,
+    [IDRisorsa] int NULL,
+    [IDAttivitàEvento] int NULL,
+    [NomeRisorsa] nvarchar(300) NULL,
+    [NomeAttivitàEvento] nvarchar(300) NULL,
+    [DescrAttivitàDaSvolgere] nvarchar(1000) NULL,
+    [ColoreAssociato] nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabRisorsePlanning] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [Tipologia] nvarchar(50) NULL,
+    [AttivitàLuogo] nvarchar(500) NULL,
+    [NominativoRisorsa] nvarchar(300) NULL,
+    [Indirizzo] nvarchar(300) NULL,
+    [Città] nvarchar(300) NULL,
+    [Cap] nvarchar(10) NULL,
+    [Provincia] nvarchar(10) NULL,
+    [Telefono] nvarchar(200) NULL,
+    [Email] nvarchar(300) NULL,
+    [Note] nvarchar(1000) NULL,
+    [ColoreAssociatoAttività] nvarchar(50) NULL,
+    [ColoreAssociatoRisorsa] nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabPagamentiPrimaRegistrazione] (
+    [IDPagamento] int IDENTITY(1,1) NOT NULL,
+    [IDDocumento] int NULL,
+    [IDModPagamento] int NULL,
+    [ModalitàPagamento] nvarchar(300) NULL,
+    [DataScadenzaRata] datetime NULL,
+    [ImportoRata] money NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabColoriAbilitatiXTaglie] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [IDColore] int NULL,
+    [IDTaglia] int NULL,
+    [Abilitato] bit NULL,
+    [IDArticolo] int NULL,
+    [IDCategoriaColore] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[ImpostazioniCedente] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [IDAzienda] int NULL,
+    [NazioneCedente] nvarchar(100) NULL,
+    [CodiceNazCedente] nvarchar(50) NULL,
+    [CapitaleSocCedente] nvarchar(50) NULL,
+    [CodRegimeFiscale] nvarchar(10) NULL,
+    [DescrRegimeFiscale] nvarchar(100) NULL,
+    [SocioUnico] bit NULL,
+    [InLiquidazione] bit NULL,
+    [CodiceIdentificativoFiscTrasmittente] nvarchar(200) NULL,
+    [CodiceIdentificativoFiscCedente] nvarchar(200) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabModelliEmail] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [ModelloEmail] nvarchar(300) NULL,
+    [Oggetto] nvarchar(300) NULL,
+    [TestoEmail] nvarchar(max) NULL,
+    [PathPredefinitoAllegato] nvarchar(max) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabServerEmail] (
+    [IDServerPosta] int IDENTITY(1,1) NOT NULL,
+    [DescrizioneAccount] nvarchar(50) NULL,
+    [DestinatariPredefinitiCcn] nvarchar(4000) NULL,
+    [DestinatariPredefiniti] nvarchar(4000) NULL,
+    [Username] nvarchar(50) NULL,
+    [Password] nvarchar(50) NULL,
+    [ServerSMTP] nvarchar(50) NULL,
+    [PortaSMTP] nvarchar(10) NULL,
+    [EnableSSL] bit NULL,
+    [Credenziali] bit NULL,
+    [ConfermaDiLettura] bit NULL,
+    [EmailMIttente] nvarchar(100) NULL,
+    [NomeMittente] nvarchar(300) NULL,
+    [Predefinito] bit NULL
+)
+GO
+
+CREATE TABLE [dbo].[Tab_CodiciISOStati] (
+    [IDStato] int IDENTITY(1,1) NOT NULL,
+    [CodContinente] int NULL,
+    [DenomContinente] nvarchar(200) NULL,
+    [CodiceArea] nvarchar(10) NULL,
+    [DenominazioneArea] nvarchar(200) NULL,
+    [CodiceISTAT] nvarchar(10) NULL,
+    [Descrizione] nvarchar(200) NULL,
+    [DescrizioneEN] nvarchar(200) NULL,
+    [CodiceMin] nvarchar(10) NULL,
+    [CodiceAT] nvarchar(10) NULL,
+    [CodiceUNSDM49] nvarchar(10) NULL,
+    [CodISO] nvarchar(10) NULL,
+    [CodiceISO3166alpha3] nvarchar(10) NULL,
+    [CodiceISTATStatoPadre] nvarchar(10) NULL,
+    [CodiceISOalpha3StatoPadre] nvarchar(10) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabCodFiscEU] (
+    [CodiceCatasto] nvarchar(10) NULL,
+    [Provincia] nvarchar(10) NULL,
+    [Luogo] nvarchar(200) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabellaCodiciIva] (
+    [IDCodiceIva] int IDENTITY(1,1) NOT NULL,
+    [CodiceIva] nvarchar(255) NULL,
+    [AliquotaIva] numeric(18, 2) NULL,
+    [Descrizione] nvarchar(50) NULL,
+    [predefinita] bit NULL,
+    [CodIvaImport] nvarchar(50) NULL,
+    [Natura] nvarchar(20) NULL,
+    [AswCodIVA] nvarchar(100) NULL,
+    [predef] nvarchar(255) NULL,
+    [De] nvarchar(255) NULL,
+    [Co] nvarchar(255) NULL,
+    [CodIvaImpor] nvarchar(255) NULL,
+    [IDArticolo] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[gComuni] (
+    [IDComune] int IDENTITY(1,1) NOT NULL,
+    [Nome] nvarchar(200) NULL,
+    [IDProvincia] int NULL,
+    [CAP] nvarchar(5) NULL,
+    [NomeProvincia] nvarchar(200) NULL,
+    [Sigla] nvarchar(2) NULL,
+    [NomeRegione] nvarchar(200) NULL
+)
+GO
+
+CREATE TABLE [dbo].[Tab_TipologiaSoggetto] (
+    [IDTipologia] int IDENTITY(1,1) NOT NULL,
+    [Descrizione] nvarchar(50) NULL,
+    [Note] nvarchar(300) NULL
+)
+GO
+
+CREATE TABLE [dbo].[Tab_Marche] (
+    [IDMarca] int IDENTITY(1,1) NOT NULL,
+    [Marca] nvarchar(300) NULL
+)
+GO
+
+CREATE TABLE [dbo].[SOTTOCATEGORIE] (
+    [IDSottoCategoria] int IDENTITY(1,1) NOT NULL,
+    [IDcategorie] int NULL,
+    [SottoCategoria] nvarchar(500) NULL
+)
+GO
+
+CREATE TABLE [dbo].[Tab_Marche_Fornitori] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [CodFornitore] nvarchar(500) NULL,
+    [IDFornitore] int NULL,
+    [IDMarca] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabRatePagamenti] (
+    [IDRata] int IDENTITY(1,1) NOT NULL,
+    [nGiorniScad] int NULL,
+    [IDModPagamento] int NULL,
+    [PagFineMese] bit NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabVociLibere] (
+    [id] int IDENTITY(1,1) NOT NULL,
+    [Tipo] int NULL,
+    [Descrizione] nvarchar(500) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabDichiarazioneIntento] (
+    [IDDicIntento] int IDENTITY(1,1) NOT NULL,
+    [IDAnagrafica] int NULL,
+    [AnnoCompetenza] nvarchar(10) NULL,
+    [NumProtocollo] nvarchar(50) NULL,
+    [DataRicevuta] date NULL,
+    [Tipo] nvarchar(50) NULL,
+    [Plafond] decimal(18, 6) NULL,
+    [TotFatturato] decimal(18, 6) NULL,
+    [DataRevoca] date NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabRegBuonoAcquisti] (
+    [IDBuono] int IDENTITY(1,1) NOT NULL,
+    [IDAnagrafica] int NULL,
+    [Data] date NULL,
+    [Barcode] nvarchar(50) NULL,
+    [IDCodiceIva] int NULL,
+    [AliquotaIva] decimal(18, 6) NULL,
+    [TotaleCredito] decimal(18, 6) NULL,
+    [TotaleCreditoIvato] decimal(18, 6) NULL,
+    [TotaleResiduo] decimal(18, 6) NULL,
+    [TotaleResiduoIvato] decimal(18, 6) NULL,
+    [DataScadenzaBuono] date NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabAutisti] (
+    [IDAutista] int IDENTITY(1,1) NOT NULL,
+    [Cognome] nvarchar(100) NULL,
+    [Nome] nvarchar(50) NULL,
+    [Telefono] nvarchar(50) NULL,
+    [NPatente] nvarchar(50) NULL,
+    [Note] nvarchar(max) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabVeicoli] (
+    [IDVeicolo] int IDENTITY(1,1) NOT NULL,
+    [TipoVeicolo] nvarchar(100) NULL,
+    [Targa] nvarchar(50) NULL,
+    [Telaio] nvarchar(50) NULL,
+    [Immatricolazione] nvarchar(50) NULL,
+    [Alimentazione] nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabVeicoliTipoScadenze] (
+    [IDTipoScadenza] int IDENTITY(1,1) NOT NULL,
+    [Descrizione] nvarchar(300) NULL
+)
+GO
+
+CREATE TABLE [dbo].[ElencoScadenzeVeicoli] (
+    [IDScadenzaVeicolo] int IDENTITY(1,1) NOT NULL,
+    [IDVeicolo] int NULL,
+    [IDTipoScadenza] int NULL,
+    [DataScadenza] date NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabViaggiSpedizioni] (
+    [Id] int IDENTITY(1,1) NOT NULL,
+    [numeroViaggio] nvarchar(50) NULL,
+    [DataPartenza] date NULL,
+    [DataArrivo] date NULL,
+    [LuogoPartenza] nvarchar(50) NULL,
+    [Destinazione] nvarchar(50) NULL,
+    [TariffaApplicata] decimal(18, 6) NULL,
+    [Acconto] decimal(18, 6) NULL,
+    [Padroncino] nvarchar(max) NULL,
+    [Note] nvarchar(max) NULL,
+    [Pagato] bit NULL,
+    [IDVeicolo] int NULL,
+    [IDAutista] int NULL,
+    [IDVettore] int NULL,
+    [IDRimorchio] int NULL,
+    [DaSaldareTariffaViaggio] decimal(18, 6) NULL,
+    [CompensoAutista] decimal(18, 6) NULL,
+    [AccontoAutista] decimal(18, 6) NULL,
+    [DaSaldareAutista] decimal(18, 6) NULL,
+    [SaldatoAutista] bit NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabPagamentiDettagli] (
+    [IDDettPagamento] int IDENTITY(1,1) NOT NULL,
+    [IDPagamento] int NULL,
+    [IDDocumento] int NULL,
+    [DataPagamento] date NULL,
+    [DescrizionePagamento] nvarchar(300) NULL,
+    [ImportoPagato] decimal(18, 6) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabDocInclusiFatturePA] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [IDDocumento] int NULL,
+    [IDDocIncluso] int NULL,
+    [IDTipoDoc] int NULL,
+    [DescrizioneDoc] nvarchar(50) NULL,
+    [NumDoc] nvarchar(50) NULL,
+    [DataDoc] datetime NULL,
+    [NumItem] nvarchar(50) NULL,
+    [CodCommessa] nvarchar(100) NULL,
+    [CodiceCup] nvarchar(50) NULL,
+    [CodiceCIG] nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabAltriDatiLineeFattPA] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [IDDocumento] int NULL,
+    [NRiga] int NULL,
+    [TipoDettaglio] nvarchar(100) NULL,
+    [CodiceTipo] nvarchar(100) NULL,
+    [CodiceValore] nvarchar(100) NULL,
+    [TipoDato] nvarchar(100) NULL,
+    [RiferimentoTesto] nvarchar(50) NULL,
+    [RiferimentoNumero] int NULL,
+    [RiferimentoData] datetime NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabPshopCategorie] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [IDArticolo] int NULL,
+    [id_category] int NULL,
+    [name] nvarchar(200) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabCategoriaColori] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [CategoriaColore] nvarchar(200) NULL
+)
+GO
+
+CREATE TABLE [dbo].[Tab_LogAttività] (
+    [IDLog] int IDENTITY(1,1) NOT NULL,
+    [Data] datetime NULL,
+    [Ora] nvarchar(10) NULL,
+    [FormInteressata] nvarchar(100) NULL,
+    [OperazioneEseguita] nvarchar(300) NULL,
+    [UtenteOperatore] nvarchar(100) NULL,
+    [IDUtente] int NULL,
+    [Cassa] nvarchar(50) NULL,
+    [IDDocumento] int NULL,
+    [IDArticolo] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabImmaginiProdotto] (
+    [Id_image] int IDENTITY(1,1) NOT NULL,
+    [Id_Articolo] int NULL,
+    [Id_Attributo] int NULL,
+    [Barcode] nvarchar(50) NULL,
+    [cover] bit NULL,
+    [name] nvarchar(max) NULL,
+    [Id_imagePShop] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabPuntiTessera] (
+    [IdPunti] int IDENTITY(1,1) NOT NULL,
+    [IDDocumento] int NULL,
+    [IDAnagrafica] int NULL,
+    [TotPunti] int NULL,
+    [Descrizione] nvarchar(300) NULL,
+    [ImportoDoc] Decimal(18,2) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabFileAllegati] (
+    [IDallegato] int IDENTITY(1,1) NOT NULL,
+    [Percorso] nvarchar(1000) NULL,
+    [NomeFile] nvarchar(1000) NULL,
+    [NomeTabella] nvarchar(100) NULL,
+    [IDTabella] int NULL,
+    [EsportaInFattPA] bit NULL,
+    [IDAnagrafica] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabTipiBarcode] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [Tipo] nvarchar(50) NULL,
+    [Lunghezza] int NULL,
+    [CheckDigit] bit NULL,
+    [Alfanumerico] bit NULL,
+    [CodNazione] int NULL,
+    [Abilitato] bit NULL,
+    [predefinito] bit NULL,
+    [CodiceFisso] nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE [dbo].[BARCODE_VARIANTI] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [IDArticolo] int NULL,
+    [PathFileImmagine] nvarchar(500) NULL,
+    [imgBarcode] image NULL,
+    [Barcode] nvarchar(50) NULL,
+    [IDColore] int NULL,
+    [IDTaglia] int NULL,
+    [Colore] nvarchar(100) NULL,
+    [Taglia] nvarchar(50) NULL,
+    [NPezzi] decimal(18,3) NULL,
+    [Tipologia] nvarchar(50) NULL,
+    [IDCodiceIva] int NULL,
+    [PrzVendita] decimal(18, 6) NULL,
+    [PrzVenditaIvato] decimal(18, 6) NULL,
+    [CodiceIva] nvarchar(10) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabElencoFatturePA] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [IDDocumento] int NULL,
+    [TipoDocumento] int NULL,
+    [DescrizioneDoc] nvarchar(200) NULL,
+    [Cliente] nvarchar(300) NULL,
+    [DataDoc] datetime NULL,
+    [NumDoc] nvarchar(50) NULL,
+    [XMLGenerato] bit NULL,
+    [XMLFirmato] bit NULL,
+    [XMLInviato] bit NULL,
+    [XMLConservato] bit NULL,
+    [DataCreazioneXML] datetime NULL,
+    [DataFirmaXML] datetime NULL,
+    [DataInvioXML] datetime NULL,
+    [DataConservazioneXML] datetime NULL,
+    [NumProgressivo] int NULL,
+    [Note] nvarchar(max) NULL,
+    [IDAzienda] int NULL,
+    [token] nvarchar(100) NULL,
+    [status] nvarchar(100) NULL,
+    [status_desc] nvarchar(100) NULL,
+    [CausaleFatturaPA] nvarchar(300) NULL,
+    [CIG] nvarchar(300) NULL,
+    [CUP] nvarchar(300) NULL,
+    [CondizioniPagamento] nvarchar(300) NULL,
+    [DocDiRiferimento] nvarchar(300) NULL,
+    [EsigibilitàIVA] nvarchar(300) NULL,
+    [Natura] nvarchar(300) NULL,
+    [CausalePagamRitenuta] nvarchar(300) NULL,
+    [TipoRitenuta] nvarchar(300) NULL,
+    [NumDocRiferim] nvarchar(100) NULL,
+    [DataDocRiferim] nvarchar(100) NULL,
+    [FormatoTrasmissione] nvarchar(50) NULL,
+    [CodiceValuta] nvarchar(10) NULL,
+    [BolloVirtuale] nvarchar(50) NULL,
+    [ImportoBollo] decimal(18,6) NULL,
+    [TipoCassa] nvarchar(10) NULL,
+    [AlCassa] decimal(18, 6) NULL,
+    [ImportoContributoCassa] decimal(18, 6) NULL,
+    [ImponibileCassa] decimal(18, 6) NULL,
+    [AliquotaIVA] decimal(18, 6) NULL,
+    [RitenutaCassa] nvarchar(10) NULL,
+    [NaturaCassa] nvarchar(10) NULL,
+    [RifAmministrazioneCassa] nvarchar(50) NULL,
+    [CodRifAmministrativoCedente] nvarchar(50) NULL,
+    [Anno] int NULL,
+    [CodTipoDocumento] nvarchar(10) NULL,
+    [XMLConsegnato] bit NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabRifCodici] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [Oggetto] nvarchar(50) NULL,
+    [Riferimento] nvarchar(50) NULL,
+    [Codice] nvarchar(50) NULL,
+    [UgualeA] nvarchar(50) NULL,
+    [Descrizione] nvarchar(200) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabCodificaFattPA] (
+    [IDCodifica] int IDENTITY(1,1) NOT NULL,
+    [Codifica] nvarchar(50) NULL,
+    [Descrizione] nvarchar(300) NULL,
+    [TipoCodifica] nvarchar(50) NULL,
+    [predefinito] bit NULL,
+    [AswCodIVA] nvarchar(100) NULL,
+    [banca] nvarchar(255) NULL,
+    [contanti] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabCategoriaCliente] (
+    [IDcategoriaCliente] int IDENTITY(1,1) NOT NULL,
+    [CategoriaCliente] nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabTaglie] (
+    [IDTaglia] int IDENTITY(1,1) NOT NULL,
+    [DescrizioneTaglia] nvarchar(50) NULL,
+    [Taglia1] nvarchar(50) NULL,
+    [Taglia2] nvarchar(50) NULL,
+    [Taglia3] nvarchar(50) NULL,
+    [Taglia4] nvarchar(50) NULL,
+    [Taglia5] nvarchar(50) NULL,
+    [Taglia6] nvarchar(50) NULL,
+    [Taglia7] nvarchar(50) NULL,
+    [Taglia8] nvarchar(50) NULL,
+    [Taglia9] nvarchar(50) NULL,
+    [Taglia10] nvarchar(50) NULL,
+    [Taglia11] nvarchar(50) NULL,
+    [Taglia12] nvarchar(50) NULL,
+    [Taglia13] nvarchar(50) NULL,
+    [Taglia14] nvarchar(50) NULL,
+    [Taglia15] nvarchar(50) NULL,
+    [Taglia16] nvarchar(50) NULL,
+    [Taglia17] nvarchar(50) NULL,
+    [Taglia18] nvarchar(50) NULL,
+    [Taglia19] nvarchar(50) NULL,
+    [Taglia20] nvarchar(50) NULL,
+    [Visibile] bit NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabColori] (
+    [IDColore] int IDENTITY(1,1) NOT NULL,
+    [DescrizioneColore] nvarchar(100) NULL,
+    [Abilitato] bit NULL,
+    [IDCategColore] int NULL,
+    [HexColor] nvarchar(10) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabTraduzioni] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [Tabella] nvarchar(100) NULL,
+    [IDTabellaOrigine] nvarchar(30) NULL,
+    [DescrTradotta] nvarchar(300) NULL,
+    [Lingua] nvarchar(50) NULL
+)
+GO
+
+CREATE TABLE [dbo].[SALDO_INIZIALE_CLIENTI] (
+    [IDANAGRAFICA] int NULL,
+    [TOTALEMOVA] decimal(18, 6) NULL,
+    [TOTALEMOVD] decimal(18, 6) NULL,
+    [SALDOINIZIALE] decimal(18, 6) NULL,
+    [ANNORIFERIMENTO] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[SALDO_INIZIALE_FORNITORI] (
+    [IDANAGRAFICA] int NULL,
+    [TOTALEMOVA] decimal(18, 6) NULL,
+    [TOTALEMOVD] decimal(18, 6) NULL,
+    [SALDOINIZIALE] decimal(18, 6) NULL,
+    [ANNORIFERIMENTO] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[REPORTCLIENTI] (
+    [IDANAGRAFICA] int NULL,
+    [RAGSOCIALE1] nvarchar(500) NULL,
+    [RAGSOCIALE] nvarchar(500) NULL,
+    [NUMDOC] nvarchar(30) NULL,
+    [DATA] datetime NULL,
+    [MOVIMENTID] decimal(18, 6) NULL,
+    [MOVIMENTIA] decimal(18, 6) NULL,
+    [DESCRIZIONE] nvarchar(500) NULL,
+    [TOTMOVIMENTID] decimal(18, 6) NULL,
+    [TOTMOVIMENTIA] decimal(18, 6) NULL,
+    [SALDOINIZIALE] decimal(18, 6) NULL,
+    [SALDOFINALE] decimal(18, 6) NULL
+)
+GO
+
+CREATE TABLE [dbo].[REPORTFORNITORI] (
+    [IDANAGRAFICA] int NULL,
+    [RAGSOCIALE1] nvarchar(500) NULL,
+    [RAGSOCIALE] nvarchar(500) NULL,
+    [NUMDOC] nvarchar(30) NULL,
+    [DATA] datetime NULL,
+    [MOVIMENTIA] decimal(18, 6) NULL,
+    [MOVIMENTID] decimal(18, 6) NULL,
+    [DESCRIZIONE] nvarchar(500) NULL,
+    [TOTMOVIMENTIA] decimal(18, 6) NULL,
+    [TOTMOVIMENTID] decimal(18, 6) NULL,
+    [SALDOINIZIALE] decimal(18, 6) NULL,
+    [SALDOFINALE] decimal(18, 6) NULL
+)
+GO
+
+CREATE TABLE [dbo].[ARTICOLI_SINC_PSHOP] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [IDArticolo] int NULL,
+    [SincronizzaEComm] bit NULL
+)
+GO
+
+CREATE TABLE [dbo].[TAB_PARAMETRI] (
+    [UserLoginOrdiniWeb] nvarchar(100) NULL,
+    [PassLoginOrdiniWeb] nvarchar(100) NULL,
+    [UmPesoPredef] nvarchar(10) NULL,
+    [IDNumPredefRF] int NULL,
+    [NotaStampaPieDiPagRF] nvarchar(max) NULL,
+    [NotaStampaNotaGenRF] nvarchar(max) NULL,
+    [AvvisaQtaInferioreAConfezione] bit NULL,
+    [NumerazUgualFatt_NotaCredito] bit NULL,
+    [bitArrotondaListiniVendita] bit NULL,
+    [LastCountBarcode] int NULL,
+    [IDModEmailPredefPdfNominativo] int NULL,
+    [codiceBackup] nvarchar(20) NULL,
+    [servizioBackup] int NULL,
+    [ImportoPerPunto] decimal(18, 0) NULL,
+    [NumPuntiPerPremio] int NULL,
+    [ImportoDaRiscattare] decimal(18, 0) NULL,
+    [PathFolderSaveImage] nvarchar(max) NULL,
+    [API_KEY_FATTPRO] nvarchar(200) NULL,
+    [AggiornaCodArtInMovimenti] bit NULL,
+    [CodiceRDMGlobale] nvarchar(30) NULL,
+    [UsaRDMPerArticolo] bit NULL,
+    [IDContoCassa] int NULL,
+    [IDContoBanca] int NULL,
+    [XMLSpecifFattPro] bit NULL,
+    [IDMagazzinoPredef] int IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'IDCategoriaPredef ') NULL,
+    [IDCategoriaPredef] int IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'IDUmPredef ') NULL,
+    [IDUmPredef] int IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'verificaInsCodFiscale ') NULL,
+    [verificaInsCodFiscale] bit IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'verificaInsPiva ') NULL,
+    [verificaInsPiva] bit IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'PathCartellaFileAllegati ') NULL,
+    [PathCartellaFileAllegati] nvarchar(500) NULL,
+    [IDAzienda] int NULL,
+    [ImpostazScontiDettArtNeiDoc] nvarchar(10) NULL,
+    [NotaStampaPieDiPagFatt] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaNotaGenFatt') NULL,
+    [NotaStampaNotaGenFatt] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagFattProf') NULL,
+    [NotaStampaPieDiPagFattProf] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaNotaGenFattProf') NULL,
+    [NotaStampaNotaGenFattProf] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagDDT') NULL,
+    [NotaStampaPieDiPagDDT] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaNotaGenDDT') NULL,
+    [NotaStampaNotaGenDDT] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagPrev') NULL,
+    [NotaStampaPieDiPagPrev] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaNotaGenPrev') NULL,
+    [NotaStampaNotaGenPrev] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagNC') NULL,
+    [NotaStampaPieDiPagNC] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaNotaGenNC') NULL,
+    [NotaStampaNotaGenNC] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagOrdineVen') NULL,
+    [NotaStampaPieDiPagOrdineVen] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagOrdineVen') NULL,
+    [NotaStampaNotaGenOrdineVen] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagOrdineAcq') NULL,
+    [NotaStampaPieDiPagOrdineAcq] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaNotaGenOrdineAcq') NULL,
+    [NotaStampaNotaGenOrdineAcq] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagVB') NULL,
+    [NotaStampaPieDiPagVB] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaNotaGenVB') NULL,
+    [NotaStampaNotaGenVB] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'IDNumPredefOrdV') NULL,
+    [IDNumPredefOrdV] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'IDNumPredefOrdAcq') NULL,
+    [IDNumPredefOrdAcq] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'MovimentaArticoloQtaZero') NULL,
+    [MovimentaArticoloQtaZero] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'IntestStampaPreventivoVendita') NULL,
+    [IntestStampaPreventivoVendita] nvarchar(50)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'InFattcaricoInsPrzDaUltimaFatt') NULL,
+    [InFattcaricoInsPrzDaUltimaFatt] bit NULL,
+    [visSelmagazzinoInVB] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visMovimMagazzinoInVB') NULL,
+    [visMovimMagazzinoInVB] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visImportoRigaInVB') NULL,
+    [visImportoRigaInVB] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NumListini') NULL,
+    [NumListini] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visCostoMedioInElencoArt') NULL,
+    [visCostoMedioInElencoArt] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visPrzAcqInElencoArt') NULL,
+    [visPrzAcqInElencoArt] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visListinoInElencoArt') NULL,
+    [visListinoInElencoArt] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'IncrementaQtaInRigaDoc') NULL,
+    [IncrementaQtaInRigaDoc] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visPrzIvatiInFatt') NULL,
+    [visPrzIvatiInFatt] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visPrzIvatiInDDTVendita') NULL,
+    [visPrzIvatiInDDTVendita] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visPrzIvatiInPrev') NULL,
+    [visPrzIvatiInPrev] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visPrzIvatiInNC') NULL,
+    [visPrzIvatiInNC] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visPrzIvatiInVB') NULL,
+    [visPrzIvatiInVB] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visSc1InVB') NULL,
+    [visSc1InVB] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visPrzAcqInNC') NULL,
+    [visPrzAcqInNC] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'ProponiLottoScadImmediata') NULL,
+    [ProponiLottoScadImmediata] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NumVersione') NULL,
+    [NumVersione] real NULL,
+    [CopiaFileInCartellaPredefinita] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'PathCartellaAllegatiDoc') NULL,
+    [PathCartellaAllegatiDoc] nvarchar(1000) NULL,
+    [CodContoUBanca] nvarchar(20) IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CodContoEBanca') NULL,
+    [CodContoEBanca] nvarchar(20) IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CodContoUCassa') NULL,
+    [CodContoUCassa] nvarchar(20) IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CodContoECassa') NULL,
+    [CodContoECassa] nvarchar(20) IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CodContoCorrisp') NULL,
+    [CodContoCorrisp] nvarchar(20) NULL,
+    [GeneraBarcode] bit NULL,
+    [CentriDiCosto] bit NULL,
+    [NumFattPA] nvarchar(10) NULL,
+    [CodCausale] nvarchar(30)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CodRegIva') NULL,
+    [CodRegIva] nvarchar(30)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CodRegIvaCessCompens') NULL,
+    [CodRegIvaCessCompens] nvarchar(30) NULL,
+    [AliquotaPredef] real NULL,
+    [IDContoAcq] int NULL,
+    [IDContoVend] int NULL,
+    [EcoContributo] money NULL,
+    [PercRitAcconto] real NULL,
+    [AvvisaQtaInferiore] bit NULL,
+    [DBAttivaLogin] nvarchar(255) NULL,
+    [IDContoServ] int NULL,
+    [NumDecPrezzo] int NULL,
+    [NumDecQta] int NULL,
+    [NumDecTotaliDoc] int NULL,
+    [IDNumPredefDDTV] int NULL,
+    [IDNumPredefFV] int NULL,
+    [IDNumPredefPREV] int NULL,
+    [IDNumPredefVB] int NULL,
+    [IDNumPredefNC] int NULL,
+    [AttivaMultiAzienda] bit NULL,
+    [ListinoPredefVB] nvarchar(255) NULL,
+    [IDNumPredefFC] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabDocumenti_Dettaglio] (
+    [ImportoProvvFissaArt] money NULL,
+    [ImportoCompenso] money NULL,
+    [CompensoServizioSaldato] bit NULL,
+    [InVisione] bit NULL,
+    [OperazioneArtInVisione] nvarchar(30) NULL,
+    [selezionato] bit NULL,
+    [TotImponibileRicavo] money NULL,
+    [Sconto4] decimal(18,3) NULL,
+    [Sconto5] decimal(18,3) NULL,
+    [MisuraAltezza] real NULL,
+    [MisuraLarghezza] real NULL,
+    [IDAnagrafica] int NULL,
+    [Marca] nvarchar(500) NULL,
+    [SottoCategoria] nvarchar(500) NULL,
+    [IDDicIntento] int NULL,
+    [NumProtocollo] nvarchar(50) NULL,
+    [DataRicevuta] date NULL,
+    [IDBuono] int NULL,
+    [CodProduzione] int NULL,
+    [IDOrigineOrdine] int NULL,
+    [IDOrigineDDT] int NULL,
+    [nPos] int NULL,
+    [IDFormato] int NULL,
+    [NumReparto] int NULL,
+    [NumColli] real NULL,
+    [Reso] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'MovimentazioneArticoli' AND COLUMN_NAME = 'Reso') NULL,
+    [IDCentroDicosto] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CentriDiCosto') NULL,
+    [QtaConsegnata] real  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti_Dettaglio' AND COLUMN_NAME = 'QtaDaConsegnare') NULL,
+    [QtaDaConsegnare] real NULL,
+    [DataProduzioneLotto] nvarchar(10) NULL,
+    [IdFornitoreRiferimento] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti_Dettaglio' AND COLUMN_NAME = 'NomeFornitoreRiferimento') NULL,
+    [NomeFornitoreRiferimento] nvarchar(100) NULL,
+    [IDTaglia] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti_Dettaglio' AND COLUMN_NAME = 'Taglia') NULL,
+    [Taglia] nvarchar(50)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti_Dettaglio' AND COLUMN_NAME = 'IDColore') NULL,
+    [IDColore] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti_Dettaglio' AND COLUMN_NAME = 'Colore') NULL,
+    [Colore] nvarchar(100)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'MovimentazioneArticoli' AND COLUMN_NAME = 'IDTaglia') NULL,
+    [IDDocumento] int NULL,
+    [IDTipoDocumento] int NULL,
+    [NumeroDocumento] nvarchar(max) NULL,
+    [CodiceArticolo] nvarchar(max) NULL,
+    [Descrizione] nvarchar(max) NULL,
+    [Categoria] nvarchar(max) NULL,
+    [UnitàMisura] nvarchar(max) NULL,
+    [AliquotaIVA] decimal(18,4) NULL,
+    [Quantità] decimal(18,4) NULL,
+    [Listino] int NULL,
+    [PrezzoUnitario] decimal(18,4) NULL,
+    [EcoContributo] money NULL,
+    [Sconto1] decimal(18,4) NULL,
+    [Sconto2] decimal(18,4) NULL,
+    [Sconto3] decimal(18,4) NULL,
+    [TotaleImposta] decimal(18,4) NULL,
+    [TotaleImponibile] decimal(18,4) NULL,
+    [IDarticolo] int NULL,
+    [IDCodiceIva] int NULL,
+    [AnnoDocumento] int NULL,
+    [IDCategorie] int NULL,
+    [percRicarico] decimal(18,4) NULL,
+    [PrezzoAcquisto] money NULL,
+    [Provvigione] decimal(18,4) NULL,
+    [CalcRitAcconto] bit NULL,
+    [IDMagazzino] int NULL,
+    [IDTipoConto] int NULL,
+    [IDDocIncluso] int NULL,
+    [IDTipoDocIncluso] int NULL,
+    [Scarica] bit NULL,
+    [Carica] bit NULL,
+    [SerialeLotto] nvarchar(max) NULL,
+    [Scadenza] datetime NULL,
+    [IDTipologiaArticolo] int NULL,
+    [IDRiga] int IDENTITY(1,1) NOT NULL,
+    [IDMagazz] int NULL,
+    [IDDoc] int NULL,
+    [IDTipoDoc] int NULL,
+    [OperazioneArt] nvarchar(255) NULL,
+    [IDDic] int NULL,
+    [ig] nvarchar(255) NULL,
+    [De] nvarchar(255) NULL,
+    [QtaDaCo] decimal(18,4) NULL,
+    [Sc] nvarchar(255) NULL,
+    [IDCodiceIv] int NULL,
+    [Import] nvarchar(255) NULL,
+    [IDTipoDo] int NULL,
+    [NumRepa] nvarchar(255) NULL,
+    [NomeFornitoreRi] nvarchar(255) NULL,
+    [Compenso] nvarchar(255) NULL,
+    [selezio] nvarchar(255) NULL,
+    [Sconto] real NULL,
+    [ImpostaRiga] nvarchar(255) NULL,
+    [TotaleRiga] money NULL
+)
+GO
+
+CREATE TABLE [dbo].[UTENTI] (
+    [IDMagazzino] int NULL,
+    [Note] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UTENTI' AND COLUMN_NAME = 'Code') NULL,
+    [Code] nvarchar(500)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UTENTI' AND COLUMN_NAME = 'Code2') NULL,
+    [Code2] nvarchar(500) NULL,
+    [IDUtente] int NULL,
+    [Password] nvarchar(255) NULL,
+    [DataUltimoAccesso] datetime NULL,
+    [Nominativo] nvarchar(255) NULL,
+    [NomeUtente] nvarchar(255) NULL,
+    [Administrator] bit NULL,
+    [SospendiAccount] bit NULL
+)
+GO
+
+CREATE TABLE [dbo].[ElencoProvvigioni] (
+    [TipoCalcolo] nvarchar(50) NULL,
+    [PercProvvSuInteroDoc] real NULL,
+    [CodCategProvv] nvarchar(50) NULL,
+    [IDPrimaNotaContabile] int NULL,
+    [IDAgente] int NULL,
+    [IDAnagrafica] int NULL,
+    [IDDoc] int NULL,
+    [Agente] nvarchar(max) NULL,
+    [Cliente] nvarchar(max) NULL,
+    [TipoDoc] int NULL,
+    [Documento] nvarchar(max) NULL,
+    [DataDoc] datetime NULL,
+    [TotDocIvato] money NULL,
+    [TotIvaDoc] money NULL,
+    [TotImpDoc] money NULL,
+    [TotProvvigione] money NULL,
+    [ProvvLiquidata] bit NULL,
+    [DataLiquidazione] nvarchar(max) NULL,
+    [IDElencoProvv] int IDENTITY(1,1) NOT NULL,
+    [ID] int NULL,
+    [TotImp] money NULL,
+    [Do] nvarchar(255) NULL,
+    [ProvvLiquida] nvarchar(255) NULL,
+    [Pagato] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[MovimentazioneArticoli] (
+    [Peso] decimal(18, 3) NULL,
+    [UMPeso] nvarchar(50) NULL,
+    [InVisione] bit NULL,
+    [OperazioneArtInVisione] nvarchar(30) NULL,
+    [Sconto4] decimal(18,3) NULL,
+    [Sconto5] decimal(18,3) NULL,
+    [TotImponibileRicavo] decimal(18, 6) NULL,
+    [colBACK] bit NULL,
+    [Contrassegna] bit NULL,
+    [IDFormato] int NULL,
+    [SerialeLottoPadre] nvarchar(50) NULL,
+    [CodProduzione] int NULL,
+    [NumFattFornitore] nvarchar(50) NULL,
+    [DataFattFornitore] datetime NULL,
+    [SerialeLotto] nvarchar(50) NULL,
+    [Scadenza] smalldatetime NULL,
+    [IDTipologiaArticolo] int NULL,
+    [PrzUnitarioIvato] money NULL,
+    [PrzAcqIvato] money NULL,
+    [ImpTotVendutoIvato] money NULL,
+    [ImportoTotIvato] money NULL,
+    [Reso] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'MovimentazioneArticoli' AND COLUMN_NAME = 'Note') NULL,
+    [Note] nvarchar(500) NULL,
+    [DataProduzioneLotto] nvarchar(10)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti_Dettaglio' AND COLUMN_NAME = 'DataProduzioneLotto') NULL,
+    [IdFornitoreRiferimento] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'MovimentazioneArticoli' AND COLUMN_NAME = 'NomeFornitoreRiferimento') NULL,
+    [NomeFornitoreRiferimento] nvarchar(100)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti_Dettaglio' AND COLUMN_NAME = 'IdFornitoreRiferimento') NULL,
+    [IDTaglia] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'MovimentazioneArticoli' AND COLUMN_NAME = 'Taglia') NULL,
+    [Taglia] nvarchar(50)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'MovimentazioneArticoli' AND COLUMN_NAME = 'IDColore') NULL,
+    [IDColore] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'MovimentazioneArticoli' AND COLUMN_NAME = 'Colore') NULL,
+    [Colore] nvarchar(100)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'ARTICOLI' AND COLUMN_NAME = 'IDTaglia') NULL,
+    [IDAzienda] int NULL,
+    [DataOperazione] datetime NULL,
+    [IDcategorie] int NULL,
+    [categoria] nvarchar(max) NULL,
+    [IDArticolo] int NULL,
+    [CodiceArticolo] nvarchar(max) NULL,
+    [Descrizione] nvarchar(max) NULL,
+    [IDAnagrafica] int NULL,
+    [TipoContatto] int NULL,
+    [RagSociale_DescNominativo] nvarchar(max) NULL,
+    [Caricato] real NULL,
+    [Scaricato] real NULL,
+    [QtaInArrivo] real NULL,
+    [PrezzoUnitario] money NULL,
+    [ImportoTotale] money NULL,
+    [EcoContributo] money NULL,
+    [Sconto1] real NULL,
+    [Sconto2] real NULL,
+    [Sconto3] real NULL,
+    [IDRegistro] int NULL,
+    [Causale] nvarchar(max) NULL,
+    [AnnoDocumento] int NULL,
+    [percRicarico] decimal(18,4) NULL,
+    [IDListino] int NULL,
+    [IDDocumento] int NULL,
+    [IDTipoDoc] int NULL,
+    [IDDettDoc] int NULL,
+    [IDMagazzino] int NULL,
+    [Magazzino] nvarchar(max) NULL,
+    [IDArtAssemblato] int NULL,
+    [IDUtente] int NULL,
+    [IDAliqIva] int NULL,
+    [AliqIva] real NULL,
+    [IDTipoConto] int NULL,
+    [TipologiaConto] nvarchar(max) NULL,
+    [TipoMovimento] nvarchar(max) NULL,
+    [IDMovArticoli] int IDENTITY(1,1) NOT NULL,
+    [Sconto] real NULL,
+    [RagSociale_DescNom] nvarchar(255) NULL,
+    [Qta] decimal(18,4) NULL,
+    [IDList] int NULL,
+    [IDMagazz] int NULL,
+    [Magazz] nvarchar(255) NULL,
+    [IDAziend] int NULL,
+    [Descrizion] nvarchar(255) NULL,
+    [UM] nvarchar(255) NULL,
+    [ImportoT] money NULL,
+    [AnnoDocum] nvarchar(255) NULL,
+    [Ma] nvarchar(255) NULL,
+    [TipologiaCon] nvarchar(255) NULL,
+    [SerialeLot] nvarchar(255) NULL,
+    [R] nvarchar(255) NULL,
+    [Barcode] nvarchar(255) NULL,
+    [PrezzoUnitarioMedio] money NULL,
+    [GiacenzaForn] decimal(18,4) NULL,
+    [ImportoTotaleAcquistato] money NULL,
+    [ImportoTotaleScaricato] money NULL,
+    [SUM] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabPromemoriaConti] (
+    [DataAvvisoPromemoria] datetime NULL,
+    [MostraOltrelaScadenza] bit NULL,
+    [TotAcquistato] money NULL,
+    [IDAnagrafica] int NULL,
+    [TotSaldato] money NULL,
+    [IDConto] int NULL,
+    [Data] datetime NULL,
+    [Descrizione] nvarchar(255) NULL,
+    [Nominativo] nvarchar(255) NULL,
+    [TipoContatto] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabCausaleTrasporto] (
+    [CodTrasporto] nvarchar(30) NULL,
+    [CausaleTrasporto] nvarchar(255) NULL,
+    [IDCausale] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabListiniPrezzi] (
+    [seleziona] bit NULL,
+    [AliquotaIva] decimal(18, 2) NULL,
+    [PrezzoIvato] money  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniPrezzi' AND COLUMN_NAME = 'IDCodiceIva') NULL,
+    [IDCodiceIva] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniPrezzi' AND COLUMN_NAME = 'ImportoFisso') NULL,
+    [ImportoFisso] money  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniPrezzi' AND COLUMN_NAME = 'IDPrzBase') NULL,
+    [IDPrzBase] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniPrezzi' AND COLUMN_NAME = 'Manuale') NULL,
+    [Manuale] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniPrezzi' AND COLUMN_NAME = 'PrzBaseSelezionato') NULL,
+    [PrzBaseSelezionato] bit NULL,
+    [IDListino] int NULL,
+    [IDArticolo] int NULL,
+    [Prezzo] money NULL,
+    [percRicarico] real NULL,
+    [sconto1] real NULL,
+    [sconto2] real NULL,
+    [sconto3] real NULL,
+    [AggAutomDaPrzBase] bit NULL,
+    [AliquotaIvaFROM] real NULL,
+    [ID] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabPagamenti] (
+    [AssegnoIncassato] bit NULL,
+    [DataVersamentoAssegno] nvarchar(30) NULL,
+    [RibaEmessa] bit NULL,
+    [IDAzienda] int NULL,
+    [Acconto] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TabPagamenti' AND COLUMN_NAME = 'Note') NULL,
+    [Note] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TabPagamenti' AND COLUMN_NAME = 'AccreditoIn') NULL,
+    [AccreditoIn] nvarchar(50) NULL,
+    [TipoPagamento] nvarchar(50) NULL,
+    [IDModPagamento] nvarchar(max) NULL,
+    [IDAnagrafica] nvarchar(max) NULL,
+    [TipoContatto                "] nvarchar(max) NULL,
+    [DescrizionePagamento] nvarchar(max) NULL,
+    [DataScadenzaRata] nvarchar(max) NULL,
+    [ImportoRata] nvarchar(max) NULL,
+    [ImportoSaldato] nvarchar(max) NULL,
+    ["[ImportoResiduo] nvarchar(max) NULL,
+    [DataPagamento] nvarchar(max) NULL,
+    [Saldato] nvarchar(max) NULL,
+    [Entrata] nvarchar(max) NULL,
+    [Uscita] nvarchar(max) NULL,
+    [TipoDocument                "o] nvarchar(max) NULL,
+    [DescrizioneDoc] nvarchar(max) NULL,
+    [IDDocumento] nvarchar(max) NULL,
+    [NumeroDocumento] nvarchar(max) NULL,
+    [DataFattura] nvarchar(max) NULL,
+    [Importo                "Documento] nvarchar(max) NULL,
+    [RagSociale_Nominativo] nvarchar(max) NULL,
+    [Bloccato] nvarchar(max) NULL,
+    [IDTipoConto] nvarchar(max) NULL,
+    ["IDBancaNominativo] nvarchar(max) NULL,
+    [IDBancaAzienda] nvarchar(max) NULL,
+    [DescrBancaAzienda] nvarchar(max) NULL,
+    [DescrbancaNominativo                "] nvarchar(max) NULL,
+    [DataVer                "samentoAssegno] nvarchar(max) NULL,
+    [IDPagamento] int IDENTITY(1,1) NOT NULL,
+    [IDAnagrafica                "] nvarchar(max) NULL,
+    [TipoContatto] nvarchar(max) NULL,
+    [ImportoResiduo] nvarchar(max) NULL,
+    [                "Uscita] nvarchar(max) NULL,
+    [TipoDocumento] nvarchar(max) NULL,
+    [Dat                "aFattura] nvarchar(max) NULL,
+    [ImportoDocumento] nvarchar(max) NULL,
+    [RagSociale_Nom                "inativo] nvarchar(max) NULL,
+    [IDBancaNominativo] nvarchar(max) NULL,
+    [De                "scrbancaNominativo] nvarchar(max) NULL,
+    [TipoPagam                "ento] nvarchar(max) NULL,
+    [RagSociale_Nom] nvarchar(255) NULL,
+    [Accredito] nvarchar(255) NULL,
+    [DescrbancaNom] nvarchar(255) NULL,
+    [Assegno] nvarchar(255) NULL,
+    [DescrbancaNominativo] nvarchar(255) NULL,
+    [IDPagam] int NULL,
+    [DataScad] datetime NULL,
+    [E] nvarchar(255) NULL,
+    [Dat] nvarchar(255) NULL,
+    [IDTipo] int NULL,
+    [DescrbancaNominativ] nvarchar(255) NULL,
+    [DataVersamentoAsse] datetime NULL,
+    [DescrizionePagame] nvarchar(255) NULL,
+    [DataPagament] datetime NULL,
+    [NumeroD] nvarchar(255) NULL,
+    [Blo] nvarchar(255) NULL,
+    [Descrb] nvarchar(255) NULL,
+    [DataVe] datetime NULL
+)
+GO
+
+CREATE TABLE [dbo].[BARCODE_ARTICOLI] (
+    [Tipologia] nvarchar(50) NULL,
+    [NPezzi] real NULL,
+    [Barcode] nvarchar(50) NULL,
+    [IDArticolo] int NULL,
+    [imgBarcode] image NULL,
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [NPezz] nvarchar(255) NULL,
+    [IDBarcode] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabBanche] (
+    [CodiceSIA] nvarchar(50) NULL,
+    [IDConto] int NULL,
+    [IDAzienda] int NULL,
+    [IBAN] nvarchar(255) NULL,
+    [NomeBanca] nvarchar(255) NULL,
+    [IDBanca] int NULL,
+    [CIN] nvarchar(255) NULL,
+    [ABI] nvarchar(255) NULL,
+    [CAB] nvarchar(255) NULL,
+    [CCNum] nvarchar(255) NULL,
+    [BIC] nvarchar(255) NULL,
+    [IDAnagrafica] int NULL,
+    [IDTipoContatto] int NULL,
+    [DescrizioneContatto] nvarchar(255) NULL,
+    [Predefinito] bit NULL,
+    [HomeBanking] nvarchar(255) NULL,
+    [TipoContatto] int NULL,
+    [TipoContattoNominativo] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[ARTICOLI_CLIENTE] (
+    [CodArticoloASS] nvarchar(50) NULL,
+    [Sconto1ASS] decimal(18,3) NULL,
+    [Sconto2ASS] decimal(18,3) NULL,
+    [Sconto3ASS] decimal(18,3) NULL,
+    [PrezzoScontatoASS] money NULL,
+    [IDAzienda] int NULL,
+    [IDArticolo] int NULL,
+    [ID] int NULL,
+    [Descrizione] nvarchar(255) NULL,
+    [Prezzo] money NULL,
+    [IDCodiceIVA] int NULL,
+    [IDAnagrafica] int NULL,
+    [Abilita] bit NULL,
+    [IDMagazzino] int NULL,
+    [UM] nvarchar(255) NULL,
+    [IDcategorie] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabModalitaPagamento] (
+    [IDBanca] int NULL,
+    [nGiorniAdd] int NULL,
+    [opzGiorniAdd] bit NULL,
+    [PagamentoFineMese] bit NULL,
+    [TipoPagamento] nvarchar(50) NULL,
+    [AccreditoIn] nvarchar(255) NULL,
+    [descrizione] nvarchar(255) NULL,
+    [Predefinito] bit NULL,
+    [PagamentoImmediato] nvarchar(255) NULL,
+    [IDModPagamento] int NULL,
+    [Scad1] nvarchar(255) NULL,
+    [Scad2] nvarchar(255) NULL,
+    [Scad3] nvarchar(255) NULL,
+    [Scad4] nvarchar(255) NULL,
+    [Scad5] nvarchar(255) NULL,
+    [Scad6] nvarchar(255) NULL,
+    [Scad7] nvarchar(255) NULL,
+    [Scad8] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabPrimaNotaContabile] (
+    [DataFattFornitore] nvarchar(10) NULL,
+    [DescrizioneConto] nvarchar(2000) NULL,
+    [IDAgente] int NULL,
+    [PercProvv] decimal(18, 3) NULL,
+    [IDDettPagamento] int NULL,
+    [CodContropartita] nvarchar(50) NULL,
+    [FuoriCassaBancaE] money  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabPrimaNotaContabile' AND COLUMN_NAME = 'FuoriCassaBancaU') NULL,
+    [FuoriCassaBancaU] money NULL,
+    [Esportato] bit NULL,
+    [IDAzienda] int NULL,
+    [Entrate] money IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabPrimaNotaContabile' AND COLUMN_NAME = 'Uscite') NULL,
+    [Uscite] money NULL,
+    [IDCodiceIva] int IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabPrimaNotaContabile' AND COLUMN_NAME = 'ImportoIva') NULL,
+    [ImportoIva] money IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabPrimaNotaContabile' AND COLUMN_NAME = 'ImportoImponibile') NULL,
+    [ImportoImponibile] money IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CodContoUBanca') NULL,
+    [Note] nvarchar(max) NULL,
+    [Data] datetime NULL,
+    [Operazione] nvarchar(max) NULL,
+    [Tipologia] nvarchar(max) NULL,
+    [ImportoDoc] money NULL,
+    [DescrizionePagamento] nvarchar(max) NULL,
+    [IDUtente] int NULL,
+    [NumeroRegistro] int NULL,
+    [IDBanca] int NULL,
+    [NomeBanca] nvarchar(max) NULL,
+    [Anno] int NULL,
+    [IDDocumento] int NULL,
+    [AccreditoIn] nvarchar(max) NULL,
+    [IDPagamento] int NULL,
+    [TipoDocumento] int NULL,
+    [IDAnagrafica] int NULL,
+    [TipoContatto] int NULL,
+    [RagSociale_Nominativo] nvarchar(max) NULL,
+    [IDTipoConto] int NULL,
+    [TipoPagamento] nvarchar(max) NULL,
+    [IDPrimaNotaContabile] int IDENTITY(1,1) NOT NULL,
+    [RagSociale_Nom] nvarchar(255) NULL,
+    [Oper] nvarchar(255) NULL,
+    [ID] int NULL,
+    [ImportoImponibi] money NULL,
+    [Import] nvarchar(255) NULL,
+    [I] nvarchar(255) NULL,
+    [SUM] nvarchar(255) NULL,
+    [MAX] nvarchar(255) NULL,
+    [CassaEntrate] nvarchar(255) NULL,
+    [CassaUscite] nvarchar(255) NULL,
+    [BancaEntrate] nvarchar(255) NULL,
+    [BancaUscite] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[DestinazioneMerce] (
+    [CodNominativo] nvarchar(50) NULL,
+    [IDAnagrafica] int NULL,
+    [SocietàCL2] nvarchar(255) NULL,
+    [Indirizzo2] nvarchar(255) NULL,
+    [Città2] nvarchar(255) NULL,
+    [Provincia2] nvarchar(255) NULL,
+    [CAP2] nvarchar(255) NULL,
+    [Nazione2] nvarchar(255) NULL,
+    [TipoDestinazione] nvarchar(255) NULL,
+    [Telefono] nvarchar(255) NULL,
+    [Telefono2] nvarchar(255) NULL,
+    [Fax] nvarchar(255) NULL,
+    [IDDestinazione] int NULL,
+    [TipoAnagrafica] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabBarcode] (
+    [PathFileImmagine] nvarchar(500) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabMemo] (
+    [IDAzienda] int NULL,
+    [IDMemo] int NULL,
+    [Data] datetime NULL,
+    [Memo] nvarchar(255) NULL,
+    [NotaEseguita] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabListiniDescrizione] (
+    [IDListino] int NULL,
+    [dacancellare] int NULL,
+    [IDAzienda] int NULL,
+    [abilitato] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniDescrizione' AND COLUMN_NAME = 'AggAutomDaPrzBase') NULL,
+    [AggAutomDaPrzBase] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniDescrizione' AND COLUMN_NAME = 'PrzBaseSelezionato') NULL,
+    [PrzBaseSelezionato] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniDescrizione' AND COLUMN_NAME = 'IDPrzBaseSelezioto') NULL,
+    [IDPrzBaseSelezioto] int NULL,
+    [Ricarico] decimal IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniDescrizione' AND COLUMN_NAME = 'Sconto') NULL,
+    [Sconto] real NULL,
+    [AssociaAliquota] bit IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniDescrizione' AND COLUMN_NAME = 'IDCodIvaAssociata') NULL,
+    [IDCodIvaAssociata] int NULL,
+    [Descrizione] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabMagazzini] (
+    [IDAzienda] int NULL,
+    [Magazzino] nvarchar(255) NULL,
+    [IDMagazzino] int NULL,
+    [IDcategorie] int NULL,
+    [categoria] nvarchar(255) NULL,
+    [IDArticolo] int NULL,
+    [CodiceArticolo] nvarchar(255) NULL,
+    [Descrizione] nvarchar(255) NULL,
+    [Quantità] decimal(18,4) NULL,
+    [PrezzoAcquisto] money NULL,
+    [AnnoDocumento] int NULL,
+    [percRicarico] real NULL,
+    [Listino] nvarchar(255) NULL,
+    [IDDocumento] int NULL,
+    [IDTipoDocumento] int NULL,
+    [IDCodiceIva] int NULL,
+    [AliquotaIVA] real NULL,
+    [TotaleImponibile] money NULL,
+    [EcoContributo] money NULL,
+    [Sconto1] real NULL,
+    [Sconto2] real NULL,
+    [Sconto3] real NULL,
+    [Sconto4] real NULL,
+    [Sconto5] real NULL,
+    [IDRiga] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabServiziOfferti] (
+    [IDAzienda] int NULL,
+    [UnitàMisura] nvarchar(10) NULL,
+    [Descrizione] nvarchar(255) NULL,
+    [Prezzo] money NULL,
+    [AliquotaIVA] real NULL,
+    [IDCoDIva] int NULL,
+    [IDTipoConto] int NULL,
+    [IDServizi] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[CATEGORIE] (
+    [IDAzienda] int NULL,
+    [categoria] nvarchar(255) NULL,
+    [IDcategorie] int NULL,
+    [indice] int NULL,
+    [idCategWeb] int NULL,
+    [nomeCategCategorie] nvarchar(255) NULL,
+    [idMenuPadre] int NULL,
+    [nomeCateg] nvarchar(255) NULL,
+    [IDCategLocale] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[ARTICOLI_PROD] (
+    [IDCategoriaProd] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'ARTICOLI_PROD' AND COLUMN_NAME = 'IDTipologia') NULL,
+    [IDTipologia] int NULL,
+    [IDArtProd] int NULL,
+    [CodArticoloProd] nvarchar(255) NULL,
+    [Quantità] decimal(18,4) NULL,
+    [PrezzoFornitore] money NULL,
+    [IDCodiceIva] int NULL,
+    [IDMovArticoli] int NULL,
+    [IDTipoConto] int NULL,
+    [IDArticoloFROM] int NULL,
+    [IDArticolo] int NULL,
+    [ID] int NULL,
+    [DescrizioneProd] nvarchar(255) NULL,
+    [Provvigione] real NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabVettore] (
+    [Indirizzo] nvarchar(300)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabVettore' AND COLUMN_NAME = 'Citta') NULL,
+    [Citta] nvarchar(100)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabVettore' AND COLUMN_NAME = 'Cap') NULL,
+    [Cap] nvarchar(10)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabVettore' AND COLUMN_NAME = 'Provincia') NULL,
+    [Provincia] nvarchar(10)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabVettore' AND COLUMN_NAME = 'Piva') NULL,
+    [Piva] nvarchar(30)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabVettore' AND COLUMN_NAME = 'CodiceFiscale') NULL,
+    [CodiceFiscale] nvarchar(50)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabVettore' AND COLUMN_NAME = 'Note') NULL,
+    [Note] nvarchar(max) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabPrimaNota] (
+    [IDAzienda] int NULL,
+    [IDPrimaNota] int NULL,
+    [IDDocumento] int NULL,
+    [NumeroRegistro] nvarchar(255) NULL,
+    [CassaEntrate] nvarchar(255) NULL,
+    [CassaUscite] nvarchar(255) NULL,
+    [BancaEntrate] nvarchar(255) NULL,
+    [BancaUscite] nvarchar(255) NULL,
+    [Data] datetime NULL,
+    [Operazione] nvarchar(255) NULL,
+    [IvaACredito] nvarchar(255) NULL,
+    [IvaADebito] nvarchar(255) NULL,
+    [Importo] money NULL,
+    [NumeroDocumento] nvarchar(255) NULL,
+    [TipoDocumento] int NULL,
+    [DescrizionePagamento] nvarchar(255) NULL,
+    [IDUtente] int NULL,
+    [NomeBanca] nvarchar(255) NULL,
+    [Anno] int NULL,
+    [AccreditoIn] nvarchar(255) NULL,
+    [IDModPagamento] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabRegFatturaPagamenti_Dettaglio] (
+    [IDCentroDicosto] int NULL,
+    [IDDocumento] int NULL,
+    [Importo] nvarchar(max) NULL,
+    [IDCodiceIva] int NULL,
+    [AliquotaIva] nvarchar(max) NULL,
+    [Descrizione] nvarchar(max) NULL,
+    [TotaleImponibile] nvarchar(max) NULL,
+    [TotaleImposta] nvarchar(max) NULL,
+    [IDTipoCOnto] int NULL,
+    [CalcRitAcconto] bit NULL,
+    [IDDocIncluso] int NULL,
+    [IDTipoDocIncluso] int NULL,
+    [IDRiga] int IDENTITY(1,1) NOT NULL,
+    [IDDoc] int NULL,
+    [IDTipoDoc] int NULL,
+    [IDCe] int NULL,
+    [Total] money NULL,
+    [IDRigaTabRegFatturaPagamenti_Dettaglio] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[SpeseCalcolate] (
+    [Importo] money IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabPrimaNotaContabile' AND COLUMN_NAME = 'IDCodiceIva') NULL,
+    [Descrizione] nvarchar(255) NULL,
+    [percSuTotale] real NULL,
+    [AliquotaIVA] real NULL,
+    [IDCodiceIva] int NULL,
+    [CalcolaSuImponibile] nvarchar(255) NULL,
+    [CalcolaSuTotale] nvarchar(255) NULL,
+    [RitAcconto] nvarchar(255) NULL,
+    [IDTipoConto] int NULL,
+    [IDSpesaC] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[ANAGRAFICA_PROPRIETARI] (
+    [ID_PROPRIETARIO] int NULL,
+    [COD_PROPRIETARIO] nvarchar(255) NULL,
+    [DESCRIZIONE] nvarchar(255) NULL,
+    [INDIRIZZO] nvarchar(255) NULL,
+    [SYNC] nvarchar(255) NULL,
+    [SYNC_DATE] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[ANAGRAFICA_REFERENZE] (
+    [ID_REFERENZA] int NULL,
+    [DESCRIZIONE] nvarchar(255) NULL,
+    [DESCRIZIONE_LUNGA] nvarchar(255) NULL,
+    [CATEGORIA] nvarchar(255) NULL,
+    [SYNC] nvarchar(255) NULL,
+    [SYNC_DATE] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TipoDocumento] (
+    [Descrizione] nvarchar(255) NULL,
+    [IDTipoDocumento] int NULL,
+    [Cod] nvarchar(255) NULL,
+    [Abilitato] bit NULL
+)
+GO
+
+CREATE TABLE [dbo].[Tab_TipoContoOld] (
+    [Descrizione] nvarchar(255) NULL,
+    [Tipologia] nvarchar(255) NULL,
+    [IDTipoConto] int IDENTITY(1,1) NOT NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabImpostaScadenzaIVA] (
+    [GiornoInizio] nvarchar(255) NULL,
+    [MeseInizio] nvarchar(255) NULL,
+    [GiornoFine] nvarchar(255) NULL,
+    [MeseFine] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabNoteDocumento] (
+    [NoteDoc] nvarchar(255) NULL,
+    [IDNoteDoc] int IDENTITY(1,1) NOT NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabNotePieDiPagina] (
+    [VociNotePieDiPagina] nvarchar(255) NULL,
+    [IDNotePieDiagina] int IDENTITY(1,1) NOT NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabNumerazioneSec] (
+    [Descrizione] nvarchar(255) NULL,
+    [IDNumSec] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TAbePorto] (
+    [Descrizione] nvarchar(255) NULL,
+    [IDPorto] int IDENTITY(1,1) NOT NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabeAmezzo] (
+    [Descrizione] nvarchar(255) NULL,
+    [IDAmezzo] int IDENTITY(1,1) NOT NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabUbicazioneArticolo] (
+    [ID] int NULL,
+    [IDMagazzino] int NULL,
+    [IDArticolo] int NULL,
+    [IDUbicazione] int NULL,
+    [IDPosizione] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabUbicazioneVoci] (
+    [Descrizione] nvarchar(255) NULL,
+    [IDUbicazione] int IDENTITY(1,1) NOT NULL,
+    [IDMagazzino] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabPosizioneArticolo] (
+    [DescrizionePosizione] nvarchar(255) NULL,
+    [IDPosizione] int IDENTITY(1,1) NOT NULL,
+    [IDMagazzino] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabellaUnitaMIsura] (
+    [UM] nvarchar(255) NULL,
+    [Descrizione] nvarchar(255) NULL,
+    [IDUnitaMisura] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabServerSMTP] (
+    [Smtp] nvarchar(255) NULL,
+    [IDServer] int IDENTITY(1,1) NOT NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabDocumenti2] (
+    [IDDocumento] int IDENTITY(1,1) NOT NULL,
+    [IDAzienda] int NULL,
+    [TipoDocumento] int NULL,
+    [CodDocumento] nvarchar(255) NULL,
+    [IDAnagrafica] int NULL,
+    [TipoContatto] int NULL,
+    [IDTipologiaNominativo] int NULL,
+    [RagSociale_Nominativo] nvarchar(255) NULL,
+    [Indirizzo] nvarchar(255) NULL,
+    [Città] nvarchar(255) NULL,
+    [Provincia] nvarchar(255) NULL,
+    [Cap] nvarchar(255) NULL,
+    [Nazione] nvarchar(255) NULL,
+    [Piva] nvarchar(255) NULL,
+    [CodiceFiscale] nvarchar(255) NULL,
+    [Denominazione_D2] nvarchar(255) NULL,
+    [Indirizzo_D2] nvarchar(255) NULL,
+    [Città_D2] nvarchar(255) NULL,
+    [Provincia_D2] nvarchar(255) NULL,
+    [Cap_D2] nvarchar(255) NULL,
+    [Nazione_D2] nvarchar(255) NULL,
+    [IDDestinazione] int NULL,
+    [NumeroDocumento] nvarchar(255) NULL,
+    [NumSec] nvarchar(255) NULL,
+    [Numerazione] nvarchar(255) NULL,
+    [AnnoDocumento] int NULL,
+    [DataDocumento] datetime NULL,
+    [ModalitàPagamento] nvarchar(255) NULL,
+    [SpedizioneMezzo] nvarchar(255) NULL,
+    [CausaleTrasporto] nvarchar(255) NULL,
+    [Porto] nvarchar(255) NULL,
+    [Vettore] nvarchar(255) NULL,
+    [ColliAspetto] nvarchar(255) NULL,
+    [ColliNum] nvarchar(255) NULL,
+    [Sconto] real NULL,
+    [TotaleImponibile] money NULL,
+    [TotaleIVA] money NULL,
+    [TotaleIvato] money NULL,
+    [NettoAPagare] nvarchar(255) NULL,
+    [Peso] decimal(18,4) NULL,
+    [NoteGeneriche] nvarchar(255) NULL,
+    [DataTrasporto] datetime NULL,
+    [OraTrasporto] nvarchar(255) NULL,
+    [IDModPagamento] int NULL,
+    [IDUtente] int NULL,
+    [IDAgente] int NULL,
+    [IDSpesaDoc] int NULL,
+    [DescrizioneSpesa] nvarchar(255) NULL,
+    [AliqIVASpesa] real NULL,
+    [PrezzoSpesa] money NULL,
+    [NotePieDiPagina] nvarchar(255) NULL,
+    [TotaleCosto] money NULL,
+    [TotaleRicavo] money NULL,
+    [percRitAcconto] real NULL,
+    [percSuImponRitAcc] real NULL,
+    [RitAcconto] nvarchar(255) NULL,
+    [Contante] nvarchar(255) NULL,
+    [Resto] nvarchar(255) NULL,
+    [TotaleSaldato] money NULL,
+    [TotaleSaldoResiduo] money NULL,
+    [Esportato] nvarchar(255) NULL,
+    [Acconto] nvarchar(255) NULL,
+    [Pagato] nvarchar(255) NULL,
+    [DescrizioneDoc] nvarchar(255) NULL,
+    [StatoDocumento] nvarchar(255) NULL,
+    [IDDocGenerato] int NULL,
+    [IDTipoDocGenerato] int NULL,
+    [NumFattFornitore] nvarchar(255) NULL,
+    [DataFattFornitore] datetime NULL,
+    [NumDDT] nvarchar(255) NULL,
+    [DataDDT] datetime NULL,
+    [IDCassa] int NULL,
+    [Ora] nvarchar(255) NULL,
+    [ScontrinoEmesso] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[FattImmAcc] (
+    [Numerazione] nvarchar(255) NULL,
+    [AnnoDocumento] int NULL,
+    [DataDocumento] datetime NULL,
+    [ModalitàPagamento] nvarchar(255) NULL,
+    [SpedizioneMezzo] nvarchar(255) NULL,
+    [CausaleTrasporto] nvarchar(255) NULL,
+    [Porto] nvarchar(255) NULL,
+    [Vettore] nvarchar(255) NULL,
+    [ColliAspetto] nvarchar(255) NULL,
+    [ColliNum] nvarchar(255) NULL,
+    [Sconto] real NULL,
+    [TotaleImponibile] money NULL,
+    [TotaleIVA] money NULL,
+    [TotaleIvato] money NULL,
+    [Peso] decimal(18,4) NULL,
+    [NoteGeneriche] nvarchar(255) NULL,
+    [TipoDocumento] int NULL,
+    [DataTrasporto] datetime NULL,
+    [DescrizioneSpesa] nvarchar(255) NULL,
+    [AliqIVASpesa] real NULL,
+    [PrezzoSpesa] money NULL,
+    [NotePieDiPagina] nvarchar(255) NULL,
+    [OraTrasporto] nvarchar(255) NULL,
+    [percRitAcconto] real NULL,
+    [RitAcconto] nvarchar(255) NULL,
+    [NettoAPagare] nvarchar(255) NULL,
+    [IDAnagrafica] int IDENTITY(1,1) NOT NULL,
+    [IDModPagamento] int NULL,
+    [IDUtente] int NULL,
+    [IDAgente] int NULL,
+    [IDDestinazione] int NULL,
+    [IDSpesaDoc] int NULL,
+    [SocietàCL] nvarchar(255) NULL,
+    [PivaCL] nvarchar(255) NULL,
+    [CodiceFiscaleCL] nvarchar(255) NULL,
+    [IndirizzoCL] nvarchar(255) NULL,
+    [CapCL] nvarchar(255) NULL,
+    [CittàCL] nvarchar(255) NULL,
+    [ProvinciaCL] nvarchar(255) NULL,
+    [Nazione] nvarchar(255) NULL,
+    [percSuImponRitAcc] real NULL,
+    [Denominazione_D2] nvarchar(255) NULL,
+    [Indirizzo_D2] nvarchar(255) NULL,
+    [Città_D2] nvarchar(255) NULL,
+    [Provincia_D2] nvarchar(255) NULL,
+    [Cap_D2] nvarchar(255) NULL,
+    [Nazione_D2] nvarchar(255) NULL,
+    [Acconto] nvarchar(255) NULL,
+    [IDDocumento] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[FattImmAcc_Dettaglio] (
+    [CodiceArticolo] nvarchar(255) NULL,
+    [Descrizione] nvarchar(255) NULL,
+    [UnitàMisura] nvarchar(255) NULL,
+    [AliquotaIVA] real NULL,
+    [Quantità] decimal(18,4) NULL,
+    [Sconto1] real NULL,
+    [Sconto2] real NULL,
+    [Sconto3] real NULL,
+    [TotaleRiga] money NULL,
+    [PrezzoUnitario] money NULL,
+    [IDDocumento] int IDENTITY(1,1) NOT NULL,
+    [IDCodiceIva] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[Bolle] (
+    [AnnoDocumento] int NULL,
+    [Numerazione] nvarchar(255) NULL,
+    [DataDocumento] datetime NULL,
+    [ModalitàPagamento] nvarchar(255) NULL,
+    [SpedizioneMezzo] nvarchar(255) NULL,
+    [CausaleTrasporto] nvarchar(255) NULL,
+    [Porto] nvarchar(255) NULL,
+    [Vettore] nvarchar(255) NULL,
+    [ColliAspetto] nvarchar(255) NULL,
+    [ColliNum] nvarchar(255) NULL,
+    [Sconto] real NULL,
+    [TotaleImponibile] money NULL,
+    [TotaleIVA] money NULL,
+    [TotaleIvato] money NULL,
+    [Peso] decimal(18,4) NULL,
+    [NoteGeneriche] nvarchar(255) NULL,
+    [DataTrasporto] datetime NULL,
+    [DescrizioneSpesa] nvarchar(255) NULL,
+    [AliqIVASpesa] real NULL,
+    [PrezzoSpesa] money NULL,
+    [NotePieDiPagina] nvarchar(255) NULL,
+    [OraTrasporto] nvarchar(255) NULL,
+    [IDAnagrafica] int IDENTITY(1,1) NOT NULL,
+    [SocietàCL] nvarchar(255) NULL,
+    [IndirizzoCL] nvarchar(255) NULL,
+    [CittàCL] nvarchar(255) NULL,
+    [ProvinciaCL] nvarchar(255) NULL,
+    [CapCL] nvarchar(255) NULL,
+    [Nazione] nvarchar(255) NULL,
+    [PivaCL] nvarchar(255) NULL,
+    [CodiceFiscaleCL] nvarchar(255) NULL,
+    [IDDestinazione] int NULL,
+    [IDUtente] int NULL,
+    [IDAgente] int NULL,
+    [IDModPagamento] int NULL,
+    [TipoDocumento] int NULL,
+    [IDSpesaDoc] int NULL,
+    [Denominazione_D2] nvarchar(255) NULL,
+    [Indirizzo_D2] nvarchar(255) NULL,
+    [Città_D2] nvarchar(255) NULL,
+    [Provincia_D2] nvarchar(255) NULL,
+    [Cap_D2] nvarchar(255) NULL,
+    [Nazione_D2] nvarchar(255) NULL,
+    [IDBolla] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[Bolle_Dettagli] (
+    [CodiceArticolo] nvarchar(255) NULL,
+    [Descrizione] nvarchar(255) NULL,
+    [UnitàMisura] nvarchar(255) NULL,
+    [AliquotaIVA] real NULL,
+    [Quantità] decimal(18,4) NULL,
+    [PrezzoUnitario] money NULL,
+    [Sconto1] real NULL,
+    [Sconto2] real NULL,
+    [Sconto3] real NULL,
+    [TotaleRiga] money NULL,
+    [IDDocumento] int IDENTITY(1,1) NOT NULL,
+    [IDCodiceIva] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[Ordini] (
+    [RiferimentoBolla] nvarchar(255) NULL,
+    [AnnoDocumento] int NULL,
+    [Numerazione] nvarchar(255) NULL,
+    [DataDocumento] datetime NULL,
+    [ModalitàPagamento] nvarchar(255) NULL,
+    [Sconto] real NULL,
+    [TotaleImponibile] money NULL,
+    [TotaleIVA] money NULL,
+    [TotaleIvato] money NULL,
+    [NoteGeneriche] nvarchar(255) NULL,
+    [TipoDocumento] int NULL,
+    [NotePieDiPagina] nvarchar(255) NULL,
+    [percRitAcconto] real NULL,
+    [RitAcconto] nvarchar(255) NULL,
+    [NettoAPagare] nvarchar(255) NULL,
+    [IDAnagrafica] int IDENTITY(1,1) NOT NULL,
+    [SocietàCL] nvarchar(255) NULL,
+    [IndirizzoCL] nvarchar(255) NULL,
+    [CittàCL] nvarchar(255) NULL,
+    [ProvinciaCL] nvarchar(255) NULL,
+    [CapCL] nvarchar(255) NULL,
+    [Nazione] nvarchar(255) NULL,
+    [PivaCL] nvarchar(255) NULL,
+    [CodiceFiscaleCL] nvarchar(255) NULL,
+    [IDUtente] int NULL,
+    [IDDestinazione] int NULL,
+    [IDAgente] int NULL,
+    [IDModPagamento] int NULL,
+    [DescrizioneSpesa] nvarchar(255) NULL,
+    [AliqIVASpesa] real NULL,
+    [PrezzoSpesa] money NULL,
+    [Denominazione_D2] nvarchar(255) NULL,
+    [Indirizzo_D2] nvarchar(255) NULL,
+    [Città_D2] nvarchar(255) NULL,
+    [Provincia_D2] nvarchar(255) NULL,
+    [Cap_D2] nvarchar(255) NULL,
+    [Nazione_D2] nvarchar(255) NULL,
+    [IDOrdine] int NULL,
+    [SocietaCL] nvarchar(255) NULL,
+    [Importato] bit NULL
+)
+GO
+
+CREATE TABLE [dbo].[Ordini_Dettagli] (
+    [CodiceArticolo] nvarchar(255) NULL,
+    [Descrizione] nvarchar(255) NULL,
+    [UnitàMisura] nvarchar(255) NULL,
+    [AliquotaIVA] real NULL,
+    [Quantità] decimal(18,4) NULL,
+    [PrezzoUnitario] money NULL,
+    [Sconto1] real NULL,
+    [Sconto2] real NULL,
+    [Sconto3] real NULL,
+    [TotaleRiga] money NULL,
+    [IDDocumento] int IDENTITY(1,1) NOT NULL,
+    [IDCodiceIva] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[Preventivi] (
+    [AnnoDocumento] int NULL,
+    [Numerazione] nvarchar(255) NULL,
+    [DataDocumento] datetime NULL,
+    [Sconto] real NULL,
+    [TotaleImponibile] money NULL,
+    [TotaleIVA] money NULL,
+    [TotaleIvato] money NULL,
+    [NoteGeneriche] nvarchar(255) NULL,
+    [TipoDocumento] int NULL,
+    [ModalitàPagamento] nvarchar(255) NULL,
+    [NotePieDiPagina] nvarchar(255) NULL,
+    [percRitAcconto] real NULL,
+    [RitAcconto] nvarchar(255) NULL,
+    [NettoAPagare] nvarchar(255) NULL,
+    [IDAnagrafica] int IDENTITY(1,1) NOT NULL,
+    [SocietàCL] nvarchar(255) NULL,
+    [IndirizzoCL] nvarchar(255) NULL,
+    [CittàCL] nvarchar(255) NULL,
+    [ProvinciaCL] nvarchar(255) NULL,
+    [CapCL] nvarchar(255) NULL,
+    [Nazione] nvarchar(255) NULL,
+    [PivaCL] nvarchar(255) NULL,
+    [CodiceFiscaleCL] nvarchar(255) NULL,
+    [IDDestinazione] int NULL,
+    [IDUtente] int NULL,
+    [IDAgente] int NULL,
+    [IDModPagamento] int NULL,
+    [DescrizioneSpesa] nvarchar(255) NULL,
+    [AliqIVASpesa] real NULL,
+    [PrezzoSpesa] money NULL,
+    [Denominazione_D2] nvarchar(255) NULL,
+    [Indirizzo_D2] nvarchar(255) NULL,
+    [Città_D2] nvarchar(255) NULL,
+    [Provincia_D2] nvarchar(255) NULL,
+    [Cap_D2] nvarchar(255) NULL,
+    [Nazione_D2] nvarchar(255) NULL,
+    [IDPreventivo] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[Preventivi_Dettagli] (
+    [CodiceArticolo] nvarchar(255) NULL,
+    [Descrizione] nvarchar(255) NULL,
+    [UnitàMisura] nvarchar(255) NULL,
+    [AliquotaIVA] real NULL,
+    [Quantità] decimal(18,4) NULL,
+    [PrezzoUnitario] money NULL,
+    [Sconto1] real NULL,
+    [Sconto2] real NULL,
+    [Sconto3] real NULL,
+    [ImpostaRiga] nvarchar(255) NULL,
+    [TotaleRiga] money NULL,
+    [IDDocumento] int IDENTITY(1,1) NOT NULL,
+    [IDCodiceIva] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[ARTICOLI_LOTTIESERIALI] (
+    [IDArticolo] int IDENTITY(1,1) NOT NULL,
+    [SerialeLotto] nvarchar(255) NULL,
+    [Giacenza] decimal(18,4) NULL,
+    [Scadenza] datetime NULL
+)
+GO
+
+CREATE TABLE [dbo].[ARTICOLI_AGENTE] (
+    [ID] int IDENTITY(1,1) NOT NULL,
+    [IDAgente] int NULL,
+    [percProvv] real NULL,
+    [IDArticolo] int NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabPshopProdCombinati] (
+    [IDProdComb] int IDENTITY(1,1) NOT NULL,
+    [Descrizione] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabPshopCombinazioni] (
+    [id_attribute_color] int IDENTITY(1,1) NOT NULL,
+    [id_attribute_group_color] int NULL,
+    [nameColor] nvarchar(255) NULL,
+    [id_attribute_size] int NULL,
+    [id_attribute_group_size] int NULL,
+    [nameSize] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabLicenzeAttivate] (
+    [CodMacchinaAnnullato] nvarchar(255) NULL,
+    [IDCliente] int IDENTITY(1,1) NOT NULL,
+    [ServizioSincrTraSedi] nvarchar(255) NULL,
+    [ErrSoft] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[SpeseDocumento] (
+    [Descrizione] nvarchar(255) NULL,
+    [AliquotaIVA] real NULL,
+    [Prezzo] money NULL,
+    [IDCodiceIVA] int NULL,
+    [IDSpesaDoc] int NULL,
+    [IDTipoconto] int NULL,
+    [Tipologia] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[DestinazioneTipo] (
+    [TipoDestinazione] nvarchar(255) NULL,
+    [IDTipoDestinazione] int IDENTITY(1,1) NOT NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabClientiFattPro] (
+    [PartitaIva] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[ARTICOLI_REPARTI] (
+    [NumReparto] nvarchar(255) NULL,
+    [Descrizione] nvarchar(255) NULL,
+    [IDCodiceIva] int NULL,
+    [Aliquota] real NULL,
+    [ID] int IDENTITY(1,1) NOT NULL
+)
+GO
+
+CREATE TABLE [dbo].[MOVIMENTAZIONE_MERCI] (
+    [SYNC] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[UtentiReg] (
+    [Id] int IDENTITY(1,1) NOT NULL,
+    [UserName] nvarchar(255) NULL,
+    [Password] nvarchar(255) NULL,
+    [Admin] nvarchar(255) NULL,
+    [CodUtente] nvarchar(255) NULL,
+    [Nominativo] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[OrdiniDettagli] (
+    [TotImponibile] money NULL,
+    [IDOrdine] int IDENTITY(1,1) NOT NULL,
+    [TotImposta] money NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabAllegati] (
+    [NomeAllegato] nvarchar(255) NULL,
+    [PathFileAllegato] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[TabClientiSoftware] (
+    [DirittoAdAggiornamento] nvarchar(255) NULL
+)
+GO
+
+CREATE TABLE [dbo].[MenuPrincipale] (
+    [name] nvarchar(255) NULL
+)
+GO
