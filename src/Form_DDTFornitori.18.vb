@@ -3,12 +3,9 @@ Imports System.Data.SqlClient
 Partial Public Class Form_DDTFornitori
     Inherits System.Windows.Forms.Form
 
-    Dim _ArrayBarcode As ArrayList
     '********Imposta ARRAY*****************'
-    Private intIDBollaAcq As Integer                'Identificatore interno del D.D.T. di acquisto
     Private intTipoDocumento As Integer
     Private intIDFornitore As Integer
-    Public bitAvviaFiltro As Boolean                'Se vere -> avvia filtro form. Diventa False quando viene cambiato contenuto DatEditName e Value
     Public Registra As Boolean                      'Se vere -> Il contenuto del RichText è diverso dal testo nel database. Utilizzato per il salvataggio prima della chiusura del rich
     '***Colonne DataGrid Dettagli Articoli**'
     Dim nCol_IDarticolo As Integer
@@ -23,27 +20,6 @@ Partial Public Class Form_DDTFornitori
     Dim ncol_Colore As Integer
     Dim nCol_DataProdLotto As Integer
 
-    Friend WithEvents txtIDBolla As System.Windows.Forms.TextBox
-    Friend WithEvents Panel3 As System.Windows.Forms.Panel
-    Friend WithEvents lblNumDDT As System.Windows.Forms.Label
-    Friend WithEvents dteDataDDT As System.Windows.Forms.DateTimePicker
-    Friend WithEvents TabDettagliDocumento As System.Windows.Forms.TabPage
-    Friend WithEvents dgDettagli As System.Windows.Forms.DataGridView
-    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
-    Friend WithEvents txtOraTrasporto As System.Windows.Forms.TextBox
-    Friend WithEvents dteInizioTrasporto As System.Windows.Forms.DateTimePicker
-    Friend WithEvents dgFileAllegati As System.Windows.Forms.DataGridView
-    Friend WithEvents col_Percorso As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents col_NomeFile As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents col_NomeTabella As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents col_ExpInFattPA As System.Windows.Forms.DataGridViewCheckBoxColumn
-    Friend WithEvents btnEtichette As System.Windows.Forms.Button
-    Friend WithEvents ContextMenuStampaEtichette As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents btnColonne As System.Windows.Forms.Button
-    Friend WithEvents btnSpostaRigaSu As System.Windows.Forms.Button
-    Friend WithEvents btnSpostaRigaGiù As System.Windows.Forms.Button
-    Friend WithEvents btnInsRigaVuota As System.Windows.Forms.Button
-    Friend WithEvents btnElimina As System.Windows.Forms.Button
     Friend WithEvents lblNumRighe As System.Windows.Forms.Label
     Friend WithEvents CodArticolo As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Descrizione As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -15,49 +15,13 @@ Partial Public Class Form_DDTFornitori
     '******************************************************************************************************
     '*** VARIABILI DI SOTTOMASCHERA ***********************************************************************
     '******************************************************************************************************
-    Private intIDBollaAcq As Integer
     Private intIDArticolo As Integer
-    Private intTipoDocumento As Integer
-    Private intIDFornitore As Integer
-    Public bitAvviaFiltro As Boolean
     Private intIDCliente As Integer
 
-    Private insPrzManuale As Boolean
-    Private DataDocumento As DateTime
 
     Private nCol_Descrizione As Integer
-    Private valPrz4decManuale_textBox As Decimal
     Private valPrzManualeIvato As Decimal
 
-    Friend WithEvents txtIDFornitore As System.Windows.Forms.TextBox
-    Friend WithEvents txtIDBolla As System.Windows.Forms.TextBox
-    Friend WithEvents opzInsPrzIvato As System.Windows.Forms.CheckBox
-    Friend WithEvents dgDettagli As System.Windows.Forms.DataGridView
-    Friend WithEvents txtIDArticolo As System.Windows.Forms.TextBox
-    Friend WithEvents txtPrezzo As System.Windows.Forms.TextBox
-    Friend WithEvents txtQta As System.Windows.Forms.TextBox
-    Friend WithEvents txtBarcode As System.Windows.Forms.TextBox
-    Friend WithEvents txtCodArticolo As System.Windows.Forms.TextBox
-    Friend WithEvents cmbMagazzino As System.Windows.Forms.ComboBox
-    Friend WithEvents lblMsgBarcode As System.Windows.Forms.Label
-    Friend WithEvents txtPrz4Dec As System.Windows.Forms.TextBox
-    Friend WithEvents txtPrezzoIvato As System.Windows.Forms.TextBox
-    Friend WithEvents txtFocusSu As System.Windows.Forms.TextBox
-    Friend WithEvents txtDescrArticolo As System.Windows.Forms.TextBox
-    Friend WithEvents btnArticoli As System.Windows.Forms.Button
-    Friend WithEvents cmbListino As System.Windows.Forms.ComboBox
-    Friend WithEvents txtScontoTot As System.Windows.Forms.TextBox
-    Friend WithEvents txtImpostaSpesa As System.Windows.Forms.TextBox
-    Friend WithEvents txtAliqIvaSpesa As System.Windows.Forms.TextBox
-    Friend WithEvents txtImportoSpese As System.Windows.Forms.TextBox
-    Friend WithEvents txtSpesa As System.Windows.Forms.TextBox
-    Friend WithEvents txtIdSpesa As System.Windows.Forms.TextBox
-    Friend WithEvents Descrizione As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Taglia As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Colore As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents AliquotaIVA As System.Windows.Forms.DataGridViewLinkColumn
-    Friend WithEvents IDTaglia As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents IDColore As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents SerialeLotto As System.Windows.Forms.DataGridViewTextBoxColumn
 
     '******************************************************************************************************

@@ -18,7 +18,6 @@ Partial Class Form_DDTFornitori
     Friend WithEvents txtLibero1 As TextBox
     Friend WithEvents btnLibero1 As Button
     Friend WithEvents Label134 As Label
-    Friend WithEvents lblNumRighe As Label
     Friend WithEvents lblTotQta As Label
     ''' <summary>
     ''' The columns from here on are the per-line columns. The integer nCol_ fields further down
@@ -28,11 +27,7 @@ Partial Class Form_DDTFornitori
     Friend WithEvents IDRiga As DataGridViewTextBoxColumn
     Friend WithEvents IDFattura As DataGridViewTextBoxColumn
     Friend WithEvents NumDoc As DataGridViewTextBoxColumn
-    Friend WithEvents CodArticolo As DataGridViewTextBoxColumn
     Friend WithEvents categoria As DataGridViewTextBoxColumn
-    Friend WithEvents Descrizione As DataGridViewTextBoxColumn
-    Friend WithEvents Taglia As DataGridViewTextBoxColumn
-    Friend WithEvents Colore As DataGridViewTextBoxColumn
     ''' <summary>
     ''' An image column shows its cell's image, and a cell with no value shows the column's default
     ''' image. Assigning anything other than an Image or Icon to a cell makes formatting fail when
@@ -46,8 +41,6 @@ Partial Class Form_DDTFornitori
     ''' should choose the event to match.
     ''' </summary>
     Friend WithEvents AliquotaIVA As DataGridViewLinkColumn
-    Friend WithEvents Quantità As DataGridViewTextBoxColumn
-    Friend WithEvents PrzUnit4dec As DataGridViewTextBoxColumn
     Friend WithEvents PrzIvaEscl As DataGridViewTextBoxColumn
     Friend WithEvents PrzIvaIncl As DataGridViewTextBoxColumn
     Friend WithEvents StoricoPrezzi As DataGridViewLinkColumn
@@ -69,17 +62,13 @@ Partial Class Form_DDTFornitori
     Friend WithEvents IDCentroDiCosto As DataGridViewTextBoxColumn
     Friend WithEvents TotaleImponibile As DataGridViewTextBoxColumn
     Friend WithEvents TotaleImposta As DataGridViewTextBoxColumn
-    Friend WithEvents IDarticolo As DataGridViewTextBoxColumn
     Friend WithEvents IDCodIva As DataGridViewTextBoxColumn
     Friend WithEvents Anno As DataGridViewTextBoxColumn
     Friend WithEvents IDCategorie As DataGridViewTextBoxColumn
     Friend WithEvents Importo As DataGridViewTextBoxColumn
     Friend WithEvents ImportoIvato As DataGridViewTextBoxColumn
-    Friend WithEvents Magazzino As DataGridViewLinkColumn
     Friend WithEvents IDTipoConto As DataGridViewTextBoxColumn
     Friend WithEvents colTipoConto As DataGridViewLinkColumn
-    Friend WithEvents IDTaglia As DataGridViewTextBoxColumn
-    Friend WithEvents IDColore As DataGridViewTextBoxColumn
     Friend WithEvents IDDocIncluso As DataGridViewTextBoxColumn
     Friend WithEvents IDTipoDocIncluso As DataGridViewTextBoxColumn
     ''' <summary>
@@ -87,12 +76,9 @@ Partial Class Form_DDTFornitori
     ''' click must first commit the pending edit, or it sees the previous True/False.
     ''' </summary>
     Friend WithEvents MovimentaMag As DataGridViewCheckBoxColumn
-    Friend WithEvents SerialeLotto As DataGridViewTextBoxColumn
     Friend WithEvents DataScadLotto As DataGridViewTextBoxColumn
     Friend WithEvents DataProdLotto As DataGridViewTextBoxColumn
-    Friend WithEvents IDTipologiaArt As DataGridViewTextBoxColumn
     Friend WithEvents Giacenza As DataGridViewTextBoxColumn
-    Friend WithEvents colIDMagazzino As DataGridViewTextBoxColumn
     Friend WithEvents col_Marca As DataGridViewTextBoxColumn
     Friend WithEvents col_SottoCategoria As DataGridViewTextBoxColumn
     Friend WithEvents colIDFormato As DataGridViewTextBoxColumn
@@ -130,9 +116,6 @@ Partial Class Form_DDTFornitori
     ''' from an explicit 0.
     ''' </summary>
     Private intIDBollaAcq As Integer
-    Private intIDArticolo As Integer
-    Private intTipoDocumento As Integer
-    Private intIDFornitore As Integer
     Private intAnnoDocumento As Integer
     ''' <summary>
     ''' Public fields can be read and written by any code holding a reference to the form, for
@@ -141,13 +124,11 @@ Partial Class Form_DDTFornitori
     Public bitAvviaFiltro As Boolean
     Private IntArticoloAssociato As Integer
     Private intIDArtAssociato As Integer
-    Private intIDCliente As Integer
     ''' <summary>
     ''' Starts False. Public Registra and bitmodificaInRiga below also start False, and
     ''' numRIgaDaMdificare starts at 0, until set.
     ''' </summary>
     Private insPrzManuale As Boolean
-    Public Registra As Boolean
     Public bitmodificaInRiga As Boolean
     Public numRIgaDaMdificare As Integer
     Private bitMostraGiacenza As Boolean
@@ -183,7 +164,6 @@ Partial Class Form_DDTFornitori
     Dim nCol_NumDoc As Integer
     Dim nCol_CodArticolo As Integer
     Dim nCol_categoria As Integer
-    Dim nCol_Descrizione As Integer
     Dim nCol_UnitàM As Integer
     Dim nCol_AliquotaIVA As Integer
     Dim nCol_Quantità As Integer
@@ -197,27 +177,16 @@ Partial Class Form_DDTFornitori
     Dim nCol_Sconto5 As Integer
     Dim nCol_TotImponibile As Integer
     Dim nCol_TotImposta As Integer
-    Dim nCol_IDarticolo As Integer
     Dim nCol_IDCodIva As Integer
     Dim nCol_Anno As Integer
     Dim nCol_IDCategorie As Integer
     Dim nCol_Importo As Integer
     Dim ncol_ImportoIvato As Integer
-    Dim nCol_Magazzino As Integer
-    Dim nCol_IDTipoConto As Integer
-    Dim ncol_TipoConto As Integer
     Dim nCol_IDDocIncluso As Integer
     Dim nCol_IDTipoDocIncluso As Integer
     Dim nCol_CaricaMagazzino As Integer
-    Dim nCol_SerialeLotto As Integer
-    Dim ncol_DataScadLotto As Integer
-    Dim nCol_IDTipologiaArt As Integer
-    Dim ncol_Giacenza As Integer
-    Dim ncol_Taglia As Integer
-    Dim ncol_Colore As Integer
     Dim ncol_IDTaglia As Integer
     Dim ncol_IDColore As Integer
-    Dim nCol_DataProdLotto As Integer
     ''' <summary>
     ''' Declared Private instead of Dim; in a class both give the same private access, so these two
     ''' behave exactly like the Dim index fields around them.
@@ -231,7 +200,6 @@ Partial Class Form_DDTFornitori
     ''' 0.2D equals 0.3D exactly, which Double does not guarantee. Both fields start at 0D.
     ''' </summary>
     Dim valPrz4decManuale_textBox As Decimal
-    Dim valPrzManualeIvato As Decimal
 
     ''' <summary>
     ''' A DataTable that is Nothing until assigned. Reading its Rows or calling Select before then

@@ -11,29 +11,8 @@ Partial Public Class Form_Documenti
     ' Dichiarazioni variabili globali
 
     Dim intTipoDocumento As Integer   'Tipo documento del form corrente: può essere una Fattura, una Fattura Reverse Charge, un Ordine, un Documento di trasporto, ecc..
-    Dim intAnnoDocumento As Integer   'Non modificabile. Parte da gennaio e finisce a dicembre di ogni anno. Viene messo a registro!
     Public Registra As Boolean
-    Dim DataDocumento As Date
-    Dim _DataDocumentoOriginale As Date?
-    Dim strDescrizioneDocumento As String
 
-    Friend WithEvents txtIDAnagrafica As System.Windows.Forms.TextBox
-    Friend WithEvents DataDoc As System.Windows.Forms.DateTimePicker
-    Friend WithEvents txtNumDoc As System.Windows.Forms.TextBox
-    Friend WithEvents dgDocInclusi As System.Windows.Forms.DataGridView
-    Friend WithEvents txtNumerazAnno As System.Windows.Forms.TextBox
-    Friend WithEvents txtDataSaldoDoc As System.Windows.Forms.MaskedTextBox
-    Friend WithEvents cmbNr2 As System.Windows.Forms.TextBox
-    Friend WithEvents IDDocumento As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Descrizione As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Taglia As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Colore As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Quantità As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents QtaConsegnata As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents QtaDaConsegnare As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents IDDocIncluso As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents IDTipoDocIncluso As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents SerialeLotto As DataGridViewTextBoxColumn
 
 
     Private Sub OrdiniAlFornitoreToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuIncludiOrdineAlFornitore.Click

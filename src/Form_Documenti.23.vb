@@ -3,13 +3,6 @@ Imports GalsaNor.Mod_SqlDataHelper
 Partial Public Class Form_Documenti
     Inherits System.Windows.Forms.Form
 
-    Private Enum ModalitaRigenerazioneRate
-        RigeneraTutte
-        ConservaRateSaldate
-        NonConsentita
-        Errore
-    End Enum
-
     ''' <summary>
     ''' Decides how the payment instalments in dgRatePagamenti may be rebuilt, in two passes. First
     ''' it scans the grid rows; then it runs one database count. A settled row only marks the

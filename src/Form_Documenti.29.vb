@@ -4,49 +4,13 @@ Imports Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
 Partial Public Class Form_Documenti
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents txtIDAnagrafica As System.Windows.Forms.TextBox
-    Friend WithEvents DataDoc As System.Windows.Forms.DateTimePicker
-    Friend WithEvents txtIDDoc As System.Windows.Forms.TextBox
-    Friend WithEvents dgDettagli As System.Windows.Forms.DataGridView
-    Friend WithEvents dgFileAllegati As System.Windows.Forms.DataGridView
-    Friend WithEvents col_IDallegato As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents col_Percorso As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents col_NomeFile As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents col_NomeTabella As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents col_IDTabella As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents col_ExpInFattPA As System.Windows.Forms.DataGridViewCheckBoxColumn
-    Friend WithEvents IDRiga As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents IDDocumento As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents col_ModArticolo As System.Windows.Forms.DataGridViewImageColumn
-    Friend WithEvents AliquotaIVA As System.Windows.Forms.DataGridViewLinkColumn
-    Friend WithEvents colIDDicIntento As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents colNumProtocollo As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Quantità As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents ModListino As System.Windows.Forms.DataGridViewLinkColumn
-    Friend WithEvents CentroDiCosto As System.Windows.Forms.DataGridViewLinkColumn
-    Friend WithEvents Magazzino As System.Windows.Forms.DataGridViewLinkColumn
-    Friend WithEvents colTipoConto As System.Windows.Forms.DataGridViewLinkColumn
-    Friend WithEvents IdFornRiferimento As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents NomeFornitoreRif As System.Windows.Forms.DataGridViewLinkColumn
-    Friend WithEvents colIDMagazzino As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents col_ImportoCompenso As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents col_CompSaldato As System.Windows.Forms.DataGridViewCheckBoxColumn
 
-    Dim intIDCliente As Integer
 
     'FLAG CHE INDICA IL PASSAGGIO DEL CURSORE IN UNA CELLA PER LA MODIFICA - SERVE A DISATTIVARE L'EVENTO Sql_BD_CHANGE DI UNA CELLA
     'DE.....(UTILIZZATO AD ES IN CMBCELL_selectedindexchange).
-    Public bitmodificaInRiga As Boolean
 
     Dim intIDDocumento As Integer
-    Dim intTipoDocumento As Integer
-    Dim nCol_IDRiga, nCol_Descrizione, nCol_UnitàM, nCol_AliquotaIVA, nCol_PrzUnit4dec, nCol_TotImponibile, nCol_IDarticolo, nCol_IDCodIva, nCol_Magazzino As Integer
-    Dim nCol_IDTipoConto, ncol_TipoConto, ncol_SerialeLotto, ncol_DataScadLotto, ncol_IDTipologiaArt As Integer
-    Dim ncol_Giacenza, ncol_Taglia, ncol_Colore, ncol_ModListino As Integer
-    Dim nCol_DataProdLotto As Integer
-    Dim ncol_IdFornRif, ncol_NomeFornRif, nCol_StoricoPrz As Integer
 
-    Dim ncol_IDCentroDiCosto, ncol_CentroDiCosto As Integer
     Private Sub dgDettagli_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgDettagli.CellDoubleClick
         Try
             If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return

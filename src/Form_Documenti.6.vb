@@ -28,10 +28,7 @@ Partial Public Class Form_Documenti
 
     Public bitAvviaFiltro As Boolean
 
-    Private intIDDocumento As Integer
     Private intIDArticolo As Integer
-    Private intTipoDocumento As Integer
-    Public Registra As Boolean
 
     ''' <summary>
     ''' True only while AggiungiDaPannelloInsRapido is inserting; each exit path of that method sets

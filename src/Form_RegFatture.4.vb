@@ -4,66 +4,18 @@ Imports System.Globalization
 Partial Public Class Form_RegFatture
     Inherits System.Windows.Forms.Form
 
-    Dim intIDFornitore As Integer
-    Dim Registra As Boolean
-    Dim intTipoDocumento As Integer
     Dim intIDFattura As Integer
     Dim intAnnoDocumento As Integer
     Dim DataDocumento As Date
-    Private _dataRegistrazioneOriginale As Date?
     Private _dataDocumentoFornitoreOriginale As Date?
 
     Dim nCol_CalcRitAcconto As Integer
-    Dim ncol_IDCentroDiCosto As Integer
     Dim ncol_CentroDiCosto As Integer
     Dim nCol_AliquotaIVA As Integer
     Dim nCol_IDCodIva As Integer
     Dim nCol_IDTipoConto As Integer
     Dim ncol_TipoConto As Integer
 
-    Friend WithEvents txtNumFatt As System.Windows.Forms.TextBox
-    Friend WithEvents txtIDFattura As System.Windows.Forms.TextBox
-    Friend WithEvents txtIDFornitore As System.Windows.Forms.TextBox
-    Friend WithEvents txtNumDoc As System.Windows.Forms.TextBox
-    Friend WithEvents dteDataFattura As System.Windows.Forms.DateTimePicker
-    Friend WithEvents dteDataRegDoc As System.Windows.Forms.DateTimePicker
-    Friend WithEvents cmbPagamento As System.Windows.Forms.ComboBox
-    Friend WithEvents lblImporto As System.Windows.Forms.Label
-    Friend WithEvents txtImporto As System.Windows.Forms.TextBox
-    Friend WithEvents txtDescrizione As System.Windows.Forms.TextBox
-    Friend WithEvents cmbIVA As System.Windows.Forms.ComboBox
-    Friend WithEvents dgDettagli As System.Windows.Forms.DataGridView
-    Friend WithEvents opzInsPrzIvato As System.Windows.Forms.CheckBox
-    Friend WithEvents txtNotaDescrizione As System.Windows.Forms.TextBox
-    Friend WithEvents txtTotIvato As System.Windows.Forms.TextBox
-    Friend WithEvents txtTotIVA As System.Windows.Forms.TextBox
-    Friend WithEvents txtTotImponibile As System.Windows.Forms.TextBox
-    Friend WithEvents opzPagato As System.Windows.Forms.CheckBox
-    Friend WithEvents txtNettoAPagare As System.Windows.Forms.TextBox
-    Friend WithEvents lblNettoAPagare As System.Windows.Forms.Label
-    Friend WithEvents txtRitAccontoSuImp As System.Windows.Forms.TextBox
-    Friend WithEvents lblRitAccontoSuImpon As System.Windows.Forms.Label
-    Friend WithEvents txtPercRitAccSuImp As System.Windows.Forms.TextBox
-    Friend WithEvents txtPercRitAcconto As System.Windows.Forms.TextBox
-    Friend WithEvents opzRitenutaAcconto As System.Windows.Forms.CheckBox
-    Friend WithEvents cmbNr2 As System.Windows.Forms.ComboBox
-    Friend WithEvents txtNomInModifica As System.Windows.Forms.TextBox
-    Friend WithEvents linkModDataSaldoDoc As System.Windows.Forms.LinkLabel
-    Friend WithEvents cmbCentriDiCosto As System.Windows.Forms.ComboBox
-    Friend WithEvents txtTotImportoPagamento As System.Windows.Forms.TextBox
-    Friend WithEvents IDRiga As DataGridViewTextBoxColumn
-    Friend WithEvents Descrizione As DataGridViewTextBoxColumn
-    Friend WithEvents IDTipoConto As DataGridViewTextBoxColumn
-    Friend WithEvents IDCentroDiCosto As DataGridViewTextBoxColumn
-    Friend WithEvents lblAccredito As Label
-    Friend WithEvents txtAcconto As TextBox
-    Friend WithEvents panInfoPagDoc As Panel
-    Friend WithEvents opzDocSaldato As CheckBox
-    Friend WithEvents txtDataSaldoDoc As MaskedTextBox
-    Friend WithEvents txtSaldato As TextBox
-    Friend WithEvents txtDaSaldare As TextBox
-    Friend WithEvents dbPagNotaAccredito As DataGridView
-    Friend WithEvents btnRegistra As Button
     Friend WithEvents txtLibero3 As TextBox
     Friend WithEvents txtLibero2 As TextBox
     Friend WithEvents txtLibero1 As TextBox

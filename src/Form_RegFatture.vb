@@ -20,15 +20,12 @@ Partial Public Class Form_RegFatture
     ''' each of the other two.
     ''' </summary>
     Friend WithEvents del_Libero3 As System.Windows.Forms.LinkLabel
-    Friend WithEvents txtLibero3 As System.Windows.Forms.TextBox
     Friend WithEvents btnLibero3 As System.Windows.Forms.Button
     Friend WithEvents Label136 As System.Windows.Forms.Label
     Friend WithEvents del_Libero2 As System.Windows.Forms.LinkLabel
-    Friend WithEvents txtLibero2 As System.Windows.Forms.TextBox
     Friend WithEvents btnLibero2 As System.Windows.Forms.Button
     Friend WithEvents Label135 As System.Windows.Forms.Label
     Friend WithEvents del_Libero1 As System.Windows.Forms.LinkLabel
-    Friend WithEvents txtLibero1 As System.Windows.Forms.TextBox
     Friend WithEvents btnLibero1 As System.Windows.Forms.Button
     Friend WithEvents Label134 As System.Windows.Forms.Label
     ''' <summary>
@@ -37,10 +34,8 @@ Partial Public Class Form_RegFatture
     ''' </summary>
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents btnAnteprimaStampa As System.Windows.Forms.Button
-    Friend WithEvents txtIDConto As System.Windows.Forms.TextBox
     Friend WithEvents btnApriDlgConti As System.Windows.Forms.Button
     Friend WithEvents btnApriElenco As System.Windows.Forms.Button
-    Friend WithEvents txtDescrizioneConto As System.Windows.Forms.TextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
 
     ''' <summary>
@@ -64,8 +59,6 @@ Partial Public Class Form_RegFatture
     ''' The document type, invoice ID and document year all start at 0 until assigned.
     ''' </summary>
     Dim intTipoDocumento As Integer
-    Dim intIDFattura As Integer
-    Dim intAnnoDocumento As Integer
     Dim strDescrPagamento As String
     ''' <summary>
     ''' Decimal stores base-10 values exactly, so money totals do not drift the way Double does. For
@@ -84,7 +77,6 @@ Partial Public Class Form_RegFatture
     Dim TotImpRateSaldate As Decimal
 
     '--------------------------------------------------
-    Dim DataDocumento As Date
     Dim strDescrizioneDoc As String
     ''' <summary>
     ''' These nullable dates have HasValue False until a date is stored. The non-nullable
@@ -95,7 +87,6 @@ Partial Public Class Form_RegFatture
     ''' apart from "different date".
     ''' </summary>
     Dim _dataRegistrazioneOriginale As Date?
-    Dim _dataDocumentoFornitoreOriginale As Date?
     '--------------------------------------------------
 
     Dim strRagSoc As String
@@ -127,7 +118,6 @@ Partial Public Class Form_RegFatture
     Dim intIDDestPredefinita As Integer
 
     'Variabili della griglia
-    Dim nCol_CalcRitAcconto As Integer
     ''' <summary>
     ''' These integers hold grid column positions and start at 0, which is a valid index for the
     ''' first column. Reading one before it has been assigned silently addresses column 0 instead of
@@ -136,11 +126,6 @@ Partial Public Class Form_RegFatture
     ''' but it shifts when columns are inserted or removed ahead of it.
     ''' </summary>
     Dim ncol_IDCentroDiCosto As Integer
-    Dim ncol_CentroDiCosto As Integer
-    Dim nCol_AliquotaIVA As Integer
-    Dim nCol_IDCodIva As Integer
-    Dim nCol_IDTipoConto As Integer
-    Dim ncol_TipoConto As Integer
     Dim nCol_Importo4Dec As Integer
     Dim ncol_Importo As Integer
 

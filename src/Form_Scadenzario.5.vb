@@ -5,10 +5,6 @@ Partial Public Class Form_Scadenzario
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Parameterless signature matching _Scad_PagRaggruppati.
-    ''' </summary>
-    Public Delegate Sub _DelFiltraScadenze()
-    ''' <summary>
     ''' WorkPagRaggruppati uses this to wrap _Scad_PagRaggruppati and pass it to Invoke, so the work
     ''' runs on the form's thread.
     ''' </summary>

@@ -452,40 +452,5 @@ Partial Public Class FrmStatisticheArticoli
 
     End Function
 
-    ''' <summary>
-    ''' Accepts "TOP n" with optional parentheses and optional PERCENT, WITH and TIES words in any
-    ''' case, and rebuilds it in a fixed form. For example, " top(10) percent" splits into top, 10
-    ''' and percent, and becomes "TOP (10) PERCENT". Blank input gives an empty string, so no TOP is
-    ''' added.
-    ''' </summary>
-    Private Shared Function ClausolaTop(strTopNumRec As String) As String
-        Dim testo As String = Trim(strTopNumRec)
-        If testo = "" Then Return ""
-        ' Parentheses become spaces so that "TOP(5)" and "TOP 5" split the same way.
-        ' RemoveEmptyEntries drops the gaps left by runs of spaces or tabs.
-        Dim parti() As String = testo.Replace("("c, " "c).Replace(")"c, " "c).Split(New Char() {" "c, ControlChars.Tab}, StringSplitOptions.RemoveEmptyEntries)
-        Dim numero As Decimal
-        ' The number may contain only digits and a decimal point, so signs, thousands separators
-        ' and exponents fail. "12.5" passes, while "-5" or "1,000" raise ArgumentException.
-        If parti.Length < 2 OrElse Not String.Equals(parti(0), "TOP", StringComparison.OrdinalIgnoreCase) OrElse _
-           Not Decimal.TryParse(parti(1), NumberStyles.AllowDecimalPoint, CultureInfo.InvariantCulture, numero) Then
-            Throw New ArgumentException("strTopNumRec")
-        End If
-        ' The parsed Decimal is written back with the invariant culture, so only digits and a dot
-        ' from the number reach the SQL text.
-        Dim risultato As String = "TOP (" & numero.ToString(CultureInfo.InvariantCulture) & ")"
-        For i As Integer = 2 To parti.Length - 1
-            ' Any word after the number other than PERCENT, WITH or TIES rejects the whole value.
-            ' Only these three words are ever copied from the input into the clause.
-            Select Case parti(i).ToUpperInvariant()
-                Case "PERCENT", "WITH", "TIES"
-                    risultato &= " " & parti(i).ToUpperInvariant()
-                Case Else
-                    Throw New ArgumentException("strTopNumRec")
-            End Select
-        Next
-        Return risultato
-    End Function
-
 
 End Class

@@ -147,17 +147,6 @@ Partial Public Class GenFattSelezionate
     Private _firmaReportPrezziZeroPreventivo As String = ""
 
     ''' <summary>
-    ''' Being a Structure, an element read from _documentiConPrezzoZero is a copy. Writing a field
-    ''' through the list indexer does not compile, so to change an entry you must replace the whole
-    ''' element.
-    ''' </summary>
-    Private Structure DocumentoPrezzoZero
-        Public Anno As Integer
-        Public Numero As Integer
-        Public NomeFilePDF As String
-    End Structure
-
-    ''' <summary>
     ''' ReadOnly fixes only the reference: entries can still be added or cleared, but the list
     ''' itself can never be swapped for a different one.
     ''' </summary>

@@ -737,20 +737,5 @@ Partial Public Class OrdiniWeb
 
     End Sub
 
-    ''' <summary>
-    ''' Tells whether strPercorso, once fully resolved, lies strictly inside strBase; .. segments
-    ''' are resolved before the comparison, so they cannot climb out of the base.
-    ''' </summary>
-    Private Function PercorsoInterno(ByVal strBase As String, ByVal strPercorso As String) As Boolean
-        ' The base ends with exactly one separator, so C:\Base does not accept C:\BaseX\f. An
-        ' empty or null base falls back to the root of the current drive.
-        Dim strBaseCompleta As String = Path.GetFullPath(If(String.IsNullOrEmpty(strBase), "\", strBase)).TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar
-        Dim strCompleto As String = Path.GetFullPath(strPercorso)
-        ' The comparison ignores case. With base C:\Base, C:\Base\A\..\f.pdf resolves to
-        ' C:\Base\f.pdf and passes, C:\Base\..\f.pdf resolves to C:\f.pdf and fails, and C:\Base
-        ' itself fails because it lacks the trailing separator.
-        Return strCompleto.StartsWith(strBaseCompleta, StringComparison.OrdinalIgnoreCase)
-    End Function
-
 
 End Class

@@ -8,8 +8,6 @@ Partial Public Class PannelloPrincipale
 
 #Region "Gestione dei controls attraverso il file xml"
 
-    Delegate Sub _Andamento()
-
     Delegate Sub _VerAggiorn()
 
     Delegate Sub _DelScadenze()

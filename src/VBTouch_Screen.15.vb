@@ -5,7 +5,7 @@ Imports System.Data.SqlClient
 Partial Public Class VBTouch_Screen
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents cmbNotePieDiPagina As TextBox, txtNoteGeneriche As TextBox
+    Friend WithEvents cmbNotePieDiPagina As TextBox
 
     ''' <summary>
     ''' Writes the sale on screen as a new document. It collects header values from the controls,

@@ -10,7 +10,6 @@ Imports Newtonsoft.Json.Linq
 Partial Public Class VBTouch_Screen
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents dgDettagli As System.Windows.Forms.DataGridView
     Friend WithEvents Magazzino As System.Windows.Forms.DataGridViewLinkColumn
     Friend WithEvents Giacenza As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents SerialeLotto As System.Windows.Forms.DataGridViewTextBoxColumn

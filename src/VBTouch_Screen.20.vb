@@ -3,7 +3,6 @@ Imports System.Data.SqlClient
 Partial Public Class VBTouch_Screen
     Inherits System.Windows.Forms.Form
 
-    Private intIDFattura As Integer
     Private intIDCliente As Integer
     Private Col_InsQtà As String
     Private Col_InsPrzImp As String
@@ -12,8 +11,6 @@ Partial Public Class VBTouch_Screen
     Private Col_InsSc2 As String
     Private Col_InsSc3 As String
     Public bitArticoloReso As Boolean
-    Private intAnnoDocumento As Integer
-    Private DataDocumento As Date
     Private nCol_IDDocumento As Integer
     Private nCol_NumDoc As Integer
     Private nCol_CodArticolo As Integer
@@ -21,11 +18,9 @@ Partial Public Class VBTouch_Screen
     Private nCol_Descrizione As Integer
     Private nCol_UnitàM As Integer
     Private nCol_AliquotaIVA As Integer
-    Private nCol_Quantità As Integer
     Private nCol_Listino As Integer
     Private nCol_PrzUnit4dec As Integer
     Private nCol_PrzIvaEscl As Integer
-    Private ncol_PrzIvaIncl As Integer
     Private nCol_Sconto1 As Integer
     Private nCol_Sconto2 As Integer
     Private nCol_Sconto3 As Integer
@@ -40,15 +35,10 @@ Partial Public Class VBTouch_Screen
     Private nCol_prezzoAcquisto As Integer
     Private ncol_przAcquistoIvato As Integer
     Private nCol_CalcRitAcconto As Integer
-    Private nCol_Magazzino As Integer
     Private nCol_IDTipoConto As Integer
     Private ncol_TipoConto As Integer
     Private nCol_ScaricaMagazzino As Integer
-    Private ncol_Giacenza As Integer
     Private ncol_NumReparto As Integer
-    Private ncol_IDTipologiaArt As Integer
-    Private ncol_SerialeLotto As Integer
-    Private ncol_DataScadLotto As Integer
     Private ncol_Taglia As Integer
     Private ncol_Colore As Integer
     Private ncol_IDTaglia As Integer
@@ -61,33 +51,12 @@ Partial Public Class VBTouch_Screen
     Public bitmodificaInRiga As Boolean
     Public numRIgaDaMdificare As Integer
 
-    Public valSc1Vend As Single
     Public valSc2Vend As Single
     Public valSc3Vend As Single
 
-    Friend WithEvents txtIDCliente As System.Windows.Forms.TextBox
-    Friend WithEvents DataDoc As System.Windows.Forms.DateTimePicker
-    Friend WithEvents cmbListino As System.Windows.Forms.ComboBox
-    Friend WithEvents dgDettagli As System.Windows.Forms.DataGridView
-    Friend WithEvents opzInsPrzIvato As System.Windows.Forms.CheckBox
-    Friend WithEvents cmbNr2 As System.Windows.Forms.Label
-    Friend WithEvents txtNumerazAnno As System.Windows.Forms.Label
-    Friend WithEvents txtNumDoc As System.Windows.Forms.Label
-    Friend WithEvents Descrizione As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Taglia As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Colore As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Listino As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Sconto1 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Sconto2 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Sconto3 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Magazzino As System.Windows.Forms.DataGridViewLinkColumn
     Friend WithEvents IDTipoConto As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents IdFornRiferimento As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents NomeFornitoreRif As System.Windows.Forms.DataGridViewLinkColumn
-    Friend WithEvents colIDMagazzino As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents col_SottoCategoria As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents col_Marca As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents colCodProduzione As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colIDFormato As System.Windows.Forms.DataGridViewTextBoxColumn
 
     Public Sub InserisciArticoloInRiga(ByVal QtaInsArticolo As Decimal, ByVal intIDMagazzino As Integer, ByVal intIDArt As Integer, ByVal bitPrzManualePulsanti As Boolean, ByVal ValprzImponManPulsanti As Decimal, ByVal strSerialeLotto As String, ByVal DataScadenzaLotto As Date?, ByVal intIDTaglia As Integer, ByVal intIDColore As Integer, ByVal strColore As String, ByVal strTaglia As String, ByVal ValintIDFornRif As Integer, ByVal ValstrFornRif As String, ByVal DataProduzioneLotto As Date?, ByVal intCodProduzione As Integer)

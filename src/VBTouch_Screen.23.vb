@@ -7,61 +7,18 @@ Imports System.Windows
 Partial Public Class VBTouch_Screen
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents panelNominativo As Panel
-    Friend WithEvents PanelTastierino As Panel
-    Friend WithEvents dgDettagli As DataGridView
-    Friend WithEvents IDRiga As DataGridViewTextBoxColumn
-    Friend WithEvents IDDocumento As DataGridViewTextBoxColumn
-    Friend WithEvents Quantità As DataGridViewTextBoxColumn
-    Friend WithEvents categoria As DataGridViewTextBoxColumn
-    Friend WithEvents Descrizione As DataGridViewTextBoxColumn
-    Friend WithEvents Taglia As DataGridViewTextBoxColumn
-    Friend WithEvents Colore As DataGridViewTextBoxColumn
-    Friend WithEvents AliquotaIVA As DataGridViewLinkColumn
-    Friend WithEvents Listino As DataGridViewTextBoxColumn
-    Friend WithEvents Sconto1 As DataGridViewTextBoxColumn
-    Friend WithEvents Sconto2 As DataGridViewTextBoxColumn
-    Friend WithEvents Sconto3 As DataGridViewTextBoxColumn
-    Friend WithEvents Sconto4 As DataGridViewTextBoxColumn
-    Friend WithEvents Sconto5 As DataGridViewTextBoxColumn
-    Friend WithEvents TotaleImponibile As DataGridViewTextBoxColumn
-    Friend WithEvents TotaleImposta As DataGridViewTextBoxColumn
     Friend WithEvents TotImponibileRicavo As DataGridViewTextBoxColumn
-    Friend WithEvents Magazzino As DataGridViewLinkColumn
-    Friend WithEvents IDTipoConto As DataGridViewTextBoxColumn
     Friend WithEvents IDTaglia As DataGridViewTextBoxColumn
     Friend WithEvents IDColore As DataGridViewTextBoxColumn
-    Friend WithEvents SerialeLotto As DataGridViewTextBoxColumn
     Friend WithEvents Reso As DataGridViewCheckBoxColumn
-    Friend WithEvents colIDMagazzino As DataGridViewTextBoxColumn
 
-    Dim intIDFattura As Integer
-    Dim intTipoDocumento As Integer
     Dim strDescrizioneDoc As String
 
-    Dim nCol_AliquotaIVA As Integer
     Dim nCol_TotImponibile As Integer
     Dim nCol_TotImposta As Integer
-    Dim nCol_IDarticolo As Integer
-    Dim nCol_IDCodIva As Integer
     Dim nCol_Importo As Integer
     Dim ncol_ImportoIvato As Integer
-    Dim nCol_prezzoAcquisto As Integer
-    Dim ncol_przAcquistoIvato As Integer
-    Dim nCol_Magazzino As Integer
-    Dim nCol_IDTipoConto As Integer
-    Dim ncol_TipoConto As Integer
-    Dim ncol_Giacenza As Integer
-    Dim ncol_IDTipologiaArt As Integer
-    Dim ncol_SerialeLotto As Integer
-    Dim ncol_DataScadLotto As Integer
-    Dim ncol_Taglia As Integer
-    Dim ncol_Colore As Integer
-    Dim ncol_ModListino As Integer
-    Dim nCol_DataProdLotto As Integer
 
-    Dim ncol_IdFornRif As Integer
-    Dim ncol_NomeFornRif As Integer
 
     Private Sub dgDettagli_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgDettagli.CellDoubleClick
         Try

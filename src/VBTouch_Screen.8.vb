@@ -3,41 +3,10 @@ Imports System.Data.SqlClient
 Partial Public Class VBTouch_Screen
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents txtIDCliente As TextBox
-    Friend WithEvents DataDoc As DateTimePicker
-    Friend WithEvents cmbListino As ComboBox
-    Friend WithEvents dgDettagli As DataGridView
-    Friend WithEvents opzInsPrzIvato As CheckBox
-    Friend WithEvents txtIDBancaNs As TextBox
-    Friend WithEvents cmbPagamento As ComboBox
-    Friend WithEvents dgRatePagamenti As DataGridView
-    Friend WithEvents dgImportoRata As DataGridViewTextBoxColumn
-    Friend WithEvents dgAcconto As DataGridViewCheckBoxColumn
-    Friend WithEvents dgSaldato As DataGridViewCheckBoxColumn
-    Friend WithEvents txtAcconto As TextBox
-    Friend WithEvents txtTotImportoPagamento As TextBox
-    Friend WithEvents txtSaldato As TextBox
-    Friend WithEvents cmbMagazzino As ComboBox
-    Friend WithEvents txtDisplayDescr As Label
-    Friend WithEvents txtBarcode As TextBox
-    Friend WithEvents cmbNr2 As Label
-    Friend WithEvents txtNumerazAnno As Label
-    Friend WithEvents txtNumDoc As Label
-    Friend WithEvents txtCliente As Label
-    Friend WithEvents Taglia As DataGridViewTextBoxColumn
-    Friend WithEvents Colore As DataGridViewTextBoxColumn
-    Friend WithEvents IDTaglia As DataGridViewTextBoxColumn
-    Friend WithEvents IDColore As DataGridViewTextBoxColumn
-    Friend WithEvents SerialeLotto As DataGridViewTextBoxColumn
 
 #Region "Variabili form"
-    Dim intIDFattura As Integer
-    Dim intIDCliente As Integer
-    Dim intTipoDocumento As Integer
     Public Registra As Boolean
     Dim intIDArticolo As Integer
-    Dim ScadenzePagamenti As Collection
-    Dim DataDocumento As Date
     Dim strNomeDocumento As String
 
 #End Region

@@ -19,13 +19,8 @@ Partial Public Class VBTouch_Screen
     Friend WithEvents percentRic As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents prezzoAcquisto As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents przAcquistoIvato As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents TotImponibileRicavo As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents CalcRitAcconto As System.Windows.Forms.DataGridViewCheckBoxColumn
-    Friend WithEvents Magazzino As System.Windows.Forms.DataGridViewLinkColumn
     Friend WithEvents colTipoConto As System.Windows.Forms.DataGridViewLinkColumn
-    Friend WithEvents IDTipoConto As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents IDTaglia As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents IDColore As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents IDDocIncluso As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents IDTipoDocIncluso As System.Windows.Forms.DataGridViewTextBoxColumn
     ''' <summary>
@@ -34,20 +29,8 @@ Partial Public Class VBTouch_Screen
     ''' CellValueChanged at once.
     ''' </summary>
     Friend WithEvents ScaricaMagazzino As System.Windows.Forms.DataGridViewCheckBoxColumn
-    Friend WithEvents Giacenza As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents NumReparto As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents SerialeLotto As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents DataScadLotto As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents DataProdLotto As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents IDTipologiaArt As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents IdFornRiferimento As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents NomeFornitoreRif As System.Windows.Forms.DataGridViewLinkColumn
-    Friend WithEvents Reso As System.Windows.Forms.DataGridViewCheckBoxColumn
-    Friend WithEvents colIDMagazzino As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents col_SottoCategoria As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents col_Marca As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents colCodProduzione As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents colIDFormato As System.Windows.Forms.DataGridViewTextBoxColumn
 
     ''' <summary>
     ''' Windows Forms controls may only be used from the thread that created them, so code on this
@@ -91,8 +74,6 @@ Partial Public Class VBTouch_Screen
     ''' Dim at class level declares a Private field, visible only to this class's own members.
     ''' </summary>
     Dim intIDFattura As Integer
-    Dim intIDCliente As Integer
-    Dim intTipoDocumento As Integer
     Dim _descrTipoDocumento As String
     Dim strCodHD As String
     ''' <summary>
@@ -101,12 +82,6 @@ Partial Public Class VBTouch_Screen
     ''' on Nothing throws.
     ''' </summary>
     Dim Col_seleziona As String
-    Dim Col_InsQtà As String
-    Dim Col_InsPrzImp As String
-    Dim Col_InsPrzIvato As String
-    Dim Col_InsSc1 As String
-    Dim Col_InsSc2 As String
-    Dim Col_InsSc3 As String
     ''' <summary>
     ''' Public fields can be written by any code holding a reference to the form, so their values
     ''' may change between this form's own calls.
@@ -114,22 +89,17 @@ Partial Public Class VBTouch_Screen
     Public InserisciOk As Integer
     Dim conta As Integer
     Dim bitMostraGiacenza As Boolean
-    Public bitArticoloReso As Boolean
 
-    Public Registra As Boolean
 
     Dim bitScontrinoEmesso As Boolean
 
-    Dim intIDArticolo As Integer
 
     ''' <summary>
     ''' A Date field starts at Date.MinValue rather than the current day. A value read before
     ''' assignment is that minimum, never Nothing.
     ''' </summary>
     Dim DataDocumento As Date
-    Dim strDescrizioneDoc As String
     Dim strTipoFattura As String
-    Dim strNomeDocumento As String
     Dim strDescrizioneDocumento As String
 
     Dim ModificaQta As Boolean
@@ -141,64 +111,15 @@ Partial Public Class VBTouch_Screen
     ''' </summary>
     Dim nCol_IDRiga As Integer
 
-    Dim nCol_IDDocumento As Integer
-    Dim nCol_NumDoc As Integer
-    Dim nCol_CodArticolo As Integer
-    Dim nCol_categoria As Integer
-    Dim nCol_Descrizione As Integer
-    Dim nCol_UnitàM As Integer
-    Dim nCol_AliquotaIVA As Integer
-    Dim nCol_Quantità As Integer
-    Dim nCol_Listino As Integer
-    Dim nCol_PrzUnit4dec As Integer
-    Dim nCol_PrzIvaEscl As Integer
     ''' <summary>
     ''' VB identifiers ignore case, so the ncol_ and nCol_ prefixes are two spellings of the same
     ''' thing. A new field that differs from an existing one only in letter case is a duplicate
     ''' declaration.
     ''' </summary>
     Dim ncol_PrzIvaIncl As Integer
-    Dim nCol_Sconto1 As Integer
-    Dim nCol_Sconto2 As Integer
-    Dim nCol_Sconto3 As Integer
-    Dim nCol_Sconto4 As Integer
-    Dim nCol_Sconto5 As Integer
-    Dim nCol_TotImponibile As Integer
-    Dim nCol_TotImposta As Integer
-    Dim nCol_IDarticolo As Integer
-    Dim nCol_IDCodIva As Integer
-    Dim nCol_Anno As Integer
-    Dim nCol_IDCategorie As Integer
-    Dim nCol_Importo As Integer
-    Dim ncol_ImportoIvato As Integer
-    Dim nCol_Provv As Integer
-    Dim nCol_percentRic As Integer
-    Dim nCol_prezzoAcquisto As Integer
-    Dim ncol_przAcquistoIvato As Integer
-    Dim nCol_CalcRitAcconto As Integer
-    Dim nCol_Magazzino As Integer
-    Dim nCol_IDTipoConto As Integer
-    Dim ncol_TipoConto As Integer
     Dim nCol_IDDocIncluso As Integer
     Dim nCol_IDTipoDocIncluso As Integer
-    Dim nCol_ScaricaMagazzino As Integer
-    Dim ncol_Giacenza As Integer
-    Dim ncol_NumReparto As Integer
-    Dim ncol_IDTipologiaArt As Integer
-    Dim ncol_SerialeLotto As Integer
-    Dim ncol_DataScadLotto As Integer
-    Dim ncol_Taglia As Integer
-    Dim ncol_Colore As Integer
-    Dim ncol_IDTaglia As Integer
-    Dim ncol_IDColore As Integer
-    Dim ncol_ModListino As Integer
-    Dim nCol_DataProdLotto As Integer
-    Dim ncol_IdFornRif As Integer
-    Dim ncol_NomeFornRif As Integer
-    Dim ncol_reso As Integer
 
-    Public bitmodificaInRiga As Boolean
-    Public numRIgaDaMdificare As Integer
 
     ''' <summary>
     ''' Single keeps about seven significant digits, so a value such as 0.1 is stored only
@@ -207,8 +128,6 @@ Partial Public Class VBTouch_Screen
     ''' precision.
     ''' </summary>
     Public valSc1Vend As Single
-    Public valSc2Vend As Single
-    Public valSc3Vend As Single
 
     ''' <summary>
     ''' This field is Nothing until a DataSet is created. Its Tables collection indexed by an

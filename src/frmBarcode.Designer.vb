@@ -4,7 +4,6 @@ Partial Class frmBarcode
     Private zoomPreview As Double = 1.4
     Private dsT As DataTable = New DataTable()
     Private _collectionBArcodeNonStampati As Collection = New Collection()
-    Private Property prnBarcodeDaStampare As System.Drawing.Printing.PrintDocument = New System.Drawing.Printing.PrintDocument()
     Private nomiImgs As List(Of String) = New List(Of String)()
     Private stepRiga As Integer = CP(60)
     Private stepColonna As Integer = CP(70)

@@ -50,7 +50,7 @@ Partial Public Class frmBarcode
     ''' automatically. Assigning a new PrintDocument detaches them from the old one and attaches
     ''' them to the new one.
     ''' </summary>
-    Private WithEvents prnBarcodeDaStampare As Drawing.Printing.PrintDocument
+    Private WithEvents prnBarcodeDaStampare As New Drawing.Printing.PrintDocument
     ''' <summary>
     ''' A Font cannot be altered after it is created, so a change of family, size or style needs a
     ''' new instance. Each instance holds a GDI+ handle that Dispose releases.

@@ -1,68 +1,10 @@
 Partial Public Class VBTouch_Screen
     Inherits System.Windows.Forms.Form
 
-    Dim strDescrizioneDoc As String
 
-    Dim nCol_AliquotaIVA As Integer
-    Dim nCol_Listino As Integer
-    Dim nCol_PrzUnit4dec As Integer
-    Dim nCol_PrzIvaEscl As Integer
-    Dim ncol_PrzIvaIncl As Integer
-    Dim nCol_IDarticolo As Integer
-    Dim nCol_IDCodIva As Integer
-    Dim nCol_Magazzino As Integer
-    Dim nCol_IDTipoConto As Integer
-    Dim ncol_TipoConto As Integer
-    Dim ncol_Giacenza As Integer
-    Dim ncol_IDTipologiaArt As Integer 'colonna nascosta che serve per memorizzare il tipo di articolo in riga
-    Dim ncol_SerialeLotto As Integer
-    Dim ncol_DataScadLotto As Integer
-    Dim ncol_Taglia As Integer
-    Dim ncol_Colore As Integer
-    Dim ncol_ModListino As Integer
-    Dim nCol_DataProdLotto As Integer
-    Dim ncol_IdFornRif As Integer 'nuova colonna
 
-    Dim dsDettagliEMovimenti As DataSet
 
-    Friend WithEvents txtIDFattura As TextBox
-    Friend WithEvents dgDettagli As DataGridView
-    Friend WithEvents cmbPagamento As ComboBox
-    Friend WithEvents btnPagRapido4 As Button
-    Friend WithEvents btnPagRapido3 As Button
-    Friend WithEvents btnPagRapido2 As Button
-    Friend WithEvents btnPagRapido1 As Button
-    Friend WithEvents dgRatePagamenti As DataGridView
-    Protected WithEvents txtDataSaldoDoc As MaskedTextBox
-    Friend WithEvents txtValoreCella As TextBox
-    Friend WithEvents txtBarcode As TextBox
-    Friend WithEvents IDRiga As DataGridViewTextBoxColumn
-    Friend WithEvents IDDocumento As DataGridViewTextBoxColumn
-    Friend WithEvents Quantità As DataGridViewTextBoxColumn
-    Friend WithEvents categoria As DataGridViewTextBoxColumn
-    Friend WithEvents Descrizione As DataGridViewTextBoxColumn
-    Friend WithEvents Taglia As DataGridViewTextBoxColumn
-    Friend WithEvents Colore As DataGridViewTextBoxColumn
-    Friend WithEvents AliquotaIVA As DataGridViewLinkColumn
-    Friend WithEvents Listino As DataGridViewTextBoxColumn
-    Friend WithEvents Sconto1 As DataGridViewTextBoxColumn
-    Friend WithEvents Sconto2 As DataGridViewTextBoxColumn
-    Friend WithEvents Sconto3 As DataGridViewTextBoxColumn
-    Friend WithEvents Sconto4 As DataGridViewTextBoxColumn
-    Friend WithEvents Sconto5 As DataGridViewTextBoxColumn
-    Friend WithEvents TotaleImponibile As DataGridViewTextBoxColumn
-    Friend WithEvents TotaleImposta As DataGridViewTextBoxColumn
-    Friend WithEvents TotImponibileRicavo As DataGridViewTextBoxColumn
-    Friend WithEvents Magazzino As DataGridViewLinkColumn
-    Friend WithEvents IDTipoConto As DataGridViewTextBoxColumn
-    Friend WithEvents IDTaglia As DataGridViewTextBoxColumn
-    Friend WithEvents IDColore As DataGridViewTextBoxColumn
-    Friend WithEvents SerialeLotto As DataGridViewTextBoxColumn
     Friend WithEvents DataScadLotto As DataGridViewTextBoxColumn
-    Friend WithEvents IdFornRiferimento As DataGridViewTextBoxColumn
-    Friend WithEvents NomeFornitoreRif As DataGridViewLinkColumn
-    Friend WithEvents Reso As DataGridViewCheckBoxColumn
-    Friend WithEvents colIDMagazzino As DataGridViewTextBoxColumn
 
     Public Sub _procedAggMovimenti(ByVal intIDDOc As Integer,
                                     ByVal intIDAnagrafica As Integer,
