@@ -1141,4 +1141,292 @@ Partial Public Class DataSet1
 		End Property
 	End Class
 	
+	'''<summary>
+	'''Row event argument class
+	'''</summary>
+	<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+	Public Class DTSituazionePatrimonialeRowChangeEvent
+		Inherits System.EventArgs
+		
+		Private eventRow As DTSituazionePatrimonialeRow
+		
+		Private eventAction As System.Data.DataRowAction
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public Sub New(ByVal row As DTSituazionePatrimonialeRow, ByVal action As System.Data.DataRowAction)
+			MyBase.New
+			Me.eventRow = row
+			Me.eventAction = action
+		End Sub
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Row() As DTSituazionePatrimonialeRow
+			Get
+				Return Me.eventRow
+			End Get
+		End Property
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Action() As System.Data.DataRowAction
+			Get
+				Return Me.eventAction
+			End Get
+		End Property
+	End Class
+	
+	'''<summary>
+	'''Row event argument class
+	'''</summary>
+	<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+	Public Class DTGenericoRowChangeEvent
+		Inherits System.EventArgs
+		
+		Private eventRow As DTGenericoRow
+		
+		Private eventAction As System.Data.DataRowAction
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public Sub New(ByVal row As DTGenericoRow, ByVal action As System.Data.DataRowAction)
+			MyBase.New
+			Me.eventRow = row
+			Me.eventAction = action
+		End Sub
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Row() As DTGenericoRow
+			Get
+				Return Me.eventRow
+			End Get
+		End Property
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Action() As System.Data.DataRowAction
+			Get
+				Return Me.eventAction
+			End Get
+		End Property
+	End Class
+	
+	'''<summary>
+	'''Row event argument class
+	'''</summary>
+	<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+	Public Class DTStampaEtichetteRowChangeEvent
+		Inherits System.EventArgs
+		
+		Private eventRow As DTStampaEtichetteRow
+		
+		Private eventAction As System.Data.DataRowAction
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public Sub New(ByVal row As DTStampaEtichetteRow, ByVal action As System.Data.DataRowAction)
+			MyBase.New
+			Me.eventRow = row
+			Me.eventAction = action
+		End Sub
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Row() As DTStampaEtichetteRow
+			Get
+				Return Me.eventRow
+			End Get
+		End Property
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Action() As System.Data.DataRowAction
+			Get
+				Return Me.eventAction
+			End Get
+		End Property
+	End Class
+	
+	'''<summary>
+	'''Row event argument class
+	'''</summary>
+	<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+	Public Class DTPagamentiDareAvereRowChangeEvent
+		Inherits System.EventArgs
+		
+		Private eventRow As DTPagamentiDareAvereRow
+		
+		Private eventAction As System.Data.DataRowAction
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public Sub New(ByVal row As DTPagamentiDareAvereRow, ByVal action As System.Data.DataRowAction)
+			MyBase.New
+			Me.eventRow = row
+			Me.eventAction = action
+		End Sub
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Row() As DTPagamentiDareAvereRow
+			Get
+				Return Me.eventRow
+			End Get
+		End Property
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Action() As System.Data.DataRowAction
+			Get
+				Return Me.eventAction
+			End Get
+		End Property
+	End Class
+	
+	'''<summary>
+	'''Row event argument class
+	'''</summary>
+	<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+	Public Class DTGestPartiteRowChangeEvent
+		Inherits System.EventArgs
+		
+		Private eventRow As DTGestPartiteRow
+		
+		Private eventAction As System.Data.DataRowAction
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public Sub New(ByVal row As DTGestPartiteRow, ByVal action As System.Data.DataRowAction)
+			MyBase.New
+			Me.eventRow = row
+			Me.eventAction = action
+		End Sub
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Row() As DTGestPartiteRow
+			Get
+				Return Me.eventRow
+			End Get
+		End Property
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Action() As System.Data.DataRowAction
+			Get
+				Return Me.eventAction
+			End Get
+		End Property
+	End Class
+	
+	'''<summary>
+	'''Row event argument class
+	'''</summary>
+	<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+	Public Class DTPromemoriaContiRowChangeEvent
+		Inherits System.EventArgs
+		
+		Private eventRow As DTPromemoriaContiRow
+		
+		Private eventAction As System.Data.DataRowAction
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public Sub New(ByVal row As DTPromemoriaContiRow, ByVal action As System.Data.DataRowAction)
+			MyBase.New
+			Me.eventRow = row
+			Me.eventAction = action
+		End Sub
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Row() As DTPromemoriaContiRow
+			Get
+				Return Me.eventRow
+			End Get
+		End Property
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Action() As System.Data.DataRowAction
+			Get
+				Return Me.eventAction
+			End Get
+		End Property
+	End Class
+	
+	'''<summary>
+	'''Row event argument class
+	'''</summary>
+	<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+	Public Class TblDettaglioCostiRowChangeEvent
+		Inherits System.EventArgs
+		
+		Private eventRow As TblDettaglioCostiRow
+		
+		Private eventAction As System.Data.DataRowAction
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public Sub New(ByVal row As TblDettaglioCostiRow, ByVal action As System.Data.DataRowAction)
+			MyBase.New
+			Me.eventRow = row
+			Me.eventAction = action
+		End Sub
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Row() As TblDettaglioCostiRow
+			Get
+				Return Me.eventRow
+			End Get
+		End Property
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Action() As System.Data.DataRowAction
+			Get
+				Return Me.eventAction
+			End Get
+		End Property
+	End Class
+	
+	'''<summary>
+	'''Row event argument class
+	'''</summary>
+	<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+	Public Class DTStampaArticoliRowChangeEvent
+		Inherits System.EventArgs
+		
+		Private eventRow As DTStampaArticoliRow
+		
+		Private eventAction As System.Data.DataRowAction
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public Sub New(ByVal row As DTStampaArticoliRow, ByVal action As System.Data.DataRowAction)
+			MyBase.New
+			Me.eventRow = row
+			Me.eventAction = action
+		End Sub
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Row() As DTStampaArticoliRow
+			Get
+				Return Me.eventRow
+			End Get
+		End Property
+		
+		<System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+		 System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+		Public ReadOnly Property Action() As System.Data.DataRowAction
+			Get
+				Return Me.eventAction
+			End Get
+		End Property
+	End Class
+	
 End Class

@@ -189,6 +189,105 @@ Partial Public Class DataSet1
         Return type
     End Function
     
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub MovimentazioneArticoliRowChangeEventHandler(ByVal sender As Object, ByVal e As MovimentazioneArticoliRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub TabDocumentiRowChangeEventHandler(ByVal sender As Object, ByVal e As TabDocumentiRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub TabPrimaNotaContabileRowChangeEventHandler(ByVal sender As Object, ByVal e As TabPrimaNotaContabileRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub TabellaCodiciIvaRowChangeEventHandler(ByVal sender As Object, ByVal e As TabellaCodiciIvaRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub BARCODE_ARTICOLIRowChangeEventHandler(ByVal sender As Object, ByVal e As BARCODE_ARTICOLIRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub DTLottiSerialiRowChangeEventHandler(ByVal sender As Object, ByVal e As DTLottiSerialiRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub DTable_ListinoPrezziRowChangeEventHandler(ByVal sender As Object, ByVal e As DTable_ListinoPrezziRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub DTDistintaProduzioneRowChangeEventHandler(ByVal sender As Object, ByVal e As DTDistintaProduzioneRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub ElencoProvvigioniRowChangeEventHandler(ByVal sender As Object, ByVal e As ElencoProvvigioniRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub TabPagamentiRowChangeEventHandler(ByVal sender As Object, ByVal e As TabPagamentiRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub ANAGRAFICARowChangeEventHandler(ByVal sender As Object, ByVal e As ANAGRAFICARowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub TabRegBuonoAcquistiRowChangeEventHandler(ByVal sender As Object, ByVal e As TabRegBuonoAcquistiRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub TabRegFatturaPagamenti_DettaglioRowChangeEventHandler(ByVal sender As Object, ByVal e As TabRegFatturaPagamenti_DettaglioRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub DTDettPagamentiRowChangeEventHandler(ByVal sender As Object, ByVal e As DTDettPagamentiRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub TblCorrispettiviMensiliRowChangeEventHandler(ByVal sender As Object, ByVal e As TblCorrispettiviMensiliRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub TblTotaliCorrMensiliRowChangeEventHandler(ByVal sender As Object, ByVal e As TblTotaliCorrMensiliRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub TblPrimaNotaRowChangeEventHandler(ByVal sender As Object, ByVal e As TblPrimaNotaRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub DTableInventarioRowChangeEventHandler(ByVal sender As Object, ByVal e As DTableInventarioRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub TblMovimPerMagazzinoRowChangeEventHandler(ByVal sender As Object, ByVal e As TblMovimPerMagazzinoRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub TblTotaliPerMagazzinoRowChangeEventHandler(ByVal sender As Object, ByVal e As TblTotaliPerMagazzinoRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub DTRigheDocumentoRowChangeEventHandler(ByVal sender As Object, ByVal e As DTRigheDocumentoRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub TblPlanningRowChangeEventHandler(ByVal sender As Object, ByVal e As TblPlanningRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub TblAnagraficaRowChangeEventHandler(ByVal sender As Object, ByVal e As TblAnagraficaRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub DTArticoliPerAgenteRowChangeEventHandler(ByVal sender As Object, ByVal e As DTArticoliPerAgenteRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub DTStatisticheRowChangeEventHandler(ByVal sender As Object, ByVal e As DTStatisticheRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub DTSituazionePatrimonialeRowChangeEventHandler(ByVal sender As Object, ByVal e As DTSituazionePatrimonialeRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub DTGenericoRowChangeEventHandler(ByVal sender As Object, ByVal e As DTGenericoRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub DTStampaEtichetteRowChangeEventHandler(ByVal sender As Object, ByVal e As DTStampaEtichetteRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub DTPagamentiDareAvereRowChangeEventHandler(ByVal sender As Object, ByVal e As DTPagamentiDareAvereRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub DTGestPartiteRowChangeEventHandler(ByVal sender As Object, ByVal e As DTGestPartiteRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub DTPromemoriaContiRowChangeEventHandler(ByVal sender As Object, ByVal e As DTPromemoriaContiRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub TblDettaglioCostiRowChangeEventHandler(ByVal sender As Object, ByVal e As TblDettaglioCostiRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+    Public Delegate Sub DTStampaArticoliRowChangeEventHandler(ByVal sender As Object, ByVal e As DTStampaArticoliRowChangeEvent)
+    
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
