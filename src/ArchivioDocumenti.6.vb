@@ -644,7 +644,7 @@ Partial Public Class ArchivioDocumenti
     ''' These initialisers run at construction, before the constructor body, so the service and the
     ''' current day, month and year are taken once and stay fixed while the form is open.
     ''' </summary>
-    Dim myServiceWeb As PWfatture.FatturaElettronicaService = Mod_ServizioWeb.GetServiceWeb()
+    Dim myServiceWeb As New PWfatture.FatturaElettronicaService
     Public giornoCorr As Integer = Convert.ToInt32(DataNow.Day)
     Public intMeseCorr As Integer = DataNow.Month
     Public intAnnoCorr As Integer = DataNow.Year

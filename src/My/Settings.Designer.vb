@@ -242,6 +242,16 @@ Namespace My
                 Return CType(Me("GalsaNor_it_evralix_www_Service1"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/PWfatture/FatturaElettronicaService.asmx")>
+        Public ReadOnly Property GalsaNor_PWfatture_FatturaElettronicaService() As String
+            Get
+                Return CType(Me("GalsaNor_PWfatture_FatturaElettronicaService"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
