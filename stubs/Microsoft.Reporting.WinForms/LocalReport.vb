@@ -52,7 +52,8 @@ Namespace Microsoft.Reporting.WinForms
         ''' stream, of the OutputFormat, PageWidth and PageHeight in deviceInfo; other formats: one stream of text).</summary>
         Public Sub Render(format As String, deviceInfo As String, createStream As CreateStreamCallback, ByRef warnings As Warning())
             warnings = New Warning() {}
-            Dim name As String = If(Path.GetFileNameWithoutExtension(If(ReportEmbeddedResource, "")), "Report")
+            Dim name As String = Path.GetFileNameWithoutExtension(ReportEmbeddedResource)
+            If String.IsNullOrEmpty(name) Then name = "Report"
             If Not String.Equals(format, "Image", StringComparison.OrdinalIgnoreCase) Then
                 Dim bytes = System.Text.Encoding.UTF8.GetBytes(String.Join(vbCrLf, Lines()))
                 createStream(name, "txt", System.Text.Encoding.UTF8, "text/plain", False).Write(bytes, 0, bytes.Length)
@@ -67,15 +68,7 @@ Namespace Microsoft.Reporting.WinForms
                 Dim pixelWidth = CInt(width * 96), pixelHeight = CInt(height * 96)
                 Dim printable As New Rectangle(PageMargin, PageMargin, pixelWidth - 2 * PageMargin, pixelHeight - 2 * PageMargin)
                 If outputFormat = "EMF" Then
-                    Using reference As New Bitmap(1, 1), referenceGraphics = Graphics.FromImage(reference)
-                        Dim hdc = referenceGraphics.GetHdc()
-                        Using page As New Metafile(stream, hdc, New RectangleF(0, 0, pixelWidth, pixelHeight), MetafileFrameUnit.Pixel, EmfType.EmfPlusDual)
-                            referenceGraphics.ReleaseHdc(hdc)
-                            Using g = Graphics.FromImage(page)
-                                DrawPage(g, pages(i), printable)
-                            End Using
-                        End Using
-                    End Using
+                    PlainEmf.Write(pages(i), printable, pixelWidth, pixelHeight, stream)
                 Else
                     Using page As New Bitmap(pixelWidth, pixelHeight), g = Graphics.FromImage(page)
                         g.Clear(Color.White)

@@ -10,7 +10,7 @@ Namespace Microsoft.Reporting.WinForms
         Inherits UserControl
 
         Private ReadOnly _text As New TextBox With {.Multiline = True, .ReadOnly = True, .WordWrap = False,
-            .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill, .BackColor = Color.White, .Font = LocalReport.PageFont}
+            .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill, .BackColor = Color.White, .TabStop = False, .Font = LocalReport.PageFont}
         Private _displayMode As DisplayMode = DisplayMode.Normal
 
         Public Event RenderingComplete As EventHandler(Of RenderingCompleteEventArgs)
