@@ -626,9 +626,9 @@ Partial Class FrmAnagrafiche
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(760, 484)
-        Me.Controls.Add(Me.Panel1)
-        Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.Panel2)
+        Me.Controls.Add(Me.TabControl1)
+        Me.Controls.Add(Me.Panel1)
         Me.Name = "FrmAnagrafiche"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Anagrafica"
