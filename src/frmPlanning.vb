@@ -5,7 +5,7 @@ Imports System.Data.SqlClient
 ''' Col_giorno_N / Col_giorno2_N column per day with the times of that day. The daily page shows
 ''' the day of dtePeriodo, one col_Orario row per hour and one col_IDRisorsa_ID column per
 ''' resource of TabRisorsePlanning. Widths and row heights come from _DimColInAnagrafica, which
-''' frmConfigCol writes. The bottom panel registers a new TabPlanning row.
+''' frmConfigCol writes. New appointments are registered through frmInsertUpdateAppunt.
 ''' </summary>
 Public Class frmPlanning
 
@@ -15,20 +15,9 @@ Public Class frmPlanning
     Private Sub frmPlanning_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Icon = IconaProgramma()
         dtePeriodo.Value = Today
-        dteData.Value = Today
-        PopolaCombo()
         PopolaDGPlanningMensile()
         PopolaDGPlanningMensile2()
         PopolaDGPLanningGiornaliero()
-    End Sub
-
-    Sub PopolaCombo()
-        cmbAttività.DataSource = cl._DataSet("SELECT * FROM TabRisorsePlanning WHERE Tipologia = '" & TipoAttività & "' ORDER BY AttivitàLuogo", "TabRisorsePlanning").Tables(0)
-        cmbAttività.DisplayMember = "AttivitàLuogo"
-        cmbAttività.ValueMember = "ID"
-        cmbRisorsa.DataSource = cl._DataSet("SELECT * FROM TabRisorsePlanning WHERE Tipologia = '" & TipoRisorse & "' ORDER BY NominativoRisorsa", "TabRisorsePlanning").Tables(0)
-        cmbRisorsa.DisplayMember = "NominativoRisorsa"
-        cmbRisorsa.ValueMember = "ID"
     End Sub
 
     ''' <summary>
@@ -163,25 +152,10 @@ Public Class frmPlanning
         PopolaDGPLanningGiornaliero()
     End Sub
 
-    Private Sub btnRegistra_Click(sender As Object, e As EventArgs) Handles btnRegistra.Click
-        If Len2(cmbAttività.Text) = 0 Or Len2(cmbRisorsa.Text) = 0 Or Len2(txtOraInizio.Text) = 0 Then
-            MessageBox.Show("Indicare attività, risorsa e ora di inizio", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            Exit Sub
-        End If
-        Dim prm As New Dictionary(Of String, Object) From {
-            {"@Data", dteData.Value.Date},
-            {"@OraInizio", Trim(txtOraInizio.Text)},
-            {"@OraFine", Trim(txtOraFine.Text)},
-            {"@IDRisorsa", cmbRisorsa.SelectedValue},
-            {"@IDAttivitàEvento", cmbAttività.SelectedValue},
-            {"@NomeRisorsa", Trim(cmbRisorsa.Text)},
-            {"@NomeAttivitàEvento", Trim(cmbAttività.Text)},
-            {"@DescrAttivitàDaSvolgere", Trim(txtDescrAttività.Text)}
-        }
-        cl._ExecuteNonQueryParam("INSERT INTO TabPlanning ([Data], [OraInizio], [OraFine], [IDRisorsa], [IDAttivitàEvento], [NomeRisorsa], [NomeAttivitàEvento], [DescrAttivitàDaSvolgere]) " &
-                                 "VALUES (@Data, @OraInizio, @OraFine, @IDRisorsa, @IDAttivitàEvento, @NomeRisorsa, @NomeAttivitàEvento, @DescrAttivitàDaSvolgere)", prm)
-        txtDescrAttività.Text = Nothing
-        btnAggiorna.PerformClick()
+    Private Sub btnNuovo_Click(sender As Object, e As EventArgs) Handles btnNuovo.Click
+        Dim f As New frmInsertUpdateAppunt With {.Owner = Me, .FormChiamante = Me.Name, ._Tipologia = "Inserimento", .TipoVisualizzazione = TipoVisualizzazione(),
+                                                 ._strOraInizioPG = "07:00", ._strOraFinePG = "08:00", ._strPrimaData = CStr(dtePeriodo.Value.Date), ._strUltimaData = CStr(dtePeriodo.Value.Date)}
+        f.ShowDialog()
     End Sub
 
     Private Sub btnElenco_Click(sender As Object, e As EventArgs) Handles btnElenco.Click
@@ -202,7 +176,6 @@ Public Class frmPlanning
         Dim f As New frmTabRisorsaPlanning With {.Owner = Me, .FormChiamante = Me.Name, .strTipologia = strTipologia, .TipoVisualizzazione = TipoVisualizzazione()}
         f.Visualizza(0, strTipologia)
         f.ShowDialog()
-        PopolaCombo()
         btnAggiorna.PerformClick()
     End Sub
 
