@@ -22,6 +22,7 @@ Public Class frmModifDettPag
     Private _bitEntrata As Boolean
     Private _bitUscita As Boolean
     Private _valDaSaldare As Decimal
+    Private _dtDataVersAssegni As Date?
 
     Private Sub frmModifDettPag_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Icon = IconaProgramma()
@@ -51,6 +52,7 @@ Public Class frmModifDettPag
         _bitEntrata = bitEntrata
         _bitUscita = bitUscita
         _valDaSaldare = valDaSaldare
+        _dtDataVersAssegni = dtDataVersAssegni
         If dtDataRata.HasValue Then dteDataRata.Value = dtDataRata.Value
         txtImportoRata.Text = FormatNumber(valImpoRata, 2)
         cmbAccreditoIn.Text = strAccreditoIn
@@ -104,7 +106,7 @@ Public Class frmModifDettPag
                               strNumDoc, dataDoc, valImportoDoc, _intIDAnagrafica, Valore(r, "RagSociale_Nominativo", "").ToString, Trim(cmbAccreditoIn.Text), dataPag,
                               valImporto - valSaldato, valSaldato, _intTipoConto, Valore(r, "Bloccato", False), _intIDBancaAzienda, Valore(r, "IDBancaNominativo", 0),
                               Valore(r, "DescrBancaAzienda", "").ToString, Valore(r, "DescrbancaNominativo", "").ToString, Valore(r, "TipoContatto", 0), _bitAcconto,
-                              Trim(txtNote.Text), Trim(cmbTipoPagamento.Text), CType(Nothing, Date?), chkAssegnoIncassato.Checked, Valore(r, "RibaEmessa", False), intIDPagamento)
+                              Trim(txtNote.Text), Trim(cmbTipoPagamento.Text), _dtDataVersAssegni, chkAssegnoIncassato.Checked, Valore(r, "RibaEmessa", False), intIDPagamento)
         With CType(Owner, frmDettRate)
             .FiltraPagamentiCliente(_IDDoc)
             .RicalcolaSaldoPagamenti()
