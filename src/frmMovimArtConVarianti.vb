@@ -417,7 +417,7 @@ Public Class frmMovimArtConVarianti
     ''' id and last supplier name are read from ARTICOLI on every call, so a bulk load queries them
     ''' once per cell.
     ''' </summary>
-    Public Sub EseguiMOvimento(ByVal valQta As Single, ByVal intIDcolore As Integer, ByVal strcolore As String, ByVal strtaglia As String)
+    Public Overridable Sub EseguiMOvimento(ByVal valQta As Single, ByVal intIDcolore As Integer, ByVal strcolore As String, ByVal strtaglia As String)
         intIDMagazzino = cmbMagazzino.SelectedValue
         Dim IDFornitore As Integer = 0
         Dim intIDFornitore As Integer
