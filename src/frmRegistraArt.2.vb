@@ -9,7 +9,7 @@ Partial Public Class frmRegistraArt
     ''' before popolaArticoli, which reads it. Last, the grids are filled and the saved checkbox
     ''' states are restored.
     ''' </summary>
-    Private Sub frmRegistraArt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmRegistraArt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' utilizzo l'istruzione seguente per modificare l'icona del form 
         Me.Icon = IconaProgramma()
