@@ -920,4 +920,55 @@ Partial Class Form_Articoli
         InitializeComponentPart8()
         InitializeComponentPart9()
     End Sub
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents BtnMarcaArt As System.Windows.Forms.Button
+    Friend WithEvents Label107 As System.Windows.Forms.Label
+    Friend WithEvents btnViewSottoCat As System.Windows.Forms.Button
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents TabPrestashop As System.Windows.Forms.TabPage
+    Friend WithEvents panAssocVariantiSynero As System.Windows.Forms.Panel
+    Friend WithEvents opzEcommerceFalse As System.Windows.Forms.RadioButton
+    Friend WithEvents opzEcommerceTrue As System.Windows.Forms.RadioButton
+    Friend WithEvents lblPulisciAttributoSize As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblPulisciAttributoColore As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnAssociaAttributo As System.Windows.Forms.Button
+    Friend WithEvents lblPulisciProdottoPadre As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnCodProdottoCombinato As System.Windows.Forms.Button
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents txtDescrizCombinato As System.Windows.Forms.TextBox
+    Friend WithEvents Label103 As System.Windows.Forms.Label
+    Friend WithEvents txtIDProdComb As System.Windows.Forms.TextBox
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents txtCodProdCombinato As System.Windows.Forms.TextBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents btnCategECommerce As System.Windows.Forms.Button
+    Friend WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents txtIDCategEcommerce As System.Windows.Forms.TextBox
+    Friend WithEvents txtCategECommerce As System.Windows.Forms.TextBox
+    Friend WithEvents Label104 As System.Windows.Forms.Label
+    Friend WithEvents lblPulisciAttributoCategoria As System.Windows.Forms.LinkLabel
+    Friend WithEvents DataGridViewTextBoxColumn68 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn69 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn70 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn71 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn72 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn73 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn74 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn75 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn76 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn77 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn78 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn79 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn80 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn81 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn82 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn83 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn84 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn85 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn86 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn87 As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class

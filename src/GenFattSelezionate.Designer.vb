@@ -669,4 +669,5 @@ Partial Class GenFattSelezionate
 
     End Sub
 
+    Friend WithEvents lblGenFileFIlcnad As System.Windows.Forms.Label
 End Class
