@@ -455,7 +455,7 @@ Partial Public Class Form_Documenti
             End If
 
             ' inserimento: dataDoc
-            objPagamento.txtDataDocumento.text = dtDocumento.Value.ToString("dd/MM/yyyy")
+            objPagamento.txtDataDoc.Text = dtDocumento.Value.ToString("dd/MM/yyyy")
 
             ' inserimento: dataRata e dataPagamento a dataDoc
             Dim dataScadenzaRata As Date? = dtDocumento
