@@ -91,4 +91,197 @@ Partial Public Class Elenco_Articoli
         FiltraRecord()
     End Sub
 
+    Private Sub Elenco_Articoli_Load(sender As Object, e As EventArgs) Handles Me.Load
+        _Serv_Backup_Active = clUSB.USB_Serv_Backup_Active
+        _Drive_Backup_IsGone = clUSB.USB_Drive_Backup_IsGone
+        chkArtBackup.Visible = _Serv_Backup_Active And _Drive_Backup_IsGone
+
+        filtroTimer = New Timer
+        filtroTimer.Interval = 500
+        AddHandler filtroTimer.Tick, AddressOf filtroTimer_Tick
+
+        Dim ds As DataSet = SQL_DSTabCATEGORIE(Nothing)
+        cmbCategoria.DataSource = ds.Tables("CATEGORIE")
+        cmbCategoria.DisplayMember = "categoria"
+        cmbCategoria.ValueMember = "IDcategorie"
+        cmbCategoria.Text = Nothing
+
+        Dim bolFlag As Boolean = True
+        Dim Lds As DataSet = SQL_DSTabListiniDescrizione(" AND abilitato = " & "'" & bolFlag & "'")
+        cmbListino.DataSource = Lds.Tables("TabListiniDescrizione")
+
+        PopolaCmbMarcaArticolo()
+        cmbMarca.Text = Nothing
+        cmbTipologiaArticolo.Text = "Visualizza Tutti"
+
+        chkFiltraInTempoReale.Checked = _VisStatoCheckBox("chkFiltraInTempoReale", Name)
+        chkAttivaPaginazione.Checked = _VisStatoCheckBox("chkAttivaPaginazione", Name)
+        If chkAttivaPaginazione.Checked Then StatoPaginazioneDati()
+
+        CreaColonnaSelect()
+        AggiornaPosizioneColonne("dgArticolo")
+        FormattaDGArticoli()
+
+        bitAvviaFiltro = True
+        FiltraRecord()
+    End Sub
+
+    Private Sub Elenco_Articoli_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        If VoceSelezionata = False Then
+            intElementoSel = Nothing
+        End If
+        If filtroTimer IsNot Nothing Then filtroTimer.Stop()
+        CollectionArtInDoc.Clear()
+    End Sub
+
+    Private Sub chkArtBackup_Click(sender As Object, e As EventArgs) Handles chkArtBackup.Click
+        FiltraRecord()
+    End Sub
+
+    Private Sub chkFiltraInTempoReale_Click(sender As Object, e As EventArgs) Handles chkFiltraInTempoReale.Click
+        _Agg_StatoCheckBox("chkFiltraInTempoReale", Name, chkFiltraInTempoReale.Checked)
+    End Sub
+
+    Private Sub cmbCategoria_GotFocus(sender As Object, e As EventArgs) Handles cmbCategoria.GotFocus
+        YellowColor(cmbCategoria)
+    End Sub
+
+    Private Sub cmbCategoria_LostFocus(sender As Object, e As EventArgs) Handles cmbCategoria.LostFocus
+        WhiteColor(cmbCategoria)
+    End Sub
+
+    Private Sub cmbCategoria_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCategoria.SelectedIndexChanged
+        If bitAvviaFiltro = True Then
+            FiltraRecord()
+        End If
+    End Sub
+
+    Private Sub cmbCategoria_TextChanged(sender As Object, e As EventArgs) Handles cmbCategoria.TextChanged
+        If bitAvviaFiltro = True Then
+            FiltraRecord()
+        End If
+    End Sub
+
+    Private Sub cmbMarca_GotFocus(sender As Object, e As EventArgs) Handles cmbMarca.GotFocus
+        YellowColor(cmbMarca)
+    End Sub
+
+    Private Sub cmbMarca_LostFocus(sender As Object, e As EventArgs) Handles cmbMarca.LostFocus
+        WhiteColor(cmbMarca)
+    End Sub
+
+    Private Sub dgArticolo_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dgArticolo.RowEnter
+        numriga = e.RowIndex
+        intIDArticolo = dgArticolo.Item("IDArticolo", e.RowIndex).Value
+        intElementoSel = dgArticolo.Item("IDArticolo", e.RowIndex).Value
+    End Sub
+
+    Private Sub dgArticolo_KeyDown(sender As Object, e As KeyEventArgs) Handles dgArticolo.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            e.SuppressKeyPress = True
+            If dgArticolo.RowCount = 0 Then Exit Sub
+            SelezionaVoce()
+        End If
+    End Sub
+
+    Private Sub dgArticolo_DoubleClick(sender As Object, e As EventArgs) Handles dgArticolo.DoubleClick
+        If dgArticolo.RowCount = 0 Then Exit Sub
+        SelezionaVoce()
+    End Sub
+
+    Private Sub txtBarcode_GotFocus(sender As Object, e As EventArgs) Handles txtBarcode.GotFocus
+        YellowColor(txtBarcode)
+    End Sub
+
+    Private Sub txtBarcode_LostFocus(sender As Object, e As EventArgs) Handles txtBarcode.LostFocus
+        WhiteColor(txtBarcode)
+    End Sub
+
+    Private Sub txtBarcode_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtBarcode.KeyPress
+        If e.KeyChar = Convert.ToChar(13) Then
+            e.Handled = True
+            FiltraRecord()
+        End If
+    End Sub
+
+    Private Sub txtBarcode_KeyUp(sender As Object, e As KeyEventArgs) Handles txtBarcode.KeyUp
+        txtCodArticolo.Text = Nothing
+        cmbCategoria.Text = Nothing
+        cmbMarca.Text = Nothing
+        txtDescrizione.Text = Nothing
+    End Sub
+
+    Private Sub txtCercaXNominativo_GotFocus(sender As Object, e As EventArgs) Handles txtCercaXNominativo.GotFocus
+        YellowColor(txtCercaXNominativo)
+    End Sub
+
+    Private Sub txtCercaXNominativo_LostFocus(sender As Object, e As EventArgs) Handles txtCercaXNominativo.LostFocus
+        WhiteColor(txtCercaXNominativo)
+    End Sub
+
+    Private Sub txtCodArticolo_GotFocus(sender As Object, e As EventArgs) Handles txtCodArticolo.GotFocus
+        YellowColor(txtCodArticolo)
+    End Sub
+
+    Private Sub txtCodArticolo_LostFocus(sender As Object, e As EventArgs) Handles txtCodArticolo.LostFocus
+        WhiteColor(txtCodArticolo)
+    End Sub
+
+    Private Sub txtCodArticolo_TextChanged(sender As Object, e As EventArgs) Handles txtCodArticolo.TextChanged
+        If chkFiltraInTempoReale.Checked = True Then
+            filtroTimer.Stop()
+            filtroTimer.Start()
+        End If
+    End Sub
+
+    Private Sub txtCodArticolo_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCodArticolo.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            e.SuppressKeyPress = True
+            FiltraRecord()
+        ElseIf e.KeyCode = Keys.Down Then
+            dgArticolo.Focus()
+        End If
+    End Sub
+
+    Private Sub txtDescrizione_GotFocus(sender As Object, e As EventArgs) Handles txtDescrizione.GotFocus
+        YellowColor(txtDescrizione)
+    End Sub
+
+    Private Sub txtDescrizione_LostFocus(sender As Object, e As EventArgs) Handles txtDescrizione.LostFocus
+        WhiteColor(txtDescrizione)
+    End Sub
+
+    Private Sub txtDescrizione_TextChanged(sender As Object, e As EventArgs) Handles txtDescrizione.TextChanged
+        If chkFiltraInTempoReale.Checked = True Then
+            filtroTimer.Stop()
+            filtroTimer.Start()
+        End If
+    End Sub
+
+    Private Sub txtDescrizione_KeyDown(sender As Object, e As KeyEventArgs) Handles txtDescrizione.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            e.SuppressKeyPress = True
+            FiltraRecord()
+        ElseIf e.KeyCode = Keys.Down Then
+            dgArticolo.Focus()
+        End If
+    End Sub
+
+    ' trascinamento del testo di ricerca (codice o descrizione) verso un'altra finestra
+    Private Sub txtRicerca_MouseDown(sender As Object, e As MouseEventArgs) Handles txtCodArticolo.MouseDown, txtDescrizione.MouseDown
+        drag = (e.Button = MouseButtons.Left)
+    End Sub
+
+    Private Sub txtRicerca_MouseMove(sender As Object, e As MouseEventArgs) Handles txtCodArticolo.MouseMove, txtDescrizione.MouseMove
+        If drag = True AndAlso GetAsyncKeyState(Keys.LButton) < 0 Then
+            drag = False
+            Dim txt As TextBox = CType(sender, TextBox)
+            If Len2(txt.Text) <> 0 Then txt.DoDragDrop(txt.Text, DragDropEffects.Copy)
+        End If
+    End Sub
+
+    Private Sub txtRicerca_MouseUp(sender As Object, e As MouseEventArgs) Handles txtCodArticolo.MouseUp, txtDescrizione.MouseUp
+        drag = False
+    End Sub
+
 End Class

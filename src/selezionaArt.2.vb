@@ -753,4 +753,84 @@ Partial Public Class selezionaArt
         _Agg_StatoCheckBox("chkChiudiDopoInserimento", "selezionaArt", strStatoCasella)
     End Sub
 
+    Private Sub btnSeleziona_Click(sender As Object, e As EventArgs) Handles btnSeleziona.Click
+        If dgArticolo.RowCount = 0 Then Exit Sub
+        SelezionaVoce()
+    End Sub
+
+    Private Sub lnkDimCarattere_Click(sender As Object, e As EventArgs) Handles lnkDimCarattere.Click
+        Dim frm As New frmCarattereInDg
+        frm.Owner = Me
+        frm.ShowDialog()
+        dgArticolo.RowsDefaultCellStyle.Font = New Font(_NomeFontInDGrid(Me.Name), Convert.ToSingle(_DimFontInDGrid(Me.Name)), FontStyle.Regular)
+    End Sub
+
+    Private Sub txtCodArticolo_TextChanged(sender As Object, e As EventArgs) Handles txtCodArticolo.TextChanged
+        If chkFiltraInTempoReale.Checked = True Then
+            FiltraRecord()
+        Else
+            lblInvioPerRicercaCodArt.Visible = (Len2(txtCodArticolo.Text) <> 0)
+        End If
+    End Sub
+
+    Private Sub txtCodArticolo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCodArticolo.KeyPress
+        If opzCombinaFiltri.Checked = False Then
+            txtDescrizione.Text = Nothing
+            txtBarcode.Text = Nothing
+            cmbFornitore.Text = Nothing
+        End If
+    End Sub
+
+    Private Sub txtCodArticolo_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCodArticolo.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            e.SuppressKeyPress = True
+            lblInvioPerRicercaCodArt.Visible = False
+            FiltraRecord()
+        ElseIf e.KeyCode = Keys.Down Then
+            dgArticolo.Focus()
+        End If
+    End Sub
+
+    Private Sub txtDescrizione_TextChanged(sender As Object, e As EventArgs) Handles txtDescrizione.TextChanged
+        If chkFiltraInTempoReale.Checked = True Then
+            FiltraRecord()
+        Else
+            lblInvioPerRicercaDescr.Visible = (Len2(txtDescrizione.Text) <> 0)
+        End If
+    End Sub
+
+    Private Sub txtDescrizione_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtDescrizione.KeyPress
+        If opzCombinaFiltri.Checked = False Then
+            txtCodArticolo.Text = Nothing
+            txtBarcode.Text = Nothing
+            cmbFornitore.Text = Nothing
+        End If
+    End Sub
+
+    Private Sub txtDescrizione_KeyDown(sender As Object, e As KeyEventArgs) Handles txtDescrizione.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            e.SuppressKeyPress = True
+            lblInvioPerRicercaDescr.Visible = False
+            FiltraRecord()
+        ElseIf e.KeyCode = Keys.Down Then
+            dgArticolo.Focus()
+        End If
+    End Sub
+
+    ' trascinamento del testo di ricerca (codice o descrizione) verso un'altra finestra
+    Private Sub txtRicerca_MouseDown(sender As Object, e As MouseEventArgs) Handles txtCodArticolo.MouseDown, txtDescrizione.MouseDown
+        drag = (e.Button = MouseButtons.Left)
+    End Sub
+
+    Private Sub txtRicerca_MouseMove(sender As Object, e As MouseEventArgs) Handles txtCodArticolo.MouseMove, txtDescrizione.MouseMove
+        If drag = True AndAlso e.Button = MouseButtons.Left Then
+            drag = False
+            Dim txt As TextBox = CType(sender, TextBox)
+            If Len2(txt.Text) <> 0 Then txt.DoDragDrop(txt.Text, DragDropEffects.Copy)
+        End If
+    End Sub
+
+    Private Sub txtRicerca_MouseUp(sender As Object, e As MouseEventArgs) Handles txtCodArticolo.MouseUp, txtDescrizione.MouseUp
+        drag = False
+    End Sub
 End Class
