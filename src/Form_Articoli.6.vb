@@ -602,4 +602,17 @@ Partial Public Class Form_Articoli
 
     End Sub
 
+    Private Sub Form_Articoli_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Icon = IconaProgramma()
+        init_tooltip()
+    End Sub
+
+    Private Sub btnNuovoArt_Click(sender As Object, e As EventArgs) Handles btnNuovoArt.Click
+        PulisciCampi()
+        NuovoArticolo()
+    End Sub
+
+    Private Sub btnReimpostaSchede_Click(sender As Object, e As EventArgs) Handles btnReimpostaSchede.Click
+        SelezionaTipologiaArticolo(RIcavaIDTipologiaArt(cmbTipologiaArticolo.Text))
+    End Sub
 End Class

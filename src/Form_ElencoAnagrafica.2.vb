@@ -570,8 +570,7 @@ Partial Public Class Form_ElencoAnagrafica
         FiltraRecord()
     End Sub
     ''' <summary>
-    ''' The address search box only refilters. It has no focus colour handlers like the other search
-    ''' boxes.
+    ''' The address search box refilters on every change, like the other search boxes.
     ''' </summary>
     Private Sub txtCErcaPerINdirizzo_TextChanged(sender As Object, e As EventArgs) Handles txtCErcaPerINdirizzo.TextChanged
         FiltraRecord()

@@ -349,4 +349,90 @@ Partial Public Class Form_ElencoAnagrafica
 
     End Sub
 
+    Private Sub CheckMostraContattiDisabilitati_Click(sender As Object, e As EventArgs) Handles CheckMostraContattiDisabilitati.Click
+        Me.Cursor = Cursors.WaitCursor
+        FiltraRecord()
+        _Agg_StatoCheckBox("CheckMostraContattiDisabilitati", Me.Name, CheckMostraContattiDisabilitati.Checked)
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        Me.cmbCategCliente.Text = Nothing
+        FiltraRecord()
+    End Sub
+
+    Private Sub cmbCategCliente_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cmbCategCliente.SelectionChangeCommitted
+        FiltraRecord()
+    End Sub
+
+    '-> voci del menu aperto da btnNewCliente quando non è scelto il tipo di contatto
+    Private Sub MnuCliente_Click(sender As Object, e As EventArgs) Handles MnuCliente.Click
+        Me.Cursor = Cursors.WaitCursor
+        AperturaForm.NuovoInAnagrafica(Me, 1)
+        Me.Cursor = Cursors.Default
+        FiltraRecord()
+    End Sub
+
+    Private Sub MnuFornitore_Click(sender As Object, e As EventArgs) Handles MnuFornitore.Click
+        Me.Cursor = Cursors.WaitCursor
+        AperturaForm.NuovoInAnagrafica(Me, 2)
+        Me.Cursor = Cursors.Default
+        FiltraRecord()
+    End Sub
+
+    Private Sub MnuAgente_Click(sender As Object, e As EventArgs) Handles MnuAgente.Click
+        AperturaForm.NuovoAgenteInAnagrafica(Me)
+        FiltraRecord()
+    End Sub
+
+    Private Sub cmbTipoContatto_GotFocus(sender As Object, e As EventArgs) Handles cmbTipoContatto.GotFocus
+        YellowColor(cmbTipoContatto)
+    End Sub
+
+    Private Sub cmbTipoContatto_LostFocus(sender As Object, e As EventArgs) Handles cmbTipoContatto.LostFocus
+        WhiteColor(cmbTipoContatto)
+    End Sub
+
+    Private Sub txtCErcaPerINdirizzo_GotFocus(sender As Object, e As EventArgs) Handles txtCErcaPerINdirizzo.GotFocus
+        YellowColor(txtCErcaPerINdirizzo)
+    End Sub
+
+    Private Sub txtCErcaPerINdirizzo_LostFocus(sender As Object, e As EventArgs) Handles txtCErcaPerINdirizzo.LostFocus
+        WhiteColor(txtCErcaPerINdirizzo)
+    End Sub
+
+    Private Sub txtCercaPerTelefonoCellFax_GotFocus(sender As Object, e As EventArgs) Handles txtCercaPerTelefonoCellFax.GotFocus
+        YellowColor(txtCercaPerTelefonoCellFax)
+    End Sub
+
+    Private Sub txtCercaPerTelefonoCellFax_LostFocus(sender As Object, e As EventArgs) Handles txtCercaPerTelefonoCellFax.LostFocus
+        WhiteColor(txtCercaPerTelefonoCellFax)
+    End Sub
+
+    Private Sub txtCercaPerTelefonoCellFax_TextChanged(sender As Object, e As EventArgs) Handles txtCercaPerTelefonoCellFax.TextChanged
+        FiltraRecord()
+    End Sub
+
+    '-> partita iva e codice fiscale non validi evidenziati in rosso
+    Private Sub dgElencoNominativi_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dgElencoNominativi.CellFormatting
+        Try
+            If e.RowIndex < 0 OrElse e.Value Is Nothing OrElse TypeOf e.Value Is DBNull Then Exit Sub
+
+            Dim ColonnaCorrente As String = dgElencoNominativi.Columns(e.ColumnIndex).Name
+            Dim strValore As String = e.Value.ToString
+
+            If ColonnaCorrente = "col_Piva" AndAlso Len2(strValore) <> 0 Then
+                If VerificaPartitaIva.ControllaPartitaIva(strValore) = False Then
+                    e.CellStyle.BackColor = Color.OrangeRed
+                End If
+            End If
+
+            If ColonnaCorrente = "col_CodiceFiscale" AndAlso Len2(strValore) <> 0 AndAlso Not IsNumeric(strValore) Then
+                If VerificaPartitaIva.Verifica_CodiceFiscale(strValore) = False Then
+                    e.CellStyle.BackColor = Color.OrangeRed
+                End If
+            End If
+        Catch
+        End Try
+    End Sub
 End Class
