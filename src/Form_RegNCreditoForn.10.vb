@@ -812,4 +812,54 @@ Partial Public Class Form_RegNCreditoForn
     End Function
 
 
+    Private Sub btnRegistra_Click(sender As Object, e As EventArgs) Handles btnRegistra.Click
+
+        ' --- Verifico se è stato correttamente selezionato un fornitore --- '
+        If Len2(txtIDFornitore.Text) = 0 Then
+            MessageBox.Show("Inserire un Fornitore dall'elenco!", "Campo Obbligatorio", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            txtNomInModifica.Focus()
+            Exit Sub
+        End If
+
+        If TipologiaPagamenti_Inserita() = True Then
+
+            If Len2(txtNumFatt.Text) = 0 Then
+                MessageBox.Show("Inserire il numero della Nota di Credito da registrare!", "Campo Obbligatorio", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                txtNumFatt.Focus()
+                Exit Sub
+            End If
+
+            If Registra = True Then
+                Inserisci()
+            Else
+                ModificaDoc(CInt(txtIDFattura.Text))
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub dteDataFattura_GotFocus(sender As Object, e As EventArgs) Handles dteDataFattura.GotFocus
+        YellowColor(dteDataFattura)
+    End Sub
+
+    Private Sub dteDataFattura_LostFocus(sender As Object, e As EventArgs) Handles dteDataFattura.LostFocus
+        WhiteColor(dteDataFattura)
+    End Sub
+
+    Private Sub txtNumFatt_GotFocus(sender As Object, e As EventArgs) Handles txtNumFatt.GotFocus
+        YellowColor(txtNumFatt)
+    End Sub
+
+    Private Sub txtNumFatt_LostFocus(sender As Object, e As EventArgs) Handles txtNumFatt.LostFocus
+        WhiteColor(txtNumFatt)
+    End Sub
+
+    Private Sub txtNotaDescrizione_GotFocus(sender As Object, e As EventArgs) Handles txtNotaDescrizione.GotFocus
+        YellowColor(txtNotaDescrizione)
+    End Sub
+
+    Private Sub txtNotaDescrizione_LostFocus(sender As Object, e As EventArgs) Handles txtNotaDescrizione.LostFocus
+        WhiteColor(txtNotaDescrizione)
+    End Sub
 End Class
