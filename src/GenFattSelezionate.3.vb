@@ -513,4 +513,91 @@ Partial Public Class GenFattSelezionate
         End If
         Return esito
     End Function
+    Private Sub GenFattSelezionate_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Icon = IconaProgramma()
+
+        chkFIleOttimizzato.Checked = cl.sqlScalar_bit("SELECT TOP 1 XMLSpecifFattPro FROM TAB_PARAMETRI")
+        lblGenerazioneInCorso.Text = "Numero documenti selezionati: " & CollectionDocSelect.Count
+
+        ' un solo documento: progressivo e nome del file si possono vedere e cambiare prima della generazione
+        If CollectionDocSelect.Count = 1 Then
+            intIDDocumento = CInt(CollectionDocSelect(1))
+            LeggiDatiInTabElencoFatturePA(intIDDocumento)
+            clFatt.NumProgressivoFileXML = intIDnumProgressivo
+            txtNumProgressivoFIle.Text = intIDnumProgressivo
+            txtNomeFIleXML.Text = clFatt.NOmeFIleXML
+            ImpostaStatoInvioAllaPiattaforma(intIDDocumento)
+            TabControl1.SelectedTab = TabPageSingola
+        Else
+            TabControl1.SelectedTab = TabPageMultiplo
+        End If
+    End Sub
+
+    Private Sub btnSalvaFileXML_Click(sender As Object, e As EventArgs) Handles btnSalvaFileXML.Click
+        _InviaWebServices = False
+        AvviaGenerazioneXML()
+    End Sub
+
+    Private Sub btnSalvaEInviaAServizio_Click(sender As Object, e As EventArgs) Handles btnSalvaEInviaAServizio.Click
+        If ControllaDatiPerInvio() = False Then Exit Sub
+        _InviaWebServices = True
+        AvviaGenerazioneXML()
+    End Sub
+
+    ''' <summary>
+    ''' Controlli comuni ai due pulsanti, poi la generazione parte in BackGroundWorkerFatt.
+    ''' </summary>
+    Private Sub AvviaGenerazioneXML()
+        If BackGroundWorkerFatt.IsBusy Then Exit Sub
+        If CollectionDocSelect.Count = 0 Then Exit Sub
+        If ControllaDatiXML() = False Then Exit Sub
+        If VerificaDatiCedente() = False Then Exit Sub
+
+        _fileXmlOttimizzatoZenvobex = False
+        EliminaFileLog()
+
+        lblCompletato.Visible = False
+        ProgressBar1.Value = 0
+        Me.Cursor = Cursors.WaitCursor
+        Attendere.Show()
+
+        BackGroundWorkerFatt.RunWorkerAsync()
+    End Sub
+
+    Private Sub BackGroundWorkerFatt_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackGroundWorkerFatt.DoWork
+        Dim worker As BackgroundWorker = CType(sender, BackgroundWorker)
+        Dim numDoc As Integer = CollectionDocSelect.Count
+        Dim progrScelto As Integer = clFatt.NumProgressivoFileXML
+
+        For i As Integer = 1 To numDoc
+            If worker.CancellationPending Then
+                e.Cancel = True
+                Exit For
+            End If
+
+            intIDDocumento = CInt(CollectionDocSelect(i))
+            clFatt.DatiFattura(intIDDocumento)
+            LeggiDatiInTabElencoFatturePA(intIDDocumento)
+
+            ' con un solo documento vale il progressivo mostrato (e forse cambiato) in txtNumProgressivoFIle
+            If numDoc = 1 And progrScelto <> 0 Then intIDnumProgressivo = progrScelto
+
+            clFatt.NumProgressivoFileXML = intIDnumProgressivo
+            strNomeFileXML = clFatt.NOmeFIleXML
+
+            ' i dati mancanti del committente vanno nel file di log e il documento viene saltato
+            If VerificaDatiDocumento_Committente() = True Then
+                WriteXML()
+                If _InviaWebServices Then InviaAlServizioWeb(intIDDocumento)
+            End If
+
+            worker.ReportProgress(CInt(i * 100 / numDoc))
+        Next
+    End Sub
+
+    Private Sub BackGroundWorkerFatt_ProgressChanged(sender As Object, e As ProgressChangedEventArgs) Handles BackGroundWorkerFatt.ProgressChanged
+        lblAvanzamento.Visible = True
+        lblAvanzamento.Text = "Stato aggiornamento: " & e.ProgressPercentage & "%"
+        ProgressBar1.Value = e.ProgressPercentage
+    End Sub
 End Class
