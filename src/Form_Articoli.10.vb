@@ -443,6 +443,8 @@ Partial Public Class Form_Articoli
     ''' tipologia buttons then skip the database lookup and use 0.
     ''' </summary>
     Dim Registra As Boolean
+    Public intTipoDocAttivo As Integer
+    Public bitInserimentoDaDoc As Boolean
     ''' <summary>
     ''' Refills the tipologia combo with the first four kinds (0 to 3) and selects the name for the
     ''' current id. That is the stored id when Registra is False and 0 when it is True. With

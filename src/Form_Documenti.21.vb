@@ -22,6 +22,10 @@ Partial Public Class Form_Documenti
 
 
     Public numRIgaDaMdificare As Integer
+    Public DocFattElettronica As Integer
+    Public InserisciOk As Integer
+    Public _ChooseAggRate As String
+    Public _SalvaDocConPrzIvati As Boolean
 
     Dim ncol_przAcquistoIvato As Integer
 

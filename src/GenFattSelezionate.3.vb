@@ -513,6 +513,7 @@ Partial Public Class GenFattSelezionate
         End If
         Return esito
     End Function
+
     Private Sub GenFattSelezionate_Load(sender As Object, e As EventArgs) Handles Me.Load
         Icon = IconaProgramma()
 

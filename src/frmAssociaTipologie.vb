@@ -81,6 +81,7 @@ Public Class frmAssociaTipologie
     Private Sub btnEsci_Click(sender As Object, e As EventArgs) Handles btnEsci.Click
         Me.Close()
     End Sub
+
     Private Sub btnCloseArt_LostFocus(sender As Object, e As EventArgs) Handles btnCloseArt.LostFocus
         WhiteColor(btnCloseArt)
     End Sub

@@ -833,4 +833,17 @@ Partial Public Class selezionaArt
     Private Sub txtRicerca_MouseUp(sender As Object, e As MouseEventArgs) Handles txtCodArticolo.MouseUp, txtDescrizione.MouseUp
         drag = False
     End Sub
+
+    ''' <summary>
+    ''' Chiamata da Form_Articoli dopo la registrazione di un nuovo articolo: rilegge l'elenco e
+    ''' porta la selezione sull'ultima riga.
+    ''' </summary>
+    Public Sub SpostaUltimaRiga()
+        FiltraRecord()
+
+        If dgArticolo.RowCount = 0 Then Exit Sub
+        Dim NumeroRighe As Integer = dgArticolo.Rows.Count - 1
+        dgArticolo.Rows(NumeroRighe).Selected = True
+        dgArticolo.CurrentCell = dgArticolo.Item(1, NumeroRighe)
+    End Sub
 End Class
