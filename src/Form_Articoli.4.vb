@@ -357,4 +357,25 @@ Partial Public Class Form_Articoli
         End Select
         Return _sPath
     End Function
+
+    Public Sub PopolacmbUM()
+        Dim ds As DataSet = MosSQL_tabelle.SQL_DSTabellaUnitaMisura(Nothing)
+        cmbUmDimensione.DataSource = ds.Tables("TabellaUnitaMisura")
+        cmbUmDimensione.DisplayMember = "UM"
+        cmbUmDimensione.ValueMember = "IDUnitaMisura"
+    End Sub
+
+    Public Sub PopolacmbUM2()
+        Dim ds As DataSet = MosSQL_tabelle.SQL_DSTabellaUnitaMisura(Nothing)
+        cmbUmPeso.DataSource = ds.Tables("TabellaUnitaMisura")
+        cmbUmPeso.DisplayMember = "UM"
+        cmbUmPeso.ValueMember = "IDUnitaMisura"
+    End Sub
+
+    Public Sub PopolaCmbTipoTaglie()
+        Dim ds As DataSet = MosSQL_tabelle.SQL_DSTabTaglie(Nothing, "DescrizioneTaglia")
+        cmbTipoDiTaglia.DataSource = ds.Tables("TabTaglie")
+        cmbTipoDiTaglia.DisplayMember = "DescrizioneTaglia"
+        cmbTipoDiTaglia.ValueMember = "IDTaglia"
+    End Sub
 End Class
