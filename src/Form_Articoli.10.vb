@@ -681,4 +681,21 @@ Partial Public Class Form_Articoli
 
     End Sub
 
+    ''' <summary>
+    ''' Carica l'articolo intIDArt nella scheda, come la selezione da btnSelArticoli.
+    ''' </summary>
+    Public Sub FIltraArticolo(ByVal intIDArt As Integer)
+        intIDArticolo = intIDArt
+        PopolaTextBox(intIDArticolo)
+        TabPanello.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>
+    ''' Prepara la scheda per un nuovo articolo. I chiamanti svuotano prima i campi con PulisciCampi;
+    ''' il resto (registrazione in inserimento, contropartite, griglie vuote, listini, tipologia) è
+    ''' quello di NuovoArticoloPerDuplicazione.
+    ''' </summary>
+    Public Sub NuovoArticolo()
+        NuovoArticoloPerDuplicazione()
+    End Sub
 End Class
