@@ -443,6 +443,8 @@ Partial Public Class Form_Articoli
     ''' tipologia buttons then skip the database lookup and use 0.
     ''' </summary>
     Dim Registra As Boolean
+    Public intTipoDocAttivo As Integer
+    Public bitInserimentoDaDoc As Boolean
     ''' <summary>
     ''' Refills the tipologia combo with the first four kinds (0 to 3) and selects the name for the
     ''' current id. That is the stored id when Registra is False and 0 when it is True. With
@@ -679,4 +681,21 @@ Partial Public Class Form_Articoli
 
     End Sub
 
+    ''' <summary>
+    ''' Carica l'articolo intIDArt nella scheda, come la selezione da btnSelArticoli.
+    ''' </summary>
+    Public Sub FIltraArticolo(ByVal intIDArt As Integer)
+        intIDArticolo = intIDArt
+        PopolaTextBox(intIDArticolo)
+        TabPanello.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>
+    ''' Prepara la scheda per un nuovo articolo. I chiamanti svuotano prima i campi con PulisciCampi;
+    ''' il resto (registrazione in inserimento, contropartite, griglie vuote, listini, tipologia) è
+    ''' quello di NuovoArticoloPerDuplicazione.
+    ''' </summary>
+    Public Sub NuovoArticolo()
+        NuovoArticoloPerDuplicazione()
+    End Sub
 End Class
