@@ -1,0 +1,78 @@
+''' <summary>
+''' Values and helpers that the whole program shares: the database object cl, the USB backup
+''' object clUSB, the current company and user, the id a selection dialog hands back to its caller
+''' (intElementoSel), the licence flags set by the main panel, and the focus colours of the input
+''' boxes. Forms that declare a member of the same name use their own copy.
+''' </summary>
+Module VariabiliGlobali
+
+    Public cl As New SqlServerDatabase
+    Public clUSB As New CL_USB_BACKUP
+
+    ' Id chosen in a selection dialog, read by the caller after the dialog closes; 0 = no choice.
+    Public intElementoSel As Integer
+    Public intIDAziendaCorrente As Integer
+    Public intIDUtenteConnesso As Integer
+    Public intIDUtente As Integer
+    Public intIDCliente As Integer
+
+    ' Period chosen in the filter pickers of lists and reports.
+    Public DataInizio As Date
+    Public DataFine As Date
+
+    ' Ids of the rows selected in a list, handed to the form that works on them.
+    Public CollectionArtInDoc As New Collection
+
+    ' Set by the main panel from the activated licence: the demo limit stays on until a full
+    ' version code turns it off.
+    Public verDemoLimitIns As Boolean = True
+    Public ModuloTaglieEColori As Integer
+    Public ModuloFatturaElettronica As Integer
+    Public _ServAttivoPrestaShop As Integer
+
+    ' 1 while the archive chooser is open at start, 2 when the user asked there to quit.
+    Public chiudiProgramma As Integer
+
+    Private _iconaProgramma As Icon
+
+    Public Function DataNow() As Date
+        Return Now
+    End Function
+
+    ''' <summary>The program's own icon, given to each form as it loads.</summary>
+    Public Function IconaProgramma() As Icon
+        If _iconaProgramma Is Nothing Then _iconaProgramma = Icon.ExtractAssociatedIcon(Application.ExecutablePath)
+        Return _iconaProgramma
+    End Function
+
+    ''' <summary>Highlights the input box that has the focus.</summary>
+    Public Sub YellowColor(ByVal ctrl As Control)
+        ctrl.BackColor = Color.Yellow
+    End Sub
+
+    ''' <summary>Gives the input box back its white background when it loses the focus.</summary>
+    Public Sub WhiteColor(ByVal ctrl As Control)
+        ctrl.BackColor = Color.White
+    End Sub
+
+    ''' <summary>True when a form with this Name is open.</summary>
+    Public Function VerificaFormAperto(ByVal strNomeForm As String) As Boolean
+        For Each frm As Form In Application.OpenForms
+            If frm.Name = strNomeForm Then Return True
+        Next
+        Return False
+    End Function
+
+    Public Function ConnessioneInternet() As Boolean
+        Return StatoConnessione.ConnessioneInternet()
+    End Function
+
+    Public Function _DataTable(commandText As String, conn As String) As DataTable
+        Return cl._DataTable(commandText, conn)
+    End Function
+
+    Public Sub ChiudiApplicazione()
+        Application.Exit()
+    End Sub
+
+End Module
