@@ -26,12 +26,60 @@ Module VariabiliGlobali
     ' Set by the main panel from the activated licence: the demo limit stays on until a full
     ' version code turns it off.
     Public verDemoLimitIns As Boolean = True
+    ' Rows a demo version may insert per table (the limit the demo checks count against).
+    Public Const numMaxInsVersDemo As Integer = 50
     Public ModuloTaglieEColori As Integer
     Public ModuloFatturaElettronica As Integer
     Public _ServAttivoPrestaShop As Integer
 
     ' 1 while the archive chooser is open at start, 2 when the user asked there to quit.
     Public chiudiProgramma As Integer
+
+    ' Set by the login windows.
+    Public LoginOK As Boolean
+    Public strUtenteCorrente As String
+    Public amministratore As Boolean
+
+    Public _nomeDBCorrente As String
+    Public _nomeDBPrincipale As String
+
+    ' Documents chosen in the archive for the export.
+    Public CollectionDocDaEsportare As New Collection
+    ' Path and name of the last PDF written, added to the e-mail attachments.
+    Public Percorso_Nome_PDF As String
+    ' 1 when the user chose to install the available updates.
+    Public SceltaInstAggiornamenti As Integer
+    ' Tag of the button chosen in the touch-screen key dialog.
+    Public _VBancoTastoScelta As String
+
+    ' Note being edited, shared by the note list (Memo) and the note window (NuovaNota).
+    Public intIDMemo As Integer
+    Public strMemo As String
+    Public DataMemo As Date
+    Public opzNotaEseguita As Boolean
+    Public NuovaMemo As Boolean
+    Public ModificaMemo As Boolean
+
+    ' Fiscal code computed by frmCodFiscale for the form that opened it; Nothing = none.
+    Public Risposta As String
+
+    ' Article types as stored in IDTipologiaArt (see RIcavaIDTipologiaArt).
+    Public Enum TipoArticolo
+        ArticoloConMagazzino = 0
+        ArticoloAssemblato = 1
+        ArticoloConLotti = 2
+        ArticoloSerialeLotti = 3
+        ArticoloTaglieColori = 4
+        ArticoloSenzaMagazzino = 5
+    End Enum
+
+    ' The same IDTipologiaArt values as the stock queries filter them: by lot and expiry (2), by
+    ' serial number (3), by size and colour (4).
+    Public Enum TIPOLOGIA_ARTICOLO
+        Lotto = 2
+        SerialeProprietario = 3
+        Licenza = 4
+    End Enum
 
     Private _iconaProgramma As Icon
 
