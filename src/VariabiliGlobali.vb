@@ -103,14 +103,6 @@ Module VariabiliGlobali
         ctrl.BackColor = Color.White
     End Sub
 
-    ''' <summary>True when a form with this Name is open.</summary>
-    Public Function VerificaFormAperto(ByVal strNomeForm As String) As Boolean
-        For Each frm As Form In Application.OpenForms
-            If frm.Name = strNomeForm Then Return True
-        Next
-        Return False
-    End Function
-
     Public Function ConnessioneInternet() As Boolean
         Return StatoConnessione.ConnessioneInternet()
     End Function
