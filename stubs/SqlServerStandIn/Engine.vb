@@ -166,6 +166,11 @@ Partial Friend Class Engine
     Private Shared ReadOnly Starts As String() = {"SELECT", "INSERT", "UPDATE", "DELETE", "CREATE", "ALTER", "DROP", "IF", "BEGIN", "DECLARE", "SET", "EXEC", "EXECUTE",
         "USE", "PRINT", "BACKUP", "RESTORE", "TRUNCATE", "WHILE", "RAISERROR", "COMMIT", "ROLLBACK", "RETURN", "DBCC", "KILL", "GRANT", "MERGE"}
 
+    Private Shared Function SkipSemi(t As List(Of Tok), ByRef i As Integer) As Boolean
+        While i < t.Count AndAlso t(i).Is_(";") : i += 1 : End While
+        Return i < t.Count
+    End Function
+
     Private Function ParseStmt(t As List(Of Tok), ByRef i As Integer) As Node
         While i < t.Count AndAlso t(i).Is_(";") : i += 1 : End While
         If i >= t.Count Then Return Nothing
@@ -174,7 +179,7 @@ Partial Friend Class Engine
             Dim isTry = i + 1 < t.Count AndAlso t(i + 1).Is_("TRY")
             i += If(isTry, 2, 1)
             Dim blk As New Node With {.Kind = "block"}
-            While i < t.Count AndAlso Not t(i).Is_("END")
+            While SkipSemi(t, i) AndAlso Not t(i).Is_("END")
                 Dim n = ParseStmt(t, i)
                 If n IsNot Nothing Then blk.Children.Add(n)
             End While
@@ -186,7 +191,7 @@ Partial Friend Class Engine
                 If i + 1 < t.Count AndAlso t(i).Is_("BEGIN") AndAlso t(i + 1).Is_("CATCH") Then
                     i += 2
                     Dim c As New Node With {.Kind = "block"}
-                    While i < t.Count AndAlso Not t(i).Is_("END")
+                    While SkipSemi(t, i) AndAlso Not t(i).Is_("END")
                         Dim n = ParseStmt(t, i)
                         If n IsNot Nothing Then c.Children.Add(n)
                     End While

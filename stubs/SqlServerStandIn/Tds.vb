@@ -143,6 +143,7 @@ Friend Class TdsSession
     End Function
 
     Private Sub Send(data As Byte())
+        If Environment.GetEnvironmentVariable("STANDIN_TRACE") IsNot Nothing Then Console.WriteLine("-> " & BitConverter.ToString(data))
         Dim max = packetSize - 8
         Dim off = 0, id = 1
         Do
@@ -278,7 +279,7 @@ Friend Class TdsSession
     End Function
 
     Private Shared Function CodePageEncoding(coll As Byte()) As Encoding
-        Dim lcid = coll(0) Or (coll(1) << 8) Or ((coll(2) And &HF) << 16)
+        Dim lcid = CInt(coll(0)) Or (CInt(coll(1)) << 8) Or ((CInt(coll(2)) And &HF) << 16)
         Try
             Return Encoding.GetEncoding(New CultureInfo(lcid).TextInfo.ANSICodePage)
         Catch
@@ -343,7 +344,7 @@ Friend Class TdsSession
                 Dim len = r.ReadByte()
                 If len = 0 Then Return Nothing
                 Dim b = r.ReadBytes(3)
-                Return New DateTime(1, 1, 1).AddDays(b(0) Or (b(1) << 8) Or (b(2) << 16))
+                Return New DateTime(1, 1, 1).AddDays(CInt(b(0)) Or (CInt(b(1)) << 8) Or (CInt(b(2)) << 16))
             Case &H29, &H2A, &H2B
                 Dim scale = r.ReadByte()
                 Dim len = r.ReadByte()
@@ -354,7 +355,7 @@ Friend Class TdsSession
                 If t = &H29 Then Return New DateTime(1900, 1, 1).AddTicks(ticks).ToString("HH:mm:ss.fffffff")
                 Dim b = r.ReadBytes(3)
                 If t = &H2B Then r.ReadInt16()
-                Return New DateTime(1, 1, 1).AddDays(b(0) Or (b(1) << 8) Or (b(2) << 16)).AddTicks(ticks)
+                Return New DateTime(1, 1, 1).AddDays(CInt(b(0)) Or (CInt(b(1)) << 8) Or (CInt(b(2)) << 16)).AddTicks(ticks)
             Case &HA5, &HAD, &HA7, &HAF, &HE7, &HEF
                 Dim maxLen = r.ReadUInt16()
                 Dim coll As Byte() = Nothing
