@@ -35,6 +35,8 @@ Partial Friend Class Engine
             k += 1
         End While
         Dim lt = typ.ToLowerInvariant()
+        ' date columns get text affinity, so that a value like '20240401' stays text
+        If {"datetime", "date", "smalldatetime", "datetime2", "time", "datetimeoffset"}.Contains(lt) Then typ &= " text"
         If collate Is Nothing AndAlso (lt.Contains("char") OrElse lt.Contains("text") OrElse lt.StartsWith("uniqueidentifier") OrElse lt.StartsWith("sysname")) Then collate = "NOCASE"
         Dim sb As New StringBuilder(name & " " & If(identity, "INTEGER PRIMARY KEY AUTOINCREMENT", typ))
         If rest.Count > 0 Then sb.Append(" " & Emit(Translate.Run(rest, Ctx())))
@@ -117,13 +119,20 @@ Partial Friend Class Engine
                     Dim ident = False
                     Dim def = ColumnDef(it, ident)
                     If ident Then Throw New EngineError(50000, "The stand-in cannot add an IDENTITY column to the existing table '" & table & "'.")
+                    ' SQL Server gives existing rows the default only for NOT NULL columns or WITH VALUES
+                    Dim keepNull = it.Any(Function(z) z.Is_("DEFAULT")) AndAlso Not it.Any(Function(z) z.Is_("NOT")) AndAlso Not it.Any(Function(z) z.Is_("VALUES"))
+                    If it.Any(Function(z) z.Is_("VALUES")) Then def = def.Replace(" WITH VALUES", "")
                     Try
                         Exec("ALTER TABLE """ & table & """ ADD COLUMN " & def)
                     Catch ex As SqliteException When ex.Message.Contains("duplicate column")
                         Throw New EngineError(2705, "Column names in each table must be unique. Column name '" & it(0).Text & "' in table '" & table & "' is specified more than once.")
                     Catch ex As SqliteException
-                        Rebuild(table, Sub(items) items.Add(Tokenize(def)))
+                        Rebuild(table, Sub(items)
+                                           Dim at = items.FindIndex(Function(i) IsConstraintItem(i))
+                                           items.Insert(If(at < 0, items.Count, at), Tokenize(def))
+                                       End Sub)
                     End Try
+                    If keepNull Then Exec("UPDATE """ & table & """ SET """ & it(0).Text & """ = NULL")
                 End If
             Next
         ElseIf action.Is_("DROP") Then

@@ -316,14 +316,24 @@ Partial Friend Class Engine
         Return c
     End Function
 
-    Private Function TextColumns() As HashSet(Of String)
-        If textCols Is Nothing Then
+    Private colTypes As Dictionary(Of String, String)
+
+    ' Declared type of each column name in this database (the first one met).
+    Private Function ColumnTypes() As Dictionary(Of String, String)
+        If textCols Is Nothing OrElse colTypes Is Nothing Then
             textCols = New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+            colTypes = New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
             For Each r In db.Exec("SELECT p.name, p.type FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view')")(0).Rows
                 Dim ty = If(r(1), "").ToString().ToLowerInvariant()
-                If ty.Contains("char") OrElse ty.Contains("text") Then textCols.Add(CStr(r(0)))
+                If ty.Contains("char") OrElse ty.Contains("text") AndAlso Not ty.Contains("date") AndAlso Not ty.Contains("time") Then textCols.Add(CStr(r(0)))
+                If Not colTypes.ContainsKey(CStr(r(0))) Then colTypes(CStr(r(0))) = ty
             Next
         End If
+        Return colTypes
+    End Function
+
+    Private Function TextColumns() As HashSet(Of String)
+        ColumnTypes()
         Return textCols
     End Function
 
@@ -342,6 +352,11 @@ Partial Friend Class Engine
     ''' <summary>Translates and runs tokens; returns the last statement result.</summary>
     Private Function Query(t As List(Of Tok)) As StmtResult
         Dim c = Ctx()
+        For k = 0 To t.Count - 1
+            If t(k).Is_("APPLY", "PIVOT", "UNPIVOT") OrElse (t(k).Is_("FOR") AndAlso k + 1 < t.Count AndAlso t(k + 1).Is_("XML", "JSON", "BROWSE")) Then
+                Throw New EngineError(50000, "The stand-in does not translate " & If(k > 0 AndAlso t(k).Is_("APPLY"), t(k - 1).U & " ", "") & t(k).U & If(t(k).Is_("FOR"), " " & t(k + 1).U, "") & ".")
+            End If
+        Next
         Dim tt = Translate.Run(t, c)
         RefreshCatalog(tt)
         For Each other In c.OtherDbs
@@ -505,7 +520,7 @@ Partial Friend Class Engine
                     Sessions.TryGetValue(CInt(t(1).Text), target)
                 End SyncLock
                 If target Is Nothing Then Throw New EngineError(6106, "Process ID " & t(1).Text & " is not an active process ID.")
-                target.Killed = True
+                If target.OnKill IsNot Nothing Then target.OnKill()
                 Done()
             Case Else
                 Throw New EngineError(50000, "The stand-in does not support the statement " & f & " " & second & ".")
@@ -513,7 +528,7 @@ Partial Friend Class Engine
         Return True
     End Function
 
-    Public Killed As Boolean
+    Public OnKill As Action
 
     Private Function Typed(name As String, v As Object) As Object
         Dim ty As String = Nothing
@@ -561,6 +576,7 @@ Partial Friend Class Engine
         For Each part In SplitTop(t, start, fromAt)
             Dim a = part.Item1
             Dim h As String = Nothing
+            If t(a).Is_("@@IDENTITY") OrElse (t(a).Kind = "g"c AndAlso t(a).U = "@@IDENTITY") Then h = "numeric(38,0)"
             If a + 1 < part.Item2 AndAlso t(a + 1).Is_("(") Then
                 Dim close = MatchParen(t, a + 1)
                 If t(a).Is_("CONVERT") Then
@@ -573,6 +589,12 @@ Partial Friend Class Engine
                     h = "int"
                 ElseIf t(a).Is_("GETDATE", "DATEADD") Then
                     h = "datetime"
+                ElseIf t(a).Is_("SUM", "MAX", "MIN", "AVG", "ISNULL", "COALESCE") Then
+                    Dim e = a + 2
+                    While e + 2 < close AndAlso t(e + 1).Is_(".") : e += 2 : End While
+                    If t(e).IsName AndAlso (e + 1 = close OrElse t(e + 1).Is_(",")) Then ColumnTypes().TryGetValue(t(e).Text, h)
+                ElseIf t(a).Is_("SCOPE_IDENTITY") Then
+                    h = "numeric(38,0)"
                 End If
             End If
             hints.Add(h)
@@ -891,14 +913,28 @@ Partial Friend Class Engine
                             If baseT = "decimal" OrElse baseT = "numeric" Then prec = If(m.Groups(2).Success, CLng(m.Groups(2).Value), 18L) : scale = If(m.Groups(3).Success, CLng(m.Groups(3).Value), 0L)
                             Dim isIdentity = CLng(c(5)) = 1 AndAlso baseT = "int" AndAlso CStr(tv(3)).ToUpperInvariant().Contains("AUTOINCREMENT")
                             If n = "sys_columns" Then
-                                rows.Add(New Object() {tv(2), c(1), CLng(c(0)) + 1, If(CLng(c(3)) = 1, 0, 1), If(isIdentity, 1, 0), If(len, 0), baseT})
+                                Dim bytes As Long
+                                Select Case baseT
+                                    Case "nchar", "nvarchar" : bytes = If(CLng(len) < 0, -1, CLng(len) * 2)
+                                    Case "char", "varchar", "binary", "varbinary" : bytes = CLng(len)
+                                    Case "bigint", "money", "datetime", "float" : bytes = 8
+                                    Case "int", "real", "smalldatetime", "smallmoney" : bytes = 4
+                                    Case "smallint" : bytes = 2
+                                    Case "tinyint", "bit" : bytes = 1
+                                    Case "date" : bytes = 3
+                                    Case "uniqueidentifier", "ntext", "text", "image" : bytes = 16
+                                    Case "decimal", "numeric" : bytes = If(CLng(prec) <= 9, 5, If(CLng(prec) <= 19, 9, 17))
+                                    Case Else : bytes = 8
+                                End Select
+                                ' the type id columns hold the type name, which TYPE_NAME() gives back
+                                rows.Add(New Object() {tv(2), c(1), CLng(c(0)) + 1, If(CLng(c(3)) = 1 OrElse isIdentity, 0, 1), If(isIdentity, 1, 0), bytes, baseT, baseT, baseT, If(prec, 0L), If(scale, 0L)})
                             Else
                                 rows.Add(New Object() {CurrentDb, "dbo", tv(0), c(1), CLng(c(0)) + 1, c(4), If(CLng(c(3)) = 1 OrElse isIdentity, "NO", "YES"), baseT, len, prec, scale})
                             End If
                         Next
                     Next
                     If n = "sys_columns" Then
-                        Fill(n, "object_id,name,column_id,is_nullable,is_identity,max_length,type_name", rows)
+                        Fill(n, "object_id,name,column_id,is_nullable,is_identity,max_length,type_name,user_type_id,system_type_id,precision,scale", rows)
                     Else
                         Fill(n, "TABLE_CATALOG,TABLE_SCHEMA,TABLE_NAME,COLUMN_NAME,ORDINAL_POSITION,COLUMN_DEFAULT,IS_NULLABLE,DATA_TYPE,CHARACTER_MAXIMUM_LENGTH,NUMERIC_PRECISION,NUMERIC_SCALE", rows)
                     End If

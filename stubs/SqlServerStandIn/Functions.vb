@@ -24,7 +24,11 @@ Friend Module Functions
     Public Function ToDate(v As Object) As DateTime?
         If v Is Nothing Then Return Nothing
         If TypeOf v Is DateTime Then Return CDate(v)
-        If TypeOf v Is Long OrElse TypeOf v Is Double Then Return New DateTime(1900, 1, 1).AddDays(CDbl(v))
+        If TypeOf v Is Long AndAlso CLng(v) >= 17530101 AndAlso CLng(v) <= 99991231 Then Return ParseDate(v.ToString())
+        If TypeOf v Is Long OrElse TypeOf v Is Double Then
+            If Math.Abs(CDbl(v)) > 2958463 Then Return Nothing
+            Return New DateTime(1900, 1, 1).AddDays(CDbl(v))
+        End If
         Return ParseDate(AsText(v))
     End Function
 
@@ -243,6 +247,7 @@ Friend Module Functions
                                              If d IsNot Nothing Then Return d.Value.ToString(AsText(a(1)), CultureInfo.CurrentCulture)
                                              Return ToNumber(a(0)).ToString(AsText(a(1)), CultureInfo.CurrentCulture)
                                          End Function)
+        db.AddFunction("tsql_type_name", 1, Function(a) a(0))
         db.AddFunction("tsql_db_id", 1, Function(a) dbId(AsText(a(0))))
     End Sub
 End Module

@@ -201,6 +201,7 @@ Friend Class TdsSession
         End If
         If db = "" Then db = "master"
         eng = New Engine(spid)
+        eng.OnKill = Sub() client.Close()
         Try
             eng.Open(db, True)
         Catch ex As Exception
