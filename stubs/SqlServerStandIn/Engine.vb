@@ -110,6 +110,10 @@ Partial Friend Class Engine
         End If
     End Sub
 
+    Public Sub Interrupt()
+        db.Interrupt()
+    End Sub
+
     Public Sub Reset(keepTran As Boolean)
         If inTran AndAlso Not keepTran Then db.Exec("ROLLBACK") : inTran = False
         vars.Clear() : varTypes.Clear() : NoCount = False
@@ -249,6 +253,7 @@ Partial Friend Class Engine
     ''' <summary>Whether keyword y, met inside statement s, still belongs to it.</summary>
     Private Shared Function Belongs(s As List(Of Tok), y As Tok, prev As Tok) As Boolean
         Dim first = s(0)
+        If first.Is_("WITH") AndAlso prev.Is_(")") AndAlso y.Is_("SELECT", "INSERT", "UPDATE", "DELETE") Then Return True
         If y.Is_("SELECT") Then
             If prev.Is_("UNION", "ALL", "EXCEPT", "INTERSECT") Then Return True
             If first.Is_("INSERT") AndAlso Not s.Any(Function(k) k.Is_("SELECT", "VALUES")) Then Return True

@@ -39,6 +39,8 @@ Friend Class SqliteDb
     End Function
     <DllImport(L)> Private Shared Function sqlite3_changes(db As IntPtr) As Integer
     End Function
+    <DllImport(L)> Private Shared Sub sqlite3_interrupt(db As IntPtr)
+    End Sub
     <DllImport(L)> Private Shared Function sqlite3_errmsg16(db As IntPtr) As IntPtr
     End Function
     <DllImport(L)> Private Shared Function sqlite3_column_count(stmt As IntPtr) As Integer
@@ -124,6 +126,11 @@ Friend Class SqliteDb
         Dim rc = sqlite3_open_v2(Utf8(path), Handle, &H2 Or &H4, IntPtr.Zero)
         If rc <> 0 Then Throw New SqliteException("Cannot open database file " & path)
         sqlite3_busy_timeout(Handle, 10000)
+    End Sub
+
+    ''' <summary>Stops the statement running on this connection (a cancelled command).</summary>
+    Public Sub Interrupt()
+        If Handle <> IntPtr.Zero Then sqlite3_interrupt(Handle)
     End Sub
 
     Public Sub Close()

@@ -79,6 +79,7 @@ Friend Class TdsSession
                 Dim type As Byte, status As Byte
                 Dim msg = ReadMessage(type, status)
                 If msg Is Nothing Then Exit Do
+                If Environment.GetEnvironmentVariable("STANDIN_TRACE") IsNot Nothing Then Console.WriteLine(DateTime.Now.ToString("HH:mm:ss.fff") & " <- type " & type & " status " & status & " len " & msg.Length)
                 Select Case type
                     Case &H12 : Send(PreloginReply())
                     Case &H10
@@ -86,6 +87,21 @@ Friend Class TdsSession
                     Case &H1, &H3, &HE
                         If (status And &H18) <> 0 Then eng.Reset((status And &H10) <> 0)
                         Dim outs As List(Of Outcome)
+                        ' an attention (cancel) that comes while the request runs stops it
+                        Dim finished = False, attention = False
+                        Dim watcher As New Threading.Thread(Sub()
+                                                                While Not Threading.Volatile.Read(finished)
+                                                                    If client.Client.Poll(20000, SelectMode.SelectRead) AndAlso Not Threading.Volatile.Read(finished) Then
+                                                                        Dim h = ReadFull(8)
+                                                                        If h Is Nothing OrElse h(0) <> 6 Then Exit While
+                                                                        Threading.Volatile.Write(attention, True)
+                                                                        If Environment.GetEnvironmentVariable("STANDIN_TRACE") IsNot Nothing Then Console.WriteLine(DateTime.Now.ToString("HH:mm:ss.fff") & " <- attention")
+                                                                        eng.Interrupt()
+                                                                        Exit While
+                                                                    End If
+                                                                End While
+                                                            End Sub) With {.IsBackground = True}
+                        watcher.Start()
                         Try
                             If type = &H1 Then
                                 outs = eng.RunBatch(Encoding.Unicode.GetString(msg, SkipHeaders(msg), msg.Length - SkipHeaders(msg)), Nothing, False)
@@ -97,7 +113,14 @@ Friend Class TdsSession
                         Catch ex As Exception
                             outs = New List(Of Outcome) From {New Outcome With {.Kind = "error", .Number = 50000, .Message = ex.Message}}
                         End Try
-                        Send(Encode(outs, type = &H3))
+                        Threading.Volatile.Write(finished, True)
+                        If Threading.Volatile.Read(attention) Then
+                            Dim a As New TokenWriter
+                            a.Done(&HFD, &H20, 0, 0)
+                            Send(a.Bytes())
+                        Else
+                            Send(Encode(outs, type = &H3))
+                        End If
                     Case &H6
                         Dim t As New TokenWriter
                         t.Done(&HFD, &H20, 0, 0)
@@ -143,7 +166,7 @@ Friend Class TdsSession
     End Function
 
     Private Sub Send(data As Byte())
-        If Environment.GetEnvironmentVariable("STANDIN_TRACE") IsNot Nothing Then Console.WriteLine("-> " & BitConverter.ToString(data))
+        If Environment.GetEnvironmentVariable("STANDIN_TRACE") IsNot Nothing Then Console.WriteLine(DateTime.Now.ToString("HH:mm:ss.fff") & " -> " & Left(BitConverter.ToString(data), 200))
         Dim max = packetSize - 8
         Dim off = 0, id = 1
         Do
@@ -442,7 +465,8 @@ Friend Class TdsSession
 
     Private Class Col
         Public Name, Kind As String
-        Public Prec As Integer = 18, Scale As Integer
+        Public Prec As Integer = 18, Scale As Integer, Size As Integer = 4000
+        Public Identity As Boolean
     End Class
 
     Private Shared Function BaseType(decl As String, ByRef p As Integer, ByRef s As Integer) As String
@@ -519,7 +543,18 @@ Friend Class TdsSession
                     If row(i) IsNot Nothing Then row(i) = Functions.AsText(row(i))
                 Next
             End Try
+            If p = -1 OrElse (decl IsNot Nothing AndAlso {"ntext", "text", "image", "xml"}.Contains(decl.ToLowerInvariant())) Then
+                If c.Kind = "nvarchar" Then c.Kind = "nvarcharmax"
+                If c.Kind = "varbinary" Then c.Kind = "varbinarymax"
+            ElseIf p > 0 AndAlso p <= 4000 AndAlso c.Kind = "nvarchar" OrElse p > 0 AndAlso p <= 8000 AndAlso c.Kind = "varbinary" Then
+                c.Size = p
+            ElseIf c.Kind = "varbinary" Then
+                c.Size = 8000
+            End If
+            c.Identity = decl IsNot Nothing AndAlso decl.Equals("INTEGER", StringComparison.OrdinalIgnoreCase)
+            If c.Kind = "nvarchar" AndAlso res.Rows.Any(Function(rw) rw(i) IsNot Nothing AndAlso CStr(rw(i)).Length > c.Size) Then c.Size = 4000
             If c.Kind = "nvarchar" AndAlso res.Rows.Any(Function(rw) rw(i) IsNot Nothing AndAlso CStr(rw(i)).Length > 4000) Then c.Kind = "nvarcharmax"
+            If c.Kind = "varbinary" AndAlso res.Rows.Any(Function(rw) rw(i) IsNot Nothing AndAlso DirectCast(rw(i), Byte()).Length > c.Size) Then c.Size = 8000
             If c.Kind = "varbinary" AndAlso res.Rows.Any(Function(rw) rw(i) IsNot Nothing AndAlso DirectCast(rw(i), Byte()).Length > 8000) Then c.Kind = "varbinarymax"
             If c.Kind = "decimal" Then
                 For Each row In res.Rows
@@ -573,7 +608,7 @@ Friend Class TdsSession
         Dim cols = Describe(res, o.TypeHints)
         t.Write(CByte(&H81)) : t.Write(CUShort(cols.Count))
         For Each c In cols
-            t.Write(0) : t.Write(CUShort(&H9))
+            t.Write(0) : t.Write(CUShort(If(c.Identity, &H11, &H9)))
             Select Case c.Kind
                 Case "int" : t.Write(CByte(&H26)) : t.Write(CByte(4))
                 Case "bigint" : t.Write(CByte(&H26)) : t.Write(CByte(8))
@@ -589,10 +624,10 @@ Friend Class TdsSession
                 Case "datetime2" : t.Write(CByte(&H2A)) : t.Write(CByte(7))
                 Case "time" : t.Write(CByte(&H29)) : t.Write(CByte(7))
                 Case "guid" : t.Write(CByte(&H24)) : t.Write(CByte(16))
-                Case "varbinary" : t.Write(CByte(&HA5)) : t.Write(CUShort(8000))
+                Case "varbinary" : t.Write(CByte(&HA5)) : t.Write(CUShort(c.Size))
                 Case "varbinarymax" : t.Write(CByte(&HA5)) : t.Write(CUShort(&HFFFF))
                 Case "nvarcharmax" : t.Write(CByte(&HE7)) : t.Write(CUShort(&HFFFF)) : t.Write(Collation)
-                Case Else : t.Write(CByte(&HE7)) : t.Write(CUShort(8000)) : t.Write(Collation)
+                Case Else : t.Write(CByte(&HE7)) : t.Write(CUShort(c.Size * 2)) : t.Write(Collation)
             End Select
             t.BVarChar(c.Name)
         Next
