@@ -145,7 +145,12 @@ Partial Friend Class Engine
         Catch ex As Exception
             outs.Add(ErrorOf(ex))
         Finally
-            If pars IsNot Nothing Then vars = savedVars
+            If pars IsNot Nothing Then
+                For Each k In pars.Keys.ToList()
+                    pars(k) = vars(k)
+                Next
+                vars = savedVars
+            End If
         End Try
         Dim r = outs
         outs = saved

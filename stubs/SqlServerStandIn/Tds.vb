@@ -278,9 +278,11 @@ Friend Class TdsSession
         End If
         r.ReadUInt16()
         Dim pars As New List(Of KeyValuePair(Of String, Object))
+        outputs = New List(Of Tuple(Of Integer, String, Col))
         While r.BaseStream.Position < m.Length
             Dim pn = Encoding.Unicode.GetString(r.ReadBytes(r.ReadByte() * 2))
-            r.ReadByte()
+            Dim flags = r.ReadByte()
+            If (flags And 1) <> 0 Then outputs.Add(Tuple.Create(pars.Count, pn, ColOfType(m, CInt(r.BaseStream.Position))))
             pars.Add(New KeyValuePair(Of String, Object)(pn, ReadParam(r)))
         End While
         If Not procName.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) Then
@@ -293,7 +295,36 @@ Friend Class TdsSession
             Dim n = If(pars(i).Key <> "", pars(i).Key, If(i - 2 < names.Count, names(i - 2), "@p" & i))
             dict(n) = pars(i).Value
         Next
+        outputDict = dict
         Return eng.RunBatch(CStr(pars(0).Value), dict, True)
+    End Function
+
+    Private outputs As List(Of Tuple(Of Integer, String, Col))
+    Private outputDict As Dictionary(Of String, Object)
+
+    ''' <summary>The SQL type an RPC parameter was declared with (from its TYPE_INFO), for its RETURNVALUE.</summary>
+    Private Shared Function ColOfType(m As Byte(), p As Integer) As Col
+        Dim c As New Col With {.Name = ""}
+        Select Case m(p)
+            Case &H30 : c.Kind = "tinyint"
+            Case &H34 : c.Kind = "smallint"
+            Case &H38 : c.Kind = "int"
+            Case &H7F : c.Kind = "bigint"
+            Case &H26 : c.Kind = If(m(p + 1) = 1, "tinyint", If(m(p + 1) = 2, "smallint", If(m(p + 1) = 4, "int", "bigint")))
+            Case &H32, &H68 : c.Kind = "bit"
+            Case &H3B : c.Kind = "real"
+            Case &H3E : c.Kind = "float"
+            Case &H6D : c.Kind = If(m(p + 1) = 4, "real", "float")
+            Case &H3C, &H7A, &H6E : c.Kind = "money"
+            Case &H3D, &H3A, &H6F : c.Kind = "datetime"
+            Case &H28 : c.Kind = "date"
+            Case &H2A : c.Kind = "datetime2"
+            Case &H24 : c.Kind = "guid"
+            Case &H6A, &H6C : c.Kind = "decimal" : c.Prec = m(p + 2) : c.Scale = m(p + 3)
+            Case &HA5, &HAD, &H22 : c.Kind = "varbinarymax"
+            Case Else : c.Kind = "nvarcharmax"
+        End Select
+        Return c
     End Function
 
     Private Shared Function Literal(v As Object) As String
@@ -454,6 +485,20 @@ Friend Class TdsSession
         Next
         If rpc Then
             t.Write(CByte(&H79)) : t.Write(If(failed, -6, 0))
+            For Each o In If(outputs, New List(Of Tuple(Of Integer, String, Col)))
+                Dim v As Object = Nothing
+                If outputDict IsNot Nothing Then outputDict.TryGetValue(o.Item2, v)
+                Dim c = o.Item3
+                Try
+                    v = ToKind(v, c)
+                Catch ex As Exception
+                    v = Nothing
+                End Try
+                t.Write(CByte(&HAC)) : t.Write(CUShort(o.Item1)) : t.BVarChar(o.Item2) : t.Write(CByte(1)) : t.Write(0) : t.Write(CUShort(9))
+                WriteTypeInfo(t, c)
+                WriteValue(t, c, v)
+            Next
+            outputs = Nothing : outputDict = Nothing
             t.Done(&HFE, If(failed, 2, 0), &HE0, 0)
         ElseIf lastDone < 0 Then
             t.Done(&HFD, 0, 0, 0)
@@ -603,32 +648,36 @@ Friend Class TdsSession
         End Select
     End Function
 
+    Private Shared Sub WriteTypeInfo(t As TokenWriter, c As Col)
+        Select Case c.Kind
+            Case "int" : t.Write(CByte(&H26)) : t.Write(CByte(4))
+            Case "bigint" : t.Write(CByte(&H26)) : t.Write(CByte(8))
+            Case "smallint" : t.Write(CByte(&H26)) : t.Write(CByte(2))
+            Case "tinyint" : t.Write(CByte(&H26)) : t.Write(CByte(1))
+            Case "bit" : t.Write(CByte(&H68)) : t.Write(CByte(1))
+            Case "decimal" : t.Write(CByte(&H6A)) : t.Write(CByte(17)) : t.Write(CByte(c.Prec)) : t.Write(CByte(c.Scale))
+            Case "money" : t.Write(CByte(&H6E)) : t.Write(CByte(8))
+            Case "float" : t.Write(CByte(&H6D)) : t.Write(CByte(8))
+            Case "real" : t.Write(CByte(&H6D)) : t.Write(CByte(4))
+            Case "datetime" : t.Write(CByte(&H6F)) : t.Write(CByte(8))
+            Case "date" : t.Write(CByte(&H28))
+            Case "datetime2" : t.Write(CByte(&H2A)) : t.Write(CByte(7))
+            Case "time" : t.Write(CByte(&H29)) : t.Write(CByte(7))
+            Case "guid" : t.Write(CByte(&H24)) : t.Write(CByte(16))
+            Case "varbinary" : t.Write(CByte(&HA5)) : t.Write(CUShort(c.Size))
+            Case "varbinarymax" : t.Write(CByte(&HA5)) : t.Write(CUShort(&HFFFF))
+            Case "nvarcharmax" : t.Write(CByte(&HE7)) : t.Write(CUShort(&HFFFF)) : t.Write(Collation)
+            Case Else : t.Write(CByte(&HE7)) : t.Write(CUShort(c.Size * 2)) : t.Write(Collation)
+        End Select
+    End Sub
+
     Private Function WriteRows(t As TokenWriter, o As Outcome) As Integer
         Dim res = o.Result
         Dim cols = Describe(res, o.TypeHints)
         t.Write(CByte(&H81)) : t.Write(CUShort(cols.Count))
         For Each c In cols
             t.Write(0) : t.Write(CUShort(If(c.Identity, &H11, &H9)))
-            Select Case c.Kind
-                Case "int" : t.Write(CByte(&H26)) : t.Write(CByte(4))
-                Case "bigint" : t.Write(CByte(&H26)) : t.Write(CByte(8))
-                Case "smallint" : t.Write(CByte(&H26)) : t.Write(CByte(2))
-                Case "tinyint" : t.Write(CByte(&H26)) : t.Write(CByte(1))
-                Case "bit" : t.Write(CByte(&H68)) : t.Write(CByte(1))
-                Case "decimal" : t.Write(CByte(&H6A)) : t.Write(CByte(17)) : t.Write(CByte(c.Prec)) : t.Write(CByte(c.Scale))
-                Case "money" : t.Write(CByte(&H6E)) : t.Write(CByte(8))
-                Case "float" : t.Write(CByte(&H6D)) : t.Write(CByte(8))
-                Case "real" : t.Write(CByte(&H6D)) : t.Write(CByte(4))
-                Case "datetime" : t.Write(CByte(&H6F)) : t.Write(CByte(8))
-                Case "date" : t.Write(CByte(&H28))
-                Case "datetime2" : t.Write(CByte(&H2A)) : t.Write(CByte(7))
-                Case "time" : t.Write(CByte(&H29)) : t.Write(CByte(7))
-                Case "guid" : t.Write(CByte(&H24)) : t.Write(CByte(16))
-                Case "varbinary" : t.Write(CByte(&HA5)) : t.Write(CUShort(c.Size))
-                Case "varbinarymax" : t.Write(CByte(&HA5)) : t.Write(CUShort(&HFFFF))
-                Case "nvarcharmax" : t.Write(CByte(&HE7)) : t.Write(CUShort(&HFFFF)) : t.Write(Collation)
-                Case Else : t.Write(CByte(&HE7)) : t.Write(CUShort(c.Size * 2)) : t.Write(Collation)
-            End Select
+            WriteTypeInfo(t, c)
             t.BVarChar(c.Name)
         Next
         For Each row In res.Rows
