@@ -759,6 +759,9 @@ Partial Friend Class Engine
                     End If
                 End If
                 Done()
+            Case "sp_addextendedproperty", "sp_updateextendedproperty", "sp_dropextendedproperty"
+                ' descriptions (designer panes of views and the like) are not kept by the stand-in
+                Done()
             Case "sp_detach_db"
                 If args(0).Equals(CurrentDb, StringComparison.OrdinalIgnoreCase) Then Throw New EngineError(3703, "Cannot detach the database '" & args(0) & "' because it is currently in use.")
                 FileOf(args(0))

@@ -24,6 +24,13 @@ Friend Module Functions
     Public Function ToDate(v As Object) As DateTime?
         If v Is Nothing Then Return Nothing
         If TypeOf v Is DateTime Then Return CDate(v)
+        If TypeOf v Is Byte() Then
+            ' the binary form of smalldatetime (days, minutes) and datetime (days, 1/300 s), big-endian
+            Dim b = DirectCast(v, Byte())
+            If b.Length = 4 Then Return New DateTime(1900, 1, 1).AddDays(b(0) * 256 + b(1)).AddMinutes(b(2) * 256 + b(3))
+            If b.Length = 8 Then Return New DateTime(1900, 1, 1).AddDays((CInt(b(0)) << 24) Or (CInt(b(1)) << 16) Or (CInt(b(2)) << 8) Or b(3)).AddMilliseconds(Math.Round(((CLng(b(4)) << 24) Or (CLng(b(5)) << 16) Or (CLng(b(6)) << 8) Or b(7)) * 10 / 3.0))
+            Return Nothing
+        End If
         If TypeOf v Is Long AndAlso CLng(v) >= 17530101 AndAlso CLng(v) <= 99991231 Then Return ParseDate(v.ToString())
         If TypeOf v Is Long OrElse TypeOf v Is Double Then
             If Math.Abs(CDbl(v)) > 2958463 Then Return Nothing
@@ -248,6 +255,13 @@ Friend Module Functions
                                              Return ToNumber(a(0)).ToString(AsText(a(1)), CultureInfo.CurrentCulture)
                                          End Function)
         db.AddFunction("tsql_type_name", 1, Function(a) a(0))
+        db.AddFunction("tsql_concat", -1, Function(a) String.Concat(a.Select(Function(x) If(AsText(x), ""))))
+        db.AddFunction("tsql_isdate", 1, Function(a) If(a(0) IsNot Nothing AndAlso ToDate(a(0)) IsNot Nothing, 1, 0))
+        db.AddFunction("tsql_eomonth", 1, Function(a)
+                                              Dim d = ToDate(a(0))
+                                              If d Is Nothing Then Return Nothing
+                                              Return FormatDate(New DateTime(d.Value.Year, d.Value.Month, 1).AddMonths(1).AddDays(-1))
+                                          End Function)
         db.AddFunction("tsql_db_id", 1, Function(a) dbId(AsText(a(0))))
     End Sub
 End Module

@@ -164,7 +164,7 @@ Friend Module Translate
         {"LEFT", "tsql_left"}, {"RIGHT", "tsql_right"}, {"NEWID", "tsql_newid"}, {"ISNUMERIC", "tsql_isnumeric"}, {"FLOOR", "tsql_floor"},
         {"CEILING", "tsql_ceiling"}, {"POWER", "tsql_power"}, {"SQRT", "tsql_sqrt"}, {"REPLICATE", "tsql_replicate"}, {"SPACE", "tsql_space"},
         {"STR", "tsql_str"}, {"FORMAT", "tsql_format"}, {"GETDATE", "tsql_getdate"}, {"SYSDATETIME", "tsql_getdate"}, {"GETUTCDATE", "tsql_getutcdate"},
-        {"DB_ID", "tsql_db_id"}, {"TYPE_NAME", "tsql_type_name"}, {"COUNT_BIG", "count"}, {"ASCII", "unicode"}, {"UNICODE", "unicode"}, {"NCHAR", "char"}, {"SCOPE_IDENTITY", "last_insert_rowid"},
+        {"DB_ID", "tsql_db_id"}, {"TYPE_NAME", "tsql_type_name"}, {"CONCAT", "tsql_concat"}, {"ISDATE", "tsql_isdate"}, {"EOMONTH", "tsql_eomonth"}, {"COUNT_BIG", "count"}, {"ASCII", "unicode"}, {"UNICODE", "unicode"}, {"NCHAR", "char"}, {"SCOPE_IDENTITY", "last_insert_rowid"},
         {"DATEADD", "tsql_dateadd"}, {"DATEDIFF", "tsql_datediff"}, {"DATEPART", "tsql_datepart"}}
 
     Private Function W(s As String) As Tok
@@ -181,6 +181,9 @@ Friend Module Translate
             Dim x = t(i)
             Dim prevDot = i > 0 AndAlso t(i - 1).Is_(".")
             If x.IsName AndAlso Not prevDot AndAlso i + 2 < t.Count AndAlso t(i + 1).Is_(".") Then
+                If x.Text.Equals("dbo", StringComparison.OrdinalIgnoreCase) AndAlso t(i + 2).IsName Then
+                    t.RemoveRange(i, 2) : Continue While
+                End If
                 ' db..name / db.schema.name
                 If t(i + 2).Is_(".") OrElse (i + 3 < t.Count AndAlso t(i + 3).Is_(".") AndAlso t(i + 2).IsName) Then
                     Dim db = x.Text
@@ -315,6 +318,9 @@ Friend Module Translate
 
     ''' <summary>The whole T-SQL to SQLite rewrite of one statement's tokens.</summary>
     Public Function Run(t As List(Of Tok), ctx As TranslateCtx) As List(Of Tok)
+        ' INSERT [INTO], DELETE [FROM]
+        If t.Count > 1 AndAlso t(0).Is_("INSERT") AndAlso Not t(1).Is_("INTO") Then t.Insert(1, W("INTO"))
+        If t.Count > 1 AndAlso t(0).Is_("DELETE") AndAlso Not t(1).Is_("FROM") AndAlso Not t.Skip(2).Any(Function(k) k.Is_("FROM")) Then t.Insert(1, W("FROM"))
         Names(t, ctx)
         Concat(t, ctx)
         Dim i = 0
