@@ -34,6 +34,7 @@ Partial Friend Class Engine
     Private Shared Function Master() As SqliteDb
         Dim m As New SqliteDb(IO.Path.Combine(Settings.DataDir, "master.sqlite"))
         m.Exec("CREATE TABLE IF NOT EXISTS standin_databases(name TEXT COLLATE NOCASE PRIMARY KEY, database_id INTEGER, physical_name TEXT, create_date TEXT)")
+        m.Exec("CREATE TABLE IF NOT EXISTS standin_backups(backup_set_id INTEGER PRIMARY KEY AUTOINCREMENT, database_name TEXT COLLATE NOCASE, position INTEGER, physical_device_name TEXT, backup_start_date TEXT, backup_finish_date TEXT, name TEXT, description TEXT)")
         Return m
     End Function
 
@@ -77,8 +78,8 @@ Partial Friend Class Engine
     ''' <summary>A Windows path (C:\x\y.mdf) is kept under the data folder (DATA/C/x/y.mdf).</summary>
     Public Shared Function LocalPath(p As String) As String
         Dim m = Text.RegularExpressions.Regex.Match(p, "^([A-Za-z]):[\\/](.*)$")
-        If m.Success Then p = IO.Path.Combine(Settings.DataDir, m.Groups(1).Value.ToUpperInvariant(), m.Groups(2).Value.Replace("\"c, "/"c))
-        Return p
+        If m.Success Then p = IO.Path.Combine(Settings.DataDir, m.Groups(1).Value.ToUpperInvariant(), m.Groups(2).Value)
+        Return p.Replace("\"c, "/"c)
     End Function
 
     ' ---------------- connection ----------------
@@ -131,6 +132,7 @@ Partial Friend Class Engine
         End If
         Try
             Dim t = Tokenize(sql)
+            hasCursor = t.Any(Function(k) k.Is_("CURSOR"))
             Dim i = 0
             Dim nodes As New List(Of Node)
             While i < t.Count
@@ -175,6 +177,12 @@ Partial Friend Class Engine
     Private Shared ReadOnly Starts As String() = {"SELECT", "INSERT", "UPDATE", "DELETE", "CREATE", "ALTER", "DROP", "IF", "BEGIN", "DECLARE", "SET", "EXEC", "EXECUTE",
         "USE", "PRINT", "BACKUP", "RESTORE", "TRUNCATE", "WHILE", "RAISERROR", "COMMIT", "ROLLBACK", "RETURN", "DBCC", "KILL", "GRANT", "MERGE"}
 
+    Private hasCursor As Boolean
+
+    Private Function IsStart(y As Tok) As Boolean
+        Return Starts.Contains(y.U) OrElse (hasCursor AndAlso y.Is_("OPEN", "FETCH", "CLOSE", "DEALLOCATE"))
+    End Function
+
     Private Shared Function SkipSemi(t As List(Of Tok), ByRef i As Integer) As Boolean
         While i < t.Count AndAlso t(i).Is_(";") : i += 1 : End While
         Return i < t.Count
@@ -211,6 +219,20 @@ Partial Friend Class Engine
             End If
             Return blk
         End If
+        If x.Is_("WHILE") Then
+            Dim cond As New List(Of Tok)
+            i += 1
+            Dim d = 0
+            While i < t.Count
+                If t(i).Is_("(") Then d += 1
+                If t(i).Is_(")") Then d -= 1
+                If d = 0 AndAlso cond.Count > 0 AndAlso t(i).Kind = "w"c AndAlso IsStart(t(i)) Then Exit While
+                cond.Add(t(i)) : i += 1
+            End While
+            Dim w As New Node With {.Kind = "while", .Toks = cond}
+            w.Children.Add(ParseStmt(t, i))
+            Return w
+        End If
         If x.Is_("IF") Then
             Dim cond As New List(Of Tok)
             i += 1
@@ -218,7 +240,7 @@ Partial Friend Class Engine
             While i < t.Count
                 If t(i).Is_("(") Then d += 1
                 If t(i).Is_(")") Then d -= 1
-                If d = 0 AndAlso cond.Count > 0 AndAlso t(i).Kind = "w"c AndAlso Starts.Contains(t(i).U) Then Exit While
+                If d = 0 AndAlso cond.Count > 0 AndAlso t(i).Kind = "w"c AndAlso IsStart(t(i)) Then Exit While
                 cond.Add(t(i)) : i += 1
             End While
             Dim n As New Node With {.Kind = "if", .Toks = cond}
@@ -246,7 +268,7 @@ Partial Friend Class Engine
                     caseDepth -= 1
                 ElseIf y.Is_("ELSE") AndAlso caseDepth = 0 Then
                     Exit While
-                ElseIf y.Kind = "w"c AndAlso Starts.Contains(y.U) AndAlso Not Belongs(s, y, t(i - 1)) Then
+                ElseIf y.Kind = "w"c AndAlso IsStart(y) AndAlso Not Belongs(s, y, t(i - 1)) Then
                     Exit While
                 End If
             End If
@@ -265,8 +287,9 @@ Partial Friend Class Engine
             If first.Is_("DECLARE") AndAlso s.Any(Function(k) k.Is_("CURSOR")) Then Return True
             Return False
         End If
-        If y.Is_("SET") Then Return first.Is_("UPDATE") AndAlso Not s.Any(Function(k) k.Is_("SET"))
+        If y.Is_("SET") Then Return (first.Is_("UPDATE") OrElse first.Is_("ALTER")) AndAlso Not s.Any(Function(k) k.Is_("SET"))
         If y.Is_("DELETE", "UPDATE") Then Return prev.Is_("ON")
+        If y.Is_("ROLLBACK") Then Return prev.Is_("WITH")
         If y.Is_("DROP", "ALTER") Then
             If first.Is_("ALTER") AndAlso s.Count > 1 AndAlso s(1).Is_("TABLE") Then
                 Dim k = 3
@@ -295,6 +318,15 @@ Partial Friend Class Engine
                     If n.Children.Count > 1 Then Return RunNode(n.Children(1))
                     Return True
                 End Try
+            Case "while"
+                Do
+                    Dim cond As New List(Of Tok)
+                    cond.AddRange(Tokenize("SELECT CASE WHEN"))
+                    cond.AddRange(n.Toks)
+                    cond.AddRange(Tokenize("THEN 1 ELSE 0 END"))
+                    If CLng(Query(cond).Rows(0)(0)) <> 1 Then Return True
+                    If n.Children(0) IsNot Nothing AndAlso Not RunNode(n.Children(0)) Then Return False
+                Loop
             Case "if"
                 Dim cond As New List(Of Tok)
                 cond.AddRange(Tokenize("SELECT CASE WHEN"))
@@ -313,7 +345,7 @@ Partial Friend Class Engine
     End Function
 
     Private Function Ctx() As TranslateCtx
-        Dim c As New TranslateCtx With {.CurrentDb = CurrentDb, .RowCount = rowCount, .TranCount = If(inTran, 1, 0), .Spid = Spid, .User = Settings.User}
+        Dim c As New TranslateCtx With {.CurrentDb = CurrentDb, .RowCount = rowCount, .FetchStatus = fetchStatus, .TranCount = If(inTran, 1, 0), .Spid = Spid, .User = Settings.User}
         c.IsText = Function(name)
                        If name.StartsWith("@") Then
                            Dim tt As String = Nothing
@@ -440,8 +472,18 @@ Partial Friend Class Engine
                     Exec("DROP VIEW IF EXISTS " & Emit(nm))
                     Exec("CREATE VIEW " & Emit(nm) & " AS " & Emit(body))
                 ElseIf second = "DATABASE" Then
-                    ' database options (recovery, user access...) have no effect on a SQLite file
+                    ' SINGLE_USER WITH ROLLBACK IMMEDIATE ends the other sessions on that database; the other
+                    ' options (recovery, MULTI_USER...) have no effect on a SQLite file
                     FileOf(t(2).Text)
+                    If t.Any(Function(k) k.Is_("SINGLE_USER")) Then
+                        Dim others As List(Of Engine)
+                        SyncLock Sessions
+                            others = Sessions.Values.Where(Function(e) e IsNot Me AndAlso String.Equals(e.CurrentDb, t(2).Text, StringComparison.OrdinalIgnoreCase)).ToList()
+                        End SyncLock
+                        For Each e In others
+                            If e.OnKill IsNot Nothing Then e.OnKill()
+                        Next
+                    End If
                 Else
                     Throw New EngineError(50000, "The stand-in does not support ALTER " & second & ".")
                 End If
@@ -483,7 +525,12 @@ Partial Friend Class Engine
                 End If
                 ' other SET options (IDENTITY_INSERT, DATEFORMAT, ANSI_*, XACT_ABORT...) change nothing here
                 Done()
-            Case "DECLARE"
+            Case "DECLARE", "OPEN", "FETCH", "CLOSE", "DEALLOCATE"
+                If f <> "DECLARE" OrElse (t.Count > 2 AndAlso t(1).Kind <> "v"c AndAlso t(2).Is_("CURSOR")) Then
+                    Cursor(t)
+                    Done()
+                    Return True
+                End If
                 For Each part In SplitTop(t, 1, t.Count)
                     Dim nm = t(part.Item1).Text
                     Dim eq = t.FindIndex(part.Item1, part.Item2 - part.Item1, Function(k) k.Is_("="))
@@ -530,6 +577,7 @@ Partial Friend Class Engine
                     Sessions.TryGetValue(CInt(t(1).Text), target)
                 End SyncLock
                 If target Is Nothing Then Throw New EngineError(6106, "Process ID " & t(1).Text & " is not an active process ID.")
+                If target Is Me Then Throw New EngineError(6104, "Cannot use KILL to kill your own process.")
                 If target.OnKill IsNot Nothing Then target.OnKill()
                 Done()
             Case Else
@@ -539,6 +587,38 @@ Partial Friend Class Engine
     End Function
 
     Public OnKill As Action
+    Private ReadOnly cursors As New Dictionary(Of String, List(Of Tok))(StringComparer.OrdinalIgnoreCase)
+    Private ReadOnly cursorRows As New Dictionary(Of String, Queue(Of Object()))(StringComparer.OrdinalIgnoreCase)
+    Private fetchStatus As Integer = -1
+
+    ''' <summary>DECLARE c CURSOR ... FOR SELECT, OPEN, FETCH NEXT FROM c INTO @a..., CLOSE, DEALLOCATE.</summary>
+    Private Sub Cursor(t As List(Of Tok))
+        Select Case t(0).U
+            Case "DECLARE"
+                Dim forAt = t.FindIndex(Function(k) k.Is_("FOR"))
+                cursors(t(1).Text) = t.GetRange(forAt + 1, t.Count - forAt - 1)
+            Case "OPEN"
+                cursorRows(t(1).Text) = New Queue(Of Object())(Query(New List(Of Tok)(cursors(t(1).Text))).Rows)
+            Case "FETCH"
+                Dim fromAt = t.FindIndex(Function(k) k.Is_("FROM"))
+                Dim q = cursorRows(t(fromAt + 1).Text)
+                Dim into = t.FindIndex(Function(k) k.Is_("INTO"))
+                If q.Count = 0 Then
+                    fetchStatus = -1
+                Else
+                    Dim row = q.Dequeue()
+                    fetchStatus = 0
+                    Dim k = 0
+                    For Each part In SplitTop(t, into + 1, t.Count)
+                        vars(t(part.Item1).Text) = Typed(t(part.Item1).Text, row(k)) : k += 1
+                    Next
+                End If
+            Case "CLOSE"
+                cursorRows.Remove(t(1).Text)
+            Case "DEALLOCATE"
+                cursors.Remove(t(1).Text)
+        End Select
+    End Sub
 
     Private Function Typed(name As String, v As Object) As Object
         Dim ty As String = Nothing
@@ -684,7 +764,7 @@ Partial Friend Class Engine
         Select Case kind
             Case "BEGIN"
                 If inTran Then Throw New EngineError(50000, "The stand-in supports one transaction level per session.")
-                db.Exec("BEGIN") : inTran = True
+                db.Exec("BEGIN IMMEDIATE") : inTran = True
                 r.Add(New Outcome With {.Kind = "env", .EnvType = 8, .EnvNew = Descriptor, .EnvOld = New Byte() {}})
             Case "COMMIT"
                 If Not inTran Then Throw New EngineError(3902, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.")
@@ -829,7 +909,11 @@ Partial Friend Class Engine
         Dim src As New SqliteDb(FileOf(t(2).Text))
         Try
             If File.Exists(target) Then File.Delete(target)
+            Dim started = FormatDate(DateTime.Now)
             src.Exec("VACUUM INTO '" & target.Replace("'", "''") & "'")
+            RegistryWrite("INSERT INTO standin_backups(database_name, position, physical_device_name, backup_start_date, backup_finish_date, name, description) VALUES (@n, 1, @p, @s, @f, @nm, @d)",
+                          New Dictionary(Of String, Object) From {{"@n", CStr(Registry(t(2).Text).Select(Function(r) r(0)).FirstOrDefault())}, {"@p", target}, {"@s", started}, {"@f", FormatDate(DateTime.Now)},
+                                                                  {"@nm", ClauseString(t, "NAME", 3)}, {"@d", ClauseString(t, "DESCRIPTION", 3)}})
         Finally
             src.Close()
         End Try
@@ -900,6 +984,18 @@ Partial Friend Class Engine
                 Case "sys_databases"
                     Fill(n, "name,database_id,create_date,compatibility_level,collation_name,user_access,user_access_desc,is_read_only,state,state_desc,recovery_model_desc",
                          dbs.Select(Function(r) New Object() {r(0), r(1), r(3), 110, "SQL_Latin1_General_CP1_CI_AS", 0, "MULTI_USER", 0, 0, "ONLINE", "SIMPLE"}))
+                Case "sys_backupset", "sys_backupmediafamily"
+                    Dim hist As List(Of Object())
+                    SyncLock RegistryLock
+                        Dim m = Master()
+                        hist = m.Exec("SELECT backup_set_id, database_name, position, backup_start_date, backup_finish_date, name, description, physical_device_name FROM standin_backups")(0).Rows
+                        m.Close()
+                    End SyncLock
+                    If n = "sys_backupset" Then
+                        Fill(n, "backup_set_id,media_set_id,database_name,position,backup_start_date,backup_finish_date,name,description,type", hist.Select(Function(r) New Object() {r(0), r(0), r(1), r(2), r(3), r(4), r(5), r(6), "D"}))
+                    Else
+                        Fill(n, "media_set_id,family_sequence_number,physical_device_name", hist.Select(Function(r) New Object() {r(0), 1, r(7)}))
+                    End If
                 Case "sys_sysdatabases"
                     Fill(n, "name,dbid,filename,crdate", dbs.Select(Function(r) New Object() {r(0), r(1), r(2), r(3)}))
                 Case "sys_master_files"

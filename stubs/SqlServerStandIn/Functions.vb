@@ -215,7 +215,32 @@ Friend Module Functions
     End Function
 
     ''' <summary>Registers the T-SQL functions on one SQLite connection.</summary>
+    Private Table As List(Of Tuple(Of String, Integer, Func(Of Object(), Object)))
+
     Public Sub Register(db As SqliteDb, dbId As Func(Of String, Object))
+        SyncLock DateFormats
+            If Table Is Nothing Then
+                Table = New List(Of Tuple(Of String, Integer, Func(Of Object(), Object)))
+                Build(New SqliteDbTable(Table), dbId)
+            End If
+        End SyncLock
+        For Each f In Table
+            db.AddFunction(f.Item1, f.Item2, f.Item3)
+        Next
+    End Sub
+
+    ''' <summary>Collects the functions once, so that every connection shares the same delegates.</summary>
+    Private Class SqliteDbTable
+        Private ReadOnly l As List(Of Tuple(Of String, Integer, Func(Of Object(), Object)))
+        Public Sub New(list As List(Of Tuple(Of String, Integer, Func(Of Object(), Object))))
+            l = list
+        End Sub
+        Public Sub AddFunction(name As String, n As Integer, f As Func(Of Object(), Object))
+            l.Add(Tuple.Create(name, n, f))
+        End Sub
+    End Class
+
+    Private Sub Build(db As SqliteDbTable, dbId As Func(Of String, Object))
         db.AddFunction("tsql_getdate", 0, Function(a) FormatDate(DateTime.Now))
         db.AddFunction("tsql_getutcdate", 0, Function(a) FormatDate(DateTime.UtcNow))
         db.AddFunction("tsql_dateadd", 3, Function(a) DateAdd(a(0), a(1), a(2)))

@@ -236,8 +236,8 @@ Friend Class SqliteDb
     Public Sub AddFunction(name As String, nArg As Integer, f As Func(Of Object(), Object))
         Dim id As Integer
         SyncLock Funcs
-            Funcs.Add(f)
-            id = Funcs.Count - 1
+            id = Funcs.IndexOf(f)
+            If id < 0 Then Funcs.Add(f) : id = Funcs.Count - 1
         End SyncLock
         sqlite3_create_function_v2(Handle, Utf8(name), nArg, 1, New IntPtr(id), FuncCb, IntPtr.Zero, IntPtr.Zero, IntPtr.Zero)
     End Sub

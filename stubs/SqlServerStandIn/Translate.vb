@@ -37,7 +37,7 @@ Friend Class TranslateCtx
     Public CurrentDb As String
     Public IsText As Func(Of String, Boolean) = Function(n) False
     Public IsDb As Func(Of String, Boolean) = Function(n) False
-    Public RowCount As Integer, TranCount As Integer, Spid As Integer
+    Public RowCount As Integer, TranCount As Integer, Spid As Integer, FetchStatus As Integer = -1
     Public User As String = "dbo"
     Public OtherDbs As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
 End Class
@@ -189,6 +189,11 @@ Friend Module Translate
                     Dim db = x.Text
                     t.RemoveRange(i, If(t(i + 2).Is_("."), 3, 2))
                     If t(i).IsName AndAlso t(i).Text.Equals("dbo", StringComparison.OrdinalIgnoreCase) Then t.RemoveRange(i, 2)
+                    If db.Equals("msdb", StringComparison.OrdinalIgnoreCase) AndAlso t(i).IsName Then
+                        ' backup history: the stand-in's own record of its BACKUP DATABASE runs
+                        t(i) = W("sys_" & t(i).Text.ToLowerInvariant())
+                        Continue While
+                    End If
                     If Not db.Equals(ctx.CurrentDb, StringComparison.OrdinalIgnoreCase) AndAlso Not db.Equals("master", StringComparison.OrdinalIgnoreCase) _
                         AndAlso Not db.Equals("tempdb", StringComparison.OrdinalIgnoreCase) AndAlso Not (t(i).IsName AndAlso t(i).Text.Equals("sys", StringComparison.OrdinalIgnoreCase)) Then
                         ctx.OtherDbs.Add(db)
@@ -343,7 +348,8 @@ Friend Module Translate
                         Case "@@ROWCOUNT" : t(i) = New Tok("n"c, ctx.RowCount.ToString())
                         Case "@@TRANCOUNT" : t(i) = New Tok("n"c, ctx.TranCount.ToString())
                         Case "@@SPID" : t(i) = New Tok("n"c, ctx.Spid.ToString())
-                        Case "@@ERROR", "@@FETCH_STATUS" : t(i) = New Tok("n"c, "0")
+                        Case "@@ERROR" : t(i) = New Tok("n"c, "0")
+                        Case "@@FETCH_STATUS" : t(i) = New Tok("n"c, ctx.FetchStatus.ToString())
                         Case "@@VERSION" : t(i) = New Tok("s"c, "Microsoft SQL Server 2012 (stand-in on SQLite)")
                         Case "@@SERVERNAME", "@@SERVICENAME" : t(i) = New Tok("s"c, "STANDIN")
                     End Select
