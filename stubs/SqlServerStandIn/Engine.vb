@@ -394,8 +394,10 @@ Partial Friend Class Engine
     ''' <summary>Translates and runs tokens; returns the last statement result.</summary>
     Private Function Query(t As List(Of Tok)) As StmtResult
         Dim c = Ctx()
+        OuterApply(t)
+        Pivot(t)
         For k = 0 To t.Count - 1
-            If t(k).Is_("APPLY", "PIVOT", "UNPIVOT") OrElse (t(k).Is_("FOR") AndAlso k + 1 < t.Count AndAlso t(k + 1).Is_("XML", "JSON", "BROWSE")) Then
+            If t(k).Is_("APPLY", "UNPIVOT") OrElse (t(k).Is_("FOR") AndAlso k + 1 < t.Count AndAlso t(k + 1).Is_("XML", "JSON", "BROWSE")) Then
                 Throw New EngineError(50000, "The stand-in does not translate " & If(k > 0 AndAlso t(k).Is_("APPLY"), t(k - 1).U & " ", "") & t(k).U & If(t(k).Is_("FOR"), " " & t(k + 1).U, "") & ".")
             End If
         Next
@@ -430,9 +432,15 @@ Partial Friend Class Engine
             Case "SELECT", "WITH", "INSERT", "UPDATE", "DELETE", "MERGE"
                 If f = "SELECT" AndAlso t.Count > 2 AndAlso t(1).Kind = "v"c AndAlso t(2).Is_("=") Then Return SelectAssign(t)
                 If f = "UPDATE" Then UpdateFrom(t)
-                Dim hints = If(f = "SELECT", SelectHints(t), Nothing)
+                Dim unnamed As Boolean() = Nothing
+                Dim hints = If(f = "SELECT", SelectHints(t, unnamed), Nothing)
                 Dim r = Query(t)
                 If r.IsQuery Then
+                    If unnamed IsNot Nothing AndAlso unnamed.Length = r.Names.Count Then
+                        For k = 0 To unnamed.Length - 1
+                            If unnamed(k) Then r.Names(k) = ""
+                        Next
+                    End If
                     outs.Add(New Outcome With {.Kind = "rows", .Result = r, .TypeHints = hints})
                     rowCount = r.Rows.Count
                 Else
@@ -650,7 +658,7 @@ Partial Friend Class Engine
     End Function
 
     ''' <summary>Type hints for top-level CAST/CONVERT/COUNT items of a SELECT list.</summary>
-    Private Function SelectHints(t As List(Of Tok)) As String()
+    Private Function SelectHints(t As List(Of Tok), ByRef unnamed As Boolean()) As String()
         Dim fromAt = -1, d = 0
         For k = 1 To t.Count - 1
             If t(k).Is_("(") Then d += 1
@@ -663,8 +671,15 @@ Partial Friend Class Engine
         If start < fromAt AndAlso t(start).Is_("TOP") Then start += If(t(start + 1).Is_("("), MatchParen(t, start + 1) - start + 1, 2)
         If start < fromAt AndAlso t(start).Is_("PERCENT") Then start += 1
         Dim hints As New List(Of String)
+        Dim noName As New List(Of Boolean)
         For Each part In SplitTop(t, start, fromAt)
             Dim a = part.Item1
+            ' an expression without alias has no column name in SQL Server
+            Dim e = part.Item2 - 1
+            Dim isRef = e >= a AndAlso t(a).IsName AndAlso Enumerable.Range(a, e - a + 1).All(Function(z) If((z - a) Mod 2 = 0, t(z).IsName, t(z).Is_(".")))
+            Dim aliased = e - a >= 1 AndAlso (t(e - 1).Is_("AS") OrElse (t(e).IsName AndAlso Not t(e).Is_("END") AndAlso Not t(e - 1).Is_(".") AndAlso (t(e - 1).Kind <> "o"c OrElse t(e - 1).Is_(")")) AndAlso Not isRef))
+            If e >= a AndAlso (t(e).Is_("*") OrElse t(a).Kind = "v"c) Then unnamed = Nothing : noName = Nothing
+            If noName IsNot Nothing Then noName.Add(Not isRef AndAlso Not aliased)
             Dim h As String = Nothing
             If t(a).Is_("@@IDENTITY") OrElse (t(a).Kind = "g"c AndAlso t(a).U = "@@IDENTITY") Then h = "numeric(38,0)"
             If a + 1 < part.Item2 AndAlso t(a + 1).Is_("(") Then
@@ -680,15 +695,16 @@ Partial Friend Class Engine
                 ElseIf t(a).Is_("GETDATE", "DATEADD") Then
                     h = "datetime"
                 ElseIf t(a).Is_("SUM", "MAX", "MIN", "AVG", "ISNULL", "COALESCE") Then
-                    Dim e = a + 2
-                    While e + 2 < close AndAlso t(e + 1).Is_(".") : e += 2 : End While
-                    If t(e).IsName AndAlso (e + 1 = close OrElse t(e + 1).Is_(",")) Then ColumnTypes().TryGetValue(t(e).Text, h)
+                    Dim c = a + 2
+                    While c + 2 < close AndAlso t(c + 1).Is_(".") : c += 2 : End While
+                    If t(c).IsName AndAlso (c + 1 = close OrElse t(c + 1).Is_(",")) Then ColumnTypes().TryGetValue(t(c).Text, h)
                 ElseIf t(a).Is_("SCOPE_IDENTITY") Then
                     h = "numeric(38,0)"
                 End If
             End If
             hints.Add(h)
         Next
+        unnamed = If(noName Is Nothing, Nothing, noName.ToArray())
         Return hints.ToArray()
     End Function
 
@@ -756,6 +772,88 @@ Partial Friend Class Engine
             End If
         End If
         t.AddRange(rest)
+    End Sub
+
+    ''' <summary>OUTER APPLY (subquery) a: each a.col becomes (SELECT col FROM (subquery)), a correlated scalar subquery.</summary>
+    Private Sub OuterApply(t As List(Of Tok))
+        Do
+            Dim k = -1
+            For j = 0 To t.Count - 3
+                If t(j).Is_("OUTER") AndAlso t(j + 1).Is_("APPLY") AndAlso t(j + 2).Is_("(") Then k = j : Exit For
+            Next
+            If k < 0 Then Return
+            Dim close = MatchParen(t, k + 2)
+            Dim subq = t.GetRange(k + 3, close - k - 3)
+            Dim a = close + 1
+            If a < t.Count AndAlso t(a).Is_("AS") Then a += 1
+            Dim [alias] = t(a).Text
+            t.RemoveRange(k, a - k + 1)
+            Dim j2 = 0
+            While j2 + 2 < t.Count
+                If t(j2).IsName AndAlso t(j2).Text.Equals([alias], StringComparison.OrdinalIgnoreCase) AndAlso t(j2 + 1).Is_(".") AndAlso t(j2 + 2).IsName AndAlso Not (j2 > 0 AndAlso t(j2 - 1).Is_(".")) Then
+                    Dim rep As New List(Of Tok) From {New Tok("o"c, "("), New Tok("w"c, "SELECT"), New Tok("q"c, t(j2 + 2).Text), New Tok("w"c, "FROM"), New Tok("o"c, "(")}
+                    rep.AddRange(subq.Select(Function(x) New Tok(x.Kind, x.Text)))
+                    rep.Add(New Tok("o"c, ")")) : rep.Add(New Tok("o"c, ")"))
+                    If j2 + 3 < t.Count AndAlso t(j2 + 3).Is_(",", "FROM") AndAlso j2 > 0 AndAlso t(j2 - 1).Is_(",", "SELECT") Then rep.Add(New Tok("w"c, "AS")) : rep.Add(New Tok("q"c, t(j2 + 2).Text))
+                    t.RemoveRange(j2, 3) : t.InsertRange(j2, rep)
+                    j2 += rep.Count
+                Else
+                    j2 += 1
+                End If
+            End While
+        Loop
+    End Sub
+
+    ''' <summary>(source) s PIVOT (AGG(v) FOR p IN ([x], [y])) AS P  ->  (SELECT other columns, AGG(CASE WHEN p = 'x' THEN v END) AS [x]... GROUP BY other columns) P.</summary>
+    Private Sub Pivot(t As List(Of Tok))
+        Dim k = t.FindIndex(Function(x) x.Is_("PIVOT"))
+        If k < 2 Then Return
+        Dim srcEnd = k - 1
+        Dim srcAlias = t(srcEnd)
+        If t(srcEnd - 1).Is_("AS") Then srcEnd -= 1
+        srcEnd -= 1
+        If Not t(srcEnd).Is_(")") Then Return
+        Dim d = 0, srcOpen = srcEnd
+        For j = srcEnd To 0 Step -1
+            If t(j).Is_(")") Then d += 1
+            If t(j).Is_("(") Then d -= 1 : If d = 0 Then srcOpen = j : Exit For
+        Next
+        Dim src = t.GetRange(srcOpen, srcEnd - srcOpen + 1)
+        Dim pOpen = k + 1, pClose = MatchParen(t, k + 1)
+        Dim agg = t(pOpen + 1).Text
+        Dim vClose = MatchParen(t, pOpen + 2)
+        Dim v = t.GetRange(pOpen + 3, vClose - pOpen - 3)
+        Dim forAt = t.FindIndex(vClose, Function(x) x.Is_("FOR"))
+        Dim inAt = t.FindIndex(forAt, Function(x) x.Is_("IN"))
+        Dim p = t.GetRange(forAt + 1, inAt - forAt - 1)
+        Dim vals = SplitTop(t, inAt + 2, MatchParen(t, inAt + 1)).Select(Function(r) t(r.Item1).Text).ToList()
+        Dim a = pClose + 1
+        If a < t.Count AndAlso t(a).Is_("AS") Then a += 1
+        Dim pAlias = t(a)
+        ' the source's columns other than the value and the pivot column are the grouping
+        Dim probe As New List(Of Tok) From {New Tok("w"c, "SELECT"), New Tok("o"c, "*"), New Tok("w"c, "FROM")}
+        probe.AddRange(src.Select(Function(x) New Tok(x.Kind, x.Text))) : probe.Add(srcAlias)
+        probe.AddRange(Tokenize("WHERE 0 = 1"))
+        Dim names = Query(probe).Names
+        Dim vName = v.Last().Text, pName = p.Last().Text
+        Dim groups = names.Where(Function(n) Not n.Equals(vName, StringComparison.OrdinalIgnoreCase) AndAlso Not n.Equals(pName, StringComparison.OrdinalIgnoreCase)).ToList()
+        Dim sb As New List(Of Tok) From {New Tok("o"c, "("), New Tok("w"c, "SELECT")}
+        For Each g In groups : sb.Add(New Tok("q"c, g)) : sb.Add(New Tok("o"c, ",")) : Next
+        For Each x In vals
+            sb.Add(New Tok("w"c, agg)) : sb.AddRange(Tokenize("( CASE WHEN CAST("))
+            sb.AddRange(p) : sb.AddRange(Tokenize("AS nvarchar) =")) : sb.Add(New Tok("s"c, x)) : sb.Add(New Tok("w"c, "THEN"))
+            sb.AddRange(v) : sb.AddRange(Tokenize("END ) AS")) : sb.Add(New Tok("q"c, x)) : sb.Add(New Tok("o"c, ","))
+        Next
+        sb.RemoveAt(sb.Count - 1)
+        sb.Add(New Tok("w"c, "FROM")) : sb.AddRange(src) : sb.Add(srcAlias)
+        If groups.Count > 0 Then
+            sb.AddRange(Tokenize("GROUP BY"))
+            For Each g In groups : sb.Add(New Tok("q"c, g)) : sb.Add(New Tok("o"c, ",")) : Next
+            sb.RemoveAt(sb.Count - 1)
+        End If
+        sb.Add(New Tok("o"c, ")")) : sb.Add(pAlias)
+        t.RemoveRange(srcOpen, a - srcOpen + 1)
+        t.InsertRange(srcOpen, sb)
     End Sub
 
     ' ---------------- transactions ----------------

@@ -280,6 +280,7 @@ Friend Module Functions
                                              Return ToNumber(a(0)).ToString(AsText(a(1)), CultureInfo.CurrentCulture)
                                          End Function)
         db.AddFunction("tsql_type_name", 1, Function(a) a(0))
+        db.AddFunction("tsql_reverse", 1, Function(a) If(a(0) Is Nothing, Nothing, New String(AsText(a(0)).Reverse().ToArray())))
         db.AddFunction("tsql_concat", -1, Function(a) String.Concat(a.Select(Function(x) If(AsText(x), ""))))
         db.AddFunction("tsql_isdate", 1, Function(a) If(a(0) IsNot Nothing AndAlso ToDate(a(0)) IsNot Nothing, 1, 0))
         db.AddFunction("tsql_eomonth", 1, Function(a)

@@ -164,7 +164,7 @@ Friend Module Translate
         {"LEFT", "tsql_left"}, {"RIGHT", "tsql_right"}, {"NEWID", "tsql_newid"}, {"ISNUMERIC", "tsql_isnumeric"}, {"FLOOR", "tsql_floor"},
         {"CEILING", "tsql_ceiling"}, {"POWER", "tsql_power"}, {"SQRT", "tsql_sqrt"}, {"REPLICATE", "tsql_replicate"}, {"SPACE", "tsql_space"},
         {"STR", "tsql_str"}, {"FORMAT", "tsql_format"}, {"GETDATE", "tsql_getdate"}, {"SYSDATETIME", "tsql_getdate"}, {"GETUTCDATE", "tsql_getutcdate"},
-        {"DB_ID", "tsql_db_id"}, {"TYPE_NAME", "tsql_type_name"}, {"CONCAT", "tsql_concat"}, {"ISDATE", "tsql_isdate"}, {"EOMONTH", "tsql_eomonth"}, {"COUNT_BIG", "count"}, {"ASCII", "unicode"}, {"UNICODE", "unicode"}, {"NCHAR", "char"}, {"SCOPE_IDENTITY", "last_insert_rowid"},
+        {"DB_ID", "tsql_db_id"}, {"TYPE_NAME", "tsql_type_name"}, {"CONCAT", "tsql_concat"}, {"REVERSE", "tsql_reverse"}, {"ISDATE", "tsql_isdate"}, {"EOMONTH", "tsql_eomonth"}, {"COUNT_BIG", "count"}, {"ASCII", "unicode"}, {"UNICODE", "unicode"}, {"NCHAR", "char"}, {"SCOPE_IDENTITY", "last_insert_rowid"},
         {"DATEADD", "tsql_dateadd"}, {"DATEDIFF", "tsql_datediff"}, {"DATEPART", "tsql_datepart"}}
 
     Private Function W(s As String) As Tok
