@@ -597,10 +597,11 @@ Friend Class TdsSession
                 c.Size = 8000
             End If
             c.Identity = decl IsNot Nothing AndAlso decl.Equals("INTEGER", StringComparison.OrdinalIgnoreCase)
-            If c.Kind = "nvarchar" AndAlso res.Rows.Any(Function(rw) rw(i) IsNot Nothing AndAlso CStr(rw(i)).Length > c.Size) Then c.Size = 4000
-            If c.Kind = "nvarchar" AndAlso res.Rows.Any(Function(rw) rw(i) IsNot Nothing AndAlso CStr(rw(i)).Length > 4000) Then c.Kind = "nvarcharmax"
-            If c.Kind = "varbinary" AndAlso res.Rows.Any(Function(rw) rw(i) IsNot Nothing AndAlso DirectCast(rw(i), Byte()).Length > c.Size) Then c.Size = 8000
-            If c.Kind = "varbinary" AndAlso res.Rows.Any(Function(rw) rw(i) IsNot Nothing AndAlso DirectCast(rw(i), Byte()).Length > 8000) Then c.Kind = "varbinarymax"
+            Dim ci = i
+            If c.Kind = "nvarchar" AndAlso res.Rows.Any(Function(rw) rw(ci) IsNot Nothing AndAlso CStr(rw(ci)).Length > c.Size) Then c.Size = 4000
+            If c.Kind = "nvarchar" AndAlso res.Rows.Any(Function(rw) rw(ci) IsNot Nothing AndAlso CStr(rw(ci)).Length > 4000) Then c.Kind = "nvarcharmax"
+            If c.Kind = "varbinary" AndAlso res.Rows.Any(Function(rw) rw(ci) IsNot Nothing AndAlso DirectCast(rw(ci), Byte()).Length > c.Size) Then c.Size = 8000
+            If c.Kind = "varbinary" AndAlso res.Rows.Any(Function(rw) rw(ci) IsNot Nothing AndAlso DirectCast(rw(ci), Byte()).Length > 8000) Then c.Kind = "varbinarymax"
             If c.Kind = "decimal" Then
                 For Each row In res.Rows
                     If row(i) IsNot Nothing AndAlso Math.Abs(CDec(row(i))) >= CDec(Math.Pow(10, Math.Min(28, c.Prec - c.Scale))) Then c.Prec = 38
