@@ -88,7 +88,7 @@ Partial Friend Class Engine
         If Not File.Exists(path) AndAlso Not name.Equals("master", StringComparison.OrdinalIgnoreCase) Then Throw New EngineError(911, "Database '" & name & "' does not exist.")
         Dim newDb As New SqliteDb(path)
         Functions.Register(newDb, AddressOf DbId)
-        newDb.Exec("PRAGMA journal_mode=WAL")
+        newDb.Exec("PRAGMA journal_mode=WAL") : newDb.Exec("PRAGMA synchronous=NORMAL")
         If db IsNot Nothing Then
             If inTran Then db.Exec("ROLLBACK") : inTran = False
             db.Close()
@@ -694,10 +694,8 @@ Partial Friend Class Engine
                     h = "int"
                 ElseIf t(a).Is_("GETDATE", "DATEADD") Then
                     h = "datetime"
-                ElseIf t(a).Is_("SUM", "MAX", "MIN", "AVG", "ISNULL", "COALESCE") Then
-                    Dim c = a + 2
-                    While c + 2 < close AndAlso t(c + 1).Is_(".") : c += 2 : End While
-                    If t(c).IsName AndAlso (c + 1 = close OrElse t(c + 1).Is_(",")) Then ColumnTypes().TryGetValue(t(c).Text, h)
+                ElseIf t(a).Is_("SUM", "MAX", "MIN", "AVG", "ISNULL", "COALESCE", "ABS", "ROUND") Then
+                    h = ColumnHint(t, a)
                 ElseIf t(a).Is_("SCOPE_IDENTITY") Then
                     h = "numeric(38,0)"
                 End If
@@ -706,6 +704,17 @@ Partial Friend Class Engine
         Next
         unnamed = If(noName Is Nothing, Nothing, noName.ToArray())
         Return hints.ToArray()
+    End Function
+
+    ''' <summary>Declared type of the column that f(col ...) or f(g(col) ...) works on.</summary>
+    Private Function ColumnHint(t As List(Of Tok), a As Integer) As String
+        Dim close = MatchParen(t, a + 1)
+        Dim c = a + 2
+        If c + 1 < close AndAlso t(c).Kind = "w"c AndAlso t(c + 1).Is_("(") AndAlso t(c).Is_("SUM", "MAX", "MIN", "AVG", "ISNULL", "COALESCE", "ABS", "ROUND") Then Return ColumnHint(t, c)
+        While c + 2 < close AndAlso t(c + 1).Is_(".") : c += 2 : End While
+        Dim h As String = Nothing
+        If t(c).IsName AndAlso (c + 1 = close OrElse t(c + 1).Is_(",")) Then ColumnTypes().TryGetValue(t(c).Text, h)
+        Return h
     End Function
 
     ''' <summary>UPDATE a SET ... FROM T a JOIN X ON c WHERE w  ->  UPDATE T AS a SET ... FROM X ... WHERE c AND w.</summary>
