@@ -1,6 +1,8 @@
 ' Stands in for SQL Server: the start of the stand-in server. It listens on 127.0.0.1 and serves each
 ' connection of System.Data.SqlClient on its own thread.
 '   mono SqlServerStandIn.exe [--port=14330] [--data=DIR] [--user=sa] [--password=sa]
+' DIR holds master.sqlite (the list of databases, backup history) and the databases created without
+' a FILENAME; STANDIN_TRACE=1 in the environment prints each packet.
 Imports System.Net
 Imports System.Net.Sockets
 

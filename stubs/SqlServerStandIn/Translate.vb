@@ -245,6 +245,12 @@ Friend Module Translate
             End If
             Return False
         End If
+        If x.Is_("CASE") Then
+            For k = a + 1 To b - 1
+                If t(k).Is_("THEN", "ELSE") AndAlso t(k + 1).Kind = "s"c Then Return True
+            Next
+            Return False
+        End If
         If x.Is_("(") AndAlso MatchParen(t, a) = b Then
             For Each r In SplitTop(t, a + 1, b, "+")
                 If Stringy(t, r.Item1, r.Item2 - 1, ctx) Then Return True
