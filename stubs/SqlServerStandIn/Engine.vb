@@ -162,6 +162,9 @@ Partial Friend Class Engine
     Private Shared Function ErrorOf(ex As Exception) As Outcome
         Dim m = ex.Message
         Dim num = 50000
+        If TypeOf ex Is ArgumentException OrElse TypeOf ex Is IndexOutOfRangeException Then
+            Return New Outcome With {.Kind = "error", .Number = 102, .Message = "Incorrect syntax: the stand-in could not read the statement to its end."}
+        End If
         Dim x As Text.RegularExpressions.Match
         x = Text.RegularExpressions.Regex.Match(m, "no such table: (?:\w+\.)?(.+)$")
         If x.Success Then num = 208 : m = "Invalid object name '" & x.Groups(1).Value & "'."
@@ -430,7 +433,12 @@ Partial Friend Class Engine
         Dim second = If(t.Count > 1, t(1).U, "")
         Select Case f
             Case "SELECT", "WITH", "INSERT", "UPDATE", "DELETE", "MERGE"
-                If f = "SELECT" AndAlso t.Count > 2 AndAlso t(1).Kind = "v"c AndAlso t(2).Is_("=") Then Return SelectAssign(t)
+                If f = "SELECT" Then
+                    ' SELECT [TOP n] @v = ...
+                    Dim k = 1
+                    If k < t.Count AndAlso t(k).Is_("TOP") Then k += If(t(k + 1).Is_("("), MatchParen(t, k + 1) - k + 1, 2)
+                    If k + 1 < t.Count AndAlso t(k).Kind = "v"c AndAlso t(k + 1).Is_("=") Then Return SelectAssign(t, k)
+                End If
                 If f = "UPDATE" Then UpdateFrom(t)
                 Dim unnamed As Boolean() = Nothing
                 Dim hints = If(f = "SELECT", SelectHints(t, unnamed), Nothing)
@@ -637,14 +645,14 @@ Partial Friend Class Engine
     End Function
 
     ''' <summary>SELECT @a = x, @b = y [FROM ...]: the last row's values go into the variables.</summary>
-    Private Function SelectAssign(t As List(Of Tok)) As Boolean
+    Private Function SelectAssign(t As List(Of Tok), first As Integer) As Boolean
         Dim fromAt = t.FindIndex(Function(k) k.Is_("FROM"))
         Dim listEnd = If(fromAt < 0, t.Count, fromAt)
-        Dim q As New List(Of Tok) From {t(0)}
+        Dim q As New List(Of Tok)(t.GetRange(0, first))
         Dim targets As New List(Of String)
-        For Each part In SplitTop(t, 1, listEnd)
+        For Each part In SplitTop(t, first, listEnd)
             targets.Add(t(part.Item1).Text)
-            If q.Count > 1 Then q.Add(New Tok("o"c, ","))
+            If q.Count > first Then q.Add(New Tok("o"c, ","))
             q.AddRange(t.GetRange(part.Item1 + 2, part.Item2 - part.Item1 - 2))
         Next
         If fromAt > 0 Then q.AddRange(t.GetRange(fromAt, t.Count - fromAt))
