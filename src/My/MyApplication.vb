@@ -767,7 +767,7 @@ Regex.Split(script,
     ''' </summary>
     Private Function GetConnectionStringApplicazione() As String
         Dim connectionString As ConnectionStringSettings =
-            Configuration.ConfigurationManager.ConnectionStrings(
+            ConfigurationManager.ConnectionStrings(
                 "GalsaNor.My.MySettings.BelbeRelConnectionString")
 
         If connectionString Is Nothing Then
