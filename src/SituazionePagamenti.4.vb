@@ -190,7 +190,7 @@ Partial Public Class SituazionePagamenti
             Dim daCompScadenza As Boolean = False
             Dim IDScad As String = Nothing
             Dim intProRata As Integer = 0
-            Dim comboNumDoc As ComboBox = Nothing
+            Dim comboNumDoc As String = Nothing
             Dim DescArt As String = ""
             Dim CodFiscale As String = ""
 

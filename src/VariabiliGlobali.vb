@@ -81,6 +81,33 @@ Module VariabiliGlobali
         Licenza = 4
     End Enum
 
+    ' Contact types as stored in ANAGRAFICA.TipoContatto and passed as intIDTipoContatto
+    ' (1 clients, 2 suppliers, 3 agents, 4 carriers; 0 = clients and suppliers together).
+    Public Const TipoContatto_Cliente As Integer = 1
+    Public Const TipoContatto_Fornitore As Integer = 2
+    Public Const TipoContatto_Agente As Integer = 3
+    Public Const TipoContatto_Vettore As Integer = 4
+
+    Public Enum TipoContatto
+        Tutti = 0
+        Clienti = 1
+    End Enum
+
+    Public Enum Tipo_Contatto
+        Cliente = 1
+        Fornitore = 2
+    End Enum
+
+    ' The contact type passed to the list of names: 0 = every type.
+    Public Enum TipoModuloListino
+        Tutti = 0
+    End Enum
+
+    ' Privilege positions in UTENTI.Code, as verificaPrivilegi reads them (1 = customer records).
+    Public Enum MODULI
+        Anagrafiche = 1
+    End Enum
+
     Private _iconaProgramma As Icon
 
     Public Function DataNow() As Date

@@ -43,7 +43,7 @@ Public Class frmImpostaAliqIva
     ''' </summary>
     Public Sub PopolaAliIVa()
         Dim ds1 As DataSet
-        ds1 = SQL_DSTabellaCodiciIva()
+        ds1 = SQL_DSTabellaCodiciIva(Nothing)
         cmbCodiceIVA.DataSource = ds1.Tables("TabellaCodiciIva")
         cmbCodiceIVA.DisplayMember = "Descrizione"
         cmbCodiceIVA.ValueMember = "IDCodiceIva"
