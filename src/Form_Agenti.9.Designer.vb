@@ -464,16 +464,24 @@ Partial Class Form_Agenti
         '
         'txtIDAgente
         '
-        Me.txtIDAgente.Location = New System.Drawing.Point(10, 10)
+        Me.Label115.AutoSize = True
+        Me.Label115.Location = New System.Drawing.Point(10, 13)
+        Me.Label115.Name = "Label115"
+        Me.Label115.Text = "ID"
+        Me.txtIDAgente.Location = New System.Drawing.Point(115, 10)
         Me.txtIDAgente.Name = "txtIDAgente"
-        Me.txtIDAgente.Size = New System.Drawing.Size(220, 20)
+        Me.txtIDAgente.Size = New System.Drawing.Size(210, 20)
         Me.txtIDAgente.TabIndex = 0
         '
         'txtCodAnagrafica
         '
-        Me.txtCodAnagrafica.Location = New System.Drawing.Point(10, 38)
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(10, 41)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Text = "Codice"
+        Me.txtCodAnagrafica.Location = New System.Drawing.Point(115, 38)
         Me.txtCodAnagrafica.Name = "txtCodAnagrafica"
-        Me.txtCodAnagrafica.Size = New System.Drawing.Size(220, 20)
+        Me.txtCodAnagrafica.Size = New System.Drawing.Size(210, 20)
         Me.txtCodAnagrafica.TabIndex = 1
         '
         'cbdisabilita
@@ -486,30 +494,46 @@ Partial Class Form_Agenti
         '
         'cmbTipologiaSoggetto
         '
-        Me.cmbTipologiaSoggetto.Location = New System.Drawing.Point(10, 94)
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(10, 97)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Text = "Tipologia"
+        Me.cmbTipologiaSoggetto.Location = New System.Drawing.Point(115, 94)
         Me.cmbTipologiaSoggetto.Name = "cmbTipologiaSoggetto"
-        Me.cmbTipologiaSoggetto.Size = New System.Drawing.Size(220, 21)
+        Me.cmbTipologiaSoggetto.Size = New System.Drawing.Size(210, 21)
         Me.cmbTipologiaSoggetto.TabIndex = 3
         '
         'cmbNaturaGiuridica
         '
-        Me.cmbNaturaGiuridica.Location = New System.Drawing.Point(10, 123)
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(10, 126)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Text = "Natura giuridica"
+        Me.cmbNaturaGiuridica.Location = New System.Drawing.Point(115, 123)
         Me.cmbNaturaGiuridica.Name = "cmbNaturaGiuridica"
-        Me.cmbNaturaGiuridica.Size = New System.Drawing.Size(220, 21)
+        Me.cmbNaturaGiuridica.Size = New System.Drawing.Size(210, 21)
         Me.cmbNaturaGiuridica.TabIndex = 4
         '
         'txtRagSocialeF
         '
-        Me.txtRagSocialeF.Location = New System.Drawing.Point(10, 152)
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(10, 155)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Text = "Rag. sociale"
+        Me.txtRagSocialeF.Location = New System.Drawing.Point(115, 152)
         Me.txtRagSocialeF.Name = "txtRagSocialeF"
-        Me.txtRagSocialeF.Size = New System.Drawing.Size(220, 20)
+        Me.txtRagSocialeF.Size = New System.Drawing.Size(210, 20)
         Me.txtRagSocialeF.TabIndex = 5
         '
         'txtPIVAF
         '
-        Me.txtPIVAF.Location = New System.Drawing.Point(10, 180)
+        Me.Label7.AutoSize = True
+        Me.Label7.Location = New System.Drawing.Point(10, 183)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Text = "P. IVA"
+        Me.txtPIVAF.Location = New System.Drawing.Point(115, 180)
         Me.txtPIVAF.Name = "txtPIVAF"
-        Me.txtPIVAF.Size = New System.Drawing.Size(220, 20)
+        Me.txtPIVAF.Size = New System.Drawing.Size(210, 20)
         Me.txtPIVAF.TabIndex = 6
         '
         'lblErrPiva
@@ -522,9 +546,13 @@ Partial Class Form_Agenti
         '
         'txtCodFiscale
         '
-        Me.txtCodFiscale.Location = New System.Drawing.Point(10, 231)
+        Me.Label46.AutoSize = True
+        Me.Label46.Location = New System.Drawing.Point(10, 234)
+        Me.Label46.Name = "Label46"
+        Me.Label46.Text = "Cod. fiscale"
+        Me.txtCodFiscale.Location = New System.Drawing.Point(115, 231)
         Me.txtCodFiscale.Name = "txtCodFiscale"
-        Me.txtCodFiscale.Size = New System.Drawing.Size(220, 20)
+        Me.txtCodFiscale.Size = New System.Drawing.Size(210, 20)
         Me.txtCodFiscale.TabIndex = 8
         '
         'lblErrCF
@@ -545,23 +573,35 @@ Partial Class Form_Agenti
         '
         'txtIndirizzoF
         '
-        Me.txtIndirizzoF.Location = New System.Drawing.Point(10, 305)
+        Me.Label30.AutoSize = True
+        Me.Label30.Location = New System.Drawing.Point(10, 308)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Text = "Indirizzo"
+        Me.txtIndirizzoF.Location = New System.Drawing.Point(115, 305)
         Me.txtIndirizzoF.Name = "txtIndirizzoF"
-        Me.txtIndirizzoF.Size = New System.Drawing.Size(220, 20)
+        Me.txtIndirizzoF.Size = New System.Drawing.Size(210, 20)
         Me.txtIndirizzoF.TabIndex = 11
         '
         'txtCapF
         '
-        Me.txtCapF.Location = New System.Drawing.Point(10, 333)
+        Me.Label37.AutoSize = True
+        Me.Label37.Location = New System.Drawing.Point(10, 336)
+        Me.Label37.Name = "Label37"
+        Me.Label37.Text = "CAP"
+        Me.txtCapF.Location = New System.Drawing.Point(115, 333)
         Me.txtCapF.Name = "txtCapF"
-        Me.txtCapF.Size = New System.Drawing.Size(220, 20)
+        Me.txtCapF.Size = New System.Drawing.Size(210, 20)
         Me.txtCapF.TabIndex = 12
         '
         'txtCittà
         '
-        Me.txtCittà.Location = New System.Drawing.Point(10, 361)
+        Me.Label38.AutoSize = True
+        Me.Label38.Location = New System.Drawing.Point(10, 364)
+        Me.Label38.Name = "Label38"
+        Me.Label38.Text = "Città"
+        Me.txtCittà.Location = New System.Drawing.Point(115, 361)
         Me.txtCittà.Name = "txtCittà"
-        Me.txtCittà.Size = New System.Drawing.Size(220, 20)
+        Me.txtCittà.Size = New System.Drawing.Size(210, 20)
         Me.txtCittà.TabIndex = 13
         '
         'btnElencoComuni
@@ -574,65 +614,101 @@ Partial Class Form_Agenti
         '
         'txtPrF
         '
-        Me.txtPrF.Location = New System.Drawing.Point(10, 420)
+        Me.Label44.AutoSize = True
+        Me.Label44.Location = New System.Drawing.Point(10, 423)
+        Me.Label44.Name = "Label44"
+        Me.Label44.Text = "Prov."
+        Me.txtPrF.Location = New System.Drawing.Point(115, 420)
         Me.txtPrF.Name = "txtPrF"
-        Me.txtPrF.Size = New System.Drawing.Size(220, 20)
+        Me.txtPrF.Size = New System.Drawing.Size(210, 20)
         Me.txtPrF.TabIndex = 15
         '
         'txtNazione
         '
-        Me.txtNazione.Location = New System.Drawing.Point(10, 448)
+        Me.Label45.AutoSize = True
+        Me.Label45.Location = New System.Drawing.Point(10, 451)
+        Me.Label45.Name = "Label45"
+        Me.Label45.Text = "Nazione"
+        Me.txtNazione.Location = New System.Drawing.Point(115, 448)
         Me.txtNazione.Name = "txtNazione"
-        Me.txtNazione.Size = New System.Drawing.Size(220, 20)
+        Me.txtNazione.Size = New System.Drawing.Size(210, 20)
         Me.txtNazione.TabIndex = 16
         '
         'txtTelefonoF
         '
-        Me.txtTelefonoF.Location = New System.Drawing.Point(10, 476)
+        Me.Label40.AutoSize = True
+        Me.Label40.Location = New System.Drawing.Point(10, 479)
+        Me.Label40.Name = "Label40"
+        Me.Label40.Text = "Telefono"
+        Me.txtTelefonoF.Location = New System.Drawing.Point(115, 476)
         Me.txtTelefonoF.Name = "txtTelefonoF"
-        Me.txtTelefonoF.Size = New System.Drawing.Size(220, 20)
+        Me.txtTelefonoF.Size = New System.Drawing.Size(210, 20)
         Me.txtTelefonoF.TabIndex = 17
         '
         'txtCellulareF
         '
-        Me.txtCellulareF.Location = New System.Drawing.Point(10, 504)
+        Me.Label41.AutoSize = True
+        Me.Label41.Location = New System.Drawing.Point(10, 507)
+        Me.Label41.Name = "Label41"
+        Me.Label41.Text = "Cellulare"
+        Me.txtCellulareF.Location = New System.Drawing.Point(115, 504)
         Me.txtCellulareF.Name = "txtCellulareF"
-        Me.txtCellulareF.Size = New System.Drawing.Size(220, 20)
+        Me.txtCellulareF.Size = New System.Drawing.Size(210, 20)
         Me.txtCellulareF.TabIndex = 18
         '
         'txtFaxF
         '
-        Me.txtFaxF.Location = New System.Drawing.Point(10, 532)
+        Me.Label64.AutoSize = True
+        Me.Label64.Location = New System.Drawing.Point(10, 535)
+        Me.Label64.Name = "Label64"
+        Me.Label64.Text = "Fax"
+        Me.txtFaxF.Location = New System.Drawing.Point(115, 532)
         Me.txtFaxF.Name = "txtFaxF"
-        Me.txtFaxF.Size = New System.Drawing.Size(220, 20)
+        Me.txtFaxF.Size = New System.Drawing.Size(210, 20)
         Me.txtFaxF.TabIndex = 19
         '
         'txtEmailF
         '
-        Me.txtEmailF.Location = New System.Drawing.Point(10, 560)
+        Me.Label62.AutoSize = True
+        Me.Label62.Location = New System.Drawing.Point(10, 563)
+        Me.Label62.Name = "Label62"
+        Me.Label62.Text = "Email"
+        Me.txtEmailF.Location = New System.Drawing.Point(115, 560)
         Me.txtEmailF.Name = "txtEmailF"
-        Me.txtEmailF.Size = New System.Drawing.Size(220, 20)
+        Me.txtEmailF.Size = New System.Drawing.Size(210, 20)
         Me.txtEmailF.TabIndex = 20
         '
         'txtSitoWebF
         '
-        Me.txtSitoWebF.Location = New System.Drawing.Point(340, 10)
+        Me.Label63.AutoSize = True
+        Me.Label63.Location = New System.Drawing.Point(340, 13)
+        Me.Label63.Name = "Label63"
+        Me.Label63.Text = "Sito web"
+        Me.txtSitoWebF.Location = New System.Drawing.Point(445, 10)
         Me.txtSitoWebF.Name = "txtSitoWebF"
-        Me.txtSitoWebF.Size = New System.Drawing.Size(220, 20)
+        Me.txtSitoWebF.Size = New System.Drawing.Size(210, 20)
         Me.txtSitoWebF.TabIndex = 21
         '
         'txtRifPersona
         '
-        Me.txtRifPersona.Location = New System.Drawing.Point(340, 38)
+        Me.Label61.AutoSize = True
+        Me.Label61.Location = New System.Drawing.Point(340, 41)
+        Me.Label61.Name = "Label61"
+        Me.Label61.Text = "Rif. persona"
+        Me.txtRifPersona.Location = New System.Drawing.Point(445, 38)
         Me.txtRifPersona.Name = "txtRifPersona"
-        Me.txtRifPersona.Size = New System.Drawing.Size(220, 20)
+        Me.txtRifPersona.Size = New System.Drawing.Size(210, 20)
         Me.txtRifPersona.TabIndex = 22
         '
         'txtPersDiRiferimento
         '
-        Me.txtPersDiRiferimento.Location = New System.Drawing.Point(340, 66)
+        Me.Label60.AutoSize = True
+        Me.Label60.Location = New System.Drawing.Point(340, 69)
+        Me.Label60.Name = "Label60"
+        Me.Label60.Text = "Pers. riferimento"
+        Me.txtPersDiRiferimento.Location = New System.Drawing.Point(445, 66)
         Me.txtPersDiRiferimento.Name = "txtPersDiRiferimento"
-        Me.txtPersDiRiferimento.Size = New System.Drawing.Size(220, 20)
+        Me.txtPersDiRiferimento.Size = New System.Drawing.Size(210, 20)
         Me.txtPersDiRiferimento.TabIndex = 23
         '
         'groupPersonaFisica
@@ -645,9 +721,13 @@ Partial Class Form_Agenti
         '
         'cmbBanca
         '
-        Me.cmbBanca.Location = New System.Drawing.Point(340, 330)
+        Me.Label58.AutoSize = True
+        Me.Label58.Location = New System.Drawing.Point(340, 333)
+        Me.Label58.Name = "Label58"
+        Me.Label58.Text = "Banca"
+        Me.cmbBanca.Location = New System.Drawing.Point(445, 330)
         Me.cmbBanca.Name = "cmbBanca"
-        Me.cmbBanca.Size = New System.Drawing.Size(220, 21)
+        Me.cmbBanca.Size = New System.Drawing.Size(210, 21)
         Me.cmbBanca.TabIndex = 25
         '
         'btnBanca
@@ -668,44 +748,68 @@ Partial Class Form_Agenti
         '
         'txtIBAN
         '
-        Me.txtIBAN.Location = New System.Drawing.Point(340, 413)
+        Me.Label59.AutoSize = True
+        Me.Label59.Location = New System.Drawing.Point(340, 416)
+        Me.Label59.Name = "Label59"
+        Me.Label59.Text = "IBAN"
+        Me.txtIBAN.Location = New System.Drawing.Point(445, 413)
         Me.txtIBAN.Name = "txtIBAN"
-        Me.txtIBAN.Size = New System.Drawing.Size(220, 20)
+        Me.txtIBAN.Size = New System.Drawing.Size(210, 20)
         Me.txtIBAN.TabIndex = 28
         '
         'txtBIC
         '
-        Me.txtBIC.Location = New System.Drawing.Point(340, 441)
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(340, 444)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Text = "BIC"
+        Me.txtBIC.Location = New System.Drawing.Point(445, 441)
         Me.txtBIC.Name = "txtBIC"
-        Me.txtBIC.Size = New System.Drawing.Size(220, 20)
+        Me.txtBIC.Size = New System.Drawing.Size(210, 20)
         Me.txtBIC.TabIndex = 29
         '
         'txtABI
         '
-        Me.txtABI.Location = New System.Drawing.Point(340, 469)
+        Me.Label8.AutoSize = True
+        Me.Label8.Location = New System.Drawing.Point(340, 472)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Text = "ABI"
+        Me.txtABI.Location = New System.Drawing.Point(445, 469)
         Me.txtABI.Name = "txtABI"
-        Me.txtABI.Size = New System.Drawing.Size(220, 20)
+        Me.txtABI.Size = New System.Drawing.Size(210, 20)
         Me.txtABI.TabIndex = 30
         '
         'txtCAB
         '
-        Me.txtCAB.Location = New System.Drawing.Point(340, 497)
+        Me.Label9.AutoSize = True
+        Me.Label9.Location = New System.Drawing.Point(340, 500)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Text = "CAB"
+        Me.txtCAB.Location = New System.Drawing.Point(445, 497)
         Me.txtCAB.Name = "txtCAB"
-        Me.txtCAB.Size = New System.Drawing.Size(220, 20)
+        Me.txtCAB.Size = New System.Drawing.Size(210, 20)
         Me.txtCAB.TabIndex = 31
         '
         'txtCIN
         '
-        Me.txtCIN.Location = New System.Drawing.Point(340, 525)
+        Me.Label10.AutoSize = True
+        Me.Label10.Location = New System.Drawing.Point(340, 528)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Text = "CIN"
+        Me.txtCIN.Location = New System.Drawing.Point(445, 525)
         Me.txtCIN.Name = "txtCIN"
-        Me.txtCIN.Size = New System.Drawing.Size(220, 20)
+        Me.txtCIN.Size = New System.Drawing.Size(210, 20)
         Me.txtCIN.TabIndex = 32
         '
         'txtCCNum
         '
-        Me.txtCCNum.Location = New System.Drawing.Point(340, 553)
+        Me.Label11.AutoSize = True
+        Me.Label11.Location = New System.Drawing.Point(340, 556)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Text = "C/C"
+        Me.txtCCNum.Location = New System.Drawing.Point(445, 553)
         Me.txtCCNum.Name = "txtCCNum"
-        Me.txtCCNum.Size = New System.Drawing.Size(220, 20)
+        Me.txtCCNum.Size = New System.Drawing.Size(210, 20)
         Me.txtCCNum.TabIndex = 33
         '
         'opzCliente
@@ -723,7 +827,7 @@ Partial Class Form_Agenti
         Me.opzFornitore.Size = New System.Drawing.Size(120, 20)
         Me.opzFornitore.Text = "Fornitore"
         Me.opzFornitore.TabIndex = 35
-        Me.TabAnagrafica.Controls.AddRange(New System.Windows.Forms.Control() {Me.opzFornitore, Me.opzCliente, Me.txtCCNum, Me.txtCIN, Me.txtCAB, Me.txtABI, Me.txtBIC, Me.txtIBAN, Me.lnkAnnullaBanca, Me.btnBanca, Me.cmbBanca, Me.groupPersonaFisica, Me.txtPersDiRiferimento, Me.txtRifPersona, Me.txtSitoWebF, Me.txtEmailF, Me.txtFaxF, Me.txtCellulareF, Me.txtTelefonoF, Me.txtNazione, Me.txtPrF, Me.btnElencoComuni, Me.txtCittà, Me.txtCapF, Me.txtIndirizzoF, Me.LinkRicavaCF, Me.lblErrCF, Me.txtCodFiscale, Me.lblErrPiva, Me.txtPIVAF, Me.txtRagSocialeF, Me.cmbNaturaGiuridica, Me.cmbTipologiaSoggetto, Me.cbdisabilita, Me.txtCodAnagrafica, Me.txtIDAgente})
+        Me.TabAnagrafica.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label11, Me.Label10, Me.Label9, Me.Label8, Me.Label3, Me.Label59, Me.Label58, Me.Label60, Me.Label61, Me.Label63, Me.Label62, Me.Label64, Me.Label41, Me.Label40, Me.Label45, Me.Label44, Me.Label38, Me.Label37, Me.Label30, Me.Label46, Me.Label7, Me.Label6, Me.Label5, Me.Label4, Me.Label1, Me.Label115, Me.opzFornitore, Me.opzCliente, Me.txtCCNum, Me.txtCIN, Me.txtCAB, Me.txtABI, Me.txtBIC, Me.txtIBAN, Me.lnkAnnullaBanca, Me.btnBanca, Me.cmbBanca, Me.groupPersonaFisica, Me.txtPersDiRiferimento, Me.txtRifPersona, Me.txtSitoWebF, Me.txtEmailF, Me.txtFaxF, Me.txtCellulareF, Me.txtTelefonoF, Me.txtNazione, Me.txtPrF, Me.btnElencoComuni, Me.txtCittà, Me.txtCapF, Me.txtIndirizzoF, Me.LinkRicavaCF, Me.lblErrCF, Me.txtCodFiscale, Me.lblErrPiva, Me.txtPIVAF, Me.txtRagSocialeF, Me.cmbNaturaGiuridica, Me.cmbTipologiaSoggetto, Me.cbdisabilita, Me.txtCodAnagrafica, Me.txtIDAgente})
         '
         'TabInfo
         '
@@ -735,52 +839,80 @@ Partial Class Form_Agenti
         '
         'txtNoteGeneriche
         '
-        Me.txtNoteGeneriche.Location = New System.Drawing.Point(10, 10)
+        Me.Label13.AutoSize = True
+        Me.Label13.Location = New System.Drawing.Point(10, 13)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Text = "Note"
+        Me.txtNoteGeneriche.Location = New System.Drawing.Point(115, 10)
         Me.txtNoteGeneriche.Name = "txtNoteGeneriche"
         Me.txtNoteGeneriche.Multiline = True
-        Me.txtNoteGeneriche.Size = New System.Drawing.Size(700, 200)
+        Me.txtNoteGeneriche.Size = New System.Drawing.Size(210, 200)
         Me.txtNoteGeneriche.TabIndex = 0
         '
         'txtCreditoIniz_Scoperto
         '
-        Me.txtCreditoIniz_Scoperto.Location = New System.Drawing.Point(10, 218)
+        Me.Label49.AutoSize = True
+        Me.Label49.Location = New System.Drawing.Point(10, 221)
+        Me.Label49.Name = "Label49"
+        Me.Label49.Text = "Credito iniziale"
+        Me.txtCreditoIniz_Scoperto.Location = New System.Drawing.Point(115, 218)
         Me.txtCreditoIniz_Scoperto.Name = "txtCreditoIniz_Scoperto"
-        Me.txtCreditoIniz_Scoperto.Size = New System.Drawing.Size(220, 20)
+        Me.txtCreditoIniz_Scoperto.Size = New System.Drawing.Size(210, 20)
         Me.txtCreditoIniz_Scoperto.TabIndex = 1
         '
         'txtScontoDoc
         '
-        Me.txtScontoDoc.Location = New System.Drawing.Point(10, 246)
+        Me.Label14.AutoSize = True
+        Me.Label14.Location = New System.Drawing.Point(10, 249)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Text = "Sconto doc."
+        Me.txtScontoDoc.Location = New System.Drawing.Point(115, 246)
         Me.txtScontoDoc.Name = "txtScontoDoc"
-        Me.txtScontoDoc.Size = New System.Drawing.Size(220, 20)
+        Me.txtScontoDoc.Size = New System.Drawing.Size(210, 20)
         Me.txtScontoDoc.TabIndex = 2
         '
         'txtScontoArt1
         '
-        Me.txtScontoArt1.Location = New System.Drawing.Point(10, 274)
+        Me.Label47.AutoSize = True
+        Me.Label47.Location = New System.Drawing.Point(10, 277)
+        Me.Label47.Name = "Label47"
+        Me.Label47.Text = "Sconto art. 1"
+        Me.txtScontoArt1.Location = New System.Drawing.Point(115, 274)
         Me.txtScontoArt1.Name = "txtScontoArt1"
-        Me.txtScontoArt1.Size = New System.Drawing.Size(220, 20)
+        Me.txtScontoArt1.Size = New System.Drawing.Size(210, 20)
         Me.txtScontoArt1.TabIndex = 3
         '
         'txtScontoArt2
         '
-        Me.txtScontoArt2.Location = New System.Drawing.Point(10, 302)
+        Me.Label48.AutoSize = True
+        Me.Label48.Location = New System.Drawing.Point(10, 305)
+        Me.Label48.Name = "Label48"
+        Me.Label48.Text = "Sconto art. 2"
+        Me.txtScontoArt2.Location = New System.Drawing.Point(115, 302)
         Me.txtScontoArt2.Name = "txtScontoArt2"
-        Me.txtScontoArt2.Size = New System.Drawing.Size(220, 20)
+        Me.txtScontoArt2.Size = New System.Drawing.Size(210, 20)
         Me.txtScontoArt2.TabIndex = 4
         '
         'txtScontoArt3
         '
-        Me.txtScontoArt3.Location = New System.Drawing.Point(10, 330)
+        Me.Label15.AutoSize = True
+        Me.Label15.Location = New System.Drawing.Point(10, 333)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Text = "Sconto art. 3"
+        Me.txtScontoArt3.Location = New System.Drawing.Point(115, 330)
         Me.txtScontoArt3.Name = "txtScontoArt3"
-        Me.txtScontoArt3.Size = New System.Drawing.Size(220, 20)
+        Me.txtScontoArt3.Size = New System.Drawing.Size(210, 20)
         Me.txtScontoArt3.TabIndex = 5
         '
         'txtFidelizzazione
         '
-        Me.txtFidelizzazione.Location = New System.Drawing.Point(10, 358)
+        Me.Label34.AutoSize = True
+        Me.Label34.Location = New System.Drawing.Point(10, 361)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Text = "Fidelizzazione"
+        Me.txtFidelizzazione.Location = New System.Drawing.Point(115, 358)
         Me.txtFidelizzazione.Name = "txtFidelizzazione"
-        Me.txtFidelizzazione.Size = New System.Drawing.Size(220, 20)
+        Me.txtFidelizzazione.Size = New System.Drawing.Size(210, 20)
         Me.txtFidelizzazione.TabIndex = 6
         '
         'opzSelezionaIVA
@@ -793,9 +925,13 @@ Partial Class Form_Agenti
         '
         'CmbSelezionaIva
         '
-        Me.CmbSelezionaIva.Location = New System.Drawing.Point(10, 414)
+        Me.Label39.AutoSize = True
+        Me.Label39.Location = New System.Drawing.Point(10, 417)
+        Me.Label39.Name = "Label39"
+        Me.Label39.Text = "IVA"
+        Me.CmbSelezionaIva.Location = New System.Drawing.Point(115, 414)
         Me.CmbSelezionaIva.Name = "CmbSelezionaIva"
-        Me.CmbSelezionaIva.Size = New System.Drawing.Size(220, 21)
+        Me.CmbSelezionaIva.Size = New System.Drawing.Size(210, 21)
         Me.CmbSelezionaIva.TabIndex = 8
         '
         'btnDescIVA
@@ -808,46 +944,70 @@ Partial Class Form_Agenti
         '
         'txtIDListino
         '
-        Me.txtIDListino.Location = New System.Drawing.Point(10, 474)
+        Me.Label16.AutoSize = True
+        Me.Label16.Location = New System.Drawing.Point(10, 477)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Text = "ID listino"
+        Me.txtIDListino.Location = New System.Drawing.Point(115, 474)
         Me.txtIDListino.Name = "txtIDListino"
-        Me.txtIDListino.Size = New System.Drawing.Size(220, 20)
+        Me.txtIDListino.Size = New System.Drawing.Size(210, 20)
         Me.txtIDListino.TabIndex = 10
         '
         'txtIDVettore
         '
-        Me.txtIDVettore.Location = New System.Drawing.Point(10, 502)
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(10, 505)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Text = "ID vettore"
+        Me.txtIDVettore.Location = New System.Drawing.Point(115, 502)
         Me.txtIDVettore.Name = "txtIDVettore"
-        Me.txtIDVettore.Size = New System.Drawing.Size(220, 20)
+        Me.txtIDVettore.Size = New System.Drawing.Size(210, 20)
         Me.txtIDVettore.TabIndex = 11
         '
         'txtIDPorto
         '
-        Me.txtIDPorto.Location = New System.Drawing.Point(10, 530)
+        Me.Label43.AutoSize = True
+        Me.Label43.Location = New System.Drawing.Point(10, 533)
+        Me.Label43.Name = "Label43"
+        Me.Label43.Text = "ID porto"
+        Me.txtIDPorto.Location = New System.Drawing.Point(115, 530)
         Me.txtIDPorto.Name = "txtIDPorto"
-        Me.txtIDPorto.Size = New System.Drawing.Size(220, 20)
+        Me.txtIDPorto.Size = New System.Drawing.Size(210, 20)
         Me.txtIDPorto.TabIndex = 12
         '
         'txtIDSpedizione
         '
-        Me.txtIDSpedizione.Location = New System.Drawing.Point(10, 558)
+        Me.Label50.AutoSize = True
+        Me.Label50.Location = New System.Drawing.Point(10, 561)
+        Me.Label50.Name = "Label50"
+        Me.Label50.Text = "ID spedizione"
+        Me.txtIDSpedizione.Location = New System.Drawing.Point(115, 558)
         Me.txtIDSpedizione.Name = "txtIDSpedizione"
-        Me.txtIDSpedizione.Size = New System.Drawing.Size(220, 20)
+        Me.txtIDSpedizione.Size = New System.Drawing.Size(210, 20)
         Me.txtIDSpedizione.TabIndex = 13
         '
         'txtIDAgenteAssoc
         '
-        Me.txtIDAgenteAssoc.Location = New System.Drawing.Point(340, 10)
+        Me.Label68.AutoSize = True
+        Me.Label68.Location = New System.Drawing.Point(340, 13)
+        Me.Label68.Name = "Label68"
+        Me.Label68.Text = "ID agente assoc."
+        Me.txtIDAgenteAssoc.Location = New System.Drawing.Point(445, 10)
         Me.txtIDAgenteAssoc.Name = "txtIDAgenteAssoc"
-        Me.txtIDAgenteAssoc.Size = New System.Drawing.Size(220, 20)
+        Me.txtIDAgenteAssoc.Size = New System.Drawing.Size(210, 20)
         Me.txtIDAgenteAssoc.TabIndex = 14
         '
         'txtIDDestinazPredef
         '
-        Me.txtIDDestinazPredef.Location = New System.Drawing.Point(340, 38)
+        Me.Label67.AutoSize = True
+        Me.Label67.Location = New System.Drawing.Point(340, 41)
+        Me.Label67.Name = "Label67"
+        Me.Label67.Text = "ID destinazione"
+        Me.txtIDDestinazPredef.Location = New System.Drawing.Point(445, 38)
         Me.txtIDDestinazPredef.Name = "txtIDDestinazPredef"
-        Me.txtIDDestinazPredef.Size = New System.Drawing.Size(220, 20)
+        Me.txtIDDestinazPredef.Size = New System.Drawing.Size(210, 20)
         Me.txtIDDestinazPredef.TabIndex = 15
-        Me.TabInfo.Controls.AddRange(New System.Windows.Forms.Control() {Me.txtIDDestinazPredef, Me.txtIDAgenteAssoc, Me.txtIDSpedizione, Me.txtIDPorto, Me.txtIDVettore, Me.txtIDListino, Me.btnDescIVA, Me.CmbSelezionaIva, Me.opzSelezionaIVA, Me.txtFidelizzazione, Me.txtScontoArt3, Me.txtScontoArt2, Me.txtScontoArt1, Me.txtScontoDoc, Me.txtCreditoIniz_Scoperto, Me.txtNoteGeneriche})
+        Me.TabInfo.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label67, Me.Label68, Me.Label50, Me.Label43, Me.Label2, Me.Label16, Me.Label39, Me.Label34, Me.Label15, Me.Label48, Me.Label47, Me.Label14, Me.Label49, Me.Label13, Me.txtIDDestinazPredef, Me.txtIDAgenteAssoc, Me.txtIDSpedizione, Me.txtIDPorto, Me.txtIDVettore, Me.txtIDListino, Me.btnDescIVA, Me.CmbSelezionaIva, Me.opzSelezionaIVA, Me.txtFidelizzazione, Me.txtScontoArt3, Me.txtScontoArt2, Me.txtScontoArt1, Me.txtScontoDoc, Me.txtCreditoIniz_Scoperto, Me.txtNoteGeneriche})
         '
         'TabProvvigioni
         '
@@ -859,9 +1019,13 @@ Partial Class Form_Agenti
         '
         'txtTipoCalcoloProvv
         '
-        Me.txtTipoCalcoloProvv.Location = New System.Drawing.Point(10, 10)
+        Me.Label66.AutoSize = True
+        Me.Label66.Location = New System.Drawing.Point(10, 13)
+        Me.Label66.Name = "Label66"
+        Me.Label66.Text = "Tipo calcolo"
+        Me.txtTipoCalcoloProvv.Location = New System.Drawing.Point(115, 10)
         Me.txtTipoCalcoloProvv.Name = "txtTipoCalcoloProvv"
-        Me.txtTipoCalcoloProvv.Size = New System.Drawing.Size(220, 20)
+        Me.txtTipoCalcoloProvv.Size = New System.Drawing.Size(210, 20)
         Me.txtTipoCalcoloProvv.TabIndex = 0
         '
         'btnSelCalcProvvFissa
@@ -874,9 +1038,13 @@ Partial Class Form_Agenti
         '
         'txtProvviggione
         '
-        Me.txtProvviggione.Location = New System.Drawing.Point(10, 69)
+        Me.Label51.AutoSize = True
+        Me.Label51.Location = New System.Drawing.Point(10, 72)
+        Me.Label51.Name = "Label51"
+        Me.Label51.Text = "Provvigione %"
+        Me.txtProvviggione.Location = New System.Drawing.Point(115, 69)
         Me.txtProvviggione.Name = "txtProvviggione"
-        Me.txtProvviggione.Size = New System.Drawing.Size(220, 20)
+        Me.txtProvviggione.Size = New System.Drawing.Size(210, 20)
         Me.txtProvviggione.TabIndex = 2
         '
         'btnSelProvvPerCateg
@@ -889,16 +1057,24 @@ Partial Class Form_Agenti
         '
         'txtCodCategProvv
         '
-        Me.txtCodCategProvv.Location = New System.Drawing.Point(10, 128)
+        Me.Label52.AutoSize = True
+        Me.Label52.Location = New System.Drawing.Point(10, 131)
+        Me.Label52.Name = "Label52"
+        Me.Label52.Text = "Cod. categoria"
+        Me.txtCodCategProvv.Location = New System.Drawing.Point(115, 128)
         Me.txtCodCategProvv.Name = "txtCodCategProvv"
-        Me.txtCodCategProvv.Size = New System.Drawing.Size(220, 20)
+        Me.txtCodCategProvv.Size = New System.Drawing.Size(210, 20)
         Me.txtCodCategProvv.TabIndex = 4
         '
         'txtDescrCategProvv
         '
-        Me.txtDescrCategProvv.Location = New System.Drawing.Point(10, 156)
+        Me.Label54.AutoSize = True
+        Me.Label54.Location = New System.Drawing.Point(10, 159)
+        Me.Label54.Name = "Label54"
+        Me.Label54.Text = "Categoria"
+        Me.txtDescrCategProvv.Location = New System.Drawing.Point(115, 156)
         Me.txtDescrCategProvv.Name = "txtDescrCategProvv"
-        Me.txtDescrCategProvv.Size = New System.Drawing.Size(220, 20)
+        Me.txtDescrCategProvv.Size = New System.Drawing.Size(210, 20)
         Me.txtDescrCategProvv.TabIndex = 5
         '
         'btnCategProvv
@@ -927,30 +1103,46 @@ Partial Class Form_Agenti
         '
         'txtIDArticolo
         '
-        Me.txtIDArticolo.Location = New System.Drawing.Point(340, 41)
+        Me.Label55.AutoSize = True
+        Me.Label55.Location = New System.Drawing.Point(340, 44)
+        Me.Label55.Name = "Label55"
+        Me.Label55.Text = "ID articolo"
+        Me.txtIDArticolo.Location = New System.Drawing.Point(445, 41)
         Me.txtIDArticolo.Name = "txtIDArticolo"
-        Me.txtIDArticolo.Size = New System.Drawing.Size(220, 20)
+        Me.txtIDArticolo.Size = New System.Drawing.Size(210, 20)
         Me.txtIDArticolo.TabIndex = 9
         '
         'txtCodArticolo
         '
-        Me.txtCodArticolo.Location = New System.Drawing.Point(340, 69)
+        Me.Label56.AutoSize = True
+        Me.Label56.Location = New System.Drawing.Point(340, 72)
+        Me.Label56.Name = "Label56"
+        Me.Label56.Text = "Cod. articolo"
+        Me.txtCodArticolo.Location = New System.Drawing.Point(445, 69)
         Me.txtCodArticolo.Name = "txtCodArticolo"
-        Me.txtCodArticolo.Size = New System.Drawing.Size(220, 20)
+        Me.txtCodArticolo.Size = New System.Drawing.Size(210, 20)
         Me.txtCodArticolo.TabIndex = 10
         '
         'txtDescrArticolo
         '
-        Me.txtDescrArticolo.Location = New System.Drawing.Point(340, 97)
+        Me.Label57.AutoSize = True
+        Me.Label57.Location = New System.Drawing.Point(340, 100)
+        Me.Label57.Name = "Label57"
+        Me.Label57.Text = "Descrizione"
+        Me.txtDescrArticolo.Location = New System.Drawing.Point(445, 97)
         Me.txtDescrArticolo.Name = "txtDescrArticolo"
-        Me.txtDescrArticolo.Size = New System.Drawing.Size(220, 20)
+        Me.txtDescrArticolo.Size = New System.Drawing.Size(210, 20)
         Me.txtDescrArticolo.TabIndex = 11
         '
         'cmbDescrArticolo
         '
-        Me.cmbDescrArticolo.Location = New System.Drawing.Point(340, 125)
+        Me.Label65.AutoSize = True
+        Me.Label65.Location = New System.Drawing.Point(340, 128)
+        Me.Label65.Name = "Label65"
+        Me.Label65.Text = "Articolo"
+        Me.cmbDescrArticolo.Location = New System.Drawing.Point(445, 125)
         Me.cmbDescrArticolo.Name = "cmbDescrArticolo"
-        Me.cmbDescrArticolo.Size = New System.Drawing.Size(220, 21)
+        Me.cmbDescrArticolo.Size = New System.Drawing.Size(210, 21)
         Me.cmbDescrArticolo.TabIndex = 12
         '
         'btnSelArticoli
@@ -963,9 +1155,13 @@ Partial Class Form_Agenti
         '
         'txtPercProvvSuArt
         '
-        Me.txtPercProvvSuArt.Location = New System.Drawing.Point(340, 185)
+        Me.Label53.AutoSize = True
+        Me.Label53.Location = New System.Drawing.Point(340, 188)
+        Me.Label53.Name = "Label53"
+        Me.Label53.Text = "Provv. % art."
+        Me.txtPercProvvSuArt.Location = New System.Drawing.Point(445, 185)
         Me.txtPercProvvSuArt.Name = "txtPercProvvSuArt"
-        Me.txtPercProvvSuArt.Size = New System.Drawing.Size(220, 20)
+        Me.txtPercProvvSuArt.Size = New System.Drawing.Size(210, 20)
         Me.txtPercProvvSuArt.TabIndex = 14
         '
         'btnAggiungiAlDoc
@@ -986,11 +1182,15 @@ Partial Class Form_Agenti
         '
         'cmbCategoria
         '
-        Me.cmbCategoria.Location = New System.Drawing.Point(670, 41)
+        Me.Label24.AutoSize = True
+        Me.Label24.Location = New System.Drawing.Point(670, 44)
+        Me.Label24.Name = "Label24"
+        Me.Label24.Text = "Categoria art."
+        Me.cmbCategoria.Location = New System.Drawing.Point(775, 41)
         Me.cmbCategoria.Name = "cmbCategoria"
-        Me.cmbCategoria.Size = New System.Drawing.Size(220, 21)
+        Me.cmbCategoria.Size = New System.Drawing.Size(210, 21)
         Me.cmbCategoria.TabIndex = 17
-        Me.TabProvvigioni.Controls.AddRange(New System.Windows.Forms.Control() {Me.cmbCategoria, Me.btnApriDettCondizioni, Me.btnAggiungiAlDoc, Me.txtPercProvvSuArt, Me.btnSelArticoli, Me.cmbDescrArticolo, Me.txtDescrArticolo, Me.txtCodArticolo, Me.txtIDArticolo, Me.btnSelCalcProvvSuArt, Me.lnkEliminaCatProvv, Me.btnCategProvv, Me.txtDescrCategProvv, Me.txtCodCategProvv, Me.btnSelProvvPerCateg, Me.txtProvviggione, Me.btnSelCalcProvvFissa, Me.txtTipoCalcoloProvv})
+        Me.TabProvvigioni.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label24, Me.Label53, Me.Label65, Me.Label57, Me.Label56, Me.Label55, Me.Label54, Me.Label52, Me.Label51, Me.Label66, Me.cmbCategoria, Me.btnApriDettCondizioni, Me.btnAggiungiAlDoc, Me.txtPercProvvSuArt, Me.btnSelArticoli, Me.cmbDescrArticolo, Me.txtDescrArticolo, Me.txtCodArticolo, Me.txtIDArticolo, Me.btnSelCalcProvvSuArt, Me.lnkEliminaCatProvv, Me.btnCategProvv, Me.txtDescrCategProvv, Me.txtCodCategProvv, Me.btnSelProvvPerCateg, Me.txtProvviggione, Me.btnSelCalcProvvFissa, Me.txtTipoCalcoloProvv})
         '
         'dgProvvSuArticoli
         '
@@ -1051,18 +1251,26 @@ Partial Class Form_Agenti
         '
         'txtTotaleFatturato
         '
-        Me.txtTotaleFatturato.Location = New System.Drawing.Point(10, 137)
+        Me.Label17.AutoSize = True
+        Me.Label17.Location = New System.Drawing.Point(10, 140)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Text = "Tot. fatturato"
+        Me.txtTotaleFatturato.Location = New System.Drawing.Point(115, 137)
         Me.txtTotaleFatturato.Name = "txtTotaleFatturato"
-        Me.txtTotaleFatturato.Size = New System.Drawing.Size(220, 20)
+        Me.txtTotaleFatturato.Size = New System.Drawing.Size(210, 20)
         Me.txtTotaleFatturato.TabIndex = 2
         '
         'txtTotProvvigione
         '
-        Me.txtTotProvvigione.Location = New System.Drawing.Point(10, 165)
+        Me.Label12.AutoSize = True
+        Me.Label12.Location = New System.Drawing.Point(10, 168)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Text = "Tot. provvigione"
+        Me.txtTotProvvigione.Location = New System.Drawing.Point(115, 165)
         Me.txtTotProvvigione.Name = "txtTotProvvigione"
-        Me.txtTotProvvigione.Size = New System.Drawing.Size(220, 20)
+        Me.txtTotProvvigione.Size = New System.Drawing.Size(210, 20)
         Me.txtTotProvvigione.TabIndex = 3
-        Me.TabElencoProvvigioni.Controls.AddRange(New System.Windows.Forms.Control() {Me.txtTotProvvigione, Me.txtTotaleFatturato, Me.btnLiquida, Me.panDateRicerca})
+        Me.TabElencoProvvigioni.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label12, Me.Label17, Me.txtTotProvvigione, Me.txtTotaleFatturato, Me.btnLiquida, Me.panDateRicerca})
         '
         'dgElencoProvv
         '
@@ -1187,21 +1395,33 @@ Partial Class Form_Agenti
         '
         'txtCognome
         '
-        Me.txtCognome.Location = New System.Drawing.Point(10, 18)
+        Me.Label36.AutoSize = True
+        Me.Label36.Location = New System.Drawing.Point(10, 21)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Text = "Cognome"
+        Me.txtCognome.Location = New System.Drawing.Point(115, 18)
         Me.txtCognome.Name = "txtCognome"
         Me.txtCognome.Size = New System.Drawing.Size(250, 20)
         Me.txtCognome.TabIndex = 0
         '
         'txtNome
         '
-        Me.txtNome.Location = New System.Drawing.Point(10, 46)
+        Me.Label25.AutoSize = True
+        Me.Label25.Location = New System.Drawing.Point(10, 49)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Text = "Nome"
+        Me.txtNome.Location = New System.Drawing.Point(115, 46)
         Me.txtNome.Name = "txtNome"
         Me.txtNome.Size = New System.Drawing.Size(250, 20)
         Me.txtNome.TabIndex = 1
         '
         'dteDataDiNascita
         '
-        Me.dteDataDiNascita.Location = New System.Drawing.Point(10, 74)
+        Me.Label26.AutoSize = True
+        Me.Label26.Location = New System.Drawing.Point(10, 77)
+        Me.Label26.Name = "Label26"
+        Me.Label26.Text = "Data di nascita"
+        Me.dteDataDiNascita.Location = New System.Drawing.Point(115, 74)
         Me.dteDataDiNascita.Name = "dteDataDiNascita"
         Me.dteDataDiNascita.Size = New System.Drawing.Size(150, 20)
         Me.dteDataDiNascita.TabIndex = 2
@@ -1215,7 +1435,11 @@ Partial Class Form_Agenti
         '
         'txtLuogoDiNascita
         '
-        Me.txtLuogoDiNascita.Location = New System.Drawing.Point(10, 130)
+        Me.Label42.AutoSize = True
+        Me.Label42.Location = New System.Drawing.Point(10, 133)
+        Me.Label42.Name = "Label42"
+        Me.Label42.Text = "Luogo di nascita"
+        Me.txtLuogoDiNascita.Location = New System.Drawing.Point(115, 130)
         Me.txtLuogoDiNascita.Name = "txtLuogoDiNascita"
         Me.txtLuogoDiNascita.Size = New System.Drawing.Size(250, 20)
         Me.txtLuogoDiNascita.TabIndex = 4
@@ -1230,11 +1454,15 @@ Partial Class Form_Agenti
         '
         'cmbStatoCivile
         '
-        Me.cmbStatoCivile.Location = New System.Drawing.Point(10, 189)
+        Me.Label35.AutoSize = True
+        Me.Label35.Location = New System.Drawing.Point(10, 192)
+        Me.Label35.Name = "Label35"
+        Me.Label35.Text = "Stato civile"
+        Me.cmbStatoCivile.Location = New System.Drawing.Point(115, 189)
         Me.cmbStatoCivile.Name = "cmbStatoCivile"
         Me.cmbStatoCivile.Size = New System.Drawing.Size(250, 21)
         Me.cmbStatoCivile.TabIndex = 6
-        Me.groupPersonaFisica.Controls.AddRange(New System.Windows.Forms.Control() {Me.cmbStatoCivile, Me.btnLuogoDiNascita, Me.txtLuogoDiNascita, Me.txtDataNascita, Me.dteDataDiNascita, Me.txtNome, Me.txtCognome})
+        Me.groupPersonaFisica.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label35, Me.Label42, Me.Label26, Me.Label25, Me.Label36, Me.cmbStatoCivile, Me.btnLuogoDiNascita, Me.txtLuogoDiNascita, Me.txtDataNascita, Me.dteDataDiNascita, Me.txtNome, Me.txtCognome})
         Me.groupPersonaFisica.Size = New System.Drawing.Size(380, 230)
         '
         'opzGiornoCorr
@@ -1263,19 +1491,27 @@ Partial Class Form_Agenti
         '
         'dteDataInizio
         '
-        Me.dteDataInizio.Location = New System.Drawing.Point(164, 4)
+        Me.Label22.AutoSize = True
+        Me.Label22.Location = New System.Drawing.Point(274, 7)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Text = "Dal"
+        Me.dteDataInizio.Location = New System.Drawing.Point(379, 4)
         Me.dteDataInizio.Name = "dteDataInizio"
         Me.dteDataInizio.Size = New System.Drawing.Size(150, 20)
         Me.dteDataInizio.TabIndex = 3
         '
         'dteDataFine
         '
-        Me.dteDataFine.Location = New System.Drawing.Point(164, 32)
+        Me.Label21.AutoSize = True
+        Me.Label21.Location = New System.Drawing.Point(274, 35)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Text = "Al"
+        Me.dteDataFine.Location = New System.Drawing.Point(379, 32)
         Me.dteDataFine.Name = "dteDataFine"
         Me.dteDataFine.Size = New System.Drawing.Size(150, 20)
         Me.dteDataFine.TabIndex = 4
-        Me.panDateRicerca.Controls.AddRange(New System.Windows.Forms.Control() {Me.dteDataFine, Me.dteDataInizio, Me.opzFiltraXDate, Me.opzMeseCorrente, Me.opzGiornoCorr})
-        Me.panDateRicerca.Size = New System.Drawing.Size(480, 90)
+        Me.panDateRicerca.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label21, Me.Label22, Me.dteDataFine, Me.dteDataInizio, Me.opzFiltraXDate, Me.opzMeseCorrente, Me.opzGiornoCorr})
+        Me.panDateRicerca.Size = New System.Drawing.Size(560, 90)
         '
         'Form_Agenti
         '
