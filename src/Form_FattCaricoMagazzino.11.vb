@@ -10,6 +10,12 @@ Partial Public Class Form_FattCaricoMagazzino
     ''' </summary>
     Public _ChooseAggRate As String
 
+    ' Tipi documento (IDTipoDocumento) trattati da questa scheda: 15 e 21 (DDT fornitore).
+    Private Enum Enumeratore
+        NotaCredito_F = 15
+        DDT_Carico = 21
+    End Enum
+
     ' Variabili indici delle Colonne della dgDettagli
     Dim nCol_NumDoc As Integer
     Dim nCol_CodArticolo As Integer

@@ -15,6 +15,12 @@ Partial Public Class Form_FattCaricoMagazzino
     Private Col_InsSc1 As String
     Private Col_InsSc2 As String
     Private Col_InsSc3 As String
+    Private strCodHD As String
+    Private Col_seleziona As String
+    Private intIDArticolo As Integer
+    Private bitMostraGiacenza As Boolean
+    Private _campiConversioneScaricoMagazzinoVerificati As Boolean
+    Private _Serv_Backup_Active As Boolean
     ''' <summary>
     ''' When True, InserisciArticoloInRiga rewrites row numRIgaDaMdificare instead of appending a
     ''' row. In that mode it also resets the prices to the article's PrezzoFornitore and

@@ -36,6 +36,8 @@ Partial Public Class Form_FattCaricoMagazzino
     Dim valPrzManualeIvato As Decimal
 
     Friend WithEvents lblAccredito As Label
+    Friend WithEvents lblResiduo As Label
+    Friend WithEvents lblREsiduoDare As Label
 
     ''' <summary>
     ''' Brings the net price, the VAT-inclusive price and the four-decimal net price into line,
