@@ -2,6 +2,7 @@ Imports GalsaNor.Enumerazioni
 Imports System.Drawing.Printing
 Imports wGestioneProdotto
 Imports GalsaNor.VariabiliGlobali
+Imports VF2 = GalsaNor.VerificaLunghezzaNulla
 
 Partial Public Class VBTouch_Screen
     Inherits Form

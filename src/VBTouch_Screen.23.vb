@@ -107,7 +107,7 @@ Partial Public Class VBTouch_Screen
                 Dim posX As Integer = Me.Location.X + Me.PanelTastierino.Location.X + Me.dgDettagli.Location.X + 5
                 Dim posY As Integer = Me.Location.Y + Me.PanelTastierino.Location.Y + Me.panelNominativo.Height + Me.dgDettagli.Location.Y - 10
 
-                nuovoForm.Location = New Point(posX, posY)
+                nuovoForm.Location = New System.Drawing.Point(posX, posY)
 
                 nuovoForm.ShowDialog()
                 Exit Sub
@@ -159,7 +159,7 @@ Partial Public Class VBTouch_Screen
                 Dim posX As Integer = Me.Location.X + Me.PanelTastierino.Location.X + Me.dgDettagli.Location.X + 5
                 Dim posY As Integer = Me.Location.Y + Me.PanelTastierino.Location.Y + Me.panelNominativo.Height + Me.dgDettagli.Location.Y - 10
 
-                nuovoForm.Location = New Point(posX, posY)
+                nuovoForm.Location = New System.Drawing.Point(posX, posY)
 
                 nuovoForm.ShowDialog()
 
