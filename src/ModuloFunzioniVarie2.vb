@@ -1128,4 +1128,19 @@ Module ModuloFunzioniVarie2
 
     End Function
 
+    ''' <summary>
+    ''' Data scadenza di un barcode GS1 (AI 17) nel formato AAMMGG; il giorno 00 indica l'ultimo
+    ''' giorno del mese. Restituisce Nothing se il testo non è una data valida.
+    ''' </summary>
+    Public Function JulianToDate(strData As String) As Date?
+        If strData Is Nothing OrElse strData.Length <> 6 OrElse Not IsNumeric(strData) Then Return Nothing
+        Dim intAnno As Integer = 2000 + CInt(strData.Substring(0, 2))
+        Dim intMese As Integer = CInt(strData.Substring(2, 2))
+        Dim intGiorno As Integer = CInt(strData.Substring(4, 2))
+        If intMese < 1 OrElse intMese > 12 Then Return Nothing
+        If intGiorno = 0 Then intGiorno = Date.DaysInMonth(intAnno, intMese)
+        If intGiorno > Date.DaysInMonth(intAnno, intMese) Then Return Nothing
+        Return New Date(intAnno, intMese, intGiorno)
+    End Function
+
 End Module

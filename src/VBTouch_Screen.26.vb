@@ -4,6 +4,12 @@ Imports System.IO
 Partial Public Class VBTouch_Screen
     Inherits System.Windows.Forms.Form
 
+    ' Tipi documento che aprono la scheda fornitore (come in Form_Documenti: 14 e 4).
+    Private Enum TipoDocumento As Integer
+        FatturaRicevuta = 4
+        FatturaAcquisto = 14
+    End Enum
+
     ''' <summary>
     ''' Runs a touch-screen sales form whose product keys are UserCtrButton controls in
     ''' FlowLayoutPanelArt and whose category keys are the btnCfg buttons in FlowLayoutPanelCateg.
@@ -708,6 +714,8 @@ Partial Public Class VBTouch_Screen
 
         End If
     End Sub
+
+    Private es As Boolean
 
     ''' <summary>
     ''' Each tick flips es, so the link alternates between red and blue.

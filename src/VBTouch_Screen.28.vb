@@ -102,6 +102,8 @@ si_rip:
             End If
         End If
     End Sub
+    Private et As Boolean
+
     ''' <summary>
     ''' Each tick flips et and swaps the button image between red and black, giving a 500 ms blink
     ''' while _VerificaSottoscorta keeps the timer running. The interval is set inside the tick, so

@@ -56,7 +56,7 @@ Partial Public Class VBTouch_Screen
             Dim strCodUnico = Trim(txtBarcode.Text)
             Dim dtParam As Date? = Nothing
             Dim dtParam2 As Date? = Nothing
-            Dim Refresh As Action = Sub() DoEvents()
+            Dim Refresh As Action = Sub() Application.DoEvents()
             Dim ToInt As Func(Of Object, Integer) =
                   Function(valore) As Integer
                       If valore Is Nothing OrElse valore Is DBNull.Value Then Return 0
