@@ -744,7 +744,7 @@ Partial Class Form_FattCaricoMagazzino
         Me.lblNumFattForn.Name = "lblNumFattForn"
         Me.lblNumFattForn.Size = New System.Drawing.Size(64, 13)
         Me.lblNumFattForn.TabIndex = 693
-        Me.lblNumFattForn.Text = "Num.D.D.T."
+        Me.lblNumFattForn.Text = "N° Fatt. Fornitore"
         Me.lblNumFattForn.TextAlign = System.Drawing.ContentAlignment.BottomLeft
         '
         'txtNumFatt
@@ -765,7 +765,7 @@ Partial Class Form_FattCaricoMagazzino
         Me.lblDataFattura.Name = "lblDataFattura"
         Me.lblDataFattura.Size = New System.Drawing.Size(64, 13)
         Me.lblDataFattura.TabIndex = 694
-        Me.lblDataFattura.Text = "Data D.D.T."
+        Me.lblDataFattura.Text = "Data Fattura"
         Me.lblDataFattura.TextAlign = System.Drawing.ContentAlignment.BottomLeft
         '
         'dteDataFattura
@@ -865,7 +865,7 @@ Partial Class Form_FattCaricoMagazzino
         Me.GroupBox8.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GroupBox8.Location = New System.Drawing.Point(13, 13)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(1073, 79)
+        Me.GroupBox8.Size = New System.Drawing.Size(1073, 102)
         Me.GroupBox8.TabIndex = 491
         Me.GroupBox8.TabStop = False
         '
