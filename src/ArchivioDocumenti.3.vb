@@ -547,7 +547,7 @@ FineRoutine:
                         Select Case TTipoDoc
 
                             Case 12
-                                ApriDocumentoDiVendita(Me, TID, TTipoDoc)
+                                ApriDocumentoDiVendita(Me, TID, TTipoDoc, Nothing)
                                 GoTo chiudiForm
 
                             Case 2
@@ -582,7 +582,7 @@ FineRoutine:
                             ' This Select has no case for types 3, 13 or 21, so a generated
                             ' document of those types opens in ApriDocumentoDiVendita.
                             Case Else
-                                ApriDocumentoDiVendita(Me, TID, TTipoDoc)
+                                ApriDocumentoDiVendita(Me, TID, TTipoDoc, Nothing)
                                 GoTo chiudiForm
 
                         End Select
@@ -598,7 +598,7 @@ FineRoutine:
             Select Case TTipoDocumento
 
                 Case 12
-                    ApriDocumentoDiVendita(Me, intIDDoc, TTipoDocumento)
+                    ApriDocumentoDiVendita(Me, intIDDoc, TTipoDocumento, Nothing)
 
                 ' Type 2 is the only type that passes the string from SQL_RicavaTipoFatt as a
                 ' fourth argument.
@@ -636,7 +636,7 @@ FineRoutine:
                 ' Types with no case here, such as 1, 4 to 7 and 14, open in
                 ' ApriDocumentoDiVendita.
                 Case Else
-                    ApriDocumentoDiVendita(Me, intIDDoc, TTipoDocumento)
+                    ApriDocumentoDiVendita(Me, intIDDoc, TTipoDocumento, Nothing)
 
             End Select
 

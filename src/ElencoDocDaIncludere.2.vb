@@ -2,6 +2,16 @@ Imports System.Data.SqlClient
 Imports System.Text
 
 Partial Public Class ElencoDocDaIncludere
+
+    'ID della tabella TipoDocumento (come in Form_Documenti / Form_DDTFornitori)
+    Private Enum enumTipiDoc As Integer
+        BollaDiConsegna = 1
+        Fattura = 2
+        Ordine_Cliente = 5
+        Ht_Preventivo_Cliente = 6
+        NoteDiCredito = 12
+        DDT_di_conto_lavoro = 16
+    End Enum
     Inherits System.Windows.Forms.Form
 
     Private Sub ElencoDocDaIncludere_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated

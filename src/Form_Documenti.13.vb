@@ -418,7 +418,7 @@ Partial Public Class Form_Documenti
             End If
 
             ' conto associato alla modalità di pagamento
-            lngIDContoAzined = IDContoPerModalitàPag(lngIDModalitaPag, lngIDBancaTattile)
+            lngIDContoAzined = cl.IDContoPerModalitàPag(lngIDModalitaPag, lngIDBancaTattile)
 
             ' determina il nr e l'anno che si vuole visualizzare
             Dim strNumeroSerie2 As String = ""

@@ -2,6 +2,7 @@ Imports System.Data.SqlClient
 
 Partial Public Class Form_Documenti
     Inherits Form
+    Private cnSQL As New SqlServerDatabase
 
     ''' <summary>
     ''' For each row of dgRatePagamenti, reads the instalment from the grid and saves it with

@@ -4,6 +4,20 @@ Imports ClosedXML.Excel
 Imports GalsaNor.ModSQL_AggDocumenti
 
 Partial Public Class Form_Documenti
+
+    'ID tipo documento (vedi Select Case intTipoDocumento in Form_Documenti.37)
+    Private Enum eTipoDoc As Integer
+        Ddt = 1
+        Fatture = 2
+        OrdineAlFornitore = 4
+        OrdiniCliente = 5
+        Preventivi = 6
+        FatturaProforma = 7
+        VenditaDiretta = 8
+        RicevuteFiscale = 9
+        notediAccredito = 12
+        DocumentoDiTrasportoFornitore = 14
+    End Enum
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

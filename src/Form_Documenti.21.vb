@@ -8,6 +8,8 @@ Partial Public Class Form_Documenti
     ''' name an existing column or ExecuteReader throws and the catch shows the error with the query
     ''' text; their values are read back only when the chkInsValoriInCella option is on.
     ''' </summary>
+    Private strCodHD As String
+    Dim Col_seleziona As String
     Dim Col_InsQtà As String
     Dim Col_InsPrzImp As String
     Dim Col_InsPrzIvato As String

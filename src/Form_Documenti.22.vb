@@ -236,7 +236,7 @@ Partial Public Class Form_Documenti
                         intIDTipoDocInclusoGrid,
                         strStatoDocIncluso,
                         intIDDocumento,
-                        intIDTipoDocumento
+                        intIDTipoDoc
                     )
 
                         ' Qui eventuale solo ordini che chiudono

@@ -8,6 +8,8 @@ Imports GalsaNor.ModSQL_MOvimentazione
 
 Partial Public Class Form_Documenti
     Inherits Form
+    Private DSCalcolaPeso As New DataSet
+    Private DTCalcolaPeso As DataTable
 
 
     ' _____________________________________________________________________________________________________________________________________

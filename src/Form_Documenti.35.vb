@@ -8,6 +8,16 @@ Imports Microsoft.Reporting.WinForms
 Imports ClosedXML.Excel
 
 Partial Public Class Form_Documenti
+
+    'ID tipo documento: le fatture (immediate e accompagnatorie) sono tipo 2, le proforma tipo 7
+    Private Enum TipoDocumento As Integer
+        FATTURA_IMMEDIATA = 2
+        FATTURA_ACCOMPAGNATORIA = 2
+        ORDINE_FORNITORE = 4
+        PREVENTIVO = 6
+        PROFORMA_EMESSE = 7
+        PROFORMA_RESI = 7
+    End Enum
     Inherits System.Windows.Forms.Form
 
 #Region "Registra Provvigioni"

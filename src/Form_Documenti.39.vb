@@ -173,7 +173,7 @@ Partial Public Class Form_Documenti
                 ' net price cell turns red if VerificaPercentualeRicaricoMinimoInCella returns
                 ' True for the row, and white otherwise.
                 If intTipoDocumento <> 4 Then
-                    If _VisStatoCheckBox("opzPercRicaricoMinimo") = True Then
+                    If _VisStatoCheckBox("opzPercRicaricoMinimo", "") = True Then
                         Dim bolCriterioPercMinimoSupSuPrzCCAcq As Boolean = VerificaPercentualeRicaricoMinimoInCella(intNRow)
                         If bolCriterioPercMinimoSupSuPrzCCAcq = True Then
                             dgDettagli.Rows(intNRow).Cells("PrzIvaEscl").Style.BackColor = Color.Red
@@ -213,7 +213,7 @@ Partial Public Class Form_Documenti
                 ' This is the same minimum-markup check as the net price branch, but it colours
                 ' the VAT-inclusive price cell instead.
                 If intTipoDocumento <> 4 Then
-                    If _VisStatoCheckBox("opzPercRicaricoMinimo") = True Then
+                    If _VisStatoCheckBox("opzPercRicaricoMinimo", "") = True Then
                         Dim bolCriterioPercMinimoSupSuPrzCCAcq As Boolean = VerificaPercentualeRicaricoMinimoInCella(intNRow)
                         If bolCriterioPercMinimoSupSuPrzCCAcq = True Then
                             dgDettagli.Rows(intNRow).Cells("PrzIvaIncl").Style.BackColor = Color.Red

@@ -13,6 +13,8 @@ Imports GalsaNor.ModProcedureBuono
 
 Partial Public Class Form_Documenti
     Inherits Form
+    Private segnalatoreSottoscorta As Boolean
+    Private thSottoScorta As Thread
 
     ''' <summary>
     ''' Keeps the flag text box and the stamp amount box in step with the check box: when checked,

@@ -11,6 +11,7 @@ Imports System.Windows.Forms.VisualStyles.VisualStyleElement
 
 Partial Public Class Form_Documenti
     Inherits System.Windows.Forms.Form
+    Public clFatt As New ClDatiDocumento 'dati generali fattura
 
     ''' <summary>
     ''' Waits half a second on the calling thread, then runs _VerificaSottoscorta through the

@@ -520,4 +520,13 @@ Partial Public Class Form_Documenti
     End Sub
 
 
+    ''' <summary>
+    ''' Data GS1 (AI 17/15/11) dal formato compatto YYMMDD, come ConvertiDataYYMMDD di Form_DDTFornitori.
+    ''' </summary>
+    Private Shared Function DataGS(ByVal valore As String) As Date?
+        Dim dt As Date
+        If Date.TryParseExact(valore.Trim().Substring(0, 6), "yyMMdd", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, dt) Then Return dt
+        Return Nothing
+    End Function
+
 End Class

@@ -8,6 +8,8 @@ Imports System.Collections.Generic
 Imports System.Linq
 Partial Public Class Form_Documenti
     Inherits System.Windows.Forms.Form
+    Private _Serv_Backup_Active As Boolean
+    Private _campiConversioneScaricoMagazzinoVerificati As Boolean = False
 
     ''' <summary>
     ''' Prepares the sales document form when it opens. It sets the detail grid's colours and number

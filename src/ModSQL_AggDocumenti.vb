@@ -980,7 +980,7 @@ Module ModSQL_AggDocumenti
             "AS TotaleImponibile, IDCodiceIva, SUM(TotaleImposta) + SUM(TotaleImponibile) AS TotIvatoPerIva FROM  TabDocumenti_Dettaglio " &
             "GROUP BY IDDocumento, AliquotaIVA, IDCodiceIva HAVING  (IDDocumento = '" & intIDDocumento & "') AND (IDCodiceIva <> 0) ORDER BY AliquotaIVA DESC"
         Dim ds As New DataSet
-        ds = cl._DataSet(strQuerySommaImponibile)
+        ds = cl._DataSet(strQuerySommaImponibile, "TabDocumenti_Dettaglio")
         Return ds
     End Function
 
@@ -1029,7 +1029,7 @@ Module ModSQL_AggDocumenti
     Public Sub SQL_ProcEliminazioneDocumento(intIDDoc As Integer, intIDTipoDoc As Integer)
 
         If VariabiliGlobali.clUSB.USB_Serv_Backup_Active = False Then
-            SQL_EliminaMovimento(intIDDoc, intIDTipoDoc)
+            SQL_EliminaMovimento(intIDDoc, intIDTipoDoc, Nothing)
 
         End If
 
@@ -1058,7 +1058,7 @@ Module ModSQL_AggDocumenti
         Dim strSQLOrdagCons As String = "SELECT  IDDocumento, IDDocIncluso, IDTipoDocIncluso FROM TabDocumenti_Dettaglio GROUP BY IDDocumento, IDDocIncluso, IDTipoDocIncluso " &
             "HAVING  (IDDocumento = '" & intIDDoc & "')"
         Dim dsOrdAgg As New DataSet
-        dsOrdAgg = cl._DataSet(strSQLOrdagCons)
+        dsOrdAgg = cl._DataSet(strSQLOrdagCons, "TabDocumenti_Dettaglio")
         Dim intIDDocIncluso As Integer
         Dim intIDTipoDocIncluso As Integer
         For nzy = 0 To dsOrdAgg.Tables(0).Rows.Count - 1
@@ -1125,7 +1125,7 @@ Module ModSQL_AggDocumenti
         Dim strCommentoAgg As String
         Dim strCommentoDocInlcuso As String
         Dim ds As New DataSet
-        ds = cl._DataSet(strQuery)
+        ds = cl._DataSet(strQuery, "TabDocumenti_Dettaglio")
         Dim intTipodocIncluso As Integer
         For zj = 0 To ds.Tables(0).Rows.Count - 1
             If ds.Tables(0).Rows(zj).Item("DescrizioneDoc") IsNot DBNull.Value Then
@@ -1163,7 +1163,7 @@ Module ModSQL_AggDocumenti
 
 
     Public Sub AggRiferimInVIsioneDOpoELiminazioneDoc(intIDDoc As Integer, intIDTipoDoc As Integer)
-        Dim dsSeriale As DataSet = cl._DataSet("SELECT IDArticolo, SerialeLotto FROM TabDocumenti_Dettaglio WHERE IDDocumento = '" & intIDDoc & "' AND IDArticolo <> 0")
+        Dim dsSeriale As DataSet = cl._DataSet("SELECT IDArticolo, SerialeLotto FROM TabDocumenti_Dettaglio WHERE IDDocumento = '" & intIDDoc & "' AND IDArticolo <> 0", "TabDocumenti_Dettaglio")
         Dim strSeriale As String
         For x = 0 To dsSeriale.Tables(0).Rows.Count - 1
             strSeriale = dsSeriale.Tables(0).Rows(x).Item("SerialeLotto").ToString
@@ -1189,7 +1189,7 @@ Module ModSQL_AggDocumenti
 
         '*** RICONFERMA QUANTITA ORDINATA ****************************************'
         '*** RECUPERA INFO DEL DOCUMENTO INCLUSO *****************************************'
-        Dim dsDocInclusi = SQL_DSTabDocumentoDettaglio(" WHERE IDDocumento = '" & intIDDoc & "' AND IDArticolo <> 0 AND IDDocIncluso <> 0")
+        Dim dsDocInclusi = SQL_DSTabDocumentoDettaglio(" WHERE IDDocumento = '" & intIDDoc & "' AND IDArticolo <> 0 AND IDDocIncluso <> 0", Nothing)
 
         For x = 0 To dsDocInclusi.Tables(0).Rows.Count - 1
             Dim intIDDocIncluso As Integer = dsDocInclusi.Tables(0).Rows(x).Item("IDDocIncluso")
@@ -1280,7 +1280,7 @@ Module ModSQL_AggDocumenti
         Dim strFiltroParam As String = " WHERE IDDocumento = @IDDocumentoFiltro AND IDArticolo = @IDArticoloFiltro" & stbQueryFIltroParam.ToString
         cmd.Add("@IDDocumentoFiltro", intIDDocIncluso)
         cmd.Add("@IDArticoloFiltro", inIDArt)
-        Dim dsDettaglioIncluso As DataSet = SQL_DSTabDocumentoDettaglio(strFiltro)
+        Dim dsDettaglioIncluso As DataSet = SQL_DSTabDocumentoDettaglio(strFiltro, Nothing)
 
         For p = 0 To dsDettaglioIncluso.Tables(0).Rows.Count - 1
             sinQtaConsegnata = dsDettaglioIncluso.Tables(0).Rows(p).Item("QtaConsegnata")
@@ -1318,13 +1318,13 @@ Module ModSQL_AggDocumenti
         Dim IDForn As Integer
         strQuery = "SELECT * FROM TabDocumenti_Dettaglio WHERE IDDocumento = '" & intIDDoc & "'ORDER BY IDDocumento"
         Dim ds As New DataSet
-        ds = cl._DataSet(strQuery)
+        ds = cl._DataSet(strQuery, "TabDocumenti_Dettaglio")
         For y = 0 To ds.Tables(0).Rows.Count - 1
             intIDArt = ds.Tables(0).Rows(y).Item("IDarticolo")
             intMaxIDMovArtNonEliminato = Mod_FunzioniSQL.SQL_UltimoIDMovArticoli(intIDArt)
             If intMaxIDMovArtNonEliminato <> 0 Then
 
-                Dim dsMovI As DataSet = ModSQL_MOvimentazione.SQL_DSMovimentazioneArticoli(" AND IDMovArticoli = '" & intMaxIDMovArtNonEliminato & "'")
+                Dim dsMovI As DataSet = ModSQL_MOvimentazione.SQL_DSMovimentazioneArticoli(" AND IDMovArticoli = '" & intMaxIDMovArtNonEliminato & "'", Nothing)
                 For x = 0 To dsMovI.Tables(0).Rows.Count - 1
                     dcPrezzonew = dsMovI.Tables(0).Rows(x).Item("PrezzoUnitario")
                     decPrzvendidaIvato = dsMovI.Tables(0).Rows(x).Item("PrzUnitarioIvato")

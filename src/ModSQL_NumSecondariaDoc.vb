@@ -1,5 +1,17 @@
 Module ModSQL_NumSecondariaDoc
 
+    'ID tipo documento come in Form_Documenti (8 = vendita al banco, numerazione VB)
+    Private Enum TipoDocumenti As Integer
+        DDT = 1
+        FatturaImmediata = 2
+        FatturaDifferita = 2
+        OrdineFornitore = 4
+        OrdineCliente = 5
+        PreventivoCliente = 6
+        BollaVera = 8
+        NotaCredito = 12
+    End Enum
+
 
     Public Function SQL_NumerazionePredef(ByVal intTipoDoc As Integer) As String
         Dim strNumPredef As String = Nothing

@@ -36,9 +36,9 @@ Public Class frmTipoDoc
         ' form classes. The editor therefore attaches to the shared instance, not necessarily to
         ' the window object that is the Owner.
         If Me.Owner.Name = "ArchivioDocumenti" Then
-            AperturaForm.NuovoDocumentoDiVendita(ArchivioDocumenti, 1)
+            AperturaForm.NuovoDocumentoDiVendita(ArchivioDocumenti, 1, Nothing)
         ElseIf Me.Owner.Name = "Form_RiepilogoSaldo" Then
-            AperturaForm.NuovoDocumentoDiVendita(Form_RiepilogoSaldo, 1)
+            AperturaForm.NuovoDocumentoDiVendita(Form_RiepilogoSaldo, 1, Nothing)
         End If
         ' The wait cursor is reset before Close. It is set before the call and reset after it, so
         ' it stays up for as long as the AperturaForm call runs.
@@ -106,9 +106,9 @@ Public Class frmTipoDoc
     Private Sub btnPreventivo_Click(sender As Object, e As EventArgs) Handles btnPreventivo.Click
         Me.Cursor = Cursors.WaitCursor
         If Me.Owner.Name = "ArchivioDocumenti" Then
-            AperturaForm.NuovoDocumentoDiVendita(ArchivioDocumenti, 6)
+            AperturaForm.NuovoDocumentoDiVendita(ArchivioDocumenti, 6, Nothing)
         ElseIf Me.Owner.Name = "Form_RiepilogoSaldo" Then
-            AperturaForm.NuovoDocumentoDiVendita(Form_RiepilogoSaldo, 6)
+            AperturaForm.NuovoDocumentoDiVendita(Form_RiepilogoSaldo, 6, Nothing)
         End If
         Me.Cursor = Cursors.Default
 
@@ -187,9 +187,9 @@ Public Class frmTipoDoc
     Private Sub btnRicFiscale_Click(sender As Object, e As EventArgs)
         Me.Cursor = Cursors.WaitCursor
         If Me.Owner.Name = "ArchivioDocumenti" Then
-            AperturaForm.NuovoDocumentoDiVendita(ArchivioDocumenti, 9)
+            AperturaForm.NuovoDocumentoDiVendita(ArchivioDocumenti, 9, Nothing)
         ElseIf Me.Owner.Name = "Form_RiepilogoSaldo" Then
-            AperturaForm.NuovoDocumentoDiVendita(Form_RiepilogoSaldo, 9)
+            AperturaForm.NuovoDocumentoDiVendita(Form_RiepilogoSaldo, 9, Nothing)
         End If
         Me.Cursor = Cursors.Default
         Me.Close()
@@ -199,9 +199,9 @@ Public Class frmTipoDoc
     Private Sub btnOrdineVendita_Click(sender As Object, e As EventArgs) Handles btnOrdineVendita.Click
         Me.Cursor = Cursors.WaitCursor
         If Me.Owner.Name = "ArchivioDocumenti" Then
-            AperturaForm.NuovoDocumentoDiVendita(ArchivioDocumenti, 5)
+            AperturaForm.NuovoDocumentoDiVendita(ArchivioDocumenti, 5, Nothing)
         ElseIf Me.Owner.Name = "Form_RiepilogoSaldo" Then
-            AperturaForm.NuovoDocumentoDiVendita(Form_RiepilogoSaldo, 5)
+            AperturaForm.NuovoDocumentoDiVendita(Form_RiepilogoSaldo, 5, Nothing)
         End If
         Me.Cursor = Cursors.Default
 
@@ -215,9 +215,9 @@ Public Class frmTipoDoc
     Private Sub btnResoAlFornitore_Click(sender As Object, e As EventArgs) Handles btnResoAlFornitore.Click
         Me.Cursor = Cursors.WaitCursor
         If Me.Owner.Name = "ArchivioDocumenti" Then
-            AperturaForm.NuovoDocumentoDiVendita(ArchivioDocumenti, 14)
+            AperturaForm.NuovoDocumentoDiVendita(ArchivioDocumenti, 14, Nothing)
         ElseIf Me.Owner.Name = "Form_RiepilogoSaldo" Then
-            AperturaForm.NuovoDocumentoDiVendita(Form_RiepilogoSaldo, 14)
+            AperturaForm.NuovoDocumentoDiVendita(Form_RiepilogoSaldo, 14, Nothing)
         End If
         Me.Cursor = Cursors.Default
 
@@ -231,9 +231,9 @@ Public Class frmTipoDoc
     Private Sub btnOrdineAcquisto_Click(sender As Object, e As EventArgs) Handles btnOrdineAcquisto.Click
         Me.Cursor = Cursors.WaitCursor
         If Me.Owner.Name = "ArchivioDocumenti" Then
-            AperturaForm.NuovoDocumentoDiVendita(ArchivioDocumenti, 4)
+            AperturaForm.NuovoDocumentoDiVendita(ArchivioDocumenti, 4, Nothing)
         ElseIf Me.Owner.Name = "Form_RiepilogoSaldo" Then
-            AperturaForm.NuovoDocumentoDiVendita(Form_RiepilogoSaldo, 4)
+            AperturaForm.NuovoDocumentoDiVendita(Form_RiepilogoSaldo, 4, Nothing)
         End If
         Me.Cursor = Cursors.Default
 
@@ -245,9 +245,9 @@ Public Class frmTipoDoc
     Private Sub btnNotadiCredito_Click(sender As Object, e As EventArgs) Handles btnNotadiCredito.Click
         Me.Cursor = Cursors.WaitCursor
         If Me.Owner.Name = "ArchivioDocumenti" Then
-            AperturaForm.NuovoDocumentoDiVendita(ArchivioDocumenti, 12)
+            AperturaForm.NuovoDocumentoDiVendita(ArchivioDocumenti, 12, Nothing)
         ElseIf Me.Owner.Name = "Form_RiepilogoSaldo" Then
-            AperturaForm.NuovoDocumentoDiVendita(Form_RiepilogoSaldo, 12)
+            AperturaForm.NuovoDocumentoDiVendita(Form_RiepilogoSaldo, 12, Nothing)
         End If
         Me.Cursor = Cursors.Default
 
