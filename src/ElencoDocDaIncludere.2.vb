@@ -2,17 +2,18 @@ Imports System.Data.SqlClient
 Imports System.Text
 
 Partial Public Class ElencoDocDaIncludere
+    Inherits System.Windows.Forms.Form
 
-    'ID della tabella TipoDocumento (come in Form_Documenti / Form_DDTFornitori)
+    'ID della tabella TipoDocumento (come in Form_Documenti / Form_DDTFornitori); Fattura e
+    'NoteDiCredito sono quelle del fornitore (3 e 13), col numero del fornitore in txtNumFattForn
     Private Enum enumTipiDoc As Integer
         BollaDiConsegna = 1
-        Fattura = 2
+        Fattura = 3
         Ordine_Cliente = 5
         Ht_Preventivo_Cliente = 6
-        NoteDiCredito = 12
+        NoteDiCredito = 13
         DDT_di_conto_lavoro = 16
     End Enum
-    Inherits System.Windows.Forms.Form
 
     Private Sub ElencoDocDaIncludere_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
     End Sub

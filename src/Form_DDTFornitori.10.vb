@@ -687,7 +687,7 @@ Partial Public Class Form_DDTFornitori
                     dgDettagli.Item(ncol_CentroDiCosto, i).Value = "Centri di Costo  (Apri...)"
                 Else
                     Dim strRifDecrCentroCosto As String
-                    strRifDecrCentroCosto = Trim(cmdINI.sqlScalar_str("SELECT Descrizione FROM TabRifCodici WHERE ID ='" & intIDCentroCosto & "'"))
+                    strRifDecrCentroCosto = Trim(cl.sqlScalar_str("SELECT Descrizione FROM TabRifCodici WHERE ID ='" & intIDCentroCosto & "'"))
                     dgDettagli.Item(ncol_CentroDiCosto, i).Value = strRifDecrCentroCosto & "  (Apri...)"
                 End If
                 dgDettagli.Item(ncol_IDCentroDiCosto, i).Value = intIDCentroCosto
@@ -696,7 +696,7 @@ Partial Public Class Form_DDTFornitori
                     dgDettagli.Item(ncol_TipoConto, i).Value = "Tipo di Conto  (Apri...)"
                 Else
                     Dim strRifDescrTipoConto As String
-                    strRifDescrTipoConto = Trim(cmdINI.sqlScalar_str("SELECT Descrizione FROM Tab_TipoConto WHERE IDTipoConto ='" & intIDTipoConto & "'"))
+                    strRifDescrTipoConto = Trim(cl.sqlScalar_str("SELECT Descrizione FROM Tab_TipoConto WHERE IDTipoConto ='" & intIDTipoConto & "'"))
                     dgDettagli.Item(ncol_TipoConto, i).Value = strRifDescrTipoConto & "  (Apri...)"
                 End If
 
@@ -713,7 +713,7 @@ Partial Public Class Form_DDTFornitori
                     dgDettagli.Item(nCol_Magazzino, i).Value = "Magazzino  (Apri...)"
                 Else
                     Dim strRifDecrMagazz As String
-                    strRifDecrMagazz = Trim(cmdINI.sqlScalar_str("SELECT Magazzino FROM TabMagazzini WHERE IDMagazzino ='" & IDMagazzinoDettaglio & "'"))
+                    strRifDecrMagazz = Trim(cl.sqlScalar_str("SELECT Magazzino FROM TabMagazzini WHERE IDMagazzino ='" & IDMagazzinoDettaglio & "'"))
                     dgDettagli.Item(nCol_Magazzino, i).Value = strRifDecrMagazz & "  (Apri...)"
                 End If
 

@@ -1,11 +1,11 @@
 Partial Public Class Form_DDTFornitori
+    Inherits System.Windows.Forms.Form
 
     'ID tipo documento: 11 DDT Fornitore, 16 DDT cliente per lavoro (vedi Form_DDTFornitori.3)
     Private Enum TDocumento As Integer
         DDT_ACQUISTO = 11
         DDT_VENDITA = 16
     End Enum
-    Inherits System.Windows.Forms.Form
 
     Private Sub lblRegNuovo_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblRegNuovo.LinkClicked
         Try

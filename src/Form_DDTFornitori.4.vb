@@ -8,6 +8,8 @@ Imports System.Data.OleDb
 
 Partial Public Class Form_DDTFornitori
     Inherits System.Windows.Forms.Form
+    Private Const vbCtrlC As Char = ChrW(3)  'Ctrl+C
+    Private Const vbCtrlV As Char = ChrW(22) 'Ctrl+V
 
     ''' <summary>
     ''' Resets every control to the state of a new, empty delivery note; the ID becomes 0, both

@@ -4,6 +4,7 @@ Imports ClosedXML.Excel
 Imports GalsaNor.ModSQL_AggDocumenti
 
 Partial Public Class Form_Documenti
+    Inherits System.Windows.Forms.Form
 
     'ID tipo documento (vedi Select Case intTipoDocumento in Form_Documenti.37)
     Private Enum eTipoDoc As Integer
@@ -18,7 +19,6 @@ Partial Public Class Form_Documenti
         notediAccredito = 12
         DocumentoDiTrasportoFornitore = 14
     End Enum
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Works out which secondary numbering the electronic invoice uses and fills cmbNr2, txtNumDoc

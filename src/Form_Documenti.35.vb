@@ -8,6 +8,7 @@ Imports Microsoft.Reporting.WinForms
 Imports ClosedXML.Excel
 
 Partial Public Class Form_Documenti
+    Inherits System.Windows.Forms.Form
 
     'ID tipo documento: le fatture (immediate e accompagnatorie) sono tipo 2, le proforma tipo 7
     Private Enum TipoDocumento As Integer
@@ -18,7 +19,6 @@ Partial Public Class Form_Documenti
         PROFORMA_EMESSE = 7
         PROFORMA_RESI = 7
     End Enum
-    Inherits System.Windows.Forms.Form
 
 #Region "Registra Provvigioni"
     ' *******************************************************

@@ -42,7 +42,7 @@ Partial Public Class Form_RegNCreditoForn
         If Len2(Me.txtIDFornitore.Text) = 0 Then
             Exit Sub
         End If
-        ApriElencoDocDaIncludere(Me, Me.txtIDFornitore.Text, intTipoDocumento, TipoDoc.FATTURA)
+        ApriElencoDocDaIncludere(Me, Me.txtIDFornitore.Text, intTipoDocumento, 3) '3 = fattura da fornitore (Form_RegFatture)
         Exit Sub
     End Sub
 
