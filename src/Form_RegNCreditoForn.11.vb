@@ -11,8 +11,6 @@ Partial Public Class Form_RegNCreditoForn
         For i As Integer = 0 To dsFornitore.Tables(0).Rows.Count - 1
 
             Dim intIDModPagamento As Integer
-            Dim strCentroDiCosto As String
-            Dim intIDCentroDiCosto As Integer
             strRagSoc = dsFornitore.Tables(0).Rows(i).Item("DescrizioneNominativo").ToString
             txtNomInModifica.Text = Trim(strRagSoc)
             txtIDFornitore.Text = intIDFornitore
@@ -25,20 +23,6 @@ Partial Public Class Form_RegNCreditoForn
             Else
                 intIDModPagamento = CInt(dsFornitore.Tables(0).Rows(i).Item("IDModPagamento"))
                 cmbPagamento.SelectedValue = intIDModPagamento
-
-            End If
-            ' A null cost centre leaves cmbCentriDiCosto on whatever it showed before. Only a
-            ' stored code changes the selection.
-            If dsFornitore.Tables(0).Rows(i).Item("CodCentroDiCosto") Is DBNull.Value Then
-                strCentroDiCosto = Nothing
-            Else
-                strCentroDiCosto = dsFornitore.Tables(0).Rows(i).Item("CodCentroDiCosto").ToString
-
-                ' The code is mapped to its ID through TabRifCodici. Each apostrophe is doubled,
-                ' so a code such as O'B is sent as O''B and the query stays well formed.
-                intIDCentroDiCosto = cl._sqlScalar_int("SELECT ID FROM TabRifCodici WHERE Codice ='" & Replace(strCentroDiCosto, "'", "''") & "'", Nothing)
-                cmbCentriDiCosto.SelectedValue = intIDCentroDiCosto
-
 
             End If
             txtIDTipologiaSoggetto.Text = (dsFornitore.Tables(0).Rows(i).Item("IDTipologia"))
@@ -134,7 +118,6 @@ Partial Public Class Form_RegNCreditoForn
         txtNomInModifica.Text = Nothing
 
         txtIDFattura.Text = intIDFattura
-        cmbCentriDiCosto.Text = Nothing
         txtNumDoc.Text = Nothing
         txtDescrizioneConto.Text = Nothing
         txtIDConto.Text = Nothing
@@ -193,10 +176,6 @@ Partial Public Class Form_RegNCreditoForn
         panInfoPagDoc.BackColor = Color.Salmon
         linkModDataSaldoDoc.Visible = False
         dgRatePagamenti.Rows.Clear()
-        ' The data source is detached before Rows.Clear, because clearing the rows of a data-bound
-        ' DataGridView throws InvalidOperationException.
-        dbPagNotaAccredito.DataSource = Nothing
-        dbPagNotaAccredito.Rows.Clear()
         dgDettagli.Rows.Clear()
         dgFileAllegati.Rows.Clear()
 
