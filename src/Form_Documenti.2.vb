@@ -6,6 +6,20 @@ Imports GalsaNor.ModSQL_AggDocumenti
 Partial Public Class Form_Documenti
     Inherits System.Windows.Forms.Form
 
+    'ID tipo documento (vedi Select Case intTipoDocumento in Form_Documenti.37)
+    Private Enum eTipoDoc As Integer
+        Ddt = 1
+        Fatture = 2
+        OrdineAlFornitore = 4
+        OrdiniCliente = 5
+        Preventivi = 6
+        FatturaProforma = 7
+        VenditaDiretta = 8
+        RicevuteFiscale = 9
+        notediAccredito = 12
+        DocumentoDiTrasportoFornitore = 14
+    End Enum
+
     ''' <summary>
     ''' Works out which secondary numbering the electronic invoice uses and fills cmbNr2, txtNumDoc
     ''' and txtNumerazAnno from it. If TAB_PARAMETRI already names one, that name is used directly.

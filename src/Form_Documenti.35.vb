@@ -10,6 +10,16 @@ Imports ClosedXML.Excel
 Partial Public Class Form_Documenti
     Inherits System.Windows.Forms.Form
 
+    'ID tipo documento: le fatture (immediate e accompagnatorie) sono tipo 2, le proforma tipo 7
+    Private Enum TipoDocumento As Integer
+        FATTURA_IMMEDIATA = 2
+        FATTURA_ACCOMPAGNATORIA = 2
+        ORDINE_FORNITORE = 4
+        PREVENTIVO = 6
+        PROFORMA_EMESSE = 7
+        PROFORMA_RESI = 7
+    End Enum
+
 #Region "Registra Provvigioni"
     ' *******************************************************
     ' Registra le provvigioni partendo dalla data documento
