@@ -1,5 +1,7 @@
 -- Base archive of a company: the tables the program's code reads and writes, in their plainest form.
 -- Run by MyApplication.EseguiScriptSQL after its CREATE DATABASE / USE header, split on GO lines.
+-- The chart of accounts (PianoConti_B/C/D, Tab_TipoContoOld, TabLibroGiornale, TabContiPredefiniti) is not made
+-- here: the main panel runs ClScrittureContabili.Update_Contabilità when PianoConti_B is missing, and it creates and fills them.
 
 CREATE TABLE [dbo].[TabFormati] (
     [IDFormato] int IDENTITY(1,1) NOT NULL,
@@ -31,27 +33,6 @@ CREATE TABLE [dbo].[TabUSB_Backup] (
 )
 GO
 
-CREATE TABLE [dbo].[PianoConti_B] (
-    [ID_B] INT NULL,
-    [LivelloB] nvarchar(200) NULL,
-    [ID_A] nvarchar(10) NULL
-)
-GO
-
-CREATE TABLE [dbo].[PianoConti_C] (
-    [ID_C] INT NULL,
-    [LivelloC] nvarchar(200) NULL,
-    [ID_B] int NULL
-)
-GO
-
-CREATE TABLE [dbo].[PianoConti_D] (
-    [ID_D] INT NULL,
-    [LivelloD] nvarchar(200) NULL,
-    [ID_C] int NULL
-)
-GO
-
 CREATE TABLE [dbo].[Tab_TipoConto] (
     [IDTipoConto] INT IDENTITY(1,1) NOT NULL,
     [CodConto] nvarchar(20) NULL,
@@ -68,39 +49,6 @@ CREATE TABLE [dbo].[Tab_TipoConto] (
     [IDTipoContoOld] int NULL,
     [CodContropartita] nvarchar(20) NULL,
     [IDAssoc] int NULL
-)
-GO
-
-CREATE TABLE [dbo].[TabLibroGiornale] (
-    [IDMastrino] INT IDENTITY(1,1) NOT NULL,
-    [Tipologia] nvarchar(20) NULL,
-    [IDCausale] int NULL,
-    [NProgr] int NULL,
-    [Anno] int NULL,
-    [DataReg] datetime NULL,
-    [IDAnagrafica] int NULL,
-    [IDConto] int NULL,
-    [CodConto] nvarchar(20) NULL,
-    [DescrizioneConto] nvarchar(50) NULL,
-    [Dare] numeric(18, 6) NULL,
-    [Avere] numeric(18, 6) NULL,
-    [DescrizioneMovimento] nvarchar(200) NULL,
-    [IDDocumento] int NULL,
-    [DataDoc] datetime NULL,
-    [RagioneSociale] nvarchar(300) NULL,
-    [SezioneBilancio] nvarchar(20) NULL
-)
-GO
-
-CREATE TABLE [dbo].[TabContiPredefiniti] (
-    [IDAssoc] INT IDENTITY(1,1) NOT NULL,
-    [IDConto] int NULL,
-    [CodConto] nvarchar(20) NULL,
-    [DescrizioneConto] nvarchar(50) NULL,
-    [Tipologia] nvarchar(20) NULL,
-    [OperazioneAssociata] nvarchar(100) NULL,
-    [SezioneBilancio] nvarchar(20) NULL,
-    [TipoMastrino] nvarchar(10) NULL
 )
 GO
 
@@ -2017,13 +1965,6 @@ CREATE TABLE [dbo].[TipoDocumento] (
     [IDTipoDocumento] int NULL,
     [Cod] nvarchar(255) NULL,
     [Abilitato] bit NULL
-)
-GO
-
-CREATE TABLE [dbo].[Tab_TipoContoOld] (
-    [Descrizione] nvarchar(255) NULL,
-    [Tipologia] nvarchar(255) NULL,
-    [IDTipoConto] int IDENTITY(1,1) NOT NULL
 )
 GO
 
