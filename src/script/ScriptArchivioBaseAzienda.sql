@@ -1,5 +1,7 @@
 -- Base archive of a company: the tables the program's code reads and writes, in their plainest form.
 -- Run by MyApplication.EseguiScriptSQL after its CREATE DATABASE / USE header, split on GO lines.
+-- The chart of accounts (PianoConti_B/C/D, Tab_TipoContoOld, TabLibroGiornale, TabContiPredefiniti) is not made
+-- here: the main panel runs ClScrittureContabili.Update_Contabilità when PianoConti_B is missing, and it creates and fills them.
 
 CREATE TABLE [dbo].[TabFormati] (
     [IDFormato] int IDENTITY(1,1) NOT NULL,
@@ -31,27 +33,6 @@ CREATE TABLE [dbo].[TabUSB_Backup] (
 )
 GO
 
-CREATE TABLE [dbo].[PianoConti_B] (
-    [ID_B] INT NULL,
-    [LivelloB] nvarchar(200) NULL,
-    [ID_A] nvarchar(10) NULL
-)
-GO
-
-CREATE TABLE [dbo].[PianoConti_C] (
-    [ID_C] INT NULL,
-    [LivelloC] nvarchar(200) NULL,
-    [ID_B] int NULL
-)
-GO
-
-CREATE TABLE [dbo].[PianoConti_D] (
-    [ID_D] INT NULL,
-    [LivelloD] nvarchar(200) NULL,
-    [ID_C] int NULL
-)
-GO
-
 CREATE TABLE [dbo].[Tab_TipoConto] (
     [IDTipoConto] INT IDENTITY(1,1) NOT NULL,
     [CodConto] nvarchar(20) NULL,
@@ -68,39 +49,6 @@ CREATE TABLE [dbo].[Tab_TipoConto] (
     [IDTipoContoOld] int NULL,
     [CodContropartita] nvarchar(20) NULL,
     [IDAssoc] int NULL
-)
-GO
-
-CREATE TABLE [dbo].[TabLibroGiornale] (
-    [IDMastrino] INT IDENTITY(1,1) NOT NULL,
-    [Tipologia] nvarchar(20) NULL,
-    [IDCausale] int NULL,
-    [NProgr] int NULL,
-    [Anno] int NULL,
-    [DataReg] datetime NULL,
-    [IDAnagrafica] int NULL,
-    [IDConto] int NULL,
-    [CodConto] nvarchar(20) NULL,
-    [DescrizioneConto] nvarchar(50) NULL,
-    [Dare] numeric(18, 6) NULL,
-    [Avere] numeric(18, 6) NULL,
-    [DescrizioneMovimento] nvarchar(200) NULL,
-    [IDDocumento] int NULL,
-    [DataDoc] datetime NULL,
-    [RagioneSociale] nvarchar(300) NULL,
-    [SezioneBilancio] nvarchar(20) NULL
-)
-GO
-
-CREATE TABLE [dbo].[TabContiPredefiniti] (
-    [IDAssoc] INT IDENTITY(1,1) NOT NULL,
-    [IDConto] int NULL,
-    [CodConto] nvarchar(20) NULL,
-    [DescrizioneConto] nvarchar(50) NULL,
-    [Tipologia] nvarchar(20) NULL,
-    [OperazioneAssociata] nvarchar(100) NULL,
-    [SezioneBilancio] nvarchar(20) NULL,
-    [TipoMastrino] nvarchar(10) NULL
 )
 GO
 
@@ -226,7 +174,7 @@ CREATE TABLE [dbo].[TabDocumenti] (
     [CodNominativoCommittente] nvarchar(50) NULL,
     [DataSaldoDoc] datetime NULL,
     [RifOrdine] nvarchar(50) NULL,
-    [IvaPerCassa] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TabDocumenti' AND COLUMN_NAME = 'IDCentroDiCosto') NULL,
+    [IvaPerCassa] bit NULL,
     [IDCentroDiCosto] int NULL,
     [IvaSospesa] bit NULL,
     [IDcategoriaCliente] int NULL,
@@ -316,15 +264,15 @@ CREATE TABLE [dbo].[AZIENDA] (
     [LastBackup] nvarchar(50) NULL,
     [ServPrestaShop] int NULL,
     [CodAzienda] nvarchar(50) NULL,
-    [Username_Mail] nvarchar(50)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'AZIENDA' AND COLUMN_NAME = 'Password_Mail') NULL,
-    [Password_Mail] nvarchar(50)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'AZIENDA' AND COLUMN_NAME = 'Porta_Servizio_Mail') NULL,
-    [Porta_Servizio_Mail] nvarchar(50)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'AZIENDA' AND COLUMN_NAME = 'SSL_Mail') NULL,
+    [Username_Mail] nvarchar(50) NULL,
+    [Password_Mail] nvarchar(50) NULL,
+    [Porta_Servizio_Mail] nvarchar(50) NULL,
     [SSL_Mail] bit NULL,
-    [Nazione] nvarchar(50) IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'AZIENDA' AND COLUMN_NAME = 'CodStato') NULL,
+    [Nazione] nvarchar(50) NULL,
     [CodStato] nvarchar(10) NULL,
-    [PathDB] nvarchar(300)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'AZIENDA' AND COLUMN_NAME = 'NomeArchivio') NULL,
+    [PathDB] nvarchar(300) NULL,
     [NomeArchivio] nvarchar(50) NULL,
-    [IvaPerCassa] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TabDocumenti' AND COLUMN_NAME = 'IvaPerCassa') NULL
+    [IvaPerCassa] bit NULL
 )
 GO
 
@@ -397,13 +345,13 @@ CREATE TABLE [dbo].[ANAGRAFICA] (
     [TotPunti] int NULL,
     [TotCreditoRaggiunto] decimal(18, 0) NULL,
     [CodTesseraPunti] nvarchar(100) NULL,
-    [bitCliente] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'ANAGRAFICA' AND COLUMN_NAME = 'bitFornitore') NULL,
+    [bitCliente] bit NULL,
     [bitFornitore] bit NULL,
     [CodCentroDiCosto] nvarchar(30) NULL,
     [CodUfficioPA] nvarchar(20) NULL,
     [bitDisabilita] bit NULL,
-    [IvaSospesa] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TabDocumenti' AND COLUMN_NAME = 'IvaSospesa') NULL,
-    [IDcategoriaCliente] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti' AND COLUMN_NAME = 'IDcategoriaCliente') NULL,
+    [IvaSospesa] bit NULL,
+    [IDcategoriaCliente] int NULL,
     [ModDataProdLotto] int NULL,
     [IDNaturaGiurid] int NULL,
     [DataD] datetime NULL,
@@ -1251,64 +1199,64 @@ CREATE TABLE [dbo].[TAB_PARAMETRI] (
     [IDContoCassa] int NULL,
     [IDContoBanca] int NULL,
     [XMLSpecifFattPro] bit NULL,
-    [IDMagazzinoPredef] int IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'IDCategoriaPredef ') NULL,
-    [IDCategoriaPredef] int IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'IDUmPredef ') NULL,
-    [IDUmPredef] int IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'verificaInsCodFiscale ') NULL,
-    [verificaInsCodFiscale] bit IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'verificaInsPiva ') NULL,
-    [verificaInsPiva] bit IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'PathCartellaFileAllegati ') NULL,
+    [IDMagazzinoPredef] int NULL,
+    [IDCategoriaPredef] int NULL,
+    [IDUmPredef] int NULL,
+    [verificaInsCodFiscale] bit NULL,
+    [verificaInsPiva] bit NULL,
     [PathCartellaFileAllegati] nvarchar(500) NULL,
     [IDAzienda] int NULL,
     [ImpostazScontiDettArtNeiDoc] nvarchar(10) NULL,
-    [NotaStampaPieDiPagFatt] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaNotaGenFatt') NULL,
-    [NotaStampaNotaGenFatt] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagFattProf') NULL,
-    [NotaStampaPieDiPagFattProf] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaNotaGenFattProf') NULL,
-    [NotaStampaNotaGenFattProf] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagDDT') NULL,
-    [NotaStampaPieDiPagDDT] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaNotaGenDDT') NULL,
-    [NotaStampaNotaGenDDT] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagPrev') NULL,
-    [NotaStampaPieDiPagPrev] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaNotaGenPrev') NULL,
-    [NotaStampaNotaGenPrev] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagNC') NULL,
-    [NotaStampaPieDiPagNC] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaNotaGenNC') NULL,
-    [NotaStampaNotaGenNC] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagOrdineVen') NULL,
-    [NotaStampaPieDiPagOrdineVen] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagOrdineVen') NULL,
-    [NotaStampaNotaGenOrdineVen] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagOrdineAcq') NULL,
-    [NotaStampaPieDiPagOrdineAcq] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaNotaGenOrdineAcq') NULL,
-    [NotaStampaNotaGenOrdineAcq] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaPieDiPagVB') NULL,
-    [NotaStampaPieDiPagVB] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NotaStampaNotaGenVB') NULL,
-    [NotaStampaNotaGenVB] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'IDNumPredefOrdV') NULL,
-    [IDNumPredefOrdV] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'IDNumPredefOrdAcq') NULL,
-    [IDNumPredefOrdAcq] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'MovimentaArticoloQtaZero') NULL,
-    [MovimentaArticoloQtaZero] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'IntestStampaPreventivoVendita') NULL,
-    [IntestStampaPreventivoVendita] nvarchar(50)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'InFattcaricoInsPrzDaUltimaFatt') NULL,
+    [NotaStampaPieDiPagFatt] nvarchar(max) NULL,
+    [NotaStampaNotaGenFatt] nvarchar(max) NULL,
+    [NotaStampaPieDiPagFattProf] nvarchar(max) NULL,
+    [NotaStampaNotaGenFattProf] nvarchar(max) NULL,
+    [NotaStampaPieDiPagDDT] nvarchar(max) NULL,
+    [NotaStampaNotaGenDDT] nvarchar(max) NULL,
+    [NotaStampaPieDiPagPrev] nvarchar(max) NULL,
+    [NotaStampaNotaGenPrev] nvarchar(max) NULL,
+    [NotaStampaPieDiPagNC] nvarchar(max) NULL,
+    [NotaStampaNotaGenNC] nvarchar(max) NULL,
+    [NotaStampaPieDiPagOrdineVen] nvarchar(max) NULL,
+    [NotaStampaNotaGenOrdineVen] nvarchar(max) NULL,
+    [NotaStampaPieDiPagOrdineAcq] nvarchar(max) NULL,
+    [NotaStampaNotaGenOrdineAcq] nvarchar(max) NULL,
+    [NotaStampaPieDiPagVB] nvarchar(max) NULL,
+    [NotaStampaNotaGenVB] nvarchar(max) NULL,
+    [IDNumPredefOrdV] int NULL,
+    [IDNumPredefOrdAcq] int NULL,
+    [MovimentaArticoloQtaZero] bit NULL,
+    [IntestStampaPreventivoVendita] nvarchar(50) NULL,
     [InFattcaricoInsPrzDaUltimaFatt] bit NULL,
-    [visSelmagazzinoInVB] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visMovimMagazzinoInVB') NULL,
-    [visMovimMagazzinoInVB] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visImportoRigaInVB') NULL,
-    [visImportoRigaInVB] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NumListini') NULL,
-    [NumListini] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visCostoMedioInElencoArt') NULL,
-    [visCostoMedioInElencoArt] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visPrzAcqInElencoArt') NULL,
-    [visPrzAcqInElencoArt] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visListinoInElencoArt') NULL,
-    [visListinoInElencoArt] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'IncrementaQtaInRigaDoc') NULL,
-    [IncrementaQtaInRigaDoc] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visPrzIvatiInFatt') NULL,
-    [visPrzIvatiInFatt] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visPrzIvatiInDDTVendita') NULL,
-    [visPrzIvatiInDDTVendita] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visPrzIvatiInPrev') NULL,
-    [visPrzIvatiInPrev] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visPrzIvatiInNC') NULL,
-    [visPrzIvatiInNC] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visPrzIvatiInVB') NULL,
-    [visPrzIvatiInVB] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visSc1InVB') NULL,
-    [visSc1InVB] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'visPrzAcqInNC') NULL,
-    [visPrzAcqInNC] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'ProponiLottoScadImmediata') NULL,
-    [ProponiLottoScadImmediata] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'NumVersione') NULL,
+    [visSelmagazzinoInVB] bit NULL,
+    [visMovimMagazzinoInVB] bit NULL,
+    [visImportoRigaInVB] bit NULL,
+    [NumListini] int NULL,
+    [visCostoMedioInElencoArt] bit NULL,
+    [visPrzAcqInElencoArt] bit NULL,
+    [visListinoInElencoArt] bit NULL,
+    [IncrementaQtaInRigaDoc] bit NULL,
+    [visPrzIvatiInFatt] bit NULL,
+    [visPrzIvatiInDDTVendita] bit NULL,
+    [visPrzIvatiInPrev] bit NULL,
+    [visPrzIvatiInNC] bit NULL,
+    [visPrzIvatiInVB] bit NULL,
+    [visSc1InVB] bit NULL,
+    [visPrzAcqInNC] bit NULL,
+    [ProponiLottoScadImmediata] bit NULL,
     [NumVersione] real NULL,
-    [CopiaFileInCartellaPredefinita] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'PathCartellaAllegatiDoc') NULL,
+    [CopiaFileInCartellaPredefinita] bit NULL,
     [PathCartellaAllegatiDoc] nvarchar(1000) NULL,
-    [CodContoUBanca] nvarchar(20) IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CodContoEBanca') NULL,
-    [CodContoEBanca] nvarchar(20) IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CodContoUCassa') NULL,
-    [CodContoUCassa] nvarchar(20) IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CodContoECassa') NULL,
-    [CodContoECassa] nvarchar(20) IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CodContoCorrisp') NULL,
+    [CodContoUBanca] nvarchar(20) NULL,
+    [CodContoEBanca] nvarchar(20) NULL,
+    [CodContoUCassa] nvarchar(20) NULL,
+    [CodContoECassa] nvarchar(20) NULL,
     [CodContoCorrisp] nvarchar(20) NULL,
     [GeneraBarcode] bit NULL,
     [CentriDiCosto] bit NULL,
     [NumFattPA] nvarchar(10) NULL,
-    [CodCausale] nvarchar(30)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CodRegIva') NULL,
-    [CodRegIva] nvarchar(30)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CodRegIvaCessCompens') NULL,
+    [CodCausale] nvarchar(30) NULL,
+    [CodRegIva] nvarchar(30) NULL,
     [CodRegIvaCessCompens] nvarchar(30) NULL,
     [AliquotaPredef] real NULL,
     [IDContoAcq] int NULL,
@@ -1358,17 +1306,17 @@ CREATE TABLE [dbo].[TabDocumenti_Dettaglio] (
     [IDFormato] int NULL,
     [NumReparto] int NULL,
     [NumColli] real NULL,
-    [Reso] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'MovimentazioneArticoli' AND COLUMN_NAME = 'Reso') NULL,
-    [IDCentroDicosto] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CentriDiCosto') NULL,
-    [QtaConsegnata] real  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti_Dettaglio' AND COLUMN_NAME = 'QtaDaConsegnare') NULL,
+    [Reso] bit NULL,
+    [IDCentroDicosto] int NULL,
+    [QtaConsegnata] real NULL,
     [QtaDaConsegnare] real NULL,
     [DataProduzioneLotto] nvarchar(10) NULL,
-    [IdFornitoreRiferimento] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti_Dettaglio' AND COLUMN_NAME = 'NomeFornitoreRiferimento') NULL,
+    [IdFornitoreRiferimento] int NULL,
     [NomeFornitoreRiferimento] nvarchar(100) NULL,
-    [IDTaglia] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti_Dettaglio' AND COLUMN_NAME = 'Taglia') NULL,
-    [Taglia] nvarchar(50)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti_Dettaglio' AND COLUMN_NAME = 'IDColore') NULL,
-    [IDColore] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti_Dettaglio' AND COLUMN_NAME = 'Colore') NULL,
-    [Colore] nvarchar(100)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'MovimentazioneArticoli' AND COLUMN_NAME = 'IDTaglia') NULL,
+    [IDTaglia] int NULL,
+    [Taglia] nvarchar(50) NULL,
+    [IDColore] int NULL,
+    [Colore] nvarchar(100) NULL,
     [IDDocumento] int NULL,
     [IDTipoDocumento] int NULL,
     [NumeroDocumento] nvarchar(max) NULL,
@@ -1428,8 +1376,8 @@ GO
 
 CREATE TABLE [dbo].[UTENTI] (
     [IDMagazzino] int NULL,
-    [Note] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UTENTI' AND COLUMN_NAME = 'Code') NULL,
-    [Code] nvarchar(500)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UTENTI' AND COLUMN_NAME = 'Code2') NULL,
+    [Note] nvarchar(max) NULL,
+    [Code] nvarchar(500) NULL,
     [Code2] nvarchar(500) NULL,
     [IDUtente] int NULL,
     [Password] nvarchar(255) NULL,
@@ -1491,15 +1439,15 @@ CREATE TABLE [dbo].[MovimentazioneArticoli] (
     [PrzAcqIvato] money NULL,
     [ImpTotVendutoIvato] money NULL,
     [ImportoTotIvato] money NULL,
-    [Reso] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'MovimentazioneArticoli' AND COLUMN_NAME = 'Note') NULL,
+    [Reso] bit NULL,
     [Note] nvarchar(500) NULL,
-    [DataProduzioneLotto] nvarchar(10)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti_Dettaglio' AND COLUMN_NAME = 'DataProduzioneLotto') NULL,
-    [IdFornitoreRiferimento] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'MovimentazioneArticoli' AND COLUMN_NAME = 'NomeFornitoreRiferimento') NULL,
-    [NomeFornitoreRiferimento] nvarchar(100)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti_Dettaglio' AND COLUMN_NAME = 'IdFornitoreRiferimento') NULL,
-    [IDTaglia] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'MovimentazioneArticoli' AND COLUMN_NAME = 'Taglia') NULL,
-    [Taglia] nvarchar(50)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'MovimentazioneArticoli' AND COLUMN_NAME = 'IDColore') NULL,
-    [IDColore] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'MovimentazioneArticoli' AND COLUMN_NAME = 'Colore') NULL,
-    [Colore] nvarchar(100)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'ARTICOLI' AND COLUMN_NAME = 'IDTaglia') NULL,
+    [DataProduzioneLotto] nvarchar(10) NULL,
+    [IdFornitoreRiferimento] int NULL,
+    [NomeFornitoreRiferimento] nvarchar(100) NULL,
+    [IDTaglia] int NULL,
+    [Taglia] nvarchar(50) NULL,
+    [IDColore] int NULL,
+    [Colore] nvarchar(100) NULL,
     [IDAzienda] int NULL,
     [DataOperazione] datetime NULL,
     [IDcategorie] int NULL,
@@ -1585,11 +1533,11 @@ GO
 CREATE TABLE [dbo].[TabListiniPrezzi] (
     [seleziona] bit NULL,
     [AliquotaIva] decimal(18, 2) NULL,
-    [PrezzoIvato] money  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniPrezzi' AND COLUMN_NAME = 'IDCodiceIva') NULL,
-    [IDCodiceIva] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniPrezzi' AND COLUMN_NAME = 'ImportoFisso') NULL,
-    [ImportoFisso] money  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniPrezzi' AND COLUMN_NAME = 'IDPrzBase') NULL,
-    [IDPrzBase] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniPrezzi' AND COLUMN_NAME = 'Manuale') NULL,
-    [Manuale] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniPrezzi' AND COLUMN_NAME = 'PrzBaseSelezionato') NULL,
+    [PrezzoIvato] money NULL,
+    [IDCodiceIva] int NULL,
+    [ImportoFisso] money NULL,
+    [IDPrzBase] int NULL,
+    [Manuale] bit NULL,
     [PrzBaseSelezionato] bit NULL,
     [IDListino] int NULL,
     [IDArticolo] int NULL,
@@ -1609,8 +1557,8 @@ CREATE TABLE [dbo].[TabPagamenti] (
     [DataVersamentoAssegno] nvarchar(30) NULL,
     [RibaEmessa] bit NULL,
     [IDAzienda] int NULL,
-    [Acconto] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TabPagamenti' AND COLUMN_NAME = 'Note') NULL,
-    [Note] nvarchar(max)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS  WHERE TABLE_NAME = 'TabPagamenti' AND COLUMN_NAME = 'AccreditoIn') NULL,
+    [Acconto] bit NULL,
+    [Note] nvarchar(max) NULL,
     [AccreditoIn] nvarchar(50) NULL,
     [TipoPagamento] nvarchar(50) NULL,
     [IDModPagamento] nvarchar(max) NULL,
@@ -1755,15 +1703,15 @@ CREATE TABLE [dbo].[TabPrimaNotaContabile] (
     [PercProvv] decimal(18, 3) NULL,
     [IDDettPagamento] int NULL,
     [CodContropartita] nvarchar(50) NULL,
-    [FuoriCassaBancaE] money  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabPrimaNotaContabile' AND COLUMN_NAME = 'FuoriCassaBancaU') NULL,
+    [FuoriCassaBancaE] money NULL,
     [FuoriCassaBancaU] money NULL,
     [Esportato] bit NULL,
     [IDAzienda] int NULL,
-    [Entrate] money IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabPrimaNotaContabile' AND COLUMN_NAME = 'Uscite') NULL,
+    [Entrate] money NULL,
     [Uscite] money NULL,
-    [IDCodiceIva] int IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabPrimaNotaContabile' AND COLUMN_NAME = 'ImportoIva') NULL,
-    [ImportoIva] money IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabPrimaNotaContabile' AND COLUMN_NAME = 'ImportoImponibile') NULL,
-    [ImportoImponibile] money IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'CodContoUBanca') NULL,
+    [IDCodiceIva] int NULL,
+    [ImportoIva] money NULL,
+    [ImportoImponibile] money NULL,
     [Note] nvarchar(max) NULL,
     [Data] datetime NULL,
     [Operazione] nvarchar(max) NULL,
@@ -1836,13 +1784,13 @@ CREATE TABLE [dbo].[TabListiniDescrizione] (
     [IDListino] int NULL,
     [dacancellare] int NULL,
     [IDAzienda] int NULL,
-    [abilitato] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniDescrizione' AND COLUMN_NAME = 'AggAutomDaPrzBase') NULL,
-    [AggAutomDaPrzBase] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniDescrizione' AND COLUMN_NAME = 'PrzBaseSelezionato') NULL,
-    [PrzBaseSelezionato] bit  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniDescrizione' AND COLUMN_NAME = 'IDPrzBaseSelezioto') NULL,
+    [abilitato] bit NULL,
+    [AggAutomDaPrzBase] bit NULL,
+    [PrzBaseSelezionato] bit NULL,
     [IDPrzBaseSelezioto] int NULL,
-    [Ricarico] decimal IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniDescrizione' AND COLUMN_NAME = 'Sconto') NULL,
+    [Ricarico] decimal NULL,
     [Sconto] real NULL,
-    [AssociaAliquota] bit IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabListiniDescrizione' AND COLUMN_NAME = 'IDCodIvaAssociata') NULL,
+    [AssociaAliquota] bit NULL,
     [IDCodIvaAssociata] int NULL,
     [Descrizione] nvarchar(255) NULL
 )
@@ -1903,7 +1851,7 @@ CREATE TABLE [dbo].[CATEGORIE] (
 GO
 
 CREATE TABLE [dbo].[ARTICOLI_PROD] (
-    [IDCategoriaProd] int  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'ARTICOLI_PROD' AND COLUMN_NAME = 'IDTipologia') NULL,
+    [IDCategoriaProd] int NULL,
     [IDTipologia] int NULL,
     [IDArtProd] int NULL,
     [CodArticoloProd] nvarchar(255) NULL,
@@ -1921,12 +1869,12 @@ CREATE TABLE [dbo].[ARTICOLI_PROD] (
 GO
 
 CREATE TABLE [dbo].[TabVettore] (
-    [Indirizzo] nvarchar(300)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabVettore' AND COLUMN_NAME = 'Citta') NULL,
-    [Citta] nvarchar(100)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabVettore' AND COLUMN_NAME = 'Cap') NULL,
-    [Cap] nvarchar(10)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabVettore' AND COLUMN_NAME = 'Provincia') NULL,
-    [Provincia] nvarchar(10)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabVettore' AND COLUMN_NAME = 'Piva') NULL,
-    [Piva] nvarchar(30)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabVettore' AND COLUMN_NAME = 'CodiceFiscale') NULL,
-    [CodiceFiscale] nvarchar(50)  IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabVettore' AND COLUMN_NAME = 'Note') NULL,
+    [Indirizzo] nvarchar(300) NULL,
+    [Citta] nvarchar(100) NULL,
+    [Cap] nvarchar(10) NULL,
+    [Provincia] nvarchar(10) NULL,
+    [Piva] nvarchar(30) NULL,
+    [CodiceFiscale] nvarchar(50) NULL,
     [Note] nvarchar(max) NULL
 )
 GO
@@ -1979,7 +1927,7 @@ CREATE TABLE [dbo].[TabRegFatturaPagamenti_Dettaglio] (
 GO
 
 CREATE TABLE [dbo].[SpeseCalcolate] (
-    [Importo] money IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabPrimaNotaContabile' AND COLUMN_NAME = 'IDCodiceIva') NULL,
+    [Importo] money NULL,
     [Descrizione] nvarchar(255) NULL,
     [percSuTotale] real NULL,
     [AliquotaIVA] real NULL,
@@ -2017,13 +1965,6 @@ CREATE TABLE [dbo].[TipoDocumento] (
     [IDTipoDocumento] int NULL,
     [Cod] nvarchar(255) NULL,
     [Abilitato] bit NULL
-)
-GO
-
-CREATE TABLE [dbo].[Tab_TipoContoOld] (
-    [Descrizione] nvarchar(255) NULL,
-    [Tipologia] nvarchar(255) NULL,
-    [IDTipoConto] int IDENTITY(1,1) NOT NULL
 )
 GO
 
