@@ -169,7 +169,7 @@ Public Class FormSpostaTraMagazzini
     ''' </summary>
     Sub PopolaCmbMagazzinoPrelievo()
         Dim tab As DataSet
-        tab = SQL_DSTabMagazzini()
+        tab = SQL_DSTabMagazzini(Nothing)
         cmbMagazzinoPrelievo.DataSource = tab.Tables("TabMagazzini")
         cmbMagazzinoPrelievo.DisplayMember = "Magazzino"
         cmbMagazzinoPrelievo.ValueMember = "IDMagazzino"
@@ -181,7 +181,7 @@ Public Class FormSpostaTraMagazzini
     ''' </summary>
     Sub PopolaCmbMagazzinoDestinazione()
         Dim tab As DataSet
-        tab = SQL_DSTabMagazzini()
+        tab = SQL_DSTabMagazzini(Nothing)
         cmbMagazzinoDest.DataSource = tab.Tables("TabMagazzini")
         cmbMagazzinoDest.DisplayMember = "Magazzino"
         cmbMagazzinoDest.ValueMember = "IDMagazzino"
@@ -698,7 +698,7 @@ Public Class FormSpostaTraMagazzini
                 ' Edit mode rewrites the header under the same key and then deletes every movement
                 ' of the document. The loop below recreates the movements from the grid as it
                 ' stands, so lines removed in the grid disappear from stock.
-                SQL_EliminaMovimento(intIDDocumento, intTipoDocumento)
+                SQL_EliminaMovimento(intIDDocumento, intTipoDocumento, Nothing)
             End If
 
             'Aggiorno la Qta ricevuta con la qta di Carico di tutti gli articoli inseriti
@@ -1436,7 +1436,7 @@ Public Class FormSpostaTraMagazzini
     ''' </summary>
     Sub PopolaNumSecondaria()
         Dim tab As DataSet
-        tab = DS_TabNum()
+        tab = DS_TabNum(Nothing)
         cmbNr2.DataSource = tab.Tables("TabNumerazioneSec")
         cmbNr2.DisplayMember = "Descrizione"
         cmbNr2.ValueMember = "IDNumSec"

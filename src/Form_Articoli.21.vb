@@ -383,13 +383,13 @@ Partial Public Class Form_Articoli
                 Dim ArtVisB As Boolean = cl.sqlScalar_bit("SELECT colBACK FROM ARTICOLI WHERE IDArticolo = " & intIDArticolo)
 
                 If clUSB.USB_Drive_Backup_IsGone() AndAlso ArtVisB Then
-                    dsMovimenti = clUSB.SQL_DSMovimentazioneArticoli(SQL_Where)
+                    dsMovimenti = clUSB.SQL_DSMovimentazioneArticoli(SQL_Where, Nothing)
                 Else
-                    dsMovimenti = GalsaNor.ModSQL_MOvimentazione.SQL_DSMovimentazioneArticoli(SQL_Where)
+                    dsMovimenti = GalsaNor.ModSQL_MOvimentazione.SQL_DSMovimentazioneArticoli(SQL_Where, Nothing)
                 End If
 
             Else
-                dsMovimenti = GalsaNor.ModSQL_MOvimentazione.SQL_DSMovimentazioneArticoli(SQL_Where)
+                dsMovimenti = GalsaNor.ModSQL_MOvimentazione.SQL_DSMovimentazioneArticoli(SQL_Where, Nothing)
             End If
 
             ' The DataMember name is the table name the print handler later checks for.

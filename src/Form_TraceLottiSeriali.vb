@@ -16,6 +16,19 @@ Imports System.Windows.Forms
 ''' and printing hands the same DataSet, expanded rows included, to the report preview.
 ''' </summary>
 Public Class Form_TraceLottiSeriali
+    'ID tipo documento (come in Form_Articoli.ApriDocumento): 2 fattura di vendita, 3 fattura
+    'fornitore, 5 ordine cliente, 7 proforma, 8 vendita banco, 10 fattura di carico,
+    '11 DDT da fornitore, 13 nota accredito da fornitore
+    Private Enum TipoDoc As Integer
+        DocumentoDiVendita = 2
+        FatturaFornitore = 3
+        Ordineadclienti = 5
+        Fatturaproforma = 7
+        Venditabanco = 8
+        RegFattDiCarico = 10
+        DDTIngresso = 11
+        RegNdiCredito = 13
+    End Enum
     ''' <summary>
     ''' Starts with no tables, which is why the clear handlers check Tables.Count first.
     ''' FiltraRecord replaces it with a new DataSet on each search, AddRowsChild inserts child rows

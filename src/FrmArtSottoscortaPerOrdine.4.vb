@@ -31,7 +31,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
             ' Clearing first makes repeated calls rebuild the grid from scratch instead of
             ' appending duplicates.
             dgDettagli.Rows.Clear()
-            For Each cl In collectionArtInSottoscorta
+            For Each cl As Object In collectionArtInSottoscorta
                 ' RowCount is read before Add, so it indexes the row about to be added, as long as
                 ' the grid has no new-row placeholder at the end. For example, with 2 rows already
                 ' present numerorigaDg is 2, and Add creates row index 2.

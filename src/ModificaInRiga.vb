@@ -7,6 +7,26 @@
 ''' filters turn "." into ",", and values are read back with CDec, Convert or FormatNumber.
 ''' </summary>
 Public Class ModificaInRiga
+    'ID tipo documento (vedi AggiungiInDoc di selezionaArt e Form_Articoli.ApriDocumento). I tipi che il
+    'programma non registra in TabDocumenti hanno un ID fuori da quelli in uso (1-21).
+    Private Const _IDTipoDoc_DDTVen As Integer = 1
+    Private Const _IDTipoDoc_FattVen As Integer = 2
+    Private Const _IDTipoDoc_FattAcc As Integer = 2
+    Private Const _IDTipoDoc_ORDINE_FORNITORE As Integer = 4
+    Private Const _IDTipoDoc_ORDINE_CLIENTE As Integer = 5
+    Private Const _IDTipoDoc_Preventivo As Integer = 6
+    Private Const _IDTipoDoc_ProformaVen As Integer = 7
+    Private Const _IDTipoDoc_DDTAcq As Integer = 11
+    Private Const _IDTipoDoc_NotaDiCredVen As Integer = 12
+    Private Const _IDTipoDoc_NotaDiCredAcq As Integer = 13
+    Private Const _IDTipoDoc_ProformaAcq As Integer = 101
+    Private Const _IDTipoDoc_AutofatturaAcq As Integer = 102
+    Private Const _IDTipoDoc_BUONO_PRELIEVO_MAGAZZINO As Integer = 103
+    Private Const _IDTipoDoc_CONTRATTI As Integer = 104
+    Private Const _IDTipoDoc_MovimentoDiCassa As Integer = 105
+    Private Const _IDTipoDoc_MovimentoDiFatturazione As Integer = 106
+    Private Const _IDTipoDoc_Parcella As Integer = 107
+    Private Const _IDTipoDoc_Gas_Fd_Ricambio As Integer = 108
     ''' <summary>
     ''' Index in the owner's dgDettagli of the row that the first Case of AggiornaInRIga overwrites.
     ''' The caller sets it before confirming. The quote branch also passes it to

@@ -246,7 +246,7 @@ Partial Public Class StampaEtichettePOS
             .Owner = Me
         }
 
-        SelArt.DocAttivo(0)
+        SelArt.DocAttivo(0, Nothing, Nothing, Nothing)
         SelArt.Text = My.Application.Info.Title & " - Elenco Articoli"
         SelArt.FocusSuDescrizione()
 

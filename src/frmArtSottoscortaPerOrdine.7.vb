@@ -5,6 +5,13 @@ Imports Newtonsoft.Json.Linq
 Partial Public Class frmArtSottoscortaPerOrdine
     Inherits System.Windows.Forms.Form
 
+    'ID tipo documento: 4 ordine al fornitore, 5 ordine/conferma d'ordine cliente (vedi .5)
+    Private Enum TipoDoc As Integer
+        Ordine_A_FORNITORE = 4
+        Ordine_A_CLIENTE = 5
+        Conferma_Ordine = 5
+    End Enum
+
     ''' <summary>
     ''' Appends the selected rows of the dgDettagli grid as detail lines of document intIDDoc, then
     ''' recalculates the document totals. It first builds a document number from three parts: the

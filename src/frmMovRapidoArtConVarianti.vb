@@ -268,7 +268,7 @@ Public Class frmMovRapidoArtConVarianti
     ''' </summary>
     Public Sub POpolaTaglieDisponibili()
         Dim dsTaglie =
-                MosSQL_tabelle.SQL_DSTabTaglie("WHERE IDTaglia ='" & intIDTaglia & "'")
+                MosSQL_tabelle.SQL_DSTabTaglie("WHERE IDTaglia ='" & intIDTaglia & "'", Nothing)
 
         If dsTaglie.Tables("TabTaglie").Rows.Count = 0 Then Exit Sub
         For Each c As DataColumn In dsTaglie.Tables("TabTaglie").Columns
@@ -311,7 +311,7 @@ Public Class frmMovRapidoArtConVarianti
     ''' FiltraGiacenza read through SelectedValue.
     ''' </summary>
     Public Sub PopolaCmbMagazzino()
-        Dim dsStrutt = MosSQL_tabelle.SQL_DSTabMagazzini
+        Dim dsStrutt = MosSQL_tabelle.SQL_DSTabMagazzini(Nothing)
 
         cmbMagazzino.DataSource = dsStrutt.Tables("TabMagazzini")
         cmbMagazzino.DisplayMember = "Magazzino"
@@ -323,7 +323,7 @@ Public Class frmMovRapidoArtConVarianti
     ''' intIDContoAcq or intIDContoVend to SelectedValue selects by account-type ID.
     ''' </summary>
     Sub PopolaTipoConto()
-        Dim dsTipoConto = MosSQL_tabelle.DS_Tab_TipoConto
+        Dim dsTipoConto = MosSQL_tabelle.DS_Tab_TipoConto(Nothing, Nothing)
 
         cmbTipoConto.DataSource = dsTipoConto.Tables("Tab_TipoConto")
         cmbTipoConto.DisplayMember = "Descrizione"
@@ -336,7 +336,7 @@ Public Class frmMovRapidoArtConVarianti
     ''' ID, not a percentage, to CalcoloIVA and scorporoIVA.
     ''' </summary>
     Sub PopolaCmbIva()
-        Dim dsTabella = SQL_DSTabellaCodiciIva()
+        Dim dsTabella = SQL_DSTabellaCodiciIva(Nothing)
 
         cmbCodiceIVA.DataSource = dsTabella.Tables("TabellaCodiciIva")
         cmbCodiceIVA.DisplayMember = "Descrizione"

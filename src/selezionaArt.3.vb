@@ -2,6 +2,23 @@ Imports System.Windows.Forms.ComboBox
 Partial Public Class selezionaArt
     Inherits System.Windows.Forms.Form
 
+    'ID tipo documento attivo (vedi AggiungiInDoc): 1 DDT, 2 fattura, 5 ordine, 6 preventivo,
+    '10 carico magazzino, 11 DDT fornitore, 12 nota di credito, 16 lavoro
+    Private Enum TipoDocumento As Integer
+        DDT = 1
+        Fattura = 2
+        Standard = 4
+        Ordine = 5
+        Preventivo = 6
+        Comodato = 7
+        FatturaSemplice = 9
+        CaricoMagazzino = 10
+        DDTFornitore = 11
+        NotaCredito = 12
+        BuonoConsegna = 14
+        Lavoro = 16
+    End Enum
+
 
 #Region "ELEMENTI DATA GRID"
     ''' <summary>
