@@ -725,4 +725,52 @@ Partial Public Class Elenco_Articoli
         End If
 
     End Sub
+    ''' <summary>
+    ''' Confirms the current row: for FrmAnagrafiche (button "Conferma") the article id is left in
+    ''' intElementoSel and the list closes; for any other owner (button "Visualizza") the article
+    ''' card opens.
+    ''' </summary>
+    Public Sub SelezionaVoce()
+        If dgArticolo.RowCount = 0 Then Exit Sub
+        numriga = dgArticolo.CurrentRow.Index
+        intElementoSel = CInt(dgArticolo.Item("IDArticolo", numriga).Value)
+        intIDArticolo = intElementoSel
+        If Owner.Name = "FrmAnagrafiche" Then
+            VoceSelezionata = True
+            Me.Close()
+        Else
+            ApriArticoloInAnagarafica(Me, intElementoSel)
+        End If
+    End Sub
+
+    Sub PopolaCmbMarcaArticolo()
+        Dim ds As DataSet
+        ds = cl._DataSet("SELECT * FROM Tab_Marche " & _
+                         "ORDER BY Marca", "Tab_Marche")
+
+        cmbMarca.DataSource = ds.Tables("Tab_Marche")
+        cmbMarca.DisplayMember = "Marca"
+        cmbMarca.ValueMember = "IDMarca"
+        cmbMarca.Text = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Deletes one article when SQL_ConsentiEliminArticolo allows it (bitMultipla: part of a
+    ''' multiple deletion), then filters the list again.
+    ''' </summary>
+    Public Sub EliminaArticolo(ByVal intIDArticolo As Integer, ByVal bitMultipla As Boolean)
+        Try
+            If Not SQL_ConsentiEliminArticolo(intIDArticolo, bitMultipla) Then
+                Exit Sub
+            End If
+            SQL_ProcEliminazioneArticolo(intIDArticolo)
+            FiltraRecord()
+        Catch ex As Exception
+            MessageBox.Show("Errore in: Sub EliminaArticolo" & vbCrLf & ex.Message)
+        End Try
+    End Sub
+
+    Private Sub _NumArticoliregistrati()
+        txtNumArticoliRegistrati.Text = ContaNumRecord_Articoli(Nothing, False)
+    End Sub
 End Class

@@ -115,4 +115,21 @@ Module VariabiliGlobali
         Application.Exit()
     End Sub
 
+    ''' <summary>
+    ''' Adds to ARTICOLI the e-commerce (PrestaShop) columns that the article card reads, where they
+    ''' are missing (types as in script/ScriptArchivioBaseAzienda.sql).
+    ''' </summary>
+    Public Sub UpdateCampiPrestashop()
+        Dim campi(,) As String = {{"DescrizioneLunga", "nvarchar(max) NULL"}, {"DescrizioneBreve", "nvarchar(max) NULL"},
+            {"NomeProdotto", "nvarchar(max) NULL"}, {"id_attribute_group_color", "int NULL"}, {"id_attribute_group_size", "int NULL"},
+            {"nomeGroupAttribColor", "nvarchar(200) NULL"}, {"nomeGroupAttribSize", "nvarchar(200) NULL"}, {"IDCategoriaColore", "int NULL"},
+            {"PsECommerce", "bit NULL"}, {"PSCodRifPadreCombin", "nvarchar(max) NULL"}, {"IDCategoriaECommerce", "int NULL"},
+            {"CategoriaEcommerce", "nvarchar(max) NULL"}}
+        For i As Integer = 0 To campi.GetUpperBound(0)
+            If verificaEsistColonnaInDB("ARTICOLI", campi(i, 0)) = 0 Then
+                CreaColonnaInDB("ARTICOLI", campi(i, 0), campi(i, 1))
+            End If
+        Next
+    End Sub
+
 End Module

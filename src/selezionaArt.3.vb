@@ -658,4 +658,41 @@ Partial Public Class selezionaArt
 
     End Sub
 
+    ''' <summary>
+    ''' Confirms the current row while Form_Articoli is open: the article id goes to intElementoSel
+    ''' and intIDArticolo and the picker closes, as in SelArticoliSmall.
+    ''' </summary>
+    Public Sub SelezionaVoce()
+        If dgArticolo.RowCount = 0 Then Exit Sub
+        numriga = dgArticolo.CurrentRow.Index
+        intElementoSel = CInt(dgArticolo.Item("IDArticolo", numriga).Value)
+        intIDArticolo = intElementoSel
+        Me.Close()
+    End Sub
+
+    Sub PopolaCmbMarcaArticolo()
+        Dim ds As DataSet
+        ds = cl._DataSet("SELECT * FROM Tab_Marche " & _
+                         "ORDER BY Marca", "Tab_Marche")
+
+        cmbMarca.DataSource = ds.Tables("Tab_Marche")
+        cmbMarca.DisplayMember = "Marca"
+        cmbMarca.ValueMember = "IDMarca"
+        cmbMarca.Text = Nothing
+    End Sub
+
+    Public Sub ConteggioTotArticoli()
+        lblTotArticoli.Text = ContaNumRecord_Articoli(Nothing, False)
+    End Sub
+
+    ''' <summary>
+    ''' Records the article of the current row (intIDArticolo) in CollectionArtInDoc, keyed by its
+    ''' id, once.
+    ''' </summary>
+    Private Sub InserimentoInCollection()
+        Dim strIDArt As String = Convert.ToString(intIDArticolo)
+        If Not CollectionArtInDoc.Contains(strIDArt) Then
+            CollectionArtInDoc.Add(intIDArticolo, strIDArt)
+        End If
+    End Sub
 End Class
