@@ -61,4 +61,18 @@ Partial Public Class ClScrittureContabili
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Copies into the new Tab_TipoConto the accounts of Tab_TipoContoOld that no document line,
+    ''' register line or journal row uses; the used ones follow through _InsertUpdateInTabCOnti
+    ''' with their new codes and their old id. The copies keep no old id (IDTipoContoOld NULL).
+    ''' </summary>
+    Private Sub InsertIn_Tab_TipoConto()
+        cl._sql_comando("INSERT INTO Tab_TipoConto ([Descrizione], [SezioneBilancio], [Tipologia], [A], [Visibile], [CodContropartita]) " &
+            "SELECT Descrizione, CASE WHEN Tipologia IN ('Attività', 'Passività') THEN 'Patrimoniale' ELSE 'Economico' END, Tipologia, " &
+            "CASE WHEN Tipologia IN ('Attività', 'Passività') THEN 'PA' ELSE 'EC' END, 1, '' FROM Tab_TipoContoOld " &
+            "WHERE IDTipoConto NOT IN (SELECT IDTipoConto FROM TabDocumenti_Dettaglio WHERE IDTipoConto IS NOT NULL) " &
+            "AND IDTipoConto NOT IN (SELECT IDTipoCOnto FROM TabRegFatturaPagamenti_Dettaglio WHERE IDTipoCOnto IS NOT NULL) " &
+            "AND IDTipoConto NOT IN (SELECT IDTipoConto FROM TabPrimaNotaContabile WHERE IDTipoConto IS NOT NULL)", "")
+    End Sub
+
 End Class

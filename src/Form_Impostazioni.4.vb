@@ -72,7 +72,7 @@ Partial Public Class Form_Impostazioni
 
 
         ' The HTTP timeout is shown in the combo as text.
-        Dim TimeOutValue As String = Convert.ToString(_timeHttpValue)
+        Dim TimeOutValue As String = Convert.ToString(StatoConnessione._timeHttpValue)
 
         cmbTimeout.Text = TimeOutValue
 

@@ -459,7 +459,7 @@ Partial Public Class Form_Impostazioni
         Dim intContatore As Integer
 
         ' With no stored rows, the default grid is shown and nothing below runs.
-        If SQL_ContaRecord_TabListiniDescrizione() = 0 Then
+        If SQL_ContaRecord_TabListiniDescrizione(Nothing) = 0 Then
 
             CaricaDatiDefaultInDatagridListini()
             Exit Sub
@@ -479,7 +479,7 @@ Partial Public Class Form_Impostazioni
 
         Dim intIDPrzBaseSelezioto As Integer
 
-        Dim dsListinoAbilitato As DataSet = SQL_DSTabListiniDescrizione()
+        Dim dsListinoAbilitato As DataSet = SQL_DSTabListiniDescrizione(Nothing)
 
         Dim strDescrizioneListinoEsaminato As String
         Dim strDescrPrezzoBaseListinoEsaminato As String

@@ -15,6 +15,27 @@ Partial Public Class FrmImpostaCol
     ''' </summary>
     Public intIDTipoDOc As Integer
 
+    ' Document type ids (TipoDocumento) as the document screens open them.
+    Private Enum tipoDoc As Integer
+        DDT = 1
+        FatturaImmediata = 2
+        OrdineAlFornitore = 4
+        OrdineDalCliente = 5
+        PreventivoVenditaPA = 6
+        FatturaProforma = 7
+        Scontrino = 8
+        TicketFiscale = 9
+        FatturaDiCarico = 10
+        RegFattCarico = 10
+        NotaAccredito = 12
+        FatturaDiCaricoNC = 14
+        RegFattFornitoreNC = 14
+        ResoAlFornitore = 14
+        CaricoNonFiscale = 15
+        ResoDaCliente = 16
+        ReversoNonFiscale = 21
+    End Enum
+
     ''' <summary>
     ''' The constructor only builds the controls. No rows exist until the Load event runs, so the
     ''' caller's settings are read at show time, not here.

@@ -244,7 +244,7 @@ Partial Public Class OrdiniWeb
             Else
                 bitEcommerce = "False"
             End If
-            Dim NumRecordModificati As Integer = cl._sql_comando("UPDATE ARTICOLI SET [ArticoloWebOrdini] = '" & bitEcommerce & "' WHERE IDArticolo = '" + IDart.Trim + "'", "")
+            cl._sql_comando("UPDATE ARTICOLI SET [ArticoloWebOrdini] = '" & bitEcommerce & "' WHERE IDArticolo = '" + IDart.Trim + "'", "")
 
         Next
 

@@ -186,6 +186,11 @@ Partial Public Class PannelloPrincipale
         ApriServizioPrestashop()
     End Sub
 
+    ' Reads the e-commerce service flag that FormAggiornamenti stores in AZIENDA.ServPrestaShop.
+    Sub _VerServizioPSShop()
+        _ServAttivoPrestaShop = cl._sqlScalar_int("SELECT ISNULL(MAX(ServPrestaShop), 0) FROM AZIENDA")
+    End Sub
+
     Sub ApriServizioPrestashop()
         Try
             If ConnessioneInternet() = False Then

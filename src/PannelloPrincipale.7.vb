@@ -55,9 +55,9 @@ Partial Public Class PannelloPrincipale
         End Try
     End Sub
     Public Sub VerificaECHiudiFormAttesa()
-        If VerificaFormAperto("AttesaVerificaAggiorn") Then
+        If VerificaFormAperto("Attendere") Then
             Me.Cursor = Cursors.Default
-            AttesaVerificaAggiorn.Close()
+            Attendere.Close()
         End If
     End Sub
     Private Sub MnuVBancoModTouch_Click(sender As Object, e As EventArgs) Handles MnuVBancoModTouch.Click

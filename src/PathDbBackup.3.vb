@@ -3,6 +3,19 @@ Imports System.Data.SqlClient
 Partial Public Class PathDbBackup
     Inherits System.Windows.Forms.Form
 
+    ' Document type ids stored in TipoDocumento, grouped as PrimaNotaIva books their VAT:
+    ' 0 no document, 2 and 13 on the debit side, 3, 10, 12 and 14 on the credit side.
+    Private Enum TipoDocume As Integer
+        DocInterno = 0
+        Fattura = 2
+        FatturaAllaConsegna = 3
+        FatturaElettronicaPA = 10
+        FatturaAcquistoElettronica = 10
+        NotaDiCredito = 12
+        NotaDiDebito = 13
+        DDTFornitore = 14
+    End Enum
+
     ''' <summary>
     ''' Copies every row of the first table from SQL_DSAnagrafica into ANAGRAFICA in the backup
     ''' database, column for column under the same names, including IDAnagrafica unchanged. Each

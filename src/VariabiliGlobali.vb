@@ -19,6 +19,10 @@ Module VariabiliGlobali
     ' Period chosen in the filter pickers of lists and reports.
     Public DataInizio As Date
     Public DataFine As Date
+    ' Filter of the reminder list last shown by Memo (all, today, or the period above).
+    Public stampaMemo_Tutti As Boolean
+    Public stampaMemo_Oggi As Boolean
+    Public stampaMemo_Date As Boolean
 
     ' Ids of the rows selected in a list, handed to the form that works on them.
     Public CollectionArtInDoc As New Collection
