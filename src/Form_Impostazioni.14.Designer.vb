@@ -374,7 +374,6 @@ Partial Class Form_Impostazioni
         'opzModuloFattPA
         '
         Me.opzModuloFattPA.AutoSize = True
-        Me.opzModuloFattPA.Enabled = False
         Me.opzModuloFattPA.Font = New System.Drawing.Font("Segoe UI", 8.25!)
         Me.opzModuloFattPA.Location = New System.Drawing.Point(120, 5)
         Me.opzModuloFattPA.Name = "opzModuloFattPA"
