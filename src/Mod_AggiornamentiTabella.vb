@@ -161,19 +161,5 @@ Module Mod_AggiornamentiTabella
         conn.Close()
     End Sub
 
-    ''' <summary>
-    ''' Adds to ARTICOLI the e-commerce columns the article form reads (PrestaShop product,
-    ''' category and attribute groups), each one only when it is missing.
-    ''' </summary>
-    Public Sub UpdateCampiPrestashop()
-        Dim colonne As String(,) = {{"PsECommerce", "bit NULL"}, {"IDCategoriaECommerce", "int NULL"}, {"CategoriaEcommerce", "nvarchar(max) NULL"},
-                                   {"DescrizioneLunga", "nvarchar(max) NULL"}, {"DescrizioneBreve", "nvarchar(max) NULL"}, {"NomeProdotto", "nvarchar(max) NULL"},
-                                   {"nomeGroupAttribColor", "nvarchar(200) NULL"}, {"id_attribute_group_color", "int NULL"},
-                                   {"nomeGroupAttribSize", "nvarchar(200) NULL"}, {"id_attribute_group_size", "int NULL"},
-                                   {"IDCategoriaColore", "int NULL"}, {"PSCodRifPadreCombin", "nvarchar(max) NULL"}}
-        For i As Integer = 0 To colonne.GetUpperBound(0)
-            If verificaEsistColonnaInDB("ARTICOLI", colonne(i, 0)) = 0 Then CreaColonnaInDB("ARTICOLI", colonne(i, 0), colonne(i, 1))
-        Next
-    End Sub
 
 End Module
