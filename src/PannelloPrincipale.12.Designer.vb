@@ -333,7 +333,6 @@ Partial Class PannelloPrincipale
         Me.Controls.Add(Me.PanelTestata)
         Me.Controls.Add(Me.PanelBtSinistro)
         Me.Controls.Add(Me.TabControl1)
-        Me.MinimumSize = New System.Drawing.Size(1024, 700)
         Me.Name = "PannelloPrincipale"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Pannello Principale"
