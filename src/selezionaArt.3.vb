@@ -1,4 +1,4 @@
-Imports System.Windows.Forms.ComboBox
+﻿Imports System.Windows.Forms.ComboBox
 Partial Public Class selezionaArt
     Inherits System.Windows.Forms.Form
 
@@ -662,6 +662,18 @@ Partial Public Class selezionaArt
     ''' Confirms the current row while Form_Articoli is open: the article id goes to intElementoSel
     ''' and intIDArticolo and the picker closes, as in SelArticoliSmall.
     ''' </summary>
+    Public Sub DocAttivo(ByVal intDoc As Integer, ByVal bitPrezziIvato As Boolean, ByVal intListino As Integer, ByVal strCodArt As String, ByVal strDescrizione As String)
+
+        bitAvviaFiltro = False
+        intTipoDocAttivo = intDoc
+        bitVisPrzIvati = bitPrezziIvato
+        intIDListino = intListino
+        txtCodArticolo.Text = Trim(strCodArt)
+        txtDescrizione.Text = Trim(strDescrizione)
+        FiltraRecord()
+        bitAvviaFiltro = True
+
+    End Sub
     Public Sub SelezionaVoce()
         If dgArticolo.RowCount = 0 Then Exit Sub
         numriga = dgArticolo.CurrentRow.Index
