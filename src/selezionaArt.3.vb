@@ -1,4 +1,4 @@
-﻿Imports System.Windows.Forms.ComboBox
+Imports System.Windows.Forms.ComboBox
 Partial Public Class selezionaArt
     Inherits System.Windows.Forms.Form
 
@@ -658,10 +658,6 @@ Partial Public Class selezionaArt
 
     End Sub
 
-    ''' <summary>
-    ''' Confirms the current row while Form_Articoli is open: the article id goes to intElementoSel
-    ''' and intIDArticolo and the picker closes, as in SelArticoliSmall.
-    ''' </summary>
     Public Sub DocAttivo(ByVal intDoc As Integer, ByVal bitPrezziIvato As Boolean, ByVal intListino As Integer, ByVal strCodArt As String, ByVal strDescrizione As String)
 
         bitAvviaFiltro = False
@@ -674,6 +670,10 @@ Partial Public Class selezionaArt
         bitAvviaFiltro = True
 
     End Sub
+    ''' <summary>
+    ''' Confirms the current row while Form_Articoli is open: the article id goes to intElementoSel
+    ''' and intIDArticolo and the picker closes, as in SelArticoliSmall.
+    ''' </summary>
     Public Sub SelezionaVoce()
         If dgArticolo.RowCount = 0 Then Exit Sub
         numriga = dgArticolo.CurrentRow.Index
