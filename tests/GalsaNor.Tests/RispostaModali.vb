@@ -1,0 +1,25 @@
+Imports System.Windows.Forms
+
+' Stands in for the person at the screen during a test: while it lives, each tick closes the modal
+' windows the program opens (message boxes, dialogs) and keeps their text, so no test waits.
+Public Class RispostaModali
+    Implements IDisposable
+
+    Private WithEvents Orologio As New Timer With {.Interval = 150}
+    Public ReadOnly Testi As New List(Of String)
+
+    Public Sub New()
+        Orologio.Start()
+    End Sub
+
+    Private Sub Orologio_Tick(sender As Object, e As EventArgs) Handles Orologio.Tick
+        For Each finestra In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+            Testi.Add(finestra.Text & ": " & String.Join(" ", finestra.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+            finestra.Close()
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Orologio.Dispose()
+    End Sub
+End Class
