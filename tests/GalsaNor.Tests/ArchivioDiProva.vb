@@ -3,10 +3,11 @@
 ' that .ci/test starts on STANDIN_TEST_PORT; the program's connection setting is pointed at it through
 ' DB_connessione, as the connection dialog does.
 Public Class ArchivioDiProva
-    Public Const NomeArchivio As String = "GalsaNorTest"
+    Private Shared ReadOnly porta As String = If(Environment.GetEnvironmentVariable("STANDIN_TEST_PORT"), "14339")
+    ' One archive per stand-in port, so test runs side by side don't share a database file.
+    Public Shared ReadOnly NomeArchivio As String = "GalsaNorTest" & porta
 
     Public Sub New()
-        Dim porta = If(Environment.GetEnvironmentVariable("STANDIN_TEST_PORT"), "14339")
         ' The data folder, as the installer leaves it.
         Dim cartella = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "EvralixDB")
         IO.Directory.CreateDirectory(cartella)
