@@ -7,7 +7,7 @@ Partial Public Class Form_Agenti
 
 
     'Pulsante Visualizza documento
-    Private Sub btnView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnView.Click
         ' Nothing can be opened from an empty list, and an agent is needed because the list is
         ' reloaded by its ID afterwards.
         If dgElencoDoc.RowCount = 0 Then Exit Sub

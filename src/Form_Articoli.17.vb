@@ -568,7 +568,7 @@ Partial Public Class Form_Articoli
     ''' "CodiceProdCombinato" as the launch marker. There is no Try block, so an exception from the
     ''' connection-string lookup or from Process.Start is not caught here.
     ''' </summary>
-    Private Sub btnCodProdottoCombinato_Click(sender As Object, e As EventArgs)
+    Private Sub btnCodProdottoCombinato_Click(sender As Object, e As EventArgs) Handles btnCodProdottoCombinato.Click
         If Len2(txtIDArticolo.Text) = 0 Then
             MessageBoxAutoClose.Show("Selezionare un articolo.", "Attenzione")
             Exit Sub

@@ -262,7 +262,7 @@ Partial Public Class Form_Articoli
 
     End Sub
 
-    Private Sub btnAssociaAttributo_Click(sender As Object, e As EventArgs)
+    Private Sub btnAssociaAttributo_Click(sender As Object, e As EventArgs) Handles btnAssociaAttributo.Click
 
         ' Opens the attribute synchronisation with mode 1. AggiornaSkPrestaShop re-reads the shown
         ' data on each timer tick according to nomeBtnSkCombinPShop.
@@ -271,7 +271,7 @@ Partial Public Class Form_Articoli
 
     End Sub
 
-    Private Sub btnCategECommerce_Click(sender As Object, e As EventArgs)
+    Private Sub btnCategECommerce_Click(sender As Object, e As EventArgs) Handles btnCategECommerce.Click
         ' The category dialog needs an article, so it is only opened when an ID is shown. The
         ' trimmed ID text is passed to it, and it is shown modally with this form as owner.
         If Len2(txtIDArticolo.Text) = 0 Then
@@ -295,7 +295,7 @@ Partial Public Class Form_Articoli
     ''' the text box. The column gets an empty string, not NULL, so a reload takes the non-NULL
     ''' branch and shows an empty code.
     ''' </summary>
-    Private Sub lblPulisciProdottoPadre_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub lblPulisciProdottoPadre_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lblPulisciProdottoPadre.LinkClicked
 
         txtCodProdCombinato.Text = Nothing
         txtDescrizCombinato.Text = Nothing
@@ -310,7 +310,7 @@ Partial Public Class Form_Articoli
     ''' Resets the colour fields of every TabPshopCombinazioni row of the article: ids become 0 and
     ''' the name becomes empty. Each column is cleared by its own UPDATE statement.
     ''' </summary>
-    Private Sub lblPulisciAttributoColore_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub lblPulisciAttributoColore_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lblPulisciAttributoColore.LinkClicked
 
         txtAttrColore.Text = Nothing
         txtIDAttrColore.Text = Nothing
@@ -327,7 +327,7 @@ Partial Public Class Form_Articoli
     ''' Does the same as the colour reset, for the size ids and the size name of every combination
     ''' row of the article.
     ''' </summary>
-    Private Sub lblPulisciAttributoSize_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub lblPulisciAttributoSize_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lblPulisciAttributoSize.LinkClicked
 
         txtAttrSize.Text = Nothing
         txtIDAttrSize.Text = Nothing
@@ -342,7 +342,7 @@ Partial Public Class Form_Articoli
     ''' <summary>
     ''' Stores 0 and an empty name, so on reload the ID box shows "0" rather than staying empty.
     ''' </summary>
-    Private Sub lblPulisciAttributoCategoria_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub lblPulisciAttributoCategoria_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lblPulisciAttributoCategoria.LinkClicked
 
         txtIDCategEcommerce.Text = Nothing
         txtCategECommerce.Text = Nothing
@@ -379,7 +379,7 @@ Partial Public Class Form_Articoli
     ''' <summary>
     ''' Reset before the dialog, so that a value of 0 after it closes means no brand was chosen.
     ''' </summary>
-    Private Sub BtnMarcaArt_Click(sender As Object, e As EventArgs)
+    Private Sub BtnMarcaArt_Click(sender As Object, e As EventArgs) Handles BtnMarcaArt.Click
 
         intElementoSel = 0
 
@@ -553,11 +553,11 @@ Partial Public Class Form_Articoli
     ''' <summary>
     ''' Highlights the brand combo while it has focus; cmbMarca_LostFocus restores the colour.
     ''' </summary>
-    Private Sub cmbMarca_GotFocus(sender As Object, e As EventArgs)
+    Private Sub cmbMarca_GotFocus(sender As Object, e As EventArgs) Handles cmbMarca.GotFocus
         YellowColor(cmbMarca)
     End Sub
 
-    Private Sub cmbMarca_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cmbMarca_LostFocus(sender As Object, e As EventArgs) Handles cmbMarca.LostFocus
         WhiteColor(cmbMarca)
     End Sub
 
@@ -567,7 +567,7 @@ Partial Public Class Form_Articoli
     ''' On each tick, re-reads from the database whichever group of fields nomeBtnSkCombinPShop
     ''' names. TabPanello_SelectedIndexChanged stops the timer when another tab is selected.
     ''' </summary>
-    Private Sub TimerVerAttributiInseriti_Tick(sender As Object, e As EventArgs)
+    Private Sub TimerVerAttributiInseriti_Tick(sender As Object, e As EventArgs) Handles TimerVerAttributiInseriti.Tick
 
         AggiornaSkPrestaShop()
 
@@ -766,7 +766,7 @@ Partial Public Class Form_Articoli
 
     End Sub
 
-    Private Sub btnViewSottoCat_Click(sender As Object, e As EventArgs)
+    Private Sub btnViewSottoCat_Click(sender As Object, e As EventArgs) Handles btnViewSottoCat.Click
 
         Try
 

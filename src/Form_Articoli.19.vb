@@ -667,7 +667,7 @@ Partial Public Class Form_Articoli
     End Sub
 
 
-    Private Sub cmbMarca_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbMarca_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbMarca.SelectedIndexChanged
         Try
 
             VariabiliGlobali.intElementoSel = cmbMarca.SelectedValue

@@ -572,7 +572,7 @@ Partial Public Class Form_Articoli
     ''' <summary>
     ''' When AttivaFiltroInCmb is 0 the label is left as it is; any error resets it to "IDMarca:0".
     ''' </summary>
-    Private Sub cmbMarca_TextChanged(sender As Object, e As EventArgs)
+    Private Sub cmbMarca_TextChanged(sender As Object, e As EventArgs) Handles cmbMarca.TextChanged
         Try
             If AttivaFiltroInCmb = 0 Then
                 Exit Sub

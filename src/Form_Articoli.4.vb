@@ -122,15 +122,15 @@ Partial Public Class Form_Articoli
         YellowColor(txtDescrizione)
     End Sub
 
-    Private Sub txtNoteArticolo_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtNoteArticolo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNoteArticolo.KeyPress
 
     End Sub
 
-    Private Sub txtNoteArticolo_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtNoteArticolo_GotFocus(sender As Object, e As EventArgs) Handles txtNoteArticolo.GotFocus
         YellowColor(txtNoteArticolo)
     End Sub
 
-    Private Sub txtNoteArticolo_Leave(sender As Object, e As EventArgs)
+    Private Sub txtNoteArticolo_Leave(sender As Object, e As EventArgs) Handles txtNoteArticolo.Leave
         WhiteColor(txtNoteArticolo)
     End Sub
     Private Sub cmbUM_GotFocus(sender As Object, e As EventArgs) Handles cmbUmDimensione.GotFocus, cmbUM.GotFocus

@@ -263,7 +263,7 @@ Partial Public Class Form_Articoli
     ''' list, so they are rejected here. Period and comma are checked as characters rather than
     ''' codes.
     ''' </summary>
-    Private Sub txtEcoContributo_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtEcoContributo_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtEcoContributo.KeyPress
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
         If KeyAscii < 48 And KeyAscii <> 24 And KeyAscii <> 8 And e.KeyChar <> "." And e.KeyChar <> "," Then
             KeyAscii = 0
@@ -282,11 +282,11 @@ Partial Public Class Form_Articoli
 
         e.KeyChar = Chr(KeyAscii)
     End Sub
-    Private Sub txtEcoContributo_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtEcoContributo_GotFocus(sender As Object, e As EventArgs) Handles txtEcoContributo.GotFocus
         YellowColor(txtEcoContributo)
     End Sub
 
-    Private Sub txtEcoContributo_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtEcoContributo_LostFocus(sender As Object, e As EventArgs) Handles txtEcoContributo.LostFocus
         WhiteColor(txtEcoContributo)
     End Sub
 

@@ -467,11 +467,11 @@ Partial Public Class Form_Documenti
     ''' This handler and the other two txtAcconto handlers have no Handles clause. They run only if
     ''' they are attached with AddHandler.
     ''' </summary>
-    Private Sub txtAcconto_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtAcconto_GotFocus(sender As Object, e As EventArgs) Handles txtAcconto.GotFocus
         YellowColor(txtAcconto)
     End Sub
 
-    Private Sub txtAcconto_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtAcconto_LostFocus(sender As Object, e As EventArgs) Handles txtAcconto.LostFocus
         WhiteColor(txtAcconto)
 
         ' An empty down payment clears the field instead of showing zero. Any other value is
@@ -488,7 +488,7 @@ Partial Public Class Form_Documenti
         RicalcolaSaldoPagamenti()
     End Sub
 
-    Private Sub txtAcconto_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtAcconto_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtAcconto.KeyPress
         ' This applies the same keystroke filter as the other amount fields: digits, backspace,
         ' code 24 and one comma, with a dot turned into a comma.
         Dim x As Short

@@ -461,11 +461,11 @@ Partial Public Class Form_Documenti
 
     End Sub
 
-    Private Sub txtInsScInRighe_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtInsScInRighe_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtInsScInRighe.GotFocus
         YellowColor(txtInsScInRighe)
     End Sub
 
-    Private Sub txtInsScInRighe_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtInsScInRighe_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtInsScInRighe.LostFocus
         WhiteColor(txtInsScInRighe)
     End Sub
 

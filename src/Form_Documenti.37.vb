@@ -443,7 +443,7 @@ Partial Public Class Form_Documenti
     End Sub
 
     '-------------------------------------------------------------------
-    Private Sub lblSpesapredefinita_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub lblSpesapredefinita_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lblSpesapredefinita.LinkClicked
         ' The document type becomes part of the settings key. For example, type 2 stores under
         ' "lblSpesapredefinita2", so each document type keeps its own default expense.
         Dim strIntIdDoc As String = intTipoDocumento

@@ -446,25 +446,25 @@ Partial Public Class Form_Documenti
     ''' These GotFocus/LostFocus pairs give the e-invoicing fields a yellow background while they
     ''' have focus and a white one when they lose it.
     ''' </summary>
-    Private Sub txtCodNazione_Committente_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCodNazione_Committente_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCodNazione_Committente.GotFocus
         YellowColor(txtCodNazione_Committente)
     End Sub
-    Private Sub txtCodNazione_Committente_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCodNazione_Committente_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCodNazione_Committente.LostFocus
         WhiteColor(txtCodNazione_Committente)
     End Sub
-    Private Sub txtCodiceDestinatario_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCodiceDestinatario_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCodiceDestinatario.GotFocus
         YellowColor(txtCodiceDestinatario)
     End Sub
-    Private Sub txtCodiceDestinatario_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCodiceDestinatario_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCodiceDestinatario.LostFocus
         WhiteColor(txtCodiceDestinatario)
     End Sub
-    Private Sub txtPEC_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPEC_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPEC.GotFocus
         YellowColor(txtPEC)
     End Sub
-    Private Sub txtPEC_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPEC_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPEC.LostFocus
         WhiteColor(txtPEC)
     End Sub
-    Private Sub btnAggiornaDatiAnagrafici_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAggiornaDatiAnagrafici_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAggiornaDatiAnagrafici.Click
         ' Answering No leaves the master data untouched. On Yes, a non-empty PEC must pass
         ' ValidaEmail before anything is written; an empty PEC is allowed and is saved as empty.
         Dim rispo As DialogResult = MessageBox.Show("Aggiornare i dati nella tabella Anagrafica del nominativo corrente?", "Messaggio di conferma", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
@@ -537,11 +537,11 @@ Partial Public Class Form_Documenti
 
     End Sub
 
-    Private Sub cmbEsigibilitàIVA_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbEsigibilitàIVA_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbEsigibilitàIVA.GotFocus
         YellowColor(cmbEsigibilitàIVA)
     End Sub
 
-    Private Sub cmbEsigibilitàIVA_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbEsigibilitàIVA_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbEsigibilitàIVA.LostFocus
         WhiteColor(cmbEsigibilitàIVA)
     End Sub
 
@@ -549,7 +549,7 @@ Partial Public Class Form_Documenti
 
 #Region "Causali Documento"
 
-    Private Sub btnCausaliDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCausaliDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCausaliDoc.Click
 
         Try
             ' intElementoSel is reset to 0 before the dialog opens, so a value of 0 afterwards
@@ -572,17 +572,17 @@ Partial Public Class Form_Documenti
 
     End Sub
 
-    Private Sub txtCausaleDocumento_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCausaleDocumento_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCausaleDocumento.GotFocus
         YellowColor(txtCausaleDocumento)
     End Sub
 
-    Private Sub txtCausaleDocumento_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCausaleDocumento_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCausaleDocumento.LostFocus
         WhiteColor(txtCausaleDocumento)
     End Sub
 
 #End Region
 
-    Private Sub btnAssociaNatura_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAssociaNatura_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAssociaNatura.Click
         ' The VAT-code dialog opens for browsing only, with its OK button hidden. Nothing is read
         ' back from it.
         Dim FormNatura As New DlgCodiciIva
@@ -593,7 +593,7 @@ Partial Public Class Form_Documenti
 
     End Sub
 
-    Private Sub lnkCausaleDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lnkCausaleDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lnkCausaleDoc.Click
         txtCausaleDocumento.Clear()
     End Sub
 

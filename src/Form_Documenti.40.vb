@@ -246,7 +246,7 @@ Partial Public Class Form_Documenti
     ''' Filters keystrokes so the discount box accepts only digits, one decimal comma, backspace (8)
     ''' and code 24; a rejected key is replaced by Chr(0), which the text box ignores.
     ''' </summary>
-    Private Sub txtInsScInRighe_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtInsScInRighe_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtInsScInRighe.KeyPress
         Dim keyInput As Short = CShort(Asc(e.KeyChar))
         If keyInput < 48 And keyInput <> 24 And keyInput <> 8 _
                             And CStr(e.KeyChar) <> "." And CStr(e.KeyChar) <> "," Then
@@ -276,7 +276,7 @@ Partial Public Class Form_Documenti
     ''' AggScontiInRighe dialog; the rows are changed by that dialog, not here. An empty box counts
     ''' as a discount of 0.
     ''' </summary>
-    Private Sub btnSelSconto_Click(sender As Object, e As EventArgs)
+    Private Sub btnSelSconto_Click(sender As Object, e As EventArgs) Handles btnSelSconto.Click
         Dim valSconto As Decimal
         If Len2(txtInsScInRighe.Text) = 0 Then
             valSconto = 0
@@ -299,7 +299,7 @@ Partial Public Class Form_Documenti
     ''' Lets the user pick a preset text for free field 1 from TabVociLibere; if no choice is made,
     ''' the previous text is put back, and an empty previous text becomes Nothing.
     ''' </summary>
-    Private Sub btnLibero1_Click(sender As Object, e As EventArgs)
+    Private Sub btnLibero1_Click(sender As Object, e As EventArgs) Handles btnLibero1.Click
         Try
             VariabiliGlobali.intElementoSel = 0
             Dim valLibero = Trim(txtLibero1.Text)
@@ -324,7 +324,7 @@ Partial Public Class Form_Documenti
     ''' <summary>
     ''' Same flow as free field 1, but it opens the voice list of type 2 and fills txtLibero2.
     ''' </summary>
-    Private Sub btnLibero2_Click(sender As Object, e As EventArgs)
+    Private Sub btnLibero2_Click(sender As Object, e As EventArgs) Handles btnLibero2.Click
         Try
             VariabiliGlobali.intElementoSel = 0
             Dim valLibero = Trim(txtLibero2.Text)
@@ -346,7 +346,7 @@ Partial Public Class Form_Documenti
     ''' <summary>
     ''' Same flow as free field 1, but it opens the voice list of type 3 and fills txtLibero3.
     ''' </summary>
-    Private Sub btnLibero3_Click(sender As Object, e As EventArgs)
+    Private Sub btnLibero3_Click(sender As Object, e As EventArgs) Handles btnLibero3.Click
         Try
             VariabiliGlobali.intElementoSel = 0
             Dim valLibero = Trim(txtLibero3.Text)
@@ -376,38 +376,38 @@ Partial Public Class Form_Documenti
         dlgDlgVociLibere.ShowDialog()
 
     End Sub
-    Private Sub txtLibero1_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtLibero1_GotFocus(sender As Object, e As EventArgs) Handles txtLibero1.GotFocus
         YellowColor(txtLibero1)
     End Sub
 
-    Private Sub txtLibero1_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtLibero1_LostFocus(sender As Object, e As EventArgs) Handles txtLibero1.LostFocus
         WhiteColor(txtLibero1)
     End Sub
-    Private Sub txtLibero2_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtLibero2_GotFocus(sender As Object, e As EventArgs) Handles txtLibero2.GotFocus
         YellowColor(txtLibero2)
     End Sub
 
-    Private Sub txtLibero2_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtLibero2_LostFocus(sender As Object, e As EventArgs) Handles txtLibero2.LostFocus
         WhiteColor(txtLibero2)
     End Sub
 
-    Private Sub txtLibero3_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtLibero3_GotFocus(sender As Object, e As EventArgs) Handles txtLibero3.GotFocus
         YellowColor(txtLibero3)
     End Sub
 
-    Private Sub txtLibero3_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtLibero3_LostFocus(sender As Object, e As EventArgs) Handles txtLibero3.LostFocus
         WhiteColor(txtLibero3)
     End Sub
 
-    Private Sub del_Libero1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub del_Libero1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles del_Libero1.LinkClicked
         txtLibero1.Clear()
     End Sub
 
-    Private Sub del_Libero2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub del_Libero2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles del_Libero2.LinkClicked
         txtLibero2.Clear()
     End Sub
 
-    Private Sub del_Libero3_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub del_Libero3_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles del_Libero3.LinkClicked
         txtLibero3.Clear()
     End Sub
 
@@ -415,7 +415,7 @@ Partial Public Class Form_Documenti
     ''' Picks the e-invoice document type code (TipoCodifica 'TD') with the same picker used for
     ''' payment codes; on cancel, both the code and its description are restored.
     ''' </summary>
-    Private Sub btnTipoDocFattPA_Click(sender As Object, e As EventArgs)
+    Private Sub btnTipoDocFattPA_Click(sender As Object, e As EventArgs) Handles btnTipoDocFattPA.Click
         Try
             VariabiliGlobali.intElementoSel = 0
             Dim Valore = Trim(txtCodificaTipoDoc_FattPA.Text)
@@ -771,7 +771,7 @@ AggiungiBuono:   '--------------------------------------------
     ''' Refreshes the row position data before building the under-stock list, and passes True so the
     ''' user is told when no article is under stock.
     ''' </summary>
-    Private Sub btnGeneraOrdineSottoscorta_Click(sender As Object, e As EventArgs)
+    Private Sub btnGeneraOrdineSottoscorta_Click(sender As Object, e As EventArgs) Handles btnGeneraOrdineSottoscorta.Click
         Update_nPos_inRow()
         GeneraOrdineDaArtSottoscorta(True)
 
@@ -818,7 +818,7 @@ AggiungiBuono:   '--------------------------------------------
     ''' Each tick flips segnalatoreSottoscorta and swaps the red and black icons, so the button
     ''' blinks with a 500 ms interval.
     ''' </summary>
-    Private Sub TimerSottoscorta_Tick(sender As Object, e As EventArgs)
+    Private Sub TimerSottoscorta_Tick(sender As Object, e As EventArgs) Handles TimerSottoscorta.Tick
         Me.TimerSottoscorta.Interval = 500
         Me.TimerSottoscorta.Enabled = True
         Me.TimerSottoscorta.Start()

@@ -182,7 +182,7 @@ Partial Public Class Form_Documenti
     ''' column are taken from CurrentRow and CurrentCell, not from the event arguments, and a click
     ''' in any other column does nothing.
     ''' </summary>
-    Private Sub dgDocInclusiFattPA_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub dgDocInclusiFattPA_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgDocInclusiFattPA.CellContentClick
         If dgDocInclusiFattPA.Rows.Count = 0 Then Exit Sub
         Dim iRow As Integer = dgDocInclusiFattPA.CurrentRow.Index
         Dim iCol As Integer = dgDocInclusiFattPA.CurrentCell.ColumnIndex

@@ -329,7 +329,7 @@ Partial Public Class Form_Impostazioni
     ''' The four lot and serial options follow the checkbox: enabled when it is checked, disabled
     ''' otherwise.
     ''' </summary>
-    Private Sub chkAbiitaLottiSeriali_Click(sender As Object, e As EventArgs)
+    Private Sub chkAbiitaLottiSeriali_Click(sender As Object, e As EventArgs) Handles chkAbiitaLottiSeriali.Click
         If Not chkAbiitaLottiSeriali.Checked Then
             opzDataProduzLotto.Enabled = False
             opzInsLottoConScadImmediata.Enabled = False

@@ -10,7 +10,7 @@ Partial Public Class Form_Movimenti
         FiltraRecord()
     End Sub
 
-    Private Sub Form_Movimenti_Load(sender As Object, e As EventArgs)
+    Private Sub Form_Movimenti_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = IconaProgramma()
 
         ' The timer is created here rather than by the designer, with a 400 ms interval, and wired

@@ -318,7 +318,7 @@ Partial Public Class Form_Movimenti
     ''' text on the Causale cell. Other rows keep whatever style they already had. A RowIndex below
     ''' zero belongs to a header cell and is skipped.
     ''' </summary>
-    Private Sub dgMovimenti_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
+    Private Sub dgMovimenti_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dgMovimenti.CellFormatting
         Dim Riga As DataGridViewRow
         Dim IndiceRiga As Integer
         Dim IDDoc As Integer
@@ -690,7 +690,7 @@ Partial Public Class Form_Movimenti
     ''' Maximizes the form on show when the "chkMaxMovimentiArticoli" setting is stored as True.
     ''' That setting is read with an empty form name.
     ''' </summary>
-    Private Sub Form_Movimenti_Shown(sender As System.Object, e As System.EventArgs)
+    Private Sub Form_Movimenti_Shown(sender As System.Object, e As System.EventArgs) Handles Me.Shown
 
         If Mod_CreaFileConfig._VisStatoCheckBox("chkMaxMovimentiArticoli", "") = True Then
             Me.WindowState = FormWindowState.Maximized
@@ -860,7 +860,7 @@ Partial Public Class Form_Movimenti
     ''' dialog was placed at the search box's screen position, so after a move it would no longer
     ''' sit next to the box.
     ''' </summary>
-    Private Sub Form_Movimenti_Move(sender As System.Object, e As System.EventArgs)
+    Private Sub Form_Movimenti_Move(sender As System.Object, e As System.EventArgs) Handles Me.Move
         ''chiudo tutte le form non modali aperte
         If VerificaFormAperto("dlgAnagrafica") = True Then
             ChiusuraForm_PerNome("dlgAnagrafica")

@@ -324,11 +324,11 @@ Partial Public Class Form_RegFatture
 
     End Sub
 
-    Private Sub txtAcconto_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtAcconto_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAcconto.GotFocus
         YellowColor(txtAcconto)
     End Sub
 
-    Private Sub txtAcconto_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtAcconto_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAcconto.LostFocus
         Dim decImportoAcconto As Decimal
 
         WhiteColor(txtAcconto)
@@ -346,7 +346,7 @@ Partial Public Class Form_RegFatture
 
     End Sub
 
-    Private Sub txtAcconto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtAcconto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAcconto.KeyPress
         Dim KeyAscii As Short = Asc(e.KeyChar)
 
         If KeyAscii < 48 And KeyAscii <> 24 And KeyAscii <> 8 And e.KeyChar <> "." And e.KeyChar <> "," Then

@@ -578,12 +578,12 @@ Partial Public Class Form_RegNCreditoForn
 
     End Sub
 
-    Private Sub txtAcconto_GotFocus(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtAcconto_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtAcconto.GotFocus
         YellowColor(txtAcconto)
     End Sub
 
 
-    Private Sub txtAcconto_LostFocus(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtAcconto_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtAcconto.LostFocus
         WhiteColor(txtAcconto)
 
         Dim curAcconto As Decimal
@@ -609,7 +609,7 @@ Partial Public Class Form_RegNCreditoForn
     ''' Same filter as txtImporto_KeyPress except that the minus sign is refused, so a deposit
     ''' cannot be typed as negative.
     ''' </summary>
-    Private Sub txtAcconto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtAcconto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAcconto.KeyPress
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
 
         If KeyAscii < 48 And KeyAscii <> 24 And KeyAscii <> 8 And e.KeyChar <> "." And e.KeyChar <> "," Then

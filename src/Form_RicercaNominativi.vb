@@ -83,7 +83,7 @@ Public Class Form_RicercaNominativi
         Me.dgElencoNominativi.CurrentCell = Me.dgElencoNominativi.Item(1, numrighe)
 
     End Sub
-    Private Sub dgElencoNominativi_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dgElencoNominativi_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgElencoNominativi.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
 

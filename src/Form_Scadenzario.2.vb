@@ -52,7 +52,7 @@ Partial Public Class Form_Scadenzario
     ''' the reminder and planning tables, look up the column indexes, then read the start-up and
     ''' notice options and set the formats.
     ''' </summary>
-    Private Sub Form_Scadenzario_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form_Scadenzario_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = VariabiliGlobali.IconaProgramma()
         inizializzaDataGrid()
 

@@ -47,7 +47,7 @@ Public Class Form_Utenti
         Me.Close()
     End Sub
 
-    Private Sub txtPassword_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub txtPassword_KeyUp(sender As Object, e As KeyEventArgs) Handles txtPassword.KeyUp
         lblPassInserita.Text = txtPassword.Text
 
     End Sub

@@ -325,7 +325,7 @@ Public Class FrmArticoliAgente
         dgProvvSuArticoli.DataMember = "ARTICOLI"
     End Sub
     '--------------------------------------------------------------------------------------------------------------------------------
-    Private Sub btnCloseF_Click(sender As Object, e As EventArgs)
+    Private Sub btnCloseF_Click(sender As Object, e As EventArgs) Handles btnCloseF.Click
         Me.Close()
     End Sub
     '--------------------------------------------------------------------------------------------------------------------------------

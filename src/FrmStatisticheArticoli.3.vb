@@ -231,7 +231,7 @@ Partial Public Class FrmStatisticheArticoli
     ''' Filters keystrokes so the box holds digits with at most one decimal comma. A rejected key is
     ''' replaced by Chr(0), and a dot is turned into a comma.
     ''' </summary>
-    Private Sub txtNumArt_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtNumArt_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNumArt.KeyPress
         Dim intKey As Int16
         Dim i As Integer
         intKey = Asc(e.KeyChar)

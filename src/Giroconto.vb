@@ -575,7 +575,7 @@ Public Class Giroconto
 
     End Sub
 
-    Private Sub txtImporto_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtImporto_LostFocus(sender As Object, e As EventArgs) Handles txtImporto.LostFocus
         Dim newindex As Single
         newindex = txtImporto.Text
         txtImporto.Text = FormatNumber(newindex, 2)

@@ -257,11 +257,11 @@ Partial Public Class PrimaNotaContabile
     ''' Either export checkbox refilters. FiltraRecord reads both boxes together to decide the
     ''' export condition.
     ''' </summary>
-    Private Sub opzVisEsportati_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub opzVisEsportati_CheckedChanged(sender As Object, e As EventArgs) Handles opzVisEsportati.CheckedChanged
         FiltraRecord()
     End Sub
 
-    Private Sub visNonEsportati_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub visNonEsportati_CheckedChanged(sender As Object, e As EventArgs) Handles visNonEsportati.CheckedChanged
         FiltraRecord()
     End Sub
     ''' <summary>
@@ -602,7 +602,7 @@ Partial Public Class PrimaNotaContabile
     ''' Resets the export flag on every selected row's cell-0 id, then refilters once so the list
     ''' and totals reflect the change. An empty grid returns before any update.
     ''' </summary>
-    Private Sub lnkreimpostaesportatoANo_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub lnkreimpostaesportatoANo_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkreimpostaesportatoANo.LinkClicked
         Dim id As Integer
         If dgPrimaNota.RowCount = 0 Then Exit Sub
 

@@ -378,7 +378,7 @@ Partial Public Class VBTouch_Screen
     ''' Filters keys typed for the quantity display: a key stays only if it is a digit or one of the
     ''' codes 24 and 8. Any other key is changed to Chr(0).
     ''' </summary>
-    Private Sub txtDisplay_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtDisplay_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtDisplay.KeyPress
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
 
         ' Keys below "0" that are not in the allowed set are cleared. Keys above "9" are cleared

@@ -436,11 +436,11 @@ Partial Public Class VBTouch_Screen
 
     End Sub
 
-    Private Sub txtCliente_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtCliente_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCliente.GotFocus
         YellowColor(txtCliente)
     End Sub
 
-    Private Sub txtCliente_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtCliente_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCliente.LostFocus
         WhiteColor(txtCliente)
     End Sub
 

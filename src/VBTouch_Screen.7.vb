@@ -266,12 +266,12 @@ Partial Public Class VBTouch_Screen
         txtBarcode.Focus()
     End Sub
 
-    Private Sub txtNumDoc_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtNumDoc_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNumDoc.GotFocus
         YellowColor(txtNumDoc)
 
     End Sub
 
-    Private Sub txtNumDoc_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtNumDoc_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNumDoc.LostFocus
         ' txtNumDoc returns to GhostWhite directly instead of going through WhiteColor.
         txtNumDoc.BackColor = Color.GhostWhite
     End Sub

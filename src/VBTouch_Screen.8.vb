@@ -291,7 +291,7 @@ Partial Public Class VBTouch_Screen
         Next
     End Sub
 
-    Private Sub dgRatePagamenti_DataError(sender As Object, e As DataGridViewDataErrorEventArgs)
+    Private Sub dgRatePagamenti_DataError(sender As Object, e As DataGridViewDataErrorEventArgs) Handles dgRatePagamenti.DataError
 
     End Sub
 

@@ -589,7 +589,7 @@ IgnoraOperazBarcodeNullo:
 
     End Sub
 
-    Private Sub cmbListino_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbListino_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbListino.SelectedIndexChanged
 
         Dim intIDListino As Integer
         Dim intIDArticolo As Integer

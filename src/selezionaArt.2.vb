@@ -303,12 +303,12 @@ Partial Public Class selezionaArt
         WhiteColor(cmbFornitore)
     End Sub
 
-    Private Sub cmbMarca_GotFocus(sender As Object, e As EventArgs)
+    Private Sub cmbMarca_GotFocus(sender As Object, e As EventArgs) Handles cmbMarca.GotFocus
         YellowColor(cmbMarca)
 
     End Sub
 
-    Private Sub cmbMarca_LostFocus(sender As Object, e As EventArgs)
+    Private Sub cmbMarca_LostFocus(sender As Object, e As EventArgs) Handles cmbMarca.LostFocus
         WhiteColor(cmbMarca)
     End Sub
 
@@ -387,7 +387,7 @@ Partial Public Class selezionaArt
         End If
     End Sub
 
-    Private Sub cmbMarca_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbMarca_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbMarca.SelectedIndexChanged
         If bitAvviaFiltro = True Then
             FiltraRecord()
         End If

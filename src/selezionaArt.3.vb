@@ -496,7 +496,7 @@ Partial Public Class selezionaArt
     ''' If nothing was chosen, intElementoSel and intIDArticolo are reset to 0 so the caller sees no
     ''' article. The form then closes with Cancel.
     ''' </summary>
-    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
 
         If VoceSelezionata = False Then
             intElementoSel = 0
@@ -513,7 +513,7 @@ Partial Public Class selezionaArt
     ''' after a Yes. Otherwise it deletes every ID held in the collection after one confirmation.
     ''' Answering No exits and leaves the collection untouched.
     ''' </summary>
-    Private Sub btnElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnElimina.Click
         Try
 
             If CollectionArtInDoc.Count = 0 Then
@@ -557,7 +557,7 @@ Partial Public Class selezionaArt
     ''' document types, Form_FattCaricoMagazzino for CaricoMagazzino and Form_DDTFornitori for
     ''' DDTFornitore. Any other type clears nothing. Article totals are recounted at the end.
     ''' </summary>
-    Private Sub btnNuovo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNuovo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNuovo.Click
 
         AperturaForm.RegistraEInserisciArticoloInDocumento(Me, intTipoDocAttivo, Nothing)
 
@@ -603,7 +603,7 @@ Partial Public Class selezionaArt
     ''' Adds the article in the current grid row, not the ticked ones, to the open document. A
     ''' warehouse is required, and an empty grid makes the click do nothing.
     ''' </summary>
-    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
 
         '-------INSERIMENTO COLLECTION-------
 

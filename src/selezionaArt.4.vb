@@ -329,18 +329,18 @@ Partial Public Class selezionaArt
         End If
     End Sub
 
-    Private Sub CopiaToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CopiaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopiaToolStripMenuItem.Click
         ' Sends Ctrl+C to whichever control has keyboard focus, so the copy acts on that control,
         ' not necessarily the one the menu was opened on.
         SendKeys.Send("^c")
     End Sub
 
-    Private Sub IncollaToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub IncollaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles IncollaToolStripMenuItem.Click
         ' Sends Ctrl+V to the focused control in the same way.
         SendKeys.Send("^v")
     End Sub
 
-    Private Sub ImpostaComeUltimoFocusToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ImpostaComeUltimoFocusToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImpostaComeUltimoFocusToolStripMenuItem.Click
         ' SourceControl is the control the context menu was opened on. The item's Owner must be a
         ' ContextMenuStrip, or DirectCast throws.
         Dim strNomeSourceControl As String = DirectCast(DirectCast(sender, System.Windows.Forms.ToolStripItem).Owner, System.Windows.Forms.ContextMenuStrip).SourceControl.Name
