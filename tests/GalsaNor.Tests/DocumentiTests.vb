@@ -1,0 +1,157 @@
+Imports GalsaNor
+
+' Sales documents, e-invoice XML, payments, accounting and RiBa, through the program's own
+' modules as Form_Documenti, GenFattSelezionate, Form_Pagamento, PrimaNotaContabile and
+' FrmEsportaRIBA call them. Codes/names start with "TDOC" so they don't meet other tests' data.
+<Collection("Archivio")>
+Public Class DocumentiTests
+
+    Public Sub New()
+        ' Set by PannelloPrincipale_Load at start (single company): where the program's settings file lives.
+        strCartellaArchivio = "Configurazione"
+    End Sub
+
+    ' Header as Form_Documenti.Registra writes it (SQL_RegistraNuovoDoc), then the form's ID read-back.
+    Private Shared Function RegistraTestata(tipo As Integer, cod As String, idAnag As Integer, ragSoc As String, numero As Integer,
+                                            imponibile As Decimal, iva As Decimal) As Integer
+        Dim numerazione = numero & "/TDOC"
+        SQL_RegistraNuovoDoc(tipo, cod, idAnag, 1, 1, ragSoc, "Via Roma 1", "Milano", "MI", "20100", "Italia", "01234567890", "",
+                             "", "", "", "", "", "", 0, numero, "TDOC", numerazione, 2026, New Date(2026, 3, 10), "Contanti", "", "Vendita",
+                             "", "", "", "", 0, imponibile, iva, imponibile + iva, imponibile + iva, "", "", Nothing, "", 0, 0, 0, "", 0D, 0D, "",
+                             0D, 0D, 0, 0, 0, 0, 0, 0D, imponibile + iva, 0D, False, "", Nothing, "", Nothing, Trim(_IdentificativoCASSA()), "10:00",
+                             False, 0, False, False, 0, "", 0, 0, 0, 0D, 0D, False, "", "", "", 0)
+        Return SQL_UltimoIDDocRegistrato(tipo, Trim(_IdentificativoCASSA()))
+    End Function
+
+    ' One row as ScriviNeiDettagli writes it (Sql_RegistraDettagliDoc).
+    Private Shared Sub RegistraRiga(idDoc As Integer, tipo As Integer, codArt As String, aliquota As Decimal, idCodIva As Integer,
+                                    qta As Single, prezzo As Decimal)
+        Dim imponibile = CDec(qta) * prezzo
+        Sql_RegistraDettagliDoc(idDoc, tipo, "TDOC", codArt, "Articolo " & codArt, "", "PZ", aliquota, qta, 1, prezzo, 0D, 0, 0, 0,
+                                Math.Round(imponibile * aliquota / 100, 2), imponibile, 0, idCodIva, 2026, 0, 0, 0D, 0, False, 0, 0, 0, 0,
+                                True, False, "", Nothing, 0, 0, 0, 0, "", "", 0, "", Nothing, 0, 0, 0, False, 0, 0D, 0D, False, False,
+                                imponibile, 0, 0, 0, "", "", 0, "", Nothing, 0, 0, 0, 0, 0, 0, 0)
+    End Sub
+
+    ' Job: a DDT with two rows saved and read back; the VAT summary groups the rows by rate.
+    <Fact>
+    Public Sub DDTRegistratoConRigheERiepilogoIva()
+        Using r As New RispostaModali
+            Dim id = RegistraTestata(1, "", 0, "TDOC Cliente DDT", 9101, 150D, 23D)
+            Assert.True(id > 0)
+            RegistraRiga(id, 1, "TDOC-A", 22D, 1, 2, 50D)
+            RegistraRiga(id, 1, "TDOC-B", 10D, 2, 1, 50D)
+            RegistraRiga(id, 1, "TDOC-C", 22D, 1, 1, 0D)
+
+            Dim testata = cl._DataSet("SELECT * FROM TabDocumenti WHERE IDDocumento = " & id, "TabDocumenti").Tables(0).Rows(0)
+            Assert.Equal("9101/TDOC", testata("Numerazione").ToString)
+            Assert.Equal(173D, CDec(testata("TotaleIvato")))
+            Assert.Equal(New Date(2026, 3, 10), CDate(testata("DataDocumento")).Date)
+            Assert.StartsWith(DSFiltraDescrDocumento(1), testata("DescrizioneDoc").ToString)
+
+            Dim righe = SQL_DSTabDocumentoDettaglio("WHERE IDDocumento = " & id, "IDRiga").Tables(0)
+            Assert.Equal(3, righe.Rows.Count)
+            Assert.Equal("TDOC-A", righe.Rows(0)("CodiceArticolo").ToString)
+            Assert.Equal(100D, CDec(righe.Rows(0)("TotaleImponibile")))
+
+            Dim riep = SQL_DSSommaAliquotaIVA(id).Tables(0)
+            Assert.Equal(2, riep.Rows.Count)
+            Assert.Equal(22D, CDec(riep.Rows(0)("AliquotaIVA")))
+            Assert.Equal(100D, CDec(riep.Rows(0)("TotaleImponibile")))
+            Assert.Equal(22D, CDec(riep.Rows(0)("TotaleImposta")))
+            Assert.Equal(5D, CDec(riep.Rows(1)("TotaleImposta")))
+            Assert.Empty(r.Testi)
+        End Using
+    End Sub
+
+    ' Job: instalments of an invoice written to the due-date table (TabPagamenti) as Form_Pagamento does.
+    <Fact>
+    Public Sub RatePagamentoRegistrateNelloScadenzario()
+        Using r As New RispostaModali
+            Dim id = RegistraTestata(2, "FIMM", 0, "TDOC Cliente Rate", 9102, 200D, 44D)
+            For Each rata In {New Date(2026, 4, 30), New Date(2026, 5, 31)}
+                Dim idPag = SQL_RegistraPagamenti(0, "RiBa 30/60", rata, 122D, False, True, False, 2, "Fattura", id, "9102/TDOC",
+                                                  New Date(2026, 3, 10), 244D, 0, "TDOC Cliente Rate", "", Nothing, 122D, 0D, 0, False,
+                                                  0, 0, "", "", 1, False, "", "RB", Nothing, False, False)
+                Assert.True(idPag > 0)
+            Next
+            Dim rate = cl._DataSet("SELECT * FROM TabPagamenti WHERE IDDocumento = " & id & " ORDER BY DataScadenzaRata", "TabPagamenti").Tables(0)
+            Assert.Equal(2, rate.Rows.Count)
+            Assert.Equal(244D, rate.Rows.Cast(Of DataRow)().Sum(Function(x) CDec(x("ImportoRata"))))
+            Assert.Equal(New Date(2026, 5, 31), CDate(rate.Rows(1)("DataScadenzaRata")).Date)
+            Assert.False(CBool(rate.Rows(0)("Saldato")))
+            Assert.Empty(r.Testi)
+        End Using
+    End Sub
+
+    ' Job: on an archive without a chart of accounts, Update_Contabilità (run by the main panel)
+    ' makes it; a second run adds nothing; a double entry in the journal balances and is removed by document.
+    <Fact>
+    Public Sub PianoDeiContiEPrimaNota()
+        Using r As New RispostaModali
+            Dim cont As New ClScrittureContabili
+            cont.Update_Contabilità()
+            For Each t In {"PianoConti_B", "PianoConti_C", "PianoConti_D", "TabLibroGiornale", "TabContiPredefiniti"}
+                Assert.True(verificaEsistTabellaInDB(t) = 1, t & " | " & String.Join(" | ", r.Testi))
+            Next
+            Dim nB = cl._sqlScalar_int("SELECT COUNT(*) FROM PianoConti_B", Nothing)
+            Dim nD = cl._sqlScalar_int("SELECT COUNT(*) FROM PianoConti_D", Nothing)
+            Assert.Equal(13, nB)
+            cont.Update_Contabilità()
+            Assert.Equal(nD, cl._sqlScalar_int("SELECT COUNT(*) FROM PianoConti_D", Nothing))
+            Assert.True(cont.idVenditaMerce() > 0)
+            Assert.True(cont.idCreditoVsCliente() > 0)
+
+            cont.IDDocumento = 990101
+            cont.Anno = 2026
+            cont.DataReg = New Date(2026, 3, 10)
+            cont.DataDoc = New Date(2026, 3, 10)
+            cont.Tipologia = "FV"
+            cont.NProgr = "1"
+            cont.IDConto = cont.idCreditoVsCliente()
+            cont.Dare = 122D
+            cont.Avere = 0D
+            cont.RegIn_TabLibroGiornale()
+            cont.IDConto = cont.idVenditaMerce()
+            cont.Dare = 0D
+            cont.Avere = 122D
+            cont.RegIn_TabLibroGiornale()
+            Dim dare = cl._sqlScalar_dec("SELECT SUM(Dare) FROM TabLibroGiornale WHERE IDDocumento = 990101")
+            Dim avere = cl._sqlScalar_dec("SELECT SUM(Avere) FROM TabLibroGiornale WHERE IDDocumento = 990101")
+            Assert.Equal(122D, dare)
+            Assert.Equal(dare, avere)
+            cont.DelIn_TabLIbroGiornale()
+            Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM TabLibroGiornale WHERE IDDocumento = 990101", Nothing))
+            Assert.Empty(r.Testi)
+        End Using
+    End Sub
+
+    ' Job: the RiBa file as FrmEsportaRIBA.GeneraInvio writes it: IB, one 14..70 group per bill, EF;
+    ' every record 120 characters, EF counts the bills, their total in cents and all records.
+    <Fact>
+    Public Sub RibaRecordDa120ETotali()
+        Dim riba As New DatiCbiRiba With {.AbiAzienda = "03069", .CabAzienda = "09606", .CodiceSia = "A1B2C",
+            .CodificaFiscale = "01234567890", .ContoAzienda = "000000123456", .DataCreazione = New Date(2026, 3, 10),
+            .DataAutorizzazione = New Date(2026, 3, 10), .DescrizioneAzienda = "TDOC Azienda", .RagioneSociale = "TDOC Azienda",
+            .NomeSupporto = "", .NumeroAutorizzazione = "", .ProvinciaFinanza = ""}
+        Dim righe As New List(Of String) From {riba.RecordIB()}
+        For Each importo In {100.5D, 49.5D}
+            riba.AbiCliente = "01005" : riba.CabCliente = "01600" : riba.CapDebitore = "20100"
+            riba.DescrizioneDebitore = "TDOC Cliente con un nome molto lungo che supera i sessanta caratteri del campo"
+            riba.IndirizzoDebitore = "Via Roma 1" : riba.LocalitaDebitore = "Milano" : riba.ProvinciaDebitore = "MI"
+            riba.DataScadenza = New Date(2026, 4, 30) : riba.Importo = importo : riba.TipoCodice = 4
+            riba.RiferimentoDebito = "Fattura 9102 Del 10/03/2026"
+            righe.AddRange({riba.Record14(), riba.Record20(), riba.Record30(), riba.Record40(), riba.Record50(), riba.Record51(), riba.Record70()})
+        Next
+        righe.Add(riba.RecordEF())
+        Assert.All(righe, Sub(x) Assert.Equal(120, x.Length))
+        Assert.Equal(" 14", righe(1).Substring(0, 3))
+        Assert.Equal("0000002", righe(8).Substring(3, 7))
+        Dim ef = righe.Last()
+        Assert.Equal(" EF", ef.Substring(0, 3))
+        Assert.Equal("0000002", ef.Substring(45, 7))                 ' dispositions
+        Assert.Equal("000000000015000", ef.Substring(52, 15))       ' total in cents
+        Assert.Equal("0000016", ef.Substring(82, 7))                 ' records, EF included
+    End Sub
+
+End Class
