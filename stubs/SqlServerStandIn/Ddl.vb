@@ -34,6 +34,11 @@ Partial Friend Class Engine
             End If
             k += 1
         End While
+        ' PRIMARY KEY written before IDENTITY: the identity column is already SQLite's primary key
+        If identity Then
+            Dim pk = rest.FindIndex(Function(x) x.Is_("PRIMARY"))
+            If pk >= 0 Then rest.RemoveRange(pk, 2)
+        End If
         Dim lt = typ.ToLowerInvariant()
         ' date columns get text affinity, so that a value like '20240401' stays text
         If {"datetime", "date", "smalldatetime", "datetime2", "time", "datetimeoffset"}.Contains(lt) Then typ &= " text"
