@@ -79,6 +79,9 @@ Module DB_connessione
 
             Dim connessione As ConnectionStringSettings =
                 ConfigurationManager.ConnectionStrings(CONNECTION_STRING_NAME)
+            ' Under Mono, once a SOAP proxy is made System.Web swaps in its own configuration system, which
+            ' no longer sees the program's config file: the setting is then read from that file.
+            If connessione Is Nothing Then connessione = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None).ConnectionStrings.ConnectionStrings(CONNECTION_STRING_NAME)
 
             If connessione Is Nothing Then
                 Throw New ConfigurationErrorsException("Connection string '" & CONNECTION_STRING_NAME & "' non trovata nel file di configurazione.")

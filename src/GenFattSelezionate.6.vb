@@ -123,7 +123,7 @@ Partial Public Class GenFattSelezionate
         strSQLpa = "SELECT NumProgressivo, NumDoc, CausaleFatturaPA, " & _
                     "CIG, CUP, CondizioniPagamento, " & _
                     "NumDocRiferim, DataDocRiferim, DocDiRiferimento ,EsigibilitàIVA, CausalePagamRitenuta, TipoRitenuta, FormatoTrasmissione, " & _
-                    "CodiceValuta, BolloVirtuale, ImportoBollo, CodRifAmministrativoCedente " & _
+                    "CodiceValuta, BolloVirtuale, ImportoBollo, CodRifAmministrativoCedente, CodTipoDocumento " & _
                     "FROM TabElencoFatturePA " & _
                     String.Format(" WHERE 1=1 AND IDDocumento = '{0}'", intIDDocumento) & _
                     " ORDER BY ID"
@@ -141,6 +141,7 @@ Partial Public Class GenFattSelezionate
             _TipoRitenuta = rsPA.Item("TipoRitenuta").ToString
 
             _FormatoTrasmissione = rsPA.Item("FormatoTrasmissione").ToString
+            _TipoDoc = rsPA.Item("CodTipoDocumento").ToString
 
             If rsPA.Item("CodiceValuta") Is System.DBNull.Value OrElse Len2(rsPA.Item("CodiceValuta")) = 0 Then
                 _CodiceValuta = "EUR"
