@@ -411,6 +411,18 @@ Friend Module Translate
             End Select
             i += 1
         End While
+        ' SQL Server turns a string compared with DATEPART's int into a number (YEAR(d) = '2026'); SQLite would not.
+        For j = 0 To t.Count - 2
+            If t(j).Is_("tsql_datepart") AndAlso t(j + 1).Is_("(") Then
+                Dim k = MatchParen(t, j + 1) + 1
+                If k < t.Count AndAlso t(k).Is_("=", "<>", "!=", "<", ">", "<=", ">=") Then
+                    k += 1
+                    While k < t.Count AndAlso t(k).Is_("(") : k += 1 : End While
+                    Dim n As Integer
+                    If k < t.Count AndAlso t(k).Kind = "s"c AndAlso Integer.TryParse(t(k).Text, n) Then t(k) = New Tok("n"c, n.ToString())
+                End If
+            End If
+        Next
         Return t
     End Function
 

@@ -13,10 +13,10 @@ Public Class DocumentiTests
 
     ' Header as Form_Documenti.Registra writes it (SQL_RegistraNuovoDoc), then the form's ID read-back.
     Private Shared Function RegistraTestata(tipo As Integer, cod As String, idAnag As Integer, ragSoc As String, numero As Integer,
-                                            imponibile As Decimal, iva As Decimal, Optional idModPag As Integer = 0) As Integer
-        Dim numerazione = numero & "/TDOC"
+                                            imponibile As Decimal, iva As Decimal, Optional idModPag As Integer = 0, Optional serie As String = "TDOC") As Integer
+        Dim numerazione = numero & "/" & serie
         SQL_RegistraNuovoDoc(tipo, cod, idAnag, 1, 1, ragSoc, "Via Roma 1", "Milano", "MI", "20100", "Italia", "01234567890", "",
-                             "", "", "", "", "", "", 0, numero, "TDOC", numerazione, 2026, New Date(2026, 3, 10), "Contanti", "", "Vendita",
+                             "", "", "", "", "", "", 0, numero, serie, numerazione, 2026, New Date(2026, 3, 10), "Contanti", "", "Vendita",
                              "", "", "", "", 0, imponibile, iva, imponibile + iva, imponibile + iva, "", "", Nothing, "", idModPag, 0, 0, "", 0D, 0D, "",
                              0D, 0D, 0, 0, 0, 0, 0, 0D, imponibile + iva, 0D, False, "", Nothing, "", Nothing, Trim(_IdentificativoCASSA()), "10:00",
                              False, 0, False, False, 0, "", 0, 0, 0, 0D, 0D, False, "", "", "", 0)
@@ -214,6 +214,39 @@ Public Class DocumentiTests
             Assert.Equal(150D, imponibili)
             Assert.Equal(27D, imposte)
             Assert.True(cl.sqlScalar_bit("SELECT XMLGenerato FROM TabElencoFatturePA WHERE IDDocumento = " & id))
+        End Using
+    End Sub
+
+    ' Rules of document numbering: the default series of each type (ModSQL_NumSecondariaDoc) and the next
+    ' number, which continues the series of its type and year; invoices and credit notes share it when set.
+    <Fact>
+    Public Sub NumerazioneDocumenti()
+        Using r As New RispostaModali
+            Dim parametriNuovi = cl._sqlScalar_int("SELECT COUNT(*) FROM TAB_PARAMETRI", Nothing) = 0
+            If parametriNuovi Then cl._sql_comando("INSERT INTO TAB_PARAMETRI (IDAzienda) VALUES (" & intIDAziendaCorrente & ")")
+            Try
+                cl._sql_comando("INSERT INTO TabNumerazioneSec (IDNumSec, Descrizione) VALUES (9801, 'TDNA')")
+                cl._sql_comando("INSERT INTO TabNumerazioneSec (IDNumSec, Descrizione) VALUES (9802, 'TDNC')")
+                cl._sql_comando("UPDATE TAB_PARAMETRI SET IDNumPredefDDTV = 9801, IDNumPredefNC = 9802, NumerazUgualFatt_NotaCredito = 'False'")
+                Assert.Equal("TDNA", SQL_NumerazionePredef(1))
+                Assert.Equal("TDNC", SQL_NumerazionePredef(12))
+
+                RegistraTestata(1, "", 0, "TDOC Numerazione", 41, 0D, 0D, serie:="TDNA")
+                Assert.Equal(42, SQL_NuovoNumeroDoc(2026, "TDNA", 1))
+                Assert.Equal(1, SQL_NuovoNumeroDoc(2026, "TDNB", 1))
+                Assert.Equal(1, SQL_NuovoNumeroDoc(2027, "TDNA", 1))
+                Assert.Equal(1, SQL_NuovoNumeroDoc(2026, "TDNA", 12))
+
+                RegistraTestata(2, "FIMM", 0, "TDOC Numerazione", 17, 0D, 0D, serie:="TDNA")
+                cl._sql_comando("UPDATE TAB_PARAMETRI SET NumerazUgualFatt_NotaCredito = 'True'")
+                Assert.Equal(18, SQL_NuovoNumeroDoc(2026, "TDNA", 12))
+                RegistraTestata(12, "", 0, "TDOC Numerazione", 18, 0D, 0D, serie:="TDNA")
+                Assert.Equal(19, SQL_NuovoNumeroDoc(2026, "TDNA", 2))
+                Assert.Empty(r.Testi)
+            Finally
+                cl._sql_comando("UPDATE TAB_PARAMETRI SET IDNumPredefDDTV = NULL, IDNumPredefNC = NULL, NumerazUgualFatt_NotaCredito = NULL")
+                If parametriNuovi Then cl._sql_comando("DELETE FROM TAB_PARAMETRI")
+            End Try
         End Using
     End Sub
 
