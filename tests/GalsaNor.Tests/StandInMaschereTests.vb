@@ -1,0 +1,127 @@
+Imports System.Data.SqlClient
+Imports System.Windows.Forms
+
+' Issue 4: a form of the program using each stand-in opens and does its job under Mono/Xvfb.
+<Collection("Archivio")>
+Public Class StandInMaschereTests
+
+    Private Shared Function NuovoContatto(nome As String) As Integer
+        Using conn As New SqlConnection(GalsaNor.GetConnectionString())
+            conn.Open()
+            Dim cmd As New SqlCommand("INSERT INTO ANAGRAFICA (DescrizioneNominativo, Codice, Città, IDAzienda) VALUES (@n, @c, @citta, @az); SELECT MAX(IDAnagrafica) FROM ANAGRAFICA", conn)
+            cmd.Parameters.AddWithValue("@n", nome)
+            cmd.Parameters.AddWithValue("@c", "T4")
+            cmd.Parameters.AddWithValue("@citta", "Bolzano")
+            cmd.Parameters.AddWithValue("@az", GalsaNor.intIDAziendaCorrente)
+            Return CInt(cmd.ExecuteScalar())
+        End Using
+    End Function
+
+    Private Shared Function Trova(Of T As Control)(f As Form, nome As String) As T
+        Return CType(f.Controls.Find(nome, True).Single(), T)
+    End Function
+
+    ' Report preview: the contacts list fed by its own query shows the rows in the viewer.
+    <Fact>
+    Public Sub AnteprimaStampaContattiMostraIRecord()
+        NuovoContatto("Anteprima Rossi T4")
+        Using r As New RispostaModali, f As New GalsaNor.StampaContatti
+            f.Show()
+            f.FIltraNuovoReport(" AND ANAGRAFICA.DescrizioneNominativo = 'Anteprima Rossi T4'")
+            Dim testo = f.rptSKContatti.Controls(0).Text
+            Assert.Contains("Anteprima Rossi T4", testo)
+            Assert.Contains("DsElencoNominativi", testo)
+            Assert.Empty(r.Testi)
+        End Using
+    End Sub
+
+    ' PowerPacks: the form's LineShape is drawn on its ShapeContainer.
+    <Fact>
+    Public Sub MascheraConFormeDisegnaLaLinea()
+        Using f As New GalsaNor.DlgGenBarcodePerArt
+            f.Show()
+            Application.DoEvents()
+            Dim contenitore = f.ShapeContainer1
+            Using bmp As New Drawing.Bitmap(contenitore.Width, contenitore.Height)
+                contenitore.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, bmp.Width, bmp.Height))
+                Dim linea = bmp.GetPixel(200, f.LineShape1.Y1)
+                Dim sfondo = bmp.GetPixel(200, f.LineShape1.Y1 + 20)
+                Assert.NotEqual(sfondo.ToArgb(), linea.ToArgb())
+            End Using
+        End Using
+    End Sub
+
+    ' Excel export: the filtered contacts go into an .xlsx in the chosen folder, read back with ClosedXML.
+    <Fact>
+    Public Sub EsportaClientiScriveIlFileExcel()
+        Dim id = NuovoContatto("Export Bianchi T4")
+        Dim cartella = IO.Path.Combine(IO.Path.GetTempPath(), "esporta-t4-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(cartella)
+        Dim dati = GalsaNor.SQL_DSAnagrafica(" AND IDAnagrafica = '" & id & "'")
+        ' Picks the folder in the folder dialog the export opens, then presses OK.
+        Dim sceltaCartella As New Timer With {.Interval = 20}
+        AddHandler sceltaCartella.Tick,
+            Sub()
+                For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                    Dim albero = TuttiIControlli(d).OfType(Of TreeView)().FirstOrDefault()
+                    If albero Is Nothing Then Continue For
+                    albero.GetType().GetProperty("SelectedPath").SetValue(albero, cartella)
+                    TuttiIControlli(d).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                Next
+            End Sub
+        Using r As New RispostaModali, f As New GalsaNor.FrmEsportaClienti
+            sceltaCartella.Start()
+            f.Show()
+            f.DatiEsportazione(dati, New Collection, True, "Clienti")
+            f.EsportaDati(dati, "Filtrati")
+            sceltaCartella.Dispose()
+            Assert.Contains(r.Testi, Function(t) t.Contains("Esportazione Dati completata!"))
+        End Using
+        Using libro As New ClosedXML.Excel.XLWorkbook(IO.Path.Combine(cartella, "Clienti.xlsx"))
+            Dim foglio = libro.Worksheet(1)
+            Assert.Equal("Rag.Soc.\Nominativo", foglio.Cell(1, 3).GetString())
+            Assert.Equal("Export Bianchi T4", foglio.Cell(2, 3).GetString())
+            Assert.Equal("Bolzano", foglio.Cell(2, 8).GetString())
+            Assert.Equal("Clienti", foglio.Cell(2, 16).GetString())
+        End Using
+    End Sub
+
+    Private Shared Function TuttiIControlli(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(TuttiIControlli(x)))
+    End Function
+
+    ' PrestaShop: a category added through frmAddCategoria under Home is listed by frmCategoriePrestaShop.
+    <Fact>
+    Public Sub CategoriePrestaShopAggiunteEMostrate()
+        Dim parametri = <accounts><account><id>1</id><descrizione>http://127.0.0.1/shop/api</descrizione><WSKey>CHIAVETEST</WSKey></account></accounts>
+        For Each cartella In {My.Application.Info.DirectoryPath & "/SyncPrestashop", Environment.CurrentDirectory & "/SyncPrestashop", Environment.CurrentDirectory}
+            IO.Directory.CreateDirectory(cartella)
+            parametri.Save(IO.Path.Combine(cartella, "Parametri.xml"))
+        Next
+        Dim nome = "Cibo T4 " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Using r As New RispostaModali, f As New GalsaNor.frmCategoriePrestaShop With {._idArticolo = "0"}
+            f.Show()
+            Using agg As New GalsaNor.frmAddCategoria With {._idCategOwner = 2, ._categOwner = "Home"}
+                agg.Show()
+                Trova(Of TextBox)(agg, "txtTestInsCategoria").Text = nome
+                Trova(Of Button)(agg, "btnConferma").PerformClick()
+            End Using
+            Trova(Of TextBox)(f, "txtFiltraPerCategoria").Text = "Cibo T4"
+            Dim griglia = Trova(Of DataGridView)(f, "dgCategorie")
+            Assert.Contains(griglia.Rows.Cast(Of DataGridViewRow)(), Function(riga) CStr(CType(riga.DataBoundItem, DataRowView)("name")) = nome)
+            Assert.Empty(r.Testi)
+        End Using
+    End Sub
+
+    ' TWAIN: with no scanner attached the scan button ends quietly and no image is taken.
+    <Fact>
+    Public Sub ScansioneSenzaSorgenteNonAcquisisce()
+        Using r As New RispostaModali, f As New GalsaNor.frmScansiona
+            f.Show()
+            f.btnScannerizza.PerformClick()
+            Assert.Null(f.PictureBox1.Image)
+            Assert.Equal(Cursors.Default, f.Cursor)
+            Assert.Empty(r.Testi)
+        End Using
+    End Sub
+End Class
