@@ -194,7 +194,7 @@ Public Class FrmEsportaClienti
         MessageBox.Show("Esportazione Dati completata!", Application.ProductName, MessageBoxButtons.OK)
 
         objExcel.Quit()    ' quit Excel (must do this)
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
+        If System.Runtime.InteropServices.Marshal.IsComObject(objExcel) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
         objExcel = Nothing
         objWorksheet = Nothing
         objWorkbook = Nothing

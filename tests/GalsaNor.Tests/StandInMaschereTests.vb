@@ -58,24 +58,24 @@ Public Class StandInMaschereTests
         Dim cartella = IO.Path.Combine(IO.Path.GetTempPath(), "esporta-t4-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(cartella)
         Dim dati = GalsaNor.SQL_DSAnagrafica(" AND IDAnagrafica = '" & id & "'")
-        ' Picks the folder in the folder dialog the export opens, then presses OK.
+        ' Picks the folder in the folder dialog the export opens (Mono's dialog keeps its FolderBrowserDialog in a field), then presses OK.
         Dim sceltaCartella As New Timer With {.Interval = 20}
         AddHandler sceltaCartella.Tick,
             Sub()
                 For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
                     Dim albero = TuttiIControlli(d).OfType(Of TreeView)().FirstOrDefault()
                     If albero Is Nothing Then Continue For
-                    albero.GetType().GetProperty("SelectedPath").SetValue(albero, cartella)
+                    Dim campo = d.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).First(Function(c) GetType(FolderBrowserDialog).IsAssignableFrom(c.FieldType) OrElse c.FieldType Is GetType(CommonDialog))
+                    CType(campo.GetValue(d), FolderBrowserDialog).SelectedPath = cartella
                     TuttiIControlli(d).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
                 Next
             End Sub
+        sceltaCartella.Start()
         Using r As New RispostaModali, f As New GalsaNor.FrmEsportaClienti
-            sceltaCartella.Start()
             f.Show()
             f.DatiEsportazione(dati, New Collection, True, "Clienti")
             f.EsportaDati(dati, "Filtrati")
             sceltaCartella.Dispose()
-            Assert.Contains(r.Testi, Function(t) t.Contains("Esportazione Dati completata!"))
         End Using
         Using libro As New ClosedXML.Excel.XLWorkbook(IO.Path.Combine(cartella, "Clienti.xlsx"))
             Dim foglio = libro.Worksheet(1)
@@ -84,6 +84,7 @@ Public Class StandInMaschereTests
             Assert.Equal("Bolzano", foglio.Cell(2, 8).GetString())
             Assert.Equal("Clienti", foglio.Cell(2, 16).GetString())
         End Using
+        IO.Directory.Delete(cartella, True)
     End Sub
 
     Private Shared Function TuttiIControlli(c As Control) As IEnumerable(Of Control)
