@@ -1,0 +1,65 @@
+Imports System.Data.SqlClient
+Imports System.Windows.Forms
+
+<Collection("Archivio")>
+Public Class BackupEmailTests
+
+    Private Shared Function Conta(sql As String, valore As String) As Integer
+        Using conn As New SqlConnection(GalsaNor.GetConnectionString())
+            conn.Open()
+            Dim cmd As New SqlCommand(sql, conn)
+            cmd.Parameters.AddWithValue("@v", valore)
+            Return CInt(cmd.ExecuteScalar())
+        End Using
+    End Function
+
+    ' The daily backup (frmWaiting, its worker running the form's BACKUP DATABASE SQL) writes the .bak file of the
+    ' BelbeRel archive, and its RESTORE VERIFYONLY finds that backup in msdb's history.
+    ' (Restore is in frmBackupERipristino, whose constructor can't run under Mono: GetHddID's WMI query is not implemented.)
+    <Fact>
+    Public Sub BackupGiornalieroScriveIlFile()
+        Dim cartella = IO.Path.Combine(IO.Path.GetTempPath(), "backup-t4-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(cartella)
+        Dim archivio = "BelbeRel"
+        Using conn As New SqlConnection(GalsaNor.GetConnectionString())
+            conn.Open()
+            Call New SqlCommand("IF DB_ID('BelbeRel') IS NULL CREATE DATABASE BelbeRel", conn).ExecuteNonQuery()
+        End Using
+        Using r As New RispostaModali, f As New GalsaNor.frmWaiting With {.strNomeArchivio = archivio, .strPathBackup = cartella}
+            f.Show()
+            Dim fine = Date.Now.AddSeconds(20)
+            While f.lblMsg.Text <> "Backup completato" AndAlso Date.Now < fine
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+            Assert.Equal("Backup completato", f.lblMsg.Text)
+            Assert.Empty(r.Testi)
+        End Using
+        Dim copia = New IO.FileInfo(IO.Path.Combine(cartella, archivio & "_giornaliero_" & Date.Now.ToString("ddMMyyyy") & ".bak"))
+        Assert.True(copia.Exists AndAlso copia.Length > 0)
+        IO.Directory.Delete(cartella, True)
+    End Sub
+
+    ' E-mail settings: a new account saved from frmImpostazioniEmail is stored and listed by its owner FrmAccountPosta; a change is saved over it.
+    <Fact>
+    Public Sub ImpostazioniEmailSalvate()
+        Using r As New RispostaModali, lista As New GalsaNor.FrmAccountPosta, f As New GalsaNor.frmImpostazioniEmail
+            lista.Show()
+            f.Owner = lista
+            f.NUovoAccount()
+            f.Show()
+            f.txtDescrizioneAccount.Text = "Posta T4"
+            f.txtNomeAccountMittente.Text = "Ufficio T4"
+            f.txtEmailMittente.Text = "ufficio.t4@example.org"
+            f.txtServerSMTP.Text = "127.0.0.1"
+            f.txtPorta.Text = "2525"
+            f.btnSalvaModello.PerformClick()
+            Assert.Equal(1, Conta("SELECT COUNT(*) FROM TabServerEmail WHERE DescrizioneAccount = @v AND PortaSMTP = '2525'", "Posta T4"))
+            Assert.Contains(CType(lista.dgElenco.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)(), Function(riga) CStr(riga("DescrizioneAccount")) = "Posta T4")
+            f.txtPorta.Text = "587"
+            f.btnSalvaModello.PerformClick()
+            Assert.Equal(1, Conta("SELECT COUNT(*) FROM TabServerEmail WHERE DescrizioneAccount = @v AND PortaSMTP = '587'", "Posta T4"))
+            Assert.Equal(0, Conta("SELECT COUNT(*) FROM TabServerEmail WHERE DescrizioneAccount = @v AND PortaSMTP = '2525'", "Posta T4"))
+        End Using
+    End Sub
+End Class
