@@ -95,9 +95,11 @@ Public Class StandInMaschereTests
     <Fact>
     Public Sub CategoriePrestaShopAggiunteEMostrate()
         Dim parametri = <accounts><account><id>1</id><descrizione>http://127.0.0.1/shop/api</descrizione><WSKey>CHIAVETEST</WSKey></account></accounts>
-        For Each cartella In {My.Application.Info.DirectoryPath & "/SyncPrestashop", Environment.CurrentDirectory & "/SyncPrestashop", Environment.CurrentDirectory}
-            IO.Directory.CreateDirectory(cartella)
-            parametri.Save(IO.Path.Combine(cartella, "Parametri.xml"))
+        ' Where the two forms read it: beside the program (checked), and the working folder (loaded).
+        Dim files = {My.Application.Info.DirectoryPath & "/SyncPrestashop", Environment.CurrentDirectory & "/SyncPrestashop", Environment.CurrentDirectory}.Select(Function(c) IO.Path.Combine(c, "Parametri.xml")).ToList()
+        For Each file In files
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
+            parametri.Save(file)
         Next
         Dim nome = "Cibo T4 " & Guid.NewGuid().ToString("N").Substring(0, 6)
         Using r As New RispostaModali, f As New GalsaNor.frmCategoriePrestaShop With {._idArticolo = "0"}
@@ -112,6 +114,7 @@ Public Class StandInMaschereTests
             Assert.Contains(griglia.Rows.Cast(Of DataGridViewRow)(), Function(riga) CStr(CType(riga.DataBoundItem, DataRowView)("name")) = nome)
             Assert.Empty(r.Testi)
         End Using
+        files.ForEach(Sub(file) IO.File.Delete(file))
     End Sub
 
     ' TWAIN: with no scanner attached the scan button ends quietly and no image is taken.

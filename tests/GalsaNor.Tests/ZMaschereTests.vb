@@ -2,6 +2,8 @@ Imports System.Reflection
 Imports System.Resources
 Imports System.Windows.Forms
 
+' The file's name makes this class run last: after creating every form the configuration no longer gives the
+' connection string (see the report), so the DB tests run before it.
 <Collection("Archivio")>
 Public Class MaschereTests
     ' Issue 7: every form of the build is made under Mono/Xvfb without a missing resource set.
