@@ -2,8 +2,6 @@ Imports System.Reflection
 Imports System.Resources
 Imports System.Windows.Forms
 
-' The file's name makes this class run last: after creating every form the configuration no longer gives the
-' connection string (see the report), so the DB tests run before it.
 <Collection("Archivio")>
 Public Class MaschereTests
     ' Issue 7: every form of the build is made under Mono/Xvfb without a missing resource set.
@@ -26,6 +24,8 @@ Public Class MaschereTests
                 End Try
             Next
         End Using
+        ' A web-service proxy made by a form swaps Mono's configuration system; the program still finds its archive.
+        Assert.Contains(ArchivioDiProva.NomeArchivio, GalsaNor.DB_connessione.GetConnectionString())
         IO.File.WriteAllLines(IO.Path.Combine(IO.Path.GetTempPath(), "maschere-non-create.txt"), senzaRisorse.Concat(altri))
         Assert.True(tipi.Count > 200, "forms found: " & tipi.Count)
         Assert.True(senzaRisorse.Count = 0, String.Join(vbLf, senzaRisorse))
