@@ -1,0 +1,132 @@
+Imports System.Windows.Forms
+
+' Customer and supplier records: saved by FrmAnagrafiche's save button (ModSQL_ANAGRAFICA) and read
+' back by the contact list Form_ElencoAnagrafica that the record form opens.
+<Collection("Archivio")>
+Public Class AnagraficheTests
+
+    ' Opens the record form as AperturaForm.NuovoInAnagrafica does (without the modal show), fills it
+    ' and presses its save button; returns the form with the saved record loaded.
+    Private Shared Function RegistraNominativo(tipoContatto As Integer, codice As String, ragSociale As String, piva As String) As FrmAnagrafiche
+        Dim f As New FrmAnagrafiche(0) With {.intIDTipoContatto = tipoContatto}
+        f.PopolaComboBox()
+        f.NuovoNominativo()
+        f.Show()
+        f.txtCodice.Text = codice
+        f.txtRagSocialeCL.Text = ragSociale
+        f.txtPIVACL.Text = piva
+        f.txtCittà.Text = "Bologna"
+        Using r As New RispostaModali
+            f.btnRegistraCL.PerformClick()
+            Application.DoEvents()
+        End Using
+        Return f
+    End Function
+
+    Private Shared Function NominativiInElenco(elenco As Form_ElencoAnagrafica) As List(Of String)
+        Return elenco.dgElencoNominativi.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("col_DescrizioneNominativo").Value)).ToList()
+    End Function
+
+    ' Issue 6: a customer and a supplier saved, and read back by the contact list, each under its own contact type.
+    <Fact>
+    Public Sub ClienteEFornitoreSalvatiEElencati()
+        Dim cliente = RegistraNominativo(1, "TANAG-C1", "Anagtest Cliente Srl", "01234567897")
+        Dim fornitore = RegistraNominativo(2, "TANAG-F1", "Anagtest Fornitore Spa", "")
+        Try
+            Assert.True(CInt(cliente.txtIDAnagrafica.Text) > 0)
+            Assert.True(CInt(fornitore.txtIDAnagrafica.Text) > CInt(cliente.txtIDAnagrafica.Text))
+
+            ' The configuration folder of the archive, as the main panel's start leaves it.
+            strCartellaArchivio = "Configurazione"
+            Using r As New RispostaModali
+                fornitore.btnApriElencoAnagrafica.PerformClick()
+                Application.DoEvents()
+            End Using
+            Dim elenco = Application.OpenForms.OfType(Of Form_ElencoAnagrafica)().Single()
+            Try
+                elenco.txtCercaXRagSociale.Text = "Anagtest"
+                Assert.Equal({"Anagtest Fornitore Spa"}, NominativiInElenco(elenco))
+                elenco.cmbTipoContatto.SelectedIndex = 1
+                elenco.FiltraRecord()
+                Assert.Equal({"Anagtest Cliente Srl"}, NominativiInElenco(elenco))
+                elenco.cmbTipoContatto.SelectedIndex = 0
+                elenco.FiltraRecord()
+                Assert.Equal({"Anagtest Cliente Srl", "Anagtest Fornitore Spa"}, NominativiInElenco(elenco))
+            Finally
+                elenco.Close()
+            End Try
+        Finally
+            cliente.Close()
+            fornitore.Close()
+        End Try
+    End Sub
+
+    ' Saving changes keeps the columns the form does not show, and a contact already saved as
+    ' supplier stays one when it is saved again from the customer form.
+    <Fact>
+    Public Sub ModificaConservaGliAltriCampi()
+        Dim f = RegistraNominativo(2, "TANAG-F2", "Modtest Modifica Snc", "")
+        Try
+            Dim id As Integer = CInt(f.txtIDAnagrafica.Text)
+            cl._sql_comando("UPDATE ANAGRAFICA SET IBAN = 'IT60X0542811101000000123456', Sconto = 5 WHERE IDAnagrafica = " & id, "")
+            f.intIDTipoContatto = 1
+            f.FIltraDatiAnagrafica(id)
+            f.txtTelefonoCL.Text = "051 123456"
+            Using r As New RispostaModali
+                f.btnRegistraCL.PerformClick()
+                Application.DoEvents()
+            End Using
+            Dim riga = cl._DataSet("SELECT * FROM ANAGRAFICA WHERE IDAnagrafica = " & id, "ANAGRAFICA").Tables(0).Rows.Cast(Of DataRow)().Single()
+            Assert.Equal("051 123456", riga("Telefono").ToString)
+            Assert.Equal("IT60X0542811101000000123456", riga("IBAN").ToString)
+            Assert.Equal(5.0, CDbl(riga("Sconto")))
+            Assert.Equal("Bologna", riga("Città").ToString)
+            Assert.True(CBool(riga("bitFornitore")))
+            Assert.True(CBool(riga("bitCliente")))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ' The save refuses a code that another contact of the same type has, and one with no name.
+    <Fact>
+    Public Sub CodiceEsistenteENominativoVuotoRifiutati()
+        RegistraNominativo(1, "TANAG-C3", "Codtest Primo", "").Close()
+        Dim conta = Function() cl._sqlScalar_int("SELECT COUNT(*) FROM ANAGRAFICA WHERE Codice = 'TANAG-C3' OR Codice = 'TANAG-C4'", Nothing)
+        Assert.Equal(1, conta())
+        Dim f As New FrmAnagrafiche(0) With {.intIDTipoContatto = 1}
+        f.PopolaComboBox()
+        f.NuovoNominativo()
+        f.Show()
+        Try
+            f.txtCodice.Text = "TANAG-C3"
+            f.txtRagSocialeCL.Text = "Codtest Secondo"
+            Using r As New RispostaModali
+                Assert.False(f.InserisciModificaNominativo())
+                Assert.Contains(r.Testi, Function(t) t.StartsWith("ATTENZIONE:")) ' "Codice esistente!"
+            End Using
+            f.txtCodice.Text = "TANAG-C4"
+            f.txtRagSocialeCL.Text = ""
+            Using r As New RispostaModali
+                Assert.False(f.InserisciModificaNominativo())
+                Assert.Contains(r.Testi, Function(t) t.StartsWith("Attenzione:")) ' "Inserire il nominativo"
+            End Using
+            Assert.Equal(1, conta())
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ' VAT number and fiscal code checks the contact list marks wrong entries with.
+    <Fact>
+    Public Sub PartitaIvaECodiceFiscale()
+        Assert.True(VerificaPartitaIva.ControllaPartitaIva("01234567897"))
+        Assert.False(VerificaPartitaIva.ControllaPartitaIva("01234567890"))
+        Assert.False(VerificaPartitaIva.ControllaPartitaIva("0123456789"))
+        Assert.False(VerificaPartitaIva.ControllaPartitaIva("0123456789A"))
+        Assert.True(VerificaPartitaIva.Verifica_CodiceFiscale("rssmra85t10a562s"))
+        Assert.False(VerificaPartitaIva.Verifica_CodiceFiscale("RSSMRA85T10A562T"))
+        Assert.True(VerificaPartitaIva.Verifica_CodiceFiscale("01234567897"))
+        Assert.False(VerificaPartitaIva.Verifica_CodiceFiscale("RSSMRA85T10A562"))
+    End Sub
+End Class
