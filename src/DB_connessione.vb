@@ -19,6 +19,8 @@ Module DB_connessione
     ''' between calls.
     ''' </summary>
     Dim strConnectionString As String
+    ' Last string saved by AggiornaStringaDiConnessioneSicura: under Mono RefreshSection does not reload a configSource section.
+    Dim strConnessioneSalvata As String
 
     ''' <summary>
     ''' Builds the path from the application's base directory, not the current working directory, so
@@ -76,6 +78,7 @@ Module DB_connessione
             If Not File.Exists(percorsoFile) Then
                 Throw New ConfigurationErrorsException("File ConfigDB\connections.config non disponibile.")
             End If
+            If strConnessioneSalvata IsNot Nothing Then Return strConnessioneSalvata
 
             Dim connessione As ConnectionStringSettings =
                 ConfigurationManager.ConnectionStrings(CONNECTION_STRING_NAME)
@@ -256,6 +259,7 @@ Module DB_connessione
             ' session.
             ConfigurationManager.RefreshSection("connectionStrings")
             My.Settings.Reload()
+            strConnessioneSalvata = builderVerifica.ConnectionString
 
             Return True
 

@@ -211,7 +211,7 @@ CREATE TABLE [dbo].[TabDocumenti] (
 GO
 
 CREATE TABLE [dbo].[AZIENDA] (
-    [IDAzienda] int NULL,
+    [IDAzienda] int IDENTITY(1,1) NOT NULL,
     [Denominazione] nvarchar(255) NULL,
     [Telefono1] nvarchar(50) NULL,
     [Telefono2] nvarchar(50) NULL,
