@@ -1379,7 +1379,7 @@ CREATE TABLE [dbo].[UTENTI] (
     [Note] nvarchar(max) NULL,
     [Code] nvarchar(500) NULL,
     [Code2] nvarchar(500) NULL,
-    [IDUtente] int NULL,
+    [IDUtente] int IDENTITY(1,1) NOT NULL,
     [Password] nvarchar(255) NULL,
     [DataUltimoAccesso] datetime NULL,
     [Nominativo] nvarchar(255) NULL,
