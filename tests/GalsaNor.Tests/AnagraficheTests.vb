@@ -11,12 +11,12 @@ Public Class AnagraficheTests
         Dim f As New FrmAnagrafiche(0) With {.intIDTipoContatto = tipoContatto}
         f.PopolaComboBox()
         f.NuovoNominativo()
-        f.Show()
-        f.txtCodice.Text = codice
-        f.txtRagSocialeCL.Text = ragSociale
-        f.txtPIVACL.Text = piva
-        f.txtCittà.Text = "Bologna"
         Using r As New RispostaModali
+            f.Show()
+            f.txtCodice.Text = codice
+            f.txtRagSocialeCL.Text = ragSociale
+            f.txtPIVACL.Text = piva
+            f.txtCittà.Text = "Bologna"
             f.btnRegistraCL.PerformClick()
             Application.DoEvents()
         End Using

@@ -54,6 +54,8 @@ Public Class AvvioPannelloTests
             AddHandler sceltaAzienda.Tick, Sub()
                                                If Application.OpenForms.OfType(Of LoginUtente)().Any() Then loginAperto = True
                                                Dim f = Application.OpenForms.OfType(Of FrmSelezionaArchiviDB)().FirstOrDefault(Function(x) x.Visible)
+                                               ' Any other window before the choice is answered too, so the test never waits.
+                                               If r Is Nothing AndAlso f Is Nothing AndAlso Application.OpenForms.Cast(Of Form)().Any(Function(x) x.Modal) Then r = New RispostaModali
                                                If f Is Nothing OrElse r IsNot Nothing Then Exit Sub
                                                aziendeElencate = f.dgAziende.RowCount
                                                r = New RispostaModali
