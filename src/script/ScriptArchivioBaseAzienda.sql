@@ -211,7 +211,7 @@ CREATE TABLE [dbo].[TabDocumenti] (
 GO
 
 CREATE TABLE [dbo].[AZIENDA] (
-    [IDAzienda] int NULL,
+    [IDAzienda] int IDENTITY(1,1) NOT NULL,
     [Denominazione] nvarchar(255) NULL,
     [Telefono1] nvarchar(50) NULL,
     [Telefono2] nvarchar(50) NULL,
@@ -1379,7 +1379,7 @@ CREATE TABLE [dbo].[UTENTI] (
     [Note] nvarchar(max) NULL,
     [Code] nvarchar(500) NULL,
     [Code2] nvarchar(500) NULL,
-    [IDUtente] int NULL,
+    [IDUtente] int IDENTITY(1,1) NOT NULL,
     [Password] nvarchar(255) NULL,
     [DataUltimoAccesso] datetime NULL,
     [Nominativo] nvarchar(255) NULL,
