@@ -75,8 +75,8 @@ Partial Public Class Carico
         Me.txtFornitore.Text = Nothing
         Me.txtDescrArticolo.Text = Nothing
         Me.txtLottoSeriale.Text = Nothing
-        Me.txtDataScadenza.Text = Nothing
-        Me.txtDataProdLotto.Text = Nothing
+        Me.txtDataScadenza.Text = ""
+        Me.txtDataProdLotto.Text = ""
     End Sub
 
 ''' <summary>

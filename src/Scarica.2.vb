@@ -108,8 +108,8 @@ Partial Public Class Scarica
         txtFornitoreRif.Text = Nothing
         txtDescrArticolo.Text = Nothing
         txtLottoSeriale.Text = Nothing
-        txtDataScadenza.Text = Nothing
-        txtDataProdLotto.Text = Nothing
+        txtDataScadenza.Text = ""
+        txtDataProdLotto.Text = ""
     End Sub
     ''' <summary>
     ''' Selects the warehouse first, then records the supplier ID in txtIDNominativo and loads the

@@ -447,13 +447,14 @@ Partial Public Class StampaEtichettePOS
 
         ' An existing file is deleted before saving. A reused barcode therefore gets a fresh image
         ' drawn with the current type and options.
-        If Not IO.File.Exists(strFileName) Then
-            'Salvataggio dell'immagine in una sottocartella del programma
-            bmp.Save(strFileName)
-        Else
+        If IO.File.Exists(strFileName) Then
             My.Computer.FileSystem.DeleteFile(strFileName)
-            bmp.Save(strFileName)
         End If
+        'Salvataggio dell'immagine in una sottocartella del programma: through a file stream, so the
+        'path is opened as the program's other files are (GDI+'s own save keeps "\" literally under Mono).
+        Using fs As IO.Stream = IO.File.Create(strFileName)
+            bmp.Save(fs, Imaging.ImageFormat.Png)
+        End Using
 
 
     End Sub

@@ -1175,6 +1175,7 @@ CREATE TABLE [dbo].[ARTICOLI_SINC_PSHOP] (
 GO
 
 CREATE TABLE [dbo].[TAB_PARAMETRI] (
+    [IDParametri] int IDENTITY(1,1) NOT NULL,
     [UserLoginOrdiniWeb] nvarchar(100) NULL,
     [PassLoginOrdiniWeb] nvarchar(100) NULL,
     [UmPesoPredef] nvarchar(10) NULL,

@@ -1,0 +1,154 @@
+Imports System.Windows.Forms
+Imports GalsaNor
+
+' Articles and warehouse: the article record, manual load/unload, price lists and barcode labels,
+' through the program's own modules and forms as the Articoli/Magazzino buttons call them.
+<Collection("Archivio")>
+Public Class ArticoliMagazzinoTests
+
+    ' Warehouse of these tests (TabMagazzini), distinct from other areas' codes.
+    Private Const IDMagTest As Integer = 41
+
+    ' An article saved as Form_Articoli's Save button does (ModSQL_ARTICOLI.SQL_Registra_ARTICOLO).
+    Private Shared Function RegistraArticolo(codice As String, descrizione As String, barcode As String, tipologia As Integer, qtaMinima As Single) As Integer
+        Return ModSQL_ARTICOLI.SQL_Registra_ARTICOLO(tipologia, codice, "", "F-" & codice, 0, descrizione, "PZ", 0, 0, 10D, 12.2D, barcode,
+            "nota " & codice, qtaMinima, False, "", "", "", 0, 0, 0, "", "", 0D, 0, 0, 0, 0, "", 22D, 1.5D, "KG", 0,
+            "", 0D, 0D, False, False, 0, False, 0, False, 0, "Marca", 0, "", "", 0, 0, 0, 0, 0D, 0D, 0D, 0D, False, False)
+    End Function
+
+    Private Shared Function Giacenza(intIDArt As Integer) As Decimal
+        Return cl._sqlScalar_dec("SELECT QtàDisponibile FROM ARTICOLI WHERE IDArticolo = " & intIDArt)
+    End Function
+
+    Private Shared Sub MagazzinoDiProva()
+        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabMagazzini WHERE IDMagazzino = " & IDMagTest, Nothing) = 0 Then
+            cl._ExecuteNonQueryParam("INSERT INTO TabMagazzini (IDAzienda, Magazzino, IDMagazzino) VALUES (@a, @m, @id)",
+                New Dictionary(Of String, Object) From {{"@a", VariabiliGlobali.intIDAziendaCorrente}, {"@m", "Magazzino prove articoli"}, {"@id", IDMagTest}}, "")
+        End If
+    End Sub
+
+    ' Job: article record saved and read back.
+    <Fact>
+    Public Sub ArticoloSalvatoERiletto()
+        Dim id = RegistraArticolo("ART-T01", "Vite inox 4x20", "4006381333931", 1, 3)
+        Assert.True(id > 0)
+        Dim riga = ModSQL_ARTICOLI.SQL_DSArticoli("AND IDArticolo = " & id & " ", id).Tables(0).Rows(0)
+        Assert.Equal("ART-T01", Trim(riga("CodiceArticolo")))
+        Assert.Equal("Vite inox 4x20", Trim(riga("Descrizione")))
+        Assert.Equal("4006381333931", Trim(riga("Barcode")))
+        Assert.Equal(10D, CDec(riga("PrezzoFornitore")))
+        Assert.Equal(10D, CDec(riga("CostoMedio")))
+        Assert.Equal(3.0!, CSng(riga("QtàMinima")))
+        Assert.Equal(1, ModSQL_ARTICOLI.ContaNumRecord_Articoli("AND CodiceArticolo = 'ART-T01'"))
+    End Sub
+
+    ' Carico / Scarica as visCarico / visSCarica open them (combos, empty fields, the article
+    ' shown), then the user picks the warehouse, types the quantity and presses the button.
+    Private Shared Function Carica(intIDArt As Integer, qta As String, Optional lotto As String = "") As List(Of String)
+        Dim frm As New Carico
+        Using r As New RispostaModali
+            frm.PopolaComboBox() : frm.PulisciCampi() : frm.VIsualizzaArticolo(intIDArt, 0, 1)
+            frm.Show()
+            frm.cmbMagazzino.SelectedValue = IDMagTest
+            frm.txtLottoSeriale.Text = lotto
+            frm.txtQtà.Text = qta
+            frm.btnCarica.PerformClick()
+            frm.Close()
+            Return r.Testi
+        End Using
+    End Function
+
+    Private Shared Function Scarica(intIDArt As Integer, qta As String) As List(Of String)
+        Dim frm As New Scarica
+        Using r As New RispostaModali
+            frm.PopolaComboBox() : frm.PulisciCampi() : frm.VIsualizzaArticolo(intIDArt, 0, 1)
+            frm.Show()
+            frm.cmbMagazzino.SelectedValue = IDMagTest
+            frm.txtQtà.Text = qta
+            frm.btnScarica.PerformClick()
+            frm.Close()
+            Return r.Testi
+        End Using
+    End Function
+
+    ' Job: manual load then unload; rule: stock is loads minus unloads.
+    <Fact>
+    Public Sub CaricoEScaricoManualeAggiornanoGiacenza()
+        MagazzinoDiProva()
+        Dim id = RegistraArticolo("ART-T02", "Bullone M8", "", 1, 0)
+        Carica(id, "5")
+        Assert.Equal(5D, Giacenza(id))
+        Scarica(id, "2")
+        Assert.Equal(3D, Giacenza(id))
+        Assert.Equal(2, cl._sqlScalar_int("SELECT COUNT(*) FROM MovimentazioneArticoli WHERE IDArticolo = " & id, Nothing))
+    End Sub
+
+    ' Rules of a load: a quantity of zero and, for a serial article, more than one unit are refused
+    ' and write nothing.
+    <Fact>
+    Public Sub CaricoRifiutaQtaZeroESerialePiuDiUno()
+        MagazzinoDiProva()
+        Dim id = RegistraArticolo("ART-T03", "Trapano matricolato", "", 3, 0)
+        ' (The recorded texts are the message boxes' titles and buttons.)
+        Assert.Equal({"Attenzione: OK"}, Carica(id, "0", "SN-T03-1"))
+        Assert.Equal({"Errore di inserimento: OK"}, Carica(id, "2", "SN-T03-1"))
+        Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM MovimentazioneArticoli WHERE IDArticolo = " & id, Nothing))
+    End Sub
+
+    ' Job: price list price of an article, recomputed from the base price as the load's
+    ' "update price" option and the article form do (Modulo_AggiornaListini).
+    <Fact>
+    Public Sub PrezzoDiListinoDalPrezzoBase()
+        Dim id = RegistraArticolo("ART-T04", "Pannello listino", "", 1, 0)
+        ' Company settings as Form_Impostazioni leaves them: prices with 2 decimals.
+        If cl._sqlScalar_int("SELECT COUNT(*) FROM TAB_PARAMETRI WHERE IDAzienda = " & VariabiliGlobali.intIDAziendaCorrente, Nothing) = 0 Then
+            cl._ExecuteNonQueryParam("INSERT INTO TAB_PARAMETRI (IDAzienda, NumDecPrezzo, NumDecQta, NumDecTotaliDoc) VALUES (@a, 2, 2, 2)",
+                New Dictionary(Of String, Object) From {{"@a", VariabiliGlobali.intIDAziendaCorrente}}, "")
+        End If
+        cl._ExecuteNonQueryParam("INSERT INTO TabellaCodiciIva (CodiceIva, AliquotaIva, Descrizione) VALUES (@c, @a, @d)",
+            New Dictionary(Of String, Object) From {{"@c", "T22"}, {"@a", 22D}, {"@d", "Iva 22 prove listini"}}, "")
+        Dim idIva = cl._sqlScalar_int("SELECT MAX(IDCodiceIva) FROM TabellaCodiciIva WHERE CodiceIva = 'T22'", Nothing)
+        cl._ExecuteNonQueryParam("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, percRicarico, sconto1, ImportoFisso, IDCodiceIva, IDPrzBase, AggAutomDaPrzBase) " &
+                                 "VALUES (1, @id, 0, 0, 50, 10, 2, @iva, 0, 1)",
+            New Dictionary(Of String, Object) From {{"@id", id}, {"@iva", idIva}}, "")
+        Modulo_AggiornaListini.AggiornaListiniDaModificaPrzBase(id, 10D)
+        ' 10 + 50% = 15, + 2 = 17, - 10% = 15.30; with VAT 22% 18.67.
+        Assert.Equal(15.3D, Modulo_AggiornaListini.RecuperaPrezzoBaseDaIndiceInTabella(1, id))
+        Assert.Equal(18.67D, cl._sqlScalar_dec("SELECT PrezzoIvato FROM TabListiniPrezzi WHERE IDListino = 1 AND IDArticolo = " & id))
+    End Sub
+
+    ' Job: barcode label print: the label form queues the article and draws its EAN13 image;
+    ' rule: a code whose check digit is wrong is refused and no image is made.
+    <Fact>
+    Public Sub EtichettaEAN13ConImmagineECheckDigitErrato()
+        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabTipiBarcode WHERE Tipo = 'EAN 13'", Nothing) = 0 Then
+            cl._ExecuteNonQueryParam("INSERT INTO TabTipiBarcode (Tipo, Lunghezza, CheckDigit, Abilitato, predefinito) VALUES ('EAN 13', 13, 1, 1, 0)", New Dictionary(Of String, Object), "")
+        End If
+        Assert.Equal(1, New EAN13().ChecksumEAN13("400638133393"))
+        Dim buono = RegistraArticolo("ART-T05", "Etichetta buona", "4006381333931", 1, 0)
+        Dim errato = RegistraArticolo("ART-T06", "Etichetta errata", "4006381333932", 1, 0)
+        Dim cartella = IO.Path.Combine(Application.StartupPath, "ArchivioBarcode")
+        For Each f In {"4006381333931.jpg", "4006381333932.jpg"}
+            IO.File.Delete(IO.Path.Combine(cartella, f))
+        Next
+        ' The archive folder the start sets (PannelloPrincipale_Load) for a single company.
+        Mod_CreaFileConfig.strCartellaArchivio = "Configurazione"
+        Dim frm As New StampaEtichettePOS
+        Using r As New RispostaModali
+            frm.Show()
+            frm.PopolaTipiBarcode()
+            frm.cmbTipoCodifica.Text = "EAN 13"
+            frm.AggiungiEtichetta(buono, "", 2, "", "", "", "", "1")
+            frm.AggiungiEtichetta(errato, "", 1, "", "", "", "", "1")
+            Assert.Equal("4006381333931", frm.dgArtPerEtichetta.Item("col_barcode", 0).Value)
+            frm.Close()
+            Assert.Equal({"Attenzione: OK"}, r.Testi)
+        End Using
+        Dim immagine = IO.Path.Combine(cartella, "4006381333931.jpg")
+        Assert.True(IO.File.Exists(immagine))
+        Using bmp As New Drawing.Bitmap(immagine)
+            Assert.True(bmp.Width > 95)
+        End Using
+        Assert.False(IO.File.Exists(IO.Path.Combine(cartella, "4006381333932.jpg")))
+    End Sub
+End Class
