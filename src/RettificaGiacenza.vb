@@ -593,10 +593,10 @@ Public Class RettificaGiacenza
                                          strDescArt, 0, "", sngQtaCar, sngQtaScar, sngQtaomaggio, strDescMovim,
                                         intAnnoContab, sngTotImp, intNumFatt, intColDecQta, intColDecPrz,
                                         intDestinatazione, intIDMag, intIDUtente, intIDCodIva, decAliqIva,
-                                    intIDFatt, strTipoCarScar, strLottoSeriale, strDataScadenza, intIDTipologiaArt, Nothing, Nothing,
+                                    intIDFatt, strTipoCarScar, strLottoSeriale, ToNullableDate(strDataScadenza), intIDTipologiaArt, Nothing, Nothing,
                                     Nothing, Nothing, Nothing, Nothing, Nothing, strtipologiamov, Nothing, strDescMovim, bytVisOrd,
                                    bytVisVend, intColonnaPref, strRagSocOrd, strNote, lngIdForn, strNomeForn,
-                                   strDataProdLotto, False, "", 0)
+                                   ToNullableDate(strDataProdLotto), False, "", 0)
                         'aggiorno la qta disponibile della stringa del db Utilizzato
                         clUSB.SQL_AggiornaGiacenzaPerIDArticolo(intIDArticolo)
 
@@ -606,10 +606,10 @@ Public Class RettificaGiacenza
                                                strDescArt, 0, "", sngQtaCar, sngQtaScar, sngQtaomaggio, strDescMovim,
                                               intAnnoContab, sngTotImp, intNumFatt, intColDecQta, intColDecPrz,
                                               intDestinatazione, intIDMag, intIDUtente, intIDCodIva, decAliqIva,
-                                          intIDFatt, strTipoCarScar, strLottoSeriale, strDataScadenza, intIDTipologiaArt, Nothing, Nothing,
+                                          intIDFatt, strTipoCarScar, strLottoSeriale, ToNullableDate(strDataScadenza), intIDTipologiaArt, Nothing, Nothing,
                                           Nothing, Nothing, Nothing, Nothing, Nothing, strtipologiamov, Nothing, strDescMovim, bytVisOrd,
                                          bytVisVend, intColonnaPref, strRagSocOrd, strNote, lngIdForn, strNomeForn,
-                                         strDataProdLotto, False, "", 0)
+                                         ToNullableDate(strDataProdLotto), False, "", 0)
 
                         'aggiorno la qta disponibile della stringa del db Utlizzato
                         SQL_AggiornaGiacenzaInTabArticoli(intIDArticolo)
@@ -621,10 +621,10 @@ Public Class RettificaGiacenza
                                                strDescArt, 0, "", sngQtaCar, sngQtaScar, sngQtaomaggio, strDescMovim,
                                               intAnnoContab, sngTotImp, intNumFatt, intColDecQta, intColDecPrz,
                                               intDestinatazione, intIDMag, intIDUtente, intIDCodIva, decAliqIva,
-                                          intIDFatt, strTipoCarScar, strLottoSeriale, strDataScadenza, intIDTipologiaArt, Nothing, Nothing,
+                                          intIDFatt, strTipoCarScar, strLottoSeriale, ToNullableDate(strDataScadenza), intIDTipologiaArt, Nothing, Nothing,
                                           Nothing, Nothing, Nothing, Nothing, Nothing, strtipologiamov, Nothing, strDescMovim, bytVisOrd,
                                          bytVisVend, intColonnaPref, strRagSocOrd, strNote, lngIdForn, strNomeForn,
-                                         strDataProdLotto, False, "", 0)
+                                         ToNullableDate(strDataProdLotto), False, "", 0)
 
                     'aggiorno la qta disponibile della stringa del db Utlizzato
                     SQL_AggiornaGiacenzaInTabArticoli(intIDArticolo)
@@ -638,10 +638,10 @@ Public Class RettificaGiacenza
                                                 strDescArt, 0, "", sngQtaCar, sngQtaScar, sngQtaomaggio, strDescMovim,
                                                intAnnoContab, sngTotImp, intNumFatt, intColDecQta, intColDecPrz,
                                                intDestinatazione, intIDMag, intIDUtente, intIDCodIva, decAliqIva,
-                                           intIDFatt, strTipoCarScar, strLottoSeriale, strDataScadenza, intIDTipologiaArt, Nothing, Nothing,
+                                           intIDFatt, strTipoCarScar, strLottoSeriale, ToNullableDate(strDataScadenza), intIDTipologiaArt, Nothing, Nothing,
                                            Nothing, Nothing, Nothing, Nothing, Nothing, strtipologiamov, Nothing, strDescMovim, bytVisOrd,
                                           bytVisVend, intColonnaPref, strRagSocOrd, strNote, lngIdForn, strNomeForn,
-                                          strDataProdLotto, False, "", 0)
+                                          ToNullableDate(strDataProdLotto), False, "", 0)
 
                 'aggiorno la qta disponibile della stringa del db Utlizzato
                 SQL_AggiornaGiacenzaInTabArticoli(intIDArticolo)

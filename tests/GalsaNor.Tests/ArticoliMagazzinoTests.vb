@@ -151,4 +151,52 @@ Public Class ArticoliMagazzinoTests
         End Using
         Assert.False(IO.File.Exists(IO.Path.Combine(cartella, "4006381333932.jpg")))
     End Sub
+    ' Job: stock adjustment (RettificaGiacenza as visRettificaQta opens it): the new quantity
+    ' typed becomes the stock, by a load when it is higher and by an unload when it is lower.
+    <Fact>
+    Public Sub RettificaGiacenzaPortaLaGiacenzaAllaNuovaQta()
+        MagazzinoDiProva()
+        Dim id = RegistraArticolo("ART-T07", "Rondella rettifica", "", 1, 0)
+        Carica(id, "3")
+        For Each nuova In {"10", "4"}
+            Dim frm As New RettificaGiacenza
+            Using r As New RispostaModali
+                frm.PopolaCmbMagazzino()
+                frm.FiltraArticolo(frm, id)
+                frm.Show()
+                frm.cmbMagazzino.SelectedValue = IDMagTest
+                frm.txtNuovaQta.Text = nuova
+                frm.btnConferma.PerformClick()
+                frm.Close()
+            End Using
+            Assert.Equal(CDec(nuova), Giacenza(id))
+        Next
+        Assert.Equal(7D, cl._sqlScalar_dec("SELECT SUM(Caricato) FROM MovimentazioneArticoli WHERE TipoMovimento = 'CARICO' AND TipologiaConto = 'Rettifica quantità' AND IDArticolo = " & id))
+        Assert.Equal(6D, cl._sqlScalar_dec("SELECT SUM(Scaricato) FROM MovimentazioneArticoli WHERE TipoMovimento = 'SCARICO' AND IDArticolo = " & id))
+    End Sub
+
+    ' Rule: Form_SituazioniScorte "- Sotto scorta" lists an article whose stock is at or below its
+    ' minimum quantity, and not one above it.
+    <Fact>
+    Public Sub SottoscortaElencaSoloGliArticoliSottoLaMinima()
+        MagazzinoDiProva()
+        Dim sotto = RegistraArticolo("SS-T01", "Sotto la minima", "", 1, 5)
+        Dim sopra = RegistraArticolo("SS-T02", "Sopra la minima", "", 1, 5)
+        Carica(sotto, "2")
+        Carica(sopra, "8")
+        Dim frm As New Form_SituazioniScorte
+        Using r As New RispostaModali
+            frm.Show()
+            frm.PopolaSceltaMagazzini()
+            frm.cmbMagazzino.SelectedIndex = 0
+            frm.cmbStatoScorte.SelectedIndex = 0
+            frm.txtCodArticolo.Text = "SS-T"
+            frm.FiltraSituazioneScorte()
+            Dim righe = DirectCast(frm.dgSituazioneScorte.DataSource, DataSet).Tables("ARTICOLI").Rows
+            frm.Close()
+            Assert.Equal(1, righe.Count)
+            Assert.Equal(sotto, CInt(righe(0)("IDArticolo")))
+            Assert.Equal(2D, CDec(righe(0)("QtàDisponibile")))
+        End Using
+    End Sub
 End Class
