@@ -83,16 +83,27 @@ Public Class ArticoliMagazzinoTests
         Assert.Equal(2, cl._sqlScalar_int("SELECT COUNT(*) FROM MovimentazioneArticoli WHERE IDArticolo = " & id, Nothing))
     End Sub
 
-    ' Rules of a load: a quantity of zero and, for a serial article, more than one unit are refused
-    ' and write nothing.
+    ' Rules of a load: a quantity of zero, a serial article with more than one unit or with a
+    ' serial already loaded, a lot article with no expiry date and a service article are refused
+    ' and write nothing; one unit with a new serial is loaded.
     <Fact>
-    Public Sub CaricoRifiutaQtaZeroESerialePiuDiUno()
+    Public Sub CaricoRegoleQtaLottiSerialiEServizi()
         MagazzinoDiProva()
-        Dim id = RegistraArticolo("ART-T03", "Trapano matricolato", "", 3, 0)
+        Dim seriale = RegistraArticolo("ART-T03", "Trapano matricolato", "", 3, 0)
         ' (The recorded texts are the message boxes' titles and buttons.)
-        Assert.Equal({"Attenzione: OK"}, Carica(id, "0", "SN-T03-1"))
-        Assert.Equal({"Errore di inserimento: OK"}, Carica(id, "2", "SN-T03-1"))
-        Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM MovimentazioneArticoli WHERE IDArticolo = " & id, Nothing))
+        Assert.Equal({"Attenzione: OK"}, Carica(seriale, "0", "SN-T03-1"))
+        Assert.Equal({"Errore di inserimento: OK"}, Carica(seriale, "2", "SN-T03-1"))
+        Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM MovimentazioneArticoli WHERE IDArticolo = " & seriale, Nothing))
+        Carica(seriale, "1", "SN-T03-1")
+        Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM MovimentazioneArticoli WHERE SerialeLotto = 'SN-T03-1' AND IDArticolo = " & seriale, Nothing))
+        Assert.Equal({"Errore di inserimento: OK"}, Carica(seriale, "1", "SN-T03-1"))
+        Assert.Equal(1D, Giacenza(seriale))
+
+        Dim lotto = RegistraArticolo("ART-T08", "Vernice a lotti", "", 2, 0)
+        Assert.Equal({"Errore di inserimento: OK"}, Carica(lotto, "4", "L-T08"))
+        Dim servizio = RegistraArticolo("ART-T09", "Manodopera", "", 5, 0)
+        Assert.Equal({"Operazione di carico Magazzino: OK"}, Carica(servizio, "1"))
+        Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM MovimentazioneArticoli WHERE IDArticolo IN (" & lotto & ", " & servizio & ")", Nothing))
     End Sub
 
     ' Job: price list price of an article, recomputed from the base price as the load's
