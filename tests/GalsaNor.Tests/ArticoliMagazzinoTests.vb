@@ -128,18 +128,29 @@ Public Class ArticoliMagazzinoTests
         Assert.Equal(18.67D, cl._sqlScalar_dec("SELECT PrezzoIvato FROM TabListiniPrezzi WHERE IDListino = 1 AND IDArticolo = " & id))
     End Sub
 
-    ' Job: barcode label print: the label form queues the article and draws its EAN13 image;
-    ' rule: a code whose check digit is wrong is refused and no image is made.
+    ' The code a label image holds, read back by a barcode reader.
+    Private Shared Function LeggiBarcode(file As String) As String
+        Using bmp As New Drawing.Bitmap(file)
+            Return New ZXing.BarcodeReader().Decode(bmp)?.Text
+        End Using
+    End Function
+
+    ' Job: barcode label print: the label form queues each article and draws its barcode image,
+    ' EAN 13 by the program's own EAN13 class and QR through Zen.Barcode; rule: an EAN 13 whose
+    ' check digit is wrong is refused and no image is made.
     <Fact>
-    Public Sub EtichettaEAN13ConImmagineECheckDigitErrato()
-        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabTipiBarcode WHERE Tipo = 'EAN 13'", Nothing) = 0 Then
-            cl._ExecuteNonQueryParam("INSERT INTO TabTipiBarcode (Tipo, Lunghezza, CheckDigit, Abilitato, predefinito) VALUES ('EAN 13', 13, 1, 1, 0)", New Dictionary(Of String, Object), "")
-        End If
+    Public Sub EtichetteBarcodeEAN13EQRECheckDigitErrato()
+        For Each tipo In {"EAN 13", "QR CODE"}
+            If cl._sqlScalar_int("SELECT COUNT(*) FROM TabTipiBarcode WHERE Tipo = '" & tipo & "'", Nothing) = 0 Then
+                cl._ExecuteNonQueryParam("INSERT INTO TabTipiBarcode (Tipo, Abilitato, predefinito) VALUES (@t, 1, 0)", New Dictionary(Of String, Object) From {{"@t", tipo}}, "")
+            End If
+        Next
         Assert.Equal(1, New EAN13().ChecksumEAN13("400638133393"))
         Dim buono = RegistraArticolo("ART-T05", "Etichetta buona", "4006381333931", 1, 0)
         Dim errato = RegistraArticolo("ART-T06", "Etichetta errata", "4006381333932", 1, 0)
+        Dim qr = RegistraArticolo("ART-T10", "Etichetta QR", "QR-T10-LAB", 1, 0)
         Dim cartella = IO.Path.Combine(Application.StartupPath, "ArchivioBarcode")
-        For Each f In {"4006381333931.jpg", "4006381333932.jpg"}
+        For Each f In {"4006381333931.jpg", "4006381333932.jpg", "QR-T10-LAB.jpg"}
             IO.File.Delete(IO.Path.Combine(cartella, f))
         Next
         ' The archive folder the start sets (PannelloPrincipale_Load) for a single company.
@@ -151,16 +162,16 @@ Public Class ArticoliMagazzinoTests
             frm.cmbTipoCodifica.Text = "EAN 13"
             frm.AggiungiEtichetta(buono, "", 2, "", "", "", "", "1")
             frm.AggiungiEtichetta(errato, "", 1, "", "", "", "", "1")
+            frm.cmbTipoCodifica.Text = "QR CODE"
+            frm.AggiungiEtichetta(qr, "", 1, "", "", "", "", "1")
             Assert.Equal("4006381333931", frm.dgArtPerEtichetta.Item("col_barcode", 0).Value)
+            Assert.Equal(3, frm.dgArtPerEtichetta.RowCount)
             frm.Close()
             Assert.Equal({"Attenzione: OK"}, r.Testi)
         End Using
-        Dim immagine = IO.Path.Combine(cartella, "4006381333931.jpg")
-        Assert.True(IO.File.Exists(immagine))
-        Using bmp As New Drawing.Bitmap(immagine)
-            Assert.True(bmp.Width > 95)
-        End Using
+        Assert.Equal("4006381333931", LeggiBarcode(IO.Path.Combine(cartella, "4006381333931.jpg")))
         Assert.False(IO.File.Exists(IO.Path.Combine(cartella, "4006381333932.jpg")))
+        Assert.Equal("QR-T10-LAB", LeggiBarcode(IO.Path.Combine(cartella, "QR-T10-LAB.jpg")))
     End Sub
     ' Job: stock adjustment (RettificaGiacenza as visRettificaQta opens it): the new quantity
     ' typed becomes the stock, by a load when it is higher and by an unload when it is lower.
