@@ -8,7 +8,7 @@ Partial Public Class Form_SituazioniScorte
 
 #Region "Funzioni minori"
 
-    Private Sub Form_SituazioniScorte_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Form_SituazioniScorte_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Empties CollectionArtInDoc when the form closes, so its articles do not carry over to
         ' the next use.
         CollectionArtInDoc.Clear()
@@ -61,7 +61,7 @@ Partial Public Class Form_SituazioniScorte
 
 #End Region
 
-    Private Sub Form_SituazioniScorte_Load(sender As Object, e As EventArgs)
+    Private Sub Form_SituazioniScorte_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Flat buttons, a one-pixel item height and fixed sizing collapse the tab strip, so the
         ' header panels do the switching.

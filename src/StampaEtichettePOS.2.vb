@@ -62,7 +62,7 @@ Partial Public Class StampaEtichettePOS
     ''' label header and shows the default printer. It then runs InizializzaParametriStampa, which
     ''' fills the combos and the article list.
     ''' </summary>
-    Private Sub StampaEtichettePOS_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub StampaEtichettePOS_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Icon = IconaProgramma()
 
@@ -176,7 +176,7 @@ Partial Public Class StampaEtichettePOS
 
     End Sub
 
-    Private Sub StampaEtichettePOS_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub StampaEtichettePOS_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
     End Sub
 
     ''' <summary>

@@ -1782,6 +1782,7 @@ CREATE TABLE [dbo].[TabMemo] (
 GO
 
 CREATE TABLE [dbo].[TabListiniDescrizione] (
+    [ID] int IDENTITY(1,1) NOT NULL,
     [IDListino] int NULL,
     [dacancellare] int NULL,
     [IDAzienda] int NULL,

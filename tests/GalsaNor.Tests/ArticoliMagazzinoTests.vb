@@ -135,9 +135,10 @@ Public Class ArticoliMagazzinoTests
         End Using
     End Function
 
-    ' Job: barcode label print: the label form queues each article and draws its barcode image,
-    ' EAN 13 by the program's own EAN13 class and QR through Zen.Barcode; rule: an EAN 13 whose
-    ' check digit is wrong is refused and no image is made.
+    ' Job: barcode label print ("Stampa Etichette" opens StampaEtichettePOS): the form queues each
+    ' article, draws its barcode image (EAN 13 by the program's own EAN13 class, QR through
+    ' Zen.Barcode) and previews one label per copy asked; rule: an EAN 13 whose check digit is
+    ' wrong is refused and no image is made.
     <Fact>
     Public Sub EtichetteBarcodeEAN13EQRECheckDigitErrato()
         For Each tipo In {"EAN 13", "QR CODE"}
@@ -158,7 +159,6 @@ Public Class ArticoliMagazzinoTests
         Dim frm As New StampaEtichettePOS
         Using r As New RispostaModali
             frm.Show()
-            frm.PopolaTipiBarcode()
             frm.cmbTipoCodifica.Text = "EAN 13"
             frm.AggiungiEtichetta(buono, "", 2, "", "", "", "", "1")
             frm.AggiungiEtichetta(errato, "", 1, "", "", "", "", "1")
@@ -166,6 +166,13 @@ Public Class ArticoliMagazzinoTests
             frm.AggiungiEtichetta(qr, "", 1, "", "", "", "", "1")
             Assert.Equal("4006381333931", frm.dgArtPerEtichetta.Item("col_barcode", 0).Value)
             Assert.Equal(3, frm.dgArtPerEtichetta.RowCount)
+            ' The label model picked (its SelectionChangeCommitted runs the preview).
+            frm.cmbModelloEtichette.Text = "Etichette 63 x 40 mm"
+            frm.opzBarcode.Checked = True
+            frm.AnteprimaStampa()
+            Dim etichette = DirectCast(frm.rptEtichtte.LocalReport.DataSources.Last().Value, BindingSource)
+            Assert.Equal(4, etichette.Count)
+            Assert.EndsWith(".rptEtich63x4barcode.rdlc", frm.rptEtichtte.LocalReport.ReportEmbeddedResource)
             frm.Close()
             Assert.Equal({"Attenzione: OK"}, r.Testi)
         End Using
