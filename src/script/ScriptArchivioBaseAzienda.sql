@@ -1175,6 +1175,7 @@ CREATE TABLE [dbo].[ARTICOLI_SINC_PSHOP] (
 GO
 
 CREATE TABLE [dbo].[TAB_PARAMETRI] (
+    [IDParametri] int IDENTITY(1,1) NOT NULL,
     [UserLoginOrdiniWeb] nvarchar(100) NULL,
     [PassLoginOrdiniWeb] nvarchar(100) NULL,
     [UmPesoPredef] nvarchar(10) NULL,
@@ -1781,6 +1782,7 @@ CREATE TABLE [dbo].[TabMemo] (
 GO
 
 CREATE TABLE [dbo].[TabListiniDescrizione] (
+    [ID] int IDENTITY(1,1) NOT NULL,
     [IDListino] int NULL,
     [dacancellare] int NULL,
     [IDAzienda] int NULL,
