@@ -28,6 +28,9 @@ Public Class AvvioPannelloTests
     Private Shared Sub PreparaArchivioBelbeRel()
         Dim copia = IO.Path.Combine(IO.Path.GetTempPath(), ArchivioDiProva.NomeArchivio & "-avvio.bak")
         Esegui("BACKUP DATABASE [" & ArchivioDiProva.NomeArchivio & "] TO DISK = N'" & copia & "'")
+        ' Another test may have made an empty BelbeRel: the copy takes its place.
+        Esegui("IF DB_ID('BelbeRel') IS NOT NULL DROP DATABASE [BelbeRel]")
+        SqlConnection.ClearAllPools()
         Esegui("RESTORE DATABASE [BelbeRel] FROM DISK = N'" & copia & "'")
         DB_connessione.AggiornaStringaDiConnessioneSicura(Mod_CreaFileConfig._connectStringBelbeRel())
         Using f As New InsnuovoArchivio
