@@ -736,6 +736,7 @@ Partial Class FrmStatisticheArticoli
         '
         'cmbOrdinaPer
         '
+        Me.cmbOrdinaPer.Items.AddRange(New Object() {"Descrizione", "Codice Articolo", "Rag.Sociale", "Fornitore di riferimento", "Data Operazione"})
         Me.cmbOrdinaPer.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbOrdinaPer.Location = New System.Drawing.Point(100, 54)
         Me.cmbOrdinaPer.Size = New System.Drawing.Size(170, 21)

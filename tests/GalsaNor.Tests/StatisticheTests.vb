@@ -1,0 +1,69 @@
+Imports System.Windows.Forms
+Imports GalsaNor
+
+' Article statistics (FrmStatisticheArticoli) as the main panel's Statistiche button opens it.
+<Collection("Archivio")>
+Public Class StatisticheTests
+
+    ' Warehouse of this test (TabMagazzini), distinct from other areas' codes.
+    Private Const IDMagTest As Integer = 47
+
+    ' The form loads its figures in an Async Sub: pump messages until they are there.
+    Private Shared Sub Attendi(condizione As Func(Of Boolean))
+        Dim limite = DateTime.Now.AddSeconds(30)
+        Do Until condizione() OrElse DateTime.Now > limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ' Job: an article loaded today, then searched by its code in the statistics of the current
+    ' day, shows its movement in the grid and in the incoming totals (its account's bucket too).
+    <Fact>
+    Public Sub StatisticheArticoloCaricatoOggi()
+        ' The archive's config folder, set by the startup after sign-in (the form reads ConfigGenerale.xml).
+        Mod_CreaFileConfig.strCartellaArchivio = "Configurazione"
+        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabMagazzini WHERE IDMagazzino = " & IDMagTest, Nothing) = 0 Then
+            cl._ExecuteNonQueryParam("INSERT INTO TabMagazzini (IDAzienda, Magazzino, IDMagazzino) VALUES (@a, @m, @id)",
+                New Dictionary(Of String, Object) From {{"@a", VariabiliGlobali.intIDAziendaCorrente}, {"@m", "Magazzino prove statistiche"}, {"@id", IDMagTest}}, "")
+        End If
+        cl._ExecuteNonQueryParam("INSERT INTO Tab_TipoConto (CodConto, Descrizione, CodContropartita) VALUES (@c, @d, @cp)",
+            New Dictionary(Of String, Object) From {{"@c", "ST-T1"}, {"@d", "Conto prove statistiche"}, {"@cp", "SOST"}}, "")
+        Dim idConto = cl._sqlScalar_int("SELECT MAX(IDTipoConto) FROM Tab_TipoConto WHERE CodConto = 'ST-T1'", Nothing)
+        Dim id = ModSQL_ARTICOLI.SQL_Registra_ARTICOLO(1, "ART-ST1", "", "F-ART-ST1", 0, "Staffa statistiche", "PZ", 0, 0, 10D, 12.2D, "",
+            "", 0, False, "", "", "", 0, 0, 0, "", "", 0D, 0, 0, 0, 0, "", 22D, 1.5D, "KG", 0,
+            "", 0D, 0D, False, False, 0, False, 0, False, 0, "Marca", 0, "", "", 0, 0, 0, 0, 0D, 0D, 0D, 0D, False, False)
+
+        Using r As New RispostaModali
+            Dim car As New Carico
+            car.PopolaComboBox() : car.PulisciCampi() : car.VIsualizzaArticolo(id, 0, 1)
+            car.Show()
+            car.cmbMagazzino.SelectedValue = IDMagTest
+            car.cmbTipoConto.SelectedValue = idConto
+            car.txtQtà.Text = "5"
+            car.btnCarica.PerformClick()
+            car.Close()
+
+            Dim frm As New FrmStatisticheArticoli
+            frm.Show()
+            Attendi(Function() frm.dgStatistiche.DataSource IsNot Nothing)
+            Dim primi = frm.dgStatistiche.DataSource
+            frm.txtCOdArt.Text = "ART-ST1"
+            Attendi(Function() frm.dgStatistiche.DataSource IsNot primi)
+
+            Assert.Equal(1, frm.dgStatistiche.Rows.Count)
+            Dim riga = frm.dgStatistiche.Rows(0)
+            Assert.Equal("ART-ST1", Trim(riga.Cells("CodiceArticolo").Value))
+            Assert.Equal(5D, CDec(riga.Cells("Caricato").Value))
+            Assert.Equal(0D, CDec(riga.Cells("Scaricato").Value))
+            Assert.Equal("CARICO", riga.Cells("TipoMovimento").Value)
+            Assert.Equal(FormatNumber(5, SQL_intNumDecQta), frm.lblTotQtaMerceEntrata.Text)
+            Assert.Equal(FormatNumber(0, SQL_intNumDecQta), frm.lblTotQtaMerceUscita.Text)
+            ' 5 pieces at the supplier price of 10.
+            Assert.Equal(Format(50D, RicavaFormattazioneNumeri(SQL_intNumDecTotDoc, _TipoValuta)), frm.lblTotImportoMerceEntrata.Text)
+            Assert.Equal(FormatNumber(5, SQL_intNumDecQta), frm.lblQtaEntrataConto1.Text)
+            frm.Close()
+        End Using
+    End Sub
+
+End Class
