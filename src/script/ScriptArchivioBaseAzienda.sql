@@ -1792,7 +1792,8 @@ CREATE TABLE [dbo].[TabListiniDescrizione] (
     [Sconto] real NULL,
     [AssociaAliquota] bit NULL,
     [IDCodIvaAssociata] int NULL,
-    [Descrizione] nvarchar(255) NULL
+    [Descrizione] nvarchar(255) NULL,
+    [ID] int IDENTITY(1,1) NOT NULL
 )
 GO
 
