@@ -1,0 +1,188 @@
+Imports GalsaNor
+Imports System.Windows.Forms
+
+' Counter sale on the touch-screen till (VBTouch_Screen) and invoice made from a DDT (FrmGeneraFattura),
+' through the forms' own methods as the panel opens them. Codes/names start with "TVB".
+<Collection("Archivio")>
+Public Class VenditaBancoTests
+
+    Public Sub New()
+        ' Set by PannelloPrincipale_Load at start (single company): where the program's settings file lives.
+        strCartellaArchivio = "Configurazione"
+    End Sub
+
+    ' The till's reference data: VAT code, department, warehouse, price list 1 (the till's keys read columns Listino1..10), cash payment, one article priced 10 + VAT.
+    Private Shared Function PreparaArticolo(codice As String) As Integer
+        Dim idIva = cl._sqlScalar_int("SELECT MAX(IDCodiceIva) FROM TabellaCodiciIva WHERE CodiceIva = 'TVB22'", Nothing)
+        If idIva = 0 Then
+            cl._sql_comando("INSERT INTO TabellaCodiciIva (CodiceIva, AliquotaIva, Descrizione) VALUES ('TVB22', 22, 'TVB Iva 22%')")
+            idIva = cl._sqlScalar_int("SELECT MAX(IDCodiceIva) FROM TabellaCodiciIva WHERE CodiceIva = 'TVB22'", Nothing)
+            cl._sql_comando("INSERT INTO ARTICOLI_REPARTI (NumReparto, Descrizione, IDCodiceIva, Aliquota) VALUES ('1', 'TVB Reparto', " & idIva & ", 22)")
+            cl._sql_comando("INSERT INTO TabMagazzini (IDMagazzino, Descrizione) VALUES (9701, 'TVB Magazzino')")
+            cl._sql_comando("INSERT INTO TabListiniDescrizione (IDListino, Descrizione, abilitato) VALUES (1, 'TVB Listino', 1)")
+            cl._sql_comando("INSERT INTO TabModalitaPagamento (IDModPagamento, TipoPagamento, descrizione) VALUES (9701, 'Contanti', 'TVB Contanti')")
+        End If
+        cl._sql_comando("INSERT INTO ARTICOLI (CodiceArticolo, Descrizione, UM, IDCodiceIva, QtàDisponibile) VALUES ('" & codice & "', 'TVB Articolo " & codice & "', 'PZ', " & idIva & ", 10)")
+        Dim idArt = cl._sqlScalar_int("SELECT MAX(IDArticolo) FROM ARTICOLI WHERE CodiceArticolo = '" & codice & "'", Nothing)
+        cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, IDCodiceIva, AliquotaIva) VALUES (1, " & idArt & ", 10, 12.2, " & idIva & ", 22)")
+        Return idArt
+    End Function
+
+    ' Job: a counter sale on the touch till: the article scanned twice makes one receipt row of 2,
+    ' the sale registered writes the type-8 document, its row and the stock unload of 2.
+    <Fact(Skip:="Blocked under Mono: Inizializza calls GetHddID (WMI, ManagementObjectSearcher.Get is NotImplemented on Mono); " &
+                 "NuovoDocumento's PulisciCampi sets txtDataSaldoDoc (MaskedTextBox).Text = Nothing, a NullReferenceException in Mono's MaskedTextBox.InputText")>
+    Public Sub VenditaAlBancoTouchRegistrata()
+        Using r As New RispostaModali
+            Dim idArt = PreparaArticolo("TVB-1")
+            Dim f As New VBTouch_Screen
+            Try
+                f.ValorizzaNumCol()
+                f.Inizializza(8)
+                f.NuovoDocumento()
+                f.Show()
+                f.cmbListino.SelectedValue = 1
+                f.cmbMagazzino.SelectedValue = 9701
+                f.VerificaArticoloInDatagrid(idArt, 1, 9701, False, 0D, 0, "")
+                f.VerificaArticoloInDatagrid(idArt, 1, 9701, False, 0D, 0, "")
+                Assert.Equal(1, f.dgDettagli.RowCount)
+                f.cmbPagamento.SelectedValue = 9701
+                f.Registra_ModificaDocumento(0)
+
+                Dim id = CInt(f.txtIDFattura.Text)
+                Assert.True(id > 0, String.Join(" | ", r.Testi))
+                Dim testata = cl._DataSet("SELECT * FROM TabDocumenti WHERE IDDocumento = " & id, "TabDocumenti").Tables(0).Rows(0)
+                Assert.Equal(8, CInt(testata("TipoDocumento")))
+                Assert.Equal(24.4D, CDec(testata("TotaleIvato")))
+                Dim righe = SQL_DSTabDocumentoDettaglio("WHERE IDDocumento = " & id, "IDRiga").Tables(0)
+                Assert.Equal(1, righe.Rows.Count)
+                Assert.Equal("TVB-1", righe.Rows(0)("CodiceArticolo").ToString)
+                Assert.Equal(2D, CDec(righe.Rows(0)("Quantità")))
+                Assert.Equal(20D, CDec(righe.Rows(0)("TotaleImponibile")))
+                Dim scarico = cl._sqlScalar_dec("SELECT SUM(Scaricato) FROM MovimentazioneArticoli WHERE IDDocumento = " & id & " AND IDArticolo = " & idArt)
+                Assert.Equal(2D, scarico)
+            Finally
+                f.Dispose()
+            End Try
+        End Using
+    End Sub
+
+    ' A DDT of today for the customer, with two rows, as DocumentiTests saves one (SQL_RegistraNuovoDoc, Sql_RegistraDettagliDoc).
+    Private Shared Function RegistraDDT(idAnag As Integer, ragSoc As String, numero As Integer) As Integer
+        Dim oggi = Date.Today
+        SQL_RegistraNuovoDoc(1, "", idAnag, 1, 1, ragSoc, "Via Roma 1", "Milano", "MI", "20100", "Italia", "01234567890", "",
+                             "", "", "", "", "", "", 0, numero, "TVB", numero & "/TVB", oggi.Year, oggi, "TVB Contanti", "", "Vendita",
+                             "", "", "", "", 0, 150D, 27D, 177D, 177D, "", "", Nothing, "", 9701, 0, 0, "", 0D, 0D, "",
+                             0D, 0D, 0, 0, 0, 0, 0, 0D, 177D, 0D, False, "", Nothing, "", Nothing, Trim(_IdentificativoCASSA()), "10:00",
+                             False, 0, False, False, 0, "", 0, 0, 0, 0D, 0D, False, "", "", "", 0)
+        Dim id = SQL_UltimoIDDocRegistrato(1, Trim(_IdentificativoCASSA()))
+        For Each riga In {("TVB-D1", 22D, 2.0F, 50D), ("TVB-D2", 10D, 1.0F, 50D)}
+            Dim imponibile = CDec(riga.Item3) * riga.Item4
+            Sql_RegistraDettagliDoc(id, 1, numero & "/TVB", riga.Item1, "Articolo " & riga.Item1, "", "PZ", riga.Item2, riga.Item3, 1, riga.Item4, 0D, 0, 0, 0,
+                                    Math.Round(imponibile * riga.Item2 / 100, 2), imponibile, 0, 0, oggi.Year, 0, 0, 0D, 0, False, 0, 0, 0, 0,
+                                    True, False, "", Nothing, 0, 0, 0, 0, "", "", 0, "", Nothing, 0, 0, 0, False, 0, 0D, 0D, False, False,
+                                    imponibile, 0, 0, 0, "", "", 0, "", Nothing, 0, 0, 0, 0, 0, 0, 0)
+        Next
+        Return id
+    End Function
+
+    ' Job: "Genera Fattura da DDT": FrmGeneraFattura as AF.GeneraFatturaDaDoc opens it lists the customer's DDT;
+    ' the DDT chosen and the invoice generated, Form_Documenti opens with its rows and is saved as the user
+    ' does (payment chosen, Registra): the invoice carries the DDT's rows and totals and the DDT is marked invoiced.
+    <Fact(Skip:="Blocked under Mono in Form_Documenti: SelezionaTipoDoc calls GetHddID (WMI, NotImplemented on Mono); " &
+                 "PulisciCampi sets a MaskedTextBox Text = Nothing, a NullReferenceException in Mono's MaskedTextBox.InputText")>
+    Public Sub FatturaGenerataDaDDT()
+        PreparaArticolo("TVB-F")
+        cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, Piva, CodiceFiscale, Indirizzo, Città, Provincia, Cap, Nazione) " &
+                        "VALUES ('TVB Cliente Fattura', '01234567890', '01234567890', 'Via Roma 1', 'Milano', 'MI', '20100', 'Italia')")
+        Dim idAnag = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA WHERE DescrizioneNominativo = 'TVB Cliente Fattura'", Nothing)
+        Dim idDDT = RegistraDDT(idAnag, "TVB Cliente Fattura", 9301)
+
+        Dim testi As New List(Of String)
+        Dim idFattura = 0
+        Dim inCorso = False
+        Dim fatto = False
+        Using mano As New Timer With {.Interval = 100}
+            ' The person at the screen: saves the invoice form once, closes every other window it opens.
+            AddHandler mano.Tick,
+                Sub()
+                    For Each finestra In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                        Dim doc = TryCast(finestra, Form_Documenti)
+                        If doc IsNot Nothing Then
+                            If inCorso Then Continue For
+                            If Not fatto Then
+                                inCorso = True
+                                testi.Add("Righe: " & doc.dgDettagli.RowCount)
+                                If Len2(doc.cmbPagamento.Text) = 0 Then doc.cmbPagamento.SelectedValue = 9701
+                                GetType(Form_Documenti).GetMethod("btnRegistra_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(doc, {doc.btnRegistra, EventArgs.Empty})
+                                idFattura = CInt(Val(doc.txtIDDoc.Text))
+                                fatto = True
+                                inCorso = False
+                            End If
+                        Else
+                            testi.Add(finestra.Text & ": " & String.Join(" ", finestra.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+                        End If
+                        finestra.Close()
+                    Next
+                End Sub
+            mano.Start()
+            Dim f As New FrmGeneraFattura
+            Try
+                f.TipoDocContenitore(2, 1, idAnag)
+                f.btnGeneraFatt.Visible = True
+                f.Show()
+                Dim riga = f.dgDoc.Rows.Cast(Of DataGridViewRow)().Single(Function(x) CInt(x.Cells(0).Value) = idDDT)
+                f.dgDoc.CurrentCell = riga.Cells(1)
+                GetType(FrmGeneraFattura).GetMethod("dgDoc_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.dgDoc, New DataGridViewCellEventArgs(1, riga.Index)})
+                f.GeneraFattura("FIMM")
+            Finally
+                f.Dispose()
+            End Try
+        End Using
+
+        Assert.True(idFattura > 0, String.Join(" | ", testi))
+        Dim fattura = cl._DataSet("SELECT * FROM TabDocumenti WHERE IDDocumento = " & idFattura, "TabDocumenti").Tables(0).Rows(0)
+        Assert.Equal(2, CInt(fattura("TipoDocumento")))
+        Assert.Equal(idAnag, CInt(fattura("IDAnagrafica")))
+        Assert.Equal(150D, CDec(fattura("TotaleImponibile")))
+        Assert.Equal(177D, CDec(fattura("TotaleIvato")))
+        Dim righe = SQL_DSTabDocumentoDettaglio("WHERE IDDocumento = " & idFattura & " AND CodiceArticolo LIKE 'TVB-D%'", "IDRiga").Tables(0)
+        Assert.Equal(2, righe.Rows.Count)
+        Assert.Equal(100D, CDec(righe.Rows(0)("TotaleImponibile")))
+        Dim ddt = cl._DataSet("SELECT * FROM TabDocumenti WHERE IDDocumento = " & idDDT, "TabDocumenti").Tables(0).Rows(0)
+        Assert.Equal(idFattura, CInt(ddt("IDDocGenerato")))
+        Assert.Equal(2, CInt(ddt("IDTipoDocGenerato")))
+    End Sub
+
+    ' Rule beneath "Genera Fattura da DDT": the list offers the customer's DDT of the month not yet invoiced;
+    ' once the DDT is marked as included in an invoice (SQL_ReimpostaStatoEmissioneFattura, as Form_Documenti's
+    ' save does) it leaves the list, and "documents generated" shows it again.
+    <Fact>
+    Public Sub ElencoDDTDaFatturare()
+        Using r As New RispostaModali
+            cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, Piva, CodiceFiscale, Indirizzo, Città, Provincia, Cap, Nazione) " &
+                            "VALUES ('TVB Cliente Elenco', '01234567890', '01234567890', 'Via Roma 1', 'Milano', 'MI', '20100', 'Italia')")
+            Dim idAnag = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA WHERE DescrizioneNominativo = 'TVB Cliente Elenco'", Nothing)
+            Dim idDDT = RegistraDDT(idAnag, "TVB Cliente Elenco", 9302)
+            Dim f As New FrmGeneraFattura
+            Try
+                f.TipoDocContenitore(2, 1, idAnag)
+                f.Show()
+                Dim elencati = Function() f.dgDoc.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CInt(x.Cells(0).Value)).ToList()
+                Assert.Equal({idDDT}, elencati())
+
+                SQL_ReimpostaStatoEmissioneFattura(idDDT, 1, "Fattura Immediata N° 1/TVB", 990301, 2)
+                f.FiltraRecord()
+                Assert.Empty(elencati())
+                f.opzVisDocGenerati.Checked = True
+                f.FiltraRecord()
+                Assert.Equal({idDDT}, elencati())
+                Assert.Equal("Incluso In: Fattura Immediata N° 1/TVB", cl.sqlScalar_str("SELECT StatoDocumento FROM TabDocumenti WHERE IDDocumento = " & idDDT))
+                Assert.Empty(r.Testi)
+            Finally
+                f.Dispose()
+            End Try
+        End Using
+    End Sub
+
+End Class
