@@ -1794,8 +1794,7 @@ CREATE TABLE [dbo].[TabListiniDescrizione] (
     [Sconto] real NULL,
     [AssociaAliquota] bit NULL,
     [IDCodIvaAssociata] int NULL,
-    [Descrizione] nvarchar(255) NULL,
-    [ID] int IDENTITY(1,1) NOT NULL
+    [Descrizione] nvarchar(255) NULL
 )
 GO
 

@@ -14,7 +14,11 @@ Public Class ArchivioDiProva
         IO.File.Delete(IO.Path.Combine(cartella, NomeArchivio & ".mdf"))
         Assert.True(GalsaNor.DB_connessione.AggiornaStringaDiConnessioneSicura(
             "Data Source=127.1," & porta & ";Initial Catalog=" & NomeArchivio & ";User ID=sa;Password=sa;Pooling=True;Connect Timeout=5"))
-        GalsaNor.My.MyProject.Application.EseguiScriptSQL(NomeArchivio)
+        ' A script that fails shows the program's error box: the run then fails instead of waiting.
+        Using r As New RispostaModali
+            GalsaNor.My.MyProject.Application.EseguiScriptSQL(NomeArchivio)
+            Assert.Empty(r.Testi)
+        End Using
     End Sub
 End Class
 
