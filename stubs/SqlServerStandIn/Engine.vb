@@ -82,6 +82,13 @@ Partial Friend Class Engine
         Return p.Replace("\"c, "/"c)
     End Function
 
+    ''' <summary>The physical name as SQL Server reports it, a Windows path: DATA/C/x/y.mdf is C:\x\y.mdf, any other path takes backslashes.</summary>
+    Public Shared Function WindowsPath(p As String) As String
+        Dim m = Text.RegularExpressions.Regex.Match(p, "^" & Text.RegularExpressions.Regex.Escape(IO.Path.GetFullPath(Settings.DataDir).TrimEnd("/"c)) & "/([A-Za-z])/(.*)$")
+        If m.Success Then p = m.Groups(1).Value & ":/" & m.Groups(2).Value
+        Return p.Replace("/"c, "\"c)
+    End Function
+
     ' ---------------- connection ----------------
     Public Sub Open(name As String, Optional isLogin As Boolean = False)
         Dim path = FileOf(name)
@@ -1112,11 +1119,11 @@ Partial Friend Class Engine
                         Fill(n, "media_set_id,family_sequence_number,physical_device_name", hist.Select(Function(r) New Object() {r(0), 1, r(7)}))
                     End If
                 Case "sys_sysdatabases"
-                    Fill(n, "name,dbid,filename,crdate", dbs.Select(Function(r) New Object() {r(0), r(1), r(2), r(3)}))
+                    Fill(n, "name,dbid,filename,crdate", dbs.Select(Function(r) New Object() {r(0), r(1), WindowsPath(CStr(r(2))), r(3)}))
                 Case "sys_master_files"
-                    Fill(n, "database_id,file_id,type,type_desc,name,physical_name,state_desc,size", dbs.Select(Function(r) New Object() {r(1), 1, 0, "ROWS", r(0), r(2), "ONLINE", If(File.Exists(CStr(r(2))), New FileInfo(CStr(r(2))).Length \ 8192, 0)}))
+                    Fill(n, "database_id,file_id,type,type_desc,name,physical_name,state_desc,size", dbs.Select(Function(r) New Object() {r(1), 1, 0, "ROWS", r(0), WindowsPath(CStr(r(2))), "ONLINE", If(File.Exists(CStr(r(2))), New FileInfo(CStr(r(2))).Length \ 8192, 0)}))
                 Case "sys_database_files"
-                    Fill(n, "file_id,type,type_desc,name,physical_name,state_desc,size", {New Object() {1, 0, "ROWS", me_(0), me_(2), "ONLINE", New FileInfo(CStr(me_(2))).Length \ 8192}})
+                    Fill(n, "file_id,type,type_desc,name,physical_name,state_desc,size", {New Object() {1, 0, "ROWS", me_(0), WindowsPath(CStr(me_(2))), "ONLINE", New FileInfo(CStr(me_(2))).Length \ 8192}})
                 Case "sys_sysprocesses"
                     Dim all As List(Of Engine)
                     SyncLock Sessions : all = Sessions.Values.ToList() : End SyncLock

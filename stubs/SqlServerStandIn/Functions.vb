@@ -289,5 +289,6 @@ Friend Module Functions
                                               Return FormatDate(New DateTime(d.Value.Year, d.Value.Month, 1).AddMonths(1).AddDays(-1))
                                           End Function)
         db.AddFunction("tsql_db_id", 1, Function(a) dbId(AsText(a(0))))
+        db.AddFunction("tsql_objname", 1, Function(a) If(a(0) Is Nothing, Nothing, AsText(a(0)).Split("."c).Last().Trim("["c, "]"c)))
     End Sub
 End Module

@@ -370,10 +370,24 @@ Friend Module Translate
                         t.RemoveRange(i, MatchParen(t, i + 1) - i + 1) : t.Insert(i, New Tok("s"c, ctx.User))
                     ElseIf nextParen AndAlso x.Is_("OBJECT_ID") Then
                         Dim c = MatchParen(t, i + 1)
-                        Dim nm = If(t(i + 2).Kind = "s"c, t(i + 2).Text, "")
-                        nm = nm.Split("."c).Last().Trim("["c, "]"c)
+                        Dim q = Tokenize("(SELECT rowid FROM sqlite_master WHERE type IN ('table','view') AND name = tsql_objname(")
+                        q.AddRange(t.GetRange(i + 2, SplitTop(t, i + 2, c)(0).Item2 - i - 2))
+                        q.AddRange(Tokenize(") COLLATE NOCASE)"))
                         t.RemoveRange(i, c - i + 1)
-                        t.InsertRange(i, Tokenize("(SELECT rowid FROM sqlite_master WHERE type IN ('table','view') AND name = '" & nm.Replace("'", "''") & "' COLLATE NOCASE)"))
+                        t.InsertRange(i, q)
+                    ElseIf nextParen AndAlso x.Is_("COLUMNPROPERTY") Then
+                        ' COLUMNPROPERTY(id, column, property), read from sys.columns; NULL for a property it does not give
+                        Dim c = MatchParen(t, i + 1)
+                        Dim args = SplitTop(t, i + 2, c)
+                        Dim prop = t(args(2).Item1).Text.ToLowerInvariant()
+                        Dim col = If(prop = "isidentity", "is_identity", If(prop = "allowsnull", "is_nullable", If(prop = "columnid", "column_id", "NULL")))
+                        Dim q = Tokenize("(SELECT " & col & " FROM sys_columns WHERE object_id = (")
+                        q.AddRange(t.GetRange(args(0).Item1, args(0).Item2 - args(0).Item1))
+                        q.AddRange(Tokenize(") AND name = ("))
+                        q.AddRange(t.GetRange(args(1).Item1, args(1).Item2 - args(1).Item1))
+                        q.AddRange(Tokenize("))"))
+                        t.RemoveRange(i, c - i + 1)
+                        t.InsertRange(i, q)
                     ElseIf nextParen AndAlso x.Is_("DATEADD", "DATEDIFF", "DATEPART", "DATENAME") AndAlso t(i + 2).IsName Then
                         t(i + 2) = New Tok("s"c, t(i + 2).Text.ToLowerInvariant())
                         t(i) = W(If(x.Is_("DATENAME"), "tsql_datepart", Renames(x.Text)))
