@@ -289,13 +289,13 @@ Public Class FrmEsportaRIBA
             strNoninativo = DSPagamentiRiba.Tables(0).Rows(intI).Item("DescrizioneNominativo")
             ' DBNull and empty strings both count as 0, so they are reported the same way as a
             ' stored zero.
-            If DSPagamentiRiba.Tables(0).Rows(intI).Item("ABI") Is System.DBNull.Value Or Len2(DSPagamentiRiba.Tables(0).Rows(intI).Item("ABI")) = 0 Then
+            If DSPagamentiRiba.Tables(0).Rows(intI).Item("ABI") Is System.DBNull.Value OrElse Len2(DSPagamentiRiba.Tables(0).Rows(intI).Item("ABI")) = 0 Then
                 intABI = 0
             Else
                 intABI = DSPagamentiRiba.Tables(0).Rows(intI).Item("ABI")
             End If
 
-            If DSPagamentiRiba.Tables(0).Rows(intI).Item("CAB") Is System.DBNull.Value Or Len2(DSPagamentiRiba.Tables(0).Rows(intI).Item("CAB")) = 0 Then
+            If DSPagamentiRiba.Tables(0).Rows(intI).Item("CAB") Is System.DBNull.Value OrElse Len2(DSPagamentiRiba.Tables(0).Rows(intI).Item("CAB")) = 0 Then
                 intCAB = 0
             Else
                 intCAB = DSPagamentiRiba.Tables(0).Rows(intI).Item("CAB")
@@ -437,13 +437,13 @@ Public Class FrmEsportaRIBA
             For intI As Integer = 0 To DSTabelle.Tables(0).Rows.Count - 1
 
                 ' A missing ABI or CAB is written as the text "0" rather than left empty.
-                If DSTabelle.Tables(0).Rows(intI).Item("ABI") Is System.DBNull.Value Or Len2(DSTabelle.Tables(0).Rows(intI).Item("ABI")) = 0 Then
+                If DSTabelle.Tables(0).Rows(intI).Item("ABI") Is System.DBNull.Value OrElse Len2(DSTabelle.Tables(0).Rows(intI).Item("ABI")) = 0 Then
                     strAbi = 0
                 Else
                     strAbi = DSTabelle.Tables(0).Rows(intI).Item("ABI")
                 End If
 
-                If DSTabelle.Tables(0).Rows(intI).Item("CAB") Is System.DBNull.Value Or Len2(DSTabelle.Tables(0).Rows(intI).Item("CAB")) = 0 Then
+                If DSTabelle.Tables(0).Rows(intI).Item("CAB") Is System.DBNull.Value OrElse Len2(DSTabelle.Tables(0).Rows(intI).Item("CAB")) = 0 Then
                     strCab = 0
                 Else
                     strCab = DSTabelle.Tables(0).Rows(intI).Item("CAB")
@@ -535,13 +535,13 @@ Public Class FrmEsportaRIBA
                 ' strAbi and strCab are reused for the customer. The company values were already
                 ' copied into DatiCbiRiba at 1744, so overwriting them here does not affect the
                 ' header fields.
-                If DSPagamentiRiba.Tables(0).Rows(intR).Item("ABI") Is System.DBNull.Value Or Len2(DSPagamentiRiba.Tables(0).Rows(intR).Item("ABI")) = 0 Then
+                If DSPagamentiRiba.Tables(0).Rows(intR).Item("ABI") Is System.DBNull.Value OrElse Len2(DSPagamentiRiba.Tables(0).Rows(intR).Item("ABI")) = 0 Then
                     strAbi = 0
                 Else
                     strAbi = DSPagamentiRiba.Tables(0).Rows(intR).Item("ABI")
                 End If
 
-                If DSPagamentiRiba.Tables(0).Rows(intR).Item("CAB") Is System.DBNull.Value Or Len2(DSPagamentiRiba.Tables(0).Rows(intR).Item("CAB")) = 0 Then
+                If DSPagamentiRiba.Tables(0).Rows(intR).Item("CAB") Is System.DBNull.Value OrElse Len2(DSPagamentiRiba.Tables(0).Rows(intR).Item("CAB")) = 0 Then
                     strCab = 0
                 Else
                     strCab = DSPagamentiRiba.Tables(0).Rows(intR).Item("CAB")
