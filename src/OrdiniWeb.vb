@@ -44,12 +44,12 @@ Partial Public Class OrdiniWeb
     Dim _bitMostraPrezziListini As Boolean
     Dim bitAttivaFiltro As Boolean
     ''' <summary>
-    ''' Strings declared here start as Nothing, not as text. String.IsNullOrEmpty and the &amp;
-    ''' operator tolerate that, but instance calls such as .Trim or .Length throw
-    ''' NullReferenceException.
+    ''' The article selection column of this workstation, named as Elenco_Articoli names it:
+    ''' "select_" and the disk serial. Field initializers run in declaration order, so strCodHD is
+    ''' set first.
     ''' </summary>
-    Private strCodHD As String
-    Dim _nomeCol As String
+    Private strCodHD As String = ModuloFunzioniVarie2.GetHddID()
+    Dim _nomeCol As String = "select_" & strCodHD
     ''' <summary>
     ''' An Integer rather than a Boolean, so it can hold more than two states. It starts at 0, and
     ''' CBool treats any non-zero value as True.
