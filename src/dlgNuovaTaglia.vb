@@ -51,10 +51,12 @@ Public Class dlgNuovaTaglia
             ' The trimmed text is what gets stored, so leading and trailing spaces never reach
             ' TabTaglie.
             Dim DescrizioneTaglia = Trim(txtDescrizioneTaglia.Text)
-            Dim sql As String = "INSERT INTO TabTaglie ([DescrizioneTaglia]) VALUES (@DescrizioneTaglia) "
+            Dim sql As String = "INSERT INTO TabTaglie ([DescrizioneTaglia], [Visibile]) VALUES (@DescrizioneTaglia, @Visibile) "
             Using conn As New SqlConnection(GetConnectionString())
                 Dim command As New SqlCommand(sql, conn)
                 command.Parameters.AddWithValue("@DescrizioneTaglia", DescrizioneTaglia)
+                ' A new size is enabled, so DlgTaglie's default "Taglie abilitate" list shows it.
+                command.Parameters.AddWithValue("@Visibile", True)
 
                 ' A failure to open or insert is shown and handled here, so the owner refresh
                 ' below still runs after a failed insert.
