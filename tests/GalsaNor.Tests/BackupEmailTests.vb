@@ -15,7 +15,6 @@ Public Class BackupEmailTests
 
     ' The daily backup (frmWaiting, its worker running the form's BACKUP DATABASE SQL) writes the .bak file of the
     ' BelbeRel archive, and its RESTORE VERIFYONLY finds that backup in msdb's history.
-    ' (Restore is in frmBackupERipristino, whose constructor can't run under Mono: GetHddID's WMI query is not implemented.)
     <Fact>
     Public Sub BackupGiornalieroScriveIlFile()
         Dim cartella = IO.Path.Combine(IO.Path.GetTempPath(), "backup-t4-" & Guid.NewGuid().ToString("N"))

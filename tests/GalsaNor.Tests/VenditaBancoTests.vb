@@ -30,8 +30,7 @@ Public Class VenditaBancoTests
 
     ' Job: a counter sale on the touch till: the article entered (VerificaTipologiaArt, as its key or barcode does) with quantity 2,
     ' the sale registered writes the type-8 document, its row and the stock unload of 2.
-    <Fact(Skip:="Blocked under Mono: Inizializza calls GetHddID (WMI; ManagementObjectSearcher.Get is NotImplemented on Mono); " &
-                 "PulisciCampi sets txtDataSaldoDoc (MaskedTextBox).Text = Nothing (NullReferenceException in Mono's MaskedTextBox.InputText); " &
+    <Fact(Skip:="Blocked under Mono: PulisciCampi sets txtDataSaldoDoc (MaskedTextBox).Text = Nothing (NullReferenceException in Mono's MaskedTextBox.InputText); " &
                  "RegistraNuovoDoc sets dteOra.Text = ""H:M:S"" (Mono's DateTimePicker parses it exactly: FormatException); " &
                  "ScriviNeiDettagli reads CType(DataDoc.Text, DateTime) and DataDoc.Text is """" on Mono")>
     Public Sub VenditaAlBancoTouchRegistrata()
@@ -89,8 +88,7 @@ Public Class VenditaBancoTests
     ' Job: "Genera Fattura da DDT": FrmGeneraFattura as AF.GeneraFatturaDaDoc opens it lists the customer's DDT;
     ' the DDT chosen and the invoice generated, Form_Documenti opens with its rows and is saved as the user
     ' does (payment chosen, Registra): the invoice carries the DDT's rows and totals and the DDT is marked invoiced.
-    <Fact(Skip:="Blocked under Mono in Form_Documenti: SelezionaTipoDoc calls GetHddID (WMI; NotImplemented on Mono); " &
-                 "PulisciCampi sets txtDataSaldoDoc (MaskedTextBox).Text = Nothing (NullReferenceException in Mono's MaskedTextBox.InputText)")>
+    <Fact(Skip:="Blocked under Mono in Form_Documenti: PulisciCampi sets txtDataSaldoDoc (MaskedTextBox).Text = Nothing (NullReferenceException in Mono's MaskedTextBox.InputText)")>
     Public Sub FatturaGenerataDaDDT()
         PreparaArticolo("TVB-F")
         cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, Piva, CodiceFiscale, Indirizzo, Città, Provincia, Cap, Nazione) " &
