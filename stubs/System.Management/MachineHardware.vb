@@ -74,7 +74,7 @@ Namespace System.Management
             Dim diskSerial = FirstOf(ReadLine("/sys/class/block/" & disk & "/serial"), ReadLine("/sys/class/block/" & disk & "/device/serial"),
                                      pg80.Trim(ControlChars.NullChar, " "c), Derived("disk " & disk, 20))
 
-            Dim uuid = Regex.Match(ReadAll("/run/blkid/blkid.tab"), "<device [^>]*UUID=""([0-9A-Fa-f-]+)""[^>]*>" & Regex.Escape(source) & "<").Groups(1).Value
+            Dim uuid = Regex.Match(ReadAll("/run/blkid/blkid.tab"), "<device [^>]*\sUUID=""([0-9A-Fa-f-]+)""[^>]*>" & Regex.Escape(source) & "<").Groups(1).Value
             Dim volumeSerial = Derived("volume " & source & " " & fsType, 8)
             If uuid.Length >= 8 Then volumeSerial = uuid.Replace("-", "").Substring(0, 8).ToUpperInvariant()
 

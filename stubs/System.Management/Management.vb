@@ -18,7 +18,7 @@ Namespace System.Management
 
     Public Class SelectQuery
 
-        Public Property ClassName As String
+        Friend ReadOnly ClassName As String
 
         ' Takes a class name, or a whole WQL query from which the class after FROM is taken.
         Public Sub New(queryOrClassName As String)
@@ -31,7 +31,7 @@ Namespace System.Management
     Public Class ManagementObjectSearcher
         Implements IDisposable
 
-        Public Property Query As SelectQuery
+        Private ReadOnly Query As SelectQuery
 
         Public Sub New(queryString As String)
             Query = New SelectQuery(queryString)
@@ -50,7 +50,7 @@ Namespace System.Management
     End Class
 
     Public Class ManagementObjectCollection
-        Implements IEnumerable, IDisposable
+        Implements IEnumerable
 
         Private ReadOnly _items As List(Of ManagementObject)
 
@@ -58,38 +58,26 @@ Namespace System.Management
             _items = New List(Of ManagementObject)(items)
         End Sub
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _items.Count
-            End Get
-        End Property
-
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return _items.GetEnumerator()
         End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-        End Sub
     End Class
 
     Public Class PropertyData
 
-        Public ReadOnly Property Name As String
         Public ReadOnly Property Value As Object
 
-        Friend Sub New(name As String, value As Object)
-            Me.Name = name
+        Friend Sub New(value As Object)
             Me.Value = value
         End Sub
     End Class
 
     Public Class PropertyDataCollection
-        Implements IEnumerable
 
         Private ReadOnly _items As New Dictionary(Of String, PropertyData)(StringComparer.OrdinalIgnoreCase)
 
         Friend Sub Add(name As String, value As Object)
-            _items(name) = New PropertyData(name, value)
+            _items(name) = New PropertyData(value)
         End Sub
 
         Default Public ReadOnly Property Item(propertyName As String) As PropertyData
@@ -99,18 +87,13 @@ Namespace System.Management
                 Return p
             End Get
         End Property
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return _items.Values.GetEnumerator()
-        End Function
     End Class
 
     Public Class ManagementObject
-        Implements IDisposable
 
         Private _related As New List(Of ManagementObject)
 
-        Public ReadOnly Property ClassName As String
+        Friend ReadOnly ClassName As String
         Public ReadOnly Property Properties As PropertyDataCollection = New PropertyDataCollection()
 
         Friend Sub New(className As String, ParamArray nameValues As Object())
@@ -146,9 +129,6 @@ Namespace System.Management
         Public Function GetRelated(relatedClass As String) As ManagementObjectCollection
             Return New ManagementObjectCollection(_related.FindAll(Function(o) String.Equals(o.ClassName, relatedClass, StringComparison.OrdinalIgnoreCase)))
         End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-        End Sub
     End Class
 
 End Namespace
