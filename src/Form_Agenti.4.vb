@@ -59,7 +59,7 @@ Partial Public Class Form_Agenti
         txtNome.Text = Nothing
         txtLuogoDiNascita.Text = Nothing
         cmbStatoCivile.Text = Nothing
-        txtDataNascita.Text = Nothing
+        txtDataNascita.Text = ""
         txtLuogoDiNascita.Text = Nothing
 
         txtTelefonoF.Clear()

@@ -734,13 +734,13 @@ Partial Public Class Form_DDTFornitori
             AddHandler textbx.KeyPress, AddressOf MaskedtxtBox_KeyPress    ' intercetta il TextBox
             ' txtDataScadenza is emptied when editing starts. MaskedtxtBox_KeyPress then copies
             ' the cell text into it on each key; the expiry and production date columns share it.
-            txtDataScadenza.Text = Nothing
+            txtDataScadenza.Text = ""
         End If
 
         If colonnacorrente = nCol_DataProdLotto Then
             textbx = e.Control                                  ' memorizza l'oggetto puntato in TextBox 
             AddHandler textbx.KeyPress, AddressOf MaskedtxtBox_KeyPress    ' intercetta il TextBox
-            txtDataScadenza.Text = Nothing
+            txtDataScadenza.Text = ""
         End If
 
     End Sub

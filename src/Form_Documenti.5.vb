@@ -127,7 +127,7 @@ Partial Public Class Form_Documenti
         txtTotImportoPagamento.Text = FormatNumber(0, SQL_intNumDecTotDoc())
 
         lblNotaRate.Text = Nothing
-        txtDataSaldoDoc.Text = Nothing
+        txtDataSaldoDoc.Text = ""
         opzDocSaldato.Checked = False
         panInfoPagDoc.BackColor = Color.Salmon
         linkModDataSaldoDoc.Visible = False

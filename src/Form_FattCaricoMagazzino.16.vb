@@ -148,13 +148,13 @@ Partial Public Class Form_FattCaricoMagazzino
             ' Both lot date columns get the same date-key filter and clear the mirrored date box.
             Dim tb As TextBox = CType(e.Control, TextBox)
             AddHandler tb.KeyPress, AddressOf MaskedtxtBox_KeyPress
-            txtDataScadenza.Text = Nothing
+            txtDataScadenza.Text = ""
         End If
 
         If intColIndice = nCol_DataProdLotto Then
             Dim tb As TextBox = CType(e.Control, TextBox)
             AddHandler tb.KeyPress, AddressOf MaskedtxtBox_KeyPress
-            txtDataScadenza.Text = Nothing
+            txtDataScadenza.Text = ""
         End If
     End Sub
     ''' <summary>
@@ -657,7 +657,7 @@ Partial Public Class Form_FattCaricoMagazzino
     ''' Clears the payment date; the masked box then shows its empty mask.
     ''' </summary>
     Private Sub lnkCancellaDataSaldo_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkCancellaDataSaldo.LinkClicked
-        txtDataSaldoDoc.Text = Nothing
+        txtDataSaldoDoc.Text = ""
     End Sub
     ''' <summary>
     ''' Opens FrmAggDataSaldoDoc modally for this invoice, passing the current payment date or

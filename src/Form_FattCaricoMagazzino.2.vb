@@ -204,7 +204,7 @@ Partial Public Class Form_FattCaricoMagazzino
         txtLibero2.Text = Nothing
         txtLibero3.Text = Nothing
 
-        txtDataSaldoDoc.Text = Nothing
+        txtDataSaldoDoc.Text = ""
         ' An unpaid document is shown with a salmon payment panel and with the link for
         ' changing the settlement date hidden.
         opzDocSaldato.Checked = False

@@ -276,7 +276,7 @@ Partial Public Class Form_RegFatture
 
         lblNotaRate.Text = Nothing
 
-        txtDataSaldoDoc.Text = Nothing
+        txtDataSaldoDoc.Text = ""
         opzDocSaldato.Checked = False
         ' The panel colour, the unchecked opzDocSaldato and the hidden linkModDataSaldoDoc are
         ' reset together.

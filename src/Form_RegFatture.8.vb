@@ -363,7 +363,7 @@ Partial Public Class Form_RegFatture
 
     Private Sub lnkCancellaDataSaldo_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkCancellaDataSaldo.LinkClicked
         ' Clears the masked box, which then shows only its separators.
-        txtDataSaldoDoc.Text = Nothing
+        txtDataSaldoDoc.Text = ""
     End Sub
 
     Private Sub linkModDataSaldoDoc_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles linkModDataSaldoDoc.LinkClicked

@@ -551,7 +551,7 @@ Il documento verrà salvato conservando le scadenze esistenti.", My.Application.
     Private Sub lnkCancellaDataSaldo_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkCancellaDataSaldo.LinkClicked
         ' Only clears the text box. The stored settlement date changes only when the document is
         ' saved.
-        txtDataSaldoDoc.Text = Nothing
+        txtDataSaldoDoc.Text = ""
     End Sub
 
     Private Sub linkModDataSaldoDoc_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles linkModDataSaldoDoc.LinkClicked

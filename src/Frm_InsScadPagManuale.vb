@@ -97,10 +97,10 @@ Public Class Frm_InsScadPagManuale
         ' copied in both branches.
         If ValSaldoResiduoDoc <= 0 Then
             opzDocSaldato.Checked = True
-            txtDataSaldoDoc.Text = strdataSaldoDoc
+            txtDataSaldoDoc.Text = strdataSaldoDoc & ""
         Else
             opzDocSaldato.Checked = False
-            txtDataSaldoDoc.Text = strdataSaldoDoc
+            txtDataSaldoDoc.Text = strdataSaldoDoc & ""
         End If
 
         txtNumDoc.Text = strNumDoc

@@ -492,7 +492,7 @@ Partial Public Class VBTouch_Screen
         txtDaSaldare.Text = FormatNumber(0, SQL_intNumDecTotDoc())
         txtTotImportoPagamento.Text = FormatNumber(0, SQL_intNumDecTotDoc())
         dgRatePagamenti.Rows.Clear()
-        txtDataSaldoDoc.Text = Nothing
+        txtDataSaldoDoc.Text = ""
         opzDocSaldato.Checked = False
         ' The salmon colour is the background this method restores for the payment information
         ' panel.

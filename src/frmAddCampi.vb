@@ -59,9 +59,9 @@ Public Class frmAddCampi
             Case "<AltriDatiGestionali>"
                 TabAltriCampi.SelectedTab = TabAltriDatiGestionale
                 lblTipologia.Text = "Aggiungi valori in 2.2.1.16 <AltriDatiGestionali>"
-                ' Setting the masked box to Nothing leaves only its mask literals, which the save
+                ' Setting the masked box to "" leaves only its mask literals, which the save
                 ' handler reads as no date.
-                txtTipoDato.Clear() : txtRiferimentoTesto.Clear() : txtRiferimentoNumero.Clear() : txtRifData.Text = Nothing
+                txtTipoDato.Clear() : txtRiferimentoTesto.Clear() : txtRiferimentoNumero.Clear() : txtRifData.Text = ""
         End Select
     End Sub
 

@@ -679,7 +679,7 @@ Salva:
     ''' the date in again from the latest payment if the document is still paid.
     ''' </summary>
     Private Sub lnkCancellaDataSaldo_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
-        Me.txtDataSaldoDoc.Text = Nothing
+        Me.txtDataSaldoDoc.Text = ""
         CType(Me.Owner, Form_RiepilogoSaldo).AggiornaDatiInRIga()
     End Sub
 

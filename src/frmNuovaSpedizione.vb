@@ -209,12 +209,12 @@ Public Class frmNuovaSpedizione
         PopolaTxtLuogoDestinazione()
         PopolaTxtVettore()
 
-        ' Assigning Nothing to Text leaves the box empty.
+        ' Assigning "" to Text leaves the box empty.
         txtId.Text = Nothing
         txtNumViaggio.Text = Nothing
-        txtDataPartenza.Text = Nothing
+        txtDataPartenza.Text = ""
         txtLuogoPartenza.Text = Nothing
-        txtDataArrivo.Text = Nothing
+        txtDataArrivo.Text = ""
         txtDestinazione.Text = Nothing
         txtTariffaApplicata.Text = FormatNumber(0, ModSQL_TabParametri.SQL_intNumDecPrz)
         txtAcconto.Text = FormatNumber(0, ModSQL_TabParametri.SQL_intNumDecPrz)
@@ -872,7 +872,7 @@ Public Class frmNuovaSpedizione
                 txtNumViaggio.Text = Trim(rec("numeroViaggio"))
             End If
             If rec("DataPartenza") Is System.DBNull.Value Then
-                txtDataPartenza.Text = Nothing
+                txtDataPartenza.Text = ""
             Else
                 ' Trim converts the stored date to text in the current culture before the masked
                 ' box receives it.
@@ -880,7 +880,7 @@ Public Class frmNuovaSpedizione
             End If
             txtLuogoPartenza.Text = Trim(rec("LuogoPartenza").ToString)
             If rec("DataArrivo") Is System.DBNull.Value Then
-                txtDataArrivo.Text = Nothing
+                txtDataArrivo.Text = ""
             Else
                 txtDataArrivo.Text = Trim(rec("DataArrivo"))
             End If

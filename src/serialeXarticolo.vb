@@ -88,12 +88,12 @@ Public Class serialeXarticolo
         ' Production date comes from the named column and is checked for DBNull first, since
         ' assigning DBNull to a String would fail.
         If dgElencoSerialiLotti.Item("DataProdLotto_", intRowSel).Value Is System.DBNull.Value Then
-            strUltimaDataProdLotto = Nothing
+            strUltimaDataProdLotto = ""
         Else
             strUltimaDataProdLotto = dgElencoSerialiLotti.Item("DataProdLotto_", intRowSel).Value
         End If
 
-        ' Lots (2) carry an expiry from column 3, while serials (3) get Nothing because the
+        ' Lots (2) carry an expiry from column 3, while serials (3) get an empty date because the
         ' Scadenza column is hidden for them. For any other tipology the lot, stock and expiry
         ' variables stay unassigned.
         If intID_TipologiaArt = 2 Then
@@ -103,7 +103,7 @@ Public Class serialeXarticolo
         ElseIf intID_TipologiaArt = 3 Then
             strLottoSeriale = dgElencoSerialiLotti.Item(1, intRowSel).Value
             singGiacenzaLottoSeriale = dgElencoSerialiLotti.Item(2, intRowSel).Value
-            strDataScadenza = Nothing
+            strDataScadenza = ""
         End If
 
         ' Supplier details are read only while one of these four forms is open; otherwise they

@@ -171,7 +171,7 @@ Partial Public Class VBTouch_Screen
 
 
     Private Sub lnkCancellaDataSaldo_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkCancellaDataSaldo.LinkClicked
-        Me.txtDataSaldoDoc.Text = Nothing
+        Me.txtDataSaldoDoc.Text = ""
     End Sub
 
     Private Sub linkModDataSaldoDoc_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles linkModDataSaldoDoc.LinkClicked
