@@ -220,9 +220,9 @@ Partial Public Class Form_DDTFornitori
         strValPeso = Trim(txtPeso.Text)
         strOraTrasporto = Trim(txtOraTrasporto.Text)
         dtOra = Now
-        ' Hours, minutes and seconds are joined without zero padding, so 9:05:07 becomes "9:5:7".
+        ' Hours, minutes and seconds are joined with zero padding, so 9:05:07 gives "09:05:07".
         ' The same text is saved as strScadInserita.
-        dteOra.Text = dtOra.Hour.ToString + ":" + dtOra.Minute.ToString + ":" + dtOra.Second.ToString
+        dteOra.Text = dtOra.Hour.ToString("00") + ":" + dtOra.Minute.ToString("00") + ":" + dtOra.Second.ToString("00")
 
         strScadInserita = dteOra.Text
 

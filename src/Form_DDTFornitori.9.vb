@@ -467,13 +467,13 @@ Esci:
         Dim ImportoResiduo As Decimal = 0
         Dim PercImponibileRicavo As Decimal = 0
 
-        ' The time parts are not zero-padded, so 09:05:03 becomes "9:5:3" before it is written to
+        ' The time parts are zero-padded, so 09:05:03 becomes "09:05:03" before it is written to
         ' the picker and read back.
         Dim dteOra As Date = Now
 
-        Dim HH As String = dteOra.Hour.ToString
-        Dim mm As String = dteOra.Minute.ToString
-        Dim ss As String = dteOra.Second.ToString
+        Dim HH As String = dteOra.Hour.ToString("00")
+        Dim mm As String = dteOra.Minute.ToString("00")
+        Dim ss As String = dteOra.Second.ToString("00")
 
         Me.dteOra.Text = "" & HH & ":" & mm & ":" & ss & ""
         Dim OraRegistrazione As String = Me.dteOra.Text

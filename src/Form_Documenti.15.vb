@@ -283,9 +283,9 @@ Partial Public Class Form_Documenti
             ' close it.
             Attendere.Show()
             Dim fdataEOraAttuali As Date = Now
-            ' Hours, minutes and seconds are not zero-padded. For example 9:05:03 becomes "9:5:3",
+            ' Hours, minutes and seconds are zero-padded. For example 9:05:03 gives "09:05:03",
             ' and that text is saved as the time.
-            dteOra.Text = fdataEOraAttuali.Hour.ToString & ":" & fdataEOraAttuali.Minute.ToString & ":" & fdataEOraAttuali.Second.ToString
+            dteOra.Text = fdataEOraAttuali.Hour.ToString("00") & ":" & fdataEOraAttuali.Minute.ToString("00") & ":" & fdataEOraAttuali.Second.ToString("00")
             Dim Ora As String = dteOra.Text
 
             intVerificaSeCnum = txtNumDoc.Text

@@ -465,16 +465,16 @@ Partial Public Class Form_Documenti
             'Modifica del 27/02/2013
             If verificaInsDataScadenzaLotto() = False Then Exit Sub
 
-            ' The time parts are not zero-padded: 9:05:03 becomes "9:5:3", and that text is the
+            ' The time parts are zero-padded: 9:05:03 gives "09:05:03", and that text is the
             ' stored registration time.
             Dim data As Date = Now
 
             Dim strOra As String
             Dim strMn As String
             Dim strSec As String
-            strOra = data.Hour.ToString
-            strMn = data.Minute.ToString
-            strSec = data.Second.ToString
+            strOra = data.Hour.ToString("00")
+            strMn = data.Minute.ToString("00")
+            strSec = data.Second.ToString("00")
 
             Me.dteOra.Text = strOra & ":" & strMn & ":" & strSec
             Dim strOraRegistraz As String = Me.dteOra.Text

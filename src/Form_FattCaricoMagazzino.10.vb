@@ -368,12 +368,12 @@ Partial Public Class Form_FattCaricoMagazzino
         Dim datDataEmissAsseg As Date?
 
 
-        ' The time string is unpadded (9:05:07 becomes "9:5:7"); strOra is read back from the
+        ' The time string is zero-padded (9:05:07 gives "09:05:07"); strOra is read back from the
         ' picker, so the saved text is in the picker's own format.
         Dim dataOra = Now
-        Dim intRegOra = dataOra.Hour.ToString
-        Dim intRegMin = dataOra.Minute.ToString
-        Dim intRegSec = dataOra.Second.ToString
+        Dim intRegOra = dataOra.Hour.ToString("00")
+        Dim intRegMin = dataOra.Minute.ToString("00")
+        Dim intRegSec = dataOra.Second.ToString("00")
         Me.dteOra.Text = intRegOra & ":" & intRegMin & ":" & intRegSec
         Dim strOra As String = dteOra.Text
         ' The lot-expiry check and the balance-date read come before the limit check and before

@@ -247,12 +247,12 @@ Partial Public Class Form_FattCaricoMagazzino
             Dim numValutazione As Decimal = 0
             Dim numTassoCambio As Decimal = 0
             Dim strRimborso4DirittoFisso As String = ""
-            ' Hour, minute and second are joined without padding, e.g. 9:05:03 becomes "9:5:3";
+            ' Hour, minute and second are joined with padding, e.g. 9:05:03 gives "09:05:03";
             ' the time passed on is what dteOra.Text returns after this assignment.
             Dim datOraModifica As Date = Now
-            Dim strOre_Mod = datOraModifica.Hour.ToString
-            Dim strMinuti_Mod = datOraModifica.Minute.ToString
-            Dim strSecondi_Mod = datOraModifica.Second.ToString
+            Dim strOre_Mod = datOraModifica.Hour.ToString("00")
+            Dim strMinuti_Mod = datOraModifica.Minute.ToString("00")
+            Dim strSecondi_Mod = datOraModifica.Second.ToString("00")
 
             dteOra.Text = strOre_Mod & ":" & strMinuti_Mod & ":" & strSecondi_Mod
 

@@ -54,9 +54,9 @@ Partial Public Class VBTouch_Screen
 
         '----------- inserimento ora ---------
         Dim myOra As DateTime = Now
-        ' The time is built without zero padding, so 9:05:03 becomes "9:5:3". The text read back
+        ' The time is built with zero padding, so 9:05:03 gives "09:05:03". The text read back
         ' from the picker on the next line is the value stored with the document.
-        dteOra.Text = myOra.Hour.ToString + ":" + myOra.Minute.ToString + ":" + myOra.Second.ToString
+        dteOra.Text = myOra.Hour.ToString("00") + ":" + myOra.Minute.ToString("00") + ":" + myOra.Second.ToString("00")
         Dim _ora_Inserimento As String = dteOra.Text
         '----------------------------------------------
 
@@ -481,7 +481,7 @@ Partial Public Class VBTouch_Screen
 
             '----------- inserimento ora ---------
             Dim myOra As DateTime = Now
-            dteOra.Text = myOra.Hour.ToString + ":" + myOra.Minute.ToString + ":" + myOra.Second.ToString
+            dteOra.Text = myOra.Hour.ToString("00") + ":" + myOra.Minute.ToString("00") + ":" + myOra.Second.ToString("00")
             Dim _ora_Inserimento As String = dteOra.Text
             '----------------------------------------------
 

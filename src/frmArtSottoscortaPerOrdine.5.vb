@@ -393,13 +393,13 @@ Partial Public Class frmArtSottoscortaPerOrdine
                 strDescrizioneDoc = strNomeDocumento & " N° " & strNumeroDocumento & " (" & strRagSoc & ")  - del " & strDataDoc
             End If
 
-            ' The time text is built from unpadded parts, so 09:05:07 becomes "9:5:7". It is
+            ' The time text is built from zero-padded parts, so 09:05:07 stays "09:05:07". It is
             ' written into the owner's dteOra and read back, so the saved time is whatever that
             ' control holds after the assignment.
             Dim adesso As Date = Now
-            Dim strOra As String = adesso.Hour.ToString()
-            Dim strMinuti As String = adesso.Minute.ToString()
-            Dim strSecondi As String = adesso.Second.ToString()
+            Dim strOra As String = adesso.Hour.ToString("00")
+            Dim strMinuti As String = adesso.Minute.ToString("00")
+            Dim strSecondi As String = adesso.Second.ToString("00")
             DirectCast(Owner, Form_Documenti).dteOra.Text = strOra & ":" & strMinuti & ":" & strSecondi
             Dim strOraDoc As String = DirectCast(Owner, Form_Documenti).dteOra.Text
             Dim strIDCassa As String = Trim(Mod_CreaFileConfig._IdentificativoCASSA())
@@ -591,12 +591,12 @@ Partial Public Class frmArtSottoscortaPerOrdine
                 strDescrizioneDoc = strNomeDocumento & " N° " & strNumeroDocumento & " (" & strRagSoc & ")  - del " & strDataDoc
             End If
 
-            ' The time text is built and stored the same way: unpadded parts are written into the
+            ' The time text is built and stored the same way: padded parts are written into the
             ' owner's dteOra and read back from it.
             Dim adesso As Date = Now
-            Dim strOra As String = adesso.Hour.ToString()
-            Dim strMinuti As String = adesso.Minute.ToString()
-            Dim strSecondi As String = adesso.Second.ToString()
+            Dim strOra As String = adesso.Hour.ToString("00")
+            Dim strMinuti As String = adesso.Minute.ToString("00")
+            Dim strSecondi As String = adesso.Second.ToString("00")
             DirectCast(Owner, VBTouch_Screen).dteOra.Text = strOra & ":" & strMinuti & ":" & strSecondi
             Dim strOraDoc As String = DirectCast(Owner, VBTouch_Screen).dteOra.Text
             Dim strIDCassa As String = Trim(Mod_CreaFileConfig._IdentificativoCASSA())

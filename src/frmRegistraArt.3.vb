@@ -392,11 +392,11 @@ Partial Public Class frmRegistraArt
 
 
         Dim eOra As DateTime = Now()
-        Dim HH As String = eOra.Hour.ToString()
-        Dim mm As String = eOra.Minute.ToString()
-        Dim ss As String = eOra.Second.ToString()
+        Dim HH As String = eOra.Hour.ToString("00")
+        Dim mm As String = eOra.Minute.ToString("00")
+        Dim ss As String = eOra.Second.ToString("00")
 
-        ' Hour, minute and second are joined without zero padding, so 09:05:03 becomes "9:5:3" in
+        ' Hour, minute and second are joined with zero padding, so 09:05:03 stays "09:05:03" in
         ' dteOra. That text is then saved as the document time.
         dteOra.Text = HH & ":" & mm & ":" & ss
 
