@@ -17,9 +17,13 @@ Partial Public Class Form_Articoli
     Private Sub dgListiniPrezzi_CellValueChanged(sender As Object, e As EventArgs) _
             Handles dgListiniPrezzi.CellValueChanged
         ' An empty grid has no current cell, so the method leaves before touching CurrentCell.
-        If dgListiniPrezzi.Rows.Count = 0 Then
+        ' The cells written below raise this event again (under Mono even for a value that does
+        ' not change); bitInCalcolo lets that nested call return, as this pass sets the whole row.
+        Static bitInCalcolo As Boolean
+        If dgListiniPrezzi.Rows.Count = 0 OrElse bitInCalcolo Then
             Exit Sub
         End If
+        bitInCalcolo = True
 
         Dim InCorso As Boolean
         Dim intIDCodiceIva As Integer
@@ -206,6 +210,7 @@ Partial Public Class Form_Articoli
             End Select
             dgListiniPrezzi.Columns("dgList_Prz4Dec").DataPropertyName = "Prezzo"
         End With
+        bitInCalcolo = False
     End Sub
 
     ''' <summary>
