@@ -1,11 +1,17 @@
 ''' <summary>
-''' Tells whether Excel automation is registered on this computer (its ProgID
-''' Excel.Application resolves to a type), before an export starts it.
+''' Tells whether Excel automation can be started on this computer, the way the export then
+''' starts it: CreateObject("Excel.Application") finds it by its ProgID. The instance made for the
+''' check is closed again at once.
 ''' </summary>
 Module VerificaExcel
 
     Public Function EsisteEXCEL() As Boolean
-        Return Type.GetTypeFromProgID("Excel.Application") IsNot Nothing
+        Try
+            CreateObject("Excel.Application").Quit()
+            Return True
+        Catch
+            Return False
+        End Try
     End Function
 
 End Module
