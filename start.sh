@@ -2,7 +2,7 @@
 # Starts the program as a user does: builds it, starts the SQL Server stand-in if nothing answers on its port,
 # starts Xvfb where there is no display, then runs GalsaNor.exe from the build's output folder under Mono.
 # On a first start (no archive yet in the data folder) it places the flag file the installer leaves, so the
-# program creates its database through script/ScriptArchivioBaseAzienda.sql.
+# program creates its database through script/ScriptArchivioBaseAzienda.sql. A default PDF printer is set up first.
 set -e
 ROOT="$(cd "$(dirname "$0")" && pwd)"
 PORT="${STANDIN_PORT:-14330}"
@@ -10,6 +10,7 @@ STANDIN_DATA="${STANDIN_DATA:-$ROOT/standin-data}"
 # CommonApplicationData under Mono (C:\ProgramData on Windows)
 DATA_DIR="/usr/share/EvralixDB"
 
+bash "$ROOT/.ci/pdf-printer.sh"
 dotnet build "$ROOT/stubs/SqlServerStandIn/SqlServerStandIn.vbproj" -v q -clp:NoSummary
 dotnet build "$ROOT/src/GalsaNor.vbproj" -v q -clp:NoSummary
 
