@@ -1,7 +1,10 @@
 -- Base archive of a company: the tables the program's code reads and writes, in their plainest form.
 -- Run by MyApplication.EseguiScriptSQL after its CREATE DATABASE / USE header, split on GO lines.
--- The chart of accounts (PianoConti_B/C/D, Tab_TipoContoOld, TabLibroGiornale, TabContiPredefiniti) is not made
--- here: the main panel runs ClScrittureContabili.Update_Contabilità when PianoConti_B is missing, and it creates and fills them.
+-- PianoConti_B/C/D, TabLibroGiornale and TabContiPredefiniti are not made here: the main panel runs
+-- ClScrittureContabili.Update_Contabilità when PianoConti_B is missing, and it creates and fills them. The accounts that
+-- TabContiPredefiniti points at are the rows of Tab_TipoConto below; Tab_TipoContoOld is there (empty) because a new
+-- archive has no accounts of the old numbering for Update_Contabilità to carry over.
+-- The rows at the end are those a new archive needs and the code reads back (FatturaPA code lists, subject types...).
 
 CREATE TABLE [dbo].[TabFormati] (
     [IDFormato] int IDENTITY(1,1) NOT NULL,
@@ -1259,17 +1262,17 @@ CREATE TABLE [dbo].[TAB_PARAMETRI] (
     [CodCausale] nvarchar(30) NULL,
     [CodRegIva] nvarchar(30) NULL,
     [CodRegIvaCessCompens] nvarchar(30) NULL,
-    [AliquotaPredef] real NULL,
+    [AliquotaPredef] real NULL DEFAULT 1,
     [IDContoAcq] int NULL,
     [IDContoVend] int NULL,
     [EcoContributo] money NULL,
-    [PercRitAcconto] real NULL,
+    [PercRitAcconto] real NULL DEFAULT 10,
     [AvvisaQtaInferiore] bit NULL,
     [DBAttivaLogin] nvarchar(255) NULL,
     [IDContoServ] int NULL,
-    [NumDecPrezzo] int NULL,
-    [NumDecQta] int NULL,
-    [NumDecTotaliDoc] int NULL,
+    [NumDecPrezzo] int NULL DEFAULT 3,
+    [NumDecQta] int NULL DEFAULT 2,
+    [NumDecTotaliDoc] int NULL DEFAULT 3,
     [IDNumPredefDDTV] int NULL,
     [IDNumPredefFV] int NULL,
     [IDNumPredefPREV] int NULL,
@@ -1527,7 +1530,7 @@ GO
 CREATE TABLE [dbo].[TabCausaleTrasporto] (
     [CodTrasporto] nvarchar(30) NULL,
     [CausaleTrasporto] nvarchar(255) NULL,
-    [IDCausale] int NULL
+    [IDCausale] int IDENTITY(1,1) NOT NULL
 )
 GO
 
@@ -1549,7 +1552,7 @@ CREATE TABLE [dbo].[TabListiniPrezzi] (
     [sconto3] real NULL,
     [AggAutomDaPrzBase] bit NULL,
     [AliquotaIvaFROM] real NULL,
-    [ID] int NULL
+    [ID] int IDENTITY(1,1) NOT NULL
 )
 GO
 
@@ -1639,7 +1642,7 @@ CREATE TABLE [dbo].[TabBanche] (
     [IDAzienda] int NULL,
     [IBAN] nvarchar(255) NULL,
     [NomeBanca] nvarchar(255) NULL,
-    [IDBanca] int NULL,
+    [IDBanca] int IDENTITY(1,1) NOT NULL,
     [CIN] nvarchar(255) NULL,
     [ABI] nvarchar(255) NULL,
     [CAB] nvarchar(255) NULL,
@@ -1663,7 +1666,7 @@ CREATE TABLE [dbo].[ARTICOLI_CLIENTE] (
     [PrezzoScontatoASS] money NULL,
     [IDAzienda] int NULL,
     [IDArticolo] int NULL,
-    [ID] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL,
     [Descrizione] nvarchar(255) NULL,
     [Prezzo] money NULL,
     [IDCodiceIVA] int NULL,
@@ -1685,7 +1688,7 @@ CREATE TABLE [dbo].[TabModalitaPagamento] (
     [descrizione] nvarchar(255) NULL,
     [Predefinito] bit NULL,
     [PagamentoImmediato] nvarchar(255) NULL,
-    [IDModPagamento] int NULL,
+    [IDModPagamento] int IDENTITY(1,1) NOT NULL,
     [Scad1] nvarchar(255) NULL,
     [Scad2] nvarchar(255) NULL,
     [Scad3] nvarchar(255) NULL,
@@ -1762,7 +1765,7 @@ CREATE TABLE [dbo].[DestinazioneMerce] (
     [Telefono] nvarchar(255) NULL,
     [Telefono2] nvarchar(255) NULL,
     [Fax] nvarchar(255) NULL,
-    [IDDestinazione] int NULL,
+    [IDDestinazione] int IDENTITY(1,1) NOT NULL,
     [TipoAnagrafica] nvarchar(255) NULL
 )
 GO
@@ -1774,7 +1777,7 @@ GO
 
 CREATE TABLE [dbo].[TabMemo] (
     [IDAzienda] int NULL,
-    [IDMemo] int NULL,
+    [IDMemo] int IDENTITY(1,1) NOT NULL,
     [Data] datetime NULL,
     [Memo] nvarchar(255) NULL,
     [NotaEseguita] nvarchar(255) NULL
@@ -1801,7 +1804,7 @@ GO
 CREATE TABLE [dbo].[TabMagazzini] (
     [IDAzienda] int NULL,
     [Magazzino] nvarchar(255) NULL,
-    [IDMagazzino] int NULL,
+    [IDMagazzino] int IDENTITY(1,1) NOT NULL,
     [IDcategorie] int NULL,
     [categoria] nvarchar(255) NULL,
     [IDArticolo] int NULL,
@@ -1835,14 +1838,14 @@ CREATE TABLE [dbo].[TabServiziOfferti] (
     [AliquotaIVA] real NULL,
     [IDCoDIva] int NULL,
     [IDTipoConto] int NULL,
-    [IDServizi] int NULL
+    [IDServizi] int IDENTITY(1,1) NOT NULL
 )
 GO
 
 CREATE TABLE [dbo].[CATEGORIE] (
     [IDAzienda] int NULL,
     [categoria] nvarchar(255) NULL,
-    [IDcategorie] int NULL,
+    [IDcategorie] int IDENTITY(1,1) NOT NULL,
     [indice] int NULL,
     [idCategWeb] int NULL,
     [nomeCategCategorie] nvarchar(255) NULL,
@@ -1864,7 +1867,7 @@ CREATE TABLE [dbo].[ARTICOLI_PROD] (
     [IDTipoConto] int NULL,
     [IDArticoloFROM] int NULL,
     [IDArticolo] int NULL,
-    [ID] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL,
     [DescrizioneProd] nvarchar(255) NULL,
     [Provvigione] real NULL
 )
@@ -1938,7 +1941,7 @@ CREATE TABLE [dbo].[SpeseCalcolate] (
     [CalcolaSuTotale] nvarchar(255) NULL,
     [RitAcconto] nvarchar(255) NULL,
     [IDTipoConto] int NULL,
-    [IDSpesaC] int NULL
+    [IDSpesaC] int IDENTITY(1,1) NOT NULL
 )
 GO
 
@@ -1974,7 +1977,8 @@ CREATE TABLE [dbo].[TabImpostaScadenzaIVA] (
     [GiornoInizio] nvarchar(255) NULL,
     [MeseInizio] nvarchar(255) NULL,
     [GiornoFine] nvarchar(255) NULL,
-    [MeseFine] nvarchar(255) NULL
+    [MeseFine] nvarchar(255) NULL,
+    [IDDataScadTrim] int NULL
 )
 GO
 
@@ -1992,7 +1996,7 @@ GO
 
 CREATE TABLE [dbo].[TabNumerazioneSec] (
     [Descrizione] nvarchar(255) NULL,
-    [IDNumSec] int NULL
+    [IDNumSec] int IDENTITY(1,1) NOT NULL
 )
 GO
 
@@ -2009,7 +2013,7 @@ CREATE TABLE [dbo].[TabeAmezzo] (
 GO
 
 CREATE TABLE [dbo].[TabUbicazioneArticolo] (
-    [ID] int NULL,
+    [ID] int IDENTITY(1,1) NOT NULL,
     [IDMagazzino] int NULL,
     [IDArticolo] int NULL,
     [IDUbicazione] int NULL,
@@ -2034,13 +2038,15 @@ GO
 CREATE TABLE [dbo].[TabellaUnitaMIsura] (
     [UM] nvarchar(255) NULL,
     [Descrizione] nvarchar(255) NULL,
-    [IDUnitaMisura] int NULL
+    [IDUnitaMisura] int IDENTITY(1,1) NOT NULL
 )
 GO
 
 CREATE TABLE [dbo].[TabServerSMTP] (
     [Smtp] nvarchar(255) NULL,
-    [IDServer] int IDENTITY(1,1) NOT NULL
+    [IDServer] int IDENTITY(1,1) NOT NULL,
+    [Descrizione] nvarchar(255) NULL,
+    [Selezionato] bit NULL
 )
 GO
 
@@ -2418,7 +2424,7 @@ CREATE TABLE [dbo].[SpeseDocumento] (
     [AliquotaIVA] real NULL,
     [Prezzo] money NULL,
     [IDCodiceIVA] int NULL,
-    [IDSpesaDoc] int NULL,
+    [IDSpesaDoc] int IDENTITY(1,1) NOT NULL,
     [IDTipoconto] int NULL,
     [Tipologia] nvarchar(255) NULL
 )
@@ -2480,4 +2486,166 @@ GO
 CREATE TABLE [dbo].[MenuPrincipale] (
     [name] nvarchar(255) NULL
 )
+GO
+
+CREATE TABLE [dbo].[TabAspettoBeni] (
+    [IDAspettoBeni] int IDENTITY(1,1) NOT NULL,
+    [AspettoBeni] nvarchar(100) NULL
+)
+GO
+
+CREATE TABLE [dbo].[Tab_NaturaGiuridica] (
+    [IDNaturaGiuridica] int IDENTITY(1,1) NOT NULL,
+    [Codice] nvarchar(20) NULL,
+    [Descrizione] nvarchar(200) NULL
+)
+GO
+
+CREATE TABLE [dbo].[Tab_TipoContoOld] (
+    [IDTipoConto] int NULL,
+    [Descrizione] nvarchar(200) NULL,
+    [Tipologia] nvarchar(20) NULL,
+    [CodContropartita] nvarchar(20) NULL
+)
+GO
+
+INSERT INTO [TabCodificaFattPA] ([Codifica], [Descrizione], [TipoCodifica]) VALUES
+(N'RF01', N'Ordinario', N'RF'),
+(N'RF02', N'Contribuenti minimi (art.1, c.96-117, L. 244/07)', N'RF'),
+(N'RF03', N'Nuove iniziative produttive (art.13, L. 388/00)', N'RF'),
+(N'RF04', N'Agricoltura e attività connesse e pesca (artt.34 e 34-bis, DPR 633/72)', N'RF'),
+(N'RF05', N'Vendita sali e tabacchi (art.74, c.1, DPR. 633/72)', N'RF'),
+(N'RF06', N'Commercio fiammiferi (art.74, c.1, DPR 633/72)', N'RF'),
+(N'RF07', N'Editoria (art.74, c.1, DPR 633/72)', N'RF'),
+(N'RF08', N'Gestione servizi telefonia pubblica (art.74, c.1, DPR 633/72)', N'RF'),
+(N'RF09', N'Rivendita documenti di trasporto pubblico e di sosta (art.74, c.1, DPR 633/72)', N'RF'),
+(N'RF10', N'Intrattenimenti, giochi e altre attività di cui alla tariffa allegata al DPR 640/72 (art.74, c.6, DPR 633/72)', N'RF'),
+(N'RF11', N'Agenzie viaggi e turismo (art.74-ter, DPR 633/72)', N'RF'),
+(N'RF12', N'Agriturismo (art.5, c.2, L. 413/91)', N'RF'),
+(N'RF13', N'Vendite a domicilio (art.25-bis, c.6, DPR 600/73)', N'RF'),
+(N'RF14', N'Rivendita beni usati, oggetti d’arte, d’antiquariato o da collezione (art.36, DL 41/95)', N'RF'),
+(N'RF15', N'Agenzie di vendite all’asta di oggetti d’arte, antiquariato o da collezione (art.40-bis, DL 41/95)', N'RF'),
+(N'RF16', N'IVA per cassa P.A. (art.6, c.5, DPR 633/72)', N'RF'),
+(N'RF17', N'IVA per cassa soggetti con vol. d’affari inferiore ad euro 200.000 (art.7, DL 185/2008)', N'RF'),
+(N'RF18', N'Altro', N'RF'),
+(N'RF19', N'Regime forfettario (art.1, c.54-89, L. 190/2014)', N'RF'),
+(N'TC01', N'Cassa nazionale previdenza e assistenza avvocati e procuratori legali', N'TC'),
+(N'TC02', N'Cassa previdenza dottori commercialisti', N'TC'),
+(N'TC03', N'Cassa previdenza e assistenza geometri', N'TC'),
+(N'TC04', N'Cassa nazionale previdenza e assistenza ingegneri e architetti liberi professionisti', N'TC'),
+(N'TC05', N'Cassa nazionale del notariato', N'TC'),
+(N'TC06', N'Cassa nazionale previdenza e assistenza ragionieri e periti commerciali', N'TC'),
+(N'TC07', N'Ente nazionale assistenza agenti e rappresentanti di commercio (ENASARCO)', N'TC'),
+(N'TC08', N'Ente nazionale previdenza e assistenza consulenti del lavoro (ENPACL)', N'TC'),
+(N'TC09', N'Ente nazionale previdenza e assistenza medici (ENPAM)', N'TC'),
+(N'TC10', N'Ente nazionale previdenza e assistenza farmacisti (ENPAF)', N'TC'),
+(N'TC11', N'Ente nazionale previdenza e assistenza veterinari (ENPAV)', N'TC'),
+(N'TC12', N'Ente nazionale previdenza e assistenza impiegati dell''agricoltura (ENPAIA)', N'TC'),
+(N'TC13', N'Fondo previdenza impiegati imprese di spedizione e agenzie marittime', N'TC'),
+(N'TC14', N'Istituto nazionale previdenza giornalisti italiani (INPGI)', N'TC'),
+(N'TC15', N'Opera nazionale assistenza orfani sanitari italiani (ONAOSI)', N'TC'),
+(N'TC16', N'Cassa autonoma assistenza integrativa giornalisti italiani (CASAGIT)', N'TC'),
+(N'TC17', N'Ente previdenza periti industriali e periti industriali laureati (EPPI)', N'TC'),
+(N'TC18', N'Ente previdenza e assistenza pluricategoriale (EPAP)', N'TC'),
+(N'TC19', N'Ente nazionale previdenza e assistenza biologi (ENPAB)', N'TC'),
+(N'TC20', N'Ente nazionale previdenza e assistenza professione infermieristica (ENPAPI)', N'TC'),
+(N'TC21', N'Ente nazionale previdenza e assistenza psicologi (ENPAP)', N'TC'),
+(N'TC22', N'INPS', N'TC'),
+(N'MP01', N'Contanti', N'MP'),
+(N'MP02', N'Assegno', N'MP'),
+(N'MP03', N'Assegno circolare', N'MP'),
+(N'MP04', N'contanti presso Tesoreria', N'MP'),
+(N'MP05', N'Bonifico', N'MP'),
+(N'MP06', N'vaglia cambiario', N'MP'),
+(N'MP07', N'bollettino bancario', N'MP'),
+(N'MP08', N'carta di pagamento', N'MP'),
+(N'MP09', N'RID', N'MP'),
+(N'MP10', N'RID utenze', N'MP'),
+(N'MP11', N'RID veloce', N'MP'),
+(N'MP12', N'RIBA', N'MP'),
+(N'MP13', N'MAV', N'MP'),
+(N'MP14', N'quietanza erario', N'MP'),
+(N'MP15', N'giroconto su conti di contabilità speciale', N'MP'),
+(N'MP16', N'domiciliazione bancaria', N'MP'),
+(N'MP17', N'domiciliazione postale', N'MP'),
+(N'MP18', N'bollettino di c/c postale', N'MP'),
+(N'MP19', N'SEPA Direct Debit', N'MP'),
+(N'MP20', N'SEPA Direct Debit CORE', N'MP'),
+(N'MP21', N'SEPA Direct Debit B2B', N'MP'),
+(N'TD01', N'fattura', N'TD'),
+(N'TD02', N'acconto/anticipo su fattura', N'TD'),
+(N'TD03', N'acconto/anticipo su parcella', N'TD'),
+(N'TD04', N'nota di credito', N'TD'),
+(N'TD05', N'nota di debito', N'TD'),
+(N'TD06', N'parcella', N'TD'),
+(N'MP22', N'Trattenuta su somme già riscosse', N'MP'),
+(N'MP23', N'PagoPA', N'MP'),
+(N'', N'Non definito', N'MP'),
+(N'', N'Altro...', N'MP'),
+(N'N1', N'Escluse ex art. 15', N'N'),
+(N'N2.1', N'Non soggette ad IVA ai sensi degli artt. da 7 a 7-septies del DPR 633/72', N'N'),
+(N'N2.2', N'Non soggette - altri casi', N'N'),
+(N'N3.1', N'Non imponibili - esportazioni', N'N'),
+(N'N3.2', N'Non imponibili - cessioni intracomunitarie', N'N'),
+(N'N3.3', N'Non imponibili - cessioni verso San Marino', N'N'),
+(N'N3.4', N'Non imponibili - operazioni assimilate alle cessioni all''esportazione', N'N'),
+(N'N3.5', N'Non imponibili - a seguito di dichiarazioni d''intento', N'N'),
+(N'N3.6', N'Non imponibili - altre operazioni che non concorrono alla formazione del plafond', N'N'),
+(N'N4', N'Esenti', N'N'),
+(N'N5', N'Regime del margine / IVA non esposta in fattura', N'N'),
+(N'N6.1', N'Inversione contabile - cessione di rottami e altri materiali di recupero', N'N'),
+(N'N6.2', N'Inversione contabile - cessione di oro e argento puro', N'N'),
+(N'N6.3', N'Inversione contabile - subappalto nel settore edile', N'N'),
+(N'N6.4', N'Inversione contabile - cessione di fabbricati', N'N'),
+(N'N6.5', N'Inversione contabile - cessione di telefoni cellulari', N'N'),
+(N'N6.6', N'Inversione contabile - cessione di prodotti elettronici', N'N'),
+(N'N6.7', N'Inversione contabile - prestazioni comparto edile e settori connessi', N'N'),
+(N'N6.8', N'Inversione contabile - operazioni settore energetico', N'N'),
+(N'N6.9', N'Inversione contabile - altri casi', N'N'),
+(N'N7', N'IVA assolta in altro stato UE', N'N')
+GO
+
+SET IDENTITY_INSERT [Tab_TipologiaSoggetto] ON
+INSERT INTO [Tab_TipologiaSoggetto] ([IDTipologia], [Descrizione], [Note]) VALUES
+(1, N'Società', N''), (2, N'Ditta Individuale', N''), (13, N'Persona Fisica', N''), (14, N'Condominio/Associazione', N'')
+SET IDENTITY_INSERT [Tab_TipologiaSoggetto] OFF
+GO
+
+INSERT INTO [TabCategoriaColori] ([CategoriaColore]) VALUES (N'COLORI_GESTIONALE')
+GO
+
+INSERT INTO [TabCategoriaProvvigione] ([CodCategProvv], [DescrizioneCategProvv]) VALUES
+(N'CP1', N'Provvigione agenti Tipo 1'), (N'CP2', N'Provvigione agenti Tipo 2'), (N'CP3', N'Provvigione agenti Tipo 3')
+GO
+
+SET IDENTITY_INSERT [TabModalitaPagamento] ON
+INSERT INTO [TabModalitaPagamento] ([IDModPagamento], [descrizione], [TipoPagamento], [AccreditoIn], [Predefinito], [PagamentoImmediato], [IDBanca], [nGiorniAdd], [opzGiorniAdd]) VALUES
+(11, N'Contanti', N'Contanti', N'Cassa', 1, N'True', 0, 0, 0), (70, N'Bonifico', N'Bonifico', N'Banca', 0, N'False', 0, 0, 0)
+SET IDENTITY_INSERT [TabModalitaPagamento] OFF
+GO
+
+INSERT INTO [TabellaCodiciIva] ([CodiceIva], [AliquotaIva], [Descrizione], [predefinita]) VALUES (N'i22', 22, N'Aliquota 22%', 1)
+GO
+
+INSERT INTO [TabImpostaScadenzaIVA] ([IDDataScadTrim], [GiornoInizio], [MeseInizio], [GiornoFine], [MeseFine]) VALUES
+(1, N'1', N'1', N'31', N'3'), (2, N'1', N'4', N'30', N'6'), (3, N'1', N'7', N'30', N'9'), (4, N'1', N'10', N'31', N'12')
+GO
+
+SET IDENTITY_INSERT [Tab_TipoConto] ON
+INSERT INTO [Tab_TipoConto] ([IDTipoConto], [CodConto], [Descrizione], [SezioneBilancio], [Tipologia], [A], [Visibile], [IDTipoContoOld], [CodContropartita]) VALUES
+(390, N'278101', N'Cassa', N'Patrimoniale', N'Attività', N'PA', 1, 0, N''),
+(456, N'350101', N'Utile dell''esercizio', N'Patrimoniale', N'Passività', N'PP', 1, 0, N''),
+(457, N'350201', N'Perdita dell''esercizio', N'Patrimoniale', N'Passività', N'PP', 1, 0, N''),
+(636, N'502103', N'Corrispettivi', N'Economico', N'Ricavo', N'EC', 1, 0, N''),
+(1479, N'502122', N'Merci c\vendite', N'Economico', N'Ricavo', N'EC', 1, 0, N''),
+(1480, N'602318', N'Merci c\acquisti', N'Economico', N'Costo', N'EC', 1, 0, N''),
+(1481, N'240713', N'Iva ns\credito', N'Patrimoniale', N'Attività', N'PA', 1, 0, N''),
+(1482, N'482704', N'Iva ns\debito', N'Patrimoniale', N'Passività', N'PP', 1, 0, N''),
+(1483, N'274103', N'Banca 1 c\c', N'Patrimoniale', N'Attività', N'PA', 1, 0, N''),
+(1486, N'456103', N'Debiti v\fornitori', N'Patrimoniale', N'Passività', N'PP', 1, 0, N''),
+(1487, N'214100', N'Crediti v\clienti', N'Patrimoniale', N'Attività', N'PA', 1, 0, N''),
+(1488, N'502100', N'Spese Trasporto', N'Economico', N'Costo', N'EC', 1, 0, N''),
+(1492, N'502123', N'Ricavi Accessori', N'Economico', N'Ricavo', N'EC', 1, 0, N''),
+(1493, N'480306', N'Erario c\ritenute da versare', N'Patrimoniale', N'Passività', N'PP', 1, 0, N'')
+SET IDENTITY_INSERT [Tab_TipoConto] OFF
 GO
