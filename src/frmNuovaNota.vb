@@ -234,6 +234,7 @@ Public Class frmNuovaNota
                 End If
             Else
                 'trovato il nominativo ed aggiorno la textbox
+                intIDANagrafica = intElementoSel
                 txtIDAnagrafica.Text = intElementoSel
                 strRagSociale = cl.sqlScalar_str("SELECT DescrizioneNominativo FROM ANAGRAFICA WHERE IDAnagrafica ='" & intElementoSel & "'")
                 txtCercaXNominativo.Text = Trim(strRagSociale)
