@@ -26,6 +26,13 @@ Public Class SelPathFileERC
     Private Sub btnAnnulla_Click(sender As Object, e As EventArgs) Handles btnClose.Click
         Close()
     End Sub
+    ' Each Conferma button is shown once its box holds a value to save (typed, chosen or read on Load).
+    Private Sub txtPercorsoECR_TextChanged(sender As Object, e As EventArgs) Handles txtPercorsoECR.TextChanged
+        btnModificaPathECR.Visible = True
+    End Sub
+    Private Sub txtCodAttivazioneECR_TextChanged(sender As Object, e As EventArgs) Handles txtCodAttivazioneECR.TextChanged
+        btnOKCodAttivazione.Visible = True
+    End Sub
     Private Sub btnModificaPathECR_Click(sender As Object, e As EventArgs) Handles btnModificaPathECR.Click
         ' The blank check runs on the raw text, before trimming.
         If VerificaLunghezzaNulla.Len2(txtPercorsoECR.Text) = 0 Then

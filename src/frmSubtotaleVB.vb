@@ -2,8 +2,8 @@
 ''' Subtotal of the counter sale. The caller (VBTouch_Screen) sets the total, the customer, the
 ''' chosen payment and the cash given before ShowDialog. The four quick payment buttons are read by
 ''' LetturaPagamPredefiniti from the stored predefined payments (dlgPulsantiPagamVB sets them and
-''' calls it back). Confirm hands payment, cash and change back to the owner and emits the receipt
-''' through its Registra_EmettiScontrino.
+''' calls it back). Confirm hands payment, cash and change back to the owner, which prints the receipt
+''' on the fiscal register and records the sale (Stampa_e_RegistraScontrino).
 ''' </summary>
 Public Class frmSubtotaleVB
 
@@ -69,7 +69,10 @@ Public Class frmSubtotaleVB
             If intIDPagamentoSelez <> 0 Then .cmbPagamento.SelectedValue = intIDPagamentoSelez
             .txtContante.Text = If(valContante = 0, Nothing, FormatNumber(valContante, 2))
             .txtResto.Text = If(valResto = 0, Nothing, FormatNumber(valResto, 2))
-            If .Registra_EmettiScontrino(intIDPagamentoSelez) = False Then Exit Sub
+            ' The receipt goes to the fiscal register and the sale is recorded; a customer's tax code or
+            ' VAT number makes it a "scontrino parlante" that prints them.
+            Dim cfPiva As String = If(Len2(_cfiscale) <> 0, _cfiscale, _piva)
+            .Stampa_e_RegistraScontrino(If(Len2(cfPiva) = 0, "Scontrino", "ScontrinoParlante"), cfPiva, Trim(.txtCliente.Text), intIDPagamentoSelez)
         End With
         Close()
     End Sub
