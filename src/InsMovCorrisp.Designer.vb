@@ -344,6 +344,7 @@ Partial Class InsMovCorrisp
         '
         'dgAliquote
         '
+        Me.dgAliquote.AllowUserToAddRows = False
         Me.dgAliquote.AllowUserToDeleteRows = False
         Me.dgAliquote.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)

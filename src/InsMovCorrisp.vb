@@ -860,6 +860,8 @@ Public Class InsMovCorrisp
         ' The column is added before it is configured. With no DisplayIndex set, it stays at the
         ' end, so its index equals ColumnCount - 1.
         dgAliquote.Columns.AddRange(New DataGridViewColumn() {DataGridViewTextBoxColumn})
+        ' Row 0 is a real row that holds the codes (the grid adds no new-row line, whose values Mono does not keep).
+        If dgAliquote.RowCount = 0 Then dgAliquote.Rows.Add()
 
         With DataGridViewTextBoxColumn
 
