@@ -1,0 +1,253 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports GalsaNor
+
+' Payments, till, web orders, sizes, reminders, company archives and daily takings, through the forms as
+' the panel opens them. Codes/names start with "TPC" so they don't meet other tests' data.
+<Collection("Archivio")>
+Public Class PagamentiCassaTabelleTests
+    Implements IDisposable
+
+    Private ReadOnly culturaPrima As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    Public Sub New()
+        ' Set by PannelloPrincipale_Load at start (single company): where the program's settings file lives.
+        strCartellaArchivio = "Configurazione"
+        ' Set by MyApplication_Startup: the forms read and write dates and amounts in it.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = culturaPrima
+    End Sub
+
+    ' A private handler of a form (a link's LinkClicked, a grid's CellEndEdit), run as its event does.
+    Private Shared Sub Esegui(f As Object, metodo As String, Optional e As EventArgs = Nothing)
+        f.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, e})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Cartella(nome As String) As String
+        Dim d = IO.Path.Combine(IO.Path.GetTempPath(), nome & Environment.GetEnvironmentVariable("STANDIN_TEST_PORT"))
+        If IO.Directory.Exists(d) Then IO.Directory.Delete(d, True)
+        Return d
+    End Function
+
+    Private Shared Function NuovoCliente(codice As String, nome As String, Optional abi As String = Nothing, Optional cab As String = Nothing) As Integer
+        cl._ExecuteNonQueryParam("INSERT INTO ANAGRAFICA (Codice, DescrizioneNominativo, TipoContatto, bitCliente, bitDisabilita, Piva, Indirizzo, Cap, Città, Provincia, ABI, CAB) " &
+                                 "VALUES (@c, @n, 1, 1, 0, '01234567897', 'Via Roma 1', '40100', 'Bologna', 'BO', @abi, @cab)",
+                                 New Dictionary(Of String, Object) From {{"@c", codice}, {"@n", nome}, {"@abi", If(CObj(abi), DBNull.Value)}, {"@cab", If(CObj(cab), DBNull.Value)}}, "")
+        Return cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA WHERE Codice = '" & codice & "'", Nothing)
+    End Function
+
+    ' Job: RiBa export. A customer without bank codes is listed as missing ABI/CAB and nothing is written; the
+    ' folder is set in FormAggPath (Aggiorna); the file for two due dates carries the customer's codes.
+    <Fact>
+    Public Sub RibaElencaClienteSenzaBancaEScriveIlFile()
+        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabBanche WHERE IDAnagrafica = 0 AND Predefinito = 1", Nothing) = 0 Then
+            cl._sql_comando("INSERT INTO TabBanche (IDAnagrafica, NomeBanca, ABI, CAB, CodiceSIA, CCNum, Predefinito) VALUES (0, 'TPC Banca', '03069', '09606', 'A1B2C', '000000123456', 'True')")
+        End If
+        Dim conBanca = NuovoCliente("TPC-R1", "TPC Riba Con Banca", "01005", "01600")
+        Dim senzaBanca = NuovoCliente("TPC-R2", "TPC Riba Senza Banca")
+        For Each rata In {(conBanca, New Date(2026, 4, 30), 100.5D), (conBanca, New Date(2026, 5, 31), 49.5D), (senzaBanca, New Date(2026, 4, 30), 10D)}
+            SQL_RegistraPagamenti(0, "RiBa 30/60", rata.Item2, rata.Item3, False, True, False, 2, "Fattura", 0, "77/TPC", New Date(2026, 3, 10), 150D,
+                                  rata.Item1, "", "", Nothing, rata.Item3, 0D, 0, False, 1, 0, "", "", 1, False, "", "RIBA", Nothing, False, False)
+        Next
+        Dim dir = Cartella("tpc-riba")
+        Dim percorso As New FormAggPath With {.NomeCartella = "CartellaRIBA"}
+        Dim f As New FrmEsportaRIBA
+        Using r As New RispostaModali
+            percorso.Show()
+            percorso.txtPercorsoFile.Text = dir
+            Esegui(percorso, "lnkAggiorna_LinkClicked")
+            f.Show()
+            f.btnEmettiRiba.PerformClick()
+            Application.DoEvents()
+            Assert.Contains(r.Testi, Function(t) t.StartsWith("Elenco Noninativi"))
+            Assert.False(IO.Directory.Exists(dir))
+            f.txtIDAnagr.Text = conBanca.ToString()
+            f.Filtra()
+            Assert.Equal(2, f.dgRiba.RowCount)
+            f.btnEmettiRiba.PerformClick()
+            Application.DoEvents()
+        End Using
+        f.Close()
+        Dim righe = IO.File.ReadAllLines(IO.Directory.GetFiles(dir).Single())
+        Dim record14 = righe.Where(Function(x) x.StartsWith(" 14")).ToList()
+        Assert.Equal(2, record14.Count)
+        Assert.All(record14, Sub(x) Assert.Contains("0100501600", x))
+        Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM TabPagamenti WHERE IDAnagrafica = " & conBanca & " AND RibaEmessa = 0", Nothing))
+    End Sub
+
+    ' Job: till sale. The register's folder and code are set in SelPathFileERC (each Conferma shows once its box is
+    ' filled); the subtotal's "Emetti scontrino" on a sale of two articles writes SR_START/SR_DATI and records it.
+    <Fact(Skip:="Needs the unactivated licence file a first start leaves (issue 12's fixture): without it VBTouch_Screen's Load " &
+                 "stops at the licence check (Application.Exit); not shown, its DataDoc.Text is empty under Mono. Tried by use in /tmp/tries-17/cassa.cs")>
+    Public Sub VenditaPagataScriveIFileDelRegistratore()
+        Dim dir = Cartella("tpc-ecr")
+        IO.Directory.CreateDirectory(dir)
+        Dim idIva = cl._sqlScalar_int("SELECT MIN(IDCodiceIva) FROM TabellaCodiciIva WHERE AliquotaIva = 22", Nothing)
+        If cl._sqlScalar_int("SELECT COUNT(*) FROM ARTICOLI_REPARTI", Nothing) = 0 Then
+            cl._sql_comando("INSERT INTO ARTICOLI_REPARTI (NumReparto, Descrizione, IDCodiceIva, Aliquota) VALUES ('1', 'TPC Reparto', " & idIva & ", 22)")
+        End If
+        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabListiniDescrizione WHERE IDListino = 1", Nothing) = 0 Then
+            cl._sql_comando("INSERT INTO TabListiniDescrizione (IDListino, Descrizione, abilitato) VALUES (1, 'TPC Listino', 1)")
+        End If
+        Dim articoli As New List(Of Integer)
+        For Each a In {("TPC-C1", 10D), ("TPC-C2", 5D)}
+            cl._sql_comando("INSERT INTO ARTICOLI (CodiceArticolo, Descrizione, UM, IDCodiceIva, AliquotaIva, QtàDisponibile) VALUES ('" & a.Item1 & "', 'TPC Articolo " & a.Item1 & "', 'PZ', " & idIva & ", 22, 10)")
+            articoli.Add(cl._sqlScalar_int("SELECT MAX(IDArticolo) FROM ARTICOLI WHERE CodiceArticolo = '" & a.Item1 & "'", Nothing))
+            cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, IDCodiceIva, AliquotaIva) VALUES (1, " & articoli.Last() & ", " & Str(a.Item2) & ", " & Str(a.Item2 * 1.22D) & ", " & idIva & ", 22)")
+        Next
+        Dim vendite = cl._sqlScalar_int("SELECT COUNT(*) FROM TabDocumenti WHERE TipoDocumento = 8", Nothing)
+        Using r As New RispostaModali
+            Dim ecr As New SelPathFileERC
+            ecr.Show()
+            ecr.txtPercorsoECR.Text = dir
+            ecr.txtCodAttivazioneECR.Text = "TPC-ECR-1"
+            ecr.btnModificaPathECR.PerformClick()
+            ecr.btnOKCodAttivazione.PerformClick()
+            ecr.Close()
+            Dim t As New VBTouch_Screen
+            Try
+                t.ValorizzaNumCol() : t.Inizializza(8) : t.NuovoDocumento() : t.Show()
+                t.cmbListino.SelectedValue = 1
+                t.VerificaTipologiaArt(articoli(0), Convert.ToInt32(t.cmbMagazzino.SelectedValue), 2, False, 0D)
+                t.VerificaTipologiaArt(articoli(1), Convert.ToInt32(t.cmbMagazzino.SelectedValue), 1, False, 0D)
+                Dim s As New frmSubtotaleVB With {.Owner = t, .valTotale = 30.5D, .intIDPagamentoSelez = 11}
+                s.Show()
+                s.txtContante.Text = "50"
+                s.btnConferma.PerformClick()
+                Application.DoEvents()
+            Finally
+                t.Dispose()
+            End Try
+            Assert.Equal("TPC-ECR-1", IO.File.ReadAllText(IO.Path.Combine(dir, "SR_START.001")).Trim())
+            Dim dati = IO.File.ReadAllLines(IO.Path.Combine(dir, "SR_DATI.001"))
+            Assert.Equal(2, dati.Count(Function(x) x.StartsWith("PLUD")))
+            Assert.Equal("CASH,V5000;", dati.Last())
+            Assert.Equal(vendite + 1, cl._sqlScalar_int("SELECT COUNT(*) FROM TabDocumenti WHERE TipoDocumento = 8", Nothing))
+        End Using
+    End Sub
+
+    ' Job: web orders open; Load clears this workstation's article selection column ("select_" and the disk
+    ' serial, as the article list names it) and the cloud service's refusal is shown, with no SQL error.
+    <Fact>
+    Public Sub OrdiniWebApronoEAzzeranoLaSelezione()
+        Dim colonna = "select_" & ModuloFunzioniVarie2.GetHddID()
+        If verificaEsistColonnaInDB("ARTICOLI", colonna) = 0 Then CreaColonnaInDB("ARTICOLI", colonna, "bit NULL")
+        cl._sql_comando("INSERT INTO ARTICOLI (CodiceArticolo, Descrizione, [" & colonna & "]) VALUES ('TPC-W1', 'TPC Articolo web', 'True')")
+        Using r As New RispostaModali
+            Dim f As New OrdiniWeb
+            f.Show()
+            Application.DoEvents()
+            f.Close()
+            Assert.DoesNotContain(r.Testi, Function(t) t.Contains("SQL") OrElse t.Contains("syntax") OrElse t.Contains("column"))
+        End Using
+        Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM ARTICOLI WHERE [" & colonna & "] = 1", Nothing))
+    End Sub
+
+    ' Job: sizes. Two sizes added through dlgNuovaTaglia are listed by DlgTaglie, the last one current; an empty
+    ' description is refused.
+    <Fact>
+    Public Sub DueTaglieSalvateEdElencate()
+        Using r As New RispostaModali
+            Dim d As New DlgTaglie
+            d.Show()
+            For Each nome In {"", "TPC S-M-L", "TPC 38-40"}
+                Dim n As New dlgNuovaTaglia With {.Owner = d}
+                n.Show()
+                n.txtDescrizioneTaglia.Text = nome
+                n.btnAggiungi.PerformClick()
+                Application.DoEvents()
+                If Not n.IsDisposed Then n.Close()
+            Next
+            Dim elenco = d.dgGrid.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CStr(x.Cells("colDescrizioneTaglia").Value)).ToList()
+            Assert.Contains("TPC S-M-L", elenco)
+            Assert.Equal("TPC 38-40", elenco(d.dgGrid.CurrentCell.RowIndex))
+            Assert.Single(r.Testi)
+            d.Close()
+        End Using
+    End Sub
+
+    ' Job: account reminders. A note saved in frmNuovaNota with the customer chosen from btnClienti's list is
+    ' saved with that customer and listed by PromemoriaConti.
+    <Fact>
+    Public Sub PromemoriaConClienteElencato()
+        Dim id = NuovoCliente("TPC-P1", "TPC Promemoria Srl")
+        Dim scelta As New Timer With {.Interval = 100}
+        AddHandler scelta.Tick, Sub()
+                                    Dim elenco = Application.OpenForms.OfType(Of Form_RicercaNominativi)().FirstOrDefault(Function(x) x.Visible)
+                                    If elenco Is Nothing Then Exit Sub
+                                    scelta.Stop()
+                                    elenco.txtCercaXRagSociale.Text = "TPC Promemoria"
+                                    elenco.dgElencoNominativi.CurrentCell = elenco.dgElencoNominativi.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+                                    elenco.SelezionaVoce()
+                                End Sub
+        Dim p As New PromemoriaConti With {.intIDTipoContatto = 1}
+        p.Show()
+        Dim n As New frmNuovaNota With {.Owner = p}
+        n.Show()
+        scelta.Start()
+        n.btnClienti.PerformClick()
+        Using r As New RispostaModali
+            n.txtDescrizione.Text = "TPC acconto"
+            n.txtTotDaSaldare.Text = "100"
+            n.btnRegistraNota.PerformClick()
+            Application.DoEvents()
+            n.Close()
+        End Using
+        scelta.Dispose()
+        Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM TabPromemoriaConti WHERE IDAnagrafica = " & id & " AND TipoContatto = 1", Nothing))
+        Assert.Contains("TPC Promemoria Srl", p.dgConti.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CStr(x.Cells("col_Nominativo").Value)))
+        p.Close()
+    End Sub
+
+    ' Job: a second company archive. InsnuovoArchivio.CreaNuovoDB makes it beside the current archive's data file,
+    ' whose folder it reads from the physical name the server reports (a Windows path, as SQL Server gives it).
+    <Fact>
+    Public Sub NuovoArchivioAccantoAQuelloCorrente()
+        Dim nome = "TPCArchivio" & Environment.GetEnvironmentVariable("STANDIN_TEST_PORT")
+        cl._sql_comando("IF DB_ID('" & nome & "') IS NOT NULL DROP DATABASE [" & nome & "]")
+        Dim corrente = cl.sqlScalar_str("SELECT physical_name FROM sys.database_files WHERE type = 0")
+        Using f As New InsnuovoArchivio
+            f.CreaNuovoDB(nome)
+        End Using
+        Try
+            Dim nuovo = cl.sqlScalar_str("SELECT physical_name FROM sys.master_files WHERE name = '" & nome & "'")
+            Assert.Equal(corrente.Substring(0, corrente.LastIndexOf("\"c)) & "\" & nome & ".mdf", nuovo)
+        Finally
+            cl._sql_comando("DROP DATABASE [" & nome & "]")
+        End Try
+    End Sub
+
+    ' Job: daily takings. InsMovCorrisp opens with no error (its default account is checked through
+    ' COLUMNPROPERTY); a day's takings typed in the month grid are saved by the detail form it opens.
+    <Fact>
+    Public Sub CorrispettiviDelGiornoRegistrati()
+        If verificaEsistTabellaInDB("PianoConti_B") = 0 Then
+            Dim contabilita As New ClScrittureContabili
+            contabilita.Update_Contabilità()
+        End If
+        ' The parameters row the first configuration writes (its default VAT code heads the month grid).
+        Dim parametri = SQL_ContaRecInTAB_PARAMETRI_(vbNullString) = 0
+        If parametri Then cl._sql_comando("INSERT INTO TAB_PARAMETRI ([NumVersione]) VALUES ('" & Application.ProductVersion & "')")
+        Using r As New RispostaModali
+            Dim f As New InsMovCorrisp
+            f.Show()
+            Application.DoEvents()
+            Assert.Empty(r.Testi)
+            Dim conto = cl.idCorrispettiviVenditaPredef()
+            cl._sql_comando("DELETE FROM TabPrimaNotaContabile WHERE IDTipoConto = " & conto)
+            Dim col = f.dgCorrispettivi.Columns("Col_Importo_" & CStr(f.dgAliquote(1, 0).Value)).Index
+            f.dgCorrispettivi(col, 0).Value = "122"
+            Esegui(f, "dgCorrispettivi_CellEndEdit", New DataGridViewCellEventArgs(col, 0))
+            Dim d = Application.OpenForms.OfType(Of frmDettCorrisp)().Single()
+            d.btnAggiungiAlDoc.PerformClick()
+            If Not d.IsDisposed Then d.Close()
+            f.Close()
+            Assert.Equal(100D, cl._sqlScalar_dec("SELECT SUM(ImportoImponibile) FROM TabPrimaNotaContabile WHERE IDTipoConto = " & conto))
+        End Using
+        If parametri Then cl._sql_comando("DELETE FROM TAB_PARAMETRI")
+    End Sub
+End Class
