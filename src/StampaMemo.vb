@@ -43,7 +43,9 @@ Public Class StampaMemo
                 Exit Sub
             End If
             e.Graphics.DrawString(strData, fntTesto, Brushes.Black, area.Left, y)
-            e.Graphics.DrawString(strTesto, fntTesto, Brushes.Black, New RectangleF(xTesto, y, area.Right - xTesto, altezza))
+            ' The rectangle already fits the measured text; NoClip keeps Mono's printer page from clipping
+            ' the text away (libgdiplus places text there on another scale than its clip).
+            e.Graphics.DrawString(strTesto, fntTesto, Brushes.Black, New RectangleF(xTesto, y, area.Right - xTesto, altezza), New StringFormat(StringFormatFlags.NoClip))
             y += altezza
             intRigaCorrente += 1
         Loop
@@ -51,6 +53,9 @@ Public Class StampaMemo
     End Sub
 
     Private Sub btnStampa_Click(sender As Object, e As EventArgs) Handles btnStampa.Click
+        ' The preview leaves its own controller on the document under Mono (Windows puts the old one
+        ' back), so the print is given Windows' default controller again.
+        docMemo.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController)
         Using dlg As New PrintDialog With {.Document = docMemo}
             If dlg.ShowDialog() = DialogResult.OK Then docMemo.Print()
         End Using

@@ -139,6 +139,9 @@ Partial Public Class frmBarcode
 
                     ' Print() runs BeginPrint, then PrintPage once per page, then EndPrint, and
                     ' returns before the next row overwrites the shared fields.
+                    ' The preview leaves its own controller on the document under Mono (Windows puts the
+                    ' old one back), so the print is given Windows' default controller again.
+                    prnBarcodeDaStampare.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController)
                     prnBarcodeDaStampare.Print()
                 End If
 
