@@ -10,7 +10,7 @@ Public Class ArticoliMagazzinoTests
     Private Const IDMagTest As Integer = 41
 
     ' An article saved as Form_Articoli's Save button does (ModSQL_ARTICOLI.SQL_Registra_ARTICOLO).
-    Private Shared Function RegistraArticolo(codice As String, descrizione As String, barcode As String, tipologia As Integer, qtaMinima As Single) As Integer
+    Friend Shared Function RegistraArticolo(codice As String, descrizione As String, barcode As String, tipologia As Integer, qtaMinima As Single) As Integer
         Return ModSQL_ARTICOLI.SQL_Registra_ARTICOLO(tipologia, codice, "", "F-" & codice, 0, descrizione, "PZ", 0, 0, 10D, 12.2D, barcode,
             "nota " & codice, qtaMinima, False, "", "", "", 0, 0, 0, "", "", 0D, 0, 0, 0, 0, "", 22D, 1.5D, "KG", 0,
             "", 0D, 0D, False, False, 0, False, 0, False, 0, "Marca", 0, "", "", 0, 0, 0, 0, 0D, 0D, 0D, 0D, False, False)

@@ -136,4 +136,23 @@ Public Class TabelleBaseTests
             Assert.Equal(prima + 2, cl._sqlScalar_int("SELECT COUNT(*) FROM TabPrimaNotaContabile", Nothing))
         End Using
     End Sub
+    ' Job: an article with two components is saved, listed again by the article form and its bill
+    ' of materials read.
+    <Fact>
+    Public Sub ArticoloConDueComponenti()
+        Dim kit = ArticoliMagazzinoTests.RegistraArticolo("KIT-T15", "Kit aperitivo", "", 1, 0)
+        Dim a = ArticoliMagazzinoTests.RegistraArticolo("CMP-T15A", "Bicchiere", "", 1, 0)
+        Dim b = ArticoliMagazzinoTests.RegistraArticolo("CMP-T15B", "Tovagliolo", "", 1, 0)
+        ModSQL_TabArticoli_Prod.SQL_RegistraInTabARTICOLI_PROD(kit, a, "CMP-T15A", "Bicchiere", 2D, 1D, 0, 0D, 0, 0, 0, 1)
+        ModSQL_TabArticoli_Prod.SQL_RegistraInTabARTICOLI_PROD(kit, b, "CMP-T15B", "Tovagliolo", 4D, 0.1D, 0, 0D, 0, 0, 0, 1)
+        Dim righe = ModSQL_TabArticoli_Prod.SQL_DSTabARTICOLI_PROD(" WHERE ARTICOLI_PROD.IDArticolo = " & kit, Nothing).Tables(0)
+        Assert.Equal(2, righe.Rows.Cast(Of DataRow)().Select(Function(x) CInt(x("ID"))).Distinct().Count())
+        ' The configuration folder the main panel sets after the company choice.
+        strCartellaArchivio = "Configurazione"
+        Using f As New Form_Articoli
+            f.Show()
+            f.FiltraArtAssemblXIDArticolo(kit)
+        End Using
+        Assert.Equal(2, ModSQL_TabArticoli_Prod.SQL_DistintaProduzione(" WHERE ARTICOLI_PROD.IDArticolo = " & kit, Nothing, 3).Tables(0).Rows.Count)
+    End Sub
 End Class
