@@ -52,9 +52,7 @@ Public Class TabelleBaseTests
     <Fact>
     Public Sub MagazziniCausaliEAspettoBeni()
         ' A user with every privilege signed in, as the warehouse list checks privilege 36.
-        Dim utentePrima = intIDUtenteConnesso
-        Mod_SQL_UTENTI.SQL_INSERT_InUTENTI("Anna Neri", "aneri", "tabelle1", True, New String("1"c, 38), "", 0)
-        intIDUtenteConnesso = cl._sqlScalar_int("SELECT MAX(IDUtente) FROM UTENTI", Nothing)
+        Dim utentePrima = UtenteConTuttiIPrivilegi()
         Using r As New RispostaModali
             For Each caso In {(CType(New ElencoMagazzini, Form), "TabMagazzini", "Magazzino", "IDMagazzino"),
                               (CType(New DlgCausaleTrasporto, Form), "TabCausaleTrasporto", "CausaleTrasporto", "IDCausale"),
@@ -154,5 +152,79 @@ Public Class TabelleBaseTests
             f.FiltraArtAssemblXIDArticolo(kit)
         End Using
         Assert.Equal(2, ModSQL_TabArticoli_Prod.SQL_DistintaProduzione(" WHERE ARTICOLI_PROD.IDArticolo = " & kit, Nothing, 3).Tables(0).Rows.Count)
+    End Sub
+
+    ' A user with every privilege signed in, as the lists check privileges before saving.
+    Private Shared Function UtenteConTuttiIPrivilegi() As Integer
+        Dim prima = intIDUtenteConnesso
+        Mod_SQL_UTENTI.SQL_INSERT_InUTENTI("Anna Neri", "aneri" & Now.Ticks, "tabelle1", True, New String("1"c, 38), "", 0)
+        intIDUtenteConnesso = cl._sqlScalar_int("SELECT MAX(IDUtente) FROM UTENTI", Nothing)
+        Return prima
+    End Function
+
+    ' Jobs: two colours under the archive's colour category, saved through the new-colour dialog
+    ' that the colour list opens; two payment methods through DlgInsModPag and the list.
+    <Fact>
+    Public Sub ColoriEModalitaDiPagamento()
+        Dim utentePrima = UtenteConTuttiIPrivilegi()
+        Using r As New RispostaModali
+            Dim colori As New DlgColori : colori.Show()
+            Dim categoria = CInt(colori.cmbCategoriaColori.SelectedValue)
+            Assert.True(categoria > 0)
+            For Each nome In {"Rosso T15", "Blu T15"}
+                Dim d As New dlgNuovoColore With {.Owner = colori, .Registra = True, .intIDCategColore = categoria}
+                d.Show()
+                d.txtDescrizioneColore.Text = nome
+                d.btnSalva.PerformClick()
+                d.Close()
+            Next
+            Assert.Equal(2, cl._sqlScalar_int("SELECT COUNT(*) FROM TabColori WHERE DescrizioneColore LIKE '% T15' AND IDCategColore = " & categoria, Nothing))
+            colori.Close()
+
+            Dim elenco As New Elenco_ModPagamento : elenco.Show()
+            Dim righe = elenco.dgGrid.Rows.Count
+            Assert.True(righe > 0 AndAlso elenco.btnInsert.Enabled)
+            For Each nome In {"Ri.Ba. 30 gg T15", "Assegno T15"}
+                Dim d As New DlgInsModPag With {.Owner = elenco}
+                d.Show()
+                d.txtDescrizione.Text = nome
+                d.cmbTipoPagamento.Text = "RIBA"
+                d.btnInsert.PerformClick()
+            Next
+            Assert.Equal(righe + 2, elenco.dgGrid.Rows.Count)
+            Assert.Equal("MP12", cl.sqlScalar_str("SELECT C.Codifica FROM TabModalitaPagamento M INNER JOIN TabCodificaFattPA C ON C.Descrizione = M.TipoPagamento AND C.TipoCodifica = 'MP' WHERE M.descrizione = 'Assegno T15'"))
+            elenco.Close()
+            Assert.Empty(r.Testi)
+        End Using
+        intIDUtenteConnesso = utentePrima
+    End Sub
+
+    ' Jobs: articles moved from one category to another by FormAggCategorie; an agent saved with
+    ' its subject type and read back.
+    <Fact>
+    Public Sub CategorieSpostateEAgenteConTipologia()
+        Dim c As New DlgCategoriaArticoli : c.Show()
+        Dim ids = SalvaInElenco(c, "CATEGORIE", "categoria", "IDcategorie", "Cat. T15 vecchia", "Cat. T15 nuova")
+        c.Close()
+        Dim art = ArticoliMagazzinoTests.RegistraArticolo("CAT-T15", "Articolo da spostare", "", 1, 0)
+        cl._sql_comando("UPDATE ARTICOLI SET IDcategorie = " & ids(0) & " WHERE IDArticolo = " & art, "")
+        Dim f As New FormAggCategorie : f.Show()
+        f.cmbCategoriePrecedente.Text = "Cat. T15 vecchia"
+        f.cmbNuovaCategoria.SelectedValue = ids(1)
+        Using r As New RispostaModali
+            f.aggiornaCategorie()
+        End Using
+        Assert.Equal(ids(1), cl._sqlScalar_int("SELECT IDcategorie FROM ARTICOLI WHERE IDArticolo = " & art, Nothing))
+        f.Close()
+
+        Using r As New RispostaModali
+            Dim a As New Form_Agenti
+            a.PopolaComboBox() : a.NuovoNominativo() : a.Show()
+            a.txtRagSocialeF.Text = "Agenzia T15"
+            a.cmbTipologiaSoggetto.SelectedValue = 2
+            a.btnRegistraF.PerformClick()
+            a.Close()
+        End Using
+        Assert.Equal(2, cl._sqlScalar_int("SELECT IDTipologia FROM ANAGRAFICA WHERE RagSociale = 'Agenzia T15'", Nothing))
     End Sub
 End Class
