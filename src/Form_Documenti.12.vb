@@ -9,7 +9,7 @@ Partial Public Class Form_Documenti
     ''' Cleared at the start of every generation, once the residual amount is known to be positive
     ''' and before the payment mode is read.
     ''' </summary>
-    Private ScadenzePagamenti As Collection
+    Private ScadenzePagamenti As New Collection
     ''' <summary>
     ''' Set from the date picker during generation and then read by InserisciRateInDataGrid as the
     ''' invoice date written on each row.

@@ -8,7 +8,7 @@ Partial Public Class Form_FattCaricoMagazzino
     ''' already hold a Collection instance when they run. The grid rows, not this collection,
     ''' receive the new instalments.
     ''' </summary>
-    Private ScadenzePagamenti As Collection
+    Private ScadenzePagamenti As New Collection
     ''' <summary>
     ''' Filled by InserisciRateInCollectionDaPulsante with the reference text it builds, then passed
     ''' to every grid row that method creates.
