@@ -205,7 +205,7 @@ Partial Class Form_DDTFornitori
     ''' A DataTable that is Nothing until assigned. Reading its Rows or calling Select before then
     ''' throws NullReferenceException.
     ''' </summary>
-    Dim DTListini As DataTable
+    Dim DTListini As New DataTable
 
     ''' <summary>
     ''' Private Boolean flag that starts False.

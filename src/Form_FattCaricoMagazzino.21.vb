@@ -10,7 +10,7 @@ Partial Public Class Form_FattCaricoMagazzino
     ''' VerificaModificaPrezzo fills it, and AggiornaListiniMOdificati hands it to frmProcessListini
     ''' and then empties it.
     ''' </summary>
-    Dim DTListini As DataTable
+    Dim DTListini As New DataTable
 
     ''' <summary>
     ''' Reads article, description, size and warehouse from the current line and opens the variant
