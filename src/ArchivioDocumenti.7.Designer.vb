@@ -1198,6 +1198,8 @@ Partial Class ArchivioDocumenti
         '
         'cmbFiltraMese
         '
+        Me.cmbFiltraMese.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbFiltraMese.Items.AddRange(New Object() {"Filtra per mese", "Gennaio", "Febbraio", "Marzo", "Aprile", "Maggio", "Giugno", "Luglio", "Agosto", "Settembre", "Ottobre", "Novembre", "Dicembre"})
         Me.cmbFiltraMese.Location = New System.Drawing.Point(90, 46)
         Me.cmbFiltraMese.Name = "cmbFiltraMese"
         Me.cmbFiltraMese.Size = New System.Drawing.Size(120, 21)
@@ -1346,6 +1348,8 @@ Partial Class ArchivioDocumenti
         '
         'cmbOrdinaPer
         '
+        Me.cmbOrdinaPer.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbOrdinaPer.Items.AddRange(New Object() {"Data Documento Crescente", "Data Documento Decrescente", "Numero Documento Crescente", "Numero Documento Decrescente", "Rag. Sociale / Nominativo"})
         Me.cmbOrdinaPer.Location = New System.Drawing.Point(80, 30)
         Me.cmbOrdinaPer.Name = "cmbOrdinaPer"
         Me.cmbOrdinaPer.Size = New System.Drawing.Size(200, 21)
