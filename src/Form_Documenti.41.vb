@@ -577,7 +577,7 @@ Partial Public Class Form_Documenti
             'controllo che non ci siano già dati
             If cl.sqlScalar_bit("SELECT COUNT(*) AS CONTA FROM TabElencoFatturePA WHERE IDDocumento = " & intIDDoc & "") = True Then
                 ' Unlike the insert call, the update call receives no annulled or blocked flags,
-                ' reference type or update dates.
+                ' progressive number or update dates.
                 clFatt.ModificafatturaPA(intIDDoc, Trim(strNomeDocumento), datadocumento,
                     txtNumDoc.Text,
                     strTipoFattAccomp,
