@@ -1179,7 +1179,7 @@ Partial Class ArchivioDocumenti
         Me.opzAnno.Location = New System.Drawing.Point(4, 24)
         Me.opzAnno.Name = "opzAnno"
         Me.opzAnno.TabIndex = 52
-        Me.opzAnno.Text = "Anno"
+        Me.opzAnno.Text = "Per Anno"
         '
         'cmbAnno1
         '
@@ -1194,7 +1194,7 @@ Partial Class ArchivioDocumenti
         Me.opzMeseCorrente.Location = New System.Drawing.Point(4, 48)
         Me.opzMeseCorrente.Name = "opzMeseCorrente"
         Me.opzMeseCorrente.TabIndex = 54
-        Me.opzMeseCorrente.Text = "Mese"
+        Me.opzMeseCorrente.Text = "Mese corrente"
         '
         'cmbFiltraMese
         '
@@ -1211,7 +1211,7 @@ Partial Class ArchivioDocumenti
         Me.opzGiornoCorr.Location = New System.Drawing.Point(4, 72)
         Me.opzGiornoCorr.Name = "opzGiornoCorr"
         Me.opzGiornoCorr.TabIndex = 56
-        Me.opzGiornoCorr.Text = "Oggi"
+        Me.opzGiornoCorr.Text = "Giorno corrente"
         '
         'opzAdOggi
         '
@@ -1219,7 +1219,7 @@ Partial Class ArchivioDocumenti
         Me.opzAdOggi.Location = New System.Drawing.Point(90, 72)
         Me.opzAdOggi.Name = "opzAdOggi"
         Me.opzAdOggi.TabIndex = 57
-        Me.opzAdOggi.Text = "Ad oggi"
+        Me.opzAdOggi.Text = "Fino ad Oggi"
         '
         'opzDate
         '
@@ -1463,7 +1463,7 @@ Partial Class ArchivioDocumenti
         Me.opzVisDocGenerati.Location = New System.Drawing.Point(4, 210)
         Me.opzVisDocGenerati.Name = "opzVisDocGenerati"
         Me.opzVisDocGenerati.TabIndex = 83
-        Me.opzVisDocGenerati.Text = "Doc. generati"
+        Me.opzVisDocGenerati.Text = "Visualizza Doc. Inclusi"
         '
         'opzFiltraOrdiniNonEvasi
         '
