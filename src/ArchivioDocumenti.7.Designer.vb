@@ -1200,9 +1200,9 @@ Partial Class ArchivioDocumenti
         '
         Me.cmbFiltraMese.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbFiltraMese.Items.AddRange(New Object() {"Filtra per mese", "Gennaio", "Febbraio", "Marzo", "Aprile", "Maggio", "Giugno", "Luglio", "Agosto", "Settembre", "Ottobre", "Novembre", "Dicembre"})
-        Me.cmbFiltraMese.Location = New System.Drawing.Point(90, 46)
+        Me.cmbFiltraMese.Location = New System.Drawing.Point(175, 22)
         Me.cmbFiltraMese.Name = "cmbFiltraMese"
-        Me.cmbFiltraMese.Size = New System.Drawing.Size(120, 21)
+        Me.cmbFiltraMese.Size = New System.Drawing.Size(110, 21)
         Me.cmbFiltraMese.TabIndex = 55
         '
         'opzGiornoCorr
@@ -1216,7 +1216,7 @@ Partial Class ArchivioDocumenti
         'opzAdOggi
         '
         Me.opzAdOggi.AutoSize = True
-        Me.opzAdOggi.Location = New System.Drawing.Point(90, 72)
+        Me.opzAdOggi.Location = New System.Drawing.Point(120, 72)
         Me.opzAdOggi.Name = "opzAdOggi"
         Me.opzAdOggi.TabIndex = 57
         Me.opzAdOggi.Text = "Fino ad Oggi"
@@ -1224,7 +1224,7 @@ Partial Class ArchivioDocumenti
         'opzDate
         '
         Me.opzDate.AutoSize = True
-        Me.opzDate.Location = New System.Drawing.Point(180, 72)
+        Me.opzDate.Location = New System.Drawing.Point(215, 72)
         Me.opzDate.Name = "opzDate"
         Me.opzDate.TabIndex = 58
         Me.opzDate.Text = "Date"
