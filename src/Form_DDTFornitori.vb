@@ -108,7 +108,7 @@ Partial Class Form_DDTFornitori
     ''' It is Nothing until assigned with New, and calling Add before that throws
     ''' NullReferenceException.
     ''' </summary>
-    Dim _ArrayBarcode As ArrayList
+    Dim _ArrayBarcode As New ArrayList
 
     ''' <summary>
     ''' Integer identifiers default to 0 until set. Any check of whether a record has been loaded

@@ -12,7 +12,7 @@ Public Class DocumentiTests
     End Sub
 
     ' Header as Form_Documenti.Registra writes it (SQL_RegistraNuovoDoc), then the form's ID read-back.
-    Private Shared Function RegistraTestata(tipo As Integer, cod As String, idAnag As Integer, ragSoc As String, numero As Integer,
+    Friend Shared Function RegistraTestata(tipo As Integer, cod As String, idAnag As Integer, ragSoc As String, numero As Integer,
                                             imponibile As Decimal, iva As Decimal, Optional idModPag As Integer = 0, Optional serie As String = "TDOC") As Integer
         Dim numerazione = numero & "/" & serie
         SQL_RegistraNuovoDoc(tipo, cod, idAnag, 1, 1, ragSoc, "Via Roma 1", "Milano", "MI", "20100", "Italia", "01234567890", "",
@@ -24,7 +24,7 @@ Public Class DocumentiTests
     End Function
 
     ' One row as ScriviNeiDettagli writes it (Sql_RegistraDettagliDoc).
-    Private Shared Sub RegistraRiga(idDoc As Integer, tipo As Integer, codArt As String, aliquota As Decimal, idCodIva As Integer,
+    Friend Shared Sub RegistraRiga(idDoc As Integer, tipo As Integer, codArt As String, aliquota As Decimal, idCodIva As Integer,
                                     qta As Single, prezzo As Decimal)
         Dim imponibile = CDec(qta) * prezzo
         Sql_RegistraDettagliDoc(idDoc, tipo, "TDOC", codArt, "Articolo " & codArt, "", "PZ", aliquota, qta, 1, prezzo, 0D, 0, 0, 0,
