@@ -105,8 +105,6 @@ Partial Class Form_DDTFornitori
 
     ''' <summary>
     ''' An untyped ArrayList that stores every element as Object, so values read back need a cast.
-    ''' It is Nothing until assigned with New, and calling Add before that throws
-    ''' NullReferenceException.
     ''' </summary>
     Dim _ArrayBarcode As New ArrayList
 
@@ -202,8 +200,7 @@ Partial Class Form_DDTFornitori
     Dim valPrz4decManuale_textBox As Decimal
 
     ''' <summary>
-    ''' A DataTable that is Nothing until assigned. Reading its Rows or calling Select before then
-    ''' throws NullReferenceException.
+    ''' Pending list prices per article and list; Load gives it its columns.
     ''' </summary>
     Dim DTListini As New DataTable
 
