@@ -105,10 +105,8 @@ Partial Class Form_DDTFornitori
 
     ''' <summary>
     ''' An untyped ArrayList that stores every element as Object, so values read back need a cast.
-    ''' It is Nothing until assigned with New, and calling Add before that throws
-    ''' NullReferenceException.
     ''' </summary>
-    Dim _ArrayBarcode As ArrayList
+    Dim _ArrayBarcode As New ArrayList
 
     ''' <summary>
     ''' Integer identifiers default to 0 until set. Any check of whether a record has been loaded
@@ -202,10 +200,9 @@ Partial Class Form_DDTFornitori
     Dim valPrz4decManuale_textBox As Decimal
 
     ''' <summary>
-    ''' A DataTable that is Nothing until assigned. Reading its Rows or calling Select before then
-    ''' throws NullReferenceException.
+    ''' Pending list prices per article and list; Load gives it its columns.
     ''' </summary>
-    Dim DTListini As DataTable
+    Dim DTListini As New DataTable
 
     ''' <summary>
     ''' Private Boolean flag that starts False.
