@@ -1179,7 +1179,7 @@ Partial Class ArchivioDocumenti
         Me.opzAnno.Location = New System.Drawing.Point(4, 24)
         Me.opzAnno.Name = "opzAnno"
         Me.opzAnno.TabIndex = 52
-        Me.opzAnno.Text = "Anno"
+        Me.opzAnno.Text = "Per Anno"
         '
         'cmbAnno1
         '
@@ -1194,13 +1194,15 @@ Partial Class ArchivioDocumenti
         Me.opzMeseCorrente.Location = New System.Drawing.Point(4, 48)
         Me.opzMeseCorrente.Name = "opzMeseCorrente"
         Me.opzMeseCorrente.TabIndex = 54
-        Me.opzMeseCorrente.Text = "Mese"
+        Me.opzMeseCorrente.Text = "Mese corrente"
         '
         'cmbFiltraMese
         '
-        Me.cmbFiltraMese.Location = New System.Drawing.Point(90, 46)
+        Me.cmbFiltraMese.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbFiltraMese.Items.AddRange(New Object() {"Filtra per mese", "Gennaio", "Febbraio", "Marzo", "Aprile", "Maggio", "Giugno", "Luglio", "Agosto", "Settembre", "Ottobre", "Novembre", "Dicembre"})
+        Me.cmbFiltraMese.Location = New System.Drawing.Point(175, 22)
         Me.cmbFiltraMese.Name = "cmbFiltraMese"
-        Me.cmbFiltraMese.Size = New System.Drawing.Size(120, 21)
+        Me.cmbFiltraMese.Size = New System.Drawing.Size(110, 21)
         Me.cmbFiltraMese.TabIndex = 55
         '
         'opzGiornoCorr
@@ -1209,20 +1211,20 @@ Partial Class ArchivioDocumenti
         Me.opzGiornoCorr.Location = New System.Drawing.Point(4, 72)
         Me.opzGiornoCorr.Name = "opzGiornoCorr"
         Me.opzGiornoCorr.TabIndex = 56
-        Me.opzGiornoCorr.Text = "Oggi"
+        Me.opzGiornoCorr.Text = "Giorno corrente"
         '
         'opzAdOggi
         '
         Me.opzAdOggi.AutoSize = True
-        Me.opzAdOggi.Location = New System.Drawing.Point(90, 72)
+        Me.opzAdOggi.Location = New System.Drawing.Point(120, 72)
         Me.opzAdOggi.Name = "opzAdOggi"
         Me.opzAdOggi.TabIndex = 57
-        Me.opzAdOggi.Text = "Ad oggi"
+        Me.opzAdOggi.Text = "Fino ad Oggi"
         '
         'opzDate
         '
         Me.opzDate.AutoSize = True
-        Me.opzDate.Location = New System.Drawing.Point(180, 72)
+        Me.opzDate.Location = New System.Drawing.Point(215, 72)
         Me.opzDate.Name = "opzDate"
         Me.opzDate.TabIndex = 58
         Me.opzDate.Text = "Date"
@@ -1346,6 +1348,8 @@ Partial Class ArchivioDocumenti
         '
         'cmbOrdinaPer
         '
+        Me.cmbOrdinaPer.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbOrdinaPer.Items.AddRange(New Object() {"Data Documento Crescente", "Data Documento Decrescente", "Numero Documento Crescente", "Numero Documento Decrescente", "Rag. Sociale / Nominativo"})
         Me.cmbOrdinaPer.Location = New System.Drawing.Point(80, 30)
         Me.cmbOrdinaPer.Name = "cmbOrdinaPer"
         Me.cmbOrdinaPer.Size = New System.Drawing.Size(200, 21)
@@ -1459,7 +1463,7 @@ Partial Class ArchivioDocumenti
         Me.opzVisDocGenerati.Location = New System.Drawing.Point(4, 210)
         Me.opzVisDocGenerati.Name = "opzVisDocGenerati"
         Me.opzVisDocGenerati.TabIndex = 83
-        Me.opzVisDocGenerati.Text = "Doc. generati"
+        Me.opzVisDocGenerati.Text = "Visualizza Doc. Inclusi"
         '
         'opzFiltraOrdiniNonEvasi
         '

@@ -557,7 +557,7 @@ Partial Public Class Form_Documenti
                    txtNumDoc.Text, FlgAnnullato, flgBloccoDoc,
                    _dataUltimoAgg,
                    _dataModifica,
-                   intRifTipoDoc,
+                   clFatt.NuovoNumProgressivo(Nothing),
                    strTipoFattAccomp,
                    strCausale,
                    strCodiceFiscMittente,
@@ -577,7 +577,7 @@ Partial Public Class Form_Documenti
             'controllo che non ci siano già dati
             If cl.sqlScalar_bit("SELECT COUNT(*) AS CONTA FROM TabElencoFatturePA WHERE IDDocumento = " & intIDDoc & "") = True Then
                 ' Unlike the insert call, the update call receives no annulled or blocked flags,
-                ' reference type or update dates.
+                ' progressive number or update dates.
                 clFatt.ModificafatturaPA(intIDDoc, Trim(strNomeDocumento), datadocumento,
                     txtNumDoc.Text,
                     strTipoFattAccomp,
@@ -596,7 +596,7 @@ Partial Public Class Form_Documenti
                     txtNumDoc.Text, FlgAnnullato, flgBloccoDoc,
                     _dataUltimoAgg,
                     _dataModifica,
-                    intRifTipoDoc,
+                    clFatt.NuovoNumProgressivo(Nothing),
                     strTipoFattAccomp,
                     strCausale,
                     strCodiceFiscMittente, strPIvaMittente,
