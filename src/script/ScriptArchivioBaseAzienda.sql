@@ -1519,7 +1519,7 @@ CREATE TABLE [dbo].[TabPromemoriaConti] (
     [TotAcquistato] money NULL,
     [IDAnagrafica] int NULL,
     [TotSaldato] money NULL,
-    [IDConto] int NULL,
+    [IDConto] int IDENTITY(1,1) NOT NULL,
     [Data] datetime NULL,
     [Descrizione] nvarchar(255) NULL,
     [Nominativo] nvarchar(255) NULL,
