@@ -10,6 +10,7 @@ Public Class Form_AttivaLicenza
     ' Inizializza la finestra con l'icona del programma e il codice richiesta
     Private Sub Form_AttivaLicenza_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Icon = IconaProgramma()
+        If Not IO.File.Exists(LicenzaXmlFile) Then creaFileLicenzaXML()
 
         ' Genera il codice richiesta
         Dim LicenseManager As New DemoLicenseManager()
