@@ -11,6 +11,9 @@ Public Class ArchivioDiProva
         ' The data folder, as the installer leaves it.
         Dim cartella = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "EvralixDB")
         IO.Directory.CreateDirectory(cartella)
+        ' Behind the licence check: the unactivated licence file, written by the program's own code as a
+        ' first start leaves it (.ci/test runs the test runner from the program's folder, where it reads it).
+        GalsaNor.ModuloAttivaLicenza.creaFileLicenzaXML()
         IO.File.Delete(IO.Path.Combine(cartella, NomeArchivio & ".mdf"))
         Assert.True(GalsaNor.DB_connessione.AggiornaStringaDiConnessioneSicura(
             "Data Source=127.1," & porta & ";Initial Catalog=" & NomeArchivio & ";User ID=sa;Password=sa;Pooling=True;Connect Timeout=5"))

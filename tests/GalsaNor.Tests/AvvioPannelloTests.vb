@@ -4,9 +4,9 @@ Imports System.Windows.Forms
 ' The main panel's own start (issue 9), begun behind the startup's licence step: the archive is as the
 ' first configuration leaves it (base archive BelbeRel with its AZIENDA row, parameters at the current
 ' version with login on, one user), then PannelloPrincipale.AvviaPannello runs the company choice as
-' the user answers it. The licence check stays in force: with no RegLicenza.lic, the login step
-' (SQL_VerificaLoginAttivo -> DisabilitaPerSmart -> _LeggiCodAttivazLicenza) shows
-' "File licenza non presente!" and ends the start before the login window.
+' the user answers it, then the login (SQL_VerificaLoginAttivo -> DisabilitaPerSmart reads the unactivated
+' RegLicenza.lic that the fixture has the program write, as a first start leaves it): a wrong password is
+' refused, then the user's own signs in with the privileges it was given.
 <Collection("Archivio")>
 Public Class AvvioPannelloTests
 
@@ -39,30 +39,42 @@ Public Class AvvioPannelloTests
         Esegui("INSERT INTO TAB_PARAMETRI ([IDAzienda], [NumVersione]) VALUES (@IDAzienda, @NumVersione)",
                New Dictionary(Of String, Object) From {{"@IDAzienda", ModSQL_TabAZIENDA.SQL_UltimoIDAziendaRegistrato()}, {"@NumVersione", Application.ProductVersion}})
         Mod_SQL_UTENTI.SQL_AbilitaLoginUtentePerTutteLeAziende(True)
-        Mod_SQL_UTENTI.SQL_INSERT_InUTENTI("Mario Rossi", "mrossi", "avvio1", True, New String("1"c, 38), "", 0)
+        ' Customers and articles only.
+        Mod_SQL_UTENTI.SQL_INSERT_InUTENTI("Mario Rossi", "mrossi", "avvio1", False, "11" & New String("0"c, 36), "", 0)
     End Sub
 
     <Fact>
-    Public Sub AvvioPannelloSceglieLAziendaEFermaAllaLicenza()
+    Public Sub AvvioPannelloSceglieLAziendaEAccedeConLogin()
         Dim connessioneArchivio = DB_connessione.GetConnectionString()
         Dim aziendaPrima = intIDAziendaCorrente
+        Dim utentePrima = intIDUtenteConnesso
         Dim pannello As PannelloPrincipale = Nothing
         Dim r As RispostaModali = Nothing
         Dim sceltaAzienda As New Timer With {.Interval = 100}
         Dim aziendeElencate As Integer = -1
-        Dim loginAperto As Boolean = False
+        Dim tentativi As New List(Of String) From {"sbagliata", "avvio1"}
         Try
             PreparaArchivioBelbeRel()
-            ' The user picks the company in the archive choice; from then on message boxes are answered.
+            ' The user picks the company in the archive choice, then types the password into the login
+            ' (once wrong); every other window is answered.
             AddHandler sceltaAzienda.Tick, Sub()
-                                               If Application.OpenForms.OfType(Of LoginUtente)().Any() Then loginAperto = True
+                                               Dim login = Application.OpenForms.OfType(Of LoginUtente)().FirstOrDefault(Function(x) x.Visible)
+                                               If login IsNot Nothing AndAlso tentativi.Count > 0 Then
+                                                   ' The refusal's box is answered while the click runs; no tick meanwhile.
+                                                   sceltaAzienda.Stop()
+                                                   login.cmbUsername.Text = "mrossi"
+                                                   login.txtPassword.Text = tentativi(0)
+                                                   tentativi.RemoveAt(0)
+                                                   login.OK.PerformClick()
+                                                   sceltaAzienda.Start()
+                                               End If
                                                Dim f = Application.OpenForms.OfType(Of FrmSelezionaArchiviDB)().FirstOrDefault(Function(x) x.Visible)
-                                               ' Any other window before the choice is answered too, so the test never waits.
-                                               If r Is Nothing AndAlso f Is Nothing AndAlso Application.OpenForms.Cast(Of Form)().Any(Function(x) x.Modal) Then r = New RispostaModali
+                                               If r Is Nothing AndAlso f Is Nothing AndAlso Application.OpenForms.Cast(Of Form)().Any(Function(x) x.Modal) Then r = New RispostaModali With {.Salta = GetType(LoginUtente)}
                                                If f Is Nothing OrElse r IsNot Nothing Then Exit Sub
                                                aziendeElencate = f.dgAziende.RowCount
-                                               r = New RispostaModali
-                                               f.btnSeleziona.PerformClick()
+                                               r = New RispostaModali With {.Salta = GetType(LoginUtente)}
+                                               ' Clicked after this tick, so the ticks go on while the login is open.
+                                               f.BeginInvoke(Sub() f.btnSeleziona.PerformClick())
                                            End Sub
             sceltaAzienda.Start()
             pannello = New PannelloPrincipale
@@ -72,15 +84,25 @@ Public Class AvvioPannelloTests
             Assert.Equal(ModSQL_TabAZIENDA.SQL_UltimoIDAziendaRegistrato(), intIDAziendaCorrente)
             Assert.Equal("Azienda: Avvio Test Srl", pannello.lblAziendaCorrente.Text)
             Assert.Equal("Archivio: BelbeRel", pannello.lblNomeArchivio.Text)
-            ' The licence check answered with its message box, and no login window was opened.
-            Assert.NotNull(r)
-            Assert.NotEmpty(r.Testi)
-            Assert.False(loginAperto)
+            ' The wrong password was refused with its box (the login stayed open for the second try), the
+            ' right one signed the user in.
+            Assert.Empty(tentativi)
+            Assert.Contains(": OK", r.Testi)
+            Assert.True(LoginOK)
+            Assert.Equal("Utente: mrossi", pannello.lblUtentecorrente.Text)
+            Assert.Equal(1, SQL_ContaNumRecord_UTENTI(" WHERE NomeUtente = 'mrossi' AND IDUtente = " & intIDUtenteConnesso))
+            Assert.DoesNotContain(r.Testi, Function(t) t.StartsWith("Privilegi insufficiente"))
+            ' Its privileges: customers and articles; the rest is refused with the program's box.
+            Assert.True(Mod_SQL_UTENTI.verificaPrivilegi(1, intIDUtenteConnesso))
+            Assert.True(Mod_SQL_UTENTI.verificaPrivilegi(2, intIDUtenteConnesso))
+            Assert.False(Mod_SQL_UTENTI.verificaPrivilegi(3, intIDUtenteConnesso))
+            Assert.Contains(r.Testi, Function(t) t.StartsWith("Privilegi insufficiente"))
         Finally
             sceltaAzienda.Dispose()
             r?.Dispose()
             pannello?.Dispose()
             intIDAziendaCorrente = aziendaPrima
+            intIDUtenteConnesso = utentePrima
             DB_connessione.AggiornaStringaDiConnessioneSicura(connessioneArchivio)
         End Try
     End Sub

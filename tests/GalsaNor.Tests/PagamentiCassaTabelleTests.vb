@@ -81,8 +81,7 @@ Public Class PagamentiCassaTabelleTests
 
     ' Job: till sale. The register's folder and code are set in SelPathFileERC (each Conferma shows once its box is
     ' filled); the subtotal's "Emetti scontrino" on a sale of two articles writes SR_START/SR_DATI and records it.
-    <Fact(Skip:="Needs the unactivated licence file a first start leaves (issue 12's fixture): without it VBTouch_Screen's Load " &
-                 "stops at the licence check (Application.Exit); not shown, its DataDoc.Text is empty under Mono. Tried by use in /tmp/tries-17/cassa.cs")>
+    <Fact>
     Public Sub VenditaPagataScriveIFileDelRegistratore()
         Dim dir = Cartella("tpc-ecr")
         IO.Directory.CreateDirectory(dir)

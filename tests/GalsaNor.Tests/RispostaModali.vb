@@ -7,13 +7,15 @@ Public Class RispostaModali
 
     Private WithEvents Orologio As New Timer With {.Interval = 150}
     Public ReadOnly Testi As New List(Of String)
+    ' A window of this type is left to the test, which answers it itself.
+    Public Salta As Type
 
     Public Sub New()
         Orologio.Start()
     End Sub
 
     Private Sub Orologio_Tick(sender As Object, e As EventArgs) Handles Orologio.Tick
-        For Each finestra In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+        For Each finestra In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso Not f.GetType().Equals(Salta)).ToList()
             Testi.Add(finestra.Text & ": " & String.Join(" ", finestra.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
             finestra.Close()
         Next
