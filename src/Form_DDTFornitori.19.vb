@@ -612,7 +612,7 @@ Or ColCorr = nCol_Sconto2 Or ColCorr = nCol_Sconto3 Then
     ''' </summary>
     Public Sub VisualizzaFormDlgAnagrafica(strCarattere As String)
         Dim frmSel2 As New dlgAnagrafica
-        frmSel2.txtCercaXRagSociale.Text = strCarattere
+        frmSel2.txtCercaXRagSociale.Text = strCarattere & ""
         frmSel2.txtCercaXRagSociale.SelectionStart = frmSel2.txtCercaXRagSociale.Text.Length
 
         Dim intCoordX As String

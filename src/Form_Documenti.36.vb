@@ -645,7 +645,7 @@ Partial Public Class Form_Documenti
     ''' </summary>
     Public Sub VisualizzaFormDlgAnagrafica(ByVal strCarattere As String)
         Dim frm As New dlgAnagrafica
-        frm.txtCercaXRagSociale.Text = strCarattere
+        frm.txtCercaXRagSociale.Text = strCarattere & ""
         frm.txtCercaXRagSociale.SelectionStart = frm.txtCercaXRagSociale.Text.Length
 
         Dim Segnalibro_X As String = Recuperacoordinate_Oggetto(txtNomInModifica, "X")

@@ -225,7 +225,7 @@ Partial Public Class Form_RiepilogoSaldo
     ''' </summary>
     Public Sub VisualizzaFormDlgAnagrafica(ByVal strCarattere As String)
         Dim frm As New dlgAnagrafica
-        frm.txtCercaXRagSociale.Text = strCarattere
+        frm.txtCercaXRagSociale.Text = strCarattere & ""
         ' The caret goes after the seeded character so the user keeps typing in the dialog without
         ' overwriting it.
         frm.txtCercaXRagSociale.SelectionStart = frm.txtCercaXRagSociale.Text.Length

@@ -746,7 +746,7 @@ Public Class Frm_InsScadPagManuale
 
     Sub VisualizzaFormDlgAnagrafica(strCarattere As String)
         Dim dlgAnagrafica As New dlgAnagrafica
-        dlgAnagrafica.txtCercaXRagSociale.Text = strCarattere
+        dlgAnagrafica.txtCercaXRagSociale.Text = strCarattere & ""
         dlgAnagrafica.txtCercaXRagSociale.SelectionStart = dlgAnagrafica.txtCercaXRagSociale.Text.Length
 
         Dim posX As String = Recuperacoordinate_Oggetto(txtCercaXNominativo, "X")

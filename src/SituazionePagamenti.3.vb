@@ -500,7 +500,7 @@ Partial Public Class SituazionePagamenti
 
         ' The typed character becomes the dialog's search text, and the caret is moved to its end
         ' so further typing continues after it.
-        frmDLg.txtCercaXRagSociale.Text = strCarattere
+        frmDLg.txtCercaXRagSociale.Text = strCarattere & ""
         frmDLg.txtCercaXRagSociale.SelectionStart = frmDLg.txtCercaXRagSociale.Text.Length
 
         ' The coordinates come back as strings and are converted implicitly to integers when the
@@ -623,7 +623,7 @@ Partial Public Class SituazionePagamenti
 
         Dim frmDLg As New dlgAnagrafica
 
-        frmDLg.txtCercaXRagSociale.Text = strCarattere
+        frmDLg.txtCercaXRagSociale.Text = strCarattere & ""
         frmDLg.txtCercaXRagSociale.SelectionStart = frmDLg.txtCercaXRagSociale.Text.Length
 
         Dim xPos As String = Recuperacoordinate_Oggetto(txtCercaXAgente, "X")
