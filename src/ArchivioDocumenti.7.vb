@@ -10,7 +10,7 @@ Partial Public Class ArchivioDocumenti
     ''' </summary>
     Public Sub VisualizzaFormDlgAnagrafica(ByVal strCarattere As String)
         Dim frmDlg As New dlgAnagrafica
-        frmDlg.txtCercaXRagSociale.Text = strCarattere
+        frmDlg.txtCercaXRagSociale.Text = strCarattere & ""
 
         ' Puts the caret after the seeded text, so further keystrokes append to it instead of
         ' landing in front of it.

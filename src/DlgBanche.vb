@@ -797,7 +797,7 @@ Public Class DlgBanche
 		Dim frmdestinazione As New dlgPianoConti
 		' The typed character seeds the picker's search box, with the caret at its end so typing
 		' can continue there.
-		frmdestinazione.txtCercaXDescr.Text = strCarattere
+		frmdestinazione.txtCercaXDescr.Text = strCarattere & ""
 		frmdestinazione.txtCercaXDescr.SelectionStart = frmdestinazione.txtCercaXDescr.Text.Length
 
 		Dim coordinataX As String = Recuperacoordinate_Oggetto(txtDescrizione, "X")

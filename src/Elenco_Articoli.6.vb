@@ -366,7 +366,7 @@ Partial Public Class Elenco_Articoli
     ''' </summary>
     Public Sub VisualizzaFormDlgAnagrafica(ByVal strCarattere As String)
         Dim frm As New dlgAnagrafica
-        frm.txtCercaXRagSociale.Text = strCarattere
+        frm.txtCercaXRagSociale.Text = strCarattere & ""
         frm.txtCercaXRagSociale.SelectionStart = frm.txtCercaXRagSociale.Text.Length
         Dim X As String
         X = Recuperacoordinate_Oggetto(txtCercaXNominativo, "X")

@@ -558,7 +558,7 @@ Partial Public Class Form_Agenti
     Public Sub VisualizzaFormDlg(ByVal strCarattere As String)
 
         Dim newfrmdlg As New dlgAnagrafica
-        newfrmdlg.txtCercaXRagSociale.Text = strCarattere
+        newfrmdlg.txtCercaXRagSociale.Text = strCarattere & ""
 
         ' Sposta il cursore subito dopo l'ultimo carattere
         newfrmdlg.txtCercaXRagSociale.SelectionStart = newfrmdlg.txtCercaXRagSociale.Text.Length

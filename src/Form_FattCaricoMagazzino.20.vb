@@ -658,7 +658,7 @@ Partial Public Class Form_FattCaricoMagazzino
     ''' </summary>
     Public Sub VisualizzaFormDlgAnagrafica(ByVal strCarattere As String)
         Dim dlgAnag As New dlgAnagrafica
-        dlgAnag.txtCercaXRagSociale.Text = strCarattere
+        dlgAnag.txtCercaXRagSociale.Text = strCarattere & ""
         dlgAnag.txtCercaXRagSociale.SelectionStart = dlgAnag.txtCercaXRagSociale.Text.Length
 
         Dim LeftPos As String = Recuperacoordinate_Oggetto(txtNomInModifica, "X")

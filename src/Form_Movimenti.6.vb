@@ -799,7 +799,7 @@ Partial Public Class Form_Movimenti
         Dim strY As String
         Dim intLarghezza As Integer
         dlgAnagr = New dlgAnagrafica
-        dlgAnagr.txtCercaXRagSociale.Text = strCarattere
+        dlgAnagr.txtCercaXRagSociale.Text = strCarattere & ""
         ' Putting the caret after the seeded character lets further typing carry on in the
         ' dialog's own search box.
         dlgAnagr.txtCercaXRagSociale.SelectionStart = dlgAnagr.txtCercaXRagSociale.Text.Length

@@ -157,7 +157,7 @@ Partial Public Class Form_Movimenti
     Public Sub VisualizzaFormDlgConti(ByVal strCarattere As String)
         Dim dlgPianoConti As New dlgPianoConti
 
-        dlgPianoConti.txtCercaXDescr.Text = strCarattere
+        dlgPianoConti.txtCercaXDescr.Text = strCarattere & ""
         dlgPianoConti.txtCercaXDescr.SelectionStart = dlgPianoConti.txtCercaXDescr.Text.Length
 
         Dim myX As String

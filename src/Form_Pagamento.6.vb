@@ -103,7 +103,7 @@ Partial Public Class Form_Pagamento
         ' box.
         Dim frmDlg As New dlgPianoConti
 
-        frmDlg.txtCercaXDescr.Text = strCarattere
+        frmDlg.txtCercaXDescr.Text = strCarattere & ""
         frmDlg.txtCercaXDescr.SelectionStart = frmDlg.txtCercaXDescr.Text.Length
 
         ' The coordinates come back as strings and are converted implicitly to integers when the

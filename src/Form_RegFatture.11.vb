@@ -294,7 +294,7 @@ Partial Public Class Form_RegFatture
         Dim FormDlg As New dlgAnagrafica
 
         ' Trasferisce il testo digitato nel form di ricerca
-        FormDlg.txtCercaXRagSociale.Text = strCarattere
+        FormDlg.txtCercaXRagSociale.Text = strCarattere & ""
         FormDlg.txtCercaXRagSociale.SelectionStart = FormDlg.txtCercaXRagSociale.Text.Length
 
         Dim X As String = Recuperacoordinate_Oggetto(txtNomInModifica, "X")
@@ -635,7 +635,7 @@ Partial Public Class Form_RegFatture
     Public Sub VisualizzaFormDlgConti(strCarattere As String)
         Dim FormDlg As New dlgPianoConti
 
-        FormDlg.txtCercaXDescr.Text = strCarattere
+        FormDlg.txtCercaXDescr.Text = strCarattere & ""
         FormDlg.txtCercaXDescr.SelectionStart = FormDlg.txtCercaXDescr.Text.Length
 
         Dim X As String = Recuperacoordinate_Oggetto(txtDescrizioneConto, "X")

@@ -284,7 +284,7 @@ Partial Public Class Form_RegNCreditoForn
     Sub VisualizzaFormDlgAnagrafica(strCarattere As String)
         'Indichiamo quale Form dovrà caricare i dati di ritorno
         Dim LOV As New dlgAnagrafica()
-        LOV.txtCercaXRagSociale.Text = strCarattere
+        LOV.txtCercaXRagSociale.Text = strCarattere & ""
 
         'spostiamo il cursore alla sinistra della ricerca, cosi quando visualizza
         'i dati relativi alla ricerca mettiamo il cursore dopo la prima lettera 
@@ -731,7 +731,7 @@ Partial Public Class Form_RegNCreditoForn
     Sub VisualizzaFormDlgConti(strCarattere As String)
         'Indichiamo quale Form dovrà caricare i dati di ritorno
         Dim LOV As New dlgPianoConti()
-        LOV.txtCercaXDescr.Text = strCarattere
+        LOV.txtCercaXDescr.Text = strCarattere & ""
 
         'spostiamo il cursore alla sinistra della ricerca, cosi quando visualizza
         'i dati relativi alla ricerca mettiamo il cursore dopo la prima lettera 

@@ -868,7 +868,7 @@ Partial Public Class Form_SituazioniScorte
     Public Sub VisualizzaFormDlgAnagrafica2(ByVal strCarattere As String)
         ' Initialize a new instance of the dlgAnagrafica form to display
         Dim objDlgAnagrafica As New dlgAnagrafica
-        objDlgAnagrafica.txtCercaXRagSociale.Text = strCarattere
+        objDlgAnagrafica.txtCercaXRagSociale.Text = strCarattere & ""
         objDlgAnagrafica.txtCercaXRagSociale.SelectionStart = objDlgAnagrafica.txtCercaXRagSociale.Text.Length
         'Acquisizione delle coordinate della textbox fornitore
         Dim strX As String = Recuperacoordinate_Oggetto(txtFornitore2, "X")

@@ -106,7 +106,7 @@ Partial Public Class Form_SituazioniScorte
         Dim FRMdlgAnagrafica As New dlgAnagrafica
         ' The typed character seeds the search box, and the caret goes to its end so the next
         ' keystrokes append to it.
-        FRMdlgAnagrafica.txtCercaXRagSociale.Text = strCarattere
+        FRMdlgAnagrafica.txtCercaXRagSociale.Text = strCarattere & ""
         FRMdlgAnagrafica.txtCercaXRagSociale.SelectionStart = FRMdlgAnagrafica.txtCercaXRagSociale.Text.Length
         'ricavo la X dell'oggetto passato
         Dim CoordinataX As String

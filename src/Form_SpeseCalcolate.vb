@@ -1485,7 +1485,7 @@ Public Class Form_SpeseCalcolate
     ''' </summary>
     Sub VisualizzaFormDlgConti(strCarattere As String)
         Dim myForm_dlgCostruzioneFormD As New dlgPianoConti()
-        myForm_dlgCostruzioneFormD.txtCercaXDescr.Text = strCarattere
+        myForm_dlgCostruzioneFormD.txtCercaXDescr.Text = strCarattere & ""
         myForm_dlgCostruzioneFormD.txtCercaXDescr.SelectionStart = (myForm_dlgCostruzioneFormD.txtCercaXDescr.Text.Length)
         Dim coordinataX As String = Recuperacoordinate_Oggetto(txtDescrizione, "X")
         Dim coordinataY As String = Recuperacoordinate_Oggetto(txtDescrizione, "Y")

@@ -251,7 +251,7 @@ Public Class FrmAnagrafiche
         If VerificaFormAperto("dlgAnagrafica") = True Then Exit Sub
         intElementoSel = 0
         Dim newfrmdlg As New dlgAnagrafica
-        newfrmdlg.txtCercaXRagSociale.Text = strCarattere
+        newfrmdlg.txtCercaXRagSociale.Text = strCarattere & ""
         newfrmdlg.txtCercaXRagSociale.SelectionStart = newfrmdlg.txtCercaXRagSociale.Text.Length
         newfrmdlg.Owner = Me
         newfrmdlg.Location = txtRicerca.PointToScreen(New Point(0, txtRicerca.Height))

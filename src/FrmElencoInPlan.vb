@@ -741,7 +741,7 @@ Public Class FrmElencoInPlan
 
         Dim dlgAnagrafica As New dlgAnagrafica
 
-        dlgAnagrafica.txtCercaXRagSociale.Text = strCarattere
+        dlgAnagrafica.txtCercaXRagSociale.Text = strCarattere & ""
         dlgAnagrafica.txtCercaXRagSociale.SelectionStart = dlgAnagrafica.txtCercaXRagSociale.Text.Length
 
         Dim x As String

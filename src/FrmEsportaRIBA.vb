@@ -1052,7 +1052,7 @@ Public Class FrmEsportaRIBA
     Public Sub VisualizzaFormDlgAnagrafica(strCarattere As String)
         Dim dlgA As New dlgAnagrafica
 
-        dlgA.txtCercaXRagSociale.Text = strCarattere
+        dlgA.txtCercaXRagSociale.Text = strCarattere & ""
         dlgA.txtCercaXRagSociale.SelectionStart = dlgA.txtCercaXRagSociale.Text.Length
         Dim X As String = Recuperacoordinate_Oggetto(txtCercaXNominativo, "X")
         Dim Y As String = Recuperacoordinate_Oggetto(txtCercaXNominativo, "Y")

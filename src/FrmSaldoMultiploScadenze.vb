@@ -82,7 +82,7 @@ Public Class FrmSaldoMultiploScadenze
 
     Public Sub VisualizzaFormDlgAnagrafica(strCarattere As String)
         Dim dlg As New dlgAnagrafica
-        dlg.txtCercaXRagSociale.Text = strCarattere
+        dlg.txtCercaXRagSociale.Text = strCarattere & ""
         dlg.txtCercaXRagSociale.SelectionStart = dlg.txtCercaXRagSociale.Text.Length
         Dim strX As String
         Dim strY As String

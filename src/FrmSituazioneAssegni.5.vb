@@ -506,7 +506,7 @@ Partial Public Class FrmSituazioneAssegni
     Public Sub VisualizzaFormDlgAnagrafica(ByVal strCarattere As String)
 
         Dim dlgClienti As New dlgAnagrafica
-        dlgClienti.txtCercaXRagSociale.Text = strCarattere
+        dlgClienti.txtCercaXRagSociale.Text = strCarattere & ""
 
         dlgClienti.txtCercaXRagSociale.SelectionStart = dlgClienti.txtCercaXRagSociale.Text.Length
 

@@ -225,7 +225,7 @@ Partial Public Class FrmStatisticheArticoli
         Dim dlgTipoConto As New dlgPianoConti
         ' The seed character goes into the dialog's search box, and the caret is moved after it so
         ' further typing appends rather than replaces.
-        dlgTipoConto.txtCercaXDescr.Text = strCarattere
+        dlgTipoConto.txtCercaXDescr.Text = strCarattere & ""
         dlgTipoConto.txtCercaXDescr.SelectionStart = dlgTipoConto.txtCercaXDescr.Text.Length
 
         Dim X As String = ModuloFunzioniVarie2.Recuperacoordinate_Oggetto(Me.txtDescrizioneConto, "X")

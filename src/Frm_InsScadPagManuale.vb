@@ -561,7 +561,7 @@ Public Class Frm_InsScadPagManuale
         ' typing can continue. The choice is not read here; the dialog receives this form through
         ' Visualizza.
         Dim dlgConti As New dlgPianoConti
-        dlgConti.txtCercaXDescr.Text = strCarattere
+        dlgConti.txtCercaXDescr.Text = strCarattere & ""
         dlgConti.txtCercaXDescr.SelectionStart = dlgConti.txtCercaXDescr.Text.Length
 
         Dim posX As String = Recuperacoordinate_Oggetto(txtDescrizioneConto, "X")

@@ -588,7 +588,7 @@ Partial Public Class Frm_Inventario
     ''' </summary>
     Public Sub VisualizzaFormDlgAnagrafica(strCarattere As String)
         Dim dlg = New dlgAnagrafica
-        dlg.txtCercaXRagSociale.Text = strCarattere
+        dlg.txtCercaXRagSociale.Text = strCarattere & ""
         dlg.txtCercaXRagSociale.SelectionStart = dlg.txtCercaXRagSociale.Text.Length
         Dim StrCoordinataX = Recuperacoordinate_Oggetto(txtCercaXNominativo, "X")
         Dim StrCoordinataY = Recuperacoordinate_Oggetto(txtCercaXNominativo, "Y")

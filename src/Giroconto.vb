@@ -839,7 +839,7 @@ Public Class Giroconto
     Public Sub VisualizzaFormDlgConti(ByVal strCarattere As String, ByVal infoTagChiamante As String)
 
         Dim dlg As New dlgPianoConti
-        dlg.txtCercaXDescr.Text = strCarattere
+        dlg.txtCercaXDescr.Text = strCarattere & ""
 
         dlg.txtCercaXDescr.SelectionStart = dlg.txtCercaXDescr.Text.Length
 

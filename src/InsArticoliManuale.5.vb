@@ -680,7 +680,7 @@ Partial Public Class InsArticoliManuale
     Sub VisualizzaFormDlgConti(ByVal strCarattere As String)
 
         Dim f As New dlgPianoConti
-        f.txtCercaXDescr.Text = strCarattere
+        f.txtCercaXDescr.Text = strCarattere & ""
         f.txtCercaXDescr.SelectionStart = f.txtCercaXDescr.Text.Length
         Dim x As String = Recuperacoordinate_Oggetto(txtDescrizioneConto, "X")
         Dim y As String = Recuperacoordinate_Oggetto(txtDescrizioneConto, "Y")

@@ -172,7 +172,7 @@ Partial Public Class PrimaNotaContabile
     Sub VisualizzaFormDlgAnagrafica(ByVal strCarattere As String)
         Dim myDialog As New dlgAnagrafica
 
-        myDialog.txtCercaXRagSociale.Text = strCarattere
+        myDialog.txtCercaXRagSociale.Text = strCarattere & ""
         ' Puts the caret after the seeded character so the user keeps typing into the dialog's
         ' search box; with a Nothing seed the text is empty and the caret sits at 0.
         myDialog.txtCercaXRagSociale.SelectionStart = myDialog.txtCercaXRagSociale.Text.Length
@@ -270,7 +270,7 @@ Partial Public Class PrimaNotaContabile
     Sub VisualizzaFormDlgConti(ByVal strCarattere As String)
         Dim myDialog As New dlgPianoConti
 
-        myDialog.txtCercaXDescr.Text = strCarattere
+        myDialog.txtCercaXDescr.Text = strCarattere & ""
         myDialog.txtCercaXDescr.SelectionStart = myDialog.txtCercaXDescr.Text.Length
         Dim cX As String = ModuloFunzioniVarie2.Recuperacoordinate_Oggetto(txtDescrizione, "X")
         Dim cY As String = ModuloFunzioniVarie2.Recuperacoordinate_Oggetto(txtDescrizione, "Y")

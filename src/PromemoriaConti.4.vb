@@ -303,7 +303,7 @@ Partial Public Class PromemoriaConti
     ''' </summary>
     Public Sub VisualizzaFormDlgAnagrafica(ByVal strCarattere As String)
         Dim ff As New dlgAnagrafica()
-        ff.txtCercaXRagSociale.Text = strCarattere
+        ff.txtCercaXRagSociale.Text = strCarattere & ""
         ff.txtCercaXRagSociale.SelectionStart = ff.txtCercaXRagSociale.Text.Length
         Dim strLocationX As String
         Dim strLocationY As String
@@ -508,7 +508,7 @@ Partial Public Class PromemoriaConti
     ''' </summary>
     Public Sub VisualizzaFormDlgAnagraficaForn(ByVal strCarattere As String)
         Dim ff As New dlgAnagrafica()
-        ff.txtCercaXRagSociale.Text = strCarattere
+        ff.txtCercaXRagSociale.Text = strCarattere & ""
         ff.txtCercaXRagSociale.SelectionStart = ff.txtCercaXRagSociale.Text.Length
         Dim strLocationX As String
         Dim strLocationY As String

@@ -671,7 +671,7 @@ Partial Public Class Scarica
 
         intIDTipContatto = 0
 
-        dlgAna.txtCercaXRagSociale.Text = strCarattere
+        dlgAna.txtCercaXRagSociale.Text = strCarattere & ""
         dlgAna.txtCercaXRagSociale.SelectionStart = dlgAna.txtCercaXRagSociale.Text.Length
 
         strX = RecuperaCoordinate_Oggetto(txtNominativo, "X")

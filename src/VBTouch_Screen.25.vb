@@ -366,7 +366,7 @@ Partial Public Class VBTouch_Screen
         ' The pop-up starts with the given text already typed and the caret at its end, so the
         ' search can continue from that first character. Nothing is typed when Nothing is passed.
         Dim FormDLGAnagrafica As New dlgAnagrafica
-        FormDLGAnagrafica.txtCercaXRagSociale.Text = strCarattere
+        FormDLGAnagrafica.txtCercaXRagSociale.Text = strCarattere & ""
         FormDLGAnagrafica.txtCercaXRagSociale.SelectionStart = FormDLGAnagrafica.txtCercaXRagSociale.Text.Length
         ' The pop-up is placed at the coordinates Recuperacoordinate_Oggetto gives for the
         ' customer box. It is made the same width and 300 high, so it drops down over that field.
@@ -416,7 +416,7 @@ Partial Public Class VBTouch_Screen
 
 
         '******************* IMPOSTA CARATTERE  *********************
-        FormDLGAnagrafica.txtCercaXRagSociale.Text = strCarattere
+        FormDLGAnagrafica.txtCercaXRagSociale.Text = strCarattere & ""
         FormDLGAnagrafica.txtCercaXRagSociale.SelectionStart = FormDLGAnagrafica.txtCercaXRagSociale.Text.Length
         '******************* IMPOSTA CARATTERE  *********************
 

@@ -586,7 +586,7 @@ Public Class frmDettCorrisp
     ''' </summary>
     Sub VisualizzaFormDlgConti(strCarattere As String)
         Dim dlg As New dlgPianoConti
-        dlg.txtCercaXDescr.Text = strCarattere
+        dlg.txtCercaXDescr.Text = strCarattere & ""
         dlg.txtCercaXDescr.SelectionStart = dlg.txtCercaXDescr.Text.Length
         Dim x As String = Recuperacoordinate_Oggetto(txtDescrizione, "X")
         Dim y As String = Recuperacoordinate_Oggetto(txtDescrizione, "Y")

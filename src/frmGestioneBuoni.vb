@@ -351,7 +351,7 @@ Public Class frmGestioneBuoni
     Public Sub VisualizzaFormDlgAnagrafica(ByVal strCarattere As String)
         Dim frm As New dlgAnagrafica
 
-        frm.txtCercaXRagSociale.Text = strCarattere
+        frm.txtCercaXRagSociale.Text = strCarattere & ""
         ' Puts the caret after the seed character so further typing continues the search.
         frm.txtCercaXRagSociale.SelectionStart = frm.txtCercaXRagSociale.Text.Length
 

@@ -898,7 +898,7 @@ Public Class frmTotaliPerCentriCosto
 
 
         'Metti lettera nel campo ricerca
-        frm.txtCercaXRagSociale.Text = strCarattere
+        frm.txtCercaXRagSociale.Text = strCarattere & ""
 
         ' Metti il cursore alla fine della parola
         frm.txtCercaXRagSociale.SelectionStart = frm.txtCercaXRagSociale.Text.Length()
@@ -1037,7 +1037,7 @@ Public Class frmTotaliPerCentriCosto
         Dim frm As New dlgPianoConti
 
         'Metti lettera nel campo ricerca
-        frm.txtCercaXDescr.Text = strCarattere
+        frm.txtCercaXDescr.Text = strCarattere & ""
 
         ' Metti il cursore alla fine della parola
         frm.txtCercaXDescr.SelectionStart = frm.txtCercaXDescr.Text.Length()
