@@ -165,16 +165,15 @@ Partial Public Class SituazionePagamenti
 
             Dim bitDocIntestatoAgenzia As Boolean = False
             ' No source document exists for a manual entry. CInt(Nothing) and CDec(Nothing) give
-            ' 0, and CDate(Nothing) gives Date.MinValue, which CStr later turns into text for
-            ' VisualizzaDati.
+            ' 0; its two date pickers are handed today, which they show for an empty date too.
             Dim intNumDoc As Integer = CInt("0")
             Dim strMastrinoFT As String = ""
             Dim TipoDoc As String = ""
             Dim dataDoc As Date = CDate(Nothing)
-            Dim dataScadDoc As Date = CDate(Nothing)
+            Dim dataScadDoc As Date = Today
             Dim CodicePagam As Integer = CInt(Nothing)
             Dim IDScadPagamDocFT As String = ""
-            Dim dataScadenzaPag As Date = CDate(Nothing)
+            Dim dataScadenzaPag As Date = Today
             ' Looked up with CodicePagam, which is 0 at this point.
             Dim strAccreditoIn = ModSQL_TabModalitaPagamento.SQL_AccreditoIn_InTabModalitaPagamento(CodicePagam)
             Dim decImportoPagato As Decimal = CDec(Nothing)
