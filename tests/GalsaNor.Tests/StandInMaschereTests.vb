@@ -51,7 +51,7 @@ Public Class StandInMaschereTests
         End Using
     End Sub
 
-    ' Excel export: the filtered contacts go into an .xlsx in the chosen folder, read back with ClosedXML.
+    ' Excel export: Conferma finds Excel as CreateObject does and the filtered contacts go into an .xlsx in the chosen folder, read back with ClosedXML.
     <Fact>
     Public Sub EsportaClientiScriveIlFileExcel()
         Dim id = NuovoContatto("Export Bianchi T4")
@@ -74,7 +74,7 @@ Public Class StandInMaschereTests
         Using r As New RispostaModali, f As New GalsaNor.FrmEsportaClienti
             f.Show()
             f.DatiEsportazione(dati, New Collection, True, "Clienti")
-            f.EsportaDati(dati, "Filtrati")
+            f.btnOK.PerformClick()
             sceltaCartella.Dispose()
         End Using
         Using libro As New ClosedXML.Excel.XLWorkbook(IO.Path.Combine(cartella, "Clienti.xlsx"))
