@@ -30,9 +30,8 @@ Public Class VenditaBancoTests
 
     ' Job: a counter sale on the touch till: the article entered (VerificaTipologiaArt, as its key or barcode does) with quantity 2,
     ' the sale registered writes the type-8 document, its row and the stock unload of 2.
-    <Fact(Skip:="Blocked under Mono: PulisciCampi sets txtDataSaldoDoc (MaskedTextBox).Text = Nothing (NullReferenceException in Mono's MaskedTextBox.InputText); " &
-                 "RegistraNuovoDoc sets dteOra.Text = ""H:M:S"" (Mono's DateTimePicker parses it exactly: FormatException); " &
-                 "ScriviNeiDettagli reads CType(DataDoc.Text, DateTime) and DataDoc.Text is """" on Mono")>
+    <Fact(Skip:="Needs the unactivated licence file a first start leaves (issue 12's fixture): the till is shown as the panel shows it " &
+                 "(unshown, its DataDoc.Text is empty under Mono), and its Load stops at the licence check without the file. Tried by use in /tmp/tries-14/till.cs")>
     Public Sub VenditaAlBancoTouchRegistrata()
         Using r As New RispostaModali
             Dim idArt = PreparaArticolo("TVB-1")
@@ -41,6 +40,7 @@ Public Class VenditaBancoTests
                 f.ValorizzaNumCol()
                 f.Inizializza(8)
                 f.NuovoDocumento()
+                f.Show()
                 f.cmbListino.SelectedValue = 1
                 f.cmbMagazzino.SelectedValue = 9701
                 f.VerificaTipologiaArt(idArt, 9701, 2, False, 0D)
