@@ -209,7 +209,7 @@ Public Class frmNuovaSpedizione
         PopolaTxtLuogoDestinazione()
         PopolaTxtVettore()
 
-        ' Assigning "" to Text leaves the box empty.
+        ' Assigning Nothing ("" for the masked date boxes) to Text leaves the box empty.
         txtId.Text = Nothing
         txtNumViaggio.Text = Nothing
         txtDataPartenza.Text = ""
