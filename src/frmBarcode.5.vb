@@ -734,6 +734,8 @@ Partial Public Class frmBarcode
             ' All copies go out as one print job through PrinterSettings.Copies, rather than by
             ' printing in a loop.
             prnBarcodeDaStampare.PrinterSettings.Copies = intQty
+            ' As in StampaBarcodeSelezionati: Windows' default controller again after a preview.
+            prnBarcodeDaStampare.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController)
             prnBarcodeDaStampare.Print()
         End If
 
