@@ -561,7 +561,7 @@ Public Class Frm_InsScadPagManuale
         ' typing can continue. The choice is not read here; the dialog receives this form through
         ' Visualizza.
         Dim dlgConti As New dlgPianoConti
-        dlgConti.txtCercaXDescr.Text = strCarattere
+        dlgConti.txtCercaXDescr.Text = strCarattere & ""
         dlgConti.txtCercaXDescr.SelectionStart = dlgConti.txtCercaXDescr.Text.Length
 
         Dim posX As String = Recuperacoordinate_Oggetto(txtDescrizioneConto, "X")
@@ -746,7 +746,7 @@ Public Class Frm_InsScadPagManuale
 
     Sub VisualizzaFormDlgAnagrafica(strCarattere As String)
         Dim dlgAnagrafica As New dlgAnagrafica
-        dlgAnagrafica.txtCercaXRagSociale.Text = strCarattere
+        dlgAnagrafica.txtCercaXRagSociale.Text = strCarattere & ""
         dlgAnagrafica.txtCercaXRagSociale.SelectionStart = dlgAnagrafica.txtCercaXRagSociale.Text.Length
 
         Dim posX As String = Recuperacoordinate_Oggetto(txtCercaXNominativo, "X")
