@@ -354,6 +354,14 @@ Partial Class Form_FattCaricoMagazzino
         Me.dgEntrata = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.dgUscita = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.dgTipoDocumento = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgIDDocumento = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgDescrizioneDoc = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgNumeroDocumento = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgImportoDocumento = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgIDAnagrafica = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgIDFornitore = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgRagSociale = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.dgDataFattura = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.dgAccreditoInConto = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.dgTipoConto = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.dgBloccato = New System.Windows.Forms.DataGridViewCheckBoxColumn()
@@ -875,7 +883,7 @@ Partial Class Form_FattCaricoMagazzino
         Me.dgRatePagamenti.AllowUserToDeleteRows = False
         Me.dgRatePagamenti.BackgroundColor = System.Drawing.Color.WhiteSmoke
         Me.dgRatePagamenti.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgRatePagamenti.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgIDPagamento, Me.dgIDModPagamento, Me.dgDataRata, Me.dgDataPagamento, Me.dgImportoRata, Me.dgImportoSaldato, Me.dgImportoResiduo, Me.dgDescrizionePagamento, Me.dgTipoPagamento, Me.dgAcconto, Me.dgSaldato, Me.dgEntrata, Me.dgUscita, Me.dgTipoDocumento, Me.dgAccreditoInConto, Me.dgTipoConto, Me.dgBloccato, Me.dgIDBancaNominativo, Me.dgIDBancaAzienda, Me.dgDescrBancaAzienda, Me.dgDescrbancaNominativo, Me.dgNote, Me.ColDataVersAssegni, Me.ColAssegnoIncassato, Me.colRibaEmessa})
+        Me.dgRatePagamenti.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dgIDPagamento, Me.dgIDDocumento, Me.dgIDModPagamento, Me.dgDataRata, Me.dgDataPagamento, Me.dgImportoRata, Me.dgImportoSaldato, Me.dgImportoResiduo, Me.dgDescrizionePagamento, Me.dgTipoPagamento, Me.dgAcconto, Me.dgSaldato, Me.dgEntrata, Me.dgUscita, Me.dgTipoDocumento, Me.dgDescrizioneDoc, Me.dgNumeroDocumento, Me.dgImportoDocumento, Me.dgIDAnagrafica, Me.dgIDFornitore, Me.dgRagSociale, Me.dgDataFattura, Me.dgAccreditoInConto, Me.dgTipoConto, Me.dgBloccato, Me.dgIDBancaNominativo, Me.dgIDBancaAzienda, Me.dgDescrBancaAzienda, Me.dgDescrbancaNominativo, Me.dgNote, Me.ColDataVersAssegni, Me.ColAssegnoIncassato, Me.colRibaEmessa})
         Me.dgRatePagamenti.GridColor = System.Drawing.Color.LightSteelBlue
         Me.dgRatePagamenti.Location = New System.Drawing.Point(13, 230)
         Me.dgRatePagamenti.MultiSelect = False
@@ -2885,6 +2893,7 @@ Partial Class Form_FattCaricoMagazzino
         '
         Me.cmbSelSconto.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbSelSconto.FormattingEnabled = True
+        Me.cmbSelSconto.Items.AddRange(New Object() {"Sconto 1", "Sconto 2", "Sconto 3", "Sconto 4", "Sconto 5"})
         Me.cmbSelSconto.Location = New System.Drawing.Point(63, 55)
         Me.cmbSelSconto.Name = "cmbSelSconto"
         Me.cmbSelSconto.Size = New System.Drawing.Size(121, 21)
@@ -3010,6 +3019,62 @@ Partial Class Form_FattCaricoMagazzino
         Me.dgTipoDocumento.ReadOnly = True
         Me.dgTipoDocumento.Visible = False
         '
+        'dgIDDocumento
+        '
+        Me.dgIDDocumento.HeaderText = "IDDoc"
+        Me.dgIDDocumento.Name = "dgIDDocumento"
+        Me.dgIDDocumento.ReadOnly = True
+        Me.dgIDDocumento.Visible = False
+        '
+        'dgDescrizioneDoc
+        '
+        Me.dgDescrizioneDoc.HeaderText = "DescrizioneDoc"
+        Me.dgDescrizioneDoc.Name = "dgDescrizioneDoc"
+        Me.dgDescrizioneDoc.ReadOnly = True
+        Me.dgDescrizioneDoc.Visible = False
+        '
+        'dgNumeroDocumento
+        '
+        Me.dgNumeroDocumento.HeaderText = "NumeroDocumento"
+        Me.dgNumeroDocumento.Name = "dgNumeroDocumento"
+        Me.dgNumeroDocumento.ReadOnly = True
+        Me.dgNumeroDocumento.Visible = False
+        '
+        'dgImportoDocumento
+        '
+        Me.dgImportoDocumento.HeaderText = "ImportoDocumento"
+        Me.dgImportoDocumento.Name = "dgImportoDocumento"
+        Me.dgImportoDocumento.ReadOnly = True
+        Me.dgImportoDocumento.Visible = False
+        '
+        'dgIDAnagrafica
+        '
+        Me.dgIDAnagrafica.HeaderText = "IDAnagrafica"
+        Me.dgIDAnagrafica.Name = "dgIDAnagrafica"
+        Me.dgIDAnagrafica.ReadOnly = True
+        Me.dgIDAnagrafica.Visible = False
+        '
+        'dgIDFornitore
+        '
+        Me.dgIDFornitore.HeaderText = "IDFornitore"
+        Me.dgIDFornitore.Name = "dgIDFornitore"
+        Me.dgIDFornitore.ReadOnly = True
+        Me.dgIDFornitore.Visible = False
+        '
+        'dgRagSociale
+        '
+        Me.dgRagSociale.HeaderText = "RagSociale"
+        Me.dgRagSociale.Name = "dgRagSociale"
+        Me.dgRagSociale.ReadOnly = True
+        Me.dgRagSociale.Visible = False
+        '
+        'dgDataFattura
+        '
+        Me.dgDataFattura.HeaderText = "DataFattura"
+        Me.dgDataFattura.Name = "dgDataFattura"
+        Me.dgDataFattura.ReadOnly = True
+        Me.dgDataFattura.Visible = False
+        '
         'dgAccreditoInConto
         '
         Me.dgAccreditoInConto.HeaderText = "Accredito In Conto"
@@ -3106,4 +3171,12 @@ Partial Class Form_FattCaricoMagazzino
         Me.ToolStripDropDownButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MnuRegDDTDaFornitore, Me.Mnu_IncludiFattCaricoMag})
     End Sub
 
+    Friend WithEvents dgIDDocumento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgDescrizioneDoc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgNumeroDocumento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgImportoDocumento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgIDAnagrafica As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgIDFornitore As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgRagSociale As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgDataFattura As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class
