@@ -471,7 +471,7 @@ Partial Public Class frmRegistraArt
                              Trim(eIndirizzo), Trim(eCittà), Trim(ePaese), Trim(eCAP), Trim(ePaeseDest), eCalcoloRitDoc,
                              Convert.ToInt32(Trim(eNumeroDoc2)), eSuffisso, eProgressivoDoc2, eAnnoFattura, CDate(eDataRegistrazione),
                              ePagamento, "", "", "", "", "", eRiferimento, eSpeseTraspDoc, ImponibileImporto, eTotaleImpIva, eTotaleDocTOT, eTotaleImporto,
-                             eOrdine, Trim(eNumeroDDTDest), CDate(eDataDDtDest), eCodiceCommessa, eID_tipoPagamento,
+                             eOrdine, Trim(eNumeroDDTDest), ToNullableDate(eDataDDtDest), eCodiceCommessa, eID_tipoPagamento,
                              intIDUtenteConnesso, eCodStatoDoc, Trim(eRifAvviso), eSpeseVarie, ePercSpeseVarie, Trim(eEmailDest), eSconto,
                              eScontoValore, eRitAcconto, eValoreRitAccPerc, eValoreRitAcc, eSCONTO_VALORE_PERC, eSCONTO_DISCOUNT_R, eImportoTotDocSenzaRitAcc,
                              eImportoTotDoc, eTotaleImpReg, eDichIVADoc, eNumFattura2, CDate(eDataDocumento),
@@ -873,10 +873,10 @@ Partial Public Class frmRegistraArt
                 SQL_RegistraDettagliDoc(_ultimoIDFattura, eIDTipoDoc, eProgressivoDoc2, eCodArticolo, eDescArticolo, eNomeCategoria, eCodUnimisura, ePercIVA,
                                         eQtaDaOrd, eNumerolinea, ePrezzoUnit, 0, eSconto1, eSconto2, eSconto3, eImpostaRiga, eImponibileRiga, eIDArticolo,
                                         eIDAliquotaIVA, eAnnoFattura, eIDCategoria, eCostoUnitRiga, ePrezzoUnit, eProvvigioneAG, eCalcoloRit, eID_MAG,
-                                        eIDContoAcq, eIDDocVend, eIDRigaDocVend, eScarica, eCarica, eCodLotto, CDate(eDataScadLotto), eTipoArt, 0,
-                                        eNumLotto, eIDCommessa, eSerialeDoc, eRiferDDt, eCodAssegnato, eRagioneSociale, CDate(eDataConsegna),
+                                        eIDContoAcq, eIDDocVend, eIDRigaDocVend, eScarica, eCarica, eCodLotto, ToNullableDate(eDataScadLotto), eTipoArt, 0,
+                                        eNumLotto, eIDCommessa, eSerialeDoc, eRiferDDt, eCodAssegnato, eRagioneSociale, ToNullableDate(eDataConsegna),
                                         eQta_PrimaVend, eNumCostoCORev, eProgDoc, False, TipoLinea, 0, 0, False, False, eLordoSconti, eSconto4, eSconto5,
-                                        IDAnagrafica, "", "", eIDOrdineCollegato, eCodOrdine, CDate(eDataOrdine), eIDRigaOrdine, 0, 0, 0, 0, 0, eIDDocCollegato)
+                                        IDAnagrafica, "", "", eIDOrdineCollegato, eCodOrdine, ToNullableDate(eDataOrdine), eIDRigaOrdine, 0, 0, 0, 0, 0, eIDDocCollegato)
             ElseIf eIDTipoDoc = 3 Then
                 SQl_InsertInTabRegFatturaPagamenti_Dettaglio(_ultimoIDFattura, eImponibileRiga, eIDAliquotaIVA, ePercIVA, eDescArticolo, ImponibileImporto,
                                                              eImpostaRiga, eIDContoAcq, eCalcoloRit, 0, 0, eProgDoc)
