@@ -119,9 +119,9 @@ Public Class FrmGeneraFattura
         Dim ds = New DataSet
         da.Fill(ds, "TipoDocumento")
 
-        cmbTipoDoc.DataSource = ds.Tables("TipoDocumento")
         cmbTipoDoc.DisplayMember = "Descrizione"
         cmbTipoDoc.ValueMember = "IDTipoDocumento"
+        cmbTipoDoc.DataSource = ds.Tables("TipoDocumento")
     End Sub
 
     Private Sub btnChiudi_Click(sender As Object, e As EventArgs) Handles btnChiudi.Click
