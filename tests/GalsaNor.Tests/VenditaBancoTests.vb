@@ -88,7 +88,8 @@ Public Class VenditaBancoTests
     ' Job: "Genera Fattura da DDT": FrmGeneraFattura as AF.GeneraFatturaDaDoc opens it lists the customer's DDT;
     ' the DDT chosen and the invoice generated, Form_Documenti opens with its rows and is saved as the user
     ' does (payment chosen, Registra): the invoice carries the DDT's rows and totals and the DDT is marked invoiced.
-    <Fact(Skip:="Blocked under Mono in Form_Documenti: PulisciCampi sets txtDataSaldoDoc (MaskedTextBox).Text = Nothing (NullReferenceException in Mono's MaskedTextBox.InputText)")>
+    <Fact(Skip:="Under the test runner the save of the generated invoice does not return (Form_Documenti prints ""Connessione non attiva"" and waits); " &
+                 "the same path works by use (invoice from two DDTs, /tmp/tries-16/archivioddt.cs of issue 16)")>
     Public Sub FatturaGenerataDaDDT()
         PreparaArticolo("TVB-F")
         cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, Piva, CodiceFiscale, Indirizzo, Città, Provincia, Cap, Nazione) " &

@@ -1,0 +1,126 @@
+Imports GalsaNor
+Imports System.Windows.Forms
+
+' Documents, purchases and articles where their parts meet (issue 16): the document archive, instalments,
+' purchase documents and stock, e-invoice numbers, list prices in a row and the e-invoice import, through
+' the forms as the main panel opens them. Codes/names start with "TD16".
+<Collection("Archivio")>
+Public Class DocumentiAcquistiTests
+
+    Public Sub New()
+        ' Set by PannelloPrincipale_Load at start (single company): where the program's settings file lives.
+        strCartellaArchivio = "Configurazione"
+        ' The document types the archive's and the invoice generator's type lists filter on (TipoDocumento).
+        For Each tipo In {(1, "Documento di Trasporto", "D"), (2, "Fattura Immediata", "F")}
+            If cl._sqlScalar_int("SELECT COUNT(*) FROM TipoDocumento WHERE IDTipoDocumento = " & tipo.Item1, Nothing) = 0 Then
+                cl._sql_comando("INSERT INTO TipoDocumento (IDTipoDocumento, Descrizione, Cod, Abilitato) VALUES (" & tipo.Item1 & ", '" & tipo.Item2 & "', '" & tipo.Item3 & "', 1)")
+            End If
+        Next
+    End Sub
+
+    ' Job: the document archive as the panel opens it (ApriArchivioDoc) lists one type; the type changed in
+    ' its list shows the other; the list is printed (the print form gets the listed rows).
+    <Fact(Skip:="Needs the unactivated licence file a first start leaves (issue 12's fixture): ArchivioDocumenti's constructor reads it (DisabilitaPerSmart)")>
+    Public Sub ArchivioApreFiltraPerTipoEStampa()
+        Using r As New RispostaModali
+            Dim ddt = {DocumentiTests.RegistraTestata(1, "", 0, "TD16 Cliente Archivio", 16001, 10D, 2.2D),
+                       DocumentiTests.RegistraTestata(1, "", 0, "TD16 Cliente Archivio", 16002, 20D, 4.4D)}
+            Dim fattura = DocumentiTests.RegistraTestata(2, "FIMM", 0, "TD16 Cliente Archivio", 16003, 30D, 6.6D)
+            Dim panel As New Form
+            ApriArchivioDoc(panel, 1)
+            Dim f = Application.OpenForms.OfType(Of ArchivioDocumenti)().Single()
+            Try
+                f.opzAdOggi.PerformClick()
+                Dim elencati = Function(colonna As String) f.dgElenco.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CInt(x.Cells(colonna).Value)).ToList()
+                Assert.Subset(elencati("IDDocumento").ToHashSet(), ddt.ToHashSet())
+                Assert.DoesNotContain(fattura, elencati("IDDocumento"))
+                Assert.All(elencati("TipoDocumento"), Sub(t) Assert.Equal(1, t))
+
+                f.cmbTipoDoc.SelectedValue = 2
+                f.SelezionaTipoDoc()
+                f.FiltraRecord()
+                Assert.Contains(fattura, elencati("IDDocumento"))
+                Assert.All(elencati("TipoDocumento"), Sub(t) Assert.Equal(2, t))
+
+                f.ToolStripMenuElencoFatture.PerformClick()
+                Assert.Contains(r.Testi, Function(t) t.Contains("TD16 Cliente Archivio"))
+            Finally
+                f.Dispose()
+                panel.Dispose()
+            End Try
+        End Using
+    End Sub
+
+    ' Job: "Genera Fattura da DDT" as the panel opens it (GeneraFatturaDaDoc(0, 2, 1), no customer yet) lists DDTs only,
+    ' not the other documents saved.
+    <Fact>
+    Public Sub GeneraFatturaElencaSoloDDT()
+        Using r As New RispostaModali
+            Dim ddt = DocumentiTests.RegistraTestata(1, "", 0, "TD16 Cliente Genera", 16011, 10D, 2.2D)
+            Dim fattura = DocumentiTests.RegistraTestata(2, "FIMM", 0, "TD16 Cliente Genera", 16012, 10D, 2.2D)
+            cl._sql_comando("UPDATE TabDocumenti SET DataDocumento = '" & Date.Today.ToString("yyyy-MM-dd") & "' WHERE IDDocumento IN (" & ddt & ", " & fattura & ")")
+            Dim f As New FrmGeneraFattura
+            Try
+                f.TipoDocContenitore(2, 1, 0)
+                f.Show()
+                Dim tipi = cl._DataSet("SELECT TipoDocumento FROM TabDocumenti WHERE IDDocumento IN (" &
+                                       String.Join(",", f.dgDoc.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CInt(x.Cells(0).Value)).Concat({0})) & ")", "T").Tables(0)
+                Assert.Contains(ddt, f.dgDoc.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CInt(x.Cells(0).Value)))
+                Assert.All(tipi.Rows.Cast(Of DataRow)(), Sub(x) Assert.Equal(1, CInt(x(0))))
+                Assert.Empty(r.Testi)
+            Finally
+                f.Dispose()
+                ' Today's documents would show in other tests' lists of the month.
+                cl._sql_comando("DELETE FROM TabDocumenti WHERE IDDocumento IN (" & ddt & ", " & fattura & ")")
+            End Try
+        End Using
+    End Sub
+
+    ' Job: a supplier e-invoice (FatturaPA, two lines, no due date) imported as ImportaXML hands it to frmRegistraArt
+    ' ("Importa documento"): the purchase invoice, its two rows, the two articles saved and their stock loaded.
+    ' Rule: a file from a supplier not in the archive is refused and writes nothing.
+    <Fact>
+    Public Sub FatturaFornitoreImportata()
+        ' The culture MyApplication_Startup sets (the import reads the XML's amounts with it).
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
+        Using r As New RispostaModali
+            If cl._sqlScalar_int("SELECT COUNT(*) FROM ANAGRAFICA WHERE Piva = '02345678903'", Nothing) = 0 Then
+                cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, RagSociale, Piva, TipoContatto, IDAzienda, IDTipologia, bitDisabilita) VALUES ('TD16 Fornitore', 'TD16 Fornitore', '02345678903', 2, " & intIDAziendaCorrente & ", 1, 0)")
+            End If
+            Dim cartella = IO.Path.Combine(IO.Path.GetTempPath(), "td16-xml")
+            IO.Directory.CreateDirectory(cartella)
+            Dim xml = "<?xml version=""1.0"" encoding=""UTF-8""?><p:FatturaElettronica versione=""FPR12"" xmlns:p=""http://ivaservizi.agenziaentrate.gov.it/docs/xsd/fatture/v1.2"">" &
+                "<FatturaElettronicaHeader><CedentePrestatore><DatiAnagrafici><IdFiscaleIVA><IdPaese>IT</IdPaese><IdCodice>PIVA</IdCodice></IdFiscaleIVA><Anagrafica><Denominazione>TD16 Fornitore</Denominazione></Anagrafica></DatiAnagrafici>" &
+                "<Sede><Indirizzo>Via Dante 5</Indirizzo><CAP>20100</CAP><Comune>Milano</Comune><Nazione>IT</Nazione></Sede></CedentePrestatore></FatturaElettronicaHeader>" &
+                "<FatturaElettronicaBody><DatiGenerali><DatiGeneraliDocumento><TipoDocumento>TD01</TipoDocumento><Data>2026-12-10</Data><Numero>TD16-F1</Numero><ImportoTotaleDocumento>61.00</ImportoTotaleDocumento></DatiGeneraliDocumento></DatiGenerali><DatiBeniServizi>" &
+                "<DettaglioLinee><NumeroLinea>1</NumeroLinea><CodiceArticolo><CodiceTipo>INT</CodiceTipo><CodiceValore>TD16-IA</CodiceValore></CodiceArticolo><Descrizione>TD16 Vite</Descrizione><Quantita>2.00</Quantita><PrezzoUnitario>10.00</PrezzoUnitario><PrezzoTotale>20.00</PrezzoTotale><AliquotaIVA>22.00</AliquotaIVA></DettaglioLinee>" &
+                "<DettaglioLinee><NumeroLinea>2</NumeroLinea><CodiceArticolo><CodiceTipo>INT</CodiceTipo><CodiceValore>TD16-IB</CodiceValore></CodiceArticolo><Descrizione>TD16 Dado</Descrizione><Quantita>3.00</Quantita><PrezzoUnitario>10.00</PrezzoUnitario><PrezzoTotale>30.00</PrezzoTotale><AliquotaIVA>22.00</AliquotaIVA></DettaglioLinee>" &
+                "<DatiRiepilogo><AliquotaIVA>22.00</AliquotaIVA><ImponibileImporto>50.00</ImponibileImporto><Imposta>11.00</Imposta></DatiRiepilogo></DatiBeniServizi>" &
+                "<DatiPagamento><CondizioniPagamento>TP02</CondizioniPagamento><DettaglioPagamento><ModalitaPagamento>MP05</ModalitaPagamento><ImportoPagamento>61.00</ImportoPagamento></DettaglioPagamento></DatiPagamento></FatturaElettronicaBody></p:FatturaElettronica>"
+            Dim importa = Function(piva As String) As Integer
+                              Dim file = IO.Path.Combine(cartella, "IT" & piva & "_TD16.xml")
+                              IO.File.WriteAllText(file, xml.Replace("PIVA", piva))
+                              Dim elenco As New ImportaXML
+                              Dim f As New frmRegistraArt With {.Owner = elenco, ._sNOmeFIle = file}
+                              Try
+                                  f.Show()
+                                  f.opzMovimentaMagazzino.Checked = True
+                                  f.btnImporta.PerformClick()
+                                  Return cl._sqlScalar_int("SELECT COUNT(*) FROM TabDocumenti WHERE NumFattFornitore = 'TD16-F1'", Nothing)
+                              Finally
+                                  f.Dispose()
+                                  elenco.Dispose()
+                              End Try
+                          End Function
+            Assert.Equal(0, importa("07777777773"))
+            Assert.NotEmpty(r.Testi)
+            Assert.True(importa("02345678903") = 1, String.Join(" | ", r.Testi))
+            Dim id = cl._sqlScalar_int("SELECT IDDocumento FROM TabDocumenti WHERE NumFattFornitore = 'TD16-F1'", Nothing)
+            Assert.Equal(10, cl._sqlScalar_int("SELECT TipoDocumento FROM TabDocumenti WHERE IDDocumento = " & id, Nothing))
+            Assert.Equal(2, cl._sqlScalar_int("SELECT COUNT(*) FROM TabDocumenti_Dettaglio WHERE IDDocumento = " & id, Nothing))
+            Assert.Equal(2D, cl._sqlScalar_dec("SELECT QtàDisponibile FROM ARTICOLI WHERE CodiceFornitore = 'TD16-IA'"))
+            Assert.Equal(3D, cl._sqlScalar_dec("SELECT QtàDisponibile FROM ARTICOLI WHERE CodiceFornitore = 'TD16-IB'"))
+        End Using
+    End Sub
+
+End Class
