@@ -53,6 +53,7 @@ Public Class AvvioPannelloTests
         Dim sceltaAzienda As New Timer With {.Interval = 100}
         Dim aziendeElencate As Integer = -1
         Dim tentativi As New List(Of String) From {"sbagliata", "avvio1"}
+        Dim loginAperto As LoginUtente = Nothing
         Try
             PreparaArchivioBelbeRel()
             ' The user picks the company in the archive choice, then types the password into the login
@@ -62,6 +63,7 @@ Public Class AvvioPannelloTests
                                                If login IsNot Nothing AndAlso tentativi.Count > 0 Then
                                                    ' The refusal's box is answered while the click runs; no tick meanwhile.
                                                    sceltaAzienda.Stop()
+                                                   loginAperto = login
                                                    login.cmbUsername.Text = "mrossi"
                                                    login.txtPassword.Text = tentativi(0)
                                                    tentativi.RemoveAt(0)
@@ -100,6 +102,8 @@ Public Class AvvioPannelloTests
         Finally
             sceltaAzienda.Dispose()
             r?.Dispose()
+            ' The program closes its login window without disposing it; disposed here, not by the finalizer at unload.
+            loginAperto?.Dispose()
             pannello?.Dispose()
             intIDAziendaCorrente = aziendaPrima
             intIDUtenteConnesso = utentePrima

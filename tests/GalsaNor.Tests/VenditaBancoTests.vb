@@ -30,8 +30,7 @@ Public Class VenditaBancoTests
 
     ' Job: a counter sale on the touch till: the article entered (VerificaTipologiaArt, as its key or barcode does) with quantity 2,
     ' the sale registered writes the type-8 document, its row and the stock unload of 2.
-    <Fact(Skip:="Needs the unactivated licence file a first start leaves (issue 12's fixture): the till is shown as the panel shows it " &
-                 "(unshown, its DataDoc.Text is empty under Mono), and its Load stops at the licence check without the file. Tried by use in /tmp/tries-14/till.cs")>
+    <Fact>
     Public Sub VenditaAlBancoTouchRegistrata()
         Using r As New RispostaModali
             Dim idArt = PreparaArticolo("TVB-1")
