@@ -20,7 +20,7 @@ Public Class DocumentiAcquistiTests
 
     ' Job: the document archive as the panel opens it (ApriArchivioDoc) lists one type; the type changed in
     ' its list shows the other.
-    <Fact(Skip:="Passes alone; after the main-panel test's login (AvvioPannelloTests) in the same run the archive lists nothing: a global the login sets is not yet found")>
+    <Fact(Skip:="Passes alone and after AvvioPannelloTests; in the whole run the archive lists nothing: the state another test leaves is not yet found")>
     Public Sub ArchivioApreFiltraPerTipoEStampa()
         Using r As New RispostaModali
             Dim ddt = {DocumentiTests.RegistraTestata(1, "", 0, "TD16 Cliente Archivio", 16001, 10D, 2.2D),
