@@ -9,6 +9,9 @@ Public Class ArchivioDiProva
 
     Public Sub New()
         ' The data folder, as the installer leaves it.
+        ' The culture MyApplication_Startup sets, for every test's thread.
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("it-IT")
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
         Dim cartella = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "EvralixDB")
         IO.Directory.CreateDirectory(cartella)
         ' Behind the licence check: the unactivated licence file, written by the program's own code as a

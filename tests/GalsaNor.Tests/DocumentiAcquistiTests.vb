@@ -10,17 +10,11 @@ Public Class DocumentiAcquistiTests
     Public Sub New()
         ' Set by PannelloPrincipale_Load at start (single company): where the program's settings file lives.
         strCartellaArchivio = "Configurazione"
-        ' The document types the archive's and the invoice generator's type lists filter on (TipoDocumento).
-        For Each tipo In {(1, "Documento di Trasporto", "D"), (2, "Fattura Immediata", "F")}
-            If cl._sqlScalar_int("SELECT COUNT(*) FROM TipoDocumento WHERE IDTipoDocumento = " & tipo.Item1, Nothing) = 0 Then
-                cl._sql_comando("INSERT INTO TipoDocumento (IDTipoDocumento, Descrizione, Cod, Abilitato) VALUES (" & tipo.Item1 & ", '" & tipo.Item2 & "', '" & tipo.Item3 & "', 1)")
-            End If
-        Next
     End Sub
 
     ' Job: the document archive as the panel opens it (ApriArchivioDoc) lists one type; the type changed in
     ' its list shows the other.
-    <Fact(Skip:="Passes alone and after AvvioPannelloTests; in the whole run the archive lists nothing: the state another test leaves is not yet found")>
+    <Fact>
     Public Sub ArchivioApreFiltraPerTipoEStampa()
         Using r As New RispostaModali
             Dim ddt = {DocumentiTests.RegistraTestata(1, "", 0, "TD16 Cliente Archivio", 16001, 10D, 2.2D),
@@ -30,8 +24,17 @@ Public Class DocumentiAcquistiTests
             ApriArchivioDoc(panel, 1)
             Dim f = Application.OpenForms.OfType(Of ArchivioDocumenti)().Single()
             Try
+                ' The list is loaded by an Async LoadData: the filter's result is read once its table is bound.
+                Dim filtra = Sub()
+                                 Dim prima = f.dgElenco.DataSource
+                                 f.FiltraRecord()
+                                 Dim limite = Date.Now.AddSeconds(10)
+                                 While f.dgElenco.DataSource Is prima AndAlso Date.Now < limite
+                                     Application.DoEvents()
+                                 End While
+                             End Sub
                 f.opzAdOggi.PerformClick()
-                f.FiltraRecord()
+                filtra()
                 Dim elencati = Function(colonna As String) f.dgElenco.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CInt(x.Cells(colonna).Value)).ToList()
                 Assert.Subset(elencati("IDDocumento").ToHashSet(), ddt.ToHashSet())
                 Assert.DoesNotContain(fattura, elencati("IDDocumento"))
@@ -39,7 +42,7 @@ Public Class DocumentiAcquistiTests
 
                 f.cmbTipoDoc.SelectedValue = 2
                 f.SelezionaTipoDoc()
-                f.FiltraRecord()
+                filtra()
                 Assert.Contains(fattura, elencati("IDDocumento"))
                 Assert.All(elencati("TipoDocumento"), Sub(t) Assert.Equal(2, t))
 

@@ -87,7 +87,8 @@ Public Class VenditaBancoTests
     ' Job: "Genera Fattura da DDT": FrmGeneraFattura as AF.GeneraFatturaDaDoc opens it lists the customer's DDT;
     ' the DDT chosen and the invoice generated, Form_Documenti opens with its rows and is saved as the user
     ' does (payment chosen, Registra): the invoice carries the DDT's rows and totals and the DDT is marked invoiced.
-    <Fact(Skip:="Under the test runner the save of the generated invoice does not return (Form_Documenti prints ""Connessione non attiva"" and waits); " &
+    <Fact(Skip:="Under the test runner the generated invoice is not saved: Form_Documenti's load reads the main archive BelbeRel " &
+                 "(CL_USB_BACKUP, _AttivaProcedArtInVIsione_Taldevex), which only the main-panel test makes, and Registra stops at an auto-closing box; " &
                  "the same path works by use (invoice from two DDTs, /tmp/tries-16/archivioddt.cs of issue 16)")>
     Public Sub FatturaGenerataDaDDT()
         PreparaArticolo("TVB-F")
