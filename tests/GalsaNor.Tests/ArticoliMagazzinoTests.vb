@@ -108,14 +108,18 @@ Public Class ArticoliMagazzinoTests
 
     ' Job: price list price of an article, recomputed from the base price as the load's
     ' "update price" option and the article form do (Modulo_AggiornaListini).
-    <Fact>
-    Public Sub PrezzoDiListinoDalPrezzoBase()
-        Dim id = RegistraArticolo("ART-T04", "Pannello listino", "", 1, 0)
-        ' Company settings as Form_Impostazioni leaves them: prices with 2 decimals.
+    ' Company settings as Form_Impostazioni leaves them: prices, quantities and totals with 2 decimals.
+    Friend Shared Sub ParametriAzienda()
         If cl._sqlScalar_int("SELECT COUNT(*) FROM TAB_PARAMETRI WHERE IDAzienda = " & VariabiliGlobali.intIDAziendaCorrente, Nothing) = 0 Then
             cl._ExecuteNonQueryParam("INSERT INTO TAB_PARAMETRI (IDAzienda, NumDecPrezzo, NumDecQta, NumDecTotaliDoc) VALUES (@a, 2, 2, 2)",
                 New Dictionary(Of String, Object) From {{"@a", VariabiliGlobali.intIDAziendaCorrente}}, "")
         End If
+    End Sub
+
+    <Fact>
+    Public Sub PrezzoDiListinoDalPrezzoBase()
+        Dim id = RegistraArticolo("ART-T04", "Pannello listino", "", 1, 0)
+        ParametriAzienda()
         cl._ExecuteNonQueryParam("INSERT INTO TabellaCodiciIva (CodiceIva, AliquotaIva, Descrizione) VALUES (@c, @a, @d)",
             New Dictionary(Of String, Object) From {{"@c", "T22"}, {"@a", 22D}, {"@d", "Iva 22 prove listini"}}, "")
         Dim idIva = cl._sqlScalar_int("SELECT MAX(IDCodiceIva) FROM TabellaCodiciIva WHERE CodiceIva = 'T22'", Nothing)

@@ -28,9 +28,6 @@ Public Class DifferenzeMonoTests
             cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, percRicarico, sconto1, ImportoFisso, IDCodiceIva, IDPrzBase, AggAutomDaPrzBase, PrzBaseSelezionato) " &
                             "VALUES (1, " & id & ", 0, 0, 0, 0, 0, " & idIva & ", 0, 0, 0)")
             Dim f As New Form_Articoli With {.Owner = New Form}
-            ' The culture MyApplication_Startup sets: the user types a decimal comma.
-            Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
-            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
             Try
                 f.AttivaFiltroInCmb = 0 : f.PopolaComboBox() : f.AttivaFiltroInCmb = 1
                 f.ImpostazioniInizialiMagazzino(id) : f.FIltraArticolo(id)
@@ -49,7 +46,6 @@ Public Class DifferenzeMonoTests
                 Assert.Equal(25D, cl._sqlScalar_dec("SELECT Prezzo FROM TabListiniPrezzi WHERE IDListino = 1 AND IDArticolo = " & id))
                 Assert.Equal(ivato, cl._sqlScalar_dec("SELECT PrezzoIvato FROM TabListiniPrezzi WHERE IDListino = 1 AND IDArticolo = " & id))
             Finally
-                Threading.Thread.CurrentThread.CurrentCulture = cultura
                 f.Dispose()
             End Try
         End Using

@@ -83,8 +83,6 @@ Public Class DocumentiAcquistiTests
     ' Rule: a file from a supplier not in the archive is refused and writes nothing.
     <Fact>
     Public Sub FatturaFornitoreImportata()
-        ' The culture MyApplication_Startup sets (the import reads the XML's amounts with it).
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
         Using r As New RispostaModali
             If cl._sqlScalar_int("SELECT COUNT(*) FROM ANAGRAFICA WHERE Piva = '02345678903'", Nothing) = 0 Then
                 cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, RagSociale, Piva, TipoContatto, IDAzienda, IDTipologia, bitDisabilita) VALUES ('TD16 Fornitore', 'TD16 Fornitore', '02345678903', 2, " & intIDAziendaCorrente & ", 1, 0)")

@@ -6,19 +6,10 @@ Imports GalsaNor
 ' the panel opens them. Codes/names start with "TPC" so they don't meet other tests' data.
 <Collection("Archivio")>
 Public Class PagamentiCassaTabelleTests
-    Implements IDisposable
-
-    Private ReadOnly culturaPrima As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
     Public Sub New()
         ' Set by PannelloPrincipale_Load at start (single company): where the program's settings file lives.
         strCartellaArchivio = "Configurazione"
-        ' Set by MyApplication_Startup: the forms read and write dates and amounts in it.
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Threading.Thread.CurrentThread.CurrentCulture = culturaPrima
     End Sub
 
     ' A private handler of a form (a link's LinkClicked, a grid's CellEndEdit), run as its event does.

@@ -14,11 +14,8 @@ Public Class VenditaBancoTests
     ' The till's reference data: VAT code, department, warehouse, price list 1 (the till's keys read columns Listino1..10), cash payment, one article priced 10 + VAT.
     Private Shared Function PreparaArticolo(codice As String) As Integer
         Dim idIva = cl._sqlScalar_int("SELECT MAX(IDCodiceIva) FROM TabellaCodiciIva WHERE CodiceIva = 'TVB22'", Nothing)
-        ' Company settings as Form_Impostazioni leaves them: totals with 2 decimals.
-        If cl._sqlScalar_int("SELECT COUNT(*) FROM TAB_PARAMETRI WHERE IDAzienda = " & intIDAziendaCorrente, Nothing) = 0 Then
-            cl._ExecuteNonQueryParam("INSERT INTO TAB_PARAMETRI (IDAzienda, NumDecPrezzo, NumDecQta, NumDecTotaliDoc) VALUES (@a, 2, 2, 2)",
-                New Dictionary(Of String, Object) From {{"@a", intIDAziendaCorrente}}, "")
-        End If
+        ' Totals with 2 decimals.
+        ArticoliMagazzinoTests.ParametriAzienda()
         If idIva = 0 Then
             cl._sql_comando("INSERT INTO TabellaCodiciIva (CodiceIva, AliquotaIva, Descrizione) VALUES ('TVB22', 22, 'TVB Iva 22%')")
             idIva = cl._sqlScalar_int("SELECT MAX(IDCodiceIva) FROM TabellaCodiciIva WHERE CodiceIva = 'TVB22'", Nothing)
