@@ -394,7 +394,7 @@ Public Class FrmElencoInPlan
         For i = 0 To dgElenco.RowCount - 1
             Dim tmp As Integer
             Dim tmp2 As Integer
-            tmp = dgElenco.Item("col_IDRisorsa", i).Value
+            tmp = dgElenco.Item("col_IDRIsorsa", i).Value
             tmp2 = dgElenco.Item("col_IDAttivitàEvento", i).Value
             Dim colore As String
             colore = cl.sqlScalar_str("SELECT ColoreAssociatoRisorsa FROM TabRisorsePlanning WHERE ID = '" & tmp & "'")

@@ -174,7 +174,8 @@ Public Class frmPlanning
 
     Private Sub ApriRisorse(strTipologia As String)
         Dim f As New frmTabRisorsaPlanning With {.Owner = Me, .FormChiamante = Me.Name, .strTipologia = strTipologia, .TipoVisualizzazione = TipoVisualizzazione()}
-        f.Visualizza(0, strTipologia)
+        ' Bound once the dialog is shown: Mono's grid, bound before, makes its first row current before adding the rows.
+        AddHandler f.Shown, Sub() f.Visualizza(0, strTipologia)
         f.ShowDialog()
         btnAggiorna.PerformClick()
     End Sub

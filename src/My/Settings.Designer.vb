@@ -229,7 +229,8 @@ Namespace My
             "ooling=True;Connect Timeout=5;Encrypt=False;TrustServerCertificate=True;")>
         Public ReadOnly Property BelbeRelConnectionString() As String
             Get
-                Return CType(Me("BelbeRelConnectionString"), String)
+                ' The program's current connection (ConfigDB\connections.config, as last saved): under Mono the settings provider gives only the default above.
+                Return DB_connessione.GetConnectionString()
             End Get
         End Property
 
