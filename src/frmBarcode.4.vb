@@ -701,8 +701,16 @@ Partial Public Class frmBarcode
 
     End Sub
 
+    ''' <summary>
+    ''' Puts the stored label printer in txtStampanteImostata, the box the paper-size list reads, and
+    ''' shows it in its label; with none stored, or one no longer installed, the box gets the
+    ''' system's default printer.
+    ''' </summary>
     Public Sub POpolaEVisualizzaStampanteImpostata()
-
+        Dim p As New PrinterSettings With {.PrinterName = _StampantePredef()}
+        If Not p.IsValid Then p = New PrinterSettings
+        txtStampanteImostata.Text = p.PrinterName
+        lblStampanteEtichettaImpostata.Text = "Stampante per Etichetta impostata: " & _StampantePredef()
     End Sub
 
     ''' <summary>
