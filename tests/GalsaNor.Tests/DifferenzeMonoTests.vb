@@ -138,4 +138,110 @@ Public Class DifferenzeMonoTests
         Assert.Equal(prima + 1, IO.Directory.GetFiles(cartella).Length)
     End Sub
 
+    ' Job: the bill-of-materials print (Form_Articoli's Stampa distinta → Form_StampaDistinta). Its typed table adapter reads
+    ' My.Settings.BelbeRelConnectionString, which Mono's settings gave as the designer's LocalDB default, not the program's connection.
+    <Fact>
+    Public Sub DistintaStampataConLaConnessioneCorrente()
+        Dim kit = ArticoliMagazzinoTests.RegistraArticolo("TMD-KIT", "TMD Kit", "", 1, 0)
+        For Each c In {"TMD-CMPA", "TMD-CMPB"}
+            ModSQL_TabArticoli_Prod.SQL_RegistraInTabARTICOLI_PROD(kit, ArticoliMagazzinoTests.RegistraArticolo(c, c, "", 1, 0), c, c, 2D, 1D, 0, 0D, 0, 0, 0, 1)
+        Next
+        Using f As New Form_StampaDistinta
+            f.StampaDistintaProduzione(SQL_DistintaProduzione(" WHERE ARTICOLI_PROD.IDArticolo = " & kit, Nothing, 3), kit, "TMD Kit", 3, 0D, 2D, 2D, 0, 0, 4)
+            Assert.Equal(2, f.DataSet1.Tables("DTDistintaProduzione").Select("IDArticolo = " & kit).Length)
+        End Using
+    End Sub
+
+    ' Job: the planning list (frmPlanning's Elenco → FrmElencoInPlan) paints each appointment's resource in its colour. It asked for
+    ' its grid column as col_IDRisorsa, named col_IDRIsorsa, and Mono matches column names with case.
+    <Fact>
+    Public Sub ElencoPlanningConIColoriDelleRisorse()
+        Dim colori = {Drawing.Color.Orange.ToArgb(), Drawing.Color.LightGreen.ToArgb()}
+        For Each c In colori
+            RisorsaPlanning("TMD " & c, c.ToString)
+            cl._sql_comando("INSERT INTO TabPlanning (Data, OraInizio, IDRisorsa, IDAttivitàEvento, NomeRisorsa) VALUES ('" & Date.Today.ToString("yyyyMMdd") & "', '09:00', " &
+                            cl._sqlScalar_int("SELECT MAX(ID) FROM TabRisorsePlanning", Nothing) & ", 0, 'TMD " & c & "')")
+        Next
+        Using r As New RispostaModali, f As New FrmElencoInPlan
+            f.Show()
+            Application.DoEvents()
+            Dim righe = f.dgElenco.Rows.Cast(Of DataGridViewRow)().Where(Function(x) CStr(x.Cells("col_NomeRIsorsa").Value).StartsWith("TMD "))
+            Assert.Equal(colori.OrderBy(Function(x) x), righe.Select(Function(x) x.Cells("col_NomeRIsorsa").Style.BackColor.ToArgb()).OrderBy(Function(x) x))
+            Assert.Empty(r.Testi)
+        End Using
+    End Sub
+
+    ' Job: the planning's resource list (frmPlanning's Risorse → frmTabRisorsaPlanning) opens with the resources there and adds one.
+    ' Bound before the dialog was shown, Mono's grid threw ArgumentOutOfRangeException once a resource existed.
+    <Fact>
+    Public Sub RisorsePlanningElencateEAggiunte()
+        RisorsaPlanning("TMD Mario", "")
+        Dim conta = "SELECT COUNT(*) FROM TabRisorsePlanning WHERE Tipologia = 'Risorse Impiegate / Nominativi'"
+        Dim prima = cl._sqlScalar_int(conta, Nothing)
+        Dim righe = -1
+        Using r As New RispostaModali With {.Salta = GetType(frmTabRisorsaPlanning)}, mano As New Timer With {.Interval = 100}
+            AddHandler mano.Tick,
+                Sub()
+                    For Each d In Application.OpenForms.OfType(Of frmTabRisorsaPlanning)().Where(Function(x) x.Visible AndAlso x.Tag Is Nothing).ToList()
+                        d.Tag = True
+                        d.BeginInvoke(New MethodInvoker(
+                            Sub()
+                                righe = d.dgGrid.RowCount
+                                d.txtRisorsa_Attività.Text = "TMD Anna"
+                                d.btnInsert.PerformClick()
+                                d.Close()
+                            End Sub))
+                    Next
+                End Sub
+            mano.Start()
+            Using p As New frmPlanning
+                p.Show()
+                p.btnRisorse.PerformClick()
+            End Using
+            Assert.Empty(r.Testi)
+        End Using
+        Assert.Equal(prima, righe)
+        Assert.Equal(prima + 1, cl._sqlScalar_int(conta, Nothing))
+    End Sub
+
+    ' A resource row as the resource list's Salva writes it (every text field filled, blank when not typed).
+    Private Shared Sub RisorsaPlanning(nome As String, colore As String)
+        cl._sql_comando("INSERT INTO TabRisorsePlanning (Tipologia, AttivitàLuogo, NominativoRisorsa, Indirizzo, Città, Cap, Provincia, Telefono, Email, Note, ColoreAssociatoRisorsa) " &
+                        "VALUES ('Risorse Impiegate / Nominativi', '', '" & nome & "', '', '', '', '', '', '', '', '" & colore & "')")
+    End Sub
+
+    ' Job: barcode labels (frmBarcode as visCreaBarcodeArticoli opens it from the article form): with no label printer set, the form
+    ' opens on the system's default one (the CUPS PDF queue) and the article's label prints there. The empty printer box made the
+    ' paper-size list throw InvalidPrinterException before the form was shown.
+    <Fact>
+    Public Sub EtichettaStampataSullaStampantePredefinita()
+        Dim id = ArticoliMagazzinoTests.RegistraArticolo("TMD-ETI", "TMD Lampada", "", 1, 0)
+        Sql_InserisciInTabBARCODE_VARIANTI_StockArticoli(id, "8009900000226", 1)
+        Dim cartella = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim prima = If(IO.Directory.Exists(cartella), IO.Directory.GetFiles(cartella).Length, 0)
+        Dim stampante As String = Nothing
+        Using r As New RispostaModali With {.Salta = GetType(frmBarcode)}, mano As New Timer With {.Interval = 100}
+            AddHandler mano.Tick,
+                Sub()
+                    For Each f In Application.OpenForms.OfType(Of frmBarcode)().Where(Function(x) x.Visible AndAlso x.Tag Is Nothing).ToList()
+                        f.Tag = True
+                        f.BeginInvoke(New MethodInvoker(
+                            Sub()
+                                stampante = f.txtStampanteImostata.Text
+                                f.StampaBarcodeSelezionati()
+                                f.Close()
+                            End Sub))
+                    Next
+                End Sub
+            mano.Start()
+            visCreaBarcodeArticoli(New Form, id, "TMD Lampada", "8009900000226")
+        End Using
+        Assert.Equal(New Drawing.Printing.PrinterSettings().PrinterName, stampante)
+        Dim attesa = Stopwatch.StartNew()
+        While attesa.ElapsedMilliseconds < 15000 AndAlso If(IO.Directory.Exists(cartella), IO.Directory.GetFiles(cartella).Length, 0) = prima
+            Threading.Thread.Sleep(200)
+        End While
+        Assert.True(IO.Directory.GetFiles(cartella).Length > prima)
+    End Sub
+
 End Class
