@@ -165,12 +165,9 @@ Partial Public Class frmArtSottoscortaPerOrdine
                         nomeFornitoreSel = ""
                     End If
 
-                    ' The nullable production date is turned into the object form
-                    ' InserisciArticoloInRiga receives.
-                    Dim dataProdOutput As Object = Mod_SqlDataHelper.DbDateValue(DataProdLotto)
                     ' Fills the row just added at numerorigaDg from the values gathered above,
                     ' passing cl along with it.
-                    InserisciArticoloInRiga(Qtsingolo, IDmagazzino, IDarticolo, "", Nothing, IDtagliaSele, IDcoloreSele, NomeColore, NomeTaglia, IdFornitore, nomeFornitoreSel, dataProdOutput, numerorigaDg, cl)
+                    InserisciArticoloInRiga(Qtsingolo, IDmagazzino, IDarticolo, "", Nothing, IDtagliaSele, IDcoloreSele, NomeColore, NomeTaglia, IdFornitore, nomeFornitoreSel, DataProdLotto, numerorigaDg, cl)
                 End If
 
                 numerorigaDg += 1

@@ -41,7 +41,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
         Dim lngIDArticolo, lngIDricargo, intPrezzoDiListino As Integer
         Dim curQtaConfez, curPrezzoUnitario4dec, curTotaleImposta, curProvvigioneFissa As [Decimal]
         Dim strArt, StrCatego, strSottoCatego, StrMarca, StrDescriz, StrUnitàMis As String
-        Dim strSerialeLotto, strDataScadLotto, strDataProduzLotto As String
+        Dim strSerialeLotto As String, strDataScadLotto, strDataProduzLotto As Date?
         Dim lngPercentIvaArt, lngIDTipoConto, lngIDDicIntento, lngIDDocIncluso, lngIDTipoDocIncluso, lngIDTaglia, lngIDColore As Integer
 
         Dim curQtaConsegnata, curQtaDaConsegnare As [Decimal]
@@ -49,7 +49,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
 
         Dim blnEsisteCompensoSuRicavo, blnCompSaldato, blnInVisione As Boolean
         Dim lngIDTipoMov As Integer, curImportoCompSuRicavo, curImponibileRicavo As [Decimal]
-        Dim intIDFornRiferimento As Integer, strNoteTaglia, strNoteColore As String, strNomeFornitoreRif, strNumProtocollo, strDataRicevuta As String
+        Dim intIDFornRiferimento As Integer, strNoteTaglia, strNoteColore As String, strNomeFornitoreRif, strNumProtocollo As String, strDataRicevuta As Date?
 
         Dim intIDUtenteConnesso = VariabiliGlobali.intIDUtenteConnesso
 
