@@ -44,6 +44,7 @@ Partial Public Class Form_Articoli
         cmbMarca.Text = Nothing
         cmbUltimoFornitore.Text = Nothing
         txtPrezzoAcquisto.Text = FormatNumber(0, SQL_intNumDecPrz)
+        txtPrzAcq4Dec.Text = FormatNumber(0, 4)
         txtPrzAcquistoIvato.Text = FormatNumber(0, SQL_intNumDecPrz)
         txtPrzUnitAggiornato = 0
         txtQtàMinima.Clear()
