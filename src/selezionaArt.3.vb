@@ -661,6 +661,20 @@ Partial Public Class selezionaArt
     Public Sub DocAttivo(ByVal intDoc As Integer, ByVal bitPrezziIvato As Boolean, ByVal intListino As Integer, ByVal strCodArt As String, ByVal strDescrizione As String)
 
         bitAvviaFiltro = False
+        ' The picker's start: the per-machine ARTICOLI columns the document forms create
+        ' (SelezionaTipoDoc), every article type and the warehouses to insert into.
+        strCodHD = GetHddID()
+        Col_seleziona = "_seleziona" & strCodHD
+        Col_InsQtà = "_InsQtà" & strCodHD
+        Col_InsPrzImp = "_InsPrzImp" & strCodHD
+        Col_InsPrzIvato = "_InsPrzIvato" & strCodHD
+        Col_InsSc1 = "_InsSc1" & strCodHD
+        Col_InsSc2 = "_InsSc2" & strCodHD
+        Col_InsSc3 = "_InsSc3" & strCodHD
+        cmbTipologiaArticolo.Text = "Visualizza Tutti"
+        cmbMagazzino.DataSource = SQL_DSTabMagazzini(Nothing).Tables("TabMagazzini")
+        cmbMagazzino.DisplayMember = "Magazzino"
+        cmbMagazzino.ValueMember = "IDMagazzino"
         intTipoDocAttivo = intDoc
         bitVisPrzIvati = bitPrezziIvato
         intIDListino = intListino
