@@ -219,12 +219,16 @@ Partial Public Class Elenco_Articoli
         WhiteColor(txtCercaXNominativo)
     End Sub
 
+    ' A box left empty shows the grey placeholder "Ricerca..."; FiltraRecord applies only a black text.
     Private Sub txtCodArticolo_GotFocus(sender As Object, e As EventArgs) Handles txtCodArticolo.GotFocus
         YellowColor(txtCodArticolo)
+        If txtCodArticolo.Text = "Ricerca..." Then txtCodArticolo.Text = Nothing
+        txtCodArticolo.ForeColor = Color.Black
     End Sub
 
     Private Sub txtCodArticolo_LostFocus(sender As Object, e As EventArgs) Handles txtCodArticolo.LostFocus
         WhiteColor(txtCodArticolo)
+        If Trim(txtCodArticolo.Text) = String.Empty Then txtCodArticolo.Text = "Ricerca..." : txtCodArticolo.ForeColor = Color.Gray
     End Sub
 
     Private Sub txtCodArticolo_TextChanged(sender As Object, e As EventArgs) Handles txtCodArticolo.TextChanged
@@ -245,10 +249,13 @@ Partial Public Class Elenco_Articoli
 
     Private Sub txtDescrizione_GotFocus(sender As Object, e As EventArgs) Handles txtDescrizione.GotFocus
         YellowColor(txtDescrizione)
+        If txtDescrizione.Text = "Ricerca..." Then txtDescrizione.Text = Nothing
+        txtDescrizione.ForeColor = Color.Black
     End Sub
 
     Private Sub txtDescrizione_LostFocus(sender As Object, e As EventArgs) Handles txtDescrizione.LostFocus
         WhiteColor(txtDescrizione)
+        If Trim(txtDescrizione.Text) = String.Empty Then txtDescrizione.Text = "Ricerca..." : txtDescrizione.ForeColor = Color.Gray
     End Sub
 
     Private Sub txtDescrizione_TextChanged(sender As Object, e As EventArgs) Handles txtDescrizione.TextChanged
