@@ -232,4 +232,113 @@ Public Class ArticoliMagazzinoTests
             Assert.Equal(2D, CDec(righe(0)("QtàDisponibile")))
         End Using
     End Sub
+
+    ' Job: the article picker (selezionaArt as visArtInSelArt opens it from a DDT row, after the
+    ' DDT's SelezionaTipoDoc) lists the articles found by code and by description, none for a code
+    ' that matches nothing.
+    <Fact>
+    Public Sub SelezioneArticoliPerCodiceEDescrizione()
+        For Each id In {RegistraArticolo("SEL-T11", "Bullone selezione", "", 1, 0), RegistraArticolo("SEL-T12", "Vite selezione", "", 1, 0)}
+            cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato) VALUES (1, " & id & ", 2, 2.44)")
+        Next
+        Using ddt As New Form_Documenti, r As New RispostaModali
+            ddt.SelezionaTipoDoc(1, Nothing)
+            Dim sel As New selezionaArt With {.Owner = ddt}
+            Dim codici = Function() DirectCast(sel.dgArticolo.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(x) Trim(x("CodiceArticolo"))).ToArray()
+            sel.DocAttivo(1, False, 1, "SEL-T1", Nothing)
+            Assert.Equal({"SEL-T11", "SEL-T12"}, codici())
+            sel.DocAttivo(1, False, 1, Nothing, "Vite sel")
+            Assert.Equal({"SEL-T12"}, codici())
+            sel.DocAttivo(1, False, 1, "SEL-NESSUNO", Nothing)
+            Assert.Empty(codici())
+            Assert.Empty(r.Testi)
+            sel.Dispose()
+        End Using
+    End Sub
+
+    ' Job: the article list (Elenco_Articoli) filtered by a code typed in its box, then by a
+    ' description once the code box is left empty; a code that matches nothing lists nothing.
+    <Fact>
+    Public Sub ElencoArticoliFiltraPerCodiceEDescrizione()
+        RegistraArticolo("ELE-T13", "Chiodo elenco", "", 1, 0)
+        RegistraArticolo("ELE-T14", "Rivetto elenco", "", 1, 0)
+        Using f As New Elenco_Articoli With {.Owner = New Form}, r As New RispostaModali
+            Try
+                f.Show() : f.Activate()
+                ' The list is loaded by an Async LoadData: the rows are read once the new table is bound.
+                Dim filtra = Function(casella As TextBox, testo As String)
+                                 casella.Focus() : casella.Text = testo
+                                 Dim prima = f.dgArticolo.DataSource
+                                 f.FiltraRecord()
+                                 Dim limite = Date.Now.AddSeconds(10)
+                                 While f.dgArticolo.DataSource Is prima AndAlso Date.Now < limite
+                                     Application.DoEvents()
+                                 End While
+                                 Return f.dgArticolo.Rows.Cast(Of DataGridViewRow)().Select(Function(x) Trim(x.Cells("col_CodiceArticolo").Value)).ToArray()
+                             End Function
+                Assert.Equal({"ELE-T13", "ELE-T14"}, filtra(f.txtCodArticolo, "ELE-T1"))
+                f.txtCodArticolo.Text = ""
+                Assert.Equal({"ELE-T14"}, filtra(f.txtDescrizione, "Rivetto el"))
+                f.txtDescrizione.Text = ""
+                Assert.Empty(filtra(f.txtCodArticolo, "ELE-NESSUNO"))
+            Finally
+                f.Close()
+            End Try
+        End Using
+    End Sub
+
+    ' Job: two new articles in a row on the article record (as NuovoArticoloInAnagrafica opens it,
+    ' then "Nuovo"): the first saved with purchase price 2 (2,44 with VAT 22%), the second with none
+    ' typed keeps 0.
+    <Fact>
+    Public Sub DueNuoviArticoliConIlProprioPrezzoDiAcquisto()
+        MagazzinoDiProva()
+        ParametriAzienda()
+        Using f As New Form_Articoli With {.Owner = New Form}, r As New RispostaModali
+            f.AttivaFiltroInCmb = 0 : f.PopolaComboBox() : f.PulisciCampi() : f.ImpostazioniInizialiMagazzino(0) : f.NuovoArticolo() : f.AttivaFiltroInCmb = 1
+            f.Show()
+            For Each art In {("ACQ-T15", "2,44"), ("ACQ-T16", "")}
+                f.txtCodArticolo.Text = art.Item1 : f.txtDescrizione.Text = "Articolo " & art.Item1
+                f.cmbCodiceIVA.SelectedValue = cl._sqlScalar_int("SELECT IDCodiceIva FROM TabellaCodiciIva WHERE CodiceIva = 'i22'", Nothing)
+                If art.Item2 <> "" Then f.txtPrzAcquistoIvato.Text = art.Item2 : f._ScorporaPrzIvato()
+                f.btnRegArt.PerformClick()
+                f.btnNuovoArt.PerformClick()
+            Next
+        End Using
+        Assert.Equal(2D, cl._sqlScalar_dec("SELECT PrezzoFornitore FROM ARTICOLI WHERE CodiceArticolo = 'ACQ-T15'"))
+        Assert.Equal(0D, cl._sqlScalar_dec("SELECT PrezzoFornitore FROM ARTICOLI WHERE CodiceArticolo = 'ACQ-T16'"))
+    End Sub
+
+    ' Job: the order to the supplier from two under-stock articles ticked in Form_SituazioniScorte
+    ' (frmArtSottoscortaPerOrdine as "Crea ordine al fornitore" opens it): both rows listed, the
+    ' supplier picked for them, one order with both saved.
+    <Fact>
+    Public Sub OrdineAlFornitoreDaDueArticoliSottoscorta()
+        MagazzinoDiProva()
+        cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, RagSociale, TipoContatto, IDTipologia, IDAzienda, bitFornitore, bitDisabilita) VALUES ('ORD-T17 Fornitore', 'ORD-T17 Fornitore', 2, 1, " & VariabiliGlobali.intIDAziendaCorrente & ", 1, 0)")
+        Dim forn = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA", Nothing)
+        Dim ids = {RegistraArticolo("ORD-T17", "Sottoscorta ORD-T17", "", 1, 5), RegistraArticolo("ORD-T18", "Sottoscorta ORD-T18", "", 1, 5)}
+        For Each id In ids
+            Carica(id, "2")
+        Next
+        Using sit As New Form_SituazioniScorte, r As New RispostaModali
+            sit.Show()
+            ' The two rows ticked (dgElenco_CellContentClick adds each article to CollectionArtInDoc).
+            CollectionArtInDoc.Clear()
+            For Each id In ids
+                CollectionArtInDoc.Add(id, CStr(id))
+            Next
+            Dim f As New frmArtSottoscortaPerOrdine With {.Owner = sit, .intAnnoDocumento = Now.Year, .intIDTipoDoc_Fattura_Vbanco = 4, .FormPadre = sit.Name, .collectionArtInSottoscorta = CollectionArtInDoc}
+            f.Show()
+            Assert.Equal({"ORD-T17", "ORD-T18"}, f.dgDettagli.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CStr(x.Cells("CodArticolo").Value)).ToArray())
+            For riga = 0 To 1
+                f.ModificaFornitoreRifInDg(forn, "ORD-T17 Fornitore", riga)
+            Next
+            f.btnConferma.PerformClick()
+            Assert.DoesNotContain(r.Testi, Function(t) t.StartsWith("Errore"))
+        End Using
+        CollectionArtInDoc.Clear()
+        Assert.Equal(2, cl._sqlScalar_int("SELECT COUNT(*) FROM TabDocumenti_Dettaglio D JOIN TabDocumenti T ON T.IDDocumento = D.IDDocumento " &
+                                          "WHERE T.TipoDocumento = 4 AND T.IDAnagrafica = " & forn & " AND D.CodiceArticolo LIKE 'ORD-T1%'", Nothing))
+    End Sub
 End Class
