@@ -724,17 +724,6 @@ CREATE TABLE [dbo].[TabellaCodiciIva] (
 )
 GO
 
-CREATE TABLE [dbo].[gComuni] (
-    [IDComune] int IDENTITY(1,1) NOT NULL,
-    [Nome] nvarchar(200) NULL,
-    [IDProvincia] int NULL,
-    [CAP] nvarchar(5) NULL,
-    [NomeProvincia] nvarchar(200) NULL,
-    [Sigla] nvarchar(2) NULL,
-    [NomeRegione] nvarchar(200) NULL
-)
-GO
-
 CREATE TABLE [dbo].[Tab_TipologiaSoggetto] (
     [IDTipologia] int IDENTITY(1,1) NOT NULL,
     [Descrizione] nvarchar(50) NULL,
@@ -1750,7 +1739,7 @@ CREATE TABLE [dbo].[TabMemo] (
     [IDMemo] int IDENTITY(1,1) NOT NULL,
     [Data] datetime NULL,
     [Memo] nvarchar(255) NULL,
-    [NotaEseguita] nvarchar(255) NULL
+    [NotaEseguita] bit NULL
 )
 GO
 
@@ -2602,21 +2591,21 @@ INSERT INTO [TabImpostaScadenzaIVA] ([IDDataScadTrim], [GiornoInizio], [MeseIniz
 GO
 
 SET IDENTITY_INSERT [Tab_TipoConto] ON
-INSERT INTO [Tab_TipoConto] ([IDTipoConto], [CodConto], [Descrizione], [SezioneBilancio], [Tipologia], [A], [Visibile], [IDTipoContoOld], [CodContropartita]) VALUES
-(390, N'278101', N'Cassa', N'Patrimoniale', N'Attività', N'PA', 1, 0, N''),
-(456, N'350101', N'Utile dell''esercizio', N'Patrimoniale', N'Passività', N'PP', 1, 0, N''),
-(457, N'350201', N'Perdita dell''esercizio', N'Patrimoniale', N'Passività', N'PP', 1, 0, N''),
-(636, N'502103', N'Corrispettivi', N'Economico', N'Ricavo', N'EC', 1, 0, N''),
-(1479, N'502122', N'Merci c\vendite', N'Economico', N'Ricavo', N'EC', 1, 0, N''),
-(1480, N'602318', N'Merci c\acquisti', N'Economico', N'Costo', N'EC', 1, 0, N''),
-(1481, N'240713', N'Iva ns\credito', N'Patrimoniale', N'Attività', N'PA', 1, 0, N''),
-(1482, N'482704', N'Iva ns\debito', N'Patrimoniale', N'Passività', N'PP', 1, 0, N''),
-(1483, N'274103', N'Banca 1 c\c', N'Patrimoniale', N'Attività', N'PA', 1, 0, N''),
-(1486, N'456103', N'Debiti v\fornitori', N'Patrimoniale', N'Passività', N'PP', 1, 0, N''),
-(1487, N'214100', N'Crediti v\clienti', N'Patrimoniale', N'Attività', N'PA', 1, 0, N''),
-(1488, N'502100', N'Spese Trasporto', N'Economico', N'Costo', N'EC', 1, 0, N''),
-(1492, N'502123', N'Ricavi Accessori', N'Economico', N'Ricavo', N'EC', 1, 0, N''),
-(1493, N'480306', N'Erario c\ritenute da versare', N'Patrimoniale', N'Passività', N'PP', 1, 0, N'')
+INSERT INTO [Tab_TipoConto] ([IDTipoConto], [CodConto], [CodConto1], [CodConto2], [Descrizione], [SezioneBilancio], [Tipologia], [A], [B], [C], [D], [Visibile], [IDTipoContoOld], [CodContropartita]) VALUES
+(390, N'278101', N'278', N'101', N'Cassa', N'Patrimoniale', N'Attività', N'PA', N'', N'', N'', 1, 0, N''),
+(456, N'350101', N'350', N'101', N'Utile dell''esercizio', N'Patrimoniale', N'Passività', N'PP', N'', N'', N'', 1, 0, N''),
+(457, N'350201', N'350', N'201', N'Perdita dell''esercizio', N'Patrimoniale', N'Passività', N'PP', N'', N'', N'', 1, 0, N''),
+(636, N'502103', N'502', N'103', N'Corrispettivi', N'Economico', N'Ricavo', N'EC', N'', N'', N'', 1, 0, N''),
+(1479, N'502122', N'502', N'122', N'Merci c\vendite', N'Economico', N'Ricavo', N'EC', N'', N'', N'', 1, 0, N''),
+(1480, N'602318', N'602', N'318', N'Merci c\acquisti', N'Economico', N'Costo', N'EC', N'', N'', N'', 1, 0, N''),
+(1481, N'240713', N'240', N'713', N'Iva ns\credito', N'Patrimoniale', N'Attività', N'PA', N'', N'', N'', 1, 0, N''),
+(1482, N'482704', N'482', N'704', N'Iva ns\debito', N'Patrimoniale', N'Passività', N'PP', N'', N'', N'', 1, 0, N''),
+(1483, N'274103', N'274', N'103', N'Banca 1 c\c', N'Patrimoniale', N'Attività', N'PA', N'', N'', N'', 1, 0, N''),
+(1486, N'456103', N'456', N'103', N'Debiti v\fornitori', N'Patrimoniale', N'Passività', N'PP', N'', N'', N'', 1, 0, N''),
+(1487, N'214100', N'214', N'100', N'Crediti v\clienti', N'Patrimoniale', N'Attività', N'PA', N'', N'', N'', 1, 0, N''),
+(1488, N'502100', N'502', N'100', N'Spese Trasporto', N'Economico', N'Costo', N'EC', N'', N'', N'', 1, 0, N''),
+(1492, N'502123', N'502', N'123', N'Ricavi Accessori', N'Economico', N'Ricavo', N'EC', N'', N'', N'', 1, 0, N''),
+(1493, N'480306', N'480', N'306', N'Erario c\ritenute da versare', N'Patrimoniale', N'Passività', N'PP', N'', N'', N'', 1, 0, N'')
 SET IDENTITY_INSERT [Tab_TipoConto] OFF
 GO
 
