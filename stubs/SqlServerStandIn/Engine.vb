@@ -447,6 +447,7 @@ Partial Friend Class Engine
                     If k + 1 < t.Count AndAlso t(k).Kind = "v"c AndAlso t(k + 1).Is_("=") Then Return SelectAssign(t, k)
                 End If
                 If f = "UPDATE" Then UpdateFrom(t)
+                If f = "INSERT" OrElse f = "UPDATE" Then RoundToScale(t)
                 Dim unnamed As Boolean() = Nothing
                 Dim hints = If(f = "SELECT", SelectHints(t, unnamed), Nothing)
                 Dim r = Query(t)
@@ -673,7 +674,7 @@ Partial Friend Class Engine
     End Function
 
     ''' <summary>Type hints for top-level CAST/CONVERT/COUNT items of a SELECT list.</summary>
-    Private Function SelectHints(t As List(Of Tok), ByRef unnamed As Boolean()) As String()
+    Private Function SelectHints(t As List(Of Tok), ByRef unnamed As Boolean(), Optional typed As Boolean = False) As String()
         Dim fromAt = -1, d = 0
         For k = 1 To t.Count - 1
             If t(k).Is_("(") Then d += 1
@@ -686,6 +687,7 @@ Partial Friend Class Engine
         If start < fromAt AndAlso t(start).Is_("TOP") Then start += If(t(start + 1).Is_("("), MatchParen(t, start + 1) - start + 1, 2)
         If start < fromAt AndAlso t(start).Is_("PERCENT") Then start += 1
         Dim hints As New List(Of String)
+        Dim types As New List(Of String)
         Dim noName As New List(Of Boolean)
         For Each part In SplitTop(t, start, fromAt)
             Dim a = part.Item1
@@ -716,9 +718,26 @@ Partial Friend Class Engine
                 End If
             End If
             hints.Add(h)
+            Dim ct As String = Nothing
+            If isRef Then ColumnTypes().TryGetValue(t(e).Text, ct)
+            types.Add(If(h, If(ct, If(e = a AndAlso t(a).Kind = "s"c, "nvarchar", Nothing))))
         Next
         unnamed = If(noName Is Nothing, Nothing, noName.ToArray())
-        Return hints.ToArray()
+        ' UNION [ALL]: SQL Server types each column by data-type precedence over all the branches ('' against int is 0).
+        d = 0
+        For k = fromAt To t.Count - 2
+            If t(k).Is_("(") Then d += 1
+            If t(k).Is_(")") Then d -= 1
+            If d = 0 AndAlso t(k).Is_("UNION") Then
+                Dim u = k + If(t(k + 1).Is_("ALL"), 2, 1), rest As Boolean() = Nothing
+                Dim other = SelectHints(t.GetRange(u, t.Count - u), rest, True)
+                For c = 0 To Math.Min(types.Count, other.Length) - 1
+                    If other(c) IsNot Nothing AndAlso (types(c) Is Nothing OrElse TdsSession.Rank(other(c)) < TdsSession.Rank(types(c))) Then types(c) = other(c)
+                Next
+                Return types.ToArray()
+            End If
+        Next
+        Return If(typed, types, hints).ToArray()
     End Function
 
     ''' <summary>Declared type of the column that f(col ...) or f(g(col) ...) works on.</summary>
@@ -731,6 +750,50 @@ Partial Friend Class Engine
         If t(c).IsName AndAlso (c + 1 = close OrElse t(c + 1).Is_(",")) Then ColumnTypes().TryGetValue(t(c).Text, h)
         Return h
     End Function
+
+    ''' <summary>INSERT T (cols) VALUES (@p, ...) and UPDATE T SET col = @p: a number sent into a money or decimal column is
+    ''' stored rounded to the column's scale, as SQL Server stores it (a real 190.4 is 190.399993896484 as a double).</summary>
+    Private Sub RoundToScale(t As List(Of Tok))
+        Dim k = If(t.Count > 1 AndAlso t(1).Is_("INTO"), 2, 1)
+        While k + 2 < t.Count AndAlso t(k + 1).Is_(".") : k += 2 : End While
+        If k >= t.Count OrElse Not t(k).IsName Then Return
+        Dim scales As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
+        For Each r In db.Exec("SELECT name, type FROM pragma_table_info('" & t(k).Text.Replace("'", "''") & "')")(0).Rows
+            Dim m = Text.RegularExpressions.Regex.Match(If(r(1), "").ToString().ToLowerInvariant(), "^\s*(money|smallmoney|decimal|numeric)\s*(?:\(\s*\d+\s*(?:,\s*(\d+))?)?")
+            If m.Success Then scales(CStr(r(0))) = If(m.Groups(1).Value.EndsWith("money"), 4, If(m.Groups(2).Success, CInt(m.Groups(2).Value), 0))
+        Next
+        If scales.Count = 0 Then Return
+        Dim pairs As New List(Of (String, Integer))
+        If t(0).Is_("INSERT") AndAlso k + 1 < t.Count AndAlso t(k + 1).Is_("(") Then
+            Dim close = MatchParen(t, k + 1), v = close + 1
+            Dim cols = SplitTop(t, k + 2, close).Select(Function(c) t(c.Item1).Text).ToList()
+            If v < t.Count AndAlso t(v).Is_("VALUES") Then
+                v += 1
+                While v < t.Count AndAlso t(v).Is_("(")
+                    Dim e = MatchParen(t, v), vals = SplitTop(t, v + 1, e)
+                    For i = 0 To Math.Min(cols.Count, vals.Count) - 1
+                        If vals(i).Item2 - vals(i).Item1 = 1 Then pairs.Add((cols(i), vals(i).Item1))
+                    Next
+                    v = e + 1 + If(e + 1 < t.Count AndAlso t(e + 1).Is_(","), 1, 0)
+                End While
+            End If
+        ElseIf t(0).Is_("UPDATE") Then
+            Dim setAt = t.FindIndex(Function(x) x.Is_("SET")), d = 0
+            For i = setAt + 1 To t.Count - 3
+                If t(i).Is_("(") Then d += 1
+                If t(i).Is_(")") Then d -= 1
+                If d = 0 AndAlso t(i).Is_("FROM", "WHERE", "OUTPUT") Then Exit For
+                If d = 0 AndAlso t(i).IsName AndAlso t(i + 1).Is_("=") AndAlso (i + 3 = t.Count OrElse t(i + 3).Is_(",", "FROM", "WHERE", "OUTPUT", ";")) Then pairs.Add((t(i).Text, i + 2))
+            Next
+        End If
+        For Each pr In pairs
+            Dim sc As Integer, v As Object = Nothing
+            If t(pr.Item2).Kind = "v"c AndAlso scales.TryGetValue(pr.Item1, sc) AndAlso vars.TryGetValue(t(pr.Item2).Text, v) Then
+                If TypeOf v Is Double Then t(pr.Item2) = New Tok("n"c, Math.Round(CDbl(v), sc, MidpointRounding.AwayFromZero).ToString("R", CultureInfo.InvariantCulture))
+                If TypeOf v Is Decimal Then t(pr.Item2) = New Tok("n"c, Math.Round(CDec(v), sc, MidpointRounding.AwayFromZero).ToString(CultureInfo.InvariantCulture))
+            End If
+        Next
+    End Sub
 
     ''' <summary>UPDATE a SET ... FROM T a JOIN X ON c WHERE w  ->  UPDATE T AS a SET ... FROM X ... WHERE c AND w.</summary>
     Private Sub UpdateFrom(t As List(Of Tok))

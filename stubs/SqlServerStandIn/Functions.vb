@@ -51,7 +51,7 @@ Friend Module Functions
         If TypeOf v Is String Then
             Select Case CStr(v).Trim().ToLowerInvariant()
                 Case "true", "1" : Return True
-                Case "false", "0" : Return False
+                Case "false", "0", "" : Return False
             End Select
             Throw New FormatException("Conversion failed when converting the varchar value '" & CStr(v) & "' to data type bit.")
         End If

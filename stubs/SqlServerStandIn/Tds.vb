@@ -534,6 +534,13 @@ Friend Class TdsSession
         Return Nothing
     End Function
 
+    ' SQL Server's data-type precedence, highest first (a UNION's column takes the highest of its branches).
+    Private Shared ReadOnly Precedence As String() = {"datetime2", "datetime", "date", "time", "float", "real", "decimal", "money", "bigint", "int", "smallint", "tinyint", "bit", "guid", "nvarchar", "varbinary"}
+    Friend Shared Function Rank(decl As String) As Integer
+        Dim p = 0, s = 0, i = Array.IndexOf(Precedence, BaseType(decl, p, s))
+        Return If(i < 0, Precedence.Length, i)
+    End Function
+
     Private Shared ReadOnly DateRx As New Text.RegularExpressions.Regex("^\d{4}-\d\d-\d\d(T\d\d:\d\d:\d\d(\.\d+)?)?$")
 
     ''' <summary>Picks a SQL type per column (declared type, or what the values are) and converts the values to it.</summary>
@@ -543,7 +550,7 @@ Friend Class TdsSession
             Dim c As New Col With {.Name = res.Names(i)}
             Dim p = -99, s = 0
             Dim decl = res.DeclTypes(i)
-            If decl Is Nothing AndAlso hints IsNot Nothing AndAlso i < hints.Length Then decl = hints(i)
+            If hints IsNot Nothing AndAlso i < hints.Length AndAlso (decl Is Nothing OrElse hints(i) IsNot Nothing AndAlso Rank(hints(i)) < Rank(decl)) Then decl = hints(i)
             c.Kind = BaseType(decl, p, s)
             If c.Kind = "decimal" Then
                 c.Prec = If(p > 0, p, 18) : c.Scale = s
@@ -621,7 +628,7 @@ Friend Class TdsSession
                     l = CLng(v)
                 ElseIf TypeOf v Is Double Then
                     l = CLng(Math.Truncate(CDbl(v)))
-                Else
+                ElseIf CStr(v).Trim() <> "" Then
                     l = Long.Parse(CStr(v).Trim(), CultureInfo.InvariantCulture)
                 End If
                 If c.Kind <> "bigint" AndAlso (l > Integer.MaxValue OrElse l < Integer.MinValue) Then c.Kind = "bigint"
