@@ -117,6 +117,50 @@ Public Class AnagraficheTests
         End Try
     End Sub
 
+    ' Job: the tax code from the birthplace list (frmCodFiscale and its list dlgComuni): a town and a foreign state give
+    ' their cadastral codes, the archive's own (script\CodAT).
+    <Fact>
+    Public Sub CodiceFiscaleDalLuogoDiNascita()
+        Dim f As New frmCodFiscale
+        f.Show()
+        Try
+            For Each p In {New String() {"Rossi", "Mario", "15/03/1980", "M", "ROM", "ROMA", "RSSMRA80C15H501M"},
+                           New String() {"Verdi", "Luca", "20/07/1990", "M", "FRAN", "FRANCIA", "VRDLCU90L20Z110V"}}
+                f.txtCognome.Text = p(0) : f.txtNome.Text = p(1) : f.txtDataDiNascita.Text = p(2) : f.cmbSesso.Text = p(3)
+                f.btnApriDlgComuni.PerformClick()
+                Dim dlg = Application.OpenForms.OfType(Of dlgComuni)().First(Function(x) x.Visible)
+                dlg.txtCercaXComune.Text = p(4)
+                dlg.dgElenco.CurrentCell = dlg.dgElenco.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells("Luogo").Value) = p(5)).Cells("Luogo")
+                dlg.btnConferma.PerformClick()
+                f.btnCalcola.PerformClick()
+                Assert.Equal(p(6), f.txtCodiceFiscale.Text)
+            Next
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ' Job: an agent's town confirmed with Enter fills its postcode and province from the towns of script\GComuni, loaded
+    ' by the program's own call into gComuni as the update makes it on a new archive (FormAggiornamenti.ProceduraAggiornamento).
+    <Fact>
+    Public Sub ComuneDiUnContatto()
+        Using r As New RispostaModali
+            If verificaEsistTabellaInDB("gComuni") = 0 Then
+                cl._sql_comando("CREATE TABLE [gComuni]([IDComune] [int] IDENTITY(1,1) NOT NULL, [Nome] [nvarchar](200) NOT NULL, [IDProvincia] [int] NOT NULL, " &
+                                "[CAP] [nvarchar](5) NOT NULL, [NomeProvincia] [nvarchar](200) NULL, [Sigla] [nvarchar](2) NULL, [NomeRegione] [nvarchar](200) NULL )")
+                Using agg As New FormAggiornamenti
+                    agg.EsecuzioneProceduresuFIleSql("GComuni")
+                End Using
+            End If
+            Dim a As New Form_Agenti
+            a.PopolaComboBox() : a.NuovoNominativo()
+            a.txtCittà.Text = "Forlì"
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(a.txtCittà, {New KeyEventArgs(Keys.Enter)})
+            Assert.Equal({"47121", "FC", "Italia"}, {a.txtCapF.Text, a.txtPrF.Text, a.txtNazione.Text})
+            a.Dispose()
+        End Using
+    End Sub
+
     ' VAT number and fiscal code checks the contact list marks wrong entries with.
     <Fact>
     Public Sub PartitaIvaECodiceFiscale()

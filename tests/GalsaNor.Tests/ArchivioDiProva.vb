@@ -23,6 +23,10 @@ Public Class ArchivioDiProva
         ' A script that fails shows the program's error box: the run then fails instead of waiting.
         Using r As New RispostaModali
             GalsaNor.My.MyProject.Application.EseguiScriptSQL(NomeArchivio)
+            ' The nations and birthplaces, which the update the main panel runs on a new archive loads from script\CodAT.
+            Using agg As New GalsaNor.FormAggiornamenti
+                agg.EsecuzioneProceduresuFIleSql("CodAT")
+            End Using
             Assert.Empty(r.Testi)
         End Using
     End Sub

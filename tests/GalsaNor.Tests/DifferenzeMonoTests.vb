@@ -101,6 +101,24 @@ Public Class DifferenzeMonoTests
         Assert.Equal(Date.Today, CDate(riga("DataScadenzaRata")).Date)
     End Sub
 
+    ' Job: a note saved in NuovaNota, opened again from the memo list, edited and marked done; opened once more, it reads
+    ' the done flag back.
+    <Fact>
+    Public Sub NotaModificataEMarcataEseguita()
+        NuovaMemo = True : ModificaMemo = False
+        Dim n As New NuovaNota : n.Show()
+        n.txtMemo.Text = "TMN Pagare la bolletta" : n.OK_Button.PerformClick()
+        intElementoSel = cl._sqlScalar_int("SELECT MAX(IDMemo) FROM TabMemo WHERE Memo = 'TMN Pagare la bolletta'", Nothing)
+        NuovaMemo = False : ModificaMemo = True
+        For Each fatto In {False, True}
+            Dim m As New NuovaNota : m.Show()
+            Assert.Equal(fatto, m.opzEseguito.Checked)
+            m.opzEseguito.Checked = True : m.txtMemo.Text = "TMN Pagare la bolletta entro il 20"
+            m.OK_Button.PerformClick()
+        Next
+        Assert.True(cl.sqlScalar_bit("SELECT NotaEseguita FROM TabMemo WHERE IDMemo = " & intElementoSel))
+    End Sub
+
     ' Job: the memo print (Memo's Stampa → StampaMemo): the preview is drawn, then Stampa with the print dialog's OK sends the
     ' pages to this machine's default printer, the CUPS PDF queue .ci/run sets up, and a PDF lands in ~/PDF.
     <Fact>

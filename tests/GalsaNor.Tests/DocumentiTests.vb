@@ -1,3 +1,4 @@
+Imports System.Windows.Forms
 Imports GalsaNor
 
 ' Sales documents, e-invoice XML, payments, accounting and RiBa, through the program's own
@@ -162,10 +163,7 @@ Public Class DocumentiTests
             Try
                 cl._sql_comando("INSERT INTO AZIENDA (IDAzienda, Denominazione, PartitaIVA, CodiceFiscale, Indirizzo, Città, Cap, Provincia, Nazione, CodStato, CodRegimeFiscale) " &
                                 "VALUES (" & intIDAziendaCorrente & ", 'TDOC Azienda', '01234567890', '01234567890', 'Via Po 2', 'Torino', '10100', 'TO', 'Italia', 'IT', 'RF01')")
-                ' Reference rows the buyer needs: its country's ISO code and its kind of subject.
-                If cl._sqlScalar_int("SELECT COUNT(*) FROM Tab_CodiciISOStati WHERE Descrizione = 'Italia'", Nothing) = 0 Then
-                    cl._sql_comando("INSERT INTO Tab_CodiciISOStati (Descrizione, CodISO) VALUES ('Italia', 'IT')")
-                End If
+                ' The buyer's kind of subject; its nation, Italia, is one of the archive's own (script\CodAT).
                 cl._sql_comando("INSERT INTO Tab_TipologiaSoggetto (Descrizione, Note) VALUES ('Società', 'TDOC')")
                 Dim idTipologia = cl._sqlScalar_int("SELECT MAX(IDTipologia) FROM Tab_TipologiaSoggetto WHERE Note = 'TDOC'", Nothing)
                 cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, Piva, CodiceFiscale, Indirizzo, Città, Provincia, Cap, Nazione, CodUfficioPA, IDTipologia) " &
@@ -189,7 +187,7 @@ Public Class DocumentiTests
                 IO.Directory.CreateDirectory(Trim(_pathFileFattPA()))
                 ' The generation as the worker runs it (the form's Save button starts it).
                 Dim lavoro = GetType(GenFattSelezionate).GetMethod("BackGroundWorkerFatt_DoWork", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                lavoro.Invoke(gen, {gen.BackGroundWorkerFatt, New ComponentModel.DoWorkEventArgs(Nothing)})
+                lavoro.Invoke(gen, {gen.BackGroundWorkerFatt, New System.ComponentModel.DoWorkEventArgs(Nothing)})
 
                 Dim file = Trim(_pathFileFattPA()) & "\" & "IT01234567890_" & progressivo.ToString("00000") & ".xml"
                 Dim log = IO.Path.Combine(pathCartellaConfig(), "FileLog", "ErrFatturaElettr.log")
@@ -204,6 +202,7 @@ Public Class DocumentiTests
                 Assert.Equal("01234567890", radice.SelectSingleNode("FatturaElettronicaHeader/CedentePrestatore/DatiAnagrafici/IdFiscaleIVA/IdCodice").InnerText)
                 Assert.Equal("ABC1234", radice.SelectSingleNode("FatturaElettronicaHeader/DatiTrasmissione/CodiceDestinatario").InnerText)
                 Assert.Equal("09876543217", radice.SelectSingleNode("FatturaElettronicaHeader/CessionarioCommittente/DatiAnagrafici/IdFiscaleIVA/IdCodice").InnerText)
+                Assert.Equal("IT", radice.SelectSingleNode("FatturaElettronicaHeader/CessionarioCommittente/DatiAnagrafici/IdFiscaleIVA/IdPaese").InnerText)
                 Assert.Equal("TDOC Cliente XML", radice.SelectSingleNode("FatturaElettronicaHeader/CessionarioCommittente/DatiAnagrafici/Anagrafica/Denominazione").InnerText)
                 Assert.Equal("TD01", radice.SelectSingleNode("FatturaElettronicaBody/DatiGenerali/DatiGeneraliDocumento/TipoDocumento").InnerText)
                 Assert.Equal(2, radice.SelectNodes("FatturaElettronicaBody/DatiBeniServizi/DettaglioLinee").Count)
@@ -218,6 +217,58 @@ Public Class DocumentiTests
                 ' The company row is the archive's own: others' tests count it.
                 cl._sql_comando("DELETE FROM AZIENDA WHERE Denominazione = 'TDOC Azienda'")
             End Try
+        End Using
+    End Sub
+
+    ' Job: the chart of accounts' "Nuovo" with a base account as the current row (DlgTipoConto as the panel's menu opens it):
+    ' RegistraConto opens with the row's section and type, and the account typed there is saved.
+    <Fact>
+    Public Sub NuovoContoDaUnContoBase()
+        If verificaEsistTabellaInDB("PianoConti_B") = 0 Then Call New ClScrittureContabili().Update_Contabilità()
+        Dim utentePrima = TabelleBaseTests.UtenteConTuttiIPrivilegi()
+        Dim d As New DlgTipoConto With {.FormChiamante = New Form}
+        d.VisualizzaDati(Nothing)
+        d.Show()
+        d.dgGrid.CurrentCell = d.dgGrid.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells("Descrizione").Value) = "Cassa").Cells("Descrizione")
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   Dim f = Application.OpenForms.OfType(Of RegistraConto)().FirstOrDefault(Function(x) x.Visible)
+                                   If f Is Nothing Then Exit Sub
+                                   t.Stop()
+                                   f.txtCodConto1.Text = "TDC" : f.txtCodConto2.Text = "1" : f.txtDescrizione.Text = "TDOC Cassa negozio"
+                                   f.BeginInvoke(New MethodInvoker(Sub() f.btnSalva.PerformClick()))
+                               End Sub
+            t.Start()
+            Using r As New RispostaModali With {.Salta = GetType(RegistraConto)}
+                d.Nuovo()
+                Assert.Empty(r.Testi)
+            End Using
+        End Using
+        d.Close()
+        intIDUtenteConnesso = utentePrima
+        Dim conto = cl._DataSet("SELECT * FROM Tab_TipoConto WHERE CodConto = 'TDC1'", "Tab_TipoConto").Tables(0).Rows.Cast(Of DataRow)().Single()
+        Assert.Equal("TDOC Cassa negozio", conto("Descrizione"))
+        Assert.Equal("PA", conto("A"))
+        Assert.Equal("Patrimoniale", conto("SezioneBilancio"))
+    End Sub
+
+    ' Job: the VAT journal (PrimaNotaIVA, all periods) lists the sales invoices with their VAT due and the supplier
+    ' invoice with its VAT to recover.
+    <Fact>
+    Public Sub PrimaNotaIvaConFattureEFatturaFornitore()
+        RegistraTestata(2, "FIMM", 0, "TDOC Iva Uno", 9201, 100D, 22D)
+        RegistraTestata(2, "FIMM", 0, "TDOC Iva Due", 9202, 250D, 25D)
+        RegistraTestata(3, "", 0, "TDOC Iva Fornitore", 9203, 80D, 17.6D)
+        Using r As New RispostaModali
+            Dim f As New PrimaNotaIVA
+            f.Show()
+            f.opzTutti.Checked = True
+            f.FiltraRecord()
+            Dim righe = f.dgPrimaNota.Rows.Cast(Of DataGridViewRow)().Where(Function(x) CStr(x.Cells("Operazione").Value).Contains("TDOC Iva")).ToList()
+            Assert.Equal({22D, 25D, 0D}, righe.Select(Function(x) CDec(x.Cells("col_IvaADebito").Value)))
+            Assert.Equal({0D, 0D, 17.6D}, righe.Select(Function(x) CDec(x.Cells("col_IvaACredito").Value)))
+            f.Close()
+            Assert.Empty(r.Testi)
         End Using
     End Sub
 

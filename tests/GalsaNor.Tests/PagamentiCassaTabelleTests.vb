@@ -161,7 +161,7 @@ Public Class PagamentiCassaTabelleTests
     End Sub
 
     ' Job: account reminders. A note saved in frmNuovaNota with the customer chosen from btnClienti's list is
-    ' saved with that customer and listed by PromemoriaConti.
+    ' saved with that customer and listed by PromemoriaConti with its residue.
     <Fact>
     Public Sub PromemoriaConClienteElencato()
         Dim id = NuovoCliente("TPC-P1", "TPC Promemoria Srl")
@@ -182,14 +182,16 @@ Public Class PagamentiCassaTabelleTests
         n.btnClienti.PerformClick()
         Using r As New RispostaModali
             n.txtDescrizione.Text = "TPC acconto"
-            n.txtTotDaSaldare.Text = "100"
+            n.txtTotDaSaldare.Text = "190,40"
             n.btnRegistraNota.PerformClick()
             Application.DoEvents()
             n.Close()
         End Using
         scelta.Dispose()
         Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM TabPromemoriaConti WHERE IDAnagrafica = " & id & " AND TipoContatto = 1", Nothing))
-        Assert.Contains("TPC Promemoria Srl", p.dgConti.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CStr(x.Cells("col_Nominativo").Value)))
+        Dim riga = p.dgConti.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells("col_Nominativo").Value) = "TPC Promemoria Srl")
+        ' The residue to the cent (the amount is sent as a Single into a money column).
+        Assert.Equal(190.4D, CDec(riga.Cells("colTotResiduo").Value))
         p.Close()
     End Sub
 

@@ -155,7 +155,7 @@ Public Class TabelleBaseTests
     End Sub
 
     ' A user with every privilege signed in, as the lists check privileges before saving.
-    Private Shared Function UtenteConTuttiIPrivilegi() As Integer
+    Friend Shared Function UtenteConTuttiIPrivilegi() As Integer
         Dim prima = intIDUtenteConnesso
         Mod_SQL_UTENTI.SQL_INSERT_InUTENTI("Anna Neri", "aneri" & Now.Ticks, "tabelle1", True, New String("1"c, 38), "", 0)
         intIDUtenteConnesso = cl._sqlScalar_int("SELECT MAX(IDUtente) FROM UTENTI", Nothing)
