@@ -212,7 +212,7 @@ Public Class Frm_InsScadPagManuale
         Dim As_intExtIDDoc As Integer = 0
         ' Variables that are never assigned below keep their defaults (0, empty string, Nothing or
         ' False) when they are passed on: the external document id and number, the document totals
-        ' and balance date, the supplier id, the payment-mode id and the booked flag.
+        ' and balance date, the payment-mode id and the booked flag.
         Dim As_strDescr As String = ""
         Dim As_strNumDoc As String = ""
         Dim As_dteDataScadenzaRata As Date?
@@ -225,8 +225,6 @@ Public Class Frm_InsScadPagManuale
         Dim As_strAccreditoin As String = ""
         Dim As_dteDataSaldoDocumento As Date?
         Dim As_valTotSaldatoDoc As Decimal = 0
-        Dim As_valTotDoc As Decimal
-        Dim As_intIDFornit As Integer = 0
         Dim As_bitDocSaldato As Boolean
         Dim As_bitEntrata As Boolean
         Dim As_bitUscita As Boolean
@@ -368,7 +366,7 @@ Public Class Frm_InsScadPagManuale
 
 
         '*** INSERISCE IL PAGAMENTO SELEZIONATO ***
-        SQL_RegistraPagamenti(intID, strModalitaPagamento, As_dteDataScadenzaRata, As_valImportoRata, As_bitRataSaldata, As_bitEntrata, As_bitUscita, intBancaRiferimento, As_strDescr, As_intExtIDDoc, As_strNumDoc, As_dteDataSaldoDocumento, As_valTotSaldatoDoc, As_intIDAnagr, As_strCLiente, As_strAccreditoin, As_dteDataPagamento, As_valTotDoc, As_valImportoSaldato, As_intIDFornit, As_bitDocSaldato, As_intIDBancaNs, As_intIDBancaNominativo, As_strIBAN, As_strBancaRif, As_intIDModopPagam, As_bitContabilizzato, strNotePagamento, As_strTipoPagamento, As_dataversamentoAssegni, As_bitAssegnoIncassato, As_bitImportituoiSaldati, 0)
+        SQL_RegistraPagamenti(intID, strModalitaPagamento, As_dteDataScadenzaRata, As_valImportoRata, As_bitRataSaldata, As_bitEntrata, As_bitUscita, intBancaRiferimento, As_strDescr, As_intExtIDDoc, As_strNumDoc, As_dteDataSaldoDocumento, As_valTotSaldatoDoc, As_intIDAnagr, As_strCLiente, As_strAccreditoin, As_dteDataPagamento, As_valImportoRata - As_valImportoSaldato, As_valImportoSaldato, Val(txtIDConto.Text), As_bitDocSaldato, As_intIDBancaNs, As_intIDBancaNominativo, As_strIBAN, As_strBancaRif, As_intIDModopPagam, As_bitContabilizzato, strNotePagamento, As_strTipoPagamento, As_dataversamentoAssegni, As_bitAssegnoIncassato, As_bitImportituoiSaldati, 0)
 
         ' The form must be shown with an Owner, since Owner.Name is read unconditionally. The list
         ' reloads only when that owner is named "SituazionePagamenti".

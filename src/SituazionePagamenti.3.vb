@@ -30,6 +30,9 @@ Partial Public Class SituazionePagamenti
                 If Not IsDBNull(n("ImportoRata")) Then ImportoRata = n("ImportoRata")
                 If Not IsDBNull(n("ImportoSaldato")) Then Importosaldato = n("ImportoSaldato")
 
+                ' A manual due date (type 0) marked Uscita is an expense: it is counted in Dare, as type 3.
+                If TipoDocumento = 0 AndAlso Not IsDBNull(n("Uscita")) AndAlso CBool(n("Uscita")) Then TipoDocumento = 3
+
                 Select Case TipoDocumento
                     Case 0, 2, 8, 9, 13
                         ' totali documenti in avere

@@ -120,6 +120,43 @@ Public Class PagamentiCassaTabelleTests
         End Using
     End Sub
 
+    ' Job: manual due dates from the payments overview (btnAggiungiPagamento). An unpaid income and an unpaid
+    ' expense keep their amount as residue and are totalled in Avere and in Dare; a zero amount is refused.
+    <Fact>
+    Public Sub ScadenzeManualiConResiduoNeiTotali()
+        Dim idCliente = NuovoCliente("TPC-S1", "TPC Scadenze Manuali")
+        Dim voci As New Queue(Of (String, String, Boolean))({("TPC Incasso", "450", True), ("TPC Zero", "0", False), ("TPC Spesa", "120,5", False)})
+        Dim s As New SituazionePagamenti
+        Using r As New RispostaModali With {.Salta = GetType(Frm_InsScadPagManuale)}, mano As New Timer With {.Interval = 100}
+            AddHandler mano.Tick, Sub()
+                                      Dim m = Application.OpenForms.OfType(Of Frm_InsScadPagManuale)().FirstOrDefault(Function(x) x.Visible)
+                                      If m Is Nothing Then Exit Sub
+                                      mano.Stop()
+                                      Dim v = voci.Dequeue()
+                                      m.txtIDConto.Text = "390" : m.txtDescrizioneConto.Text = "Cassa"
+                                      m.txtIDAnagr.Text = idCliente.ToString() : m.txtCercaXNominativo.Text = "TPC Scadenze Manuali"
+                                      m.txtDescrizionePag.Text = v.Item1 : m.txtImportoScadenza.Text = v.Item2
+                                      m.opzEntrata.Checked = v.Item3 : m.opzUscita.Checked = Not v.Item3
+                                      m.btnConfermaPagato.PerformClick()
+                                      mano.Start()
+                                  End Sub
+            mano.Start()
+            s.Show()
+            s.txtIDAnagr.Text = idCliente.ToString()
+            For i = 1 To 3
+                s.btnAggiungiPagamento.PerformClick()
+            Next
+            Assert.Equal("Attenzione: OK", r.Testi.Single())
+        End Using
+        Assert.Equal(2, cl._sqlScalar_int("SELECT COUNT(*) FROM TabPagamenti WHERE IDAnagrafica = " & idCliente, Nothing))
+        Assert.Equal(450D, cl._sqlScalar_dec("SELECT ImportoResiduo FROM TabPagamenti WHERE IDAnagrafica = " & idCliente & " AND Entrata = 1"))
+        Assert.Equal(120.5D, cl._sqlScalar_dec("SELECT ImportoResiduo FROM TabPagamenti WHERE IDAnagrafica = " & idCliente & " AND Uscita = 1"))
+        Assert.Equal(FormatNumber(450D, SQL_intNumDecTotDoc), s.lblSaldoResiduoAvere.Text)
+        Assert.Equal(FormatNumber(120.5D, SQL_intNumDecTotDoc), s.lblSaldoResiduoDare.Text)
+        Assert.Equal(FormatNumber(329.5D, SQL_intNumDecTotDoc), s.lblTotaleSaldoResiduo.Text)
+        s.Close()
+    End Sub
+
     ' Job: web orders open; Load clears this workstation's article selection column ("select_" and the disk
     ' serial, as the article list names it) and the cloud service's refusal is shown, with no SQL error.
     <Fact>
