@@ -4,13 +4,15 @@ Partial Public Class Form_Impostazioni
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Runs the whole save. It first calls ModSQL_TabAZIENDA.SQL_ContaNumRecord_AZIENDA. It then
+    ''' Runs the whole save. A company name that InserimentoCorretto refuses stops it; it then calls
+    ''' ModSQL_TabAZIENDA.SQL_ContaNumRecord_AZIENDA. It then
     ''' calls the three tab update methods in a fixed order, 1, 2, 3, each only when its counter is
     ''' above zero. Last, it pushes the login flag to every company. The wait cursor and the
     ''' Attendere form stay up for the whole sequence. Any exception thrown in the three update
     ''' methods, including a failed number conversion, ends up in this method's Catch.
     ''' </summary>
     Private Sub btnSalva_Click(sender As Object, e As EventArgs) Handles btnSalva.Click
+        If InserimentoCorretto() = False Then Exit Sub
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
             Attendere.Show()

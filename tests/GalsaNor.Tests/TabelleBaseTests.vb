@@ -227,4 +227,29 @@ Public Class TabelleBaseTests
         End Using
         Assert.Equal(2, cl._sqlScalar_int("SELECT IDTipologia FROM ANAGRAFICA WHERE RagSociale = 'Agenzia T15'", Nothing))
     End Sub
+
+    ' Job: company settings, Form_Impostazioni as the panel opens it (visAzienda): an empty and a two-letter
+    ' company name are refused by its check, a proper one is saved.
+    <Fact>
+    Public Sub RagioneSocialeVuotaOCortaRifiutata()
+        Dim aziendaPrima = intIDAziendaCorrente
+        cl._sql_comando("INSERT INTO AZIENDA (Denominazione, PartitaIVA, NomeArchivio) VALUES ('Impostazioni Prova Srl', '01234567897', 'ImpostazioniProva')")
+        intIDAziendaCorrente = ModSQL_TabAZIENDA.SQL_UltimoIDAziendaRegistrato()
+        Dim f As New Form_Impostazioni
+        Try
+            Using r As New RispostaModali
+                f.CaricaDatiSchedaCorrente() : f.Show()
+                For Each nome In {"", "AB", "Impostazioni Nuove Srl"}
+                    f.txtRagSociale.Text = nome
+                    f.btnSalva.PerformClick()
+                    Application.DoEvents()
+                Next
+                Assert.Equal(2, r.Testi.Where(Function(t) t.StartsWith(" Campi non corretti ")).Count())
+            End Using
+            Assert.Equal("Impostazioni Nuove Srl", ModSQL_TabAZIENDA.SQL_NOmeAziendaCorrente(intIDAziendaCorrente))
+        Finally
+            f.Close()
+            intIDAziendaCorrente = aziendaPrima
+        End Try
+    End Sub
 End Class
