@@ -355,6 +355,12 @@ Partial Public Class OrdiniWeb
             Exit Sub
         End If
 
+        If Not StatoConnessione.ConnessioneInternet Then
+            MessageBox.Show("Connessione a Internet assente." & vbNewLine,
+                            "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+
         Dim _CodAttivazLicenza As String = _LeggiCodAttivazLicenza()
 
         Dim _idCliente As Integer = myServiceWeb.SqlScalar_int("SELECT IDCliente FROM TabLicenzeAttivate WHERE CodAttivazLicenza = '" & Apici(_CodAttivazLicenza) & "'")

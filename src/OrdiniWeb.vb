@@ -26,16 +26,17 @@ Partial Public Class OrdiniWeb
 
     ''' <summary>
     ''' Service1 comes from the imported GalsaNor.cloud.teldadex.www namespace. The field is
-    ''' plain, not WithEvents, so it is Nothing until assigned and no Handles clause can bind to its
-    ''' events; a call through it before assignment throws NullReferenceException.
+    ''' plain, not WithEvents, so no Handles clause can bind to its events; it is created with the
+    ''' form, as frmInsCategoria and frmModMenu create theirs.
     ''' </summary>
-    Dim cloud As Service1
+    Dim cloud As New Service1
     ''' <summary>
     ''' Declared with no As clause, so the field is typed Object and every member access on it is
     ''' resolved late, at run time. A misspelled member or a wrong argument count fails as a
-    ''' MissingMemberException when the line runs, not at build time.
+    ''' MissingMemberException when the line runs, not at build time. It holds the licence service
+    ''' from GetServiceWeb, as the panel's own field does.
     ''' </summary>
-    Dim myServiceWeb
+    Dim myServiceWeb = GetServiceWeb()
 
     ''' <summary>
     ''' Dim at class level declares Private fields. These Booleans start as False until code sets

@@ -174,6 +174,25 @@ Public Class PagamentiCassaTabelleTests
         Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM ARTICOLI WHERE [" & colonna & "] = 1", Nothing))
     End Sub
 
+    ' Job: web orders login. With a user and password, the services that can't be reached here end the login
+    ' in the program's box (no exception); the login data are not kept and the service stays "NON ATTIVO".
+    <Fact>
+    Public Sub OrdiniWebAccessoSenzaServizioRifiutato()
+        Using r As New RispostaModali
+            Dim f As New OrdiniWeb
+            f.Show()
+            f.btnDatiAccesso.PerformClick()
+            f.txtPivaLoginOrdiniWeb.Text = "tpcutente" : f.txtPasswordLoginOrdiniWeb.Text = "tpcpass1"
+            Dim box = r.Testi.Count
+            f.btnAccedi.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("NON ATTIVO", f.lblStatoServizio.Text)
+            f.Close()
+            Assert.Equal(box + 1, r.Testi.Count)
+        End Using
+        Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM TAB_PARAMETRI WHERE UserLoginOrdiniWeb = 'tpcutente'", Nothing))
+    End Sub
+
     ' Job: sizes. Two sizes added through dlgNuovaTaglia are listed by DlgTaglie, the last one current; an empty
     ' description is refused.
     <Fact>
