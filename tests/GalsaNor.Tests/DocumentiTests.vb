@@ -126,6 +126,45 @@ Public Class DocumentiTests
         End Using
     End Sub
 
+    ' Job: the ledger (FrmGestPartite, "Avvia elaborazione") of two customers and of one supplier, each with an
+    ' invoice and a paid instalment in the year: its three background stages list the documents, the payments
+    ' and the balance.
+    <Fact>
+    Public Sub PartitarioClientiEFornitori()
+        Dim conti As New List(Of Integer)
+        For Each c In {("TDOC Partite Uno", 1, 2, 1220D, 500D), ("TDOC Partite Due", 1, 2, 610D, 610D), ("TDOC Partite Forn", 2, 3, 366D, 200D)}
+            cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, TipoContatto) VALUES ('" & c.Item1 & "', " & c.Item2 & ")")
+            conti.Add(cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA", Nothing))
+            Dim idDoc = RegistraTestata(c.Item3, "FIMM", conti.Last(), c.Item1, 9400 + conti.Count, c.Item4, 0D)
+            Dim idPag = SQL_RegistraPagamenti(0, "Contanti", New Date(2026, 3, 10), c.Item5, True, c.Item2 = 1, c.Item2 = 2, c.Item3, "Fattura", idDoc, "TDOC",
+                                              New Date(2026, 3, 10), c.Item4, conti.Last(), c.Item1, "Cassa", New Date(2026, 3, 10), 0D, c.Item5, 390, False,
+                                              0, 0, "", "", c.Item2, False, "", "Contanti", Nothing, False, False)
+            InsPrimaNota(idPag, 0, c.Item5, idDoc, New Date(2026, 3, 10))
+        Next
+        For Each cliente In {True, False}
+            Dim f As New FrmGestPartite
+            Using r As New RispostaModali
+                f.Show()
+                If Not cliente Then f.opzFornitore.PerformClick()
+                f.dteDataRif.Value = New Date(2026, 12, 31)
+                f.btnAvviaElab.PerformClick()
+                Dim fine = Now.AddSeconds(60)
+                While f.dgReport.DataSource Is Nothing AndAlso Now < fine
+                    Windows.Forms.Application.DoEvents()
+                End While
+                Dim righe = f.dgReport.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Select(Function(x) String.Join("|", x.Cells.Cast(Of Windows.Forms.DataGridViewCell)().Select(Function(y) y.Value))).ToList()
+                For Each conto In If(cliente, {(conti(0), 720D), (conti(1), 0D)}, {(conti(2), -166D)})
+                    Dim mie = righe.Where(Function(x) x.StartsWith(conto.Item1 & "|")).ToList()
+                    ' Opening, invoice, payment, the totals' labels and the totals with the balance.
+                    Assert.Equal(5, mie.Count)
+                    Assert.EndsWith(Format(conto.Item2, RicavaFormattazioneNumeri(SQL_intNumDecTotDoc(), _TipoValuta())), mie.Last())
+                Next
+                Assert.Empty(r.Testi)
+                f.Close()
+            End Using
+        Next
+    End Sub
+
     ' Job: the RiBa file as FrmEsportaRIBA.GeneraInvio writes it: IB, one 14..70 group per bill, EF;
     ' every record 120 characters, EF counts the bills, their total in cents and all records.
     <Fact>
