@@ -7,7 +7,7 @@ Public Class AnagraficheTests
 
     ' Opens the record form as AperturaForm.NuovoInAnagrafica does (without the modal show), fills it
     ' and presses its save button; returns the form with the saved record loaded.
-    Private Shared Function RegistraNominativo(tipoContatto As Integer, codice As String, ragSociale As String, piva As String) As FrmAnagrafiche
+    Friend Shared Function RegistraNominativo(tipoContatto As Integer, codice As String, ragSociale As String, piva As String) As FrmAnagrafiche
         Dim f As New FrmAnagrafiche(0) With {.intIDTipoContatto = tipoContatto}
         f.PopolaComboBox()
         f.NuovoNominativo()

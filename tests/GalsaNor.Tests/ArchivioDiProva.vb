@@ -18,10 +18,15 @@ Public Class ArchivioDiProva
         ' first start leaves it (.ci/test runs the test runner from the program's folder, where it reads it).
         GalsaNor.ModuloAttivaLicenza.creaFileLicenzaXML()
         IO.File.Delete(IO.Path.Combine(cartella, NomeArchivio & ".mdf"))
+        For Each parte In {"", "-wal", "-shm"}
+            IO.File.Delete(IO.Path.Combine(cartella, "BelbeRel.mdf" & parte))
+        Next
         Assert.True(GalsaNor.DB_connessione.AggiornaStringaDiConnessioneSicura(
             "Data Source=127.1," & porta & ";Initial Catalog=" & NomeArchivio & ";User ID=sa;Password=sa;Pooling=True;Connect Timeout=5"))
         ' A script that fails shows the program's error box: the run then fails instead of waiting.
         Using r As New RispostaModali
+            ' The main archive BelbeRel, as the program's first start makes it (several forms read it).
+            GalsaNor.My.MyProject.Application.EseguiScriptSQL("BelbeRel")
             GalsaNor.My.MyProject.Application.EseguiScriptSQL(NomeArchivio)
             Assert.Empty(r.Testi)
         End Using

@@ -76,10 +76,16 @@ Public Class VenditaBancoTests
                              0D, 0D, 0, 0, 0, 0, 0, 0D, 177D, 0D, False, "", Nothing, "", Nothing, Trim(_IdentificativoCASSA()), "10:00",
                              False, 0, False, False, 0, "", 0, 0, 0, 0D, 0D, False, "", "", "", 0)
         Dim id = SQL_UltimoIDDocRegistrato(1, Trim(_IdentificativoCASSA()))
+        ' Each row an article (saved as the article form saves it) with the VAT code of its rate (the base archive has 22%).
+        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabellaCodiciIva WHERE AliquotaIva = 10", Nothing) = 0 Then
+            cl._sql_comando("INSERT INTO TabellaCodiciIva (CodiceIva, AliquotaIva, Descrizione) VALUES ('i10', 10, 'Aliquota 10%')", "")
+        End If
         For Each riga In {("TVB-D1", 22D, 2.0F, 50D), ("TVB-D2", 10D, 1.0F, 50D)}
             Dim imponibile = CDec(riga.Item3) * riga.Item4
-            Sql_RegistraDettagliDoc(id, 1, numero & "/TVB", riga.Item1, "Articolo " & riga.Item1, "", "PZ", riga.Item2, riga.Item3, 1, riga.Item4, 0D, 0, 0, 0,
-                                    Math.Round(imponibile * riga.Item2 / 100, 2), imponibile, 0, 0, oggi.Year, 0, 0, 0D, 0, False, 0, 0, 0, 0,
+            Dim idIva = cl._sqlScalar_int("SELECT MIN(IDCodiceIva) FROM TabellaCodiciIva WHERE AliquotaIva = " & CInt(riga.Item2), Nothing)
+            Dim codice = riga.Item1 & "-" & numero
+            Sql_RegistraDettagliDoc(id, 1, numero & "/TVB", codice, "Articolo " & codice, "", "PZ", riga.Item2, riga.Item3, 1, riga.Item4, 0D, 0, 0, 0,
+                                    Math.Round(imponibile * riga.Item2 / 100, 2), imponibile, ArticoliMagazzinoTests.RegistraArticolo(codice, "Articolo " & codice, "", 1, 0), idIva, oggi.Year, 0, 0, 0D, 0, False, 0, 0, 0, 0,
                                     True, False, "", Nothing, 0, 0, 0, 0, "", "", 0, "", Nothing, 0, 0, 0, False, 0, 0D, 0D, False, False,
                                     imponibile, 0, 0, 0, "", "", 0, "", Nothing, 0, 0, 0, 0, 0, 0, 0)
         Next
@@ -89,14 +95,13 @@ Public Class VenditaBancoTests
     ' Job: "Genera Fattura da DDT": FrmGeneraFattura as AF.GeneraFatturaDaDoc opens it lists the customer's DDT;
     ' the DDT chosen and the invoice generated, Form_Documenti opens with its rows and is saved as the user
     ' does (payment chosen, Registra): the invoice carries the DDT's rows and totals and the DDT is marked invoiced.
-    <Fact(Skip:="Under the test runner the generated invoice is not saved: Form_Documenti's load reads the main archive BelbeRel " &
-                 "(CL_USB_BACKUP, _AttivaProcedArtInVIsione_Taldevex), which only the main-panel test makes, and Registra stops at an auto-closing box; " &
-                 "the same path works by use (invoice from two DDTs, /tmp/tries-16/archivioddt.cs of issue 16)")>
+    <Fact>
     Public Sub FatturaGenerataDaDDT()
         PreparaArticolo("TVB-F")
-        cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, Piva, CodiceFiscale, Indirizzo, Città, Provincia, Cap, Nazione) " &
-                        "VALUES ('TVB Cliente Fattura', '01234567890', '01234567890', 'Via Roma 1', 'Milano', 'MI', '20100', 'Italia')")
-        Dim idAnag = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA WHERE DescrizioneNominativo = 'TVB Cliente Fattura'", Nothing)
+        ' The customer as the contact form saves it (Form_Documenti reads the company's record).
+        Dim scheda = AnagraficheTests.RegistraNominativo(1, "TVB-C9301", "TVB Cliente Fattura", "01234567897")
+        Dim idAnag = CInt(scheda.txtIDAnagrafica.Text)
+        scheda.Close()
         Dim idDDT = RegistraDDT(idAnag, "TVB Cliente Fattura", 9301)
 
         Dim testi As New List(Of String)
@@ -160,10 +165,10 @@ Public Class VenditaBancoTests
     ' save does) it leaves the list, and "documents generated" shows it again.
     <Fact>
     Public Sub ElencoDDTDaFatturare()
+        Dim scheda = AnagraficheTests.RegistraNominativo(1, "TVB-C9302", "TVB Cliente Elenco", "01234567897")
+        Dim idAnag = CInt(scheda.txtIDAnagrafica.Text)
+        scheda.Close()
         Using r As New RispostaModali
-            cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, Piva, CodiceFiscale, Indirizzo, Città, Provincia, Cap, Nazione) " &
-                            "VALUES ('TVB Cliente Elenco', '01234567890', '01234567890', 'Via Roma 1', 'Milano', 'MI', '20100', 'Italia')")
-            Dim idAnag = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA WHERE DescrizioneNominativo = 'TVB Cliente Elenco'", Nothing)
             Dim idDDT = RegistraDDT(idAnag, "TVB Cliente Elenco", 9302)
             Dim f As New FrmGeneraFattura
             Try
