@@ -270,10 +270,7 @@ Public Class ArticoliMagazzinoTests
                                  casella.Focus() : casella.Text = testo
                                  Dim prima = f.dgArticolo.DataSource
                                  f.FiltraRecord()
-                                 Dim limite = Date.Now.AddSeconds(10)
-                                 While f.dgArticolo.DataSource Is prima AndAlso Date.Now < limite
-                                     Application.DoEvents()
-                                 End While
+                                 StatisticheTests.Attendi(Function() f.dgArticolo.DataSource IsNot prima, 10)
                                  Return f.dgArticolo.Rows.Cast(Of DataGridViewRow)().Select(Function(x) Trim(x.Cells("col_CodiceArticolo").Value)).ToArray()
                              End Function
                 Assert.Equal({"ELE-T13", "ELE-T14"}, filtra(f.txtCodArticolo, "ELE-T1"))

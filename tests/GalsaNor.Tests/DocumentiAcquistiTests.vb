@@ -28,10 +28,7 @@ Public Class DocumentiAcquistiTests
                 Dim filtra = Sub()
                                  Dim prima = f.dgElenco.DataSource
                                  f.FiltraRecord()
-                                 Dim limite = Date.Now.AddSeconds(10)
-                                 While f.dgElenco.DataSource Is prima AndAlso Date.Now < limite
-                                     Application.DoEvents()
-                                 End While
+                                 StatisticheTests.Attendi(Function() f.dgElenco.DataSource IsNot prima, 10)
                              End Sub
                 f.opzAdOggi.PerformClick()
                 filtra()

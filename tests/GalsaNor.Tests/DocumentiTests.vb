@@ -149,10 +149,7 @@ Public Class DocumentiTests
                 If Not cliente Then f.opzFornitore.PerformClick()
                 f.dteDataRif.Value = New Date(2026, 12, 31)
                 f.btnAvviaElab.PerformClick()
-                Dim fine = Now.AddSeconds(60)
-                While f.dgReport.DataSource Is Nothing AndAlso Now < fine
-                    Windows.Forms.Application.DoEvents()
-                End While
+                StatisticheTests.Attendi(Function() f.dgReport.DataSource IsNot Nothing, 60)
                 Dim righe = f.dgReport.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Select(Function(x) String.Join("|", x.Cells.Cast(Of Windows.Forms.DataGridViewCell)().Select(Function(y) y.Value))).ToList()
                 For Each conto In If(cliente, {(conti(0), 720D), (conti(1), 0D)}, {(conti(2), -166D)})
                     Dim mie = righe.Where(Function(x) x.StartsWith(conto.Item1 & "|")).ToList()

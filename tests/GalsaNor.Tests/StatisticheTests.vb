@@ -8,9 +8,9 @@ Public Class StatisticheTests
     ' Warehouse of this test (TabMagazzini), distinct from other areas' codes.
     Private Const IDMagTest As Integer = 47
 
-    ' The form loads its figures in an Async Sub: pump messages until they are there.
-    Private Shared Sub Attendi(condizione As Func(Of Boolean))
-        Dim limite = DateTime.Now.AddSeconds(30)
+    ' A form that loads its figures in an Async Sub or a background worker: pump messages until they are there.
+    Friend Shared Sub Attendi(condizione As Func(Of Boolean), Optional secondi As Integer = 30)
+        Dim limite = DateTime.Now.AddSeconds(secondi)
         Do Until condizione() OrElse DateTime.Now > limite
             Application.DoEvents()
             Threading.Thread.Sleep(20)
