@@ -754,6 +754,8 @@ Partial Friend Class Engine
     ''' <summary>INSERT T (cols) VALUES (@p, ...) and UPDATE T SET col = @p: a number sent into a money or decimal column is
     ''' stored rounded to the column's scale, as SQL Server stores it (a real 190.4 is 190.399993896484 as a double).</summary>
     Private Sub RoundToScale(t As List(Of Tok))
+        ' Only a parameter is rounded: a statement without one needs no look at the table's columns.
+        If Not t.Exists(Function(x) x.Kind = "v"c) Then Return
         Dim k = If(t.Count > 1 AndAlso t(1).Is_("INTO"), 2, 1)
         While k + 2 < t.Count AndAlso t(k + 1).Is_(".") : k += 2 : End While
         If k >= t.Count OrElse Not t(k).IsName Then Return
