@@ -79,6 +79,8 @@ Friend Class SqliteDb
     End Function
     <DllImport(L)> Private Shared Function sqlite3_create_function_v2(db As IntPtr, name As Byte(), nArg As Integer, rep As Integer, app As IntPtr, f As FuncCallback, s As IntPtr, fin As IntPtr, destroy As IntPtr) As Integer
     End Function
+    <DllImport(L)> Private Shared Function sqlite3_create_collation_v2(db As IntPtr, name As Byte(), rep As Integer, arg As IntPtr, f As CollCallback, destroy As IntPtr) As Integer
+    End Function
     <DllImport(L)> Private Shared Function sqlite3_user_data(ctx As IntPtr) As IntPtr
     End Function
     <DllImport(L)> Private Shared Function sqlite3_value_type(v As IntPtr) As Integer
@@ -117,6 +119,7 @@ Friend Class SqliteDb
     Private Shared ReadOnly Transient As New IntPtr(-1)
     Private Shared ReadOnly Funcs As New List(Of Func(Of Object(), Object))
     Private Shared ReadOnly FuncCb As New FuncCallback(AddressOf CallFunc)
+    Private Shared ReadOnly NoCaseCb As New CollCallback(AddressOf NoCase)
 
     Public Handle As IntPtr
     Public ReadOnly Path As String
@@ -126,7 +129,21 @@ Friend Class SqliteDb
         Dim rc = sqlite3_open_v2(Utf8(path), Handle, &H2 Or &H4, IntPtr.Zero)
         If rc <> 0 Then Throw New SqliteException("Cannot open database file " & path)
         sqlite3_busy_timeout(Handle, 10000)
+        sqlite3_create_collation_v2(Handle, Utf8("NOCASE"), 1, IntPtr.Zero, NoCaseCb, IntPtr.Zero)
     End Sub
+
+    ''' <summary>NOCASE as SQL Server's default collation compares: ASCII letters without case, trailing spaces ignored ('a' = 'A ').</summary>
+    Private Shared Function NoCase(p As IntPtr, n1 As Integer, s1 As IntPtr, n2 As Integer, s2 As IntPtr) As Integer
+        While n1 > 0 AndAlso Marshal.ReadByte(s1, n1 - 1) = 32 : n1 -= 1 : End While
+        While n2 > 0 AndAlso Marshal.ReadByte(s2, n2 - 1) = 32 : n2 -= 1 : End While
+        For i = 0 To Math.Min(n1, n2) - 1
+            Dim a = Marshal.ReadByte(s1, i), b = Marshal.ReadByte(s2, i)
+            If a >= 65 AndAlso a <= 90 Then a += 32
+            If b >= 65 AndAlso b <= 90 Then b += 32
+            If a <> b Then Return CInt(a) - CInt(b)
+        Next
+        Return n1 - n2
+    End Function
 
     ''' <summary>Stops the statement running on this connection (a cancelled command).</summary>
     Public Sub Interrupt()

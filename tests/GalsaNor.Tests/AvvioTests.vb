@@ -1,3 +1,7 @@
+Imports System.Data.SqlClient
+Imports System.Windows.Forms
+Imports GalsaNor
+
 <Collection("Archivio")>
 Public Class AvvioTests
     ' First install: the script makes the company archive, and the tables the start waits for are there.
@@ -5,5 +9,57 @@ Public Class AvvioTests
     Public Sub PrimaInstallazioneCreaLArchivio()
         Assert.Equal(1, GalsaNor.verificaEsistTabellaInDB("AZIENDA"))
         Assert.Equal(0, GalsaNor.ModSQL_TabAZIENDA.SQL_ContaNumRecord_AZIENDA)
+    End Sub
+
+    Private Shared Sub Esegui(sql As String)
+        Using cn As New SqlConnection(DB_connessione.GetConnectionString())
+            cn.Open()
+            Call New SqlCommand(sql, cn).ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ' Job: the update (FormAggiornamenti.ProceduraAggiornamento, as Aggiorna calls it) from before 3004 on a
+    ' copy of the new archive: the vehicle tables the archive already has are found (the checks name them with
+    ' a trailing space, which SQL Server's comparison ignores), and its last step, DatabaseUpdater.exe beside
+    ' the program, connects to the archive: no box, and True, so Aggiorna writes the version.
+    <Fact>
+    Public Sub AggiornamentoTabelleVeicoliEDatabaseUpdater()
+        Dim connessioneArchivio = DB_connessione.GetConnectionString()
+        Dim copia = IO.Path.Combine(IO.Path.GetTempPath(), ArchivioDiProva.NomeArchivio & "-agg.bak")
+        Dim nome = ArchivioDiProva.NomeArchivio & "Agg"
+        Try
+            Esegui("BACKUP DATABASE [" & ArchivioDiProva.NomeArchivio & "] TO DISK = N'" & copia & "'")
+            Esegui("IF DB_ID('" & nome & "') IS NOT NULL DROP DATABASE [" & nome & "]")
+            Esegui("RESTORE DATABASE [" & nome & "] FROM DISK = N'" & copia & "'")
+            DB_connessione.AggiornaStringaDiConnessioneSicura(DB_connessione.ChangeDatabaseInConnectionString(connessioneArchivio, nome))
+            Using r As New RispostaModali, agg As New FormAggiornamenti
+                Assert.True(agg.ProceduraAggiornamento(3003), String.Join(" | ", r.Testi))
+                Assert.Empty(r.Testi)
+            End Using
+            Assert.Equal(1, verificaEsistTabellaInDB("ElencoScadenzeVeicoli"))
+        Finally
+            DB_connessione.AggiornaStringaDiConnessioneSicura(connessioneArchivio)
+        End Try
+    End Sub
+
+    ' Job: the connection dialog's "Test DatabaseUpdater" starts DatabaseUpdater.exe beside the program on the
+    ' saved connection: on the archive it succeeds with no box; on a server where nothing listens it is refused
+    ' and the dialog shows the refusal's box.
+    <Fact>
+    Public Sub TestDatabaseUpdater()
+        Dim connessioneArchivio = DB_connessione.GetConnectionString()
+        Using r As New RispostaModali, f As New PathStrConnessione
+            Try
+                f.Show()
+                f.Button1.PerformClick()
+                Assert.Empty(r.Testi)
+                Dim builder As New SqlConnectionStringBuilder(connessioneArchivio) With {.DataSource = "127.1,1"}
+                DB_connessione.AggiornaStringaDiConnessioneSicura(builder.ConnectionString)
+                f.Button1.PerformClick()
+                Assert.Equal({": OK"}, r.Testi)
+            Finally
+                DB_connessione.AggiornaStringaDiConnessioneSicura(connessioneArchivio)
+            End Try
+        End Using
     End Sub
 End Class
