@@ -4,7 +4,8 @@
 -- ClScrittureContabili.Update_Contabilità when PianoConti_B is missing, and it creates and fills them. The accounts that
 -- TabContiPredefiniti points at are the rows of Tab_TipoConto below; Tab_TipoContoOld is there (empty) because a new
 -- archive has no accounts of the old numbering for Update_Contabilità to carry over.
--- The rows at the end are those a new archive needs and the code reads back (FatturaPA code lists, subject types...).
+-- The rows at the end are those a new archive needs and the code reads back (FatturaPA code lists, subject types...),
+-- less those the archive update (FormAggiornamenti) inserts itself on a new archive (MP23).
 
 CREATE TABLE [dbo].[TabFormati] (
     [IDFormato] int IDENTITY(1,1) NOT NULL,
@@ -442,7 +443,7 @@ CREATE TABLE [dbo].[ARTICOLI] (
     [UM] nvarchar(50) NULL,
     [IDCodiceIva] int NULL,
     [IDAnagraficaFornitore] int NULL,
-    [PrezzoFornitore] money NULL,
+    [PrezzoFornitore] money NULL CONSTRAINT [DF__ARTICOLI__Prezzo__31B762FC] DEFAULT 0,
     [EcoContributo] money NULL,
     [CostoMedio] money NULL,
     [Barcode] nvarchar(50) NULL,
@@ -1237,7 +1238,7 @@ CREATE TABLE [dbo].[TAB_PARAMETRI] (
     [visSc1InVB] bit NULL,
     [visPrzAcqInNC] bit NULL,
     [ProponiLottoScadImmediata] bit NULL,
-    [NumVersione] real NULL,
+    [NumVersione] nvarchar(20) NULL,
     [CopiaFileInCartellaPredefinita] bit NULL,
     [PathCartellaAllegatiDoc] nvarchar(1000) NULL,
     [CodContoUBanca] nvarchar(20) NULL,
@@ -1534,7 +1535,7 @@ CREATE TABLE [dbo].[TabListiniPrezzi] (
     [PrzBaseSelezionato] bit NULL,
     [IDListino] int NULL,
     [IDArticolo] int NULL,
-    [Prezzo] money NULL,
+    [Prezzo] money NULL CONSTRAINT [DF__TabListin__Prezz__2645B050] DEFAULT 0,
     [percRicarico] real NULL,
     [sconto1] real NULL,
     [sconto2] real NULL,
@@ -2538,7 +2539,6 @@ INSERT INTO [TabCodificaFattPA] ([Codifica], [Descrizione], [TipoCodifica]) VALU
 (N'TD05', N'nota di debito', N'TD'),
 (N'TD06', N'parcella', N'TD'),
 (N'MP22', N'Trattenuta su somme già riscosse', N'MP'),
-(N'MP23', N'PagoPA', N'MP'),
 (N'', N'Non definito', N'MP'),
 (N'', N'Altro...', N'MP'),
 (N'N1', N'Escluse ex art. 15', N'N'),
