@@ -110,4 +110,44 @@ Public Class AvvioPannelloTests
             DB_connessione.AggiornaStringaDiConnessioneSicura(connessioneArchivio)
         End Try
     End Sub
+
+    ' Job: the version the built GalsaNor.exe carries (its informational version, which Application.ProductVersion
+    ' reads in a start, and its file's product version), converted as the update check converts it
+    ' (AvviaAggiornamentoTabelle): a number in the scheme of the update's gates, at or past the newest (3020).
+    <Fact>
+    Public Sub VersioneDelProgrammaComeLaLeggeIlControlloAggiornamenti()
+        Dim exe = GetType(PannelloPrincipale).Assembly
+        Dim versione = exe.GetCustomAttributes(GetType(Reflection.AssemblyInformationalVersionAttribute), False).
+            Cast(Of Reflection.AssemblyInformationalVersionAttribute)().Single().InformationalVersion
+        Assert.Equal(versione, Diagnostics.FileVersionInfo.GetVersionInfo(exe.Location).ProductVersion)
+        Assert.InRange(Convert.ToInt32(versione.Replace(".", "")), 3020, 9999)
+    End Sub
+
+    ' Job: the archive update on a new archive, as the panel's first start runs it (FormAggiornamenti from version 0,
+    ' NumVersione empty): every step runs with no error box, the version is written, so the check finds the archive
+    ' current at the next start; the place tables are loaded and the payment code MP23 is listed once.
+    <Fact>
+    Public Sub AggiornamentoDiUnArchivioNuovo()
+        Dim connessioneArchivio = DB_connessione.GetConnectionString()
+        Dim nome = ArchivioDiProva.NomeArchivio & "Nuovo"
+        Try
+            Esegui("IF DB_ID('" & nome & "') IS NOT NULL DROP DATABASE [" & nome & "]")
+            Using r As New RispostaModali
+                GalsaNor.My.MyProject.Application.EseguiScriptSQL(nome)
+                DB_connessione.AggiornaStringaDiConnessioneSicura(connessioneArchivio.Replace(ArchivioDiProva.NomeArchivio, nome))
+                Esegui("INSERT INTO TAB_PARAMETRI ([IDAzienda]) VALUES (1)")
+                Using agg As New FormAggiornamenti
+                    agg.Aggiorna()
+                End Using
+                Assert.Empty(r.Testi)
+            End Using
+            Assert.Equal(Application.ProductVersion, cl.sqlScalar_str("SELECT NumVersione FROM TAB_PARAMETRI"))
+            Assert.True(cl._sqlScalar_int("SELECT COUNT(*) FROM gComuni", Nothing) > 0)
+            Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM TabCodificaFattPA WHERE Codifica = 'MP23'", Nothing))
+        Finally
+            DB_connessione.AggiornaStringaDiConnessioneSicura(connessioneArchivio)
+            SqlConnection.ClearAllPools()
+            Esegui("IF DB_ID('" & nome & "') IS NOT NULL DROP DATABASE [" & nome & "]")
+        End Try
+    End Sub
 End Class
