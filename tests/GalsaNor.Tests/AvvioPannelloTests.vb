@@ -86,6 +86,11 @@ Public Class AvvioPannelloTests
             Assert.Equal(ModSQL_TabAZIENDA.SQL_UltimoIDAziendaRegistrato(), intIDAziendaCorrente)
             Assert.Equal("Azienda: Avvio Test Srl", pannello.lblAziendaCorrente.Text)
             Assert.Equal("Archivio: BelbeRel", pannello.lblNomeArchivio.Text)
+            ' Past the update check, which reads the program's version: the accounting tables and the default sales
+            ' account were made, and the archive, current, gets no update at the next start.
+            Assert.Equal(1, verificaEsistTabellaInDB("PianoConti_B"))
+            Assert.NotEqual(0, cl._sqlScalar_int("SELECT ISNULL(IDContoVend, 0) FROM TAB_PARAMETRI", Nothing))
+            Assert.False(AvviaAggiornamentoTabelle(DB_connessione.GetConnectionString()))
             ' The wrong password was refused with its box (the login stayed open for the second try), the
             ' right one signed the user in.
             Assert.Empty(tentativi)
