@@ -73,7 +73,7 @@ Partial Public Class selezionaArt
             ' Every article ID flagged in CollectionArtInDoc has its selection column set to False
             ' in ARTICOLI. Its five manual-entry columns are set to '0', so stored choices are
             ' cleared once the insert is done. The Col_ variables supply the column names. The
-            ' collection itself is not emptied here.
+            ' collection is then emptied, so the next insert adds only its own articles.
             For Each item As Object In CollectionArtInDoc
                 cl._sql_comando("UPDATE ARTICOLI SET " & Col_seleziona & " = 'False' WHERE IDArticolo = '" & item & "'", "")
 
@@ -84,6 +84,7 @@ Partial Public Class selezionaArt
                 cl._sql_comando("UPDATE ARTICOLI SET " & Col_InsSc2 & " = '0' WHERE IDArticolo = '" & item & "'", "")
                 cl._sql_comando("UPDATE ARTICOLI SET " & Col_InsSc3 & " = '0' WHERE IDArticolo = '" & item & "'", "")
             Next
+            CollectionArtInDoc.Clear()
 
             Cursor = Cursors.Default
             Attendere.Close()

@@ -662,7 +662,8 @@ Partial Public Class selezionaArt
 
         bitAvviaFiltro = False
         ' The picker's start: the per-machine ARTICOLI columns the document forms create
-        ' (SelezionaTipoDoc), every article type and the warehouses to insert into.
+        ' (SelezionaTipoDoc), every article type, the warehouses to insert into and the
+        ' categories, suppliers and brands to filter by (none chosen).
         strCodHD = GetHddID()
         Col_seleziona = "_seleziona" & strCodHD
         Col_InsQtà = "_InsQtà" & strCodHD
@@ -675,6 +676,15 @@ Partial Public Class selezionaArt
         cmbMagazzino.DataSource = SQL_DSTabMagazzini(Nothing).Tables("TabMagazzini")
         cmbMagazzino.DisplayMember = "Magazzino"
         cmbMagazzino.ValueMember = "IDMagazzino"
+        cmbCategoria.DataSource = SQL_DSTabCATEGORIE(Nothing).Tables("CATEGORIE")
+        cmbCategoria.DisplayMember = "categoria"
+        cmbCategoria.ValueMember = "IDcategorie"
+        cmbCategoria.Text = Nothing
+        cmbFornitore.DataSource = cl._DataSet("Select DescrizioneNominativo, IDAnagrafica from ANAGRAFICA where bitFornitore = 'True' AND bitDisabilita = 'false' Order by DescrizioneNominativo", "ANAGRAFICA").Tables("ANAGRAFICA")
+        cmbFornitore.DisplayMember = "DescrizioneNominativo"
+        cmbFornitore.ValueMember = "IDAnagrafica"
+        cmbFornitore.Text = Nothing
+        PopolaCmbMarcaArticolo()
         intTipoDocAttivo = intDoc
         bitVisPrzIvati = bitPrezziIvato
         intIDListino = intListino

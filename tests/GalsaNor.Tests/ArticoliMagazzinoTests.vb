@@ -10,8 +10,8 @@ Public Class ArticoliMagazzinoTests
     Private Const IDMagTest As Integer = 41
 
     ' An article saved as Form_Articoli's Save button does (ModSQL_ARTICOLI.SQL_Registra_ARTICOLO).
-    Friend Shared Function RegistraArticolo(codice As String, descrizione As String, barcode As String, tipologia As Integer, qtaMinima As Single) As Integer
-        Return ModSQL_ARTICOLI.SQL_Registra_ARTICOLO(tipologia, codice, "", "F-" & codice, 0, descrizione, "PZ", 0, 0, 10D, 12.2D, barcode,
+    Friend Shared Function RegistraArticolo(codice As String, descrizione As String, barcode As String, tipologia As Integer, qtaMinima As Single, Optional categoria As Integer = 0, Optional fornitore As Integer = 0) As Integer
+        Return ModSQL_ARTICOLI.SQL_Registra_ARTICOLO(tipologia, codice, "", "F-" & codice, categoria, descrizione, "PZ", 0, fornitore, 10D, 12.2D, barcode,
             "nota " & codice, qtaMinima, False, "", "", "", 0, 0, 0, "", "", 0D, 0, 0, 0, 0, "", 22D, 1.5D, "KG", 0,
             "", 0D, 0D, False, False, 0, False, 0, False, 0, "Marca", 0, "", "", 0, 0, 0, 0, 0D, 0D, 0D, 0D, False, False)
     End Function
@@ -253,6 +253,66 @@ Public Class ArticoliMagazzinoTests
             Assert.Empty(codici())
             Assert.Empty(r.Testi)
             sel.Dispose()
+        End Using
+    End Sub
+
+    ' Job: two articles inserted one after the other from one picker left open (as visArtInSelArt opens
+    ' it from a DDT): the DDT gets two rows, each article once with its own quantity.
+    <Fact>
+    Public Sub DueArticoliInseritiUnoDopoLAltroDaUnElenco()
+        MagazzinoDiProva()
+        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabListiniDescrizione WHERE IDListino = 1", Nothing) = 0 Then
+            cl._sql_comando("INSERT INTO TabListiniDescrizione (IDListino, Descrizione, abilitato) VALUES (1, 'Listino prove articoli', 1)")
+        End If
+        Dim iva = cl._sqlScalar_int("SELECT MIN(IDCodiceIva) FROM TabellaCodiciIva", Nothing)
+        For Each id In {RegistraArticolo("INS-T21", "Bullone inserito", "", 1, 0), RegistraArticolo("INS-T22", "Vite inserita", "", 1, 0)}
+            cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, IDCodiceIva) VALUES (1, " & id & ", 2, 2.44, " & iva & ")")
+        Next
+        Dim scheda = AnagraficheTests.RegistraNominativo(1, "INS-C21", "Cliente inserimenti", "01234567897")
+        scheda.Close()
+        Using ddt As New Form_Documenti With {.Owner = New Form}, r As New RispostaModali
+            ddt.SelezionaTipoDoc(1, Nothing) : ddt.NuovoDocumento() : ddt.Show()
+            ddt.FiltraDatiCliente(CInt(scheda.txtIDAnagrafica.Text)) : ddt.cmbListino.SelectedValue = 1
+            CollectionArtInDoc.Clear()
+            Using sel As New selezionaArt With {.Owner = ddt}
+                sel.DocAttivo(1, False, 1, Nothing, Nothing) : sel.Show()
+                sel.cmbMagazzino.SelectedValue = IDMagTest
+                For Each art In {("INS-T21", "3"), ("INS-T22", "5")}
+                    sel.txtCodArticolo.Text = art.Item1 : sel.txtQtaDaCar.Text = art.Item2
+                    sel.OK_Button.PerformClick()
+                Next
+            End Using
+            Assert.Equal({"INS-T21 3", "INS-T22 5"}, ddt.dgDettagli.Rows.Cast(Of DataGridViewRow)().Select(Function(x) Trim(x.Cells("CodArticolo").Value) & " " & CSng(x.Cells("Quantità").Value)).ToArray())
+            Assert.Empty(r.Testi)
+        End Using
+    End Sub
+
+    ' Rule: the picker lists by a category and by a supplier chosen by name (filled where DocAttivo
+    ' starts it), and nothing for a category with no articles.
+    <Fact>
+    Public Sub SelezioneArticoliPerCategoriaEFornitore()
+        For Each nome In {"Viteria T23", "Chiodi T23"}
+            cl._ExecuteNonQueryParam("INSERT INTO CATEGORIE (categoria, IDAzienda) VALUES (@c, @a)", New Dictionary(Of String, Object) From {{"@c", nome}, {"@a", VariabiliGlobali.intIDAziendaCorrente}}, "")
+        Next
+        Dim viteria = cl._sqlScalar_int("SELECT MAX(IDcategorie) FROM CATEGORIE WHERE categoria = 'Viteria T23'", Nothing)
+        Dim scheda = AnagraficheTests.RegistraNominativo(2, "CAT-F23", "Fornitore T23", "")
+        scheda.Close()
+        For Each id In {RegistraArticolo("CAT-T23", "Vite categoria", "", 1, 0, viteria), RegistraArticolo("CAT-T24", "Bullone fornitore", "", 1, 0, 0, CInt(scheda.txtIDAnagrafica.Text))}
+            cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato) VALUES (1, " & id & ", 2, 2.44)")
+        Next
+        Using ddt As New Form_Documenti, r As New RispostaModali, sel As New selezionaArt With {.Owner = ddt}
+            ddt.SelezionaTipoDoc(1, Nothing)
+            Dim codici = Function() DirectCast(sel.dgArticolo.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(x) Trim(x("CodiceArticolo"))).ToArray()
+            sel.DocAttivo(1, False, 1, "CAT-T2", Nothing) : sel.Show()
+            Assert.Equal({"CAT-T24", "CAT-T23"}, codici())
+            sel.cmbCategoria.Text = "Viteria T23"
+            Assert.Equal({"CAT-T23"}, codici())
+            sel.cmbCategoria.Text = "Chiodi T23"
+            Assert.Empty(codici())
+            sel.cmbCategoria.Text = ""
+            sel.cmbFornitore.Text = "Fornitore T23"
+            Assert.Equal({"CAT-T24"}, codici())
+            Assert.Empty(r.Testi)
         End Using
     End Sub
 
