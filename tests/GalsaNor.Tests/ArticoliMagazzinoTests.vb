@@ -262,7 +262,8 @@ Public Class ArticoliMagazzinoTests
     Public Sub DueArticoliInseritiUnoDopoLAltroDaUnElenco()
         MagazzinoDiProva()
         If cl._sqlScalar_int("SELECT COUNT(*) FROM TabListiniDescrizione WHERE IDListino = 1", Nothing) = 0 Then
-            cl._sql_comando("INSERT INTO TabListiniDescrizione (IDListino, Descrizione, abilitato) VALUES (1, 'Listino prove articoli', 1)")
+            cl._sql_comando("INSERT INTO TabListiniDescrizione (IDAzienda, IDListino, Descrizione, abilitato, AggAutomDaPrzBase, PrzBaseSelezionato, " &
+                            "IDPrzBaseSelezioto, Ricarico, Sconto, AssociaAliquota, IDCodIvaAssociata) VALUES (" & VariabiliGlobali.intIDAziendaCorrente & ", 1, 'Listino prove articoli', 1, 0, 0, 0, 0, 0, 0, 0)")
         End If
         Dim iva = cl._sqlScalar_int("SELECT MIN(IDCodiceIva) FROM TabellaCodiciIva", Nothing)
         For Each id In {RegistraArticolo("INS-T21", "Bullone inserito", "", 1, 0), RegistraArticolo("INS-T22", "Vite inserita", "", 1, 0)}
