@@ -37,6 +37,8 @@ Public Class frmModFornRif
     Sub filtraRecod()
         Dim sb As New System.Text.StringBuilder()
 
+        dgFornitori.DataSource = Nothing
+        dgFornitori.DataMember = Nothing
         If visAllFornitori.Checked = False Then
 
             If Trim(txtCercaXRagSociale.Text) <> String.Empty Then
@@ -60,8 +62,6 @@ Public Class frmModFornRif
             dgFornitori.DataSource = ds2
             dgFornitori.DataMember = "MovimentazioneArticoli"
         Else
-            dgFornitori.DataSource = Nothing
-
             Dim ds As New DataSet
             Dim bitFornitore As Boolean = True
             Dim strQueryRicerca As String
