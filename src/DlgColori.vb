@@ -292,9 +292,9 @@ Public Class DlgColori
             VoceSelezionata = False
             Exit Sub
         Else
-            ' Acts only when the current cell is in column index 1; the id is then read from
-            ' column 0, which is IDcolore_.
-            If dgGrid.CurrentCell.ColumnIndex = 1 Then
+            ' Acts only when the current cell is in the colour's description column; the id is
+            ' then read from column 0, which is IDcolore_.
+            If dgGrid.CurrentCell.ColumnIndex = DescrColore.Index Then
                 ' Setting this before Close keeps FormClosing from clearing intElementoSel.
                 VoceSelezionata = True
                 numRiga = dgGrid.CurrentRow.Index
