@@ -262,4 +262,32 @@ Public Class DifferenzeMonoTests
         Assert.True(IO.Directory.GetFiles(cartella).Length > prima)
     End Sub
 
+    ' Job: an under-stock row's supplier chosen in frmModFornRif (frmArtSottoscortaPerOrdine's double-click on the supplier cell), then
+    ' the order confirmed. With no purchase of the article the dialog lists all suppliers, and Mono kept the old DataMember on the new
+    ' DataSource ("Cannot create a child list for field MovimentazioneArticoli").
+    <Fact>
+    Public Sub FornitoreDelSottoscortaSceltoNelDialogo()
+        cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, RagSociale, TipoContatto, IDTipologia, IDAzienda, bitFornitore, bitDisabilita) VALUES ('TMD Fornitore', 'TMD Fornitore', 2, 1, " & intIDAziendaCorrente & ", 1, 0)")
+        Dim forn = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA", Nothing)
+        Dim id = ArticoliMagazzinoTests.RegistraArticolo("TMD-SOTTO", "TMD Vite", "", 0, 5)
+        Using sit As New Form_SituazioniScorte, r As New RispostaModali
+            sit.Show()
+            CollectionArtInDoc.Clear()
+            CollectionArtInDoc.Add(id, CStr(id))
+            Dim f As New frmArtSottoscortaPerOrdine With {.Owner = sit, .intAnnoDocumento = Now.Year, .intIDTipoDoc_Fattura_Vbanco = 4, .FormPadre = sit.Name, .collectionArtInSottoscorta = CollectionArtInDoc}
+            f.Show()
+            Dim d As New frmModFornRif With {.Owner = f}
+            d.Inizializza(f, id, 0)
+            d.Show()
+            d.txtCercaXRagSociale.Text = "TMD Forn"
+            d.dgFornitori.CurrentCell = d.dgFornitori.Rows(0).Cells("colNomeFornitoreRiferimento")
+            d.AggiornaInDatagrid()
+            f.btnConferma.PerformClick()
+            Assert.DoesNotContain(r.Testi, Function(x) x.Contains("Selezionare"))
+        End Using
+        CollectionArtInDoc.Clear()
+        Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM TabDocumenti_Dettaglio D JOIN TabDocumenti T ON T.IDDocumento = D.IDDocumento " &
+                                          "WHERE T.TipoDocumento = 4 AND T.IDAnagrafica = " & forn & " AND D.CodiceArticolo = 'TMD-SOTTO'", Nothing))
+    End Sub
+
 End Class
