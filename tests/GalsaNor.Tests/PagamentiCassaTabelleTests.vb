@@ -298,4 +298,29 @@ Public Class PagamentiCassaTabelleTests
         End Using
         If parametri Then cl._sql_comando("DELETE FROM TAB_PARAMETRI")
     End Sub
+
+    ' Job: a colour picked with OK in the colour list (DlgColori, as the variant quick movement, the load and the
+    ' unload open it): OK on a colour's name hands its id to the caller; OK on another column leaves the list open.
+    <Fact>
+    Public Sub ColoreSceltoConOK()
+        Dim categoria = cl._sqlScalar_int("SELECT MIN(ID) FROM TabCategoriaColori", Nothing)
+        For Each nome In {"TPC Rosso", "TPC Blu"}
+            cl._ExecuteNonQueryParam("INSERT INTO TabColori (DescrizioneColore, Abilitato, IDCategColore, HexColor) VALUES (@d, 1, @c, '#0000FF')",
+                New Dictionary(Of String, Object) From {{"@d", nome}, {"@c", categoria}}, "")
+        Next
+        Dim blu = cl._sqlScalar_int("SELECT MAX(IDColore) FROM TabColori WHERE DescrizioneColore = 'TPC Blu'", Nothing)
+        Using r As New RispostaModali, dlg As New DlgColori
+            dlg.btnOK.Visible = True
+            dlg.Show()
+            Dim riga = dlg.dgGrid.Rows.Cast(Of DataGridViewRow)().First(Function(x) Trim(x.Cells(dlg.DescrColore.Index).Value) = "TPC Blu")
+            dlg.dgGrid.CurrentCell = riga.Cells(dlg.HexColor.Index)
+            dlg.btnOK.PerformClick()
+            Assert.True(dlg.Visible)
+            dlg.dgGrid.CurrentCell = riga.Cells(dlg.DescrColore.Index)
+            dlg.btnOK.PerformClick()
+            Assert.False(dlg.Visible)
+            Assert.Equal(blu, intElementoSel)
+            Assert.Empty(r.Testi)
+        End Using
+    End Sub
 End Class
