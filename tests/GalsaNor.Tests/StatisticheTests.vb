@@ -66,4 +66,39 @@ Public Class StatisticheTests
         End Using
     End Sub
 
+    ' Job: with the accounting tables and default accounts the panel's start makes (Update_Contabilità),
+    ' a DDT of two article rows saved in Form_Documenti as the panel opens it shows both unloads in the statistics.
+    <Fact>
+    Public Sub DDTDiDueRigheNelleStatistiche()
+        Mod_CreaFileConfig.strCartellaArchivio = "Configurazione"
+        Dim clsS As New ClScrittureContabili : clsS.Update_Contabilità()
+        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabMagazzini WHERE IDMagazzino = " & IDMagTest, Nothing) = 0 Then
+            cl._ExecuteNonQueryParam("INSERT INTO TabMagazzini (IDAzienda, Magazzino, IDMagazzino) VALUES (@a, @m, @id)",
+                New Dictionary(Of String, Object) From {{"@a", VariabiliGlobali.intIDAziendaCorrente}, {"@m", "Magazzino prove statistiche"}, {"@id", IDMagTest}}, "")
+            cl._sql_comando("INSERT INTO TabModalitaPagamento (IDModPagamento, TipoPagamento, descrizione) VALUES (" & IDMagTest & ", 'Contanti', 'ST Contanti')")
+        End If
+        Dim scheda = AnagraficheTests.RegistraNominativo(1, "ST-C1", "ST Cliente DDT", "01234567897")
+        Dim idAnag = CInt(scheda.txtIDAnagrafica.Text)
+        scheda.Close()
+        Using r As New RispostaModali, d As New Form_Documenti With {.Owner = New Form}
+            d.SelezionaTipoDoc(1, Nothing) : d.NuovoDocumento() : d.Show()
+            d.FiltraDatiCliente(idAnag)
+            d.InserisciArticoloInRiga(2, IDMagTest, ArticoliMagazzinoTests.RegistraArticolo("STD-1", "Dado DDT", "", 1, 0), "", Nothing, 0, 0, "", "", 0, "", Nothing, 0)
+            d.InserisciArticoloInRiga(3, IDMagTest, ArticoliMagazzinoTests.RegistraArticolo("STD-2", "Rondella DDT", "", 1, 0), "", Nothing, 0, 0, "", "", 0, "", Nothing, 0)
+            d.cmbPagamento.SelectedValue = IDMagTest
+            GetType(Form_Documenti).GetMethod("btnRegistra_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {d.btnRegistra, EventArgs.Empty})
+            Assert.True(Val(d.txtIDDoc.Text) > 0, String.Join(" | ", r.Testi))
+
+            Dim frm As New FrmStatisticheArticoli
+            frm.Show()
+            Attendi(Function() frm.dgStatistiche.DataSource IsNot Nothing)
+            frm.opzCheiniziaPerCodArt.Checked = True
+            frm.txtCOdArt.Text = "STD-"
+            Attendi(Function() frm.dgStatistiche.Rows.Count = 2, 10)
+            Dim scarichi = frm.dgStatistiche.Rows.Cast(Of DataGridViewRow)().Select(Function(x) Trim(x.Cells("CodiceArticolo").Value) & "=" & CDec(x.Cells("Scaricato").Value)).ToArray()
+            frm.Close()
+            Assert.Equal({"STD-1=2", "STD-2=3"}, scarichi.OrderBy(Function(x) x).ToArray())
+        End Using
+    End Sub
+
 End Class
