@@ -71,6 +71,7 @@ Public Class StatisticheTests
     <Fact>
     Public Sub DDTDiDueRigheNelleStatistiche()
         Mod_CreaFileConfig.strCartellaArchivio = "Configurazione"
+        ArticoliMagazzinoTests.ParametriAzienda()
         Dim clsS As New ClScrittureContabili : clsS.Update_Contabilità()
         If cl._sqlScalar_int("SELECT COUNT(*) FROM TabMagazzini WHERE IDMagazzino = " & IDMagTest, Nothing) = 0 Then
             cl._ExecuteNonQueryParam("INSERT INTO TabMagazzini (IDAzienda, Magazzino, IDMagazzino) VALUES (@a, @m, @id)",
