@@ -17,16 +17,21 @@ Public Class StatisticheTests
         Loop
     End Sub
 
+    ' The warehouse of these tests, once.
+    Private Shared Sub MagazzinoDiProva()
+        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabMagazzini WHERE IDMagazzino = " & IDMagTest, Nothing) = 0 Then
+            cl._ExecuteNonQueryParam("INSERT INTO TabMagazzini (IDAzienda, Magazzino, IDMagazzino) VALUES (@a, @m, @id)",
+                New Dictionary(Of String, Object) From {{"@a", VariabiliGlobali.intIDAziendaCorrente}, {"@m", "Magazzino prove statistiche"}, {"@id", IDMagTest}}, "")
+        End If
+    End Sub
+
     ' Job: an article loaded today, then searched by its code in the statistics of the current
     ' day, shows its movement in the grid and in the incoming totals (its account's bucket too).
     <Fact>
     Public Sub StatisticheArticoloCaricatoOggi()
         ' The archive's config folder, set by the startup after sign-in (the form reads ConfigGenerale.xml).
         Mod_CreaFileConfig.strCartellaArchivio = "Configurazione"
-        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabMagazzini WHERE IDMagazzino = " & IDMagTest, Nothing) = 0 Then
-            cl._ExecuteNonQueryParam("INSERT INTO TabMagazzini (IDAzienda, Magazzino, IDMagazzino) VALUES (@a, @m, @id)",
-                New Dictionary(Of String, Object) From {{"@a", VariabiliGlobali.intIDAziendaCorrente}, {"@m", "Magazzino prove statistiche"}, {"@id", IDMagTest}}, "")
-        End If
+        MagazzinoDiProva()
         cl._ExecuteNonQueryParam("INSERT INTO Tab_TipoConto (CodConto, Descrizione, CodContropartita) VALUES (@c, @d, @cp)",
             New Dictionary(Of String, Object) From {{"@c", "ST-T1"}, {"@d", "Conto prove statistiche"}, {"@cp", "SOST"}}, "")
         Dim idConto = cl._sqlScalar_int("SELECT MAX(IDTipoConto) FROM Tab_TipoConto WHERE CodConto = 'ST-T1'", Nothing)
@@ -73,9 +78,8 @@ Public Class StatisticheTests
         Mod_CreaFileConfig.strCartellaArchivio = "Configurazione"
         ArticoliMagazzinoTests.ParametriAzienda()
         Dim clsS As New ClScrittureContabili : clsS.Update_Contabilità()
-        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabMagazzini WHERE IDMagazzino = " & IDMagTest, Nothing) = 0 Then
-            cl._ExecuteNonQueryParam("INSERT INTO TabMagazzini (IDAzienda, Magazzino, IDMagazzino) VALUES (@a, @m, @id)",
-                New Dictionary(Of String, Object) From {{"@a", VariabiliGlobali.intIDAziendaCorrente}, {"@m", "Magazzino prove statistiche"}, {"@id", IDMagTest}}, "")
+        MagazzinoDiProva()
+        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabModalitaPagamento WHERE IDModPagamento = " & IDMagTest, Nothing) = 0 Then
             cl._sql_comando("INSERT INTO TabModalitaPagamento (IDModPagamento, TipoPagamento, descrizione) VALUES (" & IDMagTest & ", 'Contanti', 'ST Contanti')")
         End If
         Dim scheda = AnagraficheTests.RegistraNominativo(1, "ST-C1", "ST Cliente DDT", "01234567897")
