@@ -2616,3 +2616,12 @@ INSERT INTO [TipoDocumento] ([IDTipoDocumento], [Descrizione], [Cod], [Abilitato
 (10, N'Reg. Fatt. da Fornitore (Carico Magazzino)', NULL, 1), (11, N'Reg. D.D.T. Acquisto da Fornitore', NULL, 1), (12, N'Nota di Accredito', NULL, 1),
 (13, N'Reg. Nota di Accredito da Fornitore', NULL, 1), (14, N'Doc. Reso al Fornitore / D.D.T. Emesso', N'R', 1), (15, N'Doc. Carico Non Fiscale', N'R', 1)
 GO
+
+INSERT INTO [AZIENDA] ([NomeArchivio]) VALUES (N'BelbeRel')
+GO
+
+INSERT INTO [TAB_PARAMETRI] ([IDAzienda]) VALUES (1)
+GO
+
+INSERT INTO [UTENTI] ([Nominativo], [NomeUtente], [Administrator], [Code]) VALUES (N'Amministratore', N'Amministratore', 1, N'11111111111111111111111111111111111111')
+GO

@@ -34,6 +34,8 @@ Public Class ArchivioDiProva
             End Using
             Assert.Empty(r.Testi)
         End Using
+        ' The archive's one company, current as the panel's start makes it.
+        VariabiliGlobali.intIDAziendaCorrente = GalsaNor.ModSQL_TabAZIENDA.SQL_UltimoIDAziendaRegistrato()
     End Sub
 End Class
 

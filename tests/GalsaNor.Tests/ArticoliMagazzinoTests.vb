@@ -110,10 +110,7 @@ Public Class ArticoliMagazzinoTests
     ' "update price" option and the article form do (Modulo_AggiornaListini).
     ' Company settings as Form_Impostazioni leaves them: prices, quantities and totals with 2 decimals.
     Friend Shared Sub ParametriAzienda()
-        If cl._sqlScalar_int("SELECT COUNT(*) FROM TAB_PARAMETRI WHERE IDAzienda = " & VariabiliGlobali.intIDAziendaCorrente, Nothing) = 0 Then
-            cl._ExecuteNonQueryParam("INSERT INTO TAB_PARAMETRI (IDAzienda, NumDecPrezzo, NumDecQta, NumDecTotaliDoc) VALUES (@a, 2, 2, 2)",
-                New Dictionary(Of String, Object) From {{"@a", VariabiliGlobali.intIDAziendaCorrente}}, "")
-        End If
+        cl._sql_comando("UPDATE TAB_PARAMETRI SET NumDecPrezzo = 2, NumDecQta = 2, NumDecTotaliDoc = 2")
     End Sub
 
     <Fact>

@@ -1,46 +1,28 @@
 Imports System.Data.SqlClient
 Imports System.Windows.Forms
 
-' The main panel's own start (issue 9), begun behind the startup's licence step: the archive is as the
-' first configuration leaves it (base archive BelbeRel with its AZIENDA row, parameters at the current
-' version with login on, one user), then PannelloPrincipale.AvviaPannello runs the company choice as
-' the user answers it, then the login (SQL_VerificaLoginAttivo -> DisabilitaPerSmart reads the unactivated
-' RegLicenza.lic that the fixture has the program write, as a first start leaves it): a wrong password is
-' refused, then the user's own signs in with the privileges it was given.
+' The main panel's own start (issue 9), begun behind the startup's licence step, on the base archive BelbeRel
+' as the program's first start makes it (its one company, parameters and administrator): PannelloPrincipale.AvviaPannello
+' runs the company choice as the user answers it, the archive's update, then the login (SQL_VerificaLoginAttivo ->
+' DisabilitaPerSmart reads the unactivated RegLicenza.lic that the fixture has the program write, as a first start
+' leaves it): a wrong password is refused, then the user's own signs in with the privileges it was given.
 <Collection("Archivio")>
 Public Class AvvioPannelloTests
 
-    Private Shared Sub Esegui(sql As String, Optional parametri As Dictionary(Of String, Object) = Nothing)
+    Private Shared Sub Esegui(sql As String)
         Using cn As New SqlConnection(DB_connessione.GetConnectionString())
-            Dim cmd As New SqlCommand(sql, cn)
-            If parametri IsNot Nothing Then
-                For Each p In parametri
-                    cmd.Parameters.AddWithValue(p.Key, p.Value)
-                Next
-            End If
             cn.Open()
-            cmd.ExecuteNonQuery()
+            Call New SqlCommand(sql, cn).ExecuteNonQuery()
         End Using
     End Sub
 
-    ' The base archive BelbeRel, copied from the archive the first-install script made (backup and
-    ' restore into the stand-in's own data folder), with what the first configuration writes.
+    ' The base archive BelbeRel as the program's first start makes it (script\ScriptArchivioBaseAzienda.sql), in
+    ' place of the one another test may have left.
     Private Shared Sub PreparaArchivioBelbeRel()
-        Dim copia = IO.Path.Combine(IO.Path.GetTempPath(), ArchivioDiProva.NomeArchivio & "-avvio.bak")
-        Esegui("BACKUP DATABASE [" & ArchivioDiProva.NomeArchivio & "] TO DISK = N'" & copia & "'")
-        ' Another test may have made an empty BelbeRel: the copy takes its place.
         Esegui("IF DB_ID('BelbeRel') IS NOT NULL DROP DATABASE [BelbeRel]")
         SqlConnection.ClearAllPools()
-        Esegui("RESTORE DATABASE [BelbeRel] FROM DISK = N'" & copia & "'")
+        GalsaNor.My.MyProject.Application.EseguiScriptSQL("BelbeRel")
         DB_connessione.AggiornaStringaDiConnessioneSicura(Mod_CreaFileConfig._connectStringBelbeRel())
-        Using f As New InsnuovoArchivio
-            f.Sql_ScriviAziendaInBelbeRel("BelbeRel", "Avvio Test Srl", "01234567897")
-        End Using
-        Esegui("INSERT INTO TAB_PARAMETRI ([IDAzienda], [NumVersione]) VALUES (@IDAzienda, @NumVersione)",
-               New Dictionary(Of String, Object) From {{"@IDAzienda", ModSQL_TabAZIENDA.SQL_UltimoIDAziendaRegistrato()}, {"@NumVersione", Application.ProductVersion}})
-        Mod_SQL_UTENTI.SQL_AbilitaLoginUtentePerTutteLeAziende(True)
-        ' Customers and articles only.
-        Mod_SQL_UTENTI.SQL_INSERT_InUTENTI("Mario Rossi", "mrossi", "avvio1", False, "11" & New String("0"c, 36), "", 0)
     End Sub
 
     <Fact>
@@ -79,18 +61,35 @@ Public Class AvvioPannelloTests
                                                f.BeginInvoke(Sub() f.btnSeleziona.PerformClick())
                                            End Sub
             sceltaAzienda.Start()
+            ' The first start, login off: the update runs once with no error box and writes the program's version,
+            ' then the accounting tables and the default sales account are made.
+            pannello = New PannelloPrincipale
+            pannello.AvviaPannello()
+            Assert.Equal(1, aziendeElencate)
+            Assert.All(r.Testi, Sub(t) Assert.StartsWith("Novità pannello:", t))
+            Assert.Equal(Application.ProductVersion, cl.sqlScalar_str("SELECT NumVersione FROM TAB_PARAMETRI"))
+            Assert.Equal(1, verificaEsistTabellaInDB("PianoConti_B"))
+            Assert.NotEqual(0, cl._sqlScalar_int("SELECT ISNULL(IDContoVend, 0) FROM TAB_PARAMETRI", Nothing))
+            ' The company's name and VAT number saved in the settings, as the panel opens them.
+            AperturaForm.visAzienda(pannello)
+            Dim impostazioni = Application.OpenForms.OfType(Of Form_Impostazioni)().Single()
+            impostazioni.txtRagSociale.Text = "Avvio Test Srl"
+            impostazioni.txtPIVA.Text = "01234567897"
+            impostazioni.btnSalva.PerformClick()
+            impostazioni.Close()
+            pannello.Dispose()
+            r.Dispose() : r = Nothing
+            ' Login on, with a user for customers and articles only; the archive, current, gets no update.
+            Mod_SQL_UTENTI.SQL_AbilitaLoginUtentePerTutteLeAziende(True)
+            Mod_SQL_UTENTI.SQL_INSERT_InUTENTI("Mario Rossi", "mrossi", "avvio1", False, "11" & New String("0"c, 36), "", 0)
+            Assert.False(AvviaAggiornamentoTabelle(DB_connessione.GetConnectionString()))
             pannello = New PannelloPrincipale
             pannello.AvviaPannello()
 
-            Assert.Equal(1, aziendeElencate)
             Assert.Equal(ModSQL_TabAZIENDA.SQL_UltimoIDAziendaRegistrato(), intIDAziendaCorrente)
             Assert.Equal("Azienda: Avvio Test Srl", pannello.lblAziendaCorrente.Text)
+            Assert.Equal("01234567897", cl.sqlScalar_str("SELECT PartitaIVA FROM AZIENDA WHERE IDAzienda = " & intIDAziendaCorrente))
             Assert.Equal("Archivio: BelbeRel", pannello.lblNomeArchivio.Text)
-            ' Past the update check, which reads the program's version: the accounting tables and the default sales
-            ' account were made, and the archive, current, gets no update at the next start.
-            Assert.Equal(1, verificaEsistTabellaInDB("PianoConti_B"))
-            Assert.NotEqual(0, cl._sqlScalar_int("SELECT ISNULL(IDContoVend, 0) FROM TAB_PARAMETRI", Nothing))
-            Assert.False(AvviaAggiornamentoTabelle(DB_connessione.GetConnectionString()))
             ' The wrong password was refused with its box (the login stayed open for the second try), the
             ' right one signed the user in.
             Assert.Empty(tentativi)
@@ -113,6 +112,59 @@ Public Class AvvioPannelloTests
             intIDAziendaCorrente = aziendaPrima
             intIDUtenteConnesso = utentePrima
             DB_connessione.AggiornaStringaDiConnessioneSicura(connessioneArchivio)
+        End Try
+    End Sub
+
+    ' Job: a new company made from the company choice (InsnuovoArchivio, as its "Crea" opens it) on the first start's
+    ' archive: an empty and a taken name are refused; the new archive gets the company's name and the program's
+    ' version, the choice lists both companies, the new one is chosen with no update, and the choice opened again on
+    ' it lists both.
+    <Fact>
+    Public Sub NuovaAziendaDallaSceltaArchivi()
+        Dim connessioneArchivio = DB_connessione.GetConnectionString()
+        Dim aziendaPrima = intIDAziendaCorrente
+        Dim nome = ArchivioDiProva.NomeArchivio & "Negozio"
+        Dim pannello As New PannelloPrincipale
+        Try
+            PreparaArchivioBelbeRel()
+            Using r As New RispostaModali, scelta As New FrmSelezionaArchiviDB With {.Owner = pannello}
+                scelta.Show()
+                For Each nomeScelto In {"", nome, nome}
+                    Dim nuova As New InsnuovoArchivio With {.Owner = scelta}
+                    nuova.Show()
+                    nuova.txtNomeArchivio.Text = nomeScelto
+                    nuova.txtRagSociale.Text = "Negozio Srl"
+                    nuova.txtPiva.Text = "09876543210"
+                    nuova.btnCrea.PerformClick()
+                    ' The worker (its progress bar shown) fills the new archive, then its end closes the dialog.
+                    Dim attesa = Stopwatch.StartNew()
+                    Do While nuova.Visible AndAlso nuova.ProgressBar1.Visible AndAlso attesa.Elapsed.TotalSeconds < 60
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(20)
+                    Loop
+                    nuova.Close()
+                Next
+                ' The empty name and the taken one are refused with their boxes; one company is added.
+                Assert.Equal(2, r.Testi.Where(Function(t) t.StartsWith("Attenzione:")).Count())
+                Assert.Equal(2, scelta.dgAziende.RowCount)
+                scelta.dgAziende.CurrentCell = scelta.dgAziende.Rows.Cast(Of DataGridViewRow)().
+                    SelectMany(Function(riga) riga.Cells.Cast(Of DataGridViewCell)()).First(Function(c) nome.Equals(c.Value))
+                scelta.btnSeleziona.PerformClick()
+                Assert.Equal("Azienda: Negozio Srl", pannello.lblAziendaCorrente.Text)
+                Assert.Equal("Archivio: " & nome, pannello.lblNomeArchivio.Text)
+                Assert.Equal(Application.ProductVersion, cl.sqlScalar_str("SELECT NumVersione FROM TAB_PARAMETRI"))
+                Assert.False(AvviaAggiornamentoTabelle(DB_connessione.GetConnectionString()))
+                Using ancora As New FrmSelezionaArchiviDB With {.Owner = pannello}
+                    ancora.Show()
+                    Assert.Equal(2, ancora.dgAziende.RowCount)
+                End Using
+            End Using
+        Finally
+            pannello.Dispose()
+            intIDAziendaCorrente = aziendaPrima
+            DB_connessione.AggiornaStringaDiConnessioneSicura(connessioneArchivio)
+            SqlConnection.ClearAllPools()
+            Esegui("IF DB_ID('" & nome & "') IS NOT NULL DROP DATABASE [" & nome & "]")
         End Try
     End Sub
 
@@ -140,7 +192,6 @@ Public Class AvvioPannelloTests
             Using r As New RispostaModali
                 GalsaNor.My.MyProject.Application.EseguiScriptSQL(nome)
                 DB_connessione.AggiornaStringaDiConnessioneSicura(connessioneArchivio.Replace(ArchivioDiProva.NomeArchivio, nome))
-                Esegui("INSERT INTO TAB_PARAMETRI ([IDAzienda]) VALUES (1)")
                 Using agg As New FormAggiornamenti
                     agg.Aggiorna()
                 End Using

@@ -4,11 +4,16 @@ Imports GalsaNor
 
 <Collection("Archivio")>
 Public Class AvvioTests
-    ' First install: the script makes the company archive, and the tables the start waits for are there.
+    ' First install: the script makes the company archive, with the tables the start waits for and the rows that
+    ' the program only updates: its one company, named after the main archive, its one parameters row, and its
+    ' administrator, user 1, with every privilege.
     <Fact>
     Public Sub PrimaInstallazioneCreaLArchivio()
         Assert.Equal(1, GalsaNor.verificaEsistTabellaInDB("AZIENDA"))
-        Assert.Equal(0, GalsaNor.ModSQL_TabAZIENDA.SQL_ContaNumRecord_AZIENDA)
+        Assert.Equal(1, GalsaNor.ModSQL_TabAZIENDA.SQL_ContaNumRecord_AZIENDA)
+        Assert.Equal("BelbeRel", cl.sqlScalar_str("SELECT NomeArchivio FROM AZIENDA"))
+        Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM TAB_PARAMETRI WHERE IDAzienda = 1", Nothing))
+        Assert.True(Mod_SQL_UTENTI.verificaPrivilegi(22, 1))
     End Sub
 
     Private Shared Sub Esegui(sql As String)

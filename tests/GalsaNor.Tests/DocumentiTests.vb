@@ -196,63 +196,59 @@ Public Class DocumentiTests
     <Fact>
     Public Sub FatturaElettronicaXML()
         Using r As New RispostaModali
-            Try
-                cl._sql_comando("INSERT INTO AZIENDA (IDAzienda, Denominazione, PartitaIVA, CodiceFiscale, Indirizzo, Città, Cap, Provincia, Nazione, CodStato, CodRegimeFiscale) " &
-                                "VALUES (" & intIDAziendaCorrente & ", 'TDOC Azienda', '01234567890', '01234567890', 'Via Po 2', 'Torino', '10100', 'TO', 'Italia', 'IT', 'RF01')")
-                ' The buyer's kind of subject; its nation, Italia, is one of the archive's own (script\CodAT).
-                cl._sql_comando("INSERT INTO Tab_TipologiaSoggetto (Descrizione, Note) VALUES ('Società', 'TDOC')")
-                Dim idTipologia = cl._sqlScalar_int("SELECT MAX(IDTipologia) FROM Tab_TipologiaSoggetto WHERE Note = 'TDOC'", Nothing)
-                cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, Piva, CodiceFiscale, Indirizzo, Città, Provincia, Cap, Nazione, CodUfficioPA, IDTipologia) " &
-                                "VALUES ('TDOC Cliente XML', '09876543217', '09876543217', 'Via Roma 1', 'Milano', 'MI', '20100', 'Italia', 'ABC1234', " & idTipologia & ")")
-                Dim idAnag = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA WHERE DescrizioneNominativo = 'TDOC Cliente XML'", Nothing)
-                ' Cash payment, with its FatturaPA code, as set in the payment tables.
-                cl._sql_comando("INSERT INTO TabCodificaFattPA (Codifica, Descrizione, TipoCodifica) VALUES ('MP01', 'Contanti', 'MP')")
-                cl._sql_comando("INSERT INTO TabModalitaPagamento (IDModPagamento, TipoPagamento, descrizione) VALUES (9901, 'Contanti', 'TDOC Contanti')")
-                Dim id = RegistraTestata(2, "FIMM", idAnag, "TDOC Cliente XML", 9103, 150D, 27D, 9901)
-                RegistraRiga(id, 2, "TDOC-X", 22D, 1, 1, 100D)
-                RegistraRiga(id, 2, "TDOC-Y", 10D, 2, 1, 50D)
-                ' The e-invoice row Form_Documenti.RegistraInTabElencoFatturePA writes for a new invoice.
-                Dim oggi = Date.Today
-                Dim gen As New GenFattSelezionate
-                gen.clFatt.RegistrafatturaPA(id, "Fattura Immediata", New Date(2026, 3, 10), "9103", False, False, oggi, oggi, 0, "", "", "", "",
-                                             "TP02", "", "I", "", "", "", "", "", "FPR12", "EUR", "", 0D, "", 0D, 0D, 0D, 0D, "", "", "", "", "TD01")
-                Dim progressivo = cl._sqlScalar_int("SELECT NumProgressivo FROM TabElencoFatturePA WHERE IDDocumento = " & id, Nothing)
+            ' The seller: the archive's own company, with its data as saved in the settings.
+            cl._sql_comando("UPDATE AZIENDA SET Denominazione = 'TDOC Azienda', PartitaIVA = '01234567890', CodiceFiscale = '01234567890', Indirizzo = 'Via Po 2', " &
+                            "Città = 'Torino', Cap = '10100', Provincia = 'TO', Nazione = 'Italia', CodStato = 'IT', CodRegimeFiscale = 'RF01' WHERE IDAzienda = " & intIDAziendaCorrente)
+            ' The buyer's kind of subject; its nation, Italia, is one of the archive's own (script\CodAT).
+            cl._sql_comando("INSERT INTO Tab_TipologiaSoggetto (Descrizione, Note) VALUES ('Società', 'TDOC')")
+            Dim idTipologia = cl._sqlScalar_int("SELECT MAX(IDTipologia) FROM Tab_TipologiaSoggetto WHERE Note = 'TDOC'", Nothing)
+            cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, Piva, CodiceFiscale, Indirizzo, Città, Provincia, Cap, Nazione, CodUfficioPA, IDTipologia) " &
+                            "VALUES ('TDOC Cliente XML', '09876543217', '09876543217', 'Via Roma 1', 'Milano', 'MI', '20100', 'Italia', 'ABC1234', " & idTipologia & ")")
+            Dim idAnag = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA WHERE DescrizioneNominativo = 'TDOC Cliente XML'", Nothing)
+            ' Cash payment, with its FatturaPA code, as set in the payment tables.
+            cl._sql_comando("INSERT INTO TabCodificaFattPA (Codifica, Descrizione, TipoCodifica) VALUES ('MP01', 'Contanti', 'MP')")
+            cl._sql_comando("INSERT INTO TabModalitaPagamento (IDModPagamento, TipoPagamento, descrizione) VALUES (9901, 'Contanti', 'TDOC Contanti')")
+            Dim id = RegistraTestata(2, "FIMM", idAnag, "TDOC Cliente XML", 9103, 150D, 27D, 9901)
+            RegistraRiga(id, 2, "TDOC-X", 22D, 1, 1, 100D)
+            RegistraRiga(id, 2, "TDOC-Y", 10D, 2, 1, 50D)
+            ' The e-invoice row Form_Documenti.RegistraInTabElencoFatturePA writes for a new invoice.
+            Dim oggi = Date.Today
+            Dim gen As New GenFattSelezionate
+            gen.clFatt.RegistrafatturaPA(id, "Fattura Immediata", New Date(2026, 3, 10), "9103", False, False, oggi, oggi, 0, "", "", "", "",
+                                         "TP02", "", "I", "", "", "", "", "", "FPR12", "EUR", "", 0D, "", 0D, 0D, 0D, 0D, "", "", "", "", "TD01")
+            Dim progressivo = cl._sqlScalar_int("SELECT NumProgressivo FROM TabElencoFatturePA WHERE IDDocumento = " & id, Nothing)
 
-                gen.CollectionDocSelect.Add(CStr(id))
-                ' The Save button's checks (ControllaDatiXML) stand behind the licence; past it they make the XML folder.
-                IO.Directory.CreateDirectory(Trim(_pathFileFattPA()))
-                ' The generation as the worker runs it (the form's Save button starts it).
-                Dim lavoro = GetType(GenFattSelezionate).GetMethod("BackGroundWorkerFatt_DoWork", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                lavoro.Invoke(gen, {gen.BackGroundWorkerFatt, New System.ComponentModel.DoWorkEventArgs(Nothing)})
+            gen.CollectionDocSelect.Add(CStr(id))
+            ' The Save button's checks (ControllaDatiXML) stand behind the licence; past it they make the XML folder.
+            IO.Directory.CreateDirectory(Trim(_pathFileFattPA()))
+            ' The generation as the worker runs it (the form's Save button starts it).
+            Dim lavoro = GetType(GenFattSelezionate).GetMethod("BackGroundWorkerFatt_DoWork", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            lavoro.Invoke(gen, {gen.BackGroundWorkerFatt, New System.ComponentModel.DoWorkEventArgs(Nothing)})
 
-                Dim file = Trim(_pathFileFattPA()) & "\" & "IT01234567890_" & progressivo.ToString("00000") & ".xml"
-                Dim log = IO.Path.Combine(pathCartellaConfig(), "FileLog", "ErrFatturaElettr.log")
-                Assert.True(IO.File.Exists(file), String.Join(" | ", r.Testi) & If(IO.File.Exists(log), IO.File.ReadAllText(log), ""))
-                Dim x As New Xml.XmlDocument
-                x.Load(file)
-                Dim ns As New Xml.XmlNamespaceManager(x.NameTable)
-                ns.AddNamespace("p", "http://ivaservizi.agenziaentrate.gov.it/docs/xsd/fatture/v1.2")
-                Dim radice = x.DocumentElement
-                Assert.Equal("p:FatturaElettronica", radice.Name)
-                Assert.Equal("FPR12", radice.GetAttribute("versione"))
-                Assert.Equal("01234567890", radice.SelectSingleNode("FatturaElettronicaHeader/CedentePrestatore/DatiAnagrafici/IdFiscaleIVA/IdCodice").InnerText)
-                Assert.Equal("ABC1234", radice.SelectSingleNode("FatturaElettronicaHeader/DatiTrasmissione/CodiceDestinatario").InnerText)
-                Assert.Equal("09876543217", radice.SelectSingleNode("FatturaElettronicaHeader/CessionarioCommittente/DatiAnagrafici/IdFiscaleIVA/IdCodice").InnerText)
-                Assert.Equal("IT", radice.SelectSingleNode("FatturaElettronicaHeader/CessionarioCommittente/DatiAnagrafici/IdFiscaleIVA/IdPaese").InnerText)
-                Assert.Equal("TDOC Cliente XML", radice.SelectSingleNode("FatturaElettronicaHeader/CessionarioCommittente/DatiAnagrafici/Anagrafica/Denominazione").InnerText)
-                Assert.Equal("TD01", radice.SelectSingleNode("FatturaElettronicaBody/DatiGenerali/DatiGeneraliDocumento/TipoDocumento").InnerText)
-                Assert.Equal(2, radice.SelectNodes("FatturaElettronicaBody/DatiBeniServizi/DettaglioLinee").Count)
-                Dim riep = radice.SelectNodes("FatturaElettronicaBody/DatiBeniServizi/DatiRiepilogo")
-                Assert.Equal(2, riep.Count)
-                Dim imponibili = riep.Cast(Of Xml.XmlNode)().Sum(Function(n) Decimal.Parse(n.SelectSingleNode("ImponibileImporto").InnerText, Globalization.CultureInfo.InvariantCulture))
-                Dim imposte = riep.Cast(Of Xml.XmlNode)().Sum(Function(n) Decimal.Parse(n.SelectSingleNode("Imposta").InnerText, Globalization.CultureInfo.InvariantCulture))
-                Assert.Equal(150D, imponibili)
-                Assert.Equal(27D, imposte)
-                Assert.True(cl.sqlScalar_bit("SELECT XMLGenerato FROM TabElencoFatturePA WHERE IDDocumento = " & id))
-            Finally
-                ' The company row is the archive's own: others' tests count it.
-                cl._sql_comando("DELETE FROM AZIENDA WHERE Denominazione = 'TDOC Azienda'")
-            End Try
+            Dim file = Trim(_pathFileFattPA()) & "\" & "IT01234567890_" & progressivo.ToString("00000") & ".xml"
+            Dim log = IO.Path.Combine(pathCartellaConfig(), "FileLog", "ErrFatturaElettr.log")
+            Assert.True(IO.File.Exists(file), String.Join(" | ", r.Testi) & If(IO.File.Exists(log), IO.File.ReadAllText(log), ""))
+            Dim x As New Xml.XmlDocument
+            x.Load(file)
+            Dim ns As New Xml.XmlNamespaceManager(x.NameTable)
+            ns.AddNamespace("p", "http://ivaservizi.agenziaentrate.gov.it/docs/xsd/fatture/v1.2")
+            Dim radice = x.DocumentElement
+            Assert.Equal("p:FatturaElettronica", radice.Name)
+            Assert.Equal("FPR12", radice.GetAttribute("versione"))
+            Assert.Equal("01234567890", radice.SelectSingleNode("FatturaElettronicaHeader/CedentePrestatore/DatiAnagrafici/IdFiscaleIVA/IdCodice").InnerText)
+            Assert.Equal("ABC1234", radice.SelectSingleNode("FatturaElettronicaHeader/DatiTrasmissione/CodiceDestinatario").InnerText)
+            Assert.Equal("09876543217", radice.SelectSingleNode("FatturaElettronicaHeader/CessionarioCommittente/DatiAnagrafici/IdFiscaleIVA/IdCodice").InnerText)
+            Assert.Equal("IT", radice.SelectSingleNode("FatturaElettronicaHeader/CessionarioCommittente/DatiAnagrafici/IdFiscaleIVA/IdPaese").InnerText)
+            Assert.Equal("TDOC Cliente XML", radice.SelectSingleNode("FatturaElettronicaHeader/CessionarioCommittente/DatiAnagrafici/Anagrafica/Denominazione").InnerText)
+            Assert.Equal("TD01", radice.SelectSingleNode("FatturaElettronicaBody/DatiGenerali/DatiGeneraliDocumento/TipoDocumento").InnerText)
+            Assert.Equal(2, radice.SelectNodes("FatturaElettronicaBody/DatiBeniServizi/DettaglioLinee").Count)
+            Dim riep = radice.SelectNodes("FatturaElettronicaBody/DatiBeniServizi/DatiRiepilogo")
+            Assert.Equal(2, riep.Count)
+            Dim imponibili = riep.Cast(Of Xml.XmlNode)().Sum(Function(n) Decimal.Parse(n.SelectSingleNode("ImponibileImporto").InnerText, Globalization.CultureInfo.InvariantCulture))
+            Dim imposte = riep.Cast(Of Xml.XmlNode)().Sum(Function(n) Decimal.Parse(n.SelectSingleNode("Imposta").InnerText, Globalization.CultureInfo.InvariantCulture))
+            Assert.Equal(150D, imponibili)
+            Assert.Equal(27D, imposte)
+            Assert.True(cl.sqlScalar_bit("SELECT XMLGenerato FROM TabElencoFatturePA WHERE IDDocumento = " & id))
         End Using
     End Sub
 
@@ -313,8 +309,6 @@ Public Class DocumentiTests
     <Fact>
     Public Sub NumerazioneDocumenti()
         Using r As New RispostaModali
-            Dim parametriNuovi = cl._sqlScalar_int("SELECT COUNT(*) FROM TAB_PARAMETRI", Nothing) = 0
-            If parametriNuovi Then cl._sql_comando("INSERT INTO TAB_PARAMETRI (IDAzienda) VALUES (" & intIDAziendaCorrente & ")")
             Try
                 cl._sql_comando("INSERT INTO TabNumerazioneSec (IDNumSec, Descrizione) VALUES (9801, 'TDNA')")
                 cl._sql_comando("INSERT INTO TabNumerazioneSec (IDNumSec, Descrizione) VALUES (9802, 'TDNC')")
@@ -336,7 +330,6 @@ Public Class DocumentiTests
                 Assert.Empty(r.Testi)
             Finally
                 cl._sql_comando("UPDATE TAB_PARAMETRI SET IDNumPredefDDTV = NULL, IDNumPredefNC = NULL, NumerazUgualFatt_NotaCredito = NULL")
-                If parametriNuovi Then cl._sql_comando("DELETE FROM TAB_PARAMETRI")
             End Try
         End Using
     End Sub

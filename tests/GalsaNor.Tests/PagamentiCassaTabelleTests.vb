@@ -277,9 +277,6 @@ Public Class PagamentiCassaTabelleTests
             Dim contabilita As New ClScrittureContabili
             contabilita.Update_Contabilità()
         End If
-        ' The parameters row the first configuration writes (its default VAT code heads the month grid).
-        Dim parametri = SQL_ContaRecInTAB_PARAMETRI_(vbNullString) = 0
-        If parametri Then cl._sql_comando("INSERT INTO TAB_PARAMETRI ([NumVersione]) VALUES ('" & Application.ProductVersion & "')")
         Using r As New RispostaModali
             Dim f As New InsMovCorrisp
             f.Show()
@@ -296,7 +293,6 @@ Public Class PagamentiCassaTabelleTests
             f.Close()
             Assert.Equal(100D, cl._sqlScalar_dec("SELECT SUM(ImportoImponibile) FROM TabPrimaNotaContabile WHERE IDTipoConto = " & conto))
         End Using
-        If parametri Then cl._sql_comando("DELETE FROM TAB_PARAMETRI")
     End Sub
 
     ' Job: a colour picked with OK in the colour list (DlgColori, as the variant quick movement, the load and the

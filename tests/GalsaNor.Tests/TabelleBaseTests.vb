@@ -154,11 +154,10 @@ Public Class TabelleBaseTests
         Assert.Equal(2, ModSQL_TabArticoli_Prod.SQL_DistintaProduzione(" WHERE ARTICOLI_PROD.IDArticolo = " & kit, Nothing, 3).Tables(0).Rows.Count)
     End Sub
 
-    ' A user with every privilege signed in, as the lists check privileges before saving.
+    ' The archive's administrator (user 1, every privilege) signed in, as the lists check privileges before saving.
     Friend Shared Function UtenteConTuttiIPrivilegi() As Integer
         Dim prima = intIDUtenteConnesso
-        Mod_SQL_UTENTI.SQL_INSERT_InUTENTI("Anna Neri", "aneri" & Now.Ticks, "tabelle1", True, New String("1"c, 38), "", 0)
-        intIDUtenteConnesso = cl._sqlScalar_int("SELECT MAX(IDUtente) FROM UTENTI", Nothing)
+        intIDUtenteConnesso = 1
         Return prima
     End Function
 
@@ -228,17 +227,17 @@ Public Class TabelleBaseTests
         Assert.Equal(2, cl._sqlScalar_int("SELECT IDTipologia FROM ANAGRAFICA WHERE RagSociale = 'Agenzia T15'", Nothing))
     End Sub
 
-    ' Job: company settings, Form_Impostazioni as the panel opens it (visAzienda): an empty and a two-letter
-    ' company name are refused by its check, a proper one is saved.
+    ' Job: company settings, Form_Impostazioni as the panel opens it (visAzienda) on the archive's own company: an
+    ' empty and a two-letter company name are refused by its check, a proper one is saved with its VAT number.
     <Fact>
     Public Sub RagioneSocialeVuotaOCortaRifiutata()
         Dim aziendaPrima = intIDAziendaCorrente
-        cl._sql_comando("INSERT INTO AZIENDA (Denominazione, PartitaIVA, NomeArchivio) VALUES ('Impostazioni Prova Srl', '01234567897', 'ImpostazioniProva')")
         intIDAziendaCorrente = ModSQL_TabAZIENDA.SQL_UltimoIDAziendaRegistrato()
         Dim f As New Form_Impostazioni
         Try
             Using r As New RispostaModali
                 f.CaricaDatiSchedaCorrente() : f.Show()
+                f.txtPIVA.Text = "01234567897"
                 For Each nome In {"", "AB", "Impostazioni Nuove Srl"}
                     f.txtRagSociale.Text = nome
                     f.btnSalva.PerformClick()
@@ -247,6 +246,7 @@ Public Class TabelleBaseTests
                 Assert.Equal(2, r.Testi.Where(Function(t) t.StartsWith(" Campi non corretti ")).Count())
             End Using
             Assert.Equal("Impostazioni Nuove Srl", ModSQL_TabAZIENDA.SQL_NOmeAziendaCorrente(intIDAziendaCorrente))
+            Assert.Equal("01234567897", cl.sqlScalar_str("SELECT PartitaIVA FROM AZIENDA WHERE IDAzienda = " & intIDAziendaCorrente))
         Finally
             f.Close()
             intIDAziendaCorrente = aziendaPrima
