@@ -309,7 +309,7 @@ Partial Public Class Carico
     ''' values stay on screen.
     ''' </summary>
     Public Sub SelezionaArticolo(ds As DataSet)
-        Dim intCodiceIVA, intcfDett, intIDMagazzinoAssociato, intIDTaglia As Integer
+        Dim intCodiceIVA, intcfDett, intIDMagazzinoAssociato As Integer
 
         ' The default warehouse comes from TAB_PARAMETRI, and warehouse 1 is used when that
         ' setting is 0.

@@ -156,9 +156,9 @@ Partial Public Class Carico
                         Exit Sub
                     End If
                     'Prelevo la Taglia ed il Colore selezionati
-                    inIDTaglia = DbInteger(cmbTaglie.SelectedValue)
-                    ' Both the IDs from SelectedValue and the displayed texts go into the
-                    ' movement. For every other type these remain 0 and empty.
+                    inIDTaglia = intIDTaglia
+                    ' The article's size scheme, the colour ID from SelectedValue and the displayed
+                    ' texts go into the movement. For every other type these remain 0 and empty.
                     strTaglia = SafeText(cmbTaglie.Text).Trim
                     inIDColore = DbInteger(cmbColori.SelectedValue)
                     strColore = SafeText(cmbColori.Text).Trim

@@ -21,7 +21,7 @@ Partial Public Class Carico
             intElementoSel = 0
 
             Dim Dialog As New DlgColori
-            Dialog._intIDTaglia = CInt(cmbTaglie.SelectedValue)
+            Dialog._intIDTaglia = intIDTaglia
 
             Dialog.Text = My.Application.Info.Title & " - Elenco Colori"
             Dialog.btnOK.Visible = True

@@ -13,6 +13,8 @@ Partial Public Class Carico
     Dim scegli, ScegliCodArtBarcode As String
     ''VARIABILI UTILIZZATE PER L'APERTURA DI UN CARICO DAL REGISTRO DEGL L'OPERAZIONI
     Dim intNumeroRegistro As Integer, intIDMagazzino As Integer, intIDArticolo As Integer, intIDTipologiaArt As Integer
+    ''' <summary>Size scheme of the shown article (ARTICOLI.IDTaglia): its size and colour movements carry it.</summary>
+    Dim intIDTaglia As Integer
     ''' <summary>
     ''' Both flags are private to the form and start as False until something assigns them.
     ''' </summary>

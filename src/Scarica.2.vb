@@ -28,6 +28,8 @@ Partial Public Class Scarica
     ''' size/colour controls SelezionaArticolo enables.
     ''' </summary>
     Dim intIDTipologiaArt As Integer
+    ''' <summary>Size scheme of the shown article (ARTICOLI.IDTaglia): its size and colour movements carry it.</summary>
+    Dim intIDTaglia As Integer
     ''' <summary>
     ''' The flag is copied from clUSB when an article is shown. Only when it is True is _colBack
     ''' read from the colBACK bit of that article.
@@ -474,7 +476,6 @@ Partial Public Class Scarica
         End If
         Dim intIDIvaArticolo As Integer
         Dim intIDContoArticolo As Integer
-        Dim intIDTaglia As Integer
         Dim intIDMagArticolo As Integer
         For I As Integer = 0 To ds.Tables(0).Rows.Count - 1
             intIDTipologiaArt = ds.Tables(0).Rows(I).Item("IDTipologiaArticolo")

@@ -169,9 +169,9 @@ Partial Public Class Scarica
                 Exit Sub
             End If
 
-            ' Both the IDs and the displayed texts of size and colour are kept, because the
-            ' movement record receives each pair.
-            intIDTaglia = CInt(cmbTaglie.SelectedValue)
+            ' The article's size scheme, the colour ID and the displayed texts of size and colour
+            ' are kept, because the movement record receives each.
+            intIDTaglia = Me.intIDTaglia
             strTaglia = Trim(cmbTaglie.Text)
             intIDColore = CInt(cmbColori.SelectedValue)
             strColore = Trim(cmbColori.Text)

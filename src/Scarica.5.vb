@@ -46,7 +46,7 @@ Partial Public Class Scarica
             intElementoSel = 0
 
             With New DlgColori
-                ._intIDTaglia = cmbTaglie.SelectedValue
+                ._intIDTaglia = intIDTaglia
                 .Text = My.Application.Info.Title & " - Elenco Colori"
                 .btnOK.Visible = True
                 .ShowDialog()

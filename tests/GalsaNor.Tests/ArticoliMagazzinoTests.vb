@@ -43,14 +43,17 @@ Public Class ArticoliMagazzinoTests
     End Sub
 
     ' Carico / Scarica as visCarico / visSCarica open them (combos, empty fields, the article
-    ' shown), then the user picks the warehouse, types the quantity and presses the button.
-    Private Shared Function Carica(intIDArt As Integer, qta As String, Optional lotto As String = "") As List(Of String)
+    ' shown), then the user picks the warehouse, (for a size-and-colour article) the size and the
+    ' colour, types the quantity and presses the button.
+    Private Shared Function Carica(intIDArt As Integer, qta As String, Optional lotto As String = "", Optional taglia As String = Nothing, Optional colore As String = "") As List(Of String)
         Dim frm As New Carico
-        Using r As New RispostaModali
+        Using r As New RispostaModali With {.Salta = GetType(DlgColori)}
             frm.PopolaComboBox() : frm.PulisciCampi() : frm.VIsualizzaArticolo(intIDArt, 0, 1)
             frm.Show()
             frm.cmbMagazzino.SelectedValue = IDMagTest
             frm.txtLottoSeriale.Text = lotto
+            If taglia IsNot Nothing Then frm.cmbTaglie.Text = taglia
+            If colore <> "" Then Assert.Equal(SchemaTaglie(intIDArt), ScegliColore(frm.btnColori, colore))
             frm.txtQtà.Text = qta
             frm.btnCarica.PerformClick()
             frm.Close()
@@ -58,17 +61,45 @@ Public Class ArticoliMagazzinoTests
         End Using
     End Function
 
-    Private Shared Function Scarica(intIDArt As Integer, qta As String) As List(Of String)
+    Private Shared Function Scarica(intIDArt As Integer, qta As String, Optional taglia As String = Nothing, Optional colore As String = "") As List(Of String)
         Dim frm As New Scarica
-        Using r As New RispostaModali
+        Using r As New RispostaModali With {.Salta = GetType(DlgColori)}
             frm.PopolaComboBox() : frm.PulisciCampi() : frm.VIsualizzaArticolo(intIDArt, 0, 1)
             frm.Show()
             frm.cmbMagazzino.SelectedValue = IDMagTest
+            If taglia IsNot Nothing Then frm.cmbTaglie.Text = taglia
+            If colore <> "" Then Assert.Equal(SchemaTaglie(intIDArt), ScegliColore(frm.btnColori, colore))
             frm.txtQtà.Text = qta
             frm.btnScarica.PerformClick()
             frm.Close()
             Return r.Testi
         End Using
+    End Function
+
+    ' The size scheme of an article (ARTICOLI.IDTaglia), whose sizes its forms list.
+    Private Shared Function SchemaTaglie(intIDArt As Integer) As Integer
+        Return cl._sqlScalar_int("SELECT IDTaglia FROM ARTICOLI WHERE IDArticolo = " & intIDArt, Nothing)
+    End Function
+
+    ' A colour picked with OK in the colour list (DlgColori) that the form's colour button opens; gives the size
+    ' scheme the list was opened on.
+    Private Shared Function ScegliColore(pulsante As Button, colore As String) As Integer
+        Dim schema = -1
+        Dim scelta As New Timer With {.Interval = 100}
+        AddHandler scelta.Tick, Sub()
+                                    Dim d = Application.OpenForms.OfType(Of DlgColori)().FirstOrDefault(Function(x) x.Visible)
+                                    If d Is Nothing Then Exit Sub
+                                    scelta.Stop()
+                                    schema = d._intIDTaglia
+                                    Dim riga = d.dgGrid.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(x) Trim(x.Cells(d.DescrColore.Index).Value) = colore)
+                                    If riga Is Nothing Then d.Close() : Exit Sub
+                                    d.dgGrid.CurrentCell = riga.Cells(d.DescrColore.Index)
+                                    d.btnOK.PerformClick()
+                                End Sub
+        scelta.Start()
+        pulsante.PerformClick()
+        scelta.Dispose()
+        Return schema
     End Function
 
     ' Job: manual load then unload; rule: stock is loads minus unloads.
@@ -81,6 +112,69 @@ Public Class ArticoliMagazzinoTests
         Scarica(id, "2")
         Assert.Equal(3D, Giacenza(id))
         Assert.Equal(2, cl._sqlScalar_int("SELECT COUNT(*) FROM MovimentazioneArticoli WHERE IDArticolo = " & id, Nothing))
+    End Sub
+
+    ' Job: a size-and-colour article (type 4) loaded with Carico and unloaded with Scarica after loads from its
+    ' variant grid's quick movement (frmMovRapidoArtConVarianti): every movement carries the article's size
+    ' scheme (ARTICOLI.IDTaglia), on which the variant grid and the load's and unload's colour lists and colour
+    ' dialogs read the stock; rule: a load with a size and no colour is refused.
+    <Fact>
+    Public Sub CaricoEScaricoDiTaglieEColoriNellaGrigliaVarianti()
+        MagazzinoDiProva() : ParametriAzienda()
+        ' A T-shirt in sizes S/M/L/XL (DlgTaglie's scheme), two colours ticked for it in the colour list.
+        cl._sql_comando("INSERT INTO TabTaglie (DescrizioneTaglia, Taglia1, Taglia2, Taglia3, Taglia4, Visibile) VALUES ('ART S-M-L-XL', 'S', 'M', 'L', 'XL', 1)")
+        Dim schema = cl._sqlScalar_int("SELECT MAX(IDTaglia) FROM TabTaglie WHERE DescrizioneTaglia = 'ART S-M-L-XL'", Nothing)
+        Dim id = RegistraArticolo("ART-T20", "T-shirt varianti", "", 4, 0)
+        cl._sql_comando("UPDATE ARTICOLI SET IDTaglia = " & schema & " WHERE IDArticolo = " & id)
+        Dim categoria = cl._sqlScalar_int("SELECT MIN(ID) FROM TabCategoriaColori", Nothing)
+        Dim colori As New Dictionary(Of String, Integer)
+        For Each nome In {"ART Nero", "ART Blu"}
+            cl._ExecuteNonQueryParam("INSERT INTO TabColori (DescrizioneColore, Abilitato, IDCategColore, HexColor) VALUES (@d, 1, @c, '#000000')",
+                New Dictionary(Of String, Object) From {{"@d", nome}, {"@c", categoria}}, "")
+            colori(nome) = cl._sqlScalar_int("SELECT MAX(IDColore) FROM TabColori WHERE DescrizioneColore = '" & nome & "'", Nothing)
+            cl._sql_comando("INSERT INTO TabColoriAbilitatiXTaglie (IDColore, IDTaglia, IDArticolo, Abilitato, IDCategoriaColore) VALUES (" &
+                            colori(nome) & ", " & schema & ", " & id & ", 1, " & categoria & ")")
+        Next
+        ' The company's default warehouse, on which the variant grid, its quick movement, Carico and Scarica open.
+        Dim predef = cl._sqlScalar_int("SELECT ISNULL(IDMagazzinoPredef, 0) FROM TAB_PARAMETRI", Nothing)
+        cl._sql_comando("UPDATE TAB_PARAMETRI SET IDMagazzinoPredef = " & IDMagTest)
+        Try
+            ' No stock yet, so the load's colour list is empty: a size and no colour is refused.
+            Assert.Equal({"Attenzione: OK"}, Carica(id, "2", taglia:="M"))
+            Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM MovimentazioneArticoli WHERE IDArticolo = " & id, Nothing))
+            ' Nero M 6 and Blu L 4 as the new stock typed in the quick movement.
+            For Each v In {("ART Nero", "M", "6"), ("ART Blu", "L", "4")}
+                Using r As New RispostaModali, proprietario As New Form
+                    Dim rapido As New frmMovRapidoArtConVarianti With {.Owner = proprietario}
+                    rapido.Inizializza(proprietario, "T-shirt varianti", schema, id, colori(v.Item1), v.Item1, v.Item2, 0, 0, 0, 0, 0D)
+                    rapido.Show()
+                    rapido.txtNuovaQta.Text = v.Item3
+                    rapido.btnConferma.PerformClick()
+                End Using
+            Next
+            Carica(id, "2", taglia:="M", colore:="ART Nero")
+            Carica(id, "3", taglia:="L", colore:="ART Blu")
+            Scarica(id, "1", taglia:="M", colore:="ART Nero")
+            Assert.Equal(5, cl._sqlScalar_int("SELECT COUNT(*) FROM MovimentazioneArticoli WHERE IDTaglia = " & schema & " AND IDArticolo = " & id, Nothing))
+            ' The article's unload with variants (Form_Articoli's Scarico): each colour's stock by size and in all.
+            Using proprietario As New Form, griglia As New FrmCaricoEScaricoConVarianti With {.Owner = proprietario}
+                griglia.InizializzaForm(proprietario, "T-shirt varianti", schema, id, 0, "Scarico", 0, 0, 0, 0D)
+                griglia.Show()
+                Assert.Equal({"ART Blu: L 7, totale 7", "ART Nero: M 7, totale 7"}, griglia.dgTaglieEColori.Rows.Cast(Of DataGridViewRow)().Select(
+                    Function(x) x.Cells(0).Value & ":" & String.Concat({"S", "M", "L", "XL"}.Where(Function(t) x.Cells(t).Value IsNot Nothing).Select(Function(t) " " & t & " " & CStr(x.Cells(t).Value))) &
+                                ", totale " & CStr(x.Cells("Giacenza").Value)).ToArray())
+            End Using
+            ' The colour lists of Carico and Scarica opened on the article.
+            Using r As New RispostaModali, car As New Carico, sca As New Scarica
+                car.PopolaComboBox() : car.PulisciCampi() : car.VIsualizzaArticolo(id, 0, 1) : car.Show()
+                sca.PopolaComboBox() : sca.PulisciCampi() : sca.VIsualizzaArticolo(id, 0, 1) : sca.Show()
+                For Each lista In {car.cmbColori, sca.cmbColori}
+                    Assert.Equal({"ART Blu 7", "ART Nero 7"}, lista.Items.Cast(Of DataRowView)().Select(Function(x) Trim(x("Colore")) & " " & CDec(x("Giacenza"))).ToArray())
+                Next
+            End Using
+        Finally
+            cl._sql_comando("UPDATE TAB_PARAMETRI SET IDMagazzinoPredef = " & If(predef = 0, "NULL", CStr(predef)))
+        End Try
     End Sub
 
     ' Rules of a load: a quantity of zero, a serial article with more than one unit or with a
