@@ -631,6 +631,7 @@ Partial Public Class ArchivioDocumenti
 
     Private Sub lnkcancellaCentriCosto_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkcancellaCentriCosto.LinkClicked
         cmbCentriDiCosto.Text = Nothing
+        cmbCentriDiCosto.Text = Nothing ' again: under Mono the first clear of a bound list selects its first item
     End Sub
 
     ''' <summary>

@@ -399,6 +399,7 @@ Partial Public Class Form_DDTFornitori
         ' Clearing the text removes the cost centre from the document without touching the list
         ' items.
         Me.cmbCentriDiCosto.Text = vbNullString
+        Me.cmbCentriDiCosto.Text = vbNullString ' again: under Mono the first clear of a bound list selects its first item
     End Sub
 
     Private Sub btnCentriDiCosto_Click(sender As Object, e As EventArgs) Handles btnCentriDiCosto.Click

@@ -26,6 +26,7 @@ Partial Public Class Form_DDTFornitori
         opzAggPrzForn.Checked = _bitImpostaPrzAcqAutomatic()
         txtFocusSu.Text = Nothing
         cmbCentriDiCosto.Text = Nothing
+        cmbCentriDiCosto.Text = Nothing ' again: under Mono the first clear of a bound list selects its first item
         opzMovimentaMagazzino.Checked = True
 
         lblMsgBarcode.Visible = False

@@ -60,6 +60,7 @@ Partial Public Class Form_Documenti
         ' Clearing the text leaves the bound list in place, so the user can pick again without a
         ' reload.
         cmbCentriDiCosto.Text = Nothing
+        cmbCentriDiCosto.Text = Nothing ' again: under Mono the first clear of a bound list selects its first item
     End Sub
 
     Private Sub lnkApriSkDestinatario_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkApriSkDestinatario.LinkClicked

@@ -431,6 +431,7 @@ Partial Public Class Form_FattCaricoMagazzino
     Private Sub lnkcancellaCentriCosto_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkcancellaCentriCosto.LinkClicked
         ' Clears only the displayed text.
         cmbCentriDiCosto.Text = Nothing
+        cmbCentriDiCosto.Text = Nothing ' again: under Mono the first clear of a bound list selects its first item
     End Sub
 
     ''' <summary>

@@ -119,6 +119,7 @@ Partial Public Class Form_FattCaricoMagazzino
         txtFocusSu.Text = Nothing
 
         cmbCentriDiCosto.Text = Nothing
+        cmbCentriDiCosto.Text = Nothing ' again: under Mono the first clear of a bound list selects its first item
 
         ' New documents move stock unless the user clears this option.
         opzMovimentaMagazzino.Checked = True

@@ -225,6 +225,7 @@ Partial Public Class Form_RegFatture
 
         txtIDFattura.Text = intIDFattura
         cmbCentriDiCosto.Text = Nothing
+        cmbCentriDiCosto.Text = Nothing ' again: under Mono the first clear of a bound list selects its first item
         txtNumDoc.Text = Nothing
         txtDescrizioneConto.Text = Nothing
         txtIDConto.Text = Nothing

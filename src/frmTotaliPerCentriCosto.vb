@@ -836,6 +836,7 @@ Public Class frmTotaliPerCentriCosto
         ' Clearing the text leaves no selection, so Len2 returns 0 and the next query drops the
         ' centre condition.
         cmbCentriDiCosto.Text = Nothing
+        cmbCentriDiCosto.Text = Nothing ' again: under Mono the first clear of a bound list selects its first item
     End Sub
 
     Private Sub cmbCentriDiCosto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCentriDiCosto.SelectedIndexChanged

@@ -26,11 +26,11 @@ Public Class DocumentiTests
 
     ' One row as ScriviNeiDettagli writes it (Sql_RegistraDettagliDoc).
     Friend Shared Sub RegistraRiga(idDoc As Integer, tipo As Integer, codArt As String, aliquota As Decimal, idCodIva As Integer,
-                                    qta As Single, prezzo As Decimal)
+                                    qta As Single, prezzo As Decimal, Optional idConto As Integer = 0, Optional idCentro As Integer = 0)
         Dim imponibile = CDec(qta) * prezzo
         Sql_RegistraDettagliDoc(idDoc, tipo, "TDOC", codArt, "Articolo " & codArt, "", "PZ", aliquota, qta, 1, prezzo, 0D, 0, 0, 0,
-                                Math.Round(imponibile * aliquota / 100, 2), imponibile, 0, idCodIva, 2026, 0, 0, 0D, 0, False, 0, 0, 0, 0,
-                                True, False, "", Nothing, 0, 0, 0, 0, "", "", 0, "", Nothing, 0, 0, 0, False, 0, 0D, 0D, False, False,
+                                Math.Round(imponibile * aliquota / 100, 2), imponibile, 0, idCodIva, 2026, 0, 0, 0D, 0, False, 0, idConto, 0, 0,
+                                True, False, "", Nothing, 0, 0, 0, 0, "", "", 0, "", Nothing, 0, 0, idCentro, False, 0, 0D, 0D, False, False,
                                 imponibile, 0, 0, 0, "", "", 0, "", Nothing, 0, 0, 0, 0, 0, 0, 0)
     End Sub
 

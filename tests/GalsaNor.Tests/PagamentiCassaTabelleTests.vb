@@ -13,7 +13,7 @@ Public Class PagamentiCassaTabelleTests
     End Sub
 
     ' A private handler of a form (a link's LinkClicked, a grid's CellEndEdit), run as its event does.
-    Private Shared Sub Esegui(f As Object, metodo As String, Optional e As EventArgs = Nothing)
+    Friend Shared Sub Esegui(f As Object, metodo As String, Optional e As EventArgs = Nothing)
         f.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, e})
         Application.DoEvents()
     End Sub

@@ -1,0 +1,78 @@
+Imports System.Windows.Forms
+Imports GalsaNor
+
+' Cost centres (TabRifCodici, Oggetto 'CentriCosto') chosen and cleared with the "clear" link, with the
+' company's cost centres on (TAB_PARAMETRI.CentriDiCosto). Codes/names start with "TCC".
+<Collection("Archivio")>
+Public Class CentriDiCostoTests
+
+    Public Sub New()
+        ' Set by PannelloPrincipale_Load at start (single company): where the program's settings file lives.
+        strCartellaArchivio = "Configurazione"
+    End Sub
+
+    ' True turns the company's cost centres on and makes two through their list (DlgCentriDiCosto), once;
+    ' False (at each test's end) turns them off again. Gives their IDs: the second is not the combos' first item.
+    Private Shared Function CentriDiProva(attivi As Boolean) As Integer()
+        ArticoliMagazzinoTests.ParametriAzienda()
+        cl._ExecuteNonQueryParam("UPDATE TAB_PARAMETRI SET CentriDiCosto = @c", New Dictionary(Of String, Object) From {{"@c", attivi}}, "")
+        If attivi AndAlso cl._sqlScalar_int("SELECT COUNT(*) FROM TabRifCodici WHERE Codice = 'TCC2'", Nothing) = 0 Then
+            Using r As New RispostaModali, d As New DlgCentriDiCosto
+                d.Show()
+                For Each cc In {("TCC1", "TCC Magazzino"), ("TCC2", "TCC Ufficio")}
+                    d.txtCodice.Text = cc.Item1 : d.txtDescrizione.Text = cc.Item2 : d.btnInsert.PerformClick()
+                Next
+            End Using
+        End If
+        Return {cl._sqlScalar_int("SELECT ID FROM TabRifCodici WHERE Codice = 'TCC1'", Nothing), cl._sqlScalar_int("SELECT ID FROM TabRifCodici WHERE Codice = 'TCC2'", Nothing)}
+    End Function
+
+    ' Job: in a new invoice, a row added with a centre chosen carries it; after the clear link the combo is
+    ' empty and the next row carries no centre.
+    <Fact>
+    Public Sub FatturaCentroSceltoPoiTolto()
+        Dim cc = CentriDiProva(True)
+        Try
+            Using r As New RispostaModali, d As New Form_Documenti With {.Owner = New Form}
+                d.SelezionaTipoDoc(2, "FIMM") : d.NuovoDocumento() : d.Show()
+                Dim art = ArticoliMagazzinoTests.RegistraArticolo("TCC-A", "Articolo centri", "", 1, 0)
+                d.cmbCentriDiCosto.SelectedValue = cc(1)
+                d.InserisciArticoloInRiga(1, 1, art, "", Nothing, 0, 0, "", "", 0, "", Nothing, 0)
+                PagamentiCassaTabelleTests.Esegui(d, "lnkcancellaCentriCosto_LinkClicked")
+                Assert.Equal("", d.cmbCentriDiCosto.Text)
+                d.InserisciArticoloInRiga(1, 1, art, "", Nothing, 0, 0, "", "", 0, "", Nothing, 0)
+                Assert.Equal({cc(1), 0}, d.dgDettagli.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CInt(x.Cells("IDCentroDiCosto").Value)))
+            End Using
+        Finally
+            CentriDiProva(False)
+        End Try
+    End Sub
+
+    ' Job: the centre totals (issued documents, up to today) of one centre list its rows only; after the
+    ' clear link they list the rows of every centre.
+    <Fact>
+    Public Sub TotaliCentroSceltoPoiTolto()
+        Dim cc = CentriDiProva(True)
+        Try
+            cl._ExecuteNonQueryParam("INSERT INTO Tab_TipoConto (CodConto, Descrizione, CodContropartita) VALUES (@c, @d, @cp)",
+                New Dictionary(Of String, Object) From {{"@c", "TCC-T1"}, {"@d", "Conto prove centri"}, {"@cp", "TCC"}}, "")
+            Dim conto = cl._sqlScalar_int("SELECT MAX(IDTipoConto) FROM Tab_TipoConto WHERE CodConto = 'TCC-T1'", Nothing)
+            Dim id = DocumentiTests.RegistraTestata(2, "FIMM", 0, "TCC Cliente", 9301, 30D, 6.6D)
+            DocumentiTests.RegistraRiga(id, 2, "TCC-1", 22D, 1, 1, 10D, conto, cc(0))
+            DocumentiTests.RegistraRiga(id, 2, "TCC-2", 22D, 1, 1, 20D, conto, cc(1))
+            Using r As New RispostaModali, f As New frmTotaliPerCentriCosto With {.Owner = New Form}
+                f.Show()
+                f.opzDocEmessi.PerformClick() : f.opzAdOggi.PerformClick()
+                Dim centri = Function() DirectCast(f.dgDettagliDoc.DataSource, DataTable).Rows.Cast(Of DataRow)().
+                    Where(Function(x) x("Descrizione").ToString.StartsWith("Articolo TCC")).Select(Function(x) x("Centrodicosto").ToString).ToArray()
+                f.cmbCentriDiCosto.SelectedValue = cc(1)
+                Assert.Equal({"TCC Ufficio"}, centri())
+                PagamentiCassaTabelleTests.Esegui(f, "lnkcancellaCentriCosto_LinkClicked")
+                Assert.Equal({"TCC Magazzino", "TCC Ufficio"}, centri().OrderBy(Function(x) x))
+            End Using
+        Finally
+            CentriDiProva(False)
+        End Try
+    End Sub
+
+End Class
