@@ -14,7 +14,6 @@ Public Class CentriDiCostoTests
     ' True turns the company's cost centres on and makes two through their list (DlgCentriDiCosto), once;
     ' False (at each test's end) turns them off again. Gives their IDs: the second is not the combos' first item.
     Private Shared Function CentriDiProva(attivi As Boolean) As Integer()
-        ArticoliMagazzinoTests.ParametriAzienda()
         cl._ExecuteNonQueryParam("UPDATE TAB_PARAMETRI SET CentriDiCosto = @c", New Dictionary(Of String, Object) From {{"@c", attivi}}, "")
         If attivi AndAlso cl._sqlScalar_int("SELECT COUNT(*) FROM TabRifCodici WHERE Codice = 'TCC2'", Nothing) = 0 Then
             Using r As New RispostaModali, d As New DlgCentriDiCosto
