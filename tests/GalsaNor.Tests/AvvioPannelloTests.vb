@@ -25,6 +25,24 @@ Public Class AvvioPannelloTests
         DB_connessione.AggiornaStringaDiConnessioneSicura(Mod_CreaFileConfig._connectStringBelbeRel())
     End Sub
 
+    ' The start hands the due-dates window (Form_Scadenzario) and its refreshes to worker threads that come back
+    ' through Invoke, which runs only while messages are pumped: they run here, on this archive (the window's two
+    ' refreshes come 1.5 s and 2 s after it opens), and the window closes with the panel, not in a later test's
+    ' message loop.
+    Private Shared Sub ChiudiPannello(pannello As PannelloPrincipale)
+        Dim attesa = Stopwatch.StartNew()
+        Dim aperto As TimeSpan = TimeSpan.FromSeconds(12)
+        Do While attesa.Elapsed < aperto + TimeSpan.FromSeconds(3)
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+            If aperto.TotalSeconds = 12 AndAlso Application.OpenForms.OfType(Of Form_Scadenzario)().Any() Then aperto = attesa.Elapsed
+        Loop
+        For Each f In Application.OpenForms.OfType(Of Form_Scadenzario)().ToList()
+            f.Dispose()
+        Next
+        pannello.Dispose()
+    End Sub
+
     <Fact>
     Public Sub AvvioPannelloSceglieLAziendaEAccedeConLogin()
         Dim connessioneArchivio = DB_connessione.GetConnectionString()
@@ -77,7 +95,7 @@ Public Class AvvioPannelloTests
             impostazioni.txtPIVA.Text = "01234567897"
             impostazioni.btnSalva.PerformClick()
             impostazioni.Close()
-            pannello.Dispose()
+            ChiudiPannello(pannello)
             r.Dispose() : r = Nothing
             ' Login on, with a user for customers and articles only; the archive, current, gets no update.
             Mod_SQL_UTENTI.SQL_AbilitaLoginUtentePerTutteLeAziende(True)
@@ -105,10 +123,10 @@ Public Class AvvioPannelloTests
             Assert.Contains(r.Testi, Function(t) t.StartsWith("Privilegi insufficiente"))
         Finally
             sceltaAzienda.Dispose()
+            If pannello IsNot Nothing Then ChiudiPannello(pannello)
             r?.Dispose()
             ' The program closes its login window without disposing it; disposed here, not by the finalizer at unload.
             loginAperto?.Dispose()
-            pannello?.Dispose()
             intIDAziendaCorrente = aziendaPrima
             intIDUtenteConnesso = utentePrima
             DB_connessione.AggiornaStringaDiConnessioneSicura(connessioneArchivio)
