@@ -31,11 +31,12 @@ Public Class AvvioPannelloTests
     ' message loop.
     Private Shared Sub ChiudiPannello(pannello As PannelloPrincipale)
         Dim attesa = Stopwatch.StartNew()
-        Dim aperto As TimeSpan = TimeSpan.FromSeconds(12)
-        Do While attesa.Elapsed < aperto + TimeSpan.FromSeconds(3)
+        ' When the window opened; until then, at most 12 s are waited for it.
+        Dim aperto As TimeSpan? = Nothing
+        Do While attesa.Elapsed < If(aperto, TimeSpan.FromSeconds(12)) + TimeSpan.FromSeconds(3)
             Application.DoEvents()
             Threading.Thread.Sleep(20)
-            If aperto.TotalSeconds = 12 AndAlso Application.OpenForms.OfType(Of Form_Scadenzario)().Any() Then aperto = attesa.Elapsed
+            If aperto Is Nothing AndAlso Application.OpenForms.OfType(Of Form_Scadenzario)().Any() Then aperto = attesa.Elapsed
         Loop
         For Each f In Application.OpenForms.OfType(Of Form_Scadenzario)().ToList()
             f.Dispose()
