@@ -56,8 +56,9 @@ Public Class InsnuovoArchivio
     End Sub
     ''' <summary>
     ''' Runs the whole creation in a fixed order: validate, create the database, derive its
-    ''' connection string, register it in the main database, run the base script, refresh the
-    ''' owner's grid, then start the worker. Steps are not undone on failure: an exception after
+    ''' connection string, register it in the main database, run the base script, run the archive
+    ''' update on it (with the connection switched to it and back), refresh the owner's grid, then
+    ''' start the worker. Steps are not undone on failure: an exception after
     ''' CreaNuovoDB leaves the database already created, and one after the insert leaves the AZIENDA
     ''' row in place. The outer Catch only shows the message and restores the cursor.
     ''' </summary>
@@ -127,6 +128,17 @@ Public Class InsnuovoArchivio
 
             'CREA TUTTE LE TABELLE RIMANENTI PRENDENDOLE DA UN FILE .sql di testo
             EsecuzioneProceduresuFIleSql(strNomeNuovoArchivio)
+
+            'AGGIORNA IL NUOVO ARCHIVIO COME L'AGGIORNAMENTO FA CON L'ARCHIVIO PRINCIPALE (TABELLE DEI COMUNI E DEGLI STATI, CODIFICHE...): IL WORKER LO DICHIARA POI AGGIORNATO
+            Dim strConnessioneCorrente As String = DB_connessione.GetConnectionString
+            DB_connessione.CambiaStringaDiConnessione(strPathNuovoArchivio)
+            Try
+                Using agg As New FormAggiornamenti
+                    agg.ProceduraAggiornamento(0)
+                End Using
+            Finally
+                DB_connessione.CambiaStringaDiConnessione(strConnessioneCorrente)
+            End Try
 
             ' Owner must be a FrmSelezionaArchiviDB. Otherwise the cast throws and the outer Catch
             ' reports it after the database has already been created.

@@ -137,7 +137,8 @@ Public Class AvvioPannelloTests
     ' Job: a new company made from the company choice (InsnuovoArchivio, as its "Crea" opens it) on the first start's
     ' archive: an empty and a taken name are refused; the new archive gets the company's name and the program's
     ' version, the choice lists both companies, the new one is chosen with no update, and the choice opened again on
-    ' it lists both.
+    ' it lists both. In it, from the place tables the update's steps gave it when it was made, a tax code is computed
+    ' (born in Roma, and in France from the birthplace list) and a contact's town is found by its name.
     <Fact>
     Public Sub NuovaAziendaDallaSceltaArchivi()
         Dim connessioneArchivio = DB_connessione.GetConnectionString()
@@ -173,6 +174,26 @@ Public Class AvvioPannelloTests
                 Assert.Equal("Archivio: " & nome, pannello.lblNomeArchivio.Text)
                 Assert.Equal(Application.ProductVersion, cl.sqlScalar_str("SELECT NumVersione FROM TAB_PARAMETRI"))
                 Assert.False(AvviaAggiornamentoTabelle(DB_connessione.GetConnectionString()))
+                Using cf As New frmCodFiscale With {.Owner = pannello}
+                    cf.Show()
+                    cf.txtCognome.Text = "Rossi" : cf.txtNome.Text = "Mario" : cf.txtDataDiNascita.Text = "15/03/1980" : cf.cmbSesso.Text = "M"
+                    cf.txtCercaXComune.Text = "ROMA"
+                    cf.btnCalcola.PerformClick()
+                    Assert.Equal("RSSMRA80C15H501M", cf.txtCodiceFiscale.Text)
+                    cf.btnApriDlgComuni.PerformClick()
+                    Dim dlg = Application.OpenForms.OfType(Of dlgComuni)().First(Function(x) x.Visible)
+                    dlg.txtCercaXComune.Text = "FRAN"
+                    dlg.dgElenco.CurrentCell = dlg.dgElenco.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells("Luogo").Value) = "FRANCIA").Cells("Luogo")
+                    dlg.btnConferma.PerformClick()
+                    cf.btnCalcola.PerformClick()
+                    Assert.Equal("RSSMRA80C15Z110T", cf.txtCodiceFiscale.Text)
+                End Using
+                Using agente As New Form_Agenti With {.Owner = pannello}
+                    agente.PopolaComboBox() : agente.NuovoNominativo()
+                    agente.txtCittà.Text = "Forlì"
+                    GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(agente.txtCittà, {New KeyEventArgs(Keys.Enter)})
+                    Assert.Equal({"47121", "FC"}, {agente.txtCapF.Text, agente.txtPrF.Text})
+                End Using
                 Using ancora As New FrmSelezionaArchiviDB With {.Owner = pannello}
                     ancora.Show()
                     Assert.Equal(2, ancora.dgAziende.RowCount)
