@@ -615,6 +615,7 @@ Partial Public Class Form_DDTFornitori
                 Dim ContaCodiciDiCosti As Integer
                 ContaCodiciDiCosti = cl._sqlScalar_int("SELECT ID FROM TabRifCodici WHERE Codice ='" & strCodiceCentroDiCosto.Replace("'", "''") & "'")
                 cmbCentriDiCosto.SelectedValue = ContaCodiciDiCosti
+                cmbCentriDiCosto.SelectedValue = ContaCodiciDiCosti ' again: under Mono a first set to an ID of no centre (an empty code) selects the bound list's first item
 
             End If
 

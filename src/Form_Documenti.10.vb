@@ -66,6 +66,7 @@ Partial Public Class Form_Documenti
                     strCodiceCentroDidcosto = dsAnagrafica.Tables(0).Rows(y)("CodCentroDiCosto").ToString
                     intIDCentroDiCosto = cl._sqlScalar_int("SELECT ID FROM TabRifCodici WHERE Codice ='" & Apici(strCodiceCentroDidcosto) & "'", Nothing)
                     cmbCentriDiCosto.SelectedValue = intIDCentroDiCosto
+                    cmbCentriDiCosto.SelectedValue = intIDCentroDiCosto ' again: under Mono a first set to an ID of no centre (an empty code) selects the bound list's first item
                 End If
 
 

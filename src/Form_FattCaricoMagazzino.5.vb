@@ -487,6 +487,7 @@ Partial Public Class Form_FattCaricoMagazzino
                 ' previous selection.
                 Dim intIDCentroDiCosto As Integer = cl._sqlScalar_int("SELECT ID FROM TabRifCodici WHERE Codice ='" & Replace(strCentroDiCosto, "'", "''") & "'", Nothing)
                 Me.cmbCentriDiCosto.SelectedValue = intIDCentroDiCosto
+                Me.cmbCentriDiCosto.SelectedValue = intIDCentroDiCosto ' again: under Mono a first set to an ID of no centre (an empty code) selects the bound list's first item
             End If
 
             strIndirizzo = dsValKM.Tables(0).Rows(j)("Indirizzo").ToString()

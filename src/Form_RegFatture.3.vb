@@ -39,6 +39,7 @@ Partial Public Class Form_RegFatture
                 ' so a code such as O'B is sent as O''B and the query stays well formed.
                 intIDCentroDiCosto = cl._sqlScalar_int("SELECT ID FROM TabRifCodici WHERE Codice ='" & Replace(strCentroDiCosto, "'", "''") & "'", Nothing)
                 cmbCentriDiCosto.SelectedValue = intIDCentroDiCosto
+                cmbCentriDiCosto.SelectedValue = intIDCentroDiCosto ' again: under Mono a first set to an ID of no centre (an empty code) selects the bound list's first item
 
 
             End If

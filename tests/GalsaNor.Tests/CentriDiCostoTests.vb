@@ -47,6 +47,29 @@ Public Class CentriDiCostoTests
         End Try
     End Sub
 
+    ' Job: in a new invoice with a centre chosen, a customer of the record form (no centre code) leaves no centre
+    ' chosen, as on .NET, and the next row carries none; a customer with a centre's code brings that centre.
+    <Fact>
+    Public Sub FatturaCentroSceltoPoiCliente()
+        Dim cc = CentriDiProva(True)
+        Try
+            Dim clienti = {AnagraficheTests.RegistraNominativo(1, "TCC-C1", "TCC Cliente", ""), AnagraficheTests.RegistraNominativo(1, "TCC-C2", "TCC Cliente centro", "")}
+            cl._ExecuteNonQueryParam("UPDATE ANAGRAFICA SET CodCentroDiCosto = 'TCC2' WHERE Codice = @c", New Dictionary(Of String, Object) From {{"@c", "TCC-C2"}}, "")
+            Using r As New RispostaModali, d As New Form_Documenti With {.Owner = New Form}
+                d.SelezionaTipoDoc(2, "FIMM") : d.NuovoDocumento() : d.Show()
+                Dim art = ArticoliMagazzinoTests.RegistraArticolo("TCC-B", "Articolo centri clienti", "", 1, 0)
+                d.cmbCentriDiCosto.SelectedValue = cc(1)
+                For Each c In clienti
+                    d.FiltraDatiCliente(CInt(c.txtIDAnagrafica.Text)) : c.Close()
+                    d.InserisciArticoloInRiga(1, 1, art, "", Nothing, 0, 0, "", "", 0, "", Nothing, 0)
+                Next
+                Assert.Equal({0, cc(1)}, d.dgDettagli.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CInt(x.Cells("IDCentroDiCosto").Value)))
+            End Using
+        Finally
+            CentriDiProva(False)
+        End Try
+    End Sub
+
     ' Job: the centre totals (issued documents, up to today) of one centre list its rows only; after the
     ' clear link they list the rows of every centre.
     <Fact>
