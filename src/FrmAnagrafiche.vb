@@ -178,14 +178,14 @@ Public Class FrmAnagrafiche
             End If
             SQL_RegistraNominativo(Trim(txtCodice.Text), intIDTipoContatto, intIDTipologia, 0, strDescrizione, Trim(txtRifPersona.Text), Trim(txtRagSocialeCL.Text), Trim(txtCognome.Text), Trim(txtNome.Text), "", "", "",
                                    Trim(txtPIVACL.Text), Trim(txtCFCL.Text), Trim(txtIndirizzoCL.Text), Trim(txtCAPCL.Text), Trim(txtCittà.Text), Trim(txtPrCL.Text), Trim(txtTelefonoCL.Text), "", Trim(txtCellulareCL.Text), "", Trim(txtEmailCL.Text), "",
-                                   0, 0, False, "", 0, "", "", "", "", "", "", 0, Trim(txtNote.Text), 0, 0, "", 0, Trim(txtNazione.Text), 0, "", 0, 0, 0, 0, 0, 0, 0,
+                                   1, 0, False, "", 0, "", "", "", "", "", "", 0, Trim(txtNote.Text), 0, 0, "", 0, Trim(txtNazione.Text), 0, "", 0, 0, 0, 0, 0, 0, 0,
                                    bitCliente, bitFornitore, 0, 0, 0, False, chkDisabilita.Checked, Trim(txtCodUfficioPA.Text), "", "", "", "", Trim(txtPEC.Text), Len2(txtCodUfficioPA.Text) <> 0, False, False, Trim(txtNCartaFedeltà.Text))
             intIDAnagrafica = SQL_UltimoIDAnagrafica(intIDTipoContatto)
         Else
             SQL_ModificaNominativo(intIDAnagrafica, Trim(txtCodice.Text), intIDTipoContatto, intIDTipologia, Campo("IDNaturaGiuridica", 0), strDescrizione, Trim(txtRifPersona.Text), Trim(txtRagSocialeCL.Text), Trim(txtCognome.Text), Trim(txtNome.Text),
                                    Campo("DataDiNascita", ""), Campo("ComuneNascita", ""), Campo("IDStatoCivile", ""),
                                    Trim(txtPIVACL.Text), Trim(txtCFCL.Text), Trim(txtIndirizzoCL.Text), Trim(txtCAPCL.Text), Trim(txtCittà.Text), Trim(txtPrCL.Text), Trim(txtTelefonoCL.Text), Campo("Telefono2", ""), Trim(txtCellulareCL.Text), Campo("Fax", ""), Trim(txtEmailCL.Text), Campo("SitoWeb", ""),
-                                   Campo("Listino", 0), Campo("IDCodiceIVA", 0), Campo("SelezionataIVA", False), Campo("DescrizioneIVA", ""), Campo("IDBanca", 0), Campo("Banca", ""), Campo("ABI", ""), Campo("CAB", ""), Campo("CCNum", ""), Campo("CIN", ""), Campo("IBAN", ""),
+                                   Campo("Listino", 1), Campo("IDCodiceIVA", 0), Campo("SelezionataIVA", False), Campo("DescrizioneIVA", ""), Campo("IDBanca", 0), Campo("Banca", ""), Campo("ABI", ""), Campo("CAB", ""), Campo("CCNum", ""), Campo("CIN", ""), Campo("IBAN", ""),
                                    Campo("IDModPagamento", 0), Trim(txtNote.Text), Campo("IDAgenteAssociato", 0), Campo("Provvigione", 0), Campo("Affidabilita", ""), Campo("CreditoIniziale", 0), Trim(txtNazione.Text), Campo("Sconto", 0), Campo("PasswordWeb", ""),
                                    Campo("Sconto1", 0), Campo("Sconto2", 0), Campo("Sconto3", 0), Campo("IDDestinazionePred", 0), Campo("IDSpedizionaAMezzo", 0), Campo("IDPorto", 0), Campo("IDVettore", 0),
                                    bitCliente, bitFornitore, Campo("Garsavia", 0), Campo("ModDataProdLotto", 0), Campo("IDcategoriaCliente", 0), Campo("IvaSospesa", False), chkDisabilita.Checked, Trim(txtCodUfficioPA.Text),

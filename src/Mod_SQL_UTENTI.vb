@@ -175,7 +175,7 @@ Module Mod_SQL_UTENTI
         ' be set later through SQL_UPDATE_InUTENTI.
         Dim bitsospeso As Boolean = False
         Dim code2 As String = ""
-        sqlINSERT = " INSERT INTO UTENTI ([Nominativo],[NomeUtente],[Password],[Administrator],[SospendiAccount],[Code],[IDMagazzino]) VALUES (@Nominativo, @NomeUtente, @Password, @Administrator, @SospendiAccount, @Code, @IDMagazzino)"
+        sqlINSERT = " INSERT INTO UTENTI ([Nominativo],[NomeUtente],[Password],[Administrator],[SospendiAccount],[Code],[Note],[IDMagazzino]) VALUES (@Nominativo, @NomeUtente, @Password, @Administrator, @SospendiAccount, @Code, @Note, @IDMagazzino)"
 
         Dim params As New Dictionary(Of String, Object) From {
             {"@Nominativo", strNominativo},
@@ -198,7 +198,7 @@ Module Mod_SQL_UTENTI
         Dim sqlUPDATE As String
         ' Every listed column of the row matching intIDUtente is overwritten, so callers must pass
         ' the current values of fields they do not mean to change.
-        sqlUPDATE = "UPDATE UTENTI SET [NomeUtente] = @NomeUtente ,[Password] = @Password ,[Nominativo] = @Nominativo ,[Administrator] = @Administrator ,[Code]= @Code ,[Code2]= @Code ,[SospendiAccount]= @SospendiAccount ,[IDMagazzino]= @IDMagazzino WHERE IDUtente = @IDUtente"
+        sqlUPDATE = "UPDATE UTENTI SET [NomeUtente] = @NomeUtente ,[Password] = @Password ,[Nominativo] = @Nominativo ,[Administrator] = @Administrator ,[Code]= @Code ,[Code2]= @Code ,[SospendiAccount]= @SospendiAccount ,[Note]= @Note ,[IDMagazzino]= @IDMagazzino WHERE IDUtente = @IDUtente"
 
         Dim params As New Dictionary(Of String, Object) From {
             {"@Nominativo", strNominativo},

@@ -88,6 +88,45 @@ Public Class AnagraficheTests
         End Try
     End Sub
 
+    ' Issue 36: a customer made in the record form gets list 1's prices in an invoice, one given list 2 in the
+    ' contact list gets list 2's; one with no list (as the copy into another archive leaves it) saved again gets list 1.
+    <Fact>
+    Public Sub ListinoDelClienteNellaFattura()
+        ' Lists 1 and 2, the built-in lists, until the base script makes them.
+        For Each l In {1, 2}
+            If cl._sqlScalar_int("SELECT COUNT(*) FROM TabListiniDescrizione WHERE IDListino = " & l, Nothing) = 0 Then
+                ModSQL_TabListiniDescrizione.SQL_INSERTInTabListiniDescrizione("Listino " & l, True, False, False, 0, VariabiliGlobali.intIDAziendaCorrente, l, False, 0, 0D, 0)
+            End If
+        Next
+        Dim art = ArticoliMagazzinoTests.RegistraArticolo("TLIS-A1", "Articolo listini", "", 1, 0)
+        Dim iva = cl._sqlScalar_int("SELECT MIN(IDCodiceIva) FROM TabellaCodiciIva", Nothing)
+        cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, IDCodiceIva) VALUES (1, " & art & ", 0.3, 0, " & iva & ")")
+        cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, IDCodiceIva) VALUES (2, " & art & ", 0.25, 0, " & iva & ")")
+        Dim primo = RegistraNominativo(1, "TLIS-C1", "Listtest Primo", "")
+        Dim idPrimo = CInt(primo.txtIDAnagrafica.Text)
+        Dim secondo = RegistraNominativo(1, "TLIS-C2", "Listtest Secondo", "")
+        Dim idSecondo = CInt(secondo.txtIDAnagrafica.Text)
+        secondo.Close()
+        ' List 2 as the contact list's "Associa Listino" writes it.
+        cl._sql_comando("UPDATE ANAGRAFICA SET Listino = 2 WHERE IDAnagrafica = " & idSecondo)
+        strCartellaArchivio = "Configurazione" ' as the main panel's start leaves it
+        Using r As New RispostaModali, d As New Form_Documenti With {.Owner = New Form}
+            d.SelezionaTipoDoc(2, "FIMM") : d.NuovoDocumento() : d.Show()
+            For Each id In {idPrimo, idSecondo}
+                d.FiltraDatiCliente(id)
+                d.InserisciArticoloInRiga(1, 0, art, "", Nothing, 0, 0, "", "", 0, "", Nothing, 0)
+            Next
+            Assert.Equal({0.3D, 0.25D}, d.dgDettagli.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CDec(x.Cells("PrzIvaEscl").Value)))
+        End Using
+        cl._sql_comando("UPDATE ANAGRAFICA SET Listino = NULL WHERE IDAnagrafica = " & idPrimo)
+        primo.FIltraDatiAnagrafica(idPrimo)
+        Using r As New RispostaModali
+            primo.btnRegistraCL.PerformClick()
+        End Using
+        primo.Close()
+        Assert.Equal(1, cl._sqlScalar_int("SELECT Listino FROM ANAGRAFICA WHERE IDAnagrafica = " & idPrimo, Nothing))
+    End Sub
+
     ' The save refuses a code that another contact of the same type has, and one with no name.
     <Fact>
     Public Sub CodiceEsistenteENominativoVuotoRifiutati()

@@ -54,4 +54,31 @@ Public Class UtentiTests
             f.Close()
         End Try
     End Sub
+
+    ' Issue 36: a user's note is saved, edited and shown again when the user is looked up.
+    <Fact>
+    Public Sub NotaUtenteSalvataEModificata()
+        strCartellaArchivio = "Configurazione"
+        Dim f As New Form_Utenti
+        f.Show()
+        Try
+            f.txtNominativo.Text = "Anna Neri"
+            f.txtUserName.Text = "tutenti-aneri"
+            f.txtPassword.Text = "pw-note"
+            For Each nota In {"Turno del mattino", "Turno del pomeriggio"}
+                f.txtNote.Text = nota
+                Using r As New RispostaModali
+                    f.btnInserisci.PerformClick()
+                    Application.DoEvents()
+                End Using
+                f.btnNuovo.PerformClick()
+                f.txtNote.Text = ""
+                f.cmbUsername.SelectedIndex = f.cmbUsername.FindStringExact("tutenti-aneri")
+                f.btnRicerca.PerformClick()
+                Assert.Equal(nota, f.txtNote.Text)
+            Next
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class
