@@ -2620,8 +2620,26 @@ GO
 INSERT INTO [AZIENDA] ([NomeArchivio]) VALUES (N'BelbeRel')
 GO
 
-INSERT INTO [TAB_PARAMETRI] ([IDAzienda]) VALUES (1)
+INSERT INTO [TAB_PARAMETRI] ([IDAzienda], [DBAttivaLogin], [AvvisaQtaInferiore], [IncrementaQtaInRigaDoc], [ProponiLottoScadImmediata], [EcoContributo],
+    [CodContoEBanca], [CodContoUBanca], [CodContoECassa], [CodContoUCassa]) VALUES
+(1, N'False', 0, 0, 0, 0, N'EBANCA', N'UBANCA', N'ECASSA', N'UCASSA')
 GO
 
-INSERT INTO [UTENTI] ([Nominativo], [NomeUtente], [Administrator], [Code]) VALUES (N'Amministratore', N'Amministratore', 1, N'11111111111111111111111111111111111111')
+INSERT INTO [TabMagazzini] ([Magazzino], [IDAzienda]) VALUES (N'Magazzino Principale', 1)
+GO
+
+INSERT INTO [TabListiniDescrizione] ([Descrizione], [abilitato], [AggAutomDaPrzBase], [PrzBaseSelezionato], [IDPrzBaseSelezioto], [IDAzienda], [IDListino], [AssociaAliquota], [IDCodIvaAssociata], [Ricarico], [Sconto]) VALUES
+(N'Listino 1', 1, 1, 1, 0, 1, 1, 0, 0, 0, 0),
+(N'Listino 2', 1, 1, 1, 0, 1, 2, 0, 0, 0, 0),
+(N'Listino 3', 1, 1, 1, 0, 1, 3, 0, 0, 0, 0),
+(N'Listino 4', 1, 1, 1, 0, 1, 4, 0, 0, 0, 0),
+(N'Listino 5', 1, 1, 1, 0, 1, 5, 0, 0, 0, 0),
+(N'Listino 6', 1, 1, 1, 0, 1, 6, 0, 0, 0, 0),
+(N'Listino 7', 1, 1, 1, 0, 1, 7, 0, 0, 0, 0),
+(N'Listino 8', 1, 1, 1, 0, 1, 8, 0, 0, 0, 0),
+(N'Listino 9', 1, 1, 1, 0, 1, 9, 0, 0, 0, 0),
+(N'Listino 10', 1, 1, 1, 0, 1, 10, 0, 0, 0, 0)
+GO
+
+INSERT INTO [UTENTI] ([Nominativo], [NomeUtente], [Password], [Administrator], [Code]) VALUES (N'Amministratore', N'Amministratore', N'', 1, N'11111111111111111111111111111111111111')
 GO

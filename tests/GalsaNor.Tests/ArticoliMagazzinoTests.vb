@@ -6,8 +6,8 @@ Imports GalsaNor
 <Collection("Archivio")>
 Public Class ArticoliMagazzinoTests
 
-    ' Warehouse of these tests (TabMagazzini), distinct from other areas' codes.
-    Private Const IDMagTest As Integer = 41
+    ' The archive's main warehouse, "Magazzino Principale", as the base script makes it (TabMagazzini 1).
+    Private Const IDMagTest As Integer = 1
 
     ' An article saved as Form_Articoli's Save button does (ModSQL_ARTICOLI.SQL_Registra_ARTICOLO).
     Friend Shared Function RegistraArticolo(codice As String, descrizione As String, barcode As String, tipologia As Integer, qtaMinima As Single, Optional categoria As Integer = 0, Optional fornitore As Integer = 0) As Integer
@@ -19,13 +19,6 @@ Public Class ArticoliMagazzinoTests
     Private Shared Function Giacenza(intIDArt As Integer) As Decimal
         Return cl._sqlScalar_dec("SELECT QtàDisponibile FROM ARTICOLI WHERE IDArticolo = " & intIDArt)
     End Function
-
-    Private Shared Sub MagazzinoDiProva()
-        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabMagazzini WHERE IDMagazzino = " & IDMagTest, Nothing) = 0 Then
-            cl._ExecuteNonQueryParam("INSERT INTO TabMagazzini (IDAzienda, Magazzino, IDMagazzino) VALUES (@a, @m, @id)",
-                New Dictionary(Of String, Object) From {{"@a", VariabiliGlobali.intIDAziendaCorrente}, {"@m", "Magazzino prove articoli"}, {"@id", IDMagTest}}, "")
-        End If
-    End Sub
 
     ' Job: article record saved and read back.
     <Fact>
@@ -105,7 +98,6 @@ Public Class ArticoliMagazzinoTests
     ' Job: manual load then unload; rule: stock is loads minus unloads.
     <Fact>
     Public Sub CaricoEScaricoManualeAggiornanoGiacenza()
-        MagazzinoDiProva()
         Dim id = RegistraArticolo("ART-T02", "Bullone M8", "", 1, 0)
         Carica(id, "5")
         Assert.Equal(5D, Giacenza(id))
@@ -120,7 +112,7 @@ Public Class ArticoliMagazzinoTests
     ' dialogs read the stock; rule: a load with a size and no colour is refused.
     <Fact>
     Public Sub CaricoEScaricoDiTaglieEColoriNellaGrigliaVarianti()
-        MagazzinoDiProva() : ParametriAzienda()
+        ParametriAzienda()
         ' A T-shirt in sizes S/M/L/XL (DlgTaglie's scheme), two colours ticked for it in the colour list.
         cl._sql_comando("INSERT INTO TabTaglie (DescrizioneTaglia, Taglia1, Taglia2, Taglia3, Taglia4, Visibile) VALUES ('ART S-M-L-XL', 'S', 'M', 'L', 'XL', 1)")
         Dim schema = cl._sqlScalar_int("SELECT MAX(IDTaglia) FROM TabTaglie WHERE DescrizioneTaglia = 'ART S-M-L-XL'", Nothing)
@@ -182,7 +174,6 @@ Public Class ArticoliMagazzinoTests
     ' and write nothing; one unit with a new serial is loaded.
     <Fact>
     Public Sub CaricoRegoleQtaLottiSerialiEServizi()
-        MagazzinoDiProva()
         Dim seriale = RegistraArticolo("ART-T03", "Trapano matricolato", "", 3, 0)
         ' (The recorded texts are the message boxes' titles and buttons.)
         Assert.Equal({"Attenzione: OK"}, Carica(seriale, "0", "SN-T03-1"))
@@ -279,7 +270,6 @@ Public Class ArticoliMagazzinoTests
     ' typed becomes the stock, by a load when it is higher and by an unload when it is lower.
     <Fact>
     Public Sub RettificaGiacenzaPortaLaGiacenzaAllaNuovaQta()
-        MagazzinoDiProva()
         Dim id = RegistraArticolo("ART-T07", "Rondella rettifica", "", 1, 0)
         Carica(id, "3")
         For Each nuova In {"10", "4"}
@@ -303,7 +293,6 @@ Public Class ArticoliMagazzinoTests
     ' minimum quantity, and not one above it.
     <Fact>
     Public Sub SottoscortaElencaSoloGliArticoliSottoLaMinima()
-        MagazzinoDiProva()
         Dim sotto = RegistraArticolo("SS-T01", "Sotto la minima", "", 1, 5)
         Dim sopra = RegistraArticolo("SS-T02", "Sopra la minima", "", 1, 5)
         Carica(sotto, "2")
@@ -351,11 +340,6 @@ Public Class ArticoliMagazzinoTests
     ' it from a DDT): the DDT gets two rows, each article once with its own quantity.
     <Fact>
     Public Sub DueArticoliInseritiUnoDopoLAltroDaUnElenco()
-        MagazzinoDiProva()
-        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabListiniDescrizione WHERE IDListino = 1", Nothing) = 0 Then
-            cl._sql_comando("INSERT INTO TabListiniDescrizione (IDAzienda, IDListino, Descrizione, abilitato, AggAutomDaPrzBase, PrzBaseSelezionato, " &
-                            "IDPrzBaseSelezioto, Ricarico, Sconto, AssociaAliquota, IDCodIvaAssociata) VALUES (" & VariabiliGlobali.intIDAziendaCorrente & ", 1, 'Listino prove articoli', 1, 0, 0, 0, 0, 0, 0, 0)")
-        End If
         Dim iva = cl._sqlScalar_int("SELECT MIN(IDCodiceIva) FROM TabellaCodiciIva", Nothing)
         For Each id In {RegistraArticolo("INS-T21", "Bullone inserito", "", 1, 0), RegistraArticolo("INS-T22", "Vite inserita", "", 1, 0)}
             cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, IDCodiceIva) VALUES (1, " & id & ", 2, 2.44, " & iva & ")")
@@ -436,25 +420,35 @@ Public Class ArticoliMagazzinoTests
         End Using
     End Sub
 
-    ' Job: two new articles in a row on the article record (as NuovoArticoloInAnagrafica opens it,
-    ' then "Nuovo"): the first saved with purchase price 2 (2,44 with VAT 22%), the second with none
-    ' typed keeps 0.
+    ' Job: two new articles in a row on the article record (as NuovoArticoloInAnagrafica opens it on the archive's own
+    ' warehouse and price lists, then "Nuovo"): the first saved with purchase price 2 (2,44 with VAT 22%) and 5 typed in
+    ' list 1, then loaded in the main warehouse; the second with none typed keeps 0.
     <Fact>
     Public Sub DueNuoviArticoliConIlProprioPrezzoDiAcquisto()
-        MagazzinoDiProva()
+        ' Set by PannelloPrincipale_Load at start (single company): where the program's settings file lives.
+        strCartellaArchivio = "Configurazione"
         ParametriAzienda()
         Using f As New Form_Articoli With {.Owner = New Form}, r As New RispostaModali
             f.AttivaFiltroInCmb = 0 : f.PopolaComboBox() : f.PulisciCampi() : f.ImpostazioniInizialiMagazzino(0) : f.NuovoArticolo() : f.AttivaFiltroInCmb = 1
             f.Show()
-            For Each art In {("ACQ-T15", "2,44"), ("ACQ-T16", "")}
+            For Each art In {("ACQ-T15", "2,44", "5"), ("ACQ-T16", "", "")}
                 f.txtCodArticolo.Text = art.Item1 : f.txtDescrizione.Text = "Articolo " & art.Item1
                 f.cmbCodiceIVA.SelectedValue = cl._sqlScalar_int("SELECT IDCodiceIva FROM TabellaCodiciIva WHERE CodiceIva = 'i22'", Nothing)
                 If art.Item2 <> "" Then f.txtPrzAcquistoIvato.Text = art.Item2 : f._ScorporaPrzIvato()
+                If art.Item3 <> "" Then
+                    Dim g = f.dgListiniPrezzi
+                    g.CurrentCell = g("dgList_Prezzo", g.Rows.Cast(Of DataGridViewRow)().Single(Function(x) CInt(x.Cells("dgList_IDListino").Value) = 1).Index)
+                    g.BeginEdit(True) : g.EditingControl.Text = art.Item3 : g.EndEdit()
+                End If
                 f.btnRegArt.PerformClick()
                 f.btnNuovoArt.PerformClick()
             Next
         End Using
+        Dim id = cl._sqlScalar_int("SELECT IDArticolo FROM ARTICOLI WHERE CodiceArticolo = 'ACQ-T15'", Nothing)
+        Carica(id, "7")
         Assert.Equal(2D, cl._sqlScalar_dec("SELECT PrezzoFornitore FROM ARTICOLI WHERE CodiceArticolo = 'ACQ-T15'"))
+        Assert.Equal(5D, cl._sqlScalar_dec("SELECT Prezzo FROM TabListiniPrezzi WHERE IDListino = 1 AND IDArticolo = " & id))
+        Assert.Equal(7D, cl._sqlScalar_dec("SELECT SUM(Caricato) FROM MovimentazioneArticoli WHERE IDMagazzino = 1 AND IDArticolo = " & id))
         Assert.Equal(0D, cl._sqlScalar_dec("SELECT PrezzoFornitore FROM ARTICOLI WHERE CodiceArticolo = 'ACQ-T16'"))
     End Sub
 
@@ -463,7 +457,6 @@ Public Class ArticoliMagazzinoTests
     ' supplier picked for them, one order with both saved.
     <Fact>
     Public Sub OrdineAlFornitoreDaDueArticoliSottoscorta()
-        MagazzinoDiProva()
         cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, RagSociale, TipoContatto, IDTipologia, IDAzienda, bitFornitore, bitDisabilita) VALUES ('ORD-T17 Fornitore', 'ORD-T17 Fornitore', 2, 1, " & VariabiliGlobali.intIDAziendaCorrente & ", 1, 0)")
         Dim forn = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA", Nothing)
         Dim ids = {RegistraArticolo("ORD-T17", "Sottoscorta ORD-T17", "", 1, 5), RegistraArticolo("ORD-T18", "Sottoscorta ORD-T18", "", 1, 5)}

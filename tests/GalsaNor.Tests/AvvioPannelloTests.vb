@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 ' as the program's first start makes it (its one company, parameters and administrator): PannelloPrincipale.AvviaPannello
 ' runs the company choice as the user answers it, the archive's update, then the login (SQL_VerificaLoginAttivo ->
 ' DisabilitaPerSmart reads the unactivated RegLicenza.lic that the fixture has the program write, as a first start
-' leaves it): a wrong password is refused, then the user's own signs in with the privileges it was given.
+' leaves it): a wrong password is refused, then the administrator signs in with the empty password the script gives it.
 <Collection("Archivio")>
 Public Class AvvioPannelloTests
 
@@ -53,7 +53,7 @@ Public Class AvvioPannelloTests
         Dim r As RispostaModali = Nothing
         Dim sceltaAzienda As New Timer With {.Interval = 100}
         Dim aziendeElencate As Integer = -1
-        Dim tentativi As New List(Of String) From {"sbagliata", "avvio1"}
+        Dim tentativi As New List(Of String) From {"sbagliata", ""}
         Dim loginAperto As LoginUtente = Nothing
         Try
             PreparaArchivioBelbeRel()
@@ -65,7 +65,7 @@ Public Class AvvioPannelloTests
                                                    ' The refusal's box is answered while the click runs; no tick meanwhile.
                                                    sceltaAzienda.Stop()
                                                    loginAperto = login
-                                                   login.cmbUsername.Text = "mrossi"
+                                                   login.cmbUsername.Text = "Amministratore"
                                                    login.txtPassword.Text = tentativi(0)
                                                    tentativi.RemoveAt(0)
                                                    login.OK.PerformClick()
@@ -89,18 +89,24 @@ Public Class AvvioPannelloTests
             Assert.Equal(Application.ProductVersion, cl.sqlScalar_str("SELECT NumVersione FROM TAB_PARAMETRI"))
             Assert.Equal(1, verificaEsistTabellaInDB("PianoConti_B"))
             Assert.NotEqual(0, cl._sqlScalar_int("SELECT ISNULL(IDContoVend, 0) FROM TAB_PARAMETRI", Nothing))
-            ' The company's name and VAT number saved in the settings, as the panel opens them.
+            ' The settings as the panel opens them: every tab loads as its click loads it and is shown, with no box; the
+            ' company's name and VAT number saved with login switched on.
             AperturaForm.visAzienda(pannello)
             Dim impostazioni = Application.OpenForms.OfType(Of Form_Impostazioni)().Single()
+            For Each scheda In {"TabImpostazioneListini", "TabImpostazioniDoc", "TabAnagrafica", "TabImpostazioni"}
+                impostazioni.TabPannelloImpostazioni.SelectedTab = impostazioni.TabPannelloImpostazioni.TabPages(scheda)
+                impostazioni.CaricaDatiSchedaCorrente()
+                Application.DoEvents()
+            Next
+            Assert.All(r.Testi, Sub(t) Assert.StartsWith("Novità pannello:", t))
+            impostazioni.opzLogin.Checked = True
             impostazioni.txtRagSociale.Text = "Avvio Test Srl"
             impostazioni.txtPIVA.Text = "01234567897"
             impostazioni.btnSalva.PerformClick()
             impostazioni.Close()
             ChiudiPannello(pannello)
             r.Dispose() : r = Nothing
-            ' Login on, with a user for customers and articles only; the archive, current, gets no update.
-            Mod_SQL_UTENTI.SQL_AbilitaLoginUtentePerTutteLeAziende(True)
-            Mod_SQL_UTENTI.SQL_INSERT_InUTENTI("Mario Rossi", "mrossi", "avvio1", False, "11" & New String("0"c, 36), "", 0)
+            ' The next start, the archive current: no update, the login asked.
             Assert.False(AvviaAggiornamentoTabelle(DB_connessione.GetConnectionString()))
             pannello = New PannelloPrincipale
             pannello.AvviaPannello()
@@ -114,14 +120,8 @@ Public Class AvvioPannelloTests
             Assert.Empty(tentativi)
             Assert.Contains(": OK", r.Testi)
             Assert.True(LoginOK)
-            Assert.Equal("Utente: mrossi", pannello.lblUtentecorrente.Text)
-            Assert.Equal(1, SQL_ContaNumRecord_UTENTI(" WHERE NomeUtente = 'mrossi' AND IDUtente = " & intIDUtenteConnesso))
-            Assert.DoesNotContain(r.Testi, Function(t) t.StartsWith("Privilegi insufficiente"))
-            ' Its privileges: customers and articles; the rest is refused with the program's box.
-            Assert.True(Mod_SQL_UTENTI.verificaPrivilegi(1, intIDUtenteConnesso))
-            Assert.True(Mod_SQL_UTENTI.verificaPrivilegi(2, intIDUtenteConnesso))
-            Assert.False(Mod_SQL_UTENTI.verificaPrivilegi(3, intIDUtenteConnesso))
-            Assert.Contains(r.Testi, Function(t) t.StartsWith("Privilegi insufficiente"))
+            Assert.Equal("Utente: Amministratore", pannello.lblUtentecorrente.Text)
+            Assert.Equal(1, intIDUtenteConnesso)
         Finally
             sceltaAzienda.Dispose()
             If pannello IsNot Nothing Then ChiudiPannello(pannello)

@@ -15,12 +15,6 @@ Public Class DifferenzeMonoTests
     <Fact>
     Public Sub PrezzoDigitatoNelListinoSalvato()
         Using r As New RispostaModali
-            Dim azienda = VariabiliGlobali.intIDAziendaCorrente
-            If cl._sqlScalar_int("SELECT COUNT(*) FROM TabListiniDescrizione WHERE IDAzienda = " & azienda, Nothing) = 0 Then
-                cl._sql_comando("INSERT INTO TabListiniDescrizione (IDAzienda, IDListino, Descrizione, abilitato, AggAutomDaPrzBase, PrzBaseSelezionato, " &
-                                "IDPrzBaseSelezioto, Ricarico, Sconto, AssociaAliquota, IDCodIvaAssociata) VALUES (" & azienda & ", 1, 'TMD Listino', 1, 0, 0, 0, 30, 0, 0, 0)")
-            End If
-            If cl._sqlScalar_int("SELECT COUNT(*) FROM TabMagazzini", Nothing) = 0 Then cl._sql_comando("INSERT INTO TabMagazzini (IDMagazzino, Magazzino) VALUES (9901, 'TMD Magazzino')")
             cl._sql_comando("INSERT INTO TabellaCodiciIva (CodiceIva, AliquotaIva, Descrizione) VALUES ('TMD22', 22, 'TMD Iva 22%')")
             Dim idIva = cl._sqlScalar_int("SELECT MAX(IDCodiceIva) FROM TabellaCodiciIva WHERE CodiceIva = 'TMD22'", Nothing)
             Dim id = ModSQL_ARTICOLI.SQL_Registra_ARTICOLO(1, "TMD-1", "", "", 0, "TMD Lampada", "PZ", idIva, 0, 20D, 24.4D, "", "", 0, False, "", "", "",

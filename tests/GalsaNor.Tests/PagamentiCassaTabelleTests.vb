@@ -80,9 +80,6 @@ Public Class PagamentiCassaTabelleTests
         If cl._sqlScalar_int("SELECT COUNT(*) FROM ARTICOLI_REPARTI", Nothing) = 0 Then
             cl._sql_comando("INSERT INTO ARTICOLI_REPARTI (NumReparto, Descrizione, IDCodiceIva, Aliquota) VALUES ('1', 'TPC Reparto', " & idIva & ", 22)")
         End If
-        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabListiniDescrizione WHERE IDListino = 1", Nothing) = 0 Then
-            cl._sql_comando("INSERT INTO TabListiniDescrizione (IDListino, Descrizione, abilitato) VALUES (1, 'TPC Listino', 1)")
-        End If
         Dim articoli As New List(Of Integer)
         For Each a In {("TPC-C1", 10D), ("TPC-C2", 5D)}
             cl._sql_comando("INSERT INTO ARTICOLI (CodiceArticolo, Descrizione, UM, IDCodiceIva, AliquotaIva, QtàDisponibile) VALUES ('" & a.Item1 & "', 'TPC Articolo " & a.Item1 & "', 'PZ', " & idIva & ", 22, 10)")

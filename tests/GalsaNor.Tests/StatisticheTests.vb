@@ -5,8 +5,8 @@ Imports GalsaNor
 <Collection("Archivio")>
 Public Class StatisticheTests
 
-    ' Warehouse of this test (TabMagazzini), distinct from other areas' codes.
-    Private Const IDMagTest As Integer = 47
+    ' The archive's main warehouse, "Magazzino Principale", as the base script makes it (TabMagazzini 1).
+    Private Const IDMagTest As Integer = 1
 
     ' A form that loads its figures in an Async Sub or a background worker: pump messages until they are there.
     Friend Shared Sub Attendi(condizione As Func(Of Boolean), Optional secondi As Integer = 30)
@@ -17,21 +17,12 @@ Public Class StatisticheTests
         Loop
     End Sub
 
-    ' The warehouse of these tests, once.
-    Private Shared Sub MagazzinoDiProva()
-        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabMagazzini WHERE IDMagazzino = " & IDMagTest, Nothing) = 0 Then
-            cl._ExecuteNonQueryParam("INSERT INTO TabMagazzini (IDAzienda, Magazzino, IDMagazzino) VALUES (@a, @m, @id)",
-                New Dictionary(Of String, Object) From {{"@a", VariabiliGlobali.intIDAziendaCorrente}, {"@m", "Magazzino prove statistiche"}, {"@id", IDMagTest}}, "")
-        End If
-    End Sub
-
     ' Job: an article loaded today, then searched by its code in the statistics of the current
     ' day, shows its movement in the grid and in the incoming totals (its account's bucket too).
     <Fact>
     Public Sub StatisticheArticoloCaricatoOggi()
         ' The archive's config folder, set by the startup after sign-in (the form reads ConfigGenerale.xml).
         Mod_CreaFileConfig.strCartellaArchivio = "Configurazione"
-        MagazzinoDiProva()
         cl._ExecuteNonQueryParam("INSERT INTO Tab_TipoConto (CodConto, Descrizione, CodContropartita) VALUES (@c, @d, @cp)",
             New Dictionary(Of String, Object) From {{"@c", "ST-T1"}, {"@d", "Conto prove statistiche"}, {"@cp", "SOST"}}, "")
         Dim idConto = cl._sqlScalar_int("SELECT MAX(IDTipoConto) FROM Tab_TipoConto WHERE CodConto = 'ST-T1'", Nothing)
@@ -78,10 +69,6 @@ Public Class StatisticheTests
         Mod_CreaFileConfig.strCartellaArchivio = "Configurazione"
         ArticoliMagazzinoTests.ParametriAzienda()
         Dim clsS As New ClScrittureContabili : clsS.Update_Contabilità()
-        MagazzinoDiProva()
-        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabModalitaPagamento WHERE IDModPagamento = " & IDMagTest, Nothing) = 0 Then
-            cl._sql_comando("INSERT INTO TabModalitaPagamento (IDModPagamento, TipoPagamento, descrizione) VALUES (" & IDMagTest & ", 'Contanti', 'ST Contanti')")
-        End If
         Dim scheda = AnagraficheTests.RegistraNominativo(1, "ST-C1", "ST Cliente DDT", "01234567897")
         Dim idAnag = CInt(scheda.txtIDAnagrafica.Text)
         scheda.Close()
@@ -90,7 +77,8 @@ Public Class StatisticheTests
             d.FiltraDatiCliente(idAnag)
             d.InserisciArticoloInRiga(2, IDMagTest, ArticoliMagazzinoTests.RegistraArticolo("STD-1", "Dado DDT", "", 1, 0), "", Nothing, 0, 0, "", "", 0, "", Nothing, 0)
             d.InserisciArticoloInRiga(3, IDMagTest, ArticoliMagazzinoTests.RegistraArticolo("STD-2", "Rondella DDT", "", 1, 0), "", Nothing, 0, 0, "", "", 0, "", Nothing, 0)
-            d.cmbPagamento.SelectedValue = IDMagTest
+            ' The archive's cash payment (TabModalitaPagamento 11).
+            d.cmbPagamento.SelectedValue = 11
             GetType(Form_Documenti).GetMethod("btnRegistra_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {d.btnRegistra, EventArgs.Empty})
             Assert.True(Val(d.txtIDDoc.Text) > 0, String.Join(" | ", r.Testi))
 

@@ -11,8 +11,9 @@ Public Class VenditaBancoTests
         strCartellaArchivio = "Configurazione"
     End Sub
 
-    ' The till's reference data: VAT code, department, warehouse, price list 1 (the till's keys read columns Listino1..10), cash payment, one article priced 10 + VAT.
-    Private Shared Function PreparaArticolo(codice As String) As Integer
+    ' The till's reference data: VAT code, department, cash payment, one article priced (10 unless given) + VAT in the archive's
+    ' price list 1 (the till's keys read columns Listino1..10).
+    Private Shared Function PreparaArticolo(codice As String, Optional prezzo As Decimal = 10D) As Integer
         Dim idIva = cl._sqlScalar_int("SELECT MAX(IDCodiceIva) FROM TabellaCodiciIva WHERE CodiceIva = 'TVB22'", Nothing)
         ' Totals with 2 decimals.
         ArticoliMagazzinoTests.ParametriAzienda()
@@ -20,32 +21,31 @@ Public Class VenditaBancoTests
             cl._sql_comando("INSERT INTO TabellaCodiciIva (CodiceIva, AliquotaIva, Descrizione) VALUES ('TVB22', 22, 'TVB Iva 22%')")
             idIva = cl._sqlScalar_int("SELECT MAX(IDCodiceIva) FROM TabellaCodiciIva WHERE CodiceIva = 'TVB22'", Nothing)
             cl._sql_comando("INSERT INTO ARTICOLI_REPARTI (NumReparto, Descrizione, IDCodiceIva, Aliquota) VALUES ('1', 'TVB Reparto', " & idIva & ", 22)")
-            cl._sql_comando("INSERT INTO TabMagazzini (IDMagazzino, Descrizione) VALUES (9701, 'TVB Magazzino')")
-            cl._sql_comando("INSERT INTO TabListiniDescrizione (IDListino, Descrizione, abilitato) VALUES (1, 'TVB Listino', 1)")
             cl._sql_comando("INSERT INTO TabModalitaPagamento (IDModPagamento, TipoPagamento, descrizione) VALUES (9701, 'Contanti', 'TVB Contanti')")
         End If
         cl._sql_comando("INSERT INTO ARTICOLI (CodiceArticolo, Descrizione, UM, IDCodiceIva, QtàDisponibile) VALUES ('" & codice & "', 'TVB Articolo " & codice & "', 'PZ', " & idIva & ", 10)")
         Dim idArt = cl._sqlScalar_int("SELECT MAX(IDArticolo) FROM ARTICOLI WHERE CodiceArticolo = '" & codice & "'", Nothing)
-        cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, IDCodiceIva, AliquotaIva) VALUES (1, " & idArt & ", 10, 12.2, " & idIva & ", 22)")
+        cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, IDCodiceIva, AliquotaIva) VALUES (1, " & idArt & ", " & Str(prezzo) & ", " & Str(prezzo * 1.22D) & ", " & idIva & ", 22)")
         Return idArt
     End Function
 
-    ' Job: a counter sale on the touch till: the article entered (VerificaTipologiaArt, as its key or barcode does) with quantity 2,
-    ' the sale registered writes the type-8 document, its row and the stock unload of 2.
+    ' Job: a counter sale on the touch till, on the archive's price list 1 and main warehouse, which it opens on: two articles
+    ' entered (VerificaTipologiaArt, as their keys or barcodes do), 2 at 10 and 1 at 5; the sale registered writes the type-8
+    ' document at list 1's prices, its two rows and the unloads from the main warehouse.
     <Fact>
     Public Sub VenditaAlBancoTouchRegistrata()
         Using r As New RispostaModali
-            Dim idArt = PreparaArticolo("TVB-1")
+            Dim articoli = {PreparaArticolo("TVB-1"), PreparaArticolo("TVB-2", 5D)}
             Dim f As New VBTouch_Screen
             Try
                 f.ValorizzaNumCol()
                 f.Inizializza(8)
                 f.NuovoDocumento()
                 f.Show()
-                f.cmbListino.SelectedValue = 1
-                f.cmbMagazzino.SelectedValue = 9701
-                f.VerificaTipologiaArt(idArt, 9701, 2, False, 0D)
-                Assert.Equal(1, f.dgDettagli.RowCount)
+                Assert.Equal({1, 1}, {CInt(f.cmbListino.SelectedValue), CInt(f.cmbMagazzino.SelectedValue)})
+                f.VerificaTipologiaArt(articoli(0), 1, 2, False, 0D)
+                f.VerificaTipologiaArt(articoli(1), 1, 1, False, 0D)
+                Assert.Equal(2, f.dgDettagli.RowCount)
                 f.cmbPagamento.SelectedValue = 9701
                 f.Registra_ModificaDocumento(0)
 
@@ -53,14 +53,11 @@ Public Class VenditaBancoTests
                 Assert.True(id > 0, String.Join(" | ", r.Testi))
                 Dim testata = cl._DataSet("SELECT * FROM TabDocumenti WHERE IDDocumento = " & id, "TabDocumenti").Tables(0).Rows(0)
                 Assert.Equal(8, CInt(testata("TipoDocumento")))
-                Assert.Equal(24.4D, CDec(testata("TotaleIvato")))
+                Assert.Equal(30.5D, CDec(testata("TotaleIvato")))
                 Dim righe = SQL_DSTabDocumentoDettaglio("WHERE IDDocumento = " & id, "IDRiga").Tables(0)
-                Assert.Equal(1, righe.Rows.Count)
-                Assert.Equal("TVB-1", righe.Rows(0)("CodiceArticolo").ToString)
-                Assert.Equal(2D, CDec(righe.Rows(0)("Quantità")))
-                Assert.Equal(20D, CDec(righe.Rows(0)("TotaleImponibile")))
-                Dim scarico = cl._sqlScalar_dec("SELECT SUM(Scaricato) FROM MovimentazioneArticoli WHERE IDDocumento = " & id & " AND IDArticolo = " & idArt)
-                Assert.Equal(2D, scarico)
+                Assert.Equal({"TVB-1 2 20", "TVB-2 1 5"}, righe.Rows.Cast(Of DataRow)().Select(Function(x) x("CodiceArticolo").ToString & " " & CSng(x("Quantità")) & " " & CSng(x("TotaleImponibile"))).ToArray())
+                Dim scarico = cl._sqlScalar_dec("SELECT SUM(Scaricato) FROM MovimentazioneArticoli WHERE IDMagazzino = 1 AND IDDocumento = " & id)
+                Assert.Equal(3D, scarico)
             Finally
                 f.Dispose()
             End Try
