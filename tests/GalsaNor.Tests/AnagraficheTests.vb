@@ -92,12 +92,6 @@ Public Class AnagraficheTests
     ' contact list gets list 2's; one with no list (as the copy into another archive leaves it) saved again gets list 1.
     <Fact>
     Public Sub ListinoDelClienteNellaFattura()
-        ' Lists 1 and 2, the built-in lists, until the base script makes them.
-        For Each l In {1, 2}
-            If cl._sqlScalar_int("SELECT COUNT(*) FROM TabListiniDescrizione WHERE IDListino = " & l, Nothing) = 0 Then
-                ModSQL_TabListiniDescrizione.SQL_INSERTInTabListiniDescrizione("Listino " & l, True, False, False, 0, VariabiliGlobali.intIDAziendaCorrente, l, False, 0, 0D, 0)
-            End If
-        Next
         Dim art = ArticoliMagazzinoTests.RegistraArticolo("TLIS-A1", "Articolo listini", "", 1, 0)
         Dim iva = cl._sqlScalar_int("SELECT MIN(IDCodiceIva) FROM TabellaCodiciIva", Nothing)
         cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, IDCodiceIva) VALUES (1, " & art & ", 0.3, 0, " & iva & ")")
