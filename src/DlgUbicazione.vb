@@ -110,8 +110,7 @@ Public Class DlgUbicazione
         ' Binding the DataSource raises SelectedIndexChanged, which reloads both grids and the
         ' placement for the newly selected warehouse.
         cmbMagazzino.DataSource = (DSmagazzino.Tables("TabMagazzini"))
-        ' Replaces the designer's DisplayMember "Magazzino" with "Descrizione" on every rebind.
-        cmbMagazzino.DisplayMember = "Descrizione"
+        cmbMagazzino.DisplayMember = "Magazzino"
         cmbMagazzino.ValueMember = "IDMagazzino"
     End Sub
 

@@ -50,9 +50,8 @@ Public Class FormInfoArticolo
         'Popola combo Magazzino
         Dim tabMagazzini As Data.DataSet = SQL_DSTabMagazzini(Nothing)
         cmbMagazzino.DataSource = tabMagazzini.Tables("TabMagazzini")
-        ' Overrides the designer's DisplayMember. This runs on every opzSelezionaMagazzino click,
-        ' so the list is reloaded each time.
-        cmbMagazzino.DisplayMember = "Descrizione"
+        ' This runs on every opzSelezionaMagazzino click, so the list is reloaded each time.
+        cmbMagazzino.DisplayMember = "Magazzino"
         cmbMagazzino.ValueMember = "IDMagazzino"
     End Sub
 

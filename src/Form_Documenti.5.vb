@@ -194,7 +194,7 @@ Partial Public Class Form_Documenti
     Public Sub PopolaCmbMagazzino()
         Dim DS As DataSet = SQL_DSTabMagazzini(Nothing)
         cmbMagazzino.DataSource = DS.Tables("TabMagazzini")
-        cmbMagazzino.DisplayMember = "Descrizione"
+        cmbMagazzino.DisplayMember = "Magazzino"
         cmbMagazzino.ValueMember = "IDMagazzino"
     End Sub
 

@@ -509,12 +509,12 @@ Partial Public Class VBTouch_Screen
     End Sub
 
     ''' <summary>
-    ''' Binds the warehouse combo, showing Descrizione and returning IDMagazzino as SelectedValue.
+    ''' Binds the warehouse combo, showing Magazzino and returning IDMagazzino as SelectedValue.
     ''' </summary>
     Public Sub PopolaCmbMagazzino()
         Dim ds As DataSet = SQL_DSTabMagazzini(Nothing)
         cmbMagazzino.DataSource = ds.Tables("TabMagazzini")
-        cmbMagazzino.DisplayMember = "Descrizione"
+        cmbMagazzino.DisplayMember = "Magazzino"
         cmbMagazzino.ValueMember = "IDMagazzino"
     End Sub
 

@@ -111,7 +111,7 @@ Public Class frmModMag
         Dim dsMag As DataSet
         dsMag = SQL_DSTabMagazzini(Nothing)
         cmbMagazzino.DataSource = dsMag.Tables("TabMagazzini")
-        cmbMagazzino.DisplayMember = "Descrizione"
+        cmbMagazzino.DisplayMember = "Magazzino"
         cmbMagazzino.ValueMember = "IDMagazzino"
     End Sub
 

@@ -31,7 +31,7 @@ Public Class VenditaBancoTests
 
     ' Job: a counter sale on the touch till, on the archive's price list 1 and main warehouse, which it opens on: two articles
     ' entered (VerificaTipologiaArt, as their keys or barcodes do), 2 at 10 and 1 at 5; the sale registered writes the type-8
-    ' document at list 1's prices, its two rows and the unloads from the main warehouse.
+    ' document at list 1's prices on the main warehouse, shown by its name, its two rows and the unloads from it.
     <Fact>
     Public Sub VenditaAlBancoTouchRegistrata()
         Using r As New RispostaModali
@@ -43,6 +43,7 @@ Public Class VenditaBancoTests
                 f.NuovoDocumento()
                 f.Show()
                 Assert.Equal({1, 1}, {CInt(f.cmbListino.SelectedValue), CInt(f.cmbMagazzino.SelectedValue)})
+                Assert.Equal("Magazzino Principale", f.cmbMagazzino.Text)
                 f.VerificaTipologiaArt(articoli(0), 1, 2, False, 0D)
                 f.VerificaTipologiaArt(articoli(1), 1, 1, False, 0D)
                 Assert.Equal(2, f.dgDettagli.RowCount)
@@ -53,7 +54,7 @@ Public Class VenditaBancoTests
                 Assert.True(id > 0, String.Join(" | ", r.Testi))
                 Dim testata = cl._DataSet("SELECT * FROM TabDocumenti WHERE IDDocumento = " & id, "TabDocumenti").Tables(0).Rows(0)
                 Assert.Equal(8, CInt(testata("TipoDocumento")))
-                Assert.Equal(30.5D, CDec(testata("TotaleIvato")))
+                Assert.Equal({30.5D, 1D}, {CDec(testata("TotaleIvato")), CDec(testata("IDMagazzino"))})
                 Dim righe = SQL_DSTabDocumentoDettaglio("WHERE IDDocumento = " & id, "IDRiga").Tables(0)
                 Assert.Equal({"TVB-1 2 20", "TVB-2 1 5"}, righe.Rows.Cast(Of DataRow)().Select(Function(x) x("CodiceArticolo").ToString & " " & CSng(x("Quantità")) & " " & CSng(x("TotaleImponibile"))).ToArray())
                 Dim scarico = cl._sqlScalar_dec("SELECT SUM(Scaricato) FROM MovimentazioneArticoli WHERE IDMagazzino = 1 AND IDDocumento = " & id)
