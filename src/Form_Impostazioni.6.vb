@@ -23,12 +23,12 @@ Partial Public Class Form_Impostazioni
             ' this column.
             Dim val_opzione As Boolean = dgListiniPrezzi("abilitato", righySel).Value
 
-            ' Row 0 is forced on every formatting pass: its cell at index 6 is made read-only and
-            ' set back to True when it is not, so the user can never clear it for the first row.
-            ' Mono repaints a cell for every value written, even an equal one.
+            ' Row 0 is forced on every formatting pass: its cell at index 6 ("abilitato", read above) is
+            ' made read-only and set back to True when it is not, so the user can never clear it for the
+            ' first row. Mono repaints a cell for every value written, even an equal one.
             If righySel = 0 Then
                 dgListiniPrezzi.Rows(righySel).Cells(6).ReadOnly = True
-                If dgListiniPrezzi.Rows(righySel).Cells(6).Value <> True Then dgListiniPrezzi.Rows(righySel).Cells(6).Value = True
+                If Not val_opzione Then dgListiniPrezzi.Rows(righySel).Cells(6).Value = True
             End If
 
             If val_opzione Then
