@@ -97,8 +97,8 @@ Partial Public Class Form_FattCaricoMagazzino
         Me.txtImpostaSpesa.Text = FormatNumber(0, SQL_intNumDecTotDoc)
 
         ' Totals are recalculated first, then instalments are regenerated.
-        ' InserisciRateInCollection reads txtTotImportoPagamento, so the value that box holds at
-        ' this point decides the new schedule. That method does nothing unless Registra is True.
+        ' InserisciRateInCollection reads the new total from txtTotIvato. That method does nothing
+        ' unless Registra is True.
         CalcoloTotali()
         InserisciRateInCollection()
 
@@ -630,7 +630,7 @@ Partial Public Class Form_FattCaricoMagazzino
 
             ' Example: a total of 1200 with a 200 deposit leaves 1000 to split.
             Dim decDaDividereSuRate As Decimal = DbDecimal(txtAcconto.Text)
-            Dim decImportoRata As Decimal = DbDecimal(txtTotImportoPagamento.Text)
+            Dim decImportoRata As Decimal = DbDecimal(txtTotIvato.Text)
             decImportoRata = decImportoRata - decDaDividereSuRate
 
             ' A remainder of zero or less adds no rows; only the balance is recalculated.

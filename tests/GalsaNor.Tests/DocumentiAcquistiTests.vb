@@ -120,4 +120,61 @@ Public Class DocumentiAcquistiTests
         End Using
     End Sub
 
+    ' Job: the purchase invoice with stock load as the panel opens it (NuovoRegFattCarico): the supplier by its
+    ' button (its payment, Contanti), two articles by the picker, an expense added and then cancelled; the
+    ' instalments follow each new total, and the one saved equals the amount due of the two rows.
+    <Fact>
+    Public Sub FatturaCaricoRateDalTotaleCorrente()
+        Dim forn = CInt(AnagraficheTests.RegistraNominativo(2, "TD39-F1", "TD39 Fornitore", "").txtIDAnagrafica.Text)
+        For Each codice In {"TD39-A", "TD39-B"}
+            ArticoliMagazzinoTests.RegistraArticolo(codice, "Articolo " & codice, "", 1, 0)
+        Next
+        Using r As New RispostaModali, panel As New Form
+            r.Risposta = Function(f)
+                             If TypeOf f Is Form_RicercaNominativi Then
+                                 Dim el = DirectCast(f, Form_RicercaNominativi)
+                                 el.dgElencoNominativi.CurrentCell = el.dgElencoNominativi.Rows.Cast(Of DataGridViewRow)().First(Function(x) CInt(x.Cells("IDAnagrafica_").Value) = forn).Cells("IDAnagrafica_")
+                                 el.SelezionaVoce()
+                             ElseIf TypeOf f Is selezionaArt Then
+                                 Dim sel = DirectCast(f, selezionaArt)
+                                 sel.cmbMagazzino.SelectedValue = 1
+                                 For Each codice In {"TD39-A", "TD39-B"}
+                                     sel.txtCodArticolo.Text = codice : sel.txtQtaDaCar.Text = "1" : sel.OK_Button.PerformClick()
+                                 Next
+                                 sel.Close()
+                             ElseIf TypeOf f Is DlgSpese Then
+                                 Dim sp = DirectCast(f, DlgSpese)
+                                 sp.txtDescrizione.Text = "TD39 Trasporto" : sp.txtPrezzo.Text = "10" : sp.btnInsert.PerformClick()
+                                 sp.dgGrid.CurrentCell = sp.dgGrid.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells(1).Value) = "TD39 Trasporto").Cells(1)
+                                 sp.btnOK.PerformClick()
+                             Else
+                                 Return False
+                             End If
+                             Return True
+                         End Function
+            Dim utentePrima = TabelleBaseTests.UtenteConTuttiIPrivilegi()
+            AperturaForm.NuovoRegFattCarico(panel, 10)
+            Dim fc = Application.OpenForms.OfType(Of Form_FattCaricoMagazzino)().Single()
+            Try
+                fc.btnVisFornitori.PerformClick()
+                fc.txtNumFatt.Text = "TD39-1"
+                fc.btnArticoli.PerformClick()
+                Dim righe = fc.txtTotIvato.Text
+                Assert.Equal(righe, fc.txtTotImportoRate.Text)
+                PagamentiCassaTabelleTests.Esegui(fc, "btnSpese_Click")
+                Assert.NotEqual(righe, fc.txtTotIvato.Text)
+                Assert.Equal(fc.txtTotIvato.Text, fc.txtTotImportoRate.Text)
+                PagamentiCassaTabelleTests.Esegui(fc, "lmk_AnnullaSpesaAggintiva_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
+                fc.btnRegistra.PerformClick()
+                Dim id = cl._sqlScalar_int("SELECT MAX(IDDocumento) FROM TabDocumenti WHERE NumFattFornitore = 'TD39-1'", Nothing)
+                Dim dovuto = cl._sqlScalar_dec("SELECT NettoAPagare FROM TabDocumenti WHERE IDDocumento = " & id)
+                Assert.Equal(CDec(righe), dovuto)
+                Assert.Equal(dovuto, cl._sqlScalar_dec("SELECT SUM(ImportoRata) FROM TabPagamenti WHERE IDDocumento = " & id))
+            Finally
+                fc.Dispose()
+                intIDUtenteConnesso = utentePrima
+            End Try
+        End Using
+    End Sub
+
 End Class

@@ -9,13 +9,18 @@ Public Class RispostaModali
     Public ReadOnly Testi As New List(Of String)
     ' A window of this type is left to the test, which answers it itself.
     Public Salta As Type
+    ' A window the test answers itself, once each, while its tick runs: True when it has.
+    Public Risposta As Func(Of Form, Boolean)
+    Private ReadOnly Offerte As New HashSet(Of Form)
 
     Public Sub New()
         Orologio.Start()
     End Sub
 
     Private Sub Orologio_Tick(sender As Object, e As EventArgs) Handles Orologio.Tick
-        For Each finestra In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso Not f.GetType().Equals(Salta)).ToList()
+        For Each finestra In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso Not f.GetType().Equals(Salta) AndAlso Not Offerte.Contains(f)).ToList()
+            Offerte.Add(finestra)
+            If Risposta IsNot Nothing AndAlso Risposta(finestra) Then Continue For
             Testi.Add(finestra.Text & ": " & String.Join(" ", finestra.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
             finestra.Close()
         Next
