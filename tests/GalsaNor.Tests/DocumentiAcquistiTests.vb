@@ -125,7 +125,9 @@ Public Class DocumentiAcquistiTests
     ' instalments follow each new total, and the one saved equals the amount due of the two rows.
     <Fact>
     Public Sub FatturaCaricoRateDalTotaleCorrente()
-        Dim forn = CInt(AnagraficheTests.RegistraNominativo(2, "TD39-F1", "TD39 Fornitore", "").txtIDAnagrafica.Text)
+        Dim scheda = AnagraficheTests.RegistraNominativo(2, "TD39-F1", "TD39 Fornitore", "")
+        Dim forn = CInt(scheda.txtIDAnagrafica.Text)
+        scheda.Close()
         For Each codice In {"TD39-A", "TD39-B"}
             ArticoliMagazzinoTests.RegistraArticolo(codice, "Articolo " & codice, "", 1, 0)
         Next

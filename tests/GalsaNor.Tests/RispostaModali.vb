@@ -11,16 +11,18 @@ Public Class RispostaModali
     Public Salta As Type
     ' A window the test answers itself, once each, while its tick runs: True when it has.
     Public Risposta As Func(Of Form, Boolean)
-    Private ReadOnly Offerte As New HashSet(Of Form)
+    Private ReadOnly Risposte As New HashSet(Of Form)
 
     Public Sub New()
         Orologio.Start()
     End Sub
 
     Private Sub Orologio_Tick(sender As Object, e As EventArgs) Handles Orologio.Tick
-        For Each finestra In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso Not f.GetType().Equals(Salta) AndAlso Not Offerte.Contains(f)).ToList()
-            Offerte.Add(finestra)
+        For Each finestra In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso Not f.GetType().Equals(Salta) AndAlso Not Risposte.Contains(f)).ToList()
+            ' Marked while the test answers it, as a box its answer opens runs further ticks.
+            Risposte.Add(finestra)
             If Risposta IsNot Nothing AndAlso Risposta(finestra) Then Continue For
+            Risposte.Remove(finestra)
             Testi.Add(finestra.Text & ": " & String.Join(" ", finestra.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
             finestra.Close()
         Next
