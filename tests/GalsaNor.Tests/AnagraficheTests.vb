@@ -150,6 +150,29 @@ Public Class AnagraficheTests
         End Try
     End Sub
 
+    ' The tax code frmCodFiscale computes from surname, name, birth date and sex (dati 0-3), the birthplace searched
+    ' with dati(4) and chosen as dati(5) in its list dlgComuni.
+    Friend Shared Function CodiceFiscale(f As frmCodFiscale, dati As String()) As String
+        f.txtCognome.Text = dati(0) : f.txtNome.Text = dati(1) : f.txtDataDiNascita.Text = dati(2) : f.cmbSesso.Text = dati(3)
+        f.btnApriDlgComuni.PerformClick()
+        Dim dlg = Application.OpenForms.OfType(Of dlgComuni)().First(Function(x) x.Visible)
+        dlg.txtCercaXComune.Text = dati(4)
+        dlg.dgElenco.CurrentCell = dlg.dgElenco.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells("Luogo").Value) = dati(5)).Cells("Luogo")
+        dlg.btnConferma.PerformClick()
+        f.btnCalcola.PerformClick()
+        Return f.txtCodiceFiscale.Text
+    End Function
+
+    ' An agent's town typed and confirmed with Enter: the postcode, province and nation Form_Agenti fills.
+    Friend Shared Function DatiDelComune(comune As String) As String()
+        Using a As New Form_Agenti
+            a.PopolaComboBox() : a.NuovoNominativo()
+            a.txtCittà.Text = comune
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(a.txtCittà, {New KeyEventArgs(Keys.Enter)})
+            Return {a.txtCapF.Text, a.txtPrF.Text, a.txtNazione.Text}
+        End Using
+    End Function
+
     ' Job: the tax code from the birthplace list (frmCodFiscale and its list dlgComuni): a town and a foreign state give
     ' their cadastral codes, the archive's own (script\CodAT).
     <Fact>
@@ -159,14 +182,7 @@ Public Class AnagraficheTests
         Try
             For Each p In {New String() {"Rossi", "Mario", "15/03/1980", "M", "ROM", "ROMA", "RSSMRA80C15H501M"},
                            New String() {"Verdi", "Luca", "20/07/1990", "M", "FRAN", "FRANCIA", "VRDLCU90L20Z110V"}}
-                f.txtCognome.Text = p(0) : f.txtNome.Text = p(1) : f.txtDataDiNascita.Text = p(2) : f.cmbSesso.Text = p(3)
-                f.btnApriDlgComuni.PerformClick()
-                Dim dlg = Application.OpenForms.OfType(Of dlgComuni)().First(Function(x) x.Visible)
-                dlg.txtCercaXComune.Text = p(4)
-                dlg.dgElenco.CurrentCell = dlg.dgElenco.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells("Luogo").Value) = p(5)).Cells("Luogo")
-                dlg.btnConferma.PerformClick()
-                f.btnCalcola.PerformClick()
-                Assert.Equal(p(6), f.txtCodiceFiscale.Text)
+                Assert.Equal(p(6), CodiceFiscale(f, p))
             Next
         Finally
             f.Close()
@@ -185,12 +201,7 @@ Public Class AnagraficheTests
                     agg.EsecuzioneProceduresuFIleSql("GComuni")
                 End Using
             End If
-            Dim a As New Form_Agenti
-            a.PopolaComboBox() : a.NuovoNominativo()
-            a.txtCittà.Text = "Forlì"
-            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(a.txtCittà, {New KeyEventArgs(Keys.Enter)})
-            Assert.Equal({"47121", "FC", "Italia"}, {a.txtCapF.Text, a.txtPrF.Text, a.txtNazione.Text})
-            a.Dispose()
+            Assert.Equal({"47121", "FC", "Italia"}, DatiDelComune("Forlì"))
         End Using
     End Sub
 

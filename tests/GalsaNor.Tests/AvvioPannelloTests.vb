@@ -176,24 +176,10 @@ Public Class AvvioPannelloTests
                 Assert.False(AvviaAggiornamentoTabelle(DB_connessione.GetConnectionString()))
                 Using cf As New frmCodFiscale With {.Owner = pannello}
                     cf.Show()
-                    cf.txtCognome.Text = "Rossi" : cf.txtNome.Text = "Mario" : cf.txtDataDiNascita.Text = "15/03/1980" : cf.cmbSesso.Text = "M"
-                    cf.txtCercaXComune.Text = "ROMA"
-                    cf.btnCalcola.PerformClick()
-                    Assert.Equal("RSSMRA80C15H501M", cf.txtCodiceFiscale.Text)
-                    cf.btnApriDlgComuni.PerformClick()
-                    Dim dlg = Application.OpenForms.OfType(Of dlgComuni)().First(Function(x) x.Visible)
-                    dlg.txtCercaXComune.Text = "FRAN"
-                    dlg.dgElenco.CurrentCell = dlg.dgElenco.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells("Luogo").Value) = "FRANCIA").Cells("Luogo")
-                    dlg.btnConferma.PerformClick()
-                    cf.btnCalcola.PerformClick()
-                    Assert.Equal("RSSMRA80C15Z110T", cf.txtCodiceFiscale.Text)
+                    Assert.Equal("RSSMRA80C15H501M", AnagraficheTests.CodiceFiscale(cf, {"Rossi", "Mario", "15/03/1980", "M", "ROM", "ROMA"}))
+                    Assert.Equal("RSSMRA80C15Z110T", AnagraficheTests.CodiceFiscale(cf, {"Rossi", "Mario", "15/03/1980", "M", "FRAN", "FRANCIA"}))
                 End Using
-                Using agente As New Form_Agenti With {.Owner = pannello}
-                    agente.PopolaComboBox() : agente.NuovoNominativo()
-                    agente.txtCittà.Text = "Forlì"
-                    GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(agente.txtCittà, {New KeyEventArgs(Keys.Enter)})
-                    Assert.Equal({"47121", "FC"}, {agente.txtCapF.Text, agente.txtPrF.Text})
-                End Using
+                Assert.Equal({"47121", "FC"}, AnagraficheTests.DatiDelComune("Forlì").Take(2))
                 Using ancora As New FrmSelezionaArchiviDB With {.Owner = pannello}
                     ancora.Show()
                     Assert.Equal(2, ancora.dgAziende.RowCount)
