@@ -181,8 +181,12 @@ Public Class AggScontiInRighe
             End If
 
         Catch ex As System.Threading.ThreadAbortException
-            ' A thread abort clears the error state and still closes the form; other exceptions
-            ' are not caught here.
+            ' A thread abort clears the error state and still closes the form; any other exception
+            ' does the same in the Catch below.
+            Err.Clear()
+
+            Me.Invoke(Me.closeForm)
+        Catch ex As Exception
             Err.Clear()
 
             Me.Invoke(Me.closeForm)
