@@ -26,9 +26,9 @@ Public Class AnagraficaProprietari
         Using sqlConnectionWMS As New SqlConnection(connWMS)
             Using cmd As New SqlCommand(sql, sqlConnectionWMS)
                 cmd.Parameters.AddWithValue("@ID_PROPRIETARIO", Me.idProprietario)
-                cmd.Parameters.AddWithValue("@COD_PROPRIETARIO", Me.codProprietario)
-                cmd.Parameters.AddWithValue("@DESCRIZIONE", Me.descrizione)
-                cmd.Parameters.AddWithValue("@INDIRIZZO", Me.indirizzo)
+                cmd.Parameters.AddWithValue("@COD_PROPRIETARIO", If(CObj(Me.codProprietario), DBNull.Value))
+                cmd.Parameters.AddWithValue("@DESCRIZIONE", If(CObj(Me.descrizione), DBNull.Value))
+                cmd.Parameters.AddWithValue("@INDIRIZZO", If(CObj(Me.indirizzo), DBNull.Value))
                 cmd.Parameters.AddWithValue("@SYNC", Me.sync)
                 cmd.Parameters.AddWithValue("@SYNC_DATE", Me.syncDate)
                 ' Open sits outside the Try, so a connection failure reaches the caller as an
