@@ -444,11 +444,12 @@ Module AperturaForm
     End Sub
 
     ''' <summary>
-    ''' Builds a fresh Avvio instance and closes it immediately.
+    ''' Closes the Avvio windows that are currently open.
     ''' </summary>
     Public Sub closeAvvio()
-        Dim new_Avvio As New Avvio
-        new_Avvio.Close()
+        For i As Integer = Application.OpenForms.Count - 1 To 0 Step -1
+            If TypeOf Application.OpenForms(i) Is Avvio Then Application.OpenForms(i).Close()
+        Next
     End Sub
 
 
@@ -677,15 +678,15 @@ Module AperturaForm
         'VERIFICAZIONI PRIVILEGI CON QUESTA SELECT CASE IN CASO DI UTENTE LIMITATO
         'DEFINISCE QUALI DOCUMENTI POSSONO ESSERE VISUALIZZATI IN BASE AL TIPO SELEZIONATO
         Select Case intIDTipoDocAttivo
-            ' Both Case branches do the same thing, and the document type number itself is passed
-            ' as the privilege number. Types not listed, such as 3 or 9, skip the check and open
-            ' directly.
+            ' Both Case branches do the same thing, and the document type is mapped to its
+            ' privilege by VerificaPrivilegiAperturaDocVendita. Types not listed, such as 3 or 9,
+            ' skip the check and open directly.
             Case 1, 2, 5, 6, 7, 8, 12
-                If Mod_SQL_UTENTI.verificaPrivilegi(intIDTipoDocAttivo, intIDUtenteConnesso) = False Then
+                If VerificaPrivilegiAperturaDocVendita(intIDTipoDocAttivo) = False Then
                     Exit Sub
                 End If
             Case 4, 10, 11, 13, 14
-                If Mod_SQL_UTENTI.verificaPrivilegi(intIDTipoDocAttivo, intIDUtenteConnesso) = False Then
+                If VerificaPrivilegiAperturaDocVendita(intIDTipoDocAttivo) = False Then
                     Exit Sub
                 End If
         End Select
@@ -1129,7 +1130,7 @@ Module AperturaForm
                     If _VisStatoCheckBox("chkModalitàTouch", "") Then
                         Dim new_VBTouch_Screen As New VBTouch_Screen With {.Owner = frm, .Registra = True}
                         new_VBTouch_Screen.ValorizzaNumCol()
-                        new_VBTouch_Screen.Inizializza(intTipoDocumento)
+                        new_VBTouch_Screen.Inizializza(intIDTipoDoc)
                         new_VBTouch_Screen.PulisciCampi()
                         new_VBTouch_Screen.SQLVIsualizzaDocumento(intIDDoc)
                         new_VBTouch_Screen.NuovoDocumentoDuplicato()
@@ -1225,7 +1226,7 @@ Module AperturaForm
                     intTipoDocumento = 11
                     If VerificaPrivilegiAperturaDocVendita(intTipoDocumento) Then
                         Dim new_Form_DDTFornitori As New Form_DDTFornitori With {.Owner = frm, .Registra = True}
-                        new_Form_DDTFornitori.TipoDoc(intTipoDocumento)
+                        new_Form_DDTFornitori.TipoDoc(intIDTipoDoc)
                         new_Form_DDTFornitori.NuovoDocumento()
                         new_Form_DDTFornitori.FiltraDatiFornitore(intIDAnagrafica)
                         new_Form_DDTFornitori.Text = My.Application.Info.Title & " - Registraz. Doc. Reso da Cliente / D.D.T. Ricevuto - Anno:" & Convert.ToInt32(DataNow.Year).ToString
@@ -1467,7 +1468,7 @@ Module AperturaForm
     Public Sub NuovaRegNotaAccFornitore(frm As Form)
         intTipoDocumento = 13
         If VerificaPrivilegiAperturaDocVendita(intTipoDocumento) Then
-            If VerificaFormAperto(Form_RegFatture.Name) Then
+            If VerificaFormAperto(Form_RegNCreditoForn.Name) Then
                 MessageBox.Show("Form Reg. Nota Di Credito da Fornitore!", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
@@ -2002,7 +2003,7 @@ Module AperturaForm
     ''' </summary>
     Public Sub ApriDocSpostamentoMagazzino(frm As Form, intIDDoc As Integer, bitRegistra As Boolean)
         Dim new_FormSpostaTraMagazzini As New FormSpostaTraMagazzini
-        If VerificaPrivilegiAperturaDocVendita(20) Then
+        If verificaPrivilegi(20, intIDUtenteConnesso) Then
             new_FormSpostaTraMagazzini.Owner = frm
             new_FormSpostaTraMagazzini.intIDDocumento = intIDDoc
             new_FormSpostaTraMagazzini.Registra = bitRegistra
