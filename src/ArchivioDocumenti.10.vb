@@ -110,9 +110,8 @@ Partial Public Class ArchivioDocumenti
 
                     Dim dsDocInclusi As DataSet
 
-                    ' intIDDoc is the current row's id on the single-selection path and keeps its
-                    ' default 0 on the multi path; the same value is tested on every pass.
-                    If SQL_RicavaIDDocGenerato(intIDDoc) = 0 Then
+                    ' A document already converted into another one is skipped.
+                    If SQL_RicavaIDDocGenerato(numDoc) = 0 Then
 
                         dsDocInclusi = SQL_DSTabDocumenti(numDoc)
                         ' Each header row overwrites the locals, so with more than one row for an
@@ -226,7 +225,7 @@ Partial Public Class ArchivioDocumenti
                 ' The wait form stays open while rows are copied and is closed just before the new
                 ' document is shown.
                 Attendere.Show()
-                Me.Cursor = Me.Cursor
+                Me.Cursor = Cursors.WaitCursor
 
                 Dim numDoc As Integer
                 For Each numDoc In CollectionDocSelect
