@@ -257,16 +257,24 @@ Partial Public Class ArchivioDocumenti
         End If
     End Sub
 
+    ' Number of the latest LoadData call: the query runs off the UI thread, so a result that comes
+    ' back after a later call has started (or after the form is closed) is dropped.
+    Private intUltimoLoadData As Integer
+
     Private Async Sub LoadData(ByVal Sql As String, Optional condiz1 As String = Nothing, Optional condiz2 As String = Nothing)
 
         dgElenco.AutoGenerateColumns = False
+        intUltimoLoadData += 1
+        Dim intLoadData As Integer = intUltimoLoadData
 
         ' metodo di aggiornamento datagridview
         Dim DT As New DataTable
-        DT = VariabiliGlobali._DataTable(Sql, DB_connessione.GetConnectionString())
+        Dim connStr As String = DB_connessione.GetConnectionString()
+        DT = Await Task.Run(Function() VariabiliGlobali._DataTable(Sql, connStr))
+        If intLoadData <> intUltimoLoadData OrElse IsDisposed Then Exit Sub
 
         ' --- ATTIVO DATAGRIDVIEW INSERENDO I RISULTATI
-        dgElenco.DataSource = Await Task.Run(Function() DT)
+        dgElenco.DataSource = DT
 
         Dim ds As New DataSet
         ds.Tables.Add(DT)
