@@ -177,6 +177,7 @@ Partial Public Class ArchivioDocumenti
         Dim drToken As SqlClient.SqlDataReader
         Dim SQL_Query = "SELECT token FROM TabElencoFatturePA WHERE (LEN(token) > 0)"
         drToken = cl._command_for_SqlDataReader(SQL_Query, Nothing, Nothing, 0).ExecuteReader(Data.CommandBehavior.CloseConnection)
+        Try
 
         Dim ApiKey As String = _ApiKeyFattPro()
 
@@ -207,6 +208,9 @@ Partial Public Class ArchivioDocumenti
                 cl._sql_comando("UPDATE TabElencoFatturePA SET [status_desc] = '" & Replace(status_desc, "'", "''") & "' WHERE token = '" & Replace(token, "'", "''") & "'", "")
             End If
         Loop
+        Finally
+            drToken.Close()
+        End Try
 
         ' Forces a full collection, waits for pending finalizers, then collects again, once all
         ' tokens have been processed.
