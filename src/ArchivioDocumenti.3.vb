@@ -262,8 +262,8 @@ Partial Public Class ArchivioDocumenti
 
                 ' Each case sets the buttons and jumps to FineRoutine. For most types, a nonzero
                 ' SQL_RicavaIDDocGenerato result, which VB treats as True, disables invoice and
-                ' DDT generation. That branch does not touch btnGeneraFattAcq, which keeps
-                ' whatever state the previous row left.
+                ' DDT generation. Except for types 4 and 11, that branch does not touch
+                ' btnGeneraFattAcq, which keeps whatever state the previous row left.
                 Select Case intTipoDocumento
 
                     ' Types 1 and 14 with nothing generated allow only invoice generation.
@@ -297,6 +297,7 @@ Partial Public Class ArchivioDocumenti
                         If SQL_RicavaIDDocGenerato(intIDDoc) Then
                             btnGeneraFatt.Enabled = False
                             btnGeneraDDT.Enabled = False
+                            btnGeneraFattAcq.Enabled = False
                             GoTo FineRoutine
                         Else
                             btnGeneraDDT.Enabled = False
@@ -395,6 +396,7 @@ Partial Public Class ArchivioDocumenti
                         If SQL_RicavaIDDocGenerato(intIDDoc) Then
                             btnGeneraFatt.Enabled = False
                             btnGeneraDDT.Enabled = False
+                            btnGeneraFattAcq.Enabled = False
                             GoTo FineRoutine
                         Else
                             btnGeneraDDT.Enabled = False
@@ -488,7 +490,7 @@ FineRoutine:
             End If
 
             ' Read before any form opens. If CurrentCell or CurrentRow is Nothing, the exception
-            ' goes to the Catch and the method returns without a message.
+            ' goes to the Catch and the method shows the error and returns.
             Dim CurrentColIndex As Integer = dgElenco.CurrentCell.ColumnIndex
             Dim intRigaCorrente As Integer = dgElenco.CurrentRow.Index
 
@@ -576,7 +578,7 @@ FineRoutine:
                                 GoTo chiudiForm
 
                             Case 20
-                                ApriDocSpostamentoMagazzino(Me, intIDDoc, False)
+                                ApriDocSpostamentoMagazzino(Me, TID, False)
                                 GoTo chiudiForm
 
                             ' This Select has no case for types 3, 13 or 21, so a generated
@@ -651,10 +653,11 @@ chiudiForm:
             dgElenco.Rows(rigaDG).Selected = True
 
         Catch ex As Exception
-            ' Any exception, including one raised inside an opened editor, is dropped here after
+            ' Any exception, including one raised inside an opened editor, is shown here after
             ' the cursor is restored and the wait form is closed.
             Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
