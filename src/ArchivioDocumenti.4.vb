@@ -127,9 +127,8 @@ Partial Public Class ArchivioDocumenti
                     Dim DataDocumento As Date
                     DataDocumento = objPerDoc.Tables(0).Rows(i)("DataDocumento")
 
-                    ' The DataFattFornitore cell is written a second time here, and the value read
-                    ' from DataDocumento replaces the one set above.
-                    dgElenco.Item("DataFattFornitore", intIndiceRiga).Value = DataDocumento
+                    ' The value read from DataDocumento is written to the document date column.
+                    dgElenco.Item("DataDocumento", intIndiceRiga).Value = DataDocumento
 
                     dgElenco.Item("DescrizioneDoc", intIndiceRiga).Value = Trim(objPerDoc.Tables(0).Rows(i)("DescrizioneDoc").ToString)
 
@@ -304,12 +303,13 @@ Partial Public Class ArchivioDocumenti
         End If
 
         Dim intIDDoc As Integer
-        ' SelectedRows is enumerated in the grid's own order. After the loop, intIDDoc holds the
-        ' ID of the last row enumerated, and the checks below and the single-document path use
-        ' that ID.
+        ' SelectedRows is enumerated in the grid's own order. The loop stops at the first row that
+        ' is included in another document; otherwise intIDDoc holds the ID of the last row
+        ' enumerated. The checks below and the single-document path use that ID.
         For Each R As DataGridViewRow In dgElenco.SelectedRows
             intIDDoc = R.Cells("IDDocumento").Value
             CollectionDocSelect.Add(intIDDoc)
+            If SQL_RicavaIDDocGenerato(intIDDoc) <> 0 Then Exit For
         Next
 
         ' A non-zero generated-document ID means this document was already carried into another
@@ -353,6 +353,7 @@ Partial Public Class ArchivioDocumenti
 
                     Cursor = Cursors.Default
                     Attendere.Close()
+                    MessageBox.Show(ex.Message, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                 End Try
             Else
@@ -384,6 +385,7 @@ Partial Public Class ArchivioDocumenti
 
                     Cursor = Cursors.Default
                     Attendere.Close()
+                    MessageBox.Show(ex.Message, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                 End Try
             Else
