@@ -193,10 +193,10 @@ Partial Public Class ArchivioDocumenti
             'lascia questa condizione NON VA BENE NON PASSA IL PAZIENTE!
             If Not intIDPazienteAssociato = Nothing Then
                 ' An intIDPazienteAssociato of 0 equals Nothing and adds no alternative. The OR
-                ' branch copies strA as it stands now: it repeats the payment, text, date and
-                ' customer conditions gathered so far, but none added later in this method. It is
-                ' kept apart and appended after the destination filter.
-                strFiltroPazienteAssociatoPerTracciabilita = String.Format(" OR (TabDocumenti.IDAnagrAssociato = {0})", intIDPazienteAssociato) & strA.ToString.Substring(0) & ") "
+                ' branch is completed with all of strA and the destination filter once every
+                ' condition has been gathered. It is kept apart and appended after the destination
+                ' filter.
+                strFiltroPazienteAssociatoPerTracciabilita = String.Format(" OR (TabDocumenti.IDAnagrAssociato = {0}", intIDPazienteAssociato) & strA.ToString.Substring(0) & ") "
             End If
 
 
@@ -489,6 +489,10 @@ Partial Public Class ArchivioDocumenti
             strA.Append(" AND TabRegFatturaPagamenti_Dettaglio.IDTipoCOnto = " & "'" & Apici(strIDTipoConto) & "'")
         End If
 
+        If strFiltroPazienteAssociatoPerTracciabilita <> "" Then
+            strFiltroPazienteAssociatoPerTracciabilita = String.Format(" OR (TabDocumenti.IDAnagrAssociato = {0}", intIDPazienteAssociato) & strA.ToString & strFiltroAnagDestinazione_2 & ") "
+        End If
+
         ' Without paging, the whole filtered set is fetched in one query. Conditions follow the
         ' WHERE in this order: strA, the destination filter, the patient OR branch, then ORDER BY.
         If chkAttivaPaginazione.Checked = False Then 'Se NON attivata la paginazione
@@ -553,9 +557,7 @@ Partial Public Class ArchivioDocumenti
 
     ''' <summary>
     ''' Sums the amount columns over the first table of the data set and writes the results to the
-    ''' total labels. TotaleImponibile and TotaleIVA are added without a DBNull check. A NULL there
-    ''' throws into the empty Catch, and because the labels are written after the loop, they keep
-    ''' their previous values.
+    ''' total labels. A NULL TotaleImponibile or TotaleIVA counts as zero.
     ''' </summary>
     Public Sub CalcoloTotali(ByVal DSArchivioDoc As DataSet)
 
@@ -569,8 +571,8 @@ Partial Public Class ArchivioDocumenti
 
         Try
             For i As Integer = 0 To DSArchivioDoc.Tables(0).Rows.Count - 1
-                sngTotImponibile = sngTotImponibile + (DSArchivioDoc.Tables(0).Rows(i).Item("TotaleImponibile"))
-                sngTotIVA = sngTotIVA + (DSArchivioDoc.Tables(0).Rows(i).Item("TotaleIVA"))
+                If Not DSArchivioDoc.Tables(0).Rows(i).Item("TotaleImponibile") Is System.DBNull.Value Then sngTotImponibile = sngTotImponibile + (DSArchivioDoc.Tables(0).Rows(i).Item("TotaleImponibile"))
+                If Not DSArchivioDoc.Tables(0).Rows(i).Item("TotaleIVA") Is System.DBNull.Value Then sngTotIVA = sngTotIVA + (DSArchivioDoc.Tables(0).Rows(i).Item("TotaleIVA"))
 
                 ' A NULL TotaleVenduto, TotaleCosto or TotaleRicavo counts as zero, so such
                 ' documents still add their taxable amount and VAT.
