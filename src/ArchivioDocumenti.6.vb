@@ -578,8 +578,8 @@ Partial Public Class ArchivioDocumenti
 
     ''' <summary>
     ''' Opens the cost-centre dialog, reloads the combo and restores the previous text or selects
-    ''' the centre just picked; any exception is swallowed and the combo keeps whatever state it
-    ''' reached.
+    ''' the centre just picked; any exception is shown to the user and the combo keeps whatever
+    ''' state it reached.
     ''' </summary>
     Private Sub btnCentriDiCosto_Click(sender As Object, e As EventArgs) Handles btnCentriDiCosto.Click
         Try
@@ -611,6 +611,7 @@ Partial Public Class ArchivioDocumenti
             End If
 
         Catch ex As System.Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
