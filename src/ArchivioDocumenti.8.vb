@@ -160,11 +160,11 @@ Partial Public Class ArchivioDocumenti
         ' set after Show, before the user can act on them.
         frm.Show()
 
-        ' The preset runs only for a single selection, and the row is read from CurrentRow rather
-        ' than from SelectedRows.
+        ' The preset runs only for a single selection, and the row is read from SelectedRows rather
+        ' than from CurrentRow.
         If dgElenco.SelectedRows.Count = 1 Then
             ' Leggo il record selezionato
-            recordSel = dgElenco.CurrentRow.Index
+            recordSel = dgElenco.SelectedRows(0).Index
 
             ' DBNull cells count as False, so a row with no stored state behaves as not generated,
             ' not sent, not delivered and not printed.
@@ -247,12 +247,14 @@ Partial Public Class ArchivioDocumenti
             Attendere.Close()
             Cursor = Cursors.Default
 
-            ' On an exception there is no message, and rows updated before the failing one keep
-            ' their new value both in the table and in the grid.
+            ' On an exception the error is logged and shown, and rows updated before the failing one
+            ' keep their new value both in the table and in the grid.
             MessageBox.Show("Operazione completata!", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             Attendere.Close()
             Cursor = Cursors.Default
+            LogErrore(ex)
+            MessageBox.Show("Errore durante l'aggiornamento dello stato." & vbCrLf & ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -283,6 +285,8 @@ Partial Public Class ArchivioDocumenti
         Catch ex As Exception
             Attendere.Close()
             Cursor = Cursors.Default
+            LogErrore(ex)
+            MessageBox.Show("Errore durante l'aggiornamento dello stato." & vbCrLf & ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -313,6 +317,8 @@ Partial Public Class ArchivioDocumenti
         Catch ex As Exception
             Attendere.Close()
             Cursor = Cursors.Default
+            LogErrore(ex)
+            MessageBox.Show("Errore durante l'aggiornamento dello stato." & vbCrLf & ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -343,6 +349,8 @@ Partial Public Class ArchivioDocumenti
         Catch ex As Exception
             Attendere.Close()
             Cursor = Cursors.Default
+            LogErrore(ex)
+            MessageBox.Show("Errore durante l'aggiornamento dello stato." & vbCrLf & ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -386,7 +394,8 @@ Partial Public Class ArchivioDocumenti
             End If
 
         Catch ex As Exception
-
+            LogErrore(ex)
+            MessageBox.Show("Errore durante la lettura della voce libera." & vbCrLf & ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -416,7 +425,8 @@ Partial Public Class ArchivioDocumenti
             End If
 
         Catch ex As Exception
-
+            LogErrore(ex)
+            MessageBox.Show("Errore durante la lettura della voce libera." & vbCrLf & ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -446,7 +456,8 @@ Partial Public Class ArchivioDocumenti
             End If
 
         Catch ex As Exception
-
+            LogErrore(ex)
+            MessageBox.Show("Errore durante la lettura della voce libera." & vbCrLf & ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
