@@ -276,13 +276,15 @@ Partial Public Class ArchivioDocumenti
                     Else
                         Dim lngIDTestDocInclusi As Integer
                         lngIDTestDocInclusi = iWS
-                        sbAL.Append(" OR (IDDocumento = '" & lngIDTestDocInclusi & "') AND  (IDTipologiaArticolo <> '99') ")
+                        sbAL.Append(" OR ((IDDocumento = '" & lngIDTestDocInclusi & "') AND  (IDTipologiaArticolo <> '99')) ")
                     End If
                 Next
                 ' TipoDocumento still holds the type of the last document loaded above, so that
                 ' document alone decides whether the QtaDaConsegnare filter is added.
                 If TipoDocumento = 5 Then
-                    sbAL.Append(" AND QtaDaConsegnare <> 0 ")
+                    sbAL.Append(") AND QtaDaConsegnare <> 0 ")
+                Else
+                    sbAL.Append(") ")
                 End If
 
                 ' Lines agreeing on every grouped column, such as article, description, price,
@@ -300,7 +302,7 @@ Partial Public Class ArchivioDocumenti
                     "IDTipologiaArticolo, SerialeLotto,Scadenza,DataProduzioneLotto,IDCentroDicosto,ImportoCompenso,CompensoServizioSaldato,NumColli," & _
                     "IDTaglia,IDColore,Taglia,Colore,CodProduzione,IDOrigineOrdine,IDOrigineDDT, IDFormato " & _
                     " FROM TabDocumenti_Dettaglio " & _
-                    " WHERE (IDDocumento = '" & lngIDTestDoc & "') AND (IDTipologiaArticolo <> '99') " & sbAL.ToString.Substring(0) & _
+                    " WHERE ((IDDocumento = '" & lngIDTestDoc & "') AND (IDTipologiaArticolo <> '99') " & sbAL.ToString.Substring(0) & _
                     " GROUP BY CodiceArticolo, Descrizione, PrezzoUnitario, Sconto1, Sconto2, Sconto3, Sconto4, Sconto5, Scarica, Categoria," & _
                     "IDarticolo,UnitàMisura,IDCodiceIva,AliquotaIVA  , Listino, PrezzoAcquisto, Provvigione, " & _
                     "CalcRitAcconto, IDMagazzino, IDCategorie, IDTipoConto, IDTipologiaArticolo, SerialeLotto,Scadenza,DataProduzioneLotto," & _
