@@ -50,10 +50,30 @@ Public Class AssociaGliArticoliVendutiAiClient
             If millesimi(0) = 10 Then
                 millesimi(0) = 0
                 secondi(1) += 1
+                If secondi(1) = 10 Then
+                    secondi(1) = 0
+                    secondi(0) += 1
+                    If secondi(0) = 6 Then
+                        secondi(0) = 0
+                        minuti(1) += 1
+                        If minuti(1) = 10 Then
+                            minuti(1) = 0
+                            minuti(0) += 1
+                            If minuti(0) = 6 Then
+                                minuti(0) = 0
+                                ore(1) += 1
+                                If ore(1) = 10 Then
+                                    ore(1) = 0
+                                    ore(0) += 1
+                                End If
+                            End If
+                        End If
+                    End If
+                End If
             End If
         Else
-            ' Carries past the seconds units run only on ticks where millesimi(1) did not roll
-            ' over, and each tick resolves one carry level of the chain.
+            ' Carries past the seconds units are already resolved on the tick where they occur,
+            ' so these checks find no digit at its limit.
             If secondi(1) = 10 Then
                 secondi(1) = 0
                 secondi(0) += 1
@@ -122,7 +142,6 @@ Public Class AssociaGliArticoliVendutiAiClient
             ' the stop stays in the database.
             If (BackgroundWorker1.CancellationPending = True) Then
                 e.Cancel = True
-                ProgressBar1.Value = 0
                 Exit For
             End If
 
@@ -214,9 +233,12 @@ Public Class AssociaGliArticoliVendutiAiClient
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
             ' Cancelled is true when DoWork set e.Cancel; the form closes by itself only on the
-            ' other branch.
+            ' success branch.
             If e.Cancelled Then
+                ProgressBar1.Value = 0
                 MessageBox.Show("Operazione Annullata!", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ElseIf e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
                 MessageBox.Show("Tutti gli articoli venduti sono stati associati ai clienti in base all'ultimo prezzo di vendita!", "Procedura completata!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.Close()
