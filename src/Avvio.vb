@@ -24,7 +24,7 @@ Public NotInheritable Class Avvio
     ''' </summary>
     Private Sub CreaDB(ByVal strNomeArchivio As String)
         Dim cmdStr As String
-        If DB_connessione.GetConnectionString.Contains("Data Source=.\") Then
+        If DB_connessione.GetConnectionString.Contains("Data Source=.\") AndAlso DB_connessione.GetConnectionString.Contains("|DataDirectory|") Then
             Dim percorsoSQL As String = My.Application.Info.DirectoryPath & "\Database\"
             If DB_connessione.GetConnectionString.Contains("|DataDirectory|") Then
                 ' Doubling ] keeps the name valid inside [ ]; for example, a]b becomes [a]]b].
@@ -36,7 +36,7 @@ Public NotInheritable Class Avvio
             Dim Connessione_secondaria As String
             ' The command runs against a separate user instance attached to dbstart.mdf.
             Connessione_secondaria = "Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\Database\dbstart.mdf;Integrated Security=True;User Instance=True;"
-            Dim conn As New SqlConnection(Connessione_secondaria)
+            Using conn As New SqlConnection(Connessione_secondaria)
             conn.Open()
             Dim cmd As New SqlCommand(cmdStr, conn)
             Dim rdr As SqlDataReader = cmd.ExecuteReader()
@@ -44,6 +44,7 @@ Public NotInheritable Class Avvio
                 rdr.Close()
                 If conn.State = ConnectionState.Open Then conn.Close()
             End If
+            End Using
         End If
     End Sub
 
@@ -53,7 +54,7 @@ Public NotInheritable Class Avvio
     ''' </summary>
     Public Sub EsecuzioneProceduresuFIleSql(ByVal strNomeArchivio As String)
         Try
-            Dim conn As New SqlConnection(DB_connessione.GetConnectionString)
+            Using conn As New SqlConnection(DB_connessione.GetConnectionString)
             Dim stringaConnessione As String = DB_connessione.GetConnectionString
 
             Dim percorsoscript As String = My.Application.Info.DirectoryPath & "\script"
@@ -61,7 +62,7 @@ Public NotInheritable Class Avvio
 
             Dim DBscript As New FileInfo(percorsoscript & "\Sql2008_BelbeRel.sql")
             conn.Open()
-            Dim script As String = DBscript.OpenText().ReadToEnd()
+            Dim script As String = File.ReadAllText(DBscript.FullName)
             Dim sqlCom As String = "USE [" & Replace(strNomeArchivio, "]", "]]") & "] " & vbCrLf & script
             Dim cmd As New SqlCommand(sqlCom, conn)
             reader = cmd.ExecuteReader
@@ -74,6 +75,7 @@ Public NotInheritable Class Avvio
                 If conn.State = ConnectionState.Open Then conn.Close()
             End If
             conn.Close()
+            End Using
 
 
         Catch exc As Exception
@@ -106,6 +108,7 @@ Public NotInheritable Class Avvio
     End Sub
 
     Private Sub tim_Tick(sender As Object, e As EventArgs) Handles tim.Tick
+        Me.tim.Stop()
         ' The main window's fade starts before this form closes.
         PannelloPrincipale.TimerDissolvenza.Start()
         Me.Close()
