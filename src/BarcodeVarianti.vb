@@ -468,7 +468,7 @@ Public Class BarcodeVarianti
                     ' Empty text counts as a gross price of 0.
                     impt = 0
                 Else
-                    If cur.Value.ToString = ", " Or cur.Value.ToString = " -" Then
+                    If cur.Value.ToString = "," Or cur.Value.ToString = "-" Then
                         impt = 0
                     Else
                         impt = CDec(dgBarcodeVarianti("col_PrzVenditaIvato", NumRiga).Value)
@@ -692,6 +692,8 @@ Public Class BarcodeVarianti
                 ' Inserts the record when the row has none, otherwise replaces its barcode. The
                 ' cell is updated afterwards to show the saved value.
                 ins_upd_BARCODE_VARIANTI(intIDColore, _IDCategTaglia, strColore, strTaglia, _IDArticolo, strBarcode)
+                Dim prmID As New Dictionary(Of String, Object) From {{"@IDArticolo", _IDArticolo}, {"@IDTaglia", _IDCategTaglia}, {"@Taglia", strTaglia}, {"@IDColore", intIDColore}}
+                dgBarcodeVarianti.Rows(numRiga).Cells("colID").Value = cl._ScalarIntParam("SELECT ID FROM BARCODE_VARIANTI WHERE Tipologia = N'Variante' AND IDArticolo = @IDArticolo AND IDTaglia = @IDTaglia AND Taglia = @Taglia AND IDColore = @IDColore", prmID)
 
                 dgBarcodeVarianti.Rows(numRiga).Cells("col_barcode").Value = strBarcode
             Else
@@ -819,6 +821,8 @@ Public Class BarcodeVarianti
         Dim colIndex As Integer = dgBarcodeVarianti.CurrentCell.ColumnIndex
         Dim indexcol_PrzVendita As Integer = FnumCol(dgBarcodeVarianti, "col_PrzVendita")
         Dim indexcol_PrzVenditaIvato As Integer = FnumCol(dgBarcodeVarianti, "col_PrzVenditaIvato")
+        Dim tb As TextBox = TryCast(e.Control, TextBox)
+        If tb IsNot Nothing Then RemoveHandler tb.KeyPress, AddressOf TextBox_KeyPress
 
         If colIndex = indexcol_PrzVendita Or colIndex = indexcol_PrzVenditaIvato Then
             AddHandler CType(e.Control, TextBox).KeyPress, AddressOf TextBox_KeyPress
