@@ -268,9 +268,8 @@ Public Class ClassFormati
             End If
 
             If ds2.Tables(0).Rows(i)("UMPeso") Is System.DBNull.Value Then
-                ' Assigning the Integer 0 to a String property stores the text "0", not an empty
-                ' unit.
-                UmPeso = 0
+                ' A NULL unit becomes an empty string.
+                UmPeso = ""
 
             Else
                 UmPeso = (ds2.Tables(0).Rows(i)("UMPeso"))
@@ -310,7 +309,7 @@ Public Class ClassFormati
 
 
             If ds2.Tables(0).Rows(i)("UM") Is System.DBNull.Value Then
-                UmDimensione = 0
+                UmDimensione = ""
 
             Else
                 UmDimensione = (ds2.Tables(0).Rows(i)("UM"))
@@ -338,7 +337,7 @@ Public Class ClassFormati
             End If
 
             If ds2.Tables(0).Rows(i)("UmPeso") Is System.DBNull.Value Then
-                UmPeso = 0
+                UmPeso = ""
 
             Else
                 UmPeso = (ds2.Tables(0).Rows(i)("UmPeso"))
@@ -378,7 +377,7 @@ Public Class ClassFormati
 
 
             If ds2.Tables(0).Rows(i)("UmDimensione") Is System.DBNull.Value Then
-                UmDimensione = 0
+                UmDimensione = ""
 
             Else
                 UmDimensione = (ds2.Tables(0).Rows(i)("UmDimensione"))
@@ -452,7 +451,7 @@ Public Class ClassFormati
         End If
 
 
-        If strDescrFormato.Contains("- Dimensioni: ") Then
+        If strDescrFormato.Contains("- Dimensioni: ") AndAlso Not strDescrFormato.EndsWith("- Dimensioni: ") Then
             strDescrFormato = strDescrFormato & " " & UmDimensione & " "
 
         End If
@@ -496,13 +495,14 @@ Public Class ClassFormati
         End If
 
 
-        Dim DB_con As New System.Data.SqlClient.SqlConnection(DB_connessione.GetConnectionString)
-        Dim da As New SqlDataAdapter(ssql, DB_con)
         Dim ds As New System.Data.DataSet
+        Using DB_con As New System.Data.SqlClient.SqlConnection(DB_connessione.GetConnectionString)
+            Dim da As New SqlDataAdapter(ssql, DB_con)
 
-        DB_con.Open()
-        da.Fill(ds, "TabFormati")
-        DB_con.Close()
+            DB_con.Open()
+            da.Fill(ds, "TabFormati")
+            DB_con.Close()
+        End Using
 
         Return ds
     End Function
@@ -618,16 +618,17 @@ Public Class ClassFormati
         If VerificaEsistenzaFormatiPerArticolo() > 0 Then
             ' verifica l'esistenza di formati per Articolo. Se esiste apre la maschera per la scelta
 
-            Dim formatiFrm As New Form_Formati
-            formatiFrm.Owner = Owner
-            formatiFrm.btnInserisci.Visible = True
-            formatiFrm.DescrizioneFrm = Descrizione
-            formatiFrm.txtIDArticolo.Text = IDArticolo
+            Using formatiFrm As New Form_Formati
+                formatiFrm.Owner = Owner
+                formatiFrm.btnInserisci.Visible = True
+                formatiFrm.DescrizioneFrm = Descrizione
+                formatiFrm.txtIDArticolo.Text = IDArticolo
 
-            formatiFrm.ShowDialog()
+                formatiFrm.ShowDialog()
 
-            Me.Descrizione = formatiFrm.DescrizioneFrm
-            IDFormato = formatiFrm.IDFormatoFrm
+                Me.Descrizione = formatiFrm.DescrizioneFrm
+                IDFormato = formatiFrm.IDFormatoFrm
+            End Using
 
         Else
 
