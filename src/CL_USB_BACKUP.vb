@@ -170,7 +170,7 @@ Public Class CL_USB_BACKUP
             Select Case ex.Number
                 Case 0
                     Console.WriteLine("DB Remoto - Errore di connessione")
-                Case 1045
+                Case 18456
                     Console.WriteLine("DB Remoto - Dati di connessione errati")
                 Case Else 'numero e descrizione non gestiti esplicitamente
                     Console.WriteLine("DB Remoto - Non disponibile")
@@ -400,14 +400,14 @@ Public Class CL_USB_BACKUP
             End If
 
             ' A lot serial that is Nothing or has Len2 of 0 is stored as NULL, not as an empty
-            ' string. Any other value goes through Apici first.
+            ' string. Any other value is bound as it is.
             If NumSerialeLotto Is Nothing Then
                 command.Parameters.AddWithValue("@SerialeLotto", DBNull.Value)
             Else
                 If Len2(NumSerialeLotto) = 0 Then
                     command.Parameters.AddWithValue("@SerialeLotto", DBNull.Value)
                 Else
-                    command.Parameters.AddWithValue("@SerialeLotto", Apici(NumSerialeLotto))
+                    command.Parameters.AddWithValue("@SerialeLotto", NumSerialeLotto)
                 End If
             End If
 
@@ -482,14 +482,15 @@ Public Class CL_USB_BACKUP
         "FROM MovimentazioneArticoli " & _
         "WHERE (1=1) AND TipologiaConto <> 'Rettifica quantità' " & strCondizAND & " " & strOrdinaPer
 
-        Dim ConnSQL As New SqlConnection(USB_ConnStringDb)
-        Dim da As New SqlDataAdapter(strsql, ConnSQL)
         Dim ds As New DataSet
+        Using ConnSQL As New SqlConnection(USB_ConnStringDb)
+            Dim da As New SqlDataAdapter(strsql, ConnSQL)
 
-        ' There is no Try here, so a failure to open or fill reaches the caller.
-        ConnSQL.Open()
-        da.Fill(ds, "MovimentazioneArticoli")
-        ConnSQL.Close()
+            ' There is no Try here, so a failure to open or fill reaches the caller.
+            ConnSQL.Open()
+            da.Fill(ds, "MovimentazioneArticoli")
+            ConnSQL.Close()
+        End Using
 
         Return ds
 
@@ -629,8 +630,9 @@ Public Class CL_USB_BACKUP
 
             'calcola prezzo medio
             strSql = "SELECT SUM(ImportoTotale) / SUM(Caricato) AS przAcqMedio FROM MovimentazioneArticoli " _
+                     & " WHERE (IDMovArticoli > '0') " _
                      & " GROUP BY IDMagazzino, IDArticolo, IDAzienda, TipoMovimento " _
-                     & " HAVING (IDMovArticoli > '0') AND (TipoMovimento = 'CARICO') " & strQuery.ToString.Substring(0)
+                     & " HAVING (TipoMovimento = 'CARICO') " & strQuery.ToString.Substring(0)
 
             ' The query groups by warehouse, article, company and movement type, keeps CARICO
             ' groups, and appends the optional filters to HAVING. ExecuteScalar reads only the
@@ -1050,7 +1052,7 @@ Public Class CL_USB_BACKUP
             Return command
 
         Catch ex As Exception
-            dbConnection.Close()
+            If dbConnection IsNot Nothing Then dbConnection.Close()
         End Try
 
     End Function
@@ -1198,6 +1200,7 @@ Public Class CL_USB_BACKUP
         ' The open reader keeps this connection busy, so the sums inside the loop go through
         ' _sqlScalar_dbl, which opens its own connection for each query.
         myCommand = _command_for_SqlDataReader(strSql)
+        If myCommand Is Nothing Then Exit Sub
         reader = myCommand.ExecuteReader(CommandBehavior.CloseConnection)
         Dim idArt As Integer
         Dim valUpdate As String
@@ -1223,6 +1226,7 @@ Public Class CL_USB_BACKUP
             cl.UpdateQuery("UPDATE ARTICOLI SET [QtàDisponibile] = " & valUpdate & " WHERE IDArticolo = '" & idArt & "'", Nothing)
 
         Loop
+        reader.Close()
 
     End Sub
 
@@ -1261,6 +1265,7 @@ Public Class CL_USB_BACKUP
             cl.UpdateQuery("UPDATE ARTICOLI SET [QtàDisponibile] = " & valUpdate & " WHERE IDArticolo = '" & intIDArt & "'", Nothing)
 
         Loop
+        reader.Close()
 
     End Sub
 
