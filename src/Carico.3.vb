@@ -7,12 +7,12 @@ Partial Public Class Carico
 
     ''' <summary>
     ''' Reformats the quantity with "{0:N}" in the current culture, so blank becomes 0 and 1234,5
-    ''' becomes 1.234,50 under Italian settings. num is a Single, so the Decimal conversion is
-    ''' narrowed.
+    ''' becomes 1.234,50 under Italian settings. num is a Decimal, so the converted value keeps
+    ''' its precision.
     ''' </summary>
     Private Sub txtQtà_LostFocus(sender As Object, e As EventArgs) Handles txtQtà.LostFocus
         WhiteColor(txtQtà)
-        Dim num As Single
+        Dim num As Decimal
 
         If Len2(txtQtà.Text) = 0 Then
             num = 0
@@ -33,7 +33,11 @@ Partial Public Class Carico
     ''' </summary>
     Private Sub txtPrezzoU_LostFocus(sender As Object, e As EventArgs) Handles txtPrezzoU.LostFocus
         WhiteColor(txtPrezzoU)
-        txtPrezzoU.Text.Replace(".", ",")
+        ' A dot is read as the decimal comma, except in text that already has a comma or that is
+        ' grouped in thousands as FormatNumber writes it (1.220,00 or 1.220).
+        If Not txtPrezzoU.Text.Contains(",") AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(txtPrezzoU.Text, "^-?\d{1,3}(\.\d{3})+$") Then
+            txtPrezzoU.Text = txtPrezzoU.Text.Replace(".", ",")
+        End If
 
         Dim dblPrz As Decimal
         If Len2(txtPrezzoU.Text) = 0 Then
@@ -153,8 +157,8 @@ Partial Public Class Carico
             ' Each row overwrites the colour and size texts, so the last row wins. Colour and size
             ' are read only when IDColore is neither null nor blank.
             For i As Integer = 0 To dsB.Tables(0).Rows.Count - 1
-                If dsB.Tables(0).Rows(i).Item("IDArticolo") Is DBNull.Value Then
-                    intIDArticolo = 0
+                If dsB.Tables(0).Rows(i).Item("IDArticolo") Is DBNull.Value OrElse intIDArticolo <> 0 Then
+                    ' The item id resolved from the barcode is kept.
                 Else
                     intIDArticolo = CInt(dsB.Tables(0).Rows(i).Item("IDArticolo"))
                 End If
@@ -191,7 +195,7 @@ Partial Public Class Carico
                 cmbTaglie.Text = strDescrTaglia
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -263,10 +267,10 @@ Partial Public Class Carico
 
         If e.KeyChar = "." Then KeyAscii = 44
 
-        ' A comma is refused as the first character and when one is already present. Because of
-        ' the first rule, a comma can never sit at index 0, so the > 0 test is enough.
+        ' A comma is refused as the first character and when one is already present. A comma
+        ' can still reach index 0 when the caret is moved, so the test starts at index 0.
         If txtPrezzoU.TextLength = 0 And KeyAscii = 44 Then KeyAscii = 0
-        If KeyAscii = 44 And txtPrezzoU.Text.IndexOf(",") > 0 Then KeyAscii = 0
+        If KeyAscii = 44 And txtPrezzoU.Text.IndexOf(",") >= 0 Then KeyAscii = 0
         e.KeyChar = Chr(KeyAscii)
         ' Clearing the four-decimal price marks the typed value as the source for the LostFocus
         ' recalculation.
