@@ -134,7 +134,7 @@ Partial Public Class Carico
     ''' is the element picked in the window, or else the text that was there before.
     ''' </summary>
     Private Sub btnRegistro_Click(sender As Object, e As EventArgs) Handles btnRegistro.Click
-        ' Any exception is swallowed, which leaves the combo in whatever state it reached.
+        ' Any exception is reported to the user; the combo stays in whatever state it reached.
         Try
             ' intElementoSel is reset before the window opens, so a value left over from an
             ' earlier call is not taken as a new pick.
@@ -162,7 +162,7 @@ Partial Public Class Carico
                 cmbTipoConto.SelectedValue = intElementoSel
             End If
         Catch ex As Exception
-
+            System.Windows.Forms.MessageBox.Show(ex.Message, Me.Text, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
         End Try
 
     End Sub
