@@ -452,16 +452,20 @@ Partial Public Class Carico
         Dim inCodIVA As Integer
 
         WhiteColor(txtPrezzoUIvato)
-        txtPrezzoUIvato.Text.Replace(".", ",")
+        ' A dot is read as the decimal comma, except in text that already has a comma or that is
+        ' grouped in thousands as FormatNumber writes it (1.220,00 or 1.220).
+        If Not txtPrezzoUIvato.Text.Contains(",") AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(txtPrezzoUIvato.Text, "^-?\d{1,3}(\.\d{3})+$") Then
+            txtPrezzoUIvato.Text = txtPrezzoUIvato.Text.Replace(".", ",")
+        End If
 
-        ' An empty box and a lone comma both count as 0, so CDec is only reached with digits
-        ' present.
+        ' An empty box and a lone comma both count as 0, and any other text that does not parse
+        ' counts as 0 too.
         If Len2(txtPrezzoUIvato.Text) = 0 Then
             dbPrz = 0
         ElseIf txtPrezzoUIvato.Text = "," Then
             dbPrz = 0
         Else
-            dbPrz = CDec(txtPrezzoUIvato.Text)
+            If Not Decimal.TryParse(txtPrezzoUIvato.Text, dbPrz) Then dbPrz = 0
         End If
 
         ' The VAT code used to strip the tax comes from the form combo, not from the article's
