@@ -26,6 +26,7 @@ Partial Public Class Carico
             Dialog.Text = My.Application.Info.Title & " - Elenco Colori"
             Dialog.btnOK.Visible = True
             Dialog.ShowDialog()
+            Dialog.Dispose()
 
             strColore = Trim(cmbColori.Text.ToString)
 
@@ -48,6 +49,7 @@ Partial Public Class Carico
                 cmbColori.Text = strColore
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, My.Application.Info.Title)
         End Try
     End Sub
 
@@ -177,8 +179,9 @@ Partial Public Class Carico
 
     ''' <summary>
     ''' Keys.NumPad0 is 96, so subtracting 48 gives the digit character. For example, NumPad7 (103)
-    ''' becomes 55, which is "7". Other key codes are turned into characters directly, so letter
-    ''' keys give uppercase letters. Backspace clears the item instead of searching.
+    ''' becomes 55, which is "7". Letter, digit and space key codes are turned into characters
+    ''' directly, so letter keys give uppercase letters. Backspace clears the item instead of
+    ''' searching.
     ''' </summary>
     Private Sub txtDescrArticolo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtDescrArticolo.KeyDown
         Dim strCarattere As String
@@ -192,7 +195,7 @@ Partial Public Class Carico
                 ' still parse.
                 txtIDArticolo.Text = 0
                 PulisciCampi()
-            Case Else
+            Case Keys.A To Keys.Z, Keys.D0 To Keys.D9, Keys.Space
                 strCarattere = Convert.ToChar(e.KeyCode)
                 VisualizzaFormDlgArticoli(strCarattere)
         End Select
