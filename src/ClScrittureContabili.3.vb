@@ -33,7 +33,9 @@ Partial Public Class ClScrittureContabili
                     CodConto1 = Convert.ToString(intCodContoPA1)
                     intCodContoPA2 = intCodContoPA2 + 1
                     CodConto2 = Convert.ToString(intCodContoPA2)
-                ElseIf Tipologia1 = "Costo" OrElse Tipologia1 = "Ricavo" Then
+                Else
+                    ' Costo, Ricavo and any other type are filed as Economico, as
+                    ' InsertIn_Tab_TipoConto files them.
                     SezioneBilancio = "Economico"
                     Tipologia = "EC"
                     CodConto1 = Convert.ToString(intCodContoEC1)
