@@ -273,8 +273,8 @@ Partial Public Class ClScrittureContabili
 
             cmd.Parameters.AddWithValue("@IDCausale", _IDCausale)
 
-            ' Any failure in opening or inserting is shown in a message box and swallowed, so the
-            ' caller cannot tell whether the row was written.
+            ' Any failure in opening or inserting is shown in a message box and then passed on to
+            ' the caller, so it can tell that the row was not written.
             Try
                 conn.Open()
                 Dim rowsAffected As Integer = cmd.ExecuteNonQuery()
@@ -285,6 +285,7 @@ Partial Public Class ClScrittureContabili
             Catch ex As Exception
 
                 MessageBox.Show(ex.Message)
+                Throw
 
             End Try
         End Using
