@@ -511,9 +511,18 @@ caricaDatiDaListino:
         End If
 
         Dim PercDetrFiscale As Decimal
-        ' When the deduction applies, the price list is not read on this path. The reduction is
-        ' applied to whatever ValprzUnit and ValprzUnitIvato already hold.
+        ' When the deduction applies, the price list is read first and the reduction is then
+        ' applied to the prices it sets in ValprzUnit and ValprzUnitIvato.
         If Detrazionefiscale = True Then
+            Dim redatiDetr As DataSet = SQL_TabListiniPrezzi(_intIDArticolo, _intIDListino)
+            For Index As Integer = 0 To redatiDetr.Tables(0).Rows.Count - 1
+                _valprzUnit = redatiDetr.Tables(0).Rows(Index)("Prezzo")
+                If _bitIVAPredefinita Then
+                Else
+                    _intIDCIva = redatiDetr.Tables(0).Rows(Index)("IDCodiceIva")
+                End If
+                _valprzUnitIvato = redatiDetr.Tables(0).Rows(Index)("PrezzoIvato")
+            Next
 
             PercDetrFiscale = reader.Item("PercDetrFiscale")
             ' Reduces by a percentage. For example, a price of 100 with PercDetrFiscale 50 gives
