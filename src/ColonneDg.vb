@@ -291,6 +291,7 @@ Public Class ColonneDg
         Dim iCol = DgColonne.CurrentCell.ColumnIndex
         Dim iColIndexWidth = DgColonne.Columns("colWidth").Index
         If iCol = iColIndexWidth Then
+            RemoveHandler DirectCast(e.Control, TextBox).KeyPress, AddressOf TextBox_KeyPress
             AddHandler DirectCast(e.Control, TextBox).KeyPress, AddressOf TextBox_KeyPress
         End If
     End Sub
