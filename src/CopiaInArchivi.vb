@@ -272,8 +272,8 @@ Public Class CopiaInArchivi
                 ' Only contacts with a VAT number or a tax code are copied, because without one
                 ' there is no key to find an existing copy in the receiver.
                 If VerificaLunghezzaNulla.Len2(Piva) <> 0 Or VerificaLunghezzaNulla.Len2(CodiceFiscale) <> 0 Then
-                    ' False means no receiving row has the chosen key. It is also returned when
-                    ' the check itself fails, and then an INSERT is attempted.
+                    ' False means no receiving row has the chosen key. A failed check raises
+                    ' its exception instead, and nothing is written for this contact.
                     If SQL_VerEsistenzaPiva_E_CF_conDiversaConnessione(Piva, CodiceFiscale, connessioneRicevente) = False Then
                         Dim strInsert As String = "INSERT INTO ANAGRAFICA " &
                         "([Codice],[IDAzienda], [TipoContatto], [IDTipologia], [IDNaturaGiuridica], [DescrizioneNominativo], [RiferimentoPersona],[RagSociale], [Cognome], [Nome], [DataDiNascita], [ComuneNascita], [IDStatoCivile], [Piva], [CodiceFiscale], [Indirizzo], " &
@@ -581,6 +581,7 @@ Public Class CopiaInArchivi
                     Continue For
                 End If
             Next
+            conn.Close()
 
 
         Next
@@ -736,9 +737,9 @@ Public Class CopiaInArchivi
                     SQL_VerEsistenzaPiva_E_CF_conDiversaConnessione = True
                 End If
             Catch ex As Exception
-                ' A failed query shows the message and leaves the result at its default False, so
-                ' the caller treats the contact as new.
+                ' A failed query shows the message and passes the exception on to the caller.
                 MessageBox.Show(ex.Message)
+                Throw
             End Try
         End Using
     End Function
@@ -766,8 +767,8 @@ Public Class CopiaInArchivi
     End Function
     ''' <summary>
     ''' Returns True when the receiving ARTICOLI already holds this CodiceArticolo. An empty or
-    ''' Nothing code leaves the function at its default False. A failed query, whose exception is
-    ''' swallowed, also returns False, and in both cases the article counts as absent.
+    ''' Nothing code leaves the function at its default False, and the article counts as absent.
+    ''' A failed query passes its exception on to the caller.
     ''' </summary>
     Public Function SQL_VerEsistenzaCodArt_conDiversaConnessione(ByVal strCodArt As String, ByVal connessioneDB As String) As Boolean
         Dim sb As New StringBuilder()
@@ -786,6 +787,7 @@ Public Class CopiaInArchivi
                     Return True
                 End If
             Catch ex As Exception
+                Throw
             End Try
         End Using
     End Function
