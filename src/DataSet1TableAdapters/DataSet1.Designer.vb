@@ -164,10 +164,11 @@ Namespace DataSet1TableAdapters
                 "vArticoli) AS IDMovArticoli"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"FROM dbo.MovimentazioneArticoli INNER JO"& _ 
                 "IN dbo.ARTICOLI ON dbo.MovimentazioneArticoli.ID"& _ 
                 "Articolo = dbo.ARTICOLI.IDArticolo"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"WHERE  (dbo.MovimentazioneArticoli.Se"& _ 
-                "rialeLotto IS NOT NULL) AND (dbo.MovimentazioneArticoli.Caricato - dbo.Movimenta"& _ 
-                "zioneArticoli.Scaricato <> 0)"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&" GROUP BY dbo.ARTICOLI.CodiceArticolo, dbo.ART"& _ 
+                "rialeLotto IS NOT NULL)"& _ 
+                ""&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&" GROUP BY dbo.ARTICOLI.CodiceArticolo, dbo.ART"& _ 
                 "ICOLI.Descrizione, dbo.ARTICOLI.IDcategorie, dbo.ARTICOLI.UM, dbo.MovimentazioneA"& _ 
-                "rticoli.SerialeLotto,"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"dbo.MovimentazioneArticoli.categoria, dbo.ARTICOLI.IDArticolo"
+                "rticoli.SerialeLotto,"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"dbo.MovimentazioneArticoli.categoria, dbo.ARTICOLI.IDArticolo"& _ 
+                ""&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"HAVING (SUM(dbo.MovimentazioneArticoli.Caricato - dbo.MovimentazioneArticoli.Scaricato) <> 0)"
             Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
         End Sub
         
