@@ -393,9 +393,10 @@ Public Class DatabaseMigrator
                 operationPerformed = False
 
             Catch
-                ' A restore runs only if a detach happened. The copied files are deleted only
-                ' after a successful restore, so they are never lost while the database is
-                ' unattached. If the restore fails, the copies are left in place. Failures while
+                ' A restore runs only if a detach happened. In that case the copied files are
+                ' deleted only after a successful restore, so they are never lost while the
+                ' database is unattached. If the restore fails, the copies are left in place.
+                ' Without a detach, the copied files are deleted at once. Failures while
                 ' deleting them are only logged.
                 If operationPerformed Then
                     Log("Errore dopo il detach. Tentativo di ripristino del database originale.")
@@ -419,6 +420,19 @@ Public Class DatabaseMigrator
                         Log("ATTENZIONE: non è stato possibile ripristinare automaticamente " &
                             "il database originale.")
                     End If
+                Else
+                    Try
+                        If ldfCopied AndAlso File.Exists(NewLdf) Then
+                            File.Delete(NewLdf)
+                        End If
+
+                        If mdfCopied AndAlso File.Exists(NewMdf) Then
+                            File.Delete(NewMdf)
+                        End If
+                    Catch ex As Exception
+                        Log("Impossibile eliminare i file copiati dopo l'errore: " &
+                            ex.Message)
+                    End Try
                 End If
 
                 ' The bare Throw rethrows the original exception with its stack, whatever the
@@ -823,6 +837,11 @@ Public Class DatabaseMigrator
                 attachCommand.CommandTimeout = 120
                 attachCommand.ExecuteNonQuery()
             End Using
+
+            Using multiUserCommand As New SqlCommand("ALTER DATABASE [BelbeRel] SET MULTI_USER;", conn)
+                multiUserCommand.CommandTimeout = 120
+                multiUserCommand.ExecuteNonQuery()
+            End Using
         End Using
 
         Log("Attach BelbeRel eseguito correttamente.")
@@ -898,7 +917,15 @@ Public Class DatabaseMigrator
             .WindowStyle = ProcessWindowStyle.Hidden
         }
 
-        Process.Start(psi).WaitForExit()
+        Using proc As Process = Process.Start(psi)
+            proc.WaitForExit()
+
+            If proc.ExitCode <> 0 Then
+                Throw New InvalidOperationException(
+                    "Assegnazione permessi NTFS non riuscita. icacls ExitCode: " & proc.ExitCode
+                )
+            End If
+        End Using
 
         Log("Permessi NTFS assegnati a NT SERVICE\" & service)
     End Sub
@@ -1050,13 +1077,18 @@ Public Class DatabaseMigrator
     End Sub
 
     ''' <summary>
-    ''' Substring match on the "info" output, which has stderr appended. A name contained inside
-    ''' another listed name, or error text mentioning the name, also counts as existing.
+    ''' Whole-line match, ignoring case, on the "info" output, which has stderr appended.
     ''' </summary>
     Private Shared Function LocalDbInstanceExists(sqlLocalDbExe As String, instanceName As String) As Boolean
         Dim output As String = EseguiProcessoConOutput(sqlLocalDbExe, "info")
 
-        Return output.IndexOf(instanceName, StringComparison.OrdinalIgnoreCase) >= 0
+        For Each riga In output.Split(New Char() {ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+            If String.Equals(riga.Trim(), instanceName.Trim(), StringComparison.OrdinalIgnoreCase) Then
+                Return True
+            End If
+        Next
+
+        Return False
     End Function
 
     ''' <summary>
@@ -1227,8 +1259,9 @@ Public Class DatabaseMigrator
     ''' <summary>
     ''' Drops a database that is registered in SQL Server but whose expected file is missing. The
     ''' expected path is built only from the name: name "BelbeRel" and folder
-    ''' "C:\ProgramData\EvralixDB" check "C:\ProgramData\EvralixDB\BelbeRel.mdf". The real file
-    ''' recorded in the catalog is never consulted. A blank name returns before connecting.
+    ''' "C:\ProgramData\EvralixDB" check "C:\ProgramData\EvralixDB\BelbeRel.mdf". The data file
+    ''' recorded in the catalog is also checked, and the database is kept if either file exists.
+    ''' A blank name returns before connecting.
     ''' </summary>
     Public Shared Sub EliminaDatabaseFantasmaSeFileMancanti(
     masterConnectionString As String,
@@ -1246,16 +1279,26 @@ Public Class DatabaseMigrator
 
             Dim esisteInSql As Boolean = False
 
-            Using cmd As New SqlClient.SqlCommand("SELECT COUNT(*) FROM sys.databases WHERE name = @name", cn)
+            Dim mdfRegistrato As String = Nothing
+
+            Using cmd As New SqlClient.SqlCommand(
+                "SELECT TOP 1 mf.physical_name FROM sys.databases d " &
+                "LEFT JOIN sys.master_files mf ON d.database_id = mf.database_id AND mf.type = 0 " &
+                "WHERE d.name = @name ORDER BY mf.file_id", cn)
                 cmd.Parameters.AddWithValue("@name", nomeDatabase)
-                esisteInSql = Convert.ToInt32(cmd.ExecuteScalar()) > 0
+                Dim risultato As Object = cmd.ExecuteScalar()
+                esisteInSql = risultato IsNot Nothing
+                If esisteInSql AndAlso Not IsDBNull(risultato) Then
+                    mdfRegistrato = Convert.ToString(risultato)
+                End If
             End Using
 
             If Not esisteInSql Then
                 Exit Sub
             End If
 
-            If File.Exists(mdf) Then
+            If File.Exists(mdf) OrElse
+               (Not String.IsNullOrWhiteSpace(mdfRegistrato) AndAlso File.Exists(mdfRegistrato)) Then
                 Exit Sub
             End If
 
