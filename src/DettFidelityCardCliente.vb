@@ -55,7 +55,7 @@ Public Class DettFidelityCardCliente
     ''' </summary>
     Private Sub CalcolaTotCreditoRaggiunto(valTotPunti As Integer)
         Dim numPuntiPerPremio As Integer = cl._sqlScalar_int("SELECT NumPuntiPerPremio FROM TAB_PARAMETRI", Nothing)
-        Dim importoDaRiscattare As Decimal = cl._sqlScalar_int("SELECT ImportoDaRiscattare FROM TAB_PARAMETRI", Nothing)
+        Dim importoDaRiscattare As Decimal = cl._sqlScalar_dec("SELECT ImportoDaRiscattare FROM TAB_PARAMETRI")
 
         ' Integer operands divided with "/" give a Double in VB, so Math.Floor is needed to count
         ' only complete rewards. Example: 250 points at 100 per reward gives 2.5, floored to 2,
@@ -63,7 +63,7 @@ Public Class DettFidelityCardCliente
         ' per reward gives -1 reward.
         Dim TotCreditoRaggiunto As Decimal = CInt(Math.Floor(valTotPunti / numPuntiPerPremio)) * importoDaRiscattare
 
-        Call cl._sql_comando(String.Format("UPDATE ANAGRAFICA SET TotCreditoRaggiunto = {0} WHERE IDAnagrafica = {1}", TotCreditoRaggiunto, intIDAnagrafica), "")
+        Call cl._sql_comando(String.Format(Globalization.CultureInfo.InvariantCulture, "UPDATE ANAGRAFICA SET TotCreditoRaggiunto = {0} WHERE IDAnagrafica = {1}", TotCreditoRaggiunto, intIDAnagrafica), "")
         ' Formats the credit with the document-total decimal count and currency settings, the same
         ' format used in GetPunti and the credit handler.
         txtCreditoRaggiunto.Text = Format(TotCreditoRaggiunto, RicavaFormattazioneNumeri(SQL_intNumDecTotDoc, _TipoValuta))
@@ -153,9 +153,13 @@ Public Class DettFidelityCardCliente
     Private Sub btnAddPoint_Click(sender As Object, e As EventArgs) Handles btnAddPoint.Click
         'il metodo aggiunge i punti al cliente senza che sia associato ad un documento, ad esempio nel foglio anagrafica
         If Len2(txtPuntiDaAggiungere.Text) <> 0 Then
-            ' Convert.ToInt32 accepts only whole numbers, so text that the KeyPress filter allows,
-            ' such as "1,5", throws here.
-            Dim IntPuntiDaAggiungere As Integer = Convert.ToInt32(txtPuntiDaAggiungere.Text)
+            ' Only whole numbers are accepted, so text that the KeyPress filter allows,
+            ' such as "1,5", is rejected with a message.
+            Dim IntPuntiDaAggiungere As Integer
+            If Not Integer.TryParse(txtPuntiDaAggiungere.Text, IntPuntiDaAggiungere) Then
+                MessageBox.Show("Inserire un numero intero di punti.")
+                Exit Sub
+            End If
             Add_Remove_Point("Punti aggiunti", IntPuntiDaAggiungere)
 
             ' svuota datagridview e lo ricarica
@@ -178,7 +182,11 @@ Public Class DettFidelityCardCliente
     Private Sub btnRemovePoint_Click(sender As Object, e As EventArgs) Handles btnRemovePoint.Click
         'il metodo scala i punti al cliente senza che sia associato ad un documento, ad esempio nel foglio anagrafica
         If Len2(txtPuntiDaScalare.Text) <> 0 Then
-            Dim IntPuntiDaScalare As Integer = Convert.ToInt32(txtPuntiDaScalare.Text)
+            Dim IntPuntiDaScalare As Integer
+            If Not Integer.TryParse(txtPuntiDaScalare.Text, IntPuntiDaScalare) Then
+                MessageBox.Show("Inserire un numero intero di punti.")
+                Exit Sub
+            End If
             ' Removals are stored as negative entries rather than by editing existing rows, so the
             ' SUM in GetPunti nets them out.
             Add_Remove_Point("Punti scalati", -IntPuntiDaScalare)
@@ -239,9 +247,10 @@ Public Class DettFidelityCardCliente
                 txtCreditoRaggiunto.Text = Format(NewCreditoRaggiunto, RicavaFormattazioneNumeri(SQL_intNumDecTotDoc, _TipoValuta))
             End If
         Catch ex As Exception
-            ' Any failure, including bad number text, ends up here and is dropped without a
+            ' Any failure, including bad number text, ends up here and is reported with a
             ' message, leaving the shown credit unchanged.
             Dim msgerr As String = ex.Message
+            MessageBox.Show("Errore: " & msgerr)
         End Try
     End Sub
 
@@ -347,6 +356,7 @@ Public Class DettFidelityCardCliente
         ' The confirmation is skipped when the grid is empty, because nothing is shown to delete.
         If MessageBox.Show("Verranno azzerati tutti i punti e credito accumulati dal cliente." & vbNewLine & "Confermare ?", "Messaggio conferma eliminazione", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
             Call cl._sql_comando(String.Format("DELETE FROM TabPuntiTessera WHERE IDAnagrafica = {0}", intIDAnagrafica), "")
+            Call cl._sql_comando(String.Format("UPDATE ANAGRAFICA SET TotCreditoRaggiunto = 0 WHERE IDAnagrafica = {0}", intIDAnagrafica), "")
             ' GetPunti runs after the delete so that ANAGRAFICA.TotPunti is rewritten from the
             ' now-empty table. The grid is cleared afterwards because GetPunti only appends rows.
             GetPunti()
@@ -451,6 +461,7 @@ Public Class DettFidelityCardCliente
         Dim strDescrizioneNominativo As String = cl.sqlScalar_str(strSQL).ToString
         c.InizializzaBarcodeFidelityCard(Me, strDescrizioneNominativo, _codTessera)
         c.ShowDialog()
+        Me.Cursor = Cursors.Default
     End Sub
 
     ''' <summary>
