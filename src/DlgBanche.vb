@@ -254,6 +254,7 @@ Public Class DlgBanche
 				Comando.Connection.Close()
 
 			Catch ex As Exception
+				Comando.Connection.Close()
 				MessageBox.Show(ex.Message)
 			End Try
 
@@ -330,7 +331,9 @@ Public Class DlgBanche
 			Comando.Connection.Close()
 
 		Catch ex As Exception
+			Comando.Connection.Close()
 			MessageBox.Show(ex.Message)
+			Exit Sub
 		End Try
 		''''''''''''''Aggiorno il datagrid''''''''''''''''''''''
 
@@ -418,6 +421,7 @@ Public Class DlgBanche
 	Sub SpostaUltimoRecord()
 		'Sposta l'evidenziazione sull'ultimo record
 		Dim idx As Integer = dgGrid.RowCount - 1
+		If idx < 0 Then Exit Sub
 		' Column 1 is used because column 0 (IDBanca) is hidden, and DataGridView rejects a hidden
 		' cell as CurrentCell.
 		dgGrid.CurrentCell = dgGrid(1, idx)
@@ -787,9 +791,9 @@ Public Class DlgBanche
 		ApriDLgRicerca(Nothing)
 	End Sub
 	Sub ApriDLgRicerca(strCarattere As String)
-		' Nothing opens while a form named dlgAnagrafica is open. intElementoSel is reset first,
+		' Nothing opens while a form named dlgPianoConti is open. intElementoSel is reset first,
 		' so a value left from an earlier pick is not taken as the new choice.
-		If VerificaFormAperto("dlgAnagrafica") Then Exit Sub
+		If VerificaFormAperto("dlgPianoConti") Then Exit Sub
 		VariabiliGlobali.intElementoSel = 0
 		VisualizzaFormDlgConti(strCarattere)
 	End Sub
