@@ -48,6 +48,7 @@ Public Class DlgCategProvvigioni
         ' Set after the grid is bound, so the dialog opens in insert mode even if binding raised
         ' RowEnter and switched it to edit mode.
         Registra = True
+        If dgGrid.RowCount <> 0 Then Nuovo()
 
     End Sub
 
@@ -80,6 +81,7 @@ Public Class DlgCategProvvigioni
         ' must run last to return to insert mode with a new code.
         If Registra = True Then
             SQL_InserisciInTabCATEGORIE()
+            If CampiOK = False Then Exit Sub
             txtDescrizione.Clear()
             txtID.Clear()
             txtDescrizione.Focus()
@@ -104,6 +106,7 @@ Public Class DlgCategProvvigioni
 
     Sub SQL_InserisciInTabCATEGORIE()
 
+        CampiOK = False
         Try
             Dim strDescrizione As String = Trim(txtDescrizione.Text)
 
@@ -122,8 +125,10 @@ Public Class DlgCategProvvigioni
                     Dim RowCount As Integer = cmd.ExecuteNonQuery()
                     Console.WriteLine("RowsAffected: {0}", RowCount)
                     DBconnection.Close()
+                    CampiOK = True
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Exit Sub
                 End Try
 
             End Using
@@ -217,15 +222,20 @@ Public Class DlgCategProvvigioni
 
     Sub SQL_Elimina_InTabCATEGORIE(intID As Integer)
 
-        Dim connection As New SqlConnection(GetConnectionString())
-        connection.Open()
-        Dim Tsql As String
+        Using connection As New SqlConnection(GetConnectionString())
+            Try
+                connection.Open()
+                Dim Tsql As String
 
-        Tsql = "DELETE FROM TabCategoriaProvvigione  WHERE IDCategProvv = @IDCategProvv"
-        Dim command As New SqlCommand(Tsql, connection)
-        command.Parameters.AddWithValue("@IDCategProvv", intID)
-        command.ExecuteNonQuery()
-        connection.Close()
+                Tsql = "DELETE FROM TabCategoriaProvvigione  WHERE IDCategProvv = @IDCategProvv"
+                Dim command As New SqlCommand(Tsql, connection)
+                command.Parameters.AddWithValue("@IDCategProvv", intID)
+                command.ExecuteNonQuery()
+                connection.Close()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
+        End Using
 
     End Sub
     Sub SpostaUltimoRecord()
@@ -285,9 +295,9 @@ Public Class DlgCategProvvigioni
         intIDCategorie = Nothing
         txtID.Clear()
         Dim indice As Integer
-        ' The largest stored code loses its CP prefix and is incremented: a maximum of CP7 gives 7
-        ' and proposes CP8.
-        indice = Convert.ToInt32(cl.sqlScalar_str("SELECT MAX(CodCategProvv) AS LastCod FROM TabCategoriaProvvigione").Replace("CP", "").ToString())
+        ' The largest stored code (longest first, then highest) loses its CP prefix and is
+        ' incremented: a maximum of CP7 gives 7 and proposes CP8.
+        indice = Convert.ToInt32(cl.sqlScalar_str("SELECT TOP 1 CodCategProvv AS LastCod FROM TabCategoriaProvvigione ORDER BY LEN(CodCategProvv) DESC, CodCategProvv DESC").Replace("CP", "").ToString())
         txtcodice.Text = "CP" & indice + 1
 
         txtDescrizione.Focus()
