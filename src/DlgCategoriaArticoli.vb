@@ -224,17 +224,22 @@ Public Class DlgCategoriaArticoli
 
     Public Sub SQL_Elimina_InTabCATEGORIE(intID As Integer)
         Dim sql As String
-        Dim conn As New SqlConnection(DB_connessione.GetConnectionString())
-        conn.Open()
+        Using conn As New SqlConnection(DB_connessione.GetConnectionString())
+            Try
+                conn.Open()
 
-        sql = "DELETE FROM CATEGORIE  " +
-            "WHERE IDcategorie = @IDcategorie"
+                sql = "DELETE FROM CATEGORIE  " +
+                    "WHERE IDcategorie = @IDcategorie"
 
-        Dim command As New SqlCommand(sql, conn)
-        command.Parameters.AddWithValue("@IDcategorie", intID)
-        ' Deletes by IDcategorie alone; IDAzienda is not part of the WHERE clause.
-        command.ExecuteNonQuery()
-        conn.Close()
+                Dim command As New SqlCommand(sql, conn)
+                command.Parameters.AddWithValue("@IDcategorie", intID)
+                ' Deletes by IDcategorie alone; IDAzienda is not part of the WHERE clause.
+                command.ExecuteNonQuery()
+                conn.Close()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
+        End Using
     End Sub
 
     Public Sub SpostaUltimoRecord()
@@ -299,9 +304,11 @@ Public Class DlgCategoriaArticoli
     End Sub
 
     Private Sub dgGrid_KeyDown(sender As Object, e As KeyEventArgs) Handles dgGrid.KeyDown
-        ' The Delete key in the grid runs the same confirmed deletion as EliminaRigaCorrente.
+        ' The Delete key in the grid runs the same checked and confirmed deletion as btnDel.
         If e.KeyCode = Keys.Delete Then
-            EliminaRigaCorrente()
+            If SQL_ConsentiEliminCategorie(intIDCategorie) = True Then
+                EliminaRigaCorrente()
+            End If
         End If
     End Sub
 
