@@ -223,8 +223,8 @@ Public Class DlgCategoriaClienti
 
 
     ''' <summary>
-    ''' The Delete key reaches this method directly. The Elimina button first asks
-    ''' SQL_ConsentiEliminCategorie.
+    ''' Both the Delete key and the Elimina button first ask
+    ''' SQL_ConsentiEliminCategorieClienti.
     ''' </summary>
     Public Sub EliminaRigaCorrente()
 
@@ -271,16 +271,20 @@ Public Class DlgCategoriaClienti
         Dim sqlConnection1 As SqlConnection
 
         sqlConnection1 = New SqlConnection(GetConnectionString())
-        sqlConnection1.Open()
+        Try
+            sqlConnection1.Open()
 
-        strSQLdelete = "DELETE FROM TabCategoriaCliente " & _
-            " WHERE IDcategoriaCliente = @IDcategoriaCliente"
+            strSQLdelete = "DELETE FROM TabCategoriaCliente " & _
+                " WHERE IDcategoriaCliente = @IDcategoriaCliente"
 
-        Dim cmd As SqlCommand = New SqlCommand(strSQLdelete, sqlConnection1)
-        cmd.Parameters.AddWithValue("@IDcategoriaCliente", intID)
-        cmd.ExecuteNonQuery()
+            Dim cmd As SqlCommand = New SqlCommand(strSQLdelete, sqlConnection1)
+            cmd.Parameters.AddWithValue("@IDcategoriaCliente", intID)
+            cmd.ExecuteNonQuery()
 
-        sqlConnection1.Close()
+            sqlConnection1.Close()
+        Finally
+            sqlConnection1.Dispose()
+        End Try
 
     End Sub
 
@@ -291,6 +295,8 @@ Public Class DlgCategoriaClienti
     Public Sub SpostaUltimoRecord()
 
         Dim intRiga As Integer
+
+        If dgGrid.RowCount = 0 Then Exit Sub
 
         intRiga = dgGrid.RowCount - 1
 
@@ -376,7 +382,7 @@ Public Class DlgCategoriaClienti
 
 
     Private Sub dgGrid_KeyDown(sender As Object, e As KeyEventArgs) Handles dgGrid.KeyDown
-        If e.KeyCode = Keys.Delete Then EliminaRigaCorrente()
+        If e.KeyCode = Keys.Delete AndAlso SQL_ConsentiEliminCategorieClienti(intIDCategorie) Then EliminaRigaCorrente()
     End Sub
 
     Private Sub dgGrid_DoubleClick(sender As Object, e As EventArgs) Handles dgGrid.DoubleClick
@@ -434,9 +440,9 @@ Public Class DlgCategoriaClienti
 
     Private Sub btnDel_Click(sender As Object, e As EventArgs) Handles btnDel.Click
 
-        ' Deletion goes ahead only when SQL_ConsentiEliminCategorie returns True for the current
-        ' ID.
-        If SQL_ConsentiEliminCategorie(intIDCategorie) = False Then Exit Sub
+        ' Deletion goes ahead only when SQL_ConsentiEliminCategorieClienti returns True for the
+        ' current ID.
+        If SQL_ConsentiEliminCategorieClienti(intIDCategorie) = False Then Exit Sub
 
         EliminaRigaCorrente()
 
