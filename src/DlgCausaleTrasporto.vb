@@ -78,6 +78,7 @@ Public Class DlgCausaleTrasporto
 
         If Registra = True Then
             Call Inserisci()
+            If CampiOK = False Then Exit Sub
             txtDescrizione.Clear()
             txtID.Clear()
             txtDescrizione.Focus()
@@ -95,7 +96,7 @@ Public Class DlgCausaleTrasporto
 
     ''' <summary>
     ''' The statement sets only CausaleTrasporto, so IDCausale gets its value from the database. A
-    ''' failed insert only shows a message, and the grid is still reloaded.
+    ''' failed insert only shows a message and leaves the grid and the typed text as they are.
     ''' </summary>
     Sub Inserisci()
         Try
@@ -106,6 +107,7 @@ Public Class DlgCausaleTrasporto
 
             CausaleTrasporto = Trim(txtDescrizione.Text)
 
+            CampiOK = False
             SqlCausale = "INSERT INTO TabCausaleTrasporto ([CausaleTrasporto]) VALUES" & " (@CausaleTrasporto) "
 
             Using sqlConnection1 As New SqlConnection(GetConnectionString)
@@ -120,10 +122,12 @@ Public Class DlgCausaleTrasporto
                 Try
                     sqlConnection1.Open()
                     rowsAffected = cmd.ExecuteNonQuery()
+                    CampiOK = True
                     Console.WriteLine("RowsAffected: {0}", rowsAffected)
                     sqlConnection1.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Exit Sub
                 End Try
             End Using
 
@@ -217,22 +221,27 @@ Public Class DlgCausaleTrasporto
         End If
     End Sub
     ''' <summary>
-    ''' This method has no Try, so a database error propagates to EliminaRigaCorrente and the event
-    ''' handler that called it.
+    ''' A database error is shown in a message and the connection is released; EliminaRigaCorrente
+    ''' then reloads the grid.
     ''' </summary>
     Sub Elimina(ByVal intID As Integer)
-        Dim conn As New SqlConnection(GetConnectionString)
-        Dim sqlDelCausale As String
-        Dim comm As SqlCommand
+        Using conn As New SqlConnection(GetConnectionString)
+            Dim sqlDelCausale As String
+            Dim comm As SqlCommand
 
-        conn.Open()
-        sqlDelCausale = "DELETE FROM TabCausaleTrasporto " & _
-                    " WHERE IDCausale = @IDCausale"
+            Try
+                conn.Open()
+                sqlDelCausale = "DELETE FROM TabCausaleTrasporto " & _
+                            " WHERE IDCausale = @IDCausale"
 
-        comm = New SqlCommand(sqlDelCausale, conn)
-        comm.Parameters.AddWithValue("@IDCausale", intID)
-        comm.ExecuteNonQuery()
-        conn.Close()
+                comm = New SqlCommand(sqlDelCausale, conn)
+                comm.Parameters.AddWithValue("@IDCausale", intID)
+                comm.ExecuteNonQuery()
+                conn.Close()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
+        End Using
     End Sub
 
     ''' <summary>
@@ -242,6 +251,7 @@ Public Class DlgCausaleTrasporto
     Sub SpostaUltimoRecord()
         Dim intUltimaRiga As Integer
         intUltimaRiga = dgGrid.RowCount - 1
+        If intUltimaRiga < 0 Then Exit Sub
         dgGrid.CurrentCell = dgGrid(1, intUltimaRiga)
     End Sub
 
