@@ -73,6 +73,7 @@ Public Class DlgCausaliDoc
 
     Private Sub btnInsert_Click(sender As Object, e As EventArgs) Handles btnInsert.Click
 
+        If dgGrid.RowCount = 0 Then Exit Sub
         Dim Dlg As New fmAddCausalevb
         With Dlg
             .Owner = Me
@@ -176,9 +177,9 @@ Public Class DlgCausaliDoc
         Dim boolPredef As Boolean = dgGrid("predef", numRiga).Value
 
         Dim boolSelect As Boolean
-        ' First every other row in the table is cleared, and then the loop unchecks every grid
+        ' First every other row of this coding type is cleared, and then the loop unchecks every grid
         ' row, so at most one row can remain the default.
-        cl._sql_comando("UPDATE TabCodificaFattPA SET [predefinito] = 'False'" & " WHERE IDCodifica <> '" & intIDCodifica & "'", "")
+        cl._sql_comando("UPDATE TabCodificaFattPA SET [predefinito] = 'False'" & " WHERE IDCodifica <> '" & intIDCodifica & "'" & " AND TipoCodifica = '" & Replace(_TipoCodifica, "'", "''") & "'", "")
         'deassegna il valore di tutti i precedenti predefiniti
         Dim i As Integer
         While i <> dgGrid.RowCount
