@@ -250,7 +250,7 @@ Public Class DlgCentriDiCosto
     End Sub
 
     ''' <summary>
-    ''' Deletes by ID alone and has no Try, so a connection or SQL error reaches the caller.
+    ''' Deletes by ID alone and has no Catch, so a connection or SQL error reaches the caller.
     ''' </summary>
     Public Sub SQL_Elimina(intID As Integer)
 
@@ -258,15 +258,18 @@ Public Class DlgCentriDiCosto
 
         Dim connection As SqlClient.SqlConnection
         connection = New SqlClient.SqlConnection(DB_connessione.GetConnectionString())
-        connection.Open()
+        Try
+            connection.Open()
 
-        strSql = "DELETE FROM TabRifCodici " _
-                        & " WHERE ID = @ID"
+            strSql = "DELETE FROM TabRifCodici " _
+                            & " WHERE ID = @ID"
 
-        Dim command As New SqlClient.SqlCommand(strSql, connection)
-        command.Parameters.AddWithValue("@ID", intID)
-        Dim result As Object = command.ExecuteNonQuery() 'Cancella il record sul DB
-        connection.Close()
+            Dim command As New SqlClient.SqlCommand(strSql, connection)
+            command.Parameters.AddWithValue("@ID", intID)
+            Dim result As Object = command.ExecuteNonQuery() 'Cancella il record sul DB
+        Finally
+            connection.Close()
+        End Try
 
     End Sub
 
@@ -358,7 +361,7 @@ Public Class DlgCentriDiCosto
 
     Private Sub dgGrid_KeyDown(sender As Object, e As KeyEventArgs) Handles dgGrid.KeyDown
 
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso SQL_ConsentiEliminaCentroDiCosto(ID) Then
             EliminaRigaCorrente()
         End If
     End Sub
