@@ -53,6 +53,7 @@ Public Class DlgCodiciStati
 
         If Registra = True Then
             Inserisci()
+            If CampiOK = False Then Exit Sub
             txtDescrizione.Clear()
             txtID.Clear()
             txtDescrizione.Focus()
@@ -72,10 +73,11 @@ Public Class DlgCodiciStati
         End If
     End Sub
     ''' <summary>
-    ''' Errors from opening the connection or executing the command are shown by the inner Catch and
-    ''' not rethrown, so the grid is still reloaded afterwards.
+    ''' Errors from opening the connection or executing the command are shown by the inner Catch,
+    ''' which leaves before the reload so the typed fields are kept.
     ''' </summary>
     Sub Inserisci()
+        CampiOK = False
         Try
             Dim strDescrizione As String = Trim(txtDescrizione.Text)
 
@@ -92,10 +94,12 @@ Public Class DlgCodiciStati
                     c.Open()
                     Dim rowsAffected As Integer = command.ExecuteNonQuery()
                     Console.WriteLine("RowsAffected: {0}", rowsAffected)
+                    CampiOK = True
                     c.Close()
                 Catch ex2 As Exception
 
                     MessageBox.Show(ex2.Message)
+                    Exit Sub
                 End Try
 
             End Using
@@ -182,8 +186,9 @@ Public Class DlgCodiciStati
             ' removed row.
             cl._sql_comando("DELETE FROM Tab_CodiciISOStati  WHERE IDStato= '" & intIDStato & "'", "")
 
-            dgGrid.CurrentCell = dgGrid(1, I)
             Filtra(Nothing, Nothing)
+            If I >= dgGrid.RowCount Then I = dgGrid.RowCount - 1
+            If I >= 0 Then dgGrid.CurrentCell = dgGrid(1, I)
 
             txtDescrizione.Clear()
 
