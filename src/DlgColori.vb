@@ -189,17 +189,18 @@ Public Class DlgColori
     Sub SQL_Elimina_InTabColori(intID As Integer)
 
         Dim SQLStmt As String
-        Dim cn1 As New SqlConnection(GetConnectionString)
         Dim cmd1 As SqlCommand
 
-        cn1.Open()
+        Using cn1 As New SqlConnection(GetConnectionString)
+            cn1.Open()
 
-        SQLStmt = "DELETE FROM TabColori  WHERE IDColore = " & intID
+            SQLStmt = "DELETE FROM TabColori  WHERE IDColore = " & intID
 
-        cmd1 = New SqlCommand(SQLStmt, cn1)
+            cmd1 = New SqlCommand(SQLStmt, cn1)
 
-        cmd1.ExecuteNonQuery()
-        cn1.Close()
+            cmd1.ExecuteNonQuery()
+            cn1.Close()
+        End Using
     End Sub
 
     ''' <summary>
@@ -275,9 +276,9 @@ Public Class DlgColori
     End Sub
 
     Private Sub dgGrid_KeyDown(sender As Object, e As KeyEventArgs) Handles dgGrid.KeyDown
-        ' The Delete key calls EliminaRigaCorrente directly, without the SQL_ConsentiEliminaColore
+        ' The Delete key calls EliminaRigaCorrente only after the same SQL_ConsentiEliminaColore
         ' check that btnDel_Click makes first.
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso ModSQl_VerificaEliminazione.SQL_ConsentiEliminaColore(intIDColore) Then
             Call EliminaRigaCorrente()
         End If
     End Sub
@@ -554,7 +555,7 @@ Public Class DlgColori
         ' position.
         Call Filtra_Colori()
 
-        dgGrid.CurrentCell = dgGrid.Item("DescrColore", rigaCorr)
+        If rigaCorr < dgGrid.RowCount Then dgGrid.CurrentCell = dgGrid.Item("DescrColore", rigaCorr)
         txtID.Text = intIDColore
 
     End Sub
@@ -734,9 +735,9 @@ Public Class DlgColori
                     " WHERE   " &
                     "(TabColori.IDColore > 0) " & strFiltroAbilitati.ToString.Substring(0) & " ORDER BY DescrizioneColore"
             Else
-                ' The INNER JOIN is filtered by article only, not by size, so a colour associated
-                ' with several sizes of the article appears once for each of them.
-                strSQL = "SELECT TabColori.IDColore, TabColori.DescrizioneColore, TabColori.Abilitato, TabColori.HexColor, TabColori.IDCategColore, TabCategoriaColori.CategoriaColore, TabColoriAbilitatiXTaglie.Abilitato " &
+                ' The INNER JOIN is filtered by article only, not by size; DISTINCT keeps a colour
+                ' associated with several sizes of the article to a single row.
+                strSQL = "SELECT DISTINCT TabColori.IDColore, TabColori.DescrizioneColore, TabColori.Abilitato, TabColori.HexColor, TabColori.IDCategColore, TabCategoriaColori.CategoriaColore, TabColoriAbilitatiXTaglie.Abilitato " &
                     "FROM  TabColori " &
                     " LEFT OUTER JOIN TabCategoriaColori ON TabColori.IDCategColore = TabCategoriaColori.ID " &
                     "INNER JOIN TabColoriAbilitatiXTaglie ON TabColori.IDColore = TabColoriAbilitatiXTaglie.IDColore   " &
@@ -809,12 +810,12 @@ Public Class DlgColori
                     dgGrid.Item("colAssocia", RigaCorr).Value = True
                     Dim ID As Integer
 
-                    ' Counts associations for this article and size regardless of colour, so only
-                    ' the first association of a size skips the category check.
-                    strSQL = String.Format("SELECT COUNT(*) FROM TabColoriAbilitatiXTaglie WHERE IDArticolo ='{0}' AND IDTaglia ='{1}'", _intIDArt, _intIDTaglia)
+                    ' Counts associations for this article regardless of colour and size, so only
+                    ' the first association of the article skips the category check.
+                    strSQL = String.Format("SELECT COUNT(*) FROM TabColoriAbilitatiXTaglie WHERE IDArticolo ='{0}'", _intIDArt)
                     ID = cl._sqlScalar_int(strSQL, Nothing)
 
-                    ' First colour for this size: the row is inserted and
+                    ' First colour for this article: the row is inserted and
                     ' ARTICOLI.IDCategoriaColore is set to the combo's category.
                     If ID = 0 Then
 
