@@ -93,7 +93,7 @@ Public Class DlgDescrizioneListini
         Using connection As New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
             Dim command As New SqlClient.SqlCommand(strQuery, connection)
             command.Parameters.AddWithValue("@Descrizione", Descrizione)
-            command.Parameters.AddWithValue("@ID", intIDListino)
+            command.Parameters.AddWithValue("@ID", dgGrid.Item(0, intRigaPrec).Value)
 
             Try
                 connection.Open()
@@ -109,7 +109,7 @@ Public Class DlgDescrizioneListini
         ' Column 2 is the first visible column (ID and IDListino are hidden). Setting CurrentCell
         ' raises RowEnter, which refills the text boxes from the database.
         dgGrid.CurrentCell = dgGrid.Item(2, intRigaPrec)
-        txtID.Text = intIDListino
+        txtID.Text = dgGrid.Item(0, intRigaPrec).Value
 
     End Sub
     Public Sub SpostaUltimoRecord()
