@@ -32,6 +32,10 @@ Public Class DlgElencoServizi
     ''' </summary>
     Dim Registra As Boolean
     ''' <summary>
+    ''' Set by Inserisci: True only when the INSERT has been executed.
+    ''' </summary>
+    Dim bitInserito As Boolean
+    ''' <summary>
     ''' Result of controllaDati, which btnInsert_Click reads before saving anything.
     ''' </summary>
     Public esito As Boolean
@@ -225,13 +229,14 @@ Public Class DlgElencoServizi
 
     End Sub
     ''' <summary>
-    ''' Exceptions from either branch are caught here without any message.
+    ''' Exceptions from either branch are caught here and shown in a message.
     ''' </summary>
     Public Sub InserisciModificaNuovaRiga()
         Try
 
             If Registra = True Then
                 Inserisci()
+                If bitInserito = False Then Exit Sub
 
                 ' After an insert, SpostaUltimoRecord selects the last row, whose RowEnter fills
                 ' the panel. Nuovo then blanks it again, so the grid highlights the new record
@@ -259,7 +264,7 @@ Public Class DlgElencoServizi
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -268,6 +273,7 @@ Public Class DlgElencoServizi
     ''' and an empty price becomes 0. CDec reads the price text with the current culture.
     ''' </summary>
     Public Sub Inserisci()
+        bitInserito = False
 
         ' If no VAT code is selected, SelectedValue is Nothing, which converts to 0.
         Dim intIdCodIva As Integer = cmbCodiceIVA.SelectedValue
@@ -304,14 +310,17 @@ Public Class DlgElencoServizi
             cmdInsert.Parameters.AddWithValue("@IDTipoConto", intIdTipoConto)
             cmdInsert.Parameters.AddWithValue("@IDAzienda", intIDAziendaCorrente)
 
-            ' If the INSERT fails, the message is shown and execution still reaches VisTutto, so
-            ' the grid reloads in either case.
+            ' If the INSERT fails, the message is shown and the sub returns before VisTutto, so
+            ' the panel keeps the typed data.
             Try
                 cmdInsert.Connection.Open()
                 cmdInsert.ExecuteNonQuery()
-                cmdInsert.Connection.Close()
+                bitInserito = True
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                Exit Sub
+            Finally
+                cmdInsert.Connection.Close()
             End Try
             ' The list is reloaded without ORDER BY, and the next lines select the last row as the
             ' one just added.
@@ -375,9 +384,11 @@ Public Class DlgElencoServizi
             Try
                 UpdateRecord_RegCassa.Connection.Open()
                 UpdateRecord_RegCassa.ExecuteNonQuery()
-                UpdateRecord_RegCassa.Connection.Close()
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                Exit Sub
+            Finally
+                UpdateRecord_RegCassa.Connection.Close()
             End Try
 
             ' numRiga must still be the row of intIDServizio. RowEnter and CellClick keep the two
@@ -524,7 +535,7 @@ Public Class DlgElencoServizi
             ' then rounded to the price decimals.
             txtImportoIvato.Text = FormatNumber(CalcoloIVA(DsServizi.Tables(0).Rows(i)("Prezzo"), IntIdIVA), SQL_intNumDecPrz())
 
-            cmbTipoConto.SelectedValue = Convert.ToInt32(DsServizi.Tables(0).Rows(i)("IDTipoConto"))
+            If Not IsDBNull(DsServizi.Tables(0).Rows(i)("IDTipoConto")) Then cmbTipoConto.SelectedValue = Convert.ToInt32(DsServizi.Tables(0).Rows(i)("IDTipoConto"))
 
             ' A null account type clears both the combo and the type box; otherwise the type is
             ' looked up from the id.
@@ -621,6 +632,11 @@ Public Class DlgElencoServizi
 
         ' riporto il numero della riga corrente
         numRiga = rigaCorrenteClick.RowIndex
+        If intIDServizio <> CInt(dgServizi.Item(0, numRiga).Value) Then
+            intIDServizio = CInt(dgServizi.Item(0, numRiga).Value)
+            txtID.Text = CStr(intIDServizio)
+            PopolaTextBox()
+        End If
         Registra = False
         btnInsert.Text = "Salva" & vbCrLf & "modifiche"
     End Sub
@@ -1166,7 +1182,8 @@ Public Class DlgElencoServizi
     ''' </summary>
     Private Sub txtImporto_LostFocus(sender As Object, e As System.EventArgs) Handles txtImporto.LostFocus
         WhiteColor(txtImporto)
-        txtImporto.Text.Replace(".", ",")
+        ' A dot is a decimal mark only when there is no comma; in "1.234,50" it groups thousands.
+        If txtImporto.Text.IndexOf(",") < 0 Then txtImporto.Text = txtImporto.Text.Replace(".", ",")
 
         Dim Prz As Decimal
         If Len2(txtImporto.Text) = 0 Then
