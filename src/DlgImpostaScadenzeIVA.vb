@@ -54,13 +54,14 @@ Public Class DlgImpostaScadenzeIVA
             ' Chiudi la connessione
             con.Close()
         End Using
-        ' DialogResult is never set on this path, so a caller using ShowDialog gets Cancel here as
-        ' well as from Annulla.
+        ' DialogResult is set to OK on this path, so a caller using ShowDialog can tell it apart
+        ' from Annulla.
+        Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
     Sub SelDateScadenze(intID As Integer)
-        Dim conn As SqlConnection
-        Dim reader As SqlDataReader
+        Dim conn As SqlConnection = Nothing
+        Dim reader As SqlDataReader = Nothing
         Dim strSQL As String
         Dim giornoInzio, giornoFine, meseInizio, meseFINe As Integer
         Try
@@ -99,6 +100,9 @@ Public Class DlgImpostaScadenzeIVA
             dteDataFIne.Value = datefine
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            If conn IsNot Nothing Then conn.Dispose()
         End Try
 
     End Sub
