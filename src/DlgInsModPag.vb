@@ -48,6 +48,7 @@ Public Class DlgInsModPag
             ' offers the same payment types.
             DlgModPag.clFatt.DSTabCodificaFattPA("WHERE TipoCodifica = 'MP'")
             DlgModPag.ShowDialog()
+            DlgModPag.Dispose()
 
             If intElementoSel = 0 Or intElementoSel = Nothing Then
                 cmbTipoPagamento.Text = txtCodifica
@@ -67,6 +68,10 @@ Public Class DlgInsModPag
             End If
 
         Catch ex As Exception
+            MessageBox.Show("ATTENZIONE: " & ex.Message,
+            Application.ProductName,
+            MessageBoxButtons.OK,
+            MessageBoxIcon.Warning)
         End Try
     End Sub
     ''' <summary>
@@ -89,6 +94,12 @@ Public Class DlgInsModPag
                 lblDescrModPag.Text = TabDescrizioni.Tables(0).Rows(I).Item("Codifica").ToString
             Next
         Catch ex As Exception
+            cmbTipoPagamento.SelectedIndex = -1
+            lblDescrModPag.Text = ""
+            MessageBox.Show("ATTENZIONE: " & ex.Message,
+            Application.ProductName,
+            MessageBoxButtons.OK,
+            MessageBoxIcon.Warning)
         End Try
     End Sub
     ''' <summary>
