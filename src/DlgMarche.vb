@@ -249,6 +249,8 @@ Public Class DlgMarche
             ' This reset comes after the refresh, so the method returns with no brand selected and
             ' a second Delete does nothing until another row is entered.
             intIDMarca = 0
+            Registra = True
+            btnInsert.Text = "Salva"
         ElseIf risposta = MsgBoxResult.No Then
         End If
 
