@@ -22,6 +22,7 @@ Public Class DlgNoteDocumenti
     ''' True sends Save down the INSERT path of InserisciModificaRiga, False down the UPDATE path.
     ''' </summary>
     Dim Registra As Boolean
+    Private InserimentoRiuscito As Boolean
     Public esito As Boolean
 
     Private Sub DlgNoteDocumenti_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
@@ -61,6 +62,7 @@ Public Class DlgNoteDocumenti
         ' update mode, so Nuovo is called afterwards to return to an empty insert form.
         If Registra = True Then
             SQL_InserisciInTabNoteDocumento()
+            If Not InserimentoRiuscito Then Exit Sub
             txtDescrizione.Clear()
             txtID.Clear()
             txtDescrizione.Focus()
@@ -81,6 +83,7 @@ Public Class DlgNoteDocumenti
     End Sub
 
     Public Sub SQL_InserisciInTabNoteDocumento()
+        InserimentoRiuscito = False
         Try
             ' Surrounding spaces are trimmed before saving.
             Dim TestoNote As String = Trim(txtDescrizione.Text)
@@ -91,15 +94,17 @@ Public Class DlgNoteDocumenti
                 Dim sql As New SqlClient.SqlCommand(sqlcmd, OpenConn)
                 sql.Parameters.AddWithValue("@NoteDoc", TestoNote)
 
-                ' A database error is shown to the user, and the grid is still reloaded
-                ' afterwards.
+                ' A database error is shown to the user, and the grid and the typed note are
+                ' left as they are.
                 Try
                     OpenConn.Open()
                     Dim rowsAffected As Integer = sql.ExecuteNonQuery()
+                    InserimentoRiuscito = True
                     Console.WriteLine("RowsAffected: {0}", rowsAffected)
                     OpenConn.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Exit Sub
                 End Try
 
             End Using
@@ -118,7 +123,7 @@ Public Class DlgNoteDocumenti
 
         Dim numrec As Integer
         If dgGrid.RowCount <> 0 Then
-            If intIDNoteDoc = 0 Or intIDNoteDoc = "" Then Exit Sub
+            If intIDNoteDoc = 0 Then Exit Sub
             Dim TestoNote As String = Trim(txtDescrizione.Text)
             ' The row index is kept so the same position can be made current again once the grid
             ' is rebuilt.
@@ -147,7 +152,7 @@ Public Class DlgNoteDocumenti
         End If
     End Sub
     Public Sub EliminaRigaCorrente()
-        If intIDNoteDoc = 0 Or intIDNoteDoc = "" Then Exit Sub
+        If intIDNoteDoc = 0 Then Exit Sub
 
         Dim risposta As String
         risposta = MessageBox.Show("Vuoi eliminare il record corrente?", "Conferma eliminazione", MessageBoxButtons.YesNo)
@@ -173,15 +178,20 @@ Public Class DlgNoteDocumenti
     Public Sub SQL_Elimina_InTabNoteDocumento(ByVal intID As Integer)
 
         Dim sqlcmd As String
-        Dim GarsaviaServerConn As New SqlClient.SqlConnection(DB_connessione.GetConnectionString())
-        GarsaviaServerConn.Open()
+        Using GarsaviaServerConn As New SqlClient.SqlConnection(DB_connessione.GetConnectionString())
+            Try
+                GarsaviaServerConn.Open()
 
-        sqlcmd = ("DELETE FROM TabNoteDocumento " &
-                       " WHERE IDNoteDoc = @IDNoteDoc")
-        Dim sql As New SqlClient.SqlCommand(sqlcmd, GarsaviaServerConn)
-        sql.Parameters.AddWithValue("@IDNoteDoc", intID)
-        sql.ExecuteNonQuery()
-        GarsaviaServerConn.Close()
+                sqlcmd = ("DELETE FROM TabNoteDocumento " &
+                               " WHERE IDNoteDoc = @IDNoteDoc")
+                Dim sql As New SqlClient.SqlCommand(sqlcmd, GarsaviaServerConn)
+                sql.Parameters.AddWithValue("@IDNoteDoc", intID)
+                sql.ExecuteNonQuery()
+                GarsaviaServerConn.Close()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
+        End Using
     End Sub
     Public Sub SpostaUltimoRecord()
         ' Making a cell current fires RowEnter, which loads that row into the edit box.
