@@ -228,21 +228,24 @@ Public Class DlgNotePieDiPagina
         Dim strInserisci As String
 
         strConnessione = New SqlConnection(GetConnectionString())
-        strConnessione.Open()
+        Using strConnessione
+            strConnessione.Open()
 
-        strInserisci = "DELETE FROM TabNotePieDiPagina " &
-            " WHERE IDNotePieDiagina = @IDNotePieDiagina"
+            strInserisci = "DELETE FROM TabNotePieDiPagina " &
+                " WHERE IDNotePieDiagina = @IDNotePieDiagina"
 
-        Dim sqlCmd = New SqlCommand(strInserisci, strConnessione)
-        sqlCmd.Parameters.AddWithValue("@IDNotePieDiagina", intID)
-        sqlCmd.ExecuteNonQuery() 'Eseguo azione sql
+            Dim sqlCmd = New SqlCommand(strInserisci, strConnessione)
+            sqlCmd.Parameters.AddWithValue("@IDNotePieDiagina", intID)
+            sqlCmd.ExecuteNonQuery() 'Eseguo azione sql
 
-        strConnessione.Close()
+            strConnessione.Close()
+        End Using
     End Sub
 
     Sub SpostaUltimoRecord()
         Dim RCorr As Integer
 
+        If dgGrid.RowCount = 0 Then Exit Sub
         ' Assumes the newest note sorts last. With 3 rows, RCorr is 2.
         RCorr = dgGrid.RowCount - 1 ' vai in fondo ai dati nel datagrid
         dgGrid.CurrentCell = dgGrid.Item(1, RCorr) 'posiziona sul record inserito
