@@ -233,14 +233,15 @@ Public Class DlgPorto
 
     Sub Elimina(intID As Integer)
         ' This method has no Try, so a connection or SQL error reaches the caller.
-        Dim connection As New SqlConnection(DB_connessione.GetConnectionString)
-        connection.Open()
-        Dim strSQLcmd = "DELETE FROM TAbePorto  WHERE IDPorto = @IDPorto"
-        Dim cmd As New SqlCommand(strSQLcmd, connection)
-        cmd.Parameters.AddWithValue("@IDPorto", intID)
+        Using connection As New SqlConnection(DB_connessione.GetConnectionString)
+            connection.Open()
+            Dim strSQLcmd = "DELETE FROM TAbePorto  WHERE IDPorto = @IDPorto"
+            Dim cmd As New SqlCommand(strSQLcmd, connection)
+            cmd.Parameters.AddWithValue("@IDPorto", intID)
 
-        cmd.ExecuteNonQuery()
-        connection.Close()
+            cmd.ExecuteNonQuery()
+            connection.Close()
+        End Using
 
     End Sub
 
