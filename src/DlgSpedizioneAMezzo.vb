@@ -182,7 +182,12 @@ Public Class DlgSpedizioneAMezzo
                     ' cleared and the key set to 0, so the next Save inserts.
                     num = dgGrid.CurrentRow.Index
 
-                    Call Elimina(intIDAmezzo)
+                    Try
+                        Call Elimina(intIDAmezzo)
+                    Catch ex As Exception
+                        MessageBox.Show(ex.Message)
+                        Exit Sub
+                    End Try
 
                     dgGrid.CurrentCell = dgGrid(1, num)
                     VisTutto()
@@ -197,21 +202,24 @@ Public Class DlgSpedizioneAMezzo
     End Sub
 
     ''' <summary>
-    ''' Deletes by key. Unlike Inserisci and Modifica, this method has no error handling, so an
-    ''' exception reaches the code that called it.
+    ''' Deletes by key. Unlike Inserisci and Modifica, this method does not catch errors, so an
+    ''' exception reaches the code that called it; the connection is closed either way.
     ''' </summary>
     Public Sub Elimina(intID As Integer)
         Dim strSQL As String
         Dim dbCon As SqlClient.SqlConnection
         dbCon = New SqlClient.SqlConnection(GetConnectionString())
 
-        dbCon.Open()
-        strSQL = "DELETE FROM TabeAmezzo  WHERE IDAmezzo = @IDAmezzo"
-        Dim dbCom As SqlClient.SqlCommand
-        dbCom = New SqlClient.SqlCommand(strSQL, dbCon)
-        dbCom.Parameters.AddWithValue("@IDAmezzo", intID)
-        dbCom.ExecuteNonQuery()
-        dbCon.Close()
+        Try
+            dbCon.Open()
+            strSQL = "DELETE FROM TabeAmezzo  WHERE IDAmezzo = @IDAmezzo"
+            Dim dbCom As SqlClient.SqlCommand
+            dbCom = New SqlClient.SqlCommand(strSQL, dbCon)
+            dbCom.Parameters.AddWithValue("@IDAmezzo", intID)
+            dbCom.ExecuteNonQuery()
+        Finally
+            dbCon.Close()
+        End Try
         dbCon = Nothing
 
     End Sub
