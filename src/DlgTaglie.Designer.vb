@@ -621,11 +621,11 @@ Partial Class DlgTaglie
         'colVisibile
         '
         Me.colVisibile.DataPropertyName = "Visibile"
-        Me.colVisibile.FalseValue = ""
+        Me.colVisibile.FalseValue = False
         Me.colVisibile.HeaderText = "Visibile"
-        Me.colVisibile.IndeterminateValue = ""
+        Me.colVisibile.IndeterminateValue = Nothing
         Me.colVisibile.Name = "colVisibile"
-        Me.colVisibile.TrueValue = ""
+        Me.colVisibile.TrueValue = True
         Me.colVisibile.Width = 60
         '
         'DlgTaglie
