@@ -59,9 +59,8 @@ Public Class DlgTaglie
         If SQL_ConsentiEliminaTaglia(intIDTaglia) = False Then
             MessageBox.Show("Questa taglia è associata a uno o più prodotti:" & vbCrLf & vbCrLf, " ATTENZIONE Impossibile Eliminare ", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            If SQL_ConsentiEliminaTaglieInMOvimenti(intIDTaglia) = False Then
-                DeleteTaglia()
-            Else
+            ' When it refuses, SQL_ConsentiEliminaTaglieInMOvimenti has already shown why.
+            If SQL_ConsentiEliminaTaglieInMOvimenti(intIDTaglia) = True Then
                 DeleteTaglia()
             End If
         End If
@@ -106,7 +105,11 @@ Public Class DlgTaglie
 
     Private Sub opzAbilitati_Click(ByVal sender As Object, ByVal e As EventArgs) Handles opzAbilitati.Click, opzMostraTutte.Click
 
-        Filtra_Taglie(strCOndizWhere, "DescrizioneTaglia")
+        Dim iCondizWhere As String = strCOndizWhere
+        If Trim(txtFiltroDescrizioneTaglia.Text) <> String.Empty Then
+            iCondizWhere = "WHERE DescrizioneTaglia LIKE '%" & Trim(Apici(txtFiltroDescrizioneTaglia.Text)) & "%'"
+        End If
+        Filtra_Taglie(iCondizWhere, "DescrizioneTaglia")
 
     End Sub
 
@@ -355,7 +358,7 @@ Public Class DlgTaglie
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 
