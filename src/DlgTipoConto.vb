@@ -112,8 +112,9 @@ Public Class DlgTipoConto
     '******************************************************************
     Private Sub btnModifica_Click(sender As Object, e As EventArgs) Handles btnModifica.Click
         With dgGrid
-            ' Section and type are read from row numRiga, the row last entered, so the grid must
-            ' contain at least one row.
+            ' Section and type are read from row numRiga, the row last entered, so with an empty
+            ' grid nothing is opened.
+            If .RowCount = 0 Then Exit Sub
             Dim strSezBilancio As String = CType(.Item("colSezioneBilancio", numRiga).Value, String)
             Dim strTipTologia As String = CType(.Item("Tipologia", numRiga).Value, String)
             Dim frm As New RegistraConto
@@ -263,7 +264,8 @@ Public Class DlgTipoConto
                 End If
 
             Catch ex As Exception
-
+                ' A failed count is treated as a match, so the code is not taken as unused.
+                Return True
             End Try
         End Using
     End Function
@@ -336,7 +338,7 @@ Public Class DlgTipoConto
         ' EliminaRigaCorrente before this is called.
         Dim strSQL As String
         '- Sql Connection
-        Dim connection As New SqlConnection(GetConnectionString)
+        Using connection As New SqlConnection(GetConnectionString)
 
         '- apre la connessione
         connection.Open()
@@ -353,6 +355,7 @@ Public Class DlgTipoConto
 
         '- chiude la connessione
         connection.Close()
+        End Using
 
     End Sub
 
@@ -697,9 +700,9 @@ Public Class DlgTipoConto
         If chkMostraElementiNascosti.Checked = False Then
             If Len2(strTipoConto) <> 0 Then
                 If strTipoConto = "Ricavo" Then
-                    SelezBilancio.Append(" AND Visibile = 'True' AND (Tipologia = 'Ricavo') OR (Visibile = 'True') AND (Tipologia = 'Attività')")
+                    SelezBilancio.Append(" AND (Visibile = 'True' AND (Tipologia = 'Ricavo') OR (Visibile = 'True') AND (Tipologia = 'Attività'))")
                 ElseIf strTipoConto = "Costo" Then
-                    SelezBilancio.Append(" AND Visibile = 'True' AND (Tipologia = 'Costo') OR (Visibile = 'True') AND (Tipologia = 'Passività')")
+                    SelezBilancio.Append(" AND (Visibile = 'True' AND (Tipologia = 'Costo') OR (Visibile = 'True') AND (Tipologia = 'Passività'))")
                 End If
             Else
                 SelezBilancio.Append(" AND Visibile = 'True'")
@@ -707,9 +710,9 @@ Public Class DlgTipoConto
         Else
             If Len2(strTipoConto) <> 0 Then
                 If strTipoConto = "Ricavo" Then
-                    SelezBilancio.Append(" AND (Tipologia = 'Ricavo') OR (Tipologia = 'Attività') ")
+                    SelezBilancio.Append(" AND ((Tipologia = 'Ricavo') OR (Tipologia = 'Attività')) ")
                 ElseIf strTipoConto = "Costo" Then
-                    SelezBilancio.Append(" AND (Tipologia = 'Costo') OR (Tipologia = 'Passività') ")
+                    SelezBilancio.Append(" AND ((Tipologia = 'Costo') OR (Tipologia = 'Passività')) ")
                 End If
             End If
         End If
