@@ -44,9 +44,9 @@ Public Class DlgTipoScadenzeVeicoli
       Me.Icon = IconaProgramma()
       dgGrid.RowTemplate.Height = 22
       Call VisTutto()
-      ' Set after the grid is bound, so a RowEnter raised by the binding cannot leave the dialog
+      ' Called after the grid is bound, so a RowEnter raised by the binding cannot leave the dialog
       ' opening in edit mode.
-      Registra = True
+      Call Nuovo()
 
    End Sub
 
@@ -177,12 +177,14 @@ Public Class DlgTipoScadenzeVeicoli
                cmd.ExecuteNonQuery()
                con.Close()
             Catch ex As Exception
+               Throw
             End Try
          End Using
          '-----------------------------------------------------------------   
       Catch ex As Exception
          Me.Cursor = Cursors.Default
          Attendere.Close()
+         MessageBox.Show(ex.Message)
       End Try
    End Sub
 
@@ -202,11 +204,13 @@ Public Class DlgTipoScadenzeVeicoli
                cmd.ExecuteNonQuery()
                con.Close()
             Catch ex As Exception
+               Throw
             End Try
          End Using
       Catch ex As Exception
          Me.Cursor = Cursors.Default
          Attendere.Close()
+         MessageBox.Show(ex.Message)
       End Try
    End Sub
 
@@ -351,10 +355,12 @@ Public Class DlgTipoScadenzeVeicoli
    End Sub
 
    Private Sub dgGrid_KeyDown(sender As Object, e As KeyEventArgs) Handles dgGrid.KeyDown
-      ' Unlike btnDel, this path asks for confirmation without first running
-      ' SQL_ConsentiEliminTipoScadenze.
+      ' As in btnDel, confirmation is asked only after SQL_ConsentiEliminTipoScadenze allows the
+      ' delete.
       If e.KeyCode = Keys.Delete Then
-         Call EliminaRigaCorrente()
+         If SQL_ConsentiEliminTipoScadenze(intID) = True Then
+            Call EliminaRigaCorrente()
+         End If
       End If
    End Sub
 
