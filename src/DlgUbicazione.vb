@@ -56,6 +56,8 @@ Public Class DlgUbicazione
         txtIDUbicazioneArt.Text = Nothing
         txtIDUbicazione.Text = Nothing
         txtIDPosizione.Text = Nothing
+        _IDUbicazione = Nothing
+        _IDPosizione = Nothing
         Dim sqlubic As String
         ' INNER JOIN to TabUbicazioneVoci drops placements whose location record is gone; the LEFT
         ' JOIN keeps placements without a position, with DescrizionePosizione null.
@@ -96,9 +98,9 @@ Public Class DlgUbicazione
         ' Arrow only when a position exists: location "A1" and position "P2" give "A1 -> P2"; with
         ' no position the text is just "A1".
         If Len2(ricevi_Posizione) > 0 Then ricevi_Posizione = " -> " & ricevi_Posizione
-        ' Trim drops the leading space, so _Posizione becomes "-> P2" and a later
-        ' PosizioneSelezionata shows "A1-> P2", while the text set below reads "A1 -> P2".
-        _Posizione = Trim(ricevi_Posizione)
+        ' Kept untrimmed, so _Posizione stays " -> P2" and a later PosizioneSelezionata shows
+        ' "A1 -> P2", the same as the text set below.
+        _Posizione = ricevi_Posizione
         _Ubicazione = Trim(ricevi_ID)
         txtUbicazionePosizioneScelta.Text = ricevi_ID & ricevi_Posizione
     End Sub
@@ -118,9 +120,8 @@ Public Class DlgUbicazione
     Private Sub cmbMagazzino_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbMagazzino.SelectedIndexChanged
         Dim intIDMag As Integer
         ' Order matters: the two lists are reloaded before FiltraUbicazione clears and refills the
-        ' hidden IDs; if the new warehouse has no placement, the fields keep the previous
-        ' warehouse's values but txtIDUbicazione is empty, so Salva is blocked until a location is
-        ' chosen.
+        ' hidden IDs; if the new warehouse has no placement, the ID fields and txtIDUbicazione are
+        ' left empty, so Salva is blocked until a location is chosen.
         intIDMag = Convert.ToInt32(cmbMagazzino.SelectedValue)
         Filtra_Ubicazione(intIDMag)
         Filtra_Posizione(intIDMag)
@@ -307,7 +308,7 @@ Public Class DlgUbicazione
         ' Form_Articoli.
         intIDMagazzino = CType(Me.Owner, Form_Articoli).cmbMagazzino.SelectedValue
         CType(Me.Owner, Form_Articoli).FiltraUbicazione(intIDart)
-        ' With a single warehouse the dialog stays open without a message and the summary is not
+        ' With a single warehouse the dialog stays open without a message and the summary is
         ' reloaded.
         If cl._sqlScalar_int("SELECT COUNT(*) FROM TabMagazzini", Nothing) > 1 Then
             If MessageBox.Show("Posizione in magazzino aggiornata" & Chr(13) & Chr(10) & "Chiudere o Continuare ed inserire in un altro magazzino?" & Chr(13) & Chr(10) & "Scegliere : " & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "SI : Chiudi" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "NO : Continua" & Chr(13) & Chr(10) & Chr(13) & Chr(10), "Scegli", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
@@ -316,6 +317,8 @@ Public Class DlgUbicazione
                 Me.Close()
             Else : Filtra_RiepilogoUbicazione()
             End If
+        Else
+            Filtra_RiepilogoUbicazione()
         End If
 
     End Sub
@@ -579,6 +582,7 @@ Public Class DlgUbicazione
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
