@@ -40,9 +40,9 @@ Public Class DlgUnitàMisura
         dgGrid.RowTemplate.Height = 22
 
         VisTutto()
-        ' Set after the first fill, so the dialog opens ready to insert even if binding entered a
-        ' row.
-        Registra = True
+        ' Nuovo runs after the first fill, so the dialog opens ready to insert even if binding
+        ' entered a row.
+        Nuovo()
 
     End Sub
 
@@ -72,6 +72,7 @@ Public Class DlgUnitàMisura
         ' boxes.
         If Registra = True Then
             SQL_InserisciInTab()
+            If CampiOK = False Then Exit Sub
             txtDescrizione.Clear()
             txtID.Clear()
             txtDescrizione.Focus()
@@ -97,6 +98,7 @@ Public Class DlgUnitàMisura
 
 
     Sub SQL_InserisciInTab()
+        CampiOK = False
         Try
             Dim strDescrizione As String = Trim(txtDescrizione.Text)
             Dim strUM As String = Trim(txtUM.Text)
@@ -114,12 +116,15 @@ Public Class DlgUnitàMisura
                     connection.Open()
                     Dim RowsAffected As Integer = command.ExecuteNonQuery()
                     Console.WriteLine("RowsAffected: {0}", RowsAffected)
+                    CampiOK = True
                     connection.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
                 End Try
 
             End Using
+            ' A failed insert keeps the grid as it is, so no RowEnter overwrites the typed boxes.
+            If CampiOK = False Then Exit Sub
             VisTutto()
             Dim MaxRighe As Integer = dgGrid.Rows.Count - 1
             ' Column 0 is hidden and cannot be the current cell, so column 1 (UM) is used to
@@ -185,8 +190,9 @@ Public Class DlgUnitàMisura
             Case vbYes
                 Dim CountRighe As Integer = dgGrid.CurrentRow.Index
                 SQL_Elimina_InTab(intIDUnitàMisura)
-                dgGrid.CurrentCell = dgGrid(1, CountRighe)
                 VisTutto()
+                If CountRighe > dgGrid.RowCount - 1 Then CountRighe = dgGrid.RowCount - 1
+                If CountRighe >= 0 Then dgGrid.CurrentCell = dgGrid(1, CountRighe)
                 txtDescrizione.Clear()
                 txtUM.Clear()
                 intIDUnitàMisura = 0
@@ -198,8 +204,7 @@ Public Class DlgUnitàMisura
     End Sub
 
     ''' <summary>
-    ''' Unlike insert and update, this method has no Try, so errors from Open or ExecuteNonQuery
-    ''' reach the caller.
+    ''' Like insert and update, errors from Open or ExecuteNonQuery are shown in a message box.
     ''' </summary>
     Sub SQL_Elimina_InTab(intID As Integer)
 
@@ -214,16 +219,22 @@ Public Class DlgUnitàMisura
 
         cn = New SqlClient.SqlConnection(strConnessione)
 
-        cn.Open()
+        Try
+            cn.Open()
 
-        sql =
-            "DELETE FROM TabellaUnitaMisura  WHERE IDUnitaMisura = @IDUnitaMisura"
+            sql =
+                "DELETE FROM TabellaUnitaMisura  WHERE IDUnitaMisura = @IDUnitaMisura"
 
-        comm = New SqlClient.SqlCommand(sql, cn)
-        comm.Parameters.AddWithValue("@IDUnitaMisura", intID)
-        comm.ExecuteNonQuery()
+            comm = New SqlClient.SqlCommand(sql, cn)
+            comm.Parameters.AddWithValue("@IDUnitaMisura", intID)
+            comm.ExecuteNonQuery()
 
-        cn.Close()
+            cn.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            cn.Dispose()
+        End Try
     End Sub
 
     Sub SpostaUltimoRecord()
