@@ -3,6 +3,7 @@ Public Class DlgVociLibere
     Dim intID As Integer
     Dim Registra As Boolean 'registi nell'update o nell'insert
     Dim CampiOK As Boolean
+    Dim InserimentoOK As Boolean
 
     Dim numRiga As Integer
     Public _TipoVoce As Integer
@@ -77,6 +78,7 @@ Public Class DlgVociLibere
 
         If Registra = True Then
             Inserisci()
+            If Not InserimentoOK Then Exit Sub
             txtDescrizione.Clear()
 
             txtID.Clear()
@@ -100,10 +102,11 @@ Public Class DlgVociLibere
         End If
     End Sub
     ''' <summary>
-    ''' The database error is shown in a message and not rethrown. The grid is still reloaded and
-    ''' the last row selected, so the list reflects whatever the table holds.
+    ''' The database error is shown in a message and not rethrown; the grid is then left as it is.
+    ''' After a successful insert the grid is reloaded and the last row selected.
     ''' </summary>
     Sub Inserisci()
+        InserimentoOK = False
         Try
 
             Dim strSQL As String
@@ -133,6 +136,7 @@ Public Class DlgVociLibere
                     sqlConn.Open()
 
                     insRows = sqlCmd.ExecuteNonQuery()
+                    InserimentoOK = True
                     Console.WriteLine("RowsAffected: {0}", insRows)
                     sqlConn.Close()
 
@@ -142,6 +146,8 @@ Public Class DlgVociLibere
 
             End Using
 
+            ' A failed insert keeps the grid as it is, so no RowEnter overwrites the typed text.
+            If Not InserimentoOK Then Exit Sub
             VisTutto()
 
             ultRiga = dgGrid.Rows.Count - 1
@@ -225,7 +231,12 @@ Public Class DlgVociLibere
                 Dim riga As Integer
                 riga = dgGrid.CurrentRow.Index
 
-                Elimina(intID)
+                Try
+                    Elimina(intID)
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                    Exit Sub
+                End Try
 
 
                 dgGrid.CurrentCell = dgGrid.Item(1, riga)
@@ -249,19 +260,23 @@ Public Class DlgVociLibere
         Dim sConn2 As SqlClient.SqlConnection
         Dim strSQL As String
         sConn2 = New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
+        Try
         sConn2.Open()
         strSQL = "DELETE FROM TabVociLibere " _
             & " WHERE id = @id"
         Dim sComm2 As SqlClient.SqlCommand = New SqlClient.SqlCommand(strSQL, sConn2)
         sComm2.Parameters.AddWithValue("@id", intID)
         sComm2.ExecuteNonQuery()
-        sConn2.Close()
+        Finally
+            sConn2.Close()
+        End Try
     End Sub
 
     Sub SpostaUltimoRecord()
         'sposta il curso sull'ultimo record
         Dim nRecord As Integer
         nRecord = dgGrid.RowCount - 1
+        If nRecord < 0 Then Exit Sub
 
         dgGrid.CurrentCell = dgGrid.Item(1, nRecord)
 
