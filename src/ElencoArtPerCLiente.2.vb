@@ -42,7 +42,7 @@ Partial Public Class ElencoArtPerCLiente
         End If
 
         'Se ho già inserito una virgola non è possibile ;-)
-        If key = COMMA And txtQta.Text.IndexOf(",") > 0 Then
+        If key = COMMA And txtQta.Text.IndexOf(",") >= 0 Then
             key = 0
         End If
 
