@@ -460,7 +460,7 @@ Partial Public Class ElencoDocDaIncludere
         ' The document row is changed only when its state differs from the requested one.
         If strTipo = "Seleziona" Then
             bitSelezionaVero = True
-            If bitTrovaSelSeleziona = False Then
+            If bitTrovaSelSeleziona = False AndAlso Me.dgDoc.CurrentCell IsNot Nothing Then
                 Me.dgDoc("ScegliDoc", Me.dgDoc.CurrentCell.RowIndex).Value = True
             End If
         Else
@@ -484,8 +484,9 @@ Partial Public Class ElencoDocDaIncludere
 
     ''' <summary>
     ''' A click in the Scegli column flips that line's tick, writes the new value to selezionato for
-    ''' its IDRiga and then ticks ScegliDoc on the current document row. Clicks in other columns do
-    ''' nothing. Any exception, for example when no cell is current, is swallowed.
+    ''' its IDRiga and then ticks ScegliDoc on the current document row only while at least one line
+    ''' stays ticked. Clicks in other columns do nothing. Any exception, for example when no cell
+    ''' is current, is swallowed.
     ''' </summary>
     Private Sub dgDettegli_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgDettegli.CellClick
         Dim bitSelSelToggle As Boolean
@@ -518,7 +519,11 @@ Partial Public Class ElencoDocDaIncludere
 
                 Catch ex As Exception
                 End Try
-                Me.dgDoc("ScegliDoc", Me.dgDoc.CurrentCell.RowIndex).Value = True
+                Dim bitRigaSelezionata As Boolean = False
+                For intR As Integer = 0 To dgDettegli.RowCount - 1
+                    If Equals(dgDettegli("Scegli", intR).Value, True) Then bitRigaSelezionata = True
+                Next
+                Me.dgDoc("ScegliDoc", Me.dgDoc.CurrentCell.RowIndex).Value = bitRigaSelezionata
 
             End If
         Catch ex As Exception
