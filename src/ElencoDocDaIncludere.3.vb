@@ -68,6 +68,7 @@ Partial Public Class ElencoDocDaIncludere
             lblTotIVA.Text = String.Format("{0:N}", TotaleIVA)
             lblTotaleFatt.Text = String.Format("{0:N}", TotaleDocumento)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -128,9 +129,10 @@ Partial Public Class ElencoDocDaIncludere
             MessageBoxAutoClose.Show("Operazione conclusa.", "Attenzione")
 
         Catch ex As Exception
-            ' On any error the cursor and the wait window are reset and no message is shown.
+            ' On any error the cursor and the wait window are reset and the error message is shown.
             Me.Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show(ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
