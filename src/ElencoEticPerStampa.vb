@@ -55,6 +55,8 @@ Public Class ElencoEticPerStampa
     ''' </summary>
     Private Sub dgArtPerEtichetta_Click(sender As Object, e As EventArgs) Handles dgArtPerEtichetta.Click
         If dgArtPerEtichetta.Rows.Count <> 0 Then
+            Dim ptClick As Point = dgArtPerEtichetta.PointToClient(Control.MousePosition)
+            If dgArtPerEtichetta.HitTest(ptClick.X, ptClick.Y).Type <> DataGridViewHitTestType.Cell Then Exit Sub
             Dim nR As Integer = dgArtPerEtichetta.CurrentRow.Index
             Dim nCol As Integer = dgArtPerEtichetta.CurrentCell.ColumnIndex
             If dgArtPerEtichetta.Rows(nR).Cells("colStampa").ColumnIndex = nCol Then
@@ -185,19 +187,19 @@ Public Class ElencoEticPerStampa
 
             ' The quote is doubled so the typed text stays inside the string literal of the
             ' DataView expression.
-            strValore = Trim((txtFiltroTaglia.Text)).Replace("'", "''")
+            strValore = EscapeLike(Trim((txtFiltroTaglia.Text))).Replace("'", "''")
             lstrFilter.Append(String.Format(" AND Taglia LIKE '%{0}%'", strValore))
 
         End If
 
         If (Trim((txtFiltroColore.Text)) <> String.Empty) Then
-            strValore = Trim((txtFiltroColore.Text)).Replace("'", "''")
+            strValore = EscapeLike(Trim((txtFiltroColore.Text))).Replace("'", "''")
             lstrFilter.Append(String.Format(" AND Colore LIKE '%{0}%'", strValore))
 
         End If
 
         If (Trim((txtFiltroBarcode.Text)) <> String.Empty) Then
-            strValore = Trim((txtFiltroBarcode.Text)).Replace("'", "''")
+            strValore = EscapeLike(Trim((txtFiltroBarcode.Text))).Replace("'", "''")
             lstrFilter.Append(String.Format(" AND Barcode LIKE '%{0}%'", strValore))
 
         End If
@@ -216,6 +218,18 @@ Public Class ElencoEticPerStampa
         dgArtPerEtichetta.DataSource = dtElementiElenco
 
     End Sub
+
+    Private Function EscapeLike(ByVal strTesto As String) As String
+        Dim sb As New StringBuilder
+        For Each c As Char In strTesto
+            If c = "*"c OrElse c = "%"c OrElse c = "["c OrElse c = "]"c Then
+                sb.Append("[").Append(c).Append("]")
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString
+    End Function
 
     ''' <summary>
     ''' Select returns the rows with this ID and index 0 takes the first; if no row has the ID, the
@@ -247,6 +261,11 @@ Public Class ElencoEticPerStampa
     Private Sub dgArtPerEtichetta_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles dgArtPerEtichetta.EditingControlShowing
         Dim nCol As Integer = dgArtPerEtichetta.CurrentCell.ColumnIndex
         Dim nR As Integer = dgArtPerEtichetta.CurrentRow.Index
+        Dim tbEdit As TextBox = TryCast(e.Control, TextBox)
+        If tbEdit IsNot Nothing Then
+            RemoveHandler tbEdit.KeyPress, AddressOf TextBox_KeyPress
+            RemoveHandler tbEdit.KeyPress, AddressOf TextBox2_KeyPress
+        End If
 
         If nCol = dgArtPerEtichetta.Rows(nR).Cells("col_NEtichette").ColumnIndex Then
             AddHandler CType(e.Control, TextBox).KeyPress, AddressOf TextBox_KeyPress
