@@ -274,19 +274,23 @@ uscita:
     End Function
 
     ''' <summary>
-    ''' Has no error handling, so a failed delete raises its exception in EliminaRigaCorrente.
+    ''' A failed delete is shown in a message box and the connection is always released.
     ''' </summary>
     Sub SQL_Elimina_InTabMagazzino(ByVal intID As Integer)
-        Dim sqlConnection1 As SqlConnection = New SqlConnection(GetConnectionString)
-        Dim cmd As SqlCommand
+        Using sqlConnection1 As SqlConnection = New SqlConnection(GetConnectionString)
+            Dim cmd As SqlCommand
+            Try
+                sqlConnection1.Open()
 
-        sqlConnection1.Open()
-
-        Dim strDecl As String
-        strDecl = "DELETE FROM TabMagazzini  WHERE IDMagazzino = '" & intID & "'"
-        cmd = New SqlCommand(strDecl, sqlConnection1)
-        cmd.ExecuteNonQuery()
-        sqlConnection1.Close()
+                Dim strDecl As String
+                strDecl = "DELETE FROM TabMagazzini  WHERE IDMagazzino = '" & intID & "'"
+                cmd = New SqlCommand(strDecl, sqlConnection1)
+                cmd.ExecuteNonQuery()
+                sqlConnection1.Close()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
+        End Using
     End Sub
 
     Sub SpostaUltimoRecord()
