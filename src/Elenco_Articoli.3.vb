@@ -34,7 +34,7 @@ Partial Public Class Elenco_Articoli
     ''' Reloads one item's stock and both supplier prices from ARTICOLI into grid row numRiga, then
     ''' recomputes the totals. If no record matches intidArt, the row keeps its old values but the
     ''' totals are still recalculated. Any exception, such as a numRiga outside the grid's rows,
-    ''' leaves the method with no message, and the total steps after the failure are skipped.
+    ''' shows its message and leaves the method, and the total steps after the failure are skipped.
     ''' </summary>
     Sub UpdateColumnInRow(numRiga As Integer, intidArt As Integer)
         Dim strSQL As String
@@ -78,7 +78,7 @@ Partial Public Class Elenco_Articoli
             _CalcQtaEValoreMagazzino()
 
         Catch ex As Exception
-
+            System.Windows.Forms.MessageBox.Show(ex.Message, Me.Text, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
 
     End Sub
