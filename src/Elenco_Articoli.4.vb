@@ -280,13 +280,13 @@ Partial Public Class Elenco_Articoli
             If Trim(txtCodArticolo.Text) <> String.Empty Then
                 If opzCheIniziaPerCodArt.Checked Then
                     myStringBuilderDett.Append(" AND A.CodiceArticolo LIKE '" & Trim(Apici(txtCodArticolo.Text)) & "%'")
-                    strCondArtSost = " OR (A.CodiceArtSostituito LIKE '" & Trim(Apici(txtCodArticolo.Text)) & "%'" & myStringBuilder.ToString.Substring(0) & ")"
+                    strCondArtSost = " OR (A.CodiceArtSostituito LIKE '" & Trim(Apici(txtCodArticolo.Text)) & "%'"
                 ElseIf opzCheContieneCodArt.Checked Then
                     myStringBuilderDett.Append(" AND A.CodiceArticolo LIKE '%" & Trim(Apici(txtCodArticolo.Text)) & "%'")
-                    strCondArtSost = " OR (A.CodiceArtSostituito LIKE '%" & Trim(Apici(txtCodArticolo.Text)) & "%'" & myStringBuilder.ToString.Substring(0) & ")"
+                    strCondArtSost = " OR (A.CodiceArtSostituito LIKE '%" & Trim(Apici(txtCodArticolo.Text)) & "%'"
                 ElseIf opzUgualeACodArt.Checked Then
                     myStringBuilderDett.Append(" AND A.CodiceArticolo = '" & Trim(Apici(txtCodArticolo.Text)) & "'")
-                    strCondArtSost = " OR (A.CodiceArtSostituito = '" & Trim(Apici(txtCodArticolo.Text)) & "'" & myStringBuilder.ToString.Substring(0) & ")"
+                    strCondArtSost = " OR (A.CodiceArtSostituito = '" & Trim(Apici(txtCodArticolo.Text)) & "'"
                 End If
             End If
         End If
@@ -304,6 +304,7 @@ Partial Public Class Elenco_Articoli
             myStringBuilder.Append(" AND (A.colBACK <> '" & bolVisual & "' OR A.colBACK IS NULL) ")
 
         End If
+        If Len(strCondArtSost) > 0 Then strCondArtSost &= myStringBuilder.ToString.Substring(0) & ")"
 
         ' ###################################   ***************************************  RICERCA / FILTRA RECORD RISOLUZIONE PER CONTEGGIO CAMPI ARRIVO IMPEGNO  ECC  -*****************************
         'verifichiamo le colonne nascoste senno iniziamo dagli anni 90
@@ -351,7 +352,7 @@ Partial Public Class Elenco_Articoli
                     If bolInArrivo = True Then
                         strInArrivo = " (SELECT SUM(QtaDaConsegnare) AS Qtà " &
                                                 " FROM TabDocumenti_Dettaglio " &
-                                                " GROUP BY IDTipoDocumento, IDTipoDocumento, IDMagazzino, IDarticolo " &
+                                                " GROUP BY IDTipoDocumento, IDTipoDocumento, IDarticolo " &
                                                 "  HAVING (A.IDArticolo = IDArticolo) AND (IDTipoDocumento = 4)) as QtainArrivo, " ' come 4 nelle  os 
                     End If
 
@@ -367,7 +368,7 @@ Partial Public Class Elenco_Articoli
                     If bolImpegnata = True Then
                         strImpegnata = " (SELECT SUM(QtaDaConsegnare) AS Qtà " &
                                                 " FROM TabDocumenti_Dettaglio " &
-                                                " GROUP BY IDTipoDocumento, IDTipoDocumento, IDMagazzino, IDarticolo " &
+                                                " GROUP BY IDTipoDocumento, IDTipoDocumento, IDarticolo " &
                                                 "  HAVING (A.IDArticolo = IDArticolo) AND (IDTipoDocumento = 5)) as QtaImpegnata, " ' come 5 nelle  os 
                     End If
 
@@ -441,7 +442,7 @@ Partial Public Class Elenco_Articoli
                " LEFT OUTER JOIN SOTTOCATEGORIE ON A.IDSottocategoria = SOTTOCATEGORIE.IDSottoCategoria" &
                " LEFT OUTER JOIN TabListiniPrezzi ON A.IDArticolo = TabListiniPrezzi.IDArticolo" &
                " LEFT OUTER JOIN CATEGORIE ON A.IDcategorie =CATEGORIE.IDcategorie" &
-               " WHERE 1=1 AND (TabListiniPrezzi.IDListino = '" & intIDListino & "') " & myStringBuilder.ToString.Substring(0) & myStringBuilderDett.ToString.Substring(0) & strCondArtSost &
+               " WHERE 1=1 AND (TabListiniPrezzi.IDListino = '" & intIDListino & "') AND (1=1 " & myStringBuilder.ToString.Substring(0) & myStringBuilderDett.ToString.Substring(0) & strCondArtSost & ")" &
                " ORDER BY A.Descrizione"
             End If
         Else
