@@ -19,15 +19,15 @@ Partial Public Class Elenco_Articoli
                & " ORDER BY Descrizione"
 
 
-        Dim conn As New SqlClient.SqlConnection(DB_connessione.GetConnectionString())
+        Using conn As New SqlClient.SqlConnection(DB_connessione.GetConnectionString())
         Dim da As New SqlClient.SqlDataAdapter(strSQL, conn)
 
         Dim ds As New DataSet
         conn.Open()
         da.Fill(ds, "ARTICOLI")
         conn.Close()
-
         Return ds
+        End Using
     End Function
 
     Private Sub CheckBoxCodArticolo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -467,17 +467,17 @@ Partial Public Class Elenco_Articoli
                        & vbNewLine & vbNewLine & "Cliccare su 'Seleziona tutti' per selezionare / deselezionare i prodotto per le varie operazione", MsgBoxStyle.Information, "Nessun Articolo selezionato")
                 Exit Sub
             End If
-            If CollectionArtInDoc.Count > 100 Then
-                MsgBox("Sono stati selezionati più di " & CollectionArtInDoc.Count & " record " & vbNewLine _
-                       & "L'operazione richiederà un pò di tempo", MsgBoxStyle.Information, "attenzione")
+            If CollectionArtInDoc.Count > 1000 Then
+                MsgBox("Sono stati selezionati troppi record! " & vbNewLine _
+                       & "Il numero max di record selezionabili per questa operazione è 1000", MsgBoxStyle.Exclamation, "attenzione")
+                Exit Sub
             ElseIf CollectionArtInDoc.Count > 1000 Then
                 MsgBox("Sono stati selezionati più di " & CollectionArtInDoc.Count & " record " & vbNewLine _
                        & "L'operazione richiederà molto tempo", MsgBoxStyle.Information, "attenzione")
 
-            ElseIf CollectionArtInDoc.Count > 1000 Then
-                MsgBox("Sono stati selezionati troppi record! " & vbNewLine _
-                       & "Il numero max di record selezionabili per questa operazione è 1000", MsgBoxStyle.Exclamation, "attenzione")
-                Exit Sub
+            ElseIf CollectionArtInDoc.Count > 100 Then
+                MsgBox("Sono stati selezionati più di " & CollectionArtInDoc.Count & " record " & vbNewLine _
+                       & "L'operazione richiederà un pò di tempo", MsgBoxStyle.Information, "attenzione")
             End If
 
             Dim frmAgg As New Form_AggiornaDatiProdotto
