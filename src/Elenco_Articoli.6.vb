@@ -24,21 +24,21 @@ Partial Public Class Elenco_Articoli
                        "Cliccare su 'Seleziona tutti' per selezionare / deselezionare i prodotto per le varie operazione", MsgBoxStyle.Information, "Nessun Articolo selezionato")
             Exit Sub
         Else
-            ' A count above 100 only shows an information message, and generation still goes on.
+            ' A count above 100 and up to 2000 only shows an information message, and generation still goes on.
             ' For example, 150 checked articles show the warning and then reach the Yes/No
             ' confirmation below.
-            If VariabiliGlobali.CollectionArtInDoc.Count > 100 Then
-                MsgBox("Sono stati selezionati più di " & VariabiliGlobali.CollectionArtInDoc.Count & " record " & vbNewLine &
-                   "L'operaione richiederà un pò di tempo", MsgBoxStyle.Information, "attenzione")
+            If VariabiliGlobali.CollectionArtInDoc.Count > 2000 Then
+                MsgBox("Sono stati selezionati troppi record! " & vbNewLine &
+                       "Il numero max di record selezionabili per questa operazione è 1000", MsgBoxStyle.Exclamation, "attenzione")
+                Exit Sub
             Else
                 If VariabiliGlobali.CollectionArtInDoc.Count > 1000 Then
                     MsgBox("Sono stati selezionati più di " & VariabiliGlobali.CollectionArtInDoc.Count & " record " & vbNewLine &
                        "L'operaione richiederà molto tempo", MsgBoxStyle.Information, "attenzione")
                 Else
-                    If VariabiliGlobali.CollectionArtInDoc.Count > 2000 Then
-                        MsgBox("Sono stati selezionati troppi record! " & vbNewLine &
-                               "Il numero max di record selezionabili per questa operazione è 1000", MsgBoxStyle.Exclamation, "attenzione")
-                        Exit Sub
+                    If VariabiliGlobali.CollectionArtInDoc.Count > 100 Then
+                        MsgBox("Sono stati selezionati più di " & VariabiliGlobali.CollectionArtInDoc.Count & " record " & vbNewLine &
+                           "L'operaione richiederà un pò di tempo", MsgBoxStyle.Information, "attenzione")
                     End If
                 End If
             End If
@@ -106,8 +106,9 @@ Partial Public Class Elenco_Articoli
             frmSTampa.ShowDialog()
 
         Catch ex As Exception
-            ' An exception here only restores the cursor, and no message is shown to the user.
+            ' An exception here restores the cursor and shows the exception text to the user.
             Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -286,18 +287,18 @@ Partial Public Class Elenco_Articoli
                        "Cliccare su 'Seleziona tutti' per selezionare / deselezionare i prodotto per le varie operazione", MsgBoxStyle.Information, "Nessun Articolo selezionato")
             Exit Sub
         Else
-            If VariabiliGlobali.CollectionArtInDoc.Count > 100 Then
-                MsgBox("Sono stati selezionati più di " & VariabiliGlobali.CollectionArtInDoc.Count & " record " & vbNewLine &
-                   "L'operaione richiederà un pò di tempo", MsgBoxStyle.Information, "attenzione")
+            If VariabiliGlobali.CollectionArtInDoc.Count > 2000 Then
+                MsgBox("Sono stati selezionati troppi record! " & vbNewLine &
+                       "Il numero max di record selezionabili per questa operazione è 1000", MsgBoxStyle.Exclamation, "attenzione")
+                Exit Sub
             Else
                 If VariabiliGlobali.CollectionArtInDoc.Count > 1000 Then
                     MsgBox("Sono stati selezionati più di " & VariabiliGlobali.CollectionArtInDoc.Count & " record " & vbNewLine &
                        "L'operaione richiederà molto tempo", MsgBoxStyle.Information, "attenzione")
                 Else
-                    If VariabiliGlobali.CollectionArtInDoc.Count > 2000 Then
-                        MsgBox("Sono stati selezionati troppi record! " & vbNewLine &
-                               "Il numero max di record selezionabili per questa operazione è 1000", MsgBoxStyle.Exclamation, "attenzione")
-                        Exit Sub
+                    If VariabiliGlobali.CollectionArtInDoc.Count > 100 Then
+                        MsgBox("Sono stati selezionati più di " & VariabiliGlobali.CollectionArtInDoc.Count & " record " & vbNewLine &
+                           "L'operaione richiederà un pò di tempo", MsgBoxStyle.Information, "attenzione")
                     End If
                 End If
             End If
@@ -438,9 +439,9 @@ Partial Public Class Elenco_Articoli
                     If MessageBox.Show("Eliminare l'articolo corrente?", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                         Dim Riga As Integer = dgArticolo.CurrentCell.RowIndex
                         Riga = dgArticolo.CurrentRow.Index
+                        intIDArticolo = CInt(dgArticolo("IDArticolo", Riga).Value)
                         Dim x As String = Convert.ToString(intIDArticolo)
                         VariabiliGlobali.CollectionArtInDoc.Remove(x)
-                        intIDArticolo = CInt(dgArticolo("IDArticolo", Riga).Value)
                         EliminaArticolo(intIDArticolo, False)
                     Else
                         Exit Sub
@@ -517,18 +518,18 @@ Partial Public Class Elenco_Articoli
             MsgBox("Selezionare gli articoli cliccando sugli appositi check.", MsgBoxStyle.Information, "Nessun Articolo selezionato")
             Exit Sub
         Else
-            If VariabiliGlobali.CollectionArtInDoc.Count > 100 Then
-                MsgBox("Sono stati selezionati più di " & VariabiliGlobali.CollectionArtInDoc.Count & " record " & vbNewLine &
-                   "L'operazione richiederà un pò di tempo", MsgBoxStyle.Information, "attenzione")
+            If VariabiliGlobali.CollectionArtInDoc.Count > 1000 Then
+                MsgBox("Sono stati selezionati troppi record! " & vbNewLine &
+                       "Il numero max di record selezionabili per questa operazione è 1000", MsgBoxStyle.Exclamation, "attenzione")
+                Exit Sub
             Else
                 If VariabiliGlobali.CollectionArtInDoc.Count > 1000 Then
                     MsgBox("Sono stati selezionati più di " & VariabiliGlobali.CollectionArtInDoc.Count & " record " & vbNewLine &
                        "L'operazione richiederà molto tempo", MsgBoxStyle.Information, "attenzione")
                 Else
-                    If VariabiliGlobali.CollectionArtInDoc.Count > 1000 Then
-                        MsgBox("Sono stati selezionati troppi record! " & vbNewLine &
-                               "Il numero max di record selezionabili per questa operazione è 1000", MsgBoxStyle.Exclamation, "attenzione")
-                        Exit Sub
+                    If VariabiliGlobali.CollectionArtInDoc.Count > 100 Then
+                        MsgBox("Sono stati selezionati più di " & VariabiliGlobali.CollectionArtInDoc.Count & " record " & vbNewLine &
+                           "L'operazione richiederà un pò di tempo", MsgBoxStyle.Information, "attenzione")
                     End If
                 End If
             End If
@@ -562,6 +563,7 @@ Partial Public Class Elenco_Articoli
                 FiltraRecord()
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
