@@ -7,15 +7,21 @@ Partial Public Class Elenco_Articoli
     Inherits System.Windows.Forms.Form
 
 
+    ' Counts the loads started, so a slower earlier query does not bind over a later one.
+    Private numCaricamento As Integer
+
     Private Async Sub LoadData(ByVal Sql As String, Optional ByVal condiz1 As String = Nothing, Optional ByVal condiz2 As String = Nothing)
 
         Try
 
             Me.dgArticolo.AutoGenerateColumns = False
             Dim DT As New DataTable
-            DT = cl._DataTable(Sql, DB_connessione.GetConnectionString)
+            numCaricamento += 1
+            Dim numQuesto As Integer = numCaricamento
+            DT = Await Task.Run(Function() cl._DataTable(Sql, DB_connessione.GetConnectionString))
+            If numQuesto <> numCaricamento OrElse Me.IsDisposed Then Exit Sub
 
-            Me.dgArticolo.DataSource = Await Task.Run(Function() DT)
+            Me.dgArticolo.DataSource = DT
 
             If DSElencoArticoli Is Nothing Then DSElencoArticoli = New DataSet()
             DSElencoArticoli.Tables.Clear()
