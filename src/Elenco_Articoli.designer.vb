@@ -2315,7 +2315,7 @@ Partial Class Elenco_Articoli
         Me.ShapeContainer2.Location = New System.Drawing.Point(0, 0)
         Me.ShapeContainer2.Margin = New System.Windows.Forms.Padding(0)
         Me.ShapeContainer2.Name = "ShapeContainer1"
-        Me.ShapeContainer2.Shapes.AddRange(New Microsoft.VisualBasic.PowerPacks.Shape() {Me.LineShape2, Me.LineShape1, Me.LineShape3})
+        Me.ShapeContainer1.Shapes.AddRange(New Microsoft.VisualBasic.PowerPacks.Shape() {Me.LineShape2, Me.LineShape1, Me.LineShape3})
         Me.ShapeContainer2.Size = New System.Drawing.Size(721, 42)
         Me.ShapeContainer2.TabIndex = 606
         Me.ShapeContainer2.TabStop = False
