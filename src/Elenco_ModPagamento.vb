@@ -36,14 +36,15 @@ Public Class Elenco_ModPagamento
     Public Registra As Boolean
 
     Private Sub Elenco_ModPagamento_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' The grid is filled before Registra is set, so whatever RowEnter did while the rows were
-        ' bound, the form ends up in insert mode.
+        ' Registra is set before the grid is filled, so when RowEnter loads a bound row the form
+        ' ends up in update mode for the row shown in the panel. The type combo is bound first, so
+        ' binding it cannot replace the type RowEnter loads for that row.
         Icon = VariabiliGlobali.IconaProgramma
         '--- imposta le righe del datagrid un po piu grandi
         dgGrid.RowTemplate.Height = 22
-        Filtra("ORDER BY descrizione")
-        Registra = True
         PopolaTipoPagamentoFattPA()
+        Registra = True
+        Filtra("ORDER BY descrizione")
 
     End Sub
 
@@ -213,19 +214,24 @@ Public Class Elenco_ModPagamento
         StrDescrizione = Trim(txtDescrizione.Text)
         strTipoPagamento = Trim(cmbTipoPagamento.Text)
 
-        '----banca associata
-        If Len2(txtIDBancaNs.Text) = 0 Then
-            intIDbanca = 0
-        Else
-            intIDbanca = Convert.ToInt32(txtIDBancaNs.Text)
-        End If
-        '----numero di giorni aggiunti
-        If opzPagaNGIorniDopo.Checked = True Then bolopzGiorniAdd = True Else bolopzGiorniAdd = False
-        If Len2(txtNumGiorniAggiunti.Text) = 0 Then
-            intNumGiorniAdd = 0
-        Else
-            intNumGiorniAdd = Convert.ToInt32(txtNumGiorniAggiunti.Text)
-        End If
+        Try
+            '----banca associata
+            If Len2(txtIDBancaNs.Text) = 0 Then
+                intIDbanca = 0
+            Else
+                intIDbanca = Convert.ToInt32(txtIDBancaNs.Text)
+            End If
+            '----numero di giorni aggiunti
+            If opzPagaNGIorniDopo.Checked = True Then bolopzGiorniAdd = True Else bolopzGiorniAdd = False
+            If Len2(txtNumGiorniAggiunti.Text) = 0 Then
+                intNumGiorniAdd = 0
+            Else
+                intNumGiorniAdd = Convert.ToInt32(txtNumGiorniAggiunti.Text)
+            End If
+        Catch ex As System.Exception
+            MessageBox.Show(ex.Message)
+            Exit Sub
+        End Try
         Dim chpagimm, chPagPredef, chGiorniAdd As Boolean
         strAccreditoIn = cmbAccreditoIn.Text
         chpagimm = opzPagImmediato.Checked
@@ -809,6 +815,7 @@ Public Class Elenco_ModPagamento
         Dim intnGiorniScad As Integer = FnumCol(dgRate, "nGiorniScad")
         If columnaN = intnGiorniScad Then
             Dim txtbox As TextBox = CType(e.Control, TextBox)
+            RemoveHandler txtbox.KeyPress, AddressOf TextBox_KeyPress
             AddHandler txtbox.KeyPress, AddressOf TextBox_KeyPress
         End If
     End Sub
@@ -938,8 +945,8 @@ Public Class Elenco_ModPagamento
             rdr.Close()
             con.Close()
         Catch ex As Exception
-            rdr.Close()
-            con.Close()
+            If rdr IsNot Nothing Then rdr.Close()
+            If con IsNot Nothing Then con.Close()
         End Try
     End Sub
 
@@ -951,11 +958,18 @@ Public Class Elenco_ModPagamento
     ''' Replaces every instalment of the current method with the parts of txtInsScadenze split on
     ''' '/'. "30/60/" splits into "30", "60" and "" and inserts two rows, skipping the empty part.
     ''' All rows are recreated with PagFineMese False, so earlier end-of-month ticks are lost. A
-    ''' part that is not an integer throws before its row's Try, after the old rows were deleted.
+    ''' part that is not an integer stops everything with a message before the old rows are deleted.
     ''' </summary>
     Public Sub InsScadenze()
         Dim varTestoDaScomp As String = txtInsScadenze.Text
         If Len2(varTestoDaScomp) = 0 Then Exit Sub
+        For Each parte As String In Split(varTestoDaScomp, "/")
+            Dim intProva As Integer
+            If Len2(parte) <> 0 AndAlso Not Integer.TryParse(parte, intProva) Then
+                MessageBox.Show("Numero di giorni non valido: " & parte, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+        Next
         '-----
         cl._sql_comando("DELETE FROM TabRatePagamenti WHERE IDModPagamento = '" & intIDModPagamento & "'", "")
         '-----
