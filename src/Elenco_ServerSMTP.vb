@@ -33,9 +33,9 @@ Public Class Elenco_ServerSMTP
         Me.Icon = IconaProgramma()
         dgGrid.RowTemplate.Height = 22
         VisTutto()
-        ' Set after binding, so a RowEnter raised while the grid fills cannot leave the dialog in
-        ' edit mode when it opens.
-        Registra = True
+        ' Nuovo runs after binding, so a RowEnter raised while the grid fills cannot leave the
+        ' dialog in edit mode when it opens; the button label and the text box match insert mode.
+        Nuovo()
     End Sub
 
 #End Region
@@ -189,8 +189,9 @@ Public Class Elenco_ServerSMTP
 
                 SQL_Elimina_InTab(intIDServer)
 
-                dgGrid.CurrentCell = dgGrid.Item(1, intProssimo)
                 VisTutto()
+                If intProssimo > dgGrid.RowCount - 1 Then intProssimo = dgGrid.RowCount - 1
+                If intProssimo >= 0 Then dgGrid.CurrentCell = dgGrid.Item(1, intProssimo)
 
                 txtDescrizione.Clear()
                 ' Cleared so that a second Delete press cannot try to remove the same ID again.
@@ -204,16 +205,21 @@ Public Class Elenco_ServerSMTP
 
         ' The row is removed without a confirmation here; callers must ask first, as
         ' EliminaRigaCorrente does.
-        Dim cn As New SqlClient.SqlConnection(GetConnectionString)
-        cn.Open()
+        Using cn As New SqlClient.SqlConnection(GetConnectionString)
+            Try
+                cn.Open()
 
-        deleteSQL = "DELETE FROM TabServerSMTP " & _
-            " WHERE IDServer = @IDServer"
+                deleteSQL = "DELETE FROM TabServerSMTP " & _
+                    " WHERE IDServer = @IDServer"
 
-        Dim cmd As New SqlClient.SqlCommand(deleteSQL, cn)
-        cmd.Parameters.AddWithValue("@IDServer", intID)
-        cmd.ExecuteNonQuery()
-        cn.Close()
+                Dim cmd As New SqlClient.SqlCommand(deleteSQL, cn)
+                cmd.Parameters.AddWithValue("@IDServer", intID)
+                cmd.ExecuteNonQuery()
+                cn.Close()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
+        End Using
     End Sub
 
     Sub SpostaUltimoRecord()
