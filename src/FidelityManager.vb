@@ -56,7 +56,7 @@ Public Class FidelityManager
             ''Ricerco importo punti per premio
             Dim NumPuntiPerPremio As Integer = cl._sqlScalar_int("SELECT NumPuntiPerPremio FROM TAB_PARAMETRI", Nothing)
 
-            Dim ImportoDaRiscattare As Decimal = cl._sqlScalar_int("SELECT ImportoDaRiscattare FROM TAB_PARAMETRI", Nothing)
+            Dim ImportoDaRiscattare As Decimal = cl._sqlScalar_dec("SELECT ImportoDaRiscattare FROM TAB_PARAMETRI")
 
             'cerco punti dalla tabella puntitessera filtrati per singolo cliente
             Dim strSommaPuntiTessera = "Select SUM(TotPunti) As SommaPunti  From TabPuntiTessera " & _
@@ -196,6 +196,8 @@ Public Class FidelityManager
 
             ' Verifica se il DocID è già stato registrato nella tabella TabPuntiTessera
             Dim queryCheckDoc As String = String.Format("SELECT COUNT(*) AS cnt FROM TabPuntiTessera WHERE IDDocumento = {0}", idDoc)
+            Dim querySommaDoc As String = String.Format("SELECT ISNULL(SUM(TotPunti), 0) FROM TabPuntiTessera WHERE IDDocumento = {0}", idDoc)
+            Dim puntiPrecedenti As Integer = cl._sqlScalar_int(querySommaDoc, Nothing)
 
             ' A count of 0 means this document has no points row yet, so one is inserted.
             ' Otherwise every row with this IDDocumento is rewritten with the fresh values, so
@@ -239,13 +241,14 @@ Public Class FidelityManager
                 End If
             End Using
 
-            ' Incremento il totale punti con i punti appena calcolati.
-            totPunti += Punteggio
+            ' Aggiorno il totale punti con la variazione dei punti del documento.
+            Dim puntiAttuali As Integer = cl._sqlScalar_int(querySommaDoc, Nothing)
+            totPunti += puntiAttuali - puntiPrecedenti
 
             ' Aggiorna il totale punti
             Dim queryUpdate2 As String = "UPDATE ANAGRAFICA SET TotPunti = @TotPunti WHERE IDAnagrafica = @IDAnagrafica"
-            ' The document's points are added to the stored total on both the insert and the
-            ' update path; for example, a stored 40 plus 4 new points saves 44.
+            ' Only the change in the document's points is added to the stored total; for example,
+            ' a stored 40 plus 4 new points saves 44, and recomputing the same 4 points saves 44.
             Using command As New SqlCommand(queryUpdate2, connection)
                 command.Parameters.AddWithValue("@TotPunti", totPunti)
                 command.Parameters.AddWithValue("@IDAnagrafica", IdCliente)
@@ -257,7 +260,7 @@ Public Class FidelityManager
             Dim PuntiDisponibili As Integer = Math.Floor(totPunti / NumPuntiPerPremio)   ' parametro numpunti per premio
 
             ' Ricerco importo da riscattare
-            Dim ImportoDaRiscattare As Decimal = cl._sqlScalar_int("SELECT ImportoDaRiscattare FROM TAB_PARAMETRI", Nothing)
+            Dim ImportoDaRiscattare As Decimal = cl._sqlScalar_dec("SELECT ImportoDaRiscattare FROM TAB_PARAMETRI")
             ' With 44 points and 20 points per prize, Math.Floor(44 / 20) gives 2 prizes, and at
             ' an ImportoDaRiscattare of 5 the credit is 10. NumPuntiPerPremio cannot be 0 here
             ' because of the earlier guard.
