@@ -164,10 +164,10 @@ Public Class FormAggAliquote
         intElementoSel = 0
         AperturaForm.visCodiciIva(Me)
         ' The list is rebound so codes added in the VAT code form appear.
-        Call PopolaAliIVa()
         Dim strCausEstera As String = Me.cmbAliqPredefinita.Text
+        Call PopolaAliIVa()
         If intElementoSel = Nothing Or intElementoSel = 0 Then
-            If Len2(Me.cmbAliqPredefinita.Text) = 0 Then
+            If Len2(strCausEstera) = 0 Then
                 Me.cmbAliqPredefinita.Text = Nothing
             Else
                 Me.cmbAliqPredefinita.Text = strCausEstera
