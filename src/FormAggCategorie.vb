@@ -104,8 +104,11 @@ Public Class FormAggCategorie
         Dim oCmd As New SqlCommand(argomento, cn)
 
         ' Lancio la query di aggiornamento
-        oCmd.ExecuteNonQuery()
-        cn.Close()
+        Try
+            oCmd.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
     End Sub
     Public Sub SQL_AggiornaAliquote(intIDCodIva1 As Integer, intIDCodIva2 As Integer)
         Dim cn As New SqlConnection(DB_connessione.GetConnectionString)
@@ -120,8 +123,11 @@ Public Class FormAggCategorie
         Dim oCmd As New SqlCommand(argomento, cn)
 
         ' Lancio la query di aggiornamento
-        oCmd.ExecuteNonQuery()
-        cn.Close()
+        Try
+            oCmd.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
     End Sub
     Public Sub SQL_AggiornaAliquoteInListini(intIDCodIva1 As Integer, intIDCodIva2 As Integer)
         Dim cn As New SqlConnection(DB_connessione.GetConnectionString)
@@ -136,8 +142,11 @@ Public Class FormAggCategorie
         Dim oCmd As New SqlCommand(argomento, cn)
 
         ' Lancio la query di aggiornamento
-        oCmd.ExecuteNonQuery()
-        cn.Close()
+        Try
+            oCmd.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -146,13 +155,13 @@ Public Class FormAggCategorie
     ''' </summary>
     Private Sub btnElencoCategorie_Click(sender As Object, e As EventArgs) Handles btnElencoCategorie.Click
         intElementoSel = 0
+        Dim strPrecedente As String = Me.cmbNuovaCategoria.Text
         Call AperturaForm.visCategoria()
         Call PopolaNUovaCategoria()
-        Dim strPrecedente As String = Me.cmbNuovaCategoria.Text
         ' If intElementoSel is still 0 after the list closes, the combo keeps its current text, or
         ' is cleared when that text is empty.
         If intElementoSel = Nothing Or intElementoSel = 0 Then
-            If VerificaLunghezzaNulla.Len2(Me.cmbNuovaCategoria.Text) = 0 Then
+            If VerificaLunghezzaNulla.Len2(strPrecedente) = 0 Then
                 Me.cmbNuovaCategoria.Text = Nothing
                 Exit Sub
             Else
