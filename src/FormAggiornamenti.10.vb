@@ -48,8 +48,8 @@ Partial Public Class FormAggiornamenti
     ''' </summary>
     Sub AggiornaColonnaInTabBarcode()
 
-        ' Any exception, from opening the connection or from the batch, is caught and discarded,
-        ' so the caller carries on with no sign of whether TabBarcode was changed.
+        ' Any exception, from opening the connection or from the batch, is caught and shown in a
+        ' message box, and the caller then carries on.
         Try
 
             Dim connection As New SqlConnection(GetConnectionString())
@@ -68,6 +68,7 @@ Partial Public Class FormAggiornamenti
             connection.Close()
 
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
 
         End Try
 
@@ -102,7 +103,7 @@ Partial Public Class FormAggiornamenti
     ''' </summary>
     Sub AggiornaValoreNullPesoInARTICOLI()
 
-        Dim connectionStrings As New SqlConnection(GetConnectionString())
+        Using connectionStrings As New SqlConnection(GetConnectionString())
         connectionStrings.Open()
         ' The quoted '0' is implicitly converted by SQL Server to the real type of Peso.
         Dim str As String = "UPDATE ARTICOLI SET [Peso] = '0' WHERE [Peso] IS NULL "
@@ -112,6 +113,7 @@ Partial Public Class FormAggiornamenti
         sqlComm.ExecuteNonQuery()
 
         connectionStrings.Close()
+        End Using
 
     End Sub
 
@@ -223,7 +225,7 @@ Partial Public Class FormAggiornamenti
 
         If ContaAziendeRegInTabPrincipale() <= 1 Then
 
-            Dim connectionStrings As New SqlConnection(GetConnectionString())
+            Using connectionStrings As New SqlConnection(GetConnectionString())
             connectionStrings.Open()
             ' The shared field intIDAziendaCorrente is overwritten here as a side effect, so
             ' afterwards it holds the value from SQL_PrimoIDAziendaRegistrato for any code that
@@ -238,6 +240,7 @@ Partial Public Class FormAggiornamenti
             ' Data is accessible through the DataReader object here.
             reader = cmd.ExecuteReader()
             connectionStrings.Close()
+            End Using
 
         End If
 
@@ -312,7 +315,7 @@ Partial Public Class FormAggiornamenti
 
         If ContaAziendeRegInTabPrincipale() <= 1 Then
 
-            Dim connectionStrings As New SqlConnection(GetConnectionString())
+            Using connectionStrings As New SqlConnection(GetConnectionString())
             connectionStrings.Open()
             intIDAziendaCorrente = SQL_PrimoIDAziendaRegistrato()
             Dim stringa_sql As String = "UPDATE TabBanche SET IDAzienda = @IDAzienda"
@@ -323,6 +326,7 @@ Partial Public Class FormAggiornamenti
 
             reader = cmd.ExecuteReader()
             connectionStrings.Close()
+            End Using
 
         End If
 
@@ -356,7 +360,7 @@ Partial Public Class FormAggiornamenti
 
         If ContaAziendeRegInTabPrincipale() <= 1 Then
 
-            Dim connectionStrings As New SqlConnection(GetConnectionString())
+            Using connectionStrings As New SqlConnection(GetConnectionString())
             connectionStrings.Open()
             intIDAziendaCorrente = SQL_PrimoIDAziendaRegistrato()
             Dim stringa_sql As String = "UPDATE TabMemo SET IDAzienda = @IDAzienda"
@@ -367,6 +371,7 @@ Partial Public Class FormAggiornamenti
 
             reader = cmd.ExecuteReader()
             connectionStrings.Close()
+            End Using
 
         End If
 
@@ -386,7 +391,7 @@ Partial Public Class FormAggiornamenti
 
             If ContaAziendeRegInTabPrincipale() <= 1 Then
 
-                Dim connection As New SqlConnection(GetConnectionString())
+                Using connection As New SqlConnection(GetConnectionString())
                 connection.Open()
 
                 ' The rename runs only when no ID column exists yet, so after one successful run
@@ -400,6 +405,7 @@ Partial Public Class FormAggiornamenti
                 ' Data is accessible through the DataReader object here.
                 reader = cmd.ExecuteReader()
                 connection.Close()
+                End Using
 
             End If
 
@@ -563,7 +569,7 @@ Partial Public Class FormAggiornamenti
 
         If ContaAziendeRegInTabPrincipale() <= 1 Then
 
-            Dim connectionStrings As New SqlConnection(GetConnectionString())
+            Using connectionStrings As New SqlConnection(GetConnectionString())
             connectionStrings.Open()
             intIDAziendaCorrente = SQL_PrimoIDAziendaRegistrato()
             Dim stringa_sql As String = "UPDATE TabMagazzini SET IDAzienda = @IDAzienda"
@@ -574,6 +580,7 @@ Partial Public Class FormAggiornamenti
 
             reader = cmd.ExecuteReader()
             connectionStrings.Close()
+            End Using
 
         End If
 
@@ -668,7 +675,7 @@ Partial Public Class FormAggiornamenti
 
         If ContaAziendeRegInTabPrincipale() <= 1 Then
 
-            Dim connectionStrings As New SqlConnection(GetConnectionString())
+            Using connectionStrings As New SqlConnection(GetConnectionString())
             connectionStrings.Open()
             intIDAziendaCorrente = SQL_PrimoIDAziendaRegistrato()
             Dim stringa_sql As String = "UPDATE TabServiziOfferti SET IDAzienda = @IDAzienda"
@@ -679,6 +686,7 @@ Partial Public Class FormAggiornamenti
 
             reader = cmd.ExecuteReader()
             connectionStrings.Close()
+            End Using
 
         End If
 
@@ -693,7 +701,7 @@ Partial Public Class FormAggiornamenti
 
         If ContaAziendeRegInTabPrincipale() <= 1 Then
 
-            Dim connectionStrings As New SqlConnection(GetConnectionString())
+            Using connectionStrings As New SqlConnection(GetConnectionString())
             connectionStrings.Open()
             intIDAziendaCorrente = SQL_PrimoIDAziendaRegistrato()
             Dim stringa_sql As String = "UPDATE TabListiniDescrizione SET IDAzienda = @IDAzienda"
@@ -704,6 +712,7 @@ Partial Public Class FormAggiornamenti
 
             reader = cmd.ExecuteReader()
             connectionStrings.Close()
+            End Using
 
         End If
 
@@ -717,7 +726,7 @@ Partial Public Class FormAggiornamenti
 
         If ContaAziendeRegInTabPrincipale() <= 1 Then
 
-            Dim connectionStrings As New SqlConnection(GetConnectionString())
+            Using connectionStrings As New SqlConnection(GetConnectionString())
             connectionStrings.Open()
             intIDAziendaCorrente = SQL_PrimoIDAziendaRegistrato()
             Dim stringa_sql As String = "UPDATE ARTICOLI_POS_VB SET IDAzienda = @IDAzienda"
@@ -728,6 +737,7 @@ Partial Public Class FormAggiornamenti
 
             reader = cmd.ExecuteReader()
             connectionStrings.Close()
+            End Using
 
         End If
 
@@ -741,7 +751,7 @@ Partial Public Class FormAggiornamenti
 
         If ContaAziendeRegInTabPrincipale() <= 1 Then
 
-            Dim connectionStrings As New SqlConnection(GetConnectionString())
+            Using connectionStrings As New SqlConnection(GetConnectionString())
             connectionStrings.Open()
             intIDAziendaCorrente = SQL_PrimoIDAziendaRegistrato()
             Dim stringa_sql As String = "UPDATE CATEGORIE SET IDAzienda = @IDAzienda"
@@ -752,6 +762,7 @@ Partial Public Class FormAggiornamenti
 
             reader = cmd.ExecuteReader()
             connectionStrings.Close()
+            End Using
 
         End If
 
@@ -765,7 +776,7 @@ Partial Public Class FormAggiornamenti
 
         If ContaAziendeRegInTabPrincipale() <= 1 Then
 
-            Dim connectionStrings As New SqlConnection(GetConnectionString())
+            Using connectionStrings As New SqlConnection(GetConnectionString())
             connectionStrings.Open()
             intIDAziendaCorrente = SQL_PrimoIDAziendaRegistrato()
             Dim stringa_sql As String = "UPDATE TAB_PARAMETRI SET IDAzienda = @IDAzienda"
@@ -776,6 +787,7 @@ Partial Public Class FormAggiornamenti
 
             reader = cmd.ExecuteReader()
             connectionStrings.Close()
+            End Using
 
         End If
 
