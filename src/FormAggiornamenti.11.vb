@@ -341,8 +341,8 @@ Partial Public Class FormAggiornamenti
         connection.Close()
     End Sub
     ''' <summary>
-    ''' Sets both FuoriCassaBancaE and FuoriCassaBancaU to 0 on any row where either one is NULL.
-    ''' For example, a row holding E = 50 and U = NULL ends with E = 0 and U = 0. Right after
+    ''' Replaces a NULL in FuoriCassaBancaE or FuoriCassaBancaU with 0 and keeps any stored value.
+    ''' For example, a row holding E = 50 and U = NULL ends with E = 50 and U = 0. Right after
     ''' AddColonnaFuoriCassaBancaInTabPrimaNotaContabile both columns are NULL together on every old
     ''' row, and each such row ends with 0 in both.
     ''' </summary>
@@ -351,8 +351,8 @@ Partial Public Class FormAggiornamenti
         Dim strSQL As String
         connection = New SqlClient.SqlConnection(DB_connessione.GetConnectionString())
         connection.Open()
-        strSQL = "UPDATE [TabPrimaNotaContabile]  SET [FuoriCassaBancaE] = '0'  " &
-            " ,[FuoriCassaBancaU] = '0'   " &
+        strSQL = "UPDATE [TabPrimaNotaContabile]  SET [FuoriCassaBancaE] = ISNULL([FuoriCassaBancaE], 0)  " &
+            " ,[FuoriCassaBancaU] = ISNULL([FuoriCassaBancaU], 0)   " &
             " WHERE [FuoriCassaBancaE] IS NULL OR [FuoriCassaBancaU] IS NULL  "
         Dim command As SqlClient.SqlCommand
         command = New SqlClient.SqlCommand(strSQL, connection)
@@ -402,9 +402,9 @@ Partial Public Class FormAggiornamenti
     ''' <summary>
     ''' Rebuilds TabPrimaNota.IDDocumento from the document number. For each row of the current
     ''' company, the trimmed NumeroDocumento text is looked up as Numerazione in TabDocumenti. The
-    ''' resulting ID is written to every TabPrimaNota row with that NumeroDocumento, across all
-    ''' companies, since the UPDATE has no IDAzienda filter. Each row costs one lookup on its own
-    ''' connection plus one UPDATE on the connection kept open for the loop, so a number shared by
+    ''' resulting ID is written to every TabPrimaNota row of the current company with that
+    ''' NumeroDocumento. Each row costs one lookup on its own connection plus, when a document
+    ''' matches, one UPDATE on the connection kept open for the loop, so a number shared by
     ''' three rows is written three times with the same value.
     ''' </summary>
     Public Sub AggiornaValoreErratoInIDDocumento_IntabprimaNota()
@@ -430,17 +430,20 @@ Partial Public Class FormAggiornamenti
             Else
                 ID2 = Trim(CType(ds.Tables(0).Rows(I)("NumeroDocumento"), String))
             End If
-            ' When no document has that Numerazione, the lookup returns 0 and 0 is what gets
-            ' written into IDDocumento.
+            ' When no document has that Numerazione, the lookup returns 0 and the rows keep
+            ' their IDDocumento.
             IDDoc = sql_RicavaIDDocDaNumerazioneInTabDoc(ID2)
+            If IDDoc <> 0 Then
             strSQL = "UPDATE TabPrimaNota SET [IDDocumento] = " &
                  " @IDDocumento " &
                 "WHERE NumeroDocumento = " &
-                " @NumeroDocumento"
+                " @NumeroDocumento AND IDAzienda = @IDAzienda"
             command = New SqlClient.SqlCommand(strSQL, connection)
             command.Parameters.AddWithValue("@IDDocumento", IDDoc)
             command.Parameters.AddWithValue("@NumeroDocumento", If(ID2, ""))
+            command.Parameters.AddWithValue("@IDAzienda", intIDAziendaCorrente)
             command.ExecuteNonQuery()
+            End If
         Next
         ds = Nothing
         connection.Close()
