@@ -16,7 +16,7 @@ Partial Public Class FormAggiornamenti
     Sub CreaTabAZIENDA()
         ' Each method builds and opens its own connection, so the methods share no transaction. A
         ' failure partway through the rebuild leaves whatever earlier methods already committed.
-        Dim SQLcn As New SqlConnection(GetConnectionString)
+        Using SQLcn As New SqlConnection(GetConnectionString)
         SQLcn.Open()
         Dim strSQL As String
         ' The USE switches the batch to BelbeRel before the CREATE runs. IDAzienda has no
@@ -74,6 +74,7 @@ Partial Public Class FormAggiornamenti
         Dim SQLcm As New SqlClient.SqlCommand(strSQL, SQLcn)
         SQLcm.ExecuteReader()
         SQLcn.Close()
+        End Using
     End Sub
 
     ''' <summary>
@@ -598,11 +599,11 @@ Partial Public Class FormAggiornamenti
                 Dim SQLcn As New SqlConnection(GetConnectionString)
                 SQLcn.Open()
                 Dim strSQL As String
-                ' The UPDATE has no WHERE clause, so each DBNull row found blanks PathFileLogo for
-                ' every company, not just that row. For example, two NULL rows send the same
-                ' UPDATE twice. The DataSet itself is not reloaded, so its values stay DBNull.
+                ' The UPDATE blanks PathFileLogo only where it is NULL, for every company. For
+                ' example, two NULL rows send the same UPDATE twice, and the second changes nothing.
+                ' The DataSet itself is not reloaded, so its values stay DBNull.
                 strSQL = "IF EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'AZIENDA' AND COLUMN_NAME = 'PathFileLogo')" &
-                "UPDATE AZIENDA SET [PathFileLogo] = '' "
+                "UPDATE AZIENDA SET [PathFileLogo] = '' WHERE [PathFileLogo] IS NULL "
                 Dim SQLcm As New SqlClient.SqlCommand(strSQL, SQLcn)
                 SQLcm.ExecuteReader()
                 SQLcn.Close()
