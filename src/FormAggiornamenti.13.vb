@@ -6,7 +6,7 @@ Partial Public Class FormAggiornamenti
     ''' <summary>
     ''' Changes TabDocumenti.ColliNum to nvarchar(10), but only when that column exists. On a
     ''' database without it the call does nothing, and it can be repeated. SQL Server rejects the
-    ''' change if a stored value is longer than ten characters. With no Try block, that error
+    ''' change if a stored value is longer than ten characters. With no Catch block, that error
     ''' reaches the caller.
     ''' </summary>
     Public Sub AggiornaCampi_InTabDocumenti()
@@ -19,8 +19,11 @@ Partial Public Class FormAggiornamenti
         Dim cmd As New SqlCommand(SQLstring, cn)
         ' ExecuteReader sends the batch to the server, and the schema change happens here. The
         ' returned reader is never read, because the batch yields no rows that the method uses.
-        cmd.ExecuteReader()
-        cn.Close()
+        Try
+            cmd.ExecuteReader()
+        Finally
+            cn.Close()
+        End Try
         ' Setting cn to Nothing only clears this local reference; Close above is what ends the
         ' connection.
         cn = Nothing
@@ -47,8 +50,11 @@ Partial Public Class FormAggiornamenti
         ' ID is an IDENTITY(1,1) clustered primary key, so inserts must omit it and the server
         ' numbers rows 1, 2, 3 and so on.
         Dim cmd As New SqlCommand(SQLstring, cn)
-        cmd.ExecuteReader()
-        cn.Close()
+        Try
+            cmd.ExecuteReader()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
     End Sub
 
@@ -84,8 +90,11 @@ Partial Public Class FormAggiornamenti
         ' IDSkTrasporto has no IDENTITY, unlike ID in ARTICOLI_POS_VB. Code that inserts must
         ' supply an unused value, or the primary key rejects the row.
         Dim cmd As New SqlCommand(SQLstring, cn)
-        cmd.ExecuteReader()
-        cn.Close()
+        Try
+            cmd.ExecuteReader()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
     End Sub
     ''' <summary>
@@ -99,8 +108,11 @@ Partial Public Class FormAggiornamenti
         ' routines use.
         Dim SQLstring As String = "IF EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabVettore') DROP TABLE TabVettore;"
         Dim cmd As New SqlCommand(SQLstring, cn)
-        cmd.ExecuteReader()
-        cn.Close()
+        Try
+            cmd.ExecuteReader()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
     End Sub
 
@@ -134,8 +146,11 @@ Partial Public Class FormAggiornamenti
         ' No transaction wraps the batch, so if one ALTER fails, the columns added before it
         ' remain.
         Dim cmd As New SqlCommand(SQLstring, cn)
-        cmd.ExecuteReader()
-        cn.Close()
+        Try
+            cmd.ExecuteReader()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
 
     End Sub
@@ -170,8 +185,11 @@ Partial Public Class FormAggiornamenti
 
             ' Both BEGIN…END blocks run in one batch, in the order written.
             Dim cmd As New SqlClient.SqlCommand(SQLstring, cn)
-            cmd.ExecuteReader()
-            cn.Close()
+            Try
+                cmd.ExecuteReader()
+            Finally
+                cn.Close()
+            End Try
         Catch ex As Exception
         End Try
     End Sub
@@ -193,8 +211,11 @@ Partial Public Class FormAggiornamenti
                                 "IF EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabBanche' AND COLUMN_NAME = 'TipoContattoNominativo') " &
                                         "EXEC sp_rename 'TabBanche.TipoContattoNominativo', 'DescrizioneContatto', 'COLUMN'; "
         Dim cmd As New SqlClient.SqlCommand(SQLstring, cn)
-        cmd.ExecuteReader()
-        cn.Close()
+        Try
+            cmd.ExecuteReader()
+        Finally
+            cn.Close()
+        End Try
 
     End Sub
 
@@ -213,8 +234,11 @@ Partial Public Class FormAggiornamenti
                                 "IF EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti_Dettaglio' AND COLUMN_NAME = 'TotaleRiga') " &
                                         "EXEC sp_rename 'TabDocumenti_Dettaglio.TotaleRiga', 'TotaleImponibile', 'COLUMN'; "
         Dim cmd As New SqlClient.SqlCommand(SQLstring, cn)
-        cmd.ExecuteReader()
-        cn.Close()
+        Try
+            cmd.ExecuteReader()
+        Finally
+            cn.Close()
+        End Try
 
     End Sub
 
@@ -229,6 +253,7 @@ Partial Public Class FormAggiornamenti
         If ContaAziendeRegInTabPrincipale() <= 1 Then
             Dim cn As New System.Data.SqlClient.SqlConnection(DB_connessione.GetConnectionString)
             cn.Open()
+            Try
             ' intIDAziendaCorrente is declared outside this method and is overwritten here. Code
             ' that reads it after this routine sees the first registered company's ID.
             intIDAziendaCorrente = SQL_PrimoIDAziendaRegistrato()
@@ -243,7 +268,9 @@ Partial Public Class FormAggiornamenti
             ' pasted into the SQL.
             cmd.Parameters.AddWithValue("@IDAzienda", intIDAziendaCorrente)
             cmd.ExecuteReader()
-            cn.Close()
+            Finally
+                cn.Close()
+            End Try
             cn = Nothing
         End If
     End Sub
@@ -257,8 +284,11 @@ Partial Public Class FormAggiornamenti
         Dim SQLstring As String = "IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'ARTICOLI' AND COLUMN_NAME = 'IDAzienda') " &
                               "ALTER TABLE ARTICOLI ADD IDAzienda int "
         Dim cmd As New SqlCommand(SQLstring, cn)
-        cmd.ExecuteReader()
-        cn.Close()
+        Try
+            cmd.ExecuteReader()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
     End Sub
     ''' <summary>
@@ -271,8 +301,11 @@ Partial Public Class FormAggiornamenti
         Dim SQLstring As String = "IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabPrimaNota' AND COLUMN_NAME = 'IDAzienda') " &
                               "ALTER TABLE TabPrimaNota ADD IDAzienda int "
         Dim cmd As New SqlCommand(SQLstring, cn)
-        cmd.ExecuteReader()
-        cn.Close()
+        Try
+            cmd.ExecuteReader()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
     End Sub
     ''' <summary>
@@ -285,8 +318,11 @@ Partial Public Class FormAggiornamenti
         Dim SQLstring As String = "IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabPrimaNotaContabile' AND COLUMN_NAME = 'IDAzienda') " &
                               "ALTER TABLE TabPrimaNotaContabile ADD IDAzienda int "
         Dim cmd As New SqlCommand(SQLstring, cn)
-        cmd.ExecuteReader()
-        cn.Close()
+        Try
+            cmd.ExecuteReader()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
     End Sub
     ''' <summary>
@@ -297,6 +333,7 @@ Partial Public Class FormAggiornamenti
         If ContaAziendeRegInTabPrincipale() <= 1 Then
             Dim cn As New System.Data.SqlClient.SqlConnection(DB_connessione.GetConnectionString)
             cn.Open()
+            Try
             intIDAziendaCorrente = SQL_PrimoIDAziendaRegistrato()
             ' This statement has no existence guard. If TabPrimaNota or its IDAzienda column is
             ' missing, the server raises an error that reaches the caller. With no WHERE, every
@@ -305,7 +342,9 @@ Partial Public Class FormAggiornamenti
             Dim cmd As New SqlCommand(SQLstring, cn)
             cmd.Parameters.AddWithValue("@IDAzienda", intIDAziendaCorrente)
             cmd.ExecuteReader()
-            cn.Close()
+            Finally
+                cn.Close()
+            End Try
             cn = Nothing
         End If
     End Sub
@@ -429,10 +468,13 @@ Partial Public Class FormAggiornamenti
                         "ALTER TABLE TAB_PARAMETRI DROP COLUMN NumggPreAvvisoScad "
 
         ' The whole list of guarded drops goes to the server as one batch in a single round trip.
-        ' Any error reaches the caller, because there is no Try block here.
+        ' Any error reaches the caller, because there is no Catch block here.
         Dim cmd As New SqlCommand(SQLstring, cn)
-        cmd.ExecuteReader()
-        cn.Close()
+        Try
+            cmd.ExecuteReader()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
 
     End Sub
