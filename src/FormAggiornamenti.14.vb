@@ -427,11 +427,14 @@ Partial Public Class FormAggiornamenti
         Dim cn1 As New SqlConnection(DB_connessione.GetConnectionString)
         Dim sql1 As String
         cn1.Open()
-        sql1 = "EXEC sp_rename 'VenditaAlBanco', 'TabDocumenti'"
-        Dim cmm1 As New SqlCommand(sql1, cn1)
-        Dim dtr1 As SqlDataReader
-        dtr1 = cmm1.ExecuteReader
-        cn1.Close()
+        Try
+            sql1 = "EXEC sp_rename 'VenditaAlBanco', 'TabDocumenti'"
+            Dim cmm1 As New SqlCommand(sql1, cn1)
+            Dim dtr1 As SqlDataReader
+            dtr1 = cmm1.ExecuteReader
+        Finally
+            cn1.Close()
+        End Try
 
     End Sub
 
@@ -586,10 +589,13 @@ Partial Public Class FormAggiornamenti
 
         ' Any error in the view definition surfaces here as a SqlException, after the old view has
         ' already been dropped.
-        Dim cmm2 As New SqlCommand(sql1, cn1)
-        Dim dtr2 As SqlDataReader
-        dtr2 = cmm2.ExecuteReader
-        cn1.Close()
+        Try
+            Dim cmm2 As New SqlCommand(sql1, cn1)
+            Dim dtr2 As SqlDataReader
+            dtr2 = cmm2.ExecuteReader
+        Finally
+            cn1.Close()
+        End Try
     End Sub
 
 End Class
