@@ -179,4 +179,28 @@ Public Class DocumentiAcquistiTests
         End Using
     End Sub
 
+    ' Job: a customer return (type 16) duplicated as the archive does it (DuplicaDocumentoDiVendita) opens as a new
+    ' return, type 16, not as a supplier DDT (11).
+    <Fact>
+    Public Sub DuplicaResoDaClienteRestaReso()
+        Dim utentePrima = TabelleBaseTests.UtenteConTuttiIPrivilegi()
+        Dim reso = DocumentiTests.RegistraTestata(16, "", 0, "TD42 Cliente Reso", 42001, 10D, 2.2D)
+        Dim tipo As String = Nothing
+        Using r As New RispostaModali, panel As New Form
+            r.Risposta = Function(f)
+                             If TypeOf f IsNot Form_DDTFornitori Then Return False
+                             tipo = DirectCast(f, Form_DDTFornitori).txtIDTipoDoc.Text
+                             f.Close()
+                             Return True
+                         End Function
+            Try
+                AperturaForm.DuplicaDocumentoDiVendita(panel, reso, 0, 16, "")
+                Assert.Equal("16", tipo)
+            Finally
+                intIDUtenteConnesso = utentePrima
+                cl._sql_comando("DELETE FROM TabDocumenti WHERE IDDocumento = " & reso)
+            End Try
+        End Using
+    End Sub
+
 End Class
