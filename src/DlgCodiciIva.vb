@@ -80,6 +80,7 @@ Public Class DlgCodiciIva
                     Exit Sub
                 Else
                     SQL_InserisciInTabellaCodiciIva()
+                    If esito = False Then Exit Sub
                     VisTutto()
                     txtCodice.Clear()
                     txtAliquota.Clear()
@@ -111,6 +112,7 @@ Public Class DlgCodiciIva
     End Sub
 
     Sub SQL_InserisciInTabellaCodiciIva()
+        esito = False
         Try
             Dim Predefinita As Boolean = False
             '*******
@@ -153,9 +155,11 @@ Public Class DlgCodiciIva
                     con.Open()
                     Dim rowsAffected As Integer = comm.ExecuteNonQuery()
                     Console.WriteLine("RowsAffected: {0}", rowsAffected)
+                    esito = True
                     con.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Exit Sub
                 End Try
             End Using
 
