@@ -252,4 +252,47 @@ Public Class TabelleBaseTests
             intIDAziendaCorrente = aziendaPrima
         End Try
     End Sub
+
+    ' Job: a commission category saved in its list (DlgCategProvvigioni) with the code the list proposes: past
+    ' CP9 the next code is CP10, then CP11, and no code is given twice.
+    <Fact>
+    Public Sub CategoriaProvvigioneDopoCP9()
+        For n = 4 To 10
+            If cl._sqlScalar_int("SELECT COUNT(*) FROM TabCategoriaProvvigione WHERE CodCategProvv = 'CP" & n & "'", Nothing) = 0 Then
+                cl._ExecuteNonQueryParam("INSERT INTO TabCategoriaProvvigione (CodCategProvv, DescrizioneCategProvv) VALUES (@c, @d)",
+                    New Dictionary(Of String, Object) From {{"@c", "CP" & n}, {"@d", "Provvigione T15 " & n}}, "")
+            End If
+        Next
+        Using r As New RispostaModali, c As New DlgCategProvvigioni
+            c.Show()
+            c.btnNuovo.PerformClick()
+            c.txtDescrizione.Text = "Provvigione T15 nuova" : c.btnInsert.PerformClick()
+            Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM TabCategoriaProvvigione WHERE CodCategProvv = 'CP10'", Nothing))
+            Assert.Equal("CP11", cl.sqlScalar_str("SELECT CodCategProvv FROM TabCategoriaProvvigione WHERE DescrizioneCategProvv = 'Provvigione T15 nuova'"))
+            Assert.Empty(r.Testi)
+        End Using
+    End Sub
+
+    ' Job: the default reason in the document reasons list (DlgCausaliDoc, as the document form opens it): a
+    ' click in its default column makes that reason the default and leaves the default of another coding type.
+    <Fact>
+    Public Sub CausalePredefinitaLasciaGliAltriTipi()
+        For Each riga In {("TCD Pagamento predefinito", "MP", 1), ("TCD Reso merce", "CAUSALEDOC", 0)}
+            cl._ExecuteNonQueryParam("INSERT INTO TabCodificaFattPA (Codifica, Descrizione, TipoCodifica, predefinito) VALUES ('TCD', @d, @t, @p)",
+                New Dictionary(Of String, Object) From {{"@d", riga.Item1}, {"@t", riga.Item2}, {"@p", riga.Item3 = 1}}, "")
+        Next
+        Try
+            Using r As New RispostaModali, d As New DlgCausaliDoc With {._TipoCodifica = "CAUSALEDOC"}
+                d.Show()
+                Dim reso = d.dgGrid.Rows.Cast(Of DataGridViewRow)().First(Function(x) Trim(x.Cells("Descrizione").Value) = "TCD Reso merce")
+                d.dgGrid.CurrentCell = reso.Cells("predef")
+                PagamentiCassaTabelleTests.Esegui(d, "dgGrid_CellClick", New DataGridViewCellEventArgs(reso.Cells("predef").ColumnIndex, reso.Index))
+                Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM TabCodificaFattPA WHERE Descrizione = 'TCD Reso merce' AND predefinito = 1", Nothing))
+                Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM TabCodificaFattPA WHERE Descrizione = 'TCD Pagamento predefinito' AND predefinito = 1", Nothing))
+                Assert.Empty(r.Testi)
+            End Using
+        Finally
+            cl._sql_comando("DELETE FROM TabCodificaFattPA WHERE Codifica = 'TCD'", "")
+        End Try
+    End Sub
 End Class
