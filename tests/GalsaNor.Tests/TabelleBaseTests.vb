@@ -100,6 +100,30 @@ Public Class TabelleBaseTests
         End Using
     End Sub
 
+    ' Job: document notes. A note saved in DlgNoteDocumenti is changed from its row, then deleted.
+    <Fact>
+    Public Sub NotaDocumentoModificataEdEliminata()
+        Using r As New RispostaModali
+            ' Answers Yes to the confirmation of the change and to that of the delete.
+            r.Risposta = Function(f)
+                             Dim si = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse {"YES", "SÌ", "SI"}.Contains(b.Text.Replace("&", "").ToUpperInvariant()))
+                             If si Is Nothing Then Return False
+                             si.PerformClick()
+                             Return True
+                         End Function
+            Dim d As New DlgNoteDocumenti : d.Show()
+            Dim ids = SalvaInElenco(d, "TabNoteDocumento", "NoteDoc", "IDNoteDoc", "Nota doc uno", "Nota doc due")
+            d.dgGrid.CurrentCell = d.dgGrid.Rows.Cast(Of DataGridViewRow)().First(Function(x) CInt(x.Cells(0).Value) = ids(0)).Cells(1)
+            d.txtDescrizione.Text = "Nota doc corretta"
+            d.btnInsert.PerformClick()
+            Assert.Equal("Nota doc corretta", cl.sqlScalar_str("SELECT NoteDoc FROM TabNoteDocumento WHERE IDNoteDoc = " & ids(0)))
+            d.btnDel.PerformClick()
+            Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM TabNoteDocumento WHERE IDNoteDoc = " & ids(0), Nothing))
+            Assert.Empty(r.Testi)
+            d.Close()
+        End Using
+    End Sub
+
     ' Job: VAT due dates listed by quarter and one quarter set through DlgImpostaScadenzeIVA.
     <Fact>
     Public Sub ScadenzeIVA()
