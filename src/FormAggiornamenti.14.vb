@@ -447,11 +447,14 @@ Partial Public Class FormAggiornamenti
         Dim cn1 As New SqlConnection(DB_connessione.GetConnectionString)
         Dim sql1 As String
         cn1.Open()
-        sql1 = "EXEC sp_rename 'VenditaAlBAnco_Dettagli', 'TabDocumenti_Dettaglio'"
-        Dim cmm1 As New SqlCommand(sql1, cn1)
-        Dim dtr1 As SqlDataReader
-        dtr1 = cmm1.ExecuteReader
-        cn1.Close()
+        Try
+            sql1 = "EXEC sp_rename 'VenditaAlBAnco_Dettagli', 'TabDocumenti_Dettaglio'"
+            Dim cmm1 As New SqlCommand(sql1, cn1)
+            Dim dtr1 As SqlDataReader
+            dtr1 = cmm1.ExecuteReader
+        Finally
+            cn1.Close()
+        End Try
     End Sub
 
     ''' <summary>
