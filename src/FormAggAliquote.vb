@@ -62,8 +62,11 @@ Public Class FormAggAliquote
         Dim command As SqlCommand = New SqlCommand(strSQL, cn)
         command.Parameters.AddWithValue("@IDCodiceIva2", intIDCodIva2)
         command.Parameters.AddWithValue("@IDCodiceIva1", intIDCodIva1)
-        command.ExecuteNonQuery()
-        cn.Close()
+        Try
+            command.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
     Private Sub cmbAliqPrecedente_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbAliqPrecedente.SelectedIndexChanged
@@ -97,8 +100,11 @@ Public Class FormAggAliquote
         command.Parameters.AddWithValue("@Aliquota", strAliquota)
         command.Parameters.AddWithValue("@IDAzienda", intIDAziendaCorrente)
         command.Parameters.AddWithValue("@IDCodiceIva1", intIDCodIva1)
-        command.ExecuteNonQuery()
-        cn.Close()
+        Try
+            command.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
     End Sub
     Public Sub SQL_AggiornaAliquoteInListini(ByVal intIDCodIva1 As Integer, ByVal intIDCodIva2 As Integer)
         Dim strSQL As String
@@ -117,8 +123,11 @@ Public Class FormAggAliquote
         command.Parameters.AddWithValue("@IDCodiceIva2", intIDCodIva2)
         command.Parameters.AddWithValue("@Aliquota", strAliquota)
         command.Parameters.AddWithValue("@IDCodiceIva1", intIDCodIva1)
-        command.ExecuteNonQuery()
-        cn.Close()
+        Try
+            command.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
     Public Sub CopiaValoreAliquotaInTabListiniPrezzi()
