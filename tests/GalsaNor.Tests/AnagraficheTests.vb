@@ -121,6 +121,35 @@ Public Class AnagraficheTests
         Assert.Equal(1, cl._sqlScalar_int("SELECT Listino FROM ANAGRAFICA WHERE IDAnagrafica = " & idPrimo, Nothing))
     End Sub
 
+    ' Fidelity points of a sale (FidelityManager.CalcolaPuntiEVendite, as the till calls it after a sale): a document
+    ' worked out again keeps its one points row and the customer's points total: 40 stored plus 4 for 45 at 10 a point.
+    <Fact>
+    Public Sub PuntiDelloStessoDocumentoContatiUnaVolta()
+        Dim prima = cl._DataSet("SELECT ImportoPerPunto, NumPuntiPerPremio, ImportoDaRiscattare FROM TAB_PARAMETRI", "TAB_PARAMETRI").Tables(0).Rows(0)
+        Dim valore = Function(c As String) If(IsDBNull(prima(c)), "NULL", CStr(CInt(prima(c))))
+        Dim f = RegistraNominativo(1, "TFID-C1", "Fidtest Cliente", "")
+        Dim id = CInt(f.txtIDAnagrafica.Text)
+        f.Close()
+        Try
+            cl._sql_comando("UPDATE TAB_PARAMETRI SET ImportoPerPunto = 10, NumPuntiPerPremio = 20, ImportoDaRiscattare = 5")
+            cl._sql_comando("UPDATE ANAGRAFICA SET TotPunti = 40 WHERE IDAnagrafica = " & id)
+            cl._sql_comando("INSERT INTO TabDocumenti (IDAnagrafica, TotaleIvato) VALUES (" & id & ", 45)")
+            Dim doc = cl._sqlScalar_int("SELECT MAX(IDDocumento) FROM TabDocumenti WHERE IDAnagrafica = " & id, Nothing)
+            Using r As New RispostaModali
+                Dim fid As New FidelityManager
+                fid.CalcolaPuntiEVendite(doc, id, "Vendita")
+                fid.CalcolaPuntiEVendite(doc, id, "Vendita")
+                Assert.Empty(r.Testi)
+            End Using
+            Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM TabPuntiTessera WHERE IDDocumento = " & doc, Nothing))
+            Assert.Equal(44, cl._sqlScalar_int("SELECT TotPunti FROM ANAGRAFICA WHERE IDAnagrafica = " & id, Nothing))
+            Assert.Equal(10, cl._sqlScalar_int("SELECT TotCreditoRaggiunto FROM ANAGRAFICA WHERE IDAnagrafica = " & id, Nothing))
+        Finally
+            cl._sql_comando("UPDATE TAB_PARAMETRI SET ImportoPerPunto = " & valore("ImportoPerPunto") & ", NumPuntiPerPremio = " &
+                            valore("NumPuntiPerPremio") & ", ImportoDaRiscattare = " & valore("ImportoDaRiscattare"))
+        End Try
+    End Sub
+
     ' The save refuses a code that another contact of the same type has, and one with no name.
     <Fact>
     Public Sub CodiceEsistenteENominativoVuotoRifiutati()
