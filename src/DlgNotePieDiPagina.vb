@@ -66,6 +66,7 @@ Public Class DlgNotePieDiPagina
     ''' True makes the save button insert a new row. False makes it update the row in intIDNota.
     ''' </summary>
     Private Registra As Boolean
+    Private InserimentoRiuscito As Boolean
 
     Public Sub InserisciModificaRiga()
         Dim Risposta As String
@@ -78,6 +79,7 @@ Public Class DlgNotePieDiPagina
         If Registra = True Then ' nuovo
 
             SQL_InserisciInTabNotePieDiPagina()
+            If Not InserimentoRiuscito Then Exit Sub
 
             txtDescrizione.Clear()
             txtID.Clear()
@@ -102,6 +104,7 @@ Public Class DlgNotePieDiPagina
 
     Sub SQL_InserisciInTabNotePieDiPagina()
         Dim RCorr As Integer
+        InserimentoRiuscito = False
 
         Try
             Dim connetionString As String
@@ -123,14 +126,15 @@ Public Class DlgNotePieDiPagina
                 Try
                     sqlConnection.Open()
                     Dim rowsAffected As Integer = sqlCmd.ExecuteNonQuery()
+                    InserimentoRiuscito = True
                     Console.WriteLine("RowsAffected: {0}", rowsAffected)
                     sqlConnection.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Exit Sub
                 End Try
             End Using
 
-            ' The grid is reloaded even when the insert failed and its error was shown.
             VisTutto()
             RCorr = dgGrid.Rows.Count - 1 ' vai in fondo ai dati nel datagrid
             ' Column 1 is used because column 0 is hidden, and a hidden cell cannot be made
