@@ -33,10 +33,10 @@ Public Class Form_TipoDestinazione
     Private Sub Form_TipoDestinazione_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Icon = VariabiliGlobali.IconaProgramma()
         dgGrid.RowTemplate.Height = 22
-        ' Registra is set after binding so the form opens in insert mode, whatever RowEnter did
-        ' while the grid was filled.
+        ' Nuovo runs after binding so the form opens in insert mode, with the button label and the
+        ' text box to match, whatever RowEnter did while the grid was filled.
         VisTutto()
-        Registra = True
+        Nuovo()
     End Sub
 
     Public Sub VisTutto()
