@@ -185,6 +185,41 @@ Public Class TabelleBaseTests
         Return prima
     End Function
 
+    ' Job: the payment method the list shows when it opens, its description changed and saved with
+    ' the Modifica button and the edit confirmed, is updated in place, not saved again as a new method.
+    <Fact>
+    Public Sub ModalitaDiPagamentoModificataAllApertura()
+        Dim utentePrima = UtenteConTuttiIPrivilegi()
+        Using r As New RispostaModali
+            r.Risposta = Function(f)
+                             If f.Text <> "conferma Modifica" Then Return False
+                             f.DialogResult = DialogResult.Yes
+                             Return True
+                         End Function
+            Dim elenco As New Elenco_ModPagamento : elenco.Show()
+            Dim prima = cl._sqlScalar_int("SELECT COUNT(*) FROM TabModalitaPagamento", Nothing)
+            Dim id = CInt(elenco.txtID.Text)
+            Dim riga = cl._DataSet("SELECT descrizione, TipoPagamento FROM TabModalitaPagamento WHERE IDModPagamento = " & id, "M").Tables(0).Rows(0)
+            Dim nome = CStr(riga("descrizione"))
+            Assert.Equal(nome, elenco.txtDescrizione.Text)
+            Assert.Equal("Modifica", elenco.btnInsert.Text)
+            elenco.txtDescrizione.Text = nome & " T42"
+            elenco.btnInsert.PerformClick()
+            Dim dopo = cl._DataSet("SELECT descrizione, TipoPagamento FROM TabModalitaPagamento WHERE IDModPagamento = " & id, "M").Tables(0).Rows(0)
+            Dim conteggio = cl._sqlScalar_int("SELECT COUNT(*) FROM TabModalitaPagamento", Nothing)
+            cl._ExecuteNonQueryParam("UPDATE TabModalitaPagamento SET descrizione = @d WHERE IDModPagamento = @id",
+                                     New Dictionary(Of String, Object) From {{"@d", nome}, {"@id", id}})
+            cl._ExecuteNonQueryParam("DELETE FROM TabModalitaPagamento WHERE descrizione = @d",
+                                     New Dictionary(Of String, Object) From {{"@d", nome & " T42"}})
+            elenco.Close()
+            Assert.Equal(prima, conteggio)
+            Assert.Equal(nome & " T42", CStr(dopo("descrizione")))
+            Assert.Equal(CStr(riga("TipoPagamento")), CStr(dopo("TipoPagamento")))
+            Assert.Empty(r.Testi)
+        End Using
+        intIDUtenteConnesso = utentePrima
+    End Sub
+
     ' Jobs: two colours under the archive's colour category, saved through the new-colour dialog
     ' that the colour list opens; two payment methods through DlgInsModPag and the list.
     <Fact>
