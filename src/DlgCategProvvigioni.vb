@@ -207,8 +207,9 @@ Public Class DlgCategProvvigioni
                 Dim RigaCorrente As Integer
                 RigaCorrente = dgGrid.CurrentRow.Index
                 SQL_Elimina_InTabCATEGORIE(intIDCategorie)
-                dgGrid.CurrentCell = dgGrid(1, RigaCorrente)
                 VisTutto()
+                If RigaCorrente > dgGrid.RowCount - 1 Then RigaCorrente = dgGrid.RowCount - 1
+                If RigaCorrente >= 0 Then dgGrid.CurrentCell = dgGrid(1, RigaCorrente)
                 txtDescrizione.Clear()
                 ' Clearing the ID means a second Delete does nothing until another row is entered.
                 intIDCategorie = Nothing

@@ -211,8 +211,9 @@ Public Class DlgCategoriaArticoli
                 ' and calling Nuovo leaves no stale id for a later update or delete.
                 indice = dgGrid.CurrentRow.Index
                 SQL_Elimina_InTabCATEGORIE(intIDCategorie)
-                dgGrid.CurrentCell = dgGrid.Item(1, indice)
                 VisTutto()
+                If indice > dgGrid.RowCount - 1 Then indice = dgGrid.RowCount - 1
+                If indice >= 0 Then dgGrid.CurrentCell = dgGrid.Item(1, indice)
 
                 txtDescrizione.Clear()
                 intIDCategorie = 0

@@ -243,9 +243,10 @@ Public Class DlgCategoriaClienti
 
                 SQL_Elimina_InTabCategoriaCliente(intIDCategorie)
 
-                dgGrid.CurrentCell = dgGrid.Item(1, intRiga)
 
                 VisTutto()
+                If intRiga > dgGrid.RowCount - 1 Then intRiga = dgGrid.RowCount - 1
+                If intRiga >= 0 Then dgGrid.CurrentCell = dgGrid.Item(1, intRiga)
 
                 txtDescrizione.Clear()
 

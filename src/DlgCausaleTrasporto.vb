@@ -210,9 +210,10 @@ Public Class DlgCausaleTrasporto
 
                 numRiga = dgGrid.CurrentRow.Index
                 Call Elimina(intIDCausale)
-                dgGrid.CurrentCell = dgGrid(1, numRiga)
 
                 Call VisTutto()
+                If numRiga > dgGrid.RowCount - 1 Then numRiga = dgGrid.RowCount - 1
+                If numRiga >= 0 Then dgGrid.CurrentCell = dgGrid(1, numRiga)
                 txtDescrizione.Clear()
                 intIDCausale = 0
                 Call Nuovo()

@@ -100,11 +100,12 @@ Public Class DlgCausaliDoc
             Case vbYes
                 Dim index As Integer 'recupera la prossima riga dopo quella cancellata
                 ' The row index is read before the delete, and afterwards the current cell is
-                ' placed on column 1 of that same index before the grid is reloaded.
+                ' placed on column 1 of that same index (or the last row) once the grid is reloaded.
                 index = dgGrid.CurrentRow.Index
                 cl._sql_comando("DELETE FROM TabCodificaFattPA WHERE IDCodifica = " & "'" & (intIDCodifica) & "'", "")
-                dgGrid.CurrentCell = dgGrid(1, index)
                 Call VisTutto()
+                If index > dgGrid.RowCount - 1 Then index = dgGrid.RowCount - 1
+                If index >= 0 Then dgGrid.CurrentCell = dgGrid(1, index)
                 intIDCodifica = 0
             Case vbNo
                 Exit Sub

@@ -236,8 +236,9 @@ Public Class DlgCentriDiCosto
             Dim intRow As Integer = dgGrid.CurrentRow.Index
             SQL_Elimina(ID)
 
-            dgGrid.CurrentCell = dgGrid.Item(1, intRow)
             VisTutto()
+            If intRow > dgGrid.RowCount - 1 Then intRow = dgGrid.RowCount - 1
+            If intRow >= 0 Then dgGrid.CurrentCell = dgGrid.Item(1, intRow)
             txtDescrizione.Clear()
             ID = 0
 

@@ -228,8 +228,9 @@ Public Class DlgCodiciIva
                     Dim numriga As Integer = dgGrid.CurrentRow.Index ' riga selezionata nella griglia
                     ' The confirmed row is deleted by its ID, not by its grid position.
                     SQL_Elimina_InTabellaCodiciIva(intIDCodiceIva)
-                    dgGrid.CurrentCell = dgGrid.Item(1, numriga)
                     VisTutto()
+                    If numriga > dgGrid.RowCount - 1 Then numriga = dgGrid.RowCount - 1
+                    If numriga >= 0 Then dgGrid.CurrentCell = dgGrid.Item(1, numriga)
                     txtDescrizione.Clear()
                     ' Clearing the ID and calling Nuovo puts the form back in insert mode, so a
                     ' second press of Delete exits at the ID check.

@@ -160,10 +160,11 @@ Public Class DlgNoteDocumenti
             Case vbYes
                 Dim numrec As Integer = dgGrid.CurrentRow.Index
                 SQL_Elimina_InTabNoteDocumento(intIDNoteDoc)
-                dgGrid.CurrentCell = dgGrid.Item(1, numrec)
                 ' After reloading, the box, the id and the mode are reset, so the next Save
                 ' inserts rather than updating the deleted id.
                 VisTutto()
+                If numrec > dgGrid.RowCount - 1 Then numrec = dgGrid.RowCount - 1
+                If numrec >= 0 Then dgGrid.CurrentCell = dgGrid.Item(1, numrec)
                 txtDescrizione.Clear()
                 intIDNoteDoc = 0
                 Nuovo()

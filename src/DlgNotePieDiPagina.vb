@@ -208,8 +208,9 @@ Public Class DlgNotePieDiPagina
                 ' error rises out of this method.
                 SQL_Elimina_InTabNotePieDiPagina(intIDNota)
 
-                dgGrid.CurrentCell = dgGrid.Item(1, RCorr)
                 VisTutto()
+                If RCorr > dgGrid.RowCount - 1 Then RCorr = dgGrid.RowCount - 1
+                If RCorr >= 0 Then dgGrid.CurrentCell = dgGrid.Item(1, RCorr)
                 txtDescrizione.Clear()
                 ' Cleared so that a second Delete key press cannot target the removed ID.
                 intIDNota = 0

@@ -215,8 +215,9 @@ Public Class DlgPorto
         If Risp = vbYes Then
             OldNumRighe = dgGrid.CurrentRow.Index 'ricavi il numero della riga corrente
             Elimina(intIDPorto)
-            dgGrid.CurrentCell = dgGrid.Item(1, OldNumRighe)
             VisTutto()
+            If OldNumRighe > dgGrid.RowCount - 1 Then OldNumRighe = dgGrid.RowCount - 1
+            If OldNumRighe >= 0 Then dgGrid.CurrentCell = dgGrid.Item(1, OldNumRighe)
             txtDescrizione.Clear()
             ' The ID is cleared so that a later Modifica or delete cannot target the removed
             ' record. Nuovo then returns to insert mode.

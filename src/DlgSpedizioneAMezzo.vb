@@ -189,8 +189,9 @@ Public Class DlgSpedizioneAMezzo
                         Exit Sub
                     End Try
 
-                    dgGrid.CurrentCell = dgGrid(1, num)
                     VisTutto()
+                    If num > dgGrid.RowCount - 1 Then num = dgGrid.RowCount - 1
+                    If num >= 0 Then dgGrid.CurrentCell = dgGrid(1, num)
                     txtDescrizione.Clear()
                     intIDAmezzo = 0
                     Nuovo()

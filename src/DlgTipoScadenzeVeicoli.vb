@@ -260,8 +260,9 @@ Public Class DlgTipoScadenzeVeicoli
                ' reloaded by the rebind's RowEnter.
                Dim currRow = dgGrid.CurrentRow.Index
                Call SQL_Elimina_InTabTabVeicoli_TipoScadenze(intID)
-               dgGrid.CurrentCell = dgGrid(1, currRow)
                Call VisTutto()
+               If currRow > dgGrid.RowCount - 1 Then currRow = dgGrid.RowCount - 1
+               If currRow >= 0 Then dgGrid.CurrentCell = dgGrid(1, currRow)
 
                txtDescrizione.Clear()
 

@@ -239,9 +239,9 @@ Public Class DlgVociLibere
                 End Try
 
 
-                dgGrid.CurrentCell = dgGrid.Item(1, riga)
-
                 VisTutto()
+                If riga > dgGrid.RowCount - 1 Then riga = dgGrid.RowCount - 1
+                If riga >= 0 Then dgGrid.CurrentCell = dgGrid.Item(1, riga)
                 txtDescrizione.Clear()
 
                 intID = 0

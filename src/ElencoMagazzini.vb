@@ -185,9 +185,10 @@ uscita:
             Case DialogResult.Yes
                 Dim intRiga As Integer = dgGrid.CurrentRow.Index
                 SQL_Elimina_InTabMagazzino(intIDMagazzino)
-                dgGrid.CurrentCell = dgGrid(1, intRiga)
 
                 VisTutto()
+                If intRiga > dgGrid.RowCount - 1 Then intRiga = dgGrid.RowCount - 1
+                If intRiga >= 0 Then dgGrid.CurrentCell = dgGrid(1, intRiga)
 
                 txtDescrizione.Clear()
                 ' After the delete the form is left in insert mode with an empty description, so

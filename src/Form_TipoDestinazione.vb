@@ -159,8 +159,9 @@ Public Class Form_TipoDestinazione
             Case vbYes
                 Dim num As Integer = dgGrid.CurrentRow.Index
                 Elimina(intIDTipoDest)
-                dgGrid.CurrentCell = dgGrid(1, num)
                 VisTutto()
+                If num > dgGrid.RowCount - 1 Then num = dgGrid.RowCount - 1
+                If num >= 0 Then dgGrid.CurrentCell = dgGrid(1, num)
                 txtDescrizione.Clear()
                 intIDTipoDest = Nothing
                 Nuovo()
