@@ -473,7 +473,7 @@ Partial Public Class Elenco_Articoli
                     LEFT OUTER JOIN SOTTOCATEGORIE ON A.IDSottocategoria = SOTTOCATEGORIE.IDSottoCategoria
                     LEFT OUTER JOIN CATEGORIE ON A.IDcategorie = CATEGORIE.IDcategorie
                     LEFT OUTER JOIN  TabListiniPrezzi ON A.IDArticolo = TabListiniPrezzi.IDArticolo 
-                    WHERE A.IDArticolo > 0 AND TabListiniPrezzi.IDListino = '" & intIDListino & "' " & myStringBuilder.ToString.Substring(0) & myStringBuilderDett.ToString.Substring(0) & strCondArtSost & " )
+                    WHERE A.IDArticolo > 0 AND TabListiniPrezzi.IDListino = '" & intIDListino & "' AND (1=1 " & myStringBuilder.ToString.Substring(0) & myStringBuilderDett.ToString.Substring(0) & strCondArtSost & ") )
 
                     SELECT *
                     FROM Results_CTE
