@@ -186,8 +186,8 @@ Partial Public Class OrdiniWeb
                         "TabListiniPrezzi.Prezzo, TabListiniPrezzi.PrezzoIvato, TabListiniPrezzi.IDListino" &
                         " FROM  ARTICOLI LEFT OUTER JOIN TabListiniPrezzi ON ARTICOLI.IDArticolo = TabListiniPrezzi.IDArticolo" &
                         " LEFT OUTER JOIN CATEGORIE ON ARTICOLI.IDcategorie =CATEGORIE.IDcategorie" &
-                        " WHERE (ARTICOLI.IDArticolo >'0') AND (TabListiniPrezzi.IDListino = '" & _IDlistino & "') " &
-                        SQL_filtro.ToString.Substring(0) & _SQLWhereCodArtEritrova.ToString.Substring(0) & QueryRicercaTraCodArtSostituito &
+                        " WHERE (ARTICOLI.IDArticolo >'0') AND (TabListiniPrezzi.IDListino = '" & _IDlistino & "') AND (1=1 " &
+                        SQL_filtro.ToString.Substring(0) & _SQLWhereCodArtEritrova.ToString.Substring(0) & QueryRicercaTraCodArtSostituito & ")" &
                         " ORDER BY ARTICOLI.Descrizione"
         End If
 
