@@ -203,4 +203,29 @@ Public Class DocumentiAcquistiTests
         End Using
     End Sub
 
+    ' Job: the list of documents to include (ElencoDocDaIncludere, set up as ApriElencoDocDaIncludere does) for a
+    ' customer with no documents: "Seleziona tutto" on the empty list does nothing and raises no error.
+    <Fact>
+    Public Sub IncludiDocSelezionaTuttoSuElencoVuoto()
+        Using r As New RispostaModali
+            cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, RagSociale, TipoContatto, bitCliente, IDAzienda, IDTipologia, bitDisabilita) VALUES ('TDG Cliente Senza Doc', 'TDG Cliente Senza Doc', 1, 1, " & intIDAziendaCorrente & ", 1, 0)")
+            Dim idAnag = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA WHERE DescrizioneNominativo = 'TDG Cliente Senza Doc'", Nothing)
+            Dim panel As New Form
+            Dim f As New ElencoDocDaIncludere With {.Owner = panel}
+            Try
+                ' Mono raises SelectedIndexChanged when the type list is bound, before its ValueMember is set.
+                f.cmbTipoDoc.ValueMember = "IDTipoDocumento"
+                f.TipoDocContenitore(2, 1, idAnag)
+                f.Show()
+                Assert.Equal(0, f.dgDoc.RowCount)
+                PagamentiCassaTabelleTests.Esegui(f, "LinkSelTutto_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
+                Assert.Equal(0, f.dgDoc.RowCount)
+                Assert.Empty(r.Testi)
+            Finally
+                f.Dispose()
+                panel.Dispose()
+            End Try
+        End Using
+    End Sub
+
 End Class
