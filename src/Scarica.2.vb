@@ -177,7 +177,7 @@ Partial Public Class Scarica
     ''' </summary>
     Private Sub txtQtà_LostFocus(sender As Object, e As EventArgs) Handles txtQtà.LostFocus
         WhiteColor(txtQtà)
-        Dim ContScad As Single
+        Dim ContScad As Decimal
 
         If Len2(txtQtà.Text) = 0 Then
             ContScad = 0
@@ -197,7 +197,11 @@ Partial Public Class Scarica
     Private Sub txtPrezzoU_LostFocus(sender As Object, e As EventArgs) Handles txtPrezzoU.LostFocus
         WhiteColor(txtPrezzoU)
 
-        txtPrezzoU.Text.Replace(".", ",")
+        ' A dot is read as the decimal comma, except in text that already has a comma or that is
+        ' grouped in thousands as FormatNumber writes it (1.220,00 or 1.220).
+        If Not txtPrezzoU.Text.Contains(",") AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(txtPrezzoU.Text, "^-?\d{1,3}(\.\d{3})+$") Then
+            txtPrezzoU.Text = txtPrezzoU.Text.Replace(".", ",")
+        End If
 
 
         'chiAMO LE MIE VARIABILI CONTPREZZO e aliquota.
@@ -295,7 +299,7 @@ Partial Public Class Scarica
     End Sub
     ''' <summary>
     ''' Runs on every KeyDown in the barcode box, not only on Enter, so each key looks up the text
-    ''' typed so far. Any exception from the lookup or the row reading is ignored, and the form
+    ''' typed so far. Any exception from the lookup or the row reading is shown, and the form
     ''' stays as far as it got.
     ''' </summary>
     Private Sub txtCodBarre_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCodBarre.KeyDown
@@ -321,8 +325,8 @@ Partial Public Class Scarica
                 ' last row's values. A row without a colour ID keeps the colour and size names set
                 ' by an earlier row.
                 For I As Integer = 0 To ds.Tables(0).Rows.Count - 1
-                    If ds.Tables(0).Rows(I).Item("IDArticolo") Is DBNull.Value Then
-                        intIDArticolo = 0
+                    If ds.Tables(0).Rows(I).Item("IDArticolo") Is DBNull.Value OrElse intIDArticolo <> 0 Then
+                        ' The item id resolved from the barcode is kept.
                     Else
                         intIDArticolo = ds.Tables(0).Rows(I).Item("IDArticolo")
                     End If
@@ -341,6 +345,7 @@ Partial Public Class Scarica
                 Next
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -423,7 +428,7 @@ Partial Public Class Scarica
         End If
 
         If Me.txtPrezzoU.TextLength = 0 And KeyAscii = 44 Then KeyAscii = 0
-        If KeyAscii = 44 And Me.txtPrezzoU.Text.IndexOf(",") > 0 Then KeyAscii = 0
+        If KeyAscii = 44 And Me.txtPrezzoU.Text.IndexOf(",") >= 0 Then KeyAscii = 0
 
 
         e.KeyChar = Chr(KeyAscii)
