@@ -500,18 +500,22 @@ Partial Public Class Scarica
 
         Call WhiteColor(txtPrezzoUIvato)
 
-        txtPrezzoUIvato.Text.Replace(".", ",")
+        ' A dot is read as the decimal comma, except in text that already has a comma or that is
+        ' grouped in thousands as FormatNumber writes it (1.220,00 or 1.220).
+        If Not txtPrezzoUIvato.Text.Contains(",") AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(txtPrezzoUIvato.Text, "^-?\d{1,3}(\.\d{3})+$") Then
+            txtPrezzoUIvato.Text = txtPrezzoUIvato.Text.Replace(".", ",")
+        End If
 
 
-        ' Empty text or a lone comma leaves dblPcoIva as Nothing, which for a Decimal is 0, so all
-        ' three fields then show zero-based prices.
+        ' Empty text, a lone comma or text that does not parse leaves dblPcoIva as Nothing, which
+        ' for a Decimal is 0, so all three fields then show zero-based prices.
         If Len2(txtPrezzoUIvato.Text) = 0 Then
             dblPcoIva = Nothing
         Else
             If txtPrezzoUIvato.Text = "," Then
                 dblPcoIva = Nothing
             Else
-                dblPcoIva = CDec(txtPrezzoUIvato.Text)
+                If Not Decimal.TryParse(txtPrezzoUIvato.Text, dblPcoIva) Then dblPcoIva = Nothing
             End If
         End If
 

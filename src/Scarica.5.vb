@@ -50,6 +50,7 @@ Partial Public Class Scarica
                 .Text = My.Application.Info.Title & " - Elenco Colori"
                 .btnOK.Visible = True
                 .ShowDialog()
+                .Dispose()
             End With
 
             ' Read after the dialog has closed, so it holds whatever the user left in the combo.
@@ -72,7 +73,7 @@ Partial Public Class Scarica
                 cmbColori.Text = strColoreTemp  'ProgrammaScarica
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, My.Application.Info.Title)
         End Try
     End Sub
 
@@ -175,8 +176,8 @@ Partial Public Class Scarica
     End Sub
     ''' <summary>
     ''' Backspace clears the article and the whole form. Numeric keypad codes 96–105 are shifted
-    ''' down by &amp;H30 to the digit characters, so NumPad5 (101) becomes 53, which is '5'. Any
-    ''' other key code is passed as its character to seed the lookup search.
+    ''' down by &amp;H30 to the digit characters, so NumPad5 (101) becomes 53, which is '5'. Letter,
+    ''' digit and space keys are passed as their character to seed the lookup search.
     ''' </summary>
     Private Sub txtDescrArticolo_KeyDown(sender As Object, e As KeyEventArgs) Handles txtDescrArticolo.KeyDown
         Select Case e.KeyCode
@@ -186,7 +187,7 @@ Partial Public Class Scarica
                 PulisciCampi()
             Case 96 To 105
                 VisualizzaFormDlgArticoli(Convert.ToChar(e.KeyCode - &H30))
-            Case Else
+            Case Keys.A To Keys.Z, Keys.D0 To Keys.D9, Keys.Space
                 VisualizzaFormDlgArticoli(Convert.ToChar(e.KeyCode))
         End Select
     End Sub
