@@ -213,8 +213,8 @@ Partial Public Class FormAggiornamenti
                 tipologia = Trim(rd!Tipologia.ToString)
                 IDTipoConto = CInt(rd!IDTipoConto)
 
-                ' Attività and Passività share the PA counter and are filed as Patrimoniale; Costo
-                ' and Ricavo share the EC counter and are filed as Economico.
+                ' Attività and Passività share the PA counter and are filed as Patrimoniale; Costo,
+                ' Ricavo and any other type share the EC counter and are filed as Economico.
                 If tipologia = "Attività" OrElse tipologia = "Passività" Then
                     val1 = "Patrimoniale"
                     If tipologia = "Attività" Then
@@ -229,7 +229,7 @@ Partial Public Class FormAggiornamenti
                     intCodContoPA2 += 1
                     newCodConto2 = Convert.ToString(intCodContoPA2)
 
-                ElseIf tipologia = "Costo" OrElse tipologia = "Ricavo" Then
+                Else
                     val1 = "Economico"
                     val2 = "EC"
                     newCodConto1 = Convert.ToString(intCodContoEC1)
