@@ -191,6 +191,31 @@ Public Class ArticoliMagazzinoTests
         Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM MovimentazioneArticoli WHERE IDArticolo IN (" & lotto & ", " & servizio & ")", Nothing))
     End Sub
 
+    ' Job: a manual load whose VAT-inclusive price is set in its box, then the box is left: a
+    ' price pasted with a dot (12.2) is 12,2, and one grouped in thousands as the form writes it
+    ' (1.220,00) stays 1220; the movement's unit cost is the net of that price.
+    <Fact>
+    Public Sub CaricoPrezzoIvatoConPuntoOMigliaia()
+        Dim id = RegistraArticolo("ART-T30", "Pannello prezzo ivato", "", 1, 0)
+        Dim attesi As New List(Of Decimal)
+        For Each prezzo In {"12.2", "1.220,00"}
+            Dim frm As New Carico
+            Using r As New RispostaModali With {.Salta = GetType(DlgColori)}
+                frm.PopolaComboBox() : frm.PulisciCampi() : frm.VIsualizzaArticolo(id, 0, 1)
+                frm.Show()
+                frm.cmbMagazzino.SelectedValue = IDMagTest
+                frm.txtPrezzoUIvato.Text = prezzo
+                GetType(Carico).GetMethod("txtPrezzoUIvato_LostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.txtPrezzoUIvato, EventArgs.Empty})
+                attesi.Add(Math.Round(scorporoIVA(If(prezzo = "12.2", 12.2D, 1220D), CInt(frm.cmbCodiceIVA.SelectedValue)), 4))
+                frm.txtQtà.Text = "1"
+                frm.btnCarica.PerformClick()
+                frm.Close()
+            End Using
+        Next
+        Dim costi = cl._DataSet("SELECT PrezzoUnitario FROM MovimentazioneArticoli WHERE IDArticolo = " & id & " ORDER BY IDMovArticoli", "M").Tables(0).Rows.Cast(Of DataRow)().Select(Function(x) Math.Round(CDec(x("PrezzoUnitario")), 4)).ToArray()
+        Assert.Equal(attesi.ToArray(), costi)
+    End Sub
+
     ' Job: price list price of an article, recomputed from the base price as the load's
     ' "update price" option and the article form do (Modulo_AggiornaListini).
     ' Company settings as Form_Impostazioni leaves them: prices, quantities and totals with 2 decimals.
