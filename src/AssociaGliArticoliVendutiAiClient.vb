@@ -71,31 +71,6 @@ Public Class AssociaGliArticoliVendutiAiClient
                     End If
                 End If
             End If
-        Else
-            ' Carries past the seconds units are already resolved on the tick where they occur,
-            ' so these checks find no digit at its limit.
-            If secondi(1) = 10 Then
-                secondi(1) = 0
-                secondi(0) += 1
-                If secondi(0) = 6 Then
-                    secondi(0) = 0
-                    minuti(1) += 1
-                End If
-            Else
-                If minuti(1) = 10 Then
-                    minuti(1) = 0
-                    minuti(0) += 1
-                    If minuti(0) = 6 Then
-                        minuti(0) = 0
-                        ore(1) += 1
-                    End If
-                Else
-                    If ore(1) = 10 Then
-                        ore(1) = 0
-                        ore(0) += 1
-                    End If
-                End If
-            End If
         End If
     End Sub
 

@@ -452,11 +452,7 @@ Partial Public Class Carico
         Dim inCodIVA As Integer
 
         WhiteColor(txtPrezzoUIvato)
-        ' A dot is read as the decimal comma, except in text that already has a comma or that is
-        ' grouped in thousands as FormatNumber writes it (1.220,00 or 1.220).
-        If Not txtPrezzoUIvato.Text.Contains(",") AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(txtPrezzoUIvato.Text, "^-?\d{1,3}(\.\d{3})+$") Then
-            txtPrezzoUIvato.Text = txtPrezzoUIvato.Text.Replace(".", ",")
-        End If
+        PuntoComeVirgolaDecimale(txtPrezzoUIvato)
 
         ' An empty box and a lone comma both count as 0, and any other text that does not parse
         ' counts as 0 too.

@@ -514,15 +514,7 @@ caricaDatiDaListino:
         ' When the deduction applies, the price list is read first and the reduction is then
         ' applied to the prices it sets in ValprzUnit and ValprzUnitIvato.
         If Detrazionefiscale = True Then
-            Dim redatiDetr As DataSet = SQL_TabListiniPrezzi(_intIDArticolo, _intIDListino)
-            For Index As Integer = 0 To redatiDetr.Tables(0).Rows.Count - 1
-                _valprzUnit = redatiDetr.Tables(0).Rows(Index)("Prezzo")
-                If _bitIVAPredefinita Then
-                Else
-                    _intIDCIva = redatiDetr.Tables(0).Rows(Index)("IDCodiceIva")
-                End If
-                _valprzUnitIvato = redatiDetr.Tables(0).Rows(Index)("PrezzoIvato")
-            Next
+            CaricaPrezziDaListino()
 
             PercDetrFiscale = reader.Item("PercDetrFiscale")
             ' Reduces by a percentage. For example, a price of 100 with PercDetrFiscale 50 gives
@@ -530,7 +522,6 @@ caricaDatiDaListino:
             ValprzUnit = ValprzUnit - ((ValprzUnit * PercDetrFiscale) / 100)
             ValprzUnitIvato = ValprzUnitIvato - ((ValprzUnitIvato * PercDetrFiscale) / 100)
         Else
-            Dim redati As DataSet
             ' Typology 4 tries the variant price for the chosen colour and size before falling
             ' back to the price list.
             If intIDTipologiaArticolo = 4 Then
@@ -548,37 +539,31 @@ caricaDatiDaListino:
                     _valprzUnit = CampoPrz
                     _valprzUnitIvato = CampoPrzIvato
                 Else
-                    redati = SQL_TabListiniPrezzi(_intIDArticolo, _intIDListino)
-
-
-                    ' Each price list row overwrites the fields, so the last row returned wins.
-                    ' With no rows, the prices and VAT code keep their previous values.
-                    For Index As Integer = 0 To redati.Tables(0).Rows.Count - 1
-                        _valprzUnit = redati.Tables(0).Rows(Index)("Prezzo")
-                        If _bitIVAPredefinita Then
-                        Else
-                            _intIDCIva = redati.Tables(0).Rows(Index)("IDCodiceIva")
-                        End If
-                        _valprzUnitIvato = redati.Tables(0).Rows(Index)("PrezzoIvato")
-                    Next
+                    CaricaPrezziDaListino()
                 End If
             Else
-                ' Same price list loop for articles without variants; the last row wins and an
-                ' empty result changes nothing.
-                redati = SQL_TabListiniPrezzi(_intIDArticolo, _intIDListino)
-
-
-                For Index As Integer = 0 To redati.Tables(0).Rows.Count - 1
-                    _valprzUnit = redati.Tables(0).Rows(Index)("Prezzo")
-                    If _bitIVAPredefinita Then
-                    Else
-                        _intIDCIva = redati.Tables(0).Rows(Index)("IDCodiceIva")
-                    End If
-                    _valprzUnitIvato = redati.Tables(0).Rows(Index)("PrezzoIvato")
-                Next
+                ' Same price list for articles without variants.
+                CaricaPrezziDaListino()
             End If
 
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Reads the article's price list into the net and VAT-inclusive prices and, unless the
+    ''' default VAT is kept, the VAT code. Each row overwrites the fields, so the last row returned
+    ''' wins; with no rows, the prices and VAT code keep their previous values.
+    ''' </summary>
+    Private Sub CaricaPrezziDaListino()
+        Dim redati As DataSet = SQL_TabListiniPrezzi(_intIDArticolo, _intIDListino)
+        For Index As Integer = 0 To redati.Tables(0).Rows.Count - 1
+            _valprzUnit = redati.Tables(0).Rows(Index)("Prezzo")
+            If _bitIVAPredefinita Then
+            Else
+                _intIDCIva = redati.Tables(0).Rows(Index)("IDCodiceIva")
+            End If
+            _valprzUnitIvato = redati.Tables(0).Rows(Index)("PrezzoIvato")
+        Next
     End Sub
 
     ''' <summary>

@@ -398,29 +398,20 @@ Public Class DatabaseMigrator
                 ' database is unattached. If the restore fails, the copies are left in place.
                 ' Without a detach, the copied files are deleted at once. Failures while
                 ' deleting them are only logged.
+                Dim eliminaCopie As Boolean = Not operationPerformed
                 If operationPerformed Then
                     Log("Errore dopo il detach. Tentativo di ripristino del database originale.")
 
                     If TryRestoreOriginalDatabase(masterConn, oldMdf, oldLdf) Then
                         Log("Ripristino database originale completato.")
-
-                        Try
-                            If ldfCopied AndAlso File.Exists(NewLdf) Then
-                                File.Delete(NewLdf)
-                            End If
-
-                            If mdfCopied AndAlso File.Exists(NewMdf) Then
-                                File.Delete(NewMdf)
-                            End If
-                        Catch ex As Exception
-                            Log("Impossibile eliminare i file temporaneamente copiati dopo il rollback: " &
-                                ex.Message)
-                        End Try
+                        eliminaCopie = True
                     Else
                         Log("ATTENZIONE: non è stato possibile ripristinare automaticamente " &
                             "il database originale.")
                     End If
-                Else
+                End If
+
+                If eliminaCopie Then
                     Try
                         If ldfCopied AndAlso File.Exists(NewLdf) Then
                             File.Delete(NewLdf)
@@ -430,7 +421,7 @@ Public Class DatabaseMigrator
                             File.Delete(NewMdf)
                         End If
                     Catch ex As Exception
-                        Log("Impossibile eliminare i file copiati dopo l'errore: " &
+                        Log("Impossibile eliminare i file temporaneamente copiati dopo l'errore: " &
                             ex.Message)
                     End Try
                 End If

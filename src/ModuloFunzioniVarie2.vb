@@ -1143,4 +1143,14 @@ Module ModuloFunzioniVarie2
         Return New Date(intAnno, intMese, intGiorno)
     End Function
 
+    ''' <summary>
+    ''' Reads a dot in a price box as the decimal comma, except in text that already has a comma or
+    ''' that is grouped in thousands as FormatNumber writes it (1.220,00 or 1.220).
+    ''' </summary>
+    Public Sub PuntoComeVirgolaDecimale(box As TextBox)
+        If Not box.Text.Contains(",") AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(box.Text, "^-?\d{1,3}(\.\d{3})+$") Then
+            box.Text = box.Text.Replace(".", ",")
+        End If
+    End Sub
+
 End Module

@@ -197,11 +197,7 @@ Partial Public Class Scarica
     Private Sub txtPrezzoU_LostFocus(sender As Object, e As EventArgs) Handles txtPrezzoU.LostFocus
         WhiteColor(txtPrezzoU)
 
-        ' A dot is read as the decimal comma, except in text that already has a comma or that is
-        ' grouped in thousands as FormatNumber writes it (1.220,00 or 1.220).
-        If Not txtPrezzoU.Text.Contains(",") AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(txtPrezzoU.Text, "^-?\d{1,3}(\.\d{3})+$") Then
-            txtPrezzoU.Text = txtPrezzoU.Text.Replace(".", ",")
-        End If
+        PuntoComeVirgolaDecimale(txtPrezzoU)
 
 
         'chiAMO LE MIE VARIABILI CONTPREZZO e aliquota.
