@@ -19,7 +19,7 @@ Partial Public Class FormAggiornamenti
     ''' successful drop leaves the database with no Vista_StampaDDT at all.
     ''' </summary>
     Sub Agg_Vista_StampaDDT()
-        Dim myConnect As New SqlConnection(DB_connessione.GetConnectionString)
+        Using myConnect As New SqlConnection(DB_connessione.GetConnectionString)
         myConnect.Open()
         'VERIFICO SE ESISTE LA VISTA E NEL CASO LA CANCELLO
         Dim strSqlDropView = "IF EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'Vista_StampaDDT') DROP VIEW Vista_StampaDDT;"
@@ -66,6 +66,7 @@ Partial Public Class FormAggiornamenti
         ' or changed in this list.
         rescursoreRebuildView = dbCommandRebuildView.ExecuteReader()
         myConnect.Close()
+        End Using
     End Sub
     ''' <summary>
     ''' Rebuilds the order print view with the same drop-then-create sequence on one connection as
@@ -363,7 +364,7 @@ Partial Public Class FormAggiornamenti
     ''' </summary>
     Public Sub CancellaColonneInTabBolle()
         Try
-            Dim connection As New SqlConnection(DB_connessione.GetConnectionString)
+            Using connection As New SqlConnection(DB_connessione.GetConnectionString)
             connection.Open()
             Dim strsql As String
             ' Vista_StampaDDT selects none of these five columns, so that view can still be
@@ -376,10 +377,11 @@ Partial Public Class FormAggiornamenti
             Dim clscommand As New SqlCommand(strsql, connection)
             'eseguo il cursore
             Dim Dreader As SqlDataReader
-            ' The connection is closed only on success. When an error occurs, control jumps to the
-            ' Catch and this line is skipped.
+            ' The connection is closed here on success. When an error occurs, the Using block
+            ' disposes it before control reaches the Catch.
             Dreader = clscommand.ExecuteReader()
             connection.Close()
+            End Using
         Catch ex As Exception
             ' Only the message text is shown, and the error is not passed on to the caller.
             MessageBox.Show(ex.Message)
