@@ -20,6 +20,7 @@ Partial Public Class FormAggiornamenti
     Sub ModificaDettagliDoc()
         Dim Connessione As New System.Data.SqlClient.SqlConnection(DB_connessione.GetConnectionString)
         Connessione.Open()
+        Try
         ' The four IF blocks run as one batch, and each is independent. For example, if
         ' Bolle_Dettagli already has IDDocumento and no IDBolla, that check finds no row and its
         ' sp_rename is skipped, while the other three renames still run. sp_rename takes the
@@ -41,9 +42,11 @@ Partial Public Class FormAggiornamenti
         cmd = New SqlCommand(sSql, Connessione)
         ' The statement changes the schema and returns no rows, so the reader is never read.
         ' Closing the connection on the next line also closes that reader. If SQL Server rejects
-        ' the batch, ExecuteReader throws SqlException and the method leaves before Close runs.
+        ' the batch, ExecuteReader throws SqlException and the Finally block still runs Close.
         cmd.ExecuteReader()
+        Finally
         Connessione.Close()
+        End Try
     End Sub
 
     ''' <summary>
