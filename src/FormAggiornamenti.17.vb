@@ -26,6 +26,7 @@ Partial Public Class FormAggiornamenti
     Public Sub Crea_VISTALOTTIESERIALI()
         Dim condb As New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
         condb.Open()
+        Try
         Dim sSQL As String
 
         ' The existence test looks for the view's name among column rows, which match whenever the
@@ -49,7 +50,9 @@ Partial Public Class FormAggiornamenti
         "ARTICOLI.UM;"
         cmd = New SqlCommand(sSQL, condb)
         reader = cmd.ExecuteReader()
-        condb.Close()
+        Finally
+            condb.Close()
+        End Try
 
     End Sub
 
