@@ -2562,11 +2562,11 @@ WHERE [Causale] = 'Scarico Merce in Magazzino'"
         If verificaEsistTabellaInDB("TabUSB_Backup") = 1 Then
 
             If verificaEsistColonnaInDB("TabUSB_Backup", "USB_INSERT_OK") = 0 Then
-                AumentaDimETipoColonna("TabUSB_Backup", "USB_INSERT_OK", "bit NULL")
+                CreaColonnaInDB("TabUSB_Backup", "USB_INSERT_OK", "bit NULL")
             End If
 
             If verificaEsistColonnaInDB("TabUSB_Backup", "ServBackupAttivo") = 0 Then
-                AumentaDimETipoColonna("TabUSB_Backup", "ServBackupAttivo", "bit NULL")
+                CreaColonnaInDB("TabUSB_Backup", "ServBackupAttivo", "bit NULL")
             End If
 
         End If
@@ -2609,11 +2609,11 @@ WHERE [Causale] = 'Scarico Merce in Magazzino'"
         If verificaEsistTabellaInDB("TabUSB_Backup") = 1 Then
 
             If verificaEsistColonnaInDB("TabUSB_Backup", "USB_INSERT_OK") = 0 Then
-                AumentaDimETipoColonna("TabUSB_Backup", "USB_INSERT_OK", "bit NULL")
+                CreaColonnaInDB("TabUSB_Backup", "USB_INSERT_OK", "bit NULL")
             End If
 
             If verificaEsistColonnaInDB("TabUSB_Backup", "ServBackupAttivo") = 0 Then
-                AumentaDimETipoColonna("TabUSB_Backup", "ServBackupAttivo", "bit NULL")
+                CreaColonnaInDB("TabUSB_Backup", "ServBackupAttivo", "bit NULL")
             End If
 
         End If
@@ -2687,7 +2687,7 @@ WHERE [Causale] = 'Scarico Merce in Magazzino'"
         End If
 
         If verificaEsistColonnaInDB("TabImmaginiProdotto", "Id_imagePShop") = 0 Then
-            AumentaDimETipoColonna("TabImmaginiProdotto", "Id_imagePShop", "int NULL")
+            CreaColonnaInDB("TabImmaginiProdotto", "Id_imagePShop", "int NULL")
         End If
 
         ' The path column is removed from TabImmaginiProdotto whenever it is present.
