@@ -20,6 +20,7 @@ Partial Public Class FormAggiornamenti
         ' it by itself. If the server cannot be reached, Open throws here and no statement is
         ' sent.
         ctr.Open()
+        Try
         ' The VB multi-line literal keeps each statement on its own line, and T-SQL needs no
         ' semicolons between them, so the whole text runs as one batch. Quotes inside values are
         ' escaped by doubling them, as in N'all''esportazione'. Codifica values repeat on purpose:
@@ -142,9 +143,11 @@ SET IDENTITY_INSERT [TabCodificaFattPA] OFF
         ' strings with =, so those two match each other. They do not match '--', because the
         ' leading space counts.
         cmd.ExecuteReader()
-        ' Closing releases the connection once the batch has run. Only the normal path reaches
-        ' this line, because an exception thrown above leaves the method first.
-        ctr.Close()
+        ' Closing releases the connection once the batch has run. The Finally block runs on both
+        ' the normal path and when an exception thrown above leaves the method.
+        Finally
+            ctr.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -162,6 +165,7 @@ SET IDENTITY_INSERT [TabCodificaFattPA] OFF
         ' The connection is opened explicitly because the command below needs an open connection.
         ' A failure to connect throws here, before any row is written.
         ctr.Open()
+        Try
         ' These INSERTs name only Codifica, Descrizione and TipoCodifica. AswCodIVA and
         ' predefinito are left out, so those columns get their column default, or NULL if there is
         ' none, unlike the nature rows, which set predefinito to NULL explicitly. With
@@ -192,8 +196,10 @@ SET IDENTITY_INSERT [TabCodificaFattPA] OFF
         ' been executed.
         cmd.ExecuteReader()
         ' Closing the connection also ends the unread reader from the line above. This line runs
-        ' only when the batch has been sent without an exception.
-        ctr.Close()
+        ' whether or not the batch throws an exception.
+        Finally
+            ctr.Close()
+        End Try
     End Sub
 
 End Class
