@@ -8,12 +8,11 @@ Partial Public Class FormAggiornamenti
     ''' <summary>
     ''' Adds a nullable int column IDCentroDicosto to TabRegFatturaPagamenti_Dettaglio only when
     ''' INFORMATION_SCHEMA reports it absent, so running the upgrade again on an upgraded database
-    ''' changes nothing. Any exception is caught and discarded, so the caller gets no sign of
-    ''' failure.
+    ''' changes nothing. Any exception is caught and its message is shown to the user.
     ''' </summary>
     Public Sub AddCodCentroDiCostoInTabRegFatturaPagamenti_Dettaglio()
         Try
-            Dim cn As SqlConnection = New SqlConnection(DB_connessione.GetConnectionString())
+            Using cn As SqlConnection = New SqlConnection(DB_connessione.GetConnectionString())
             cn.Open()
             ' The existence test and the ALTER go to the server as one batch, so the check and the
             ' change happen in a single round trip.
@@ -23,7 +22,9 @@ Partial Public Class FormAggiornamenti
             Dim cmd As SqlCommand = New SqlCommand(str_quer, cn)
             Dim dr As SqlDataReader = cmd.ExecuteReader
             cn.Close()
+            End Using
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -31,11 +32,11 @@ Partial Public Class FormAggiornamenti
     ''' <summary>
     ''' Adds ANAGRAFICA.CodCentroDiCosto as nvarchar(30) with the same guard, then fills its null
     ''' values. The fill runs only if the add batch did not throw, and an exception from either step
-    ''' is swallowed by the Catch here.
+    ''' is caught here and its message shown to the user.
     ''' </summary>
     Public Sub AddCodCentroDiCostoInAnagrafica()
         Try
-            Dim cn As SqlConnection = New SqlConnection(DB_connessione.GetConnectionString())
+            Using cn As SqlConnection = New SqlConnection(DB_connessione.GetConnectionString())
             cn.Open()
             Dim str_quer As String = "IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'ANAGRAFICA' AND COLUMN_NAME = 'CodCentroDiCosto') ALTER TABLE ANAGRAFICA" &
                                      " ADD CodCentroDiCosto nvarchar(30) "
@@ -43,10 +44,12 @@ Partial Public Class FormAggiornamenti
             Dim cmd As SqlCommand = New SqlCommand(str_quer, cn)
             Dim dr As SqlDataReader = cmd.ExecuteReader
             cn.Close()
+            End Using
             ' This runs after the column exists. On a fresh add every existing row holds NULL, so
             ' each one gets '' and code that reads the column sees text instead of DBNull.
             AggiornaValoriNulli_CodCentroDiCosto()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -56,12 +59,13 @@ Partial Public Class FormAggiornamenti
     ''' failure propagates to the caller.
     ''' </summary>
     Public Sub AggiornaValoriNulli_CodCentroDiCosto()
-        Dim cn As SqlConnection = New SqlConnection(DB_connessione.GetConnectionString())
-        cn.Open()
-        Dim str_quer As String = "UPDATE [ANAGRAFICA]  SET [CodCentroDiCosto] = ''  WHERE [CodCentroDiCosto] IS NULL "
-        Dim cmd As SqlCommand = New SqlCommand(str_quer, cn)
-        Dim dr As SqlDataReader = cmd.ExecuteReader
-        cn.Close()
+        Using cn As SqlConnection = New SqlConnection(DB_connessione.GetConnectionString())
+            cn.Open()
+            Dim str_quer As String = "UPDATE [ANAGRAFICA]  SET [CodCentroDiCosto] = ''  WHERE [CodCentroDiCosto] IS NULL "
+            Dim cmd As SqlCommand = New SqlCommand(str_quer, cn)
+            Dim dr As SqlDataReader = cmd.ExecuteReader
+            cn.Close()
+        End Using
     End Sub
 
     ''' <summary>
@@ -85,7 +89,7 @@ Partial Public Class FormAggiornamenti
     ''' </summary>
     Public Sub CreaColCopiaFileInCartellaPredefinitaIn_TAB_PARAMETRI()
         Try
-            Dim cn As SqlConnection = New SqlConnection(DB_connessione.GetConnectionString())
+            Using cn As SqlConnection = New SqlConnection(DB_connessione.GetConnectionString())
             cn.Open()
             ' The two IF NOT EXISTS ... ALTER statements sit back to back in one batch, and each
             ' IF governs only the single statement right after it.
@@ -97,6 +101,7 @@ Partial Public Class FormAggiornamenti
             Dim cmd As SqlCommand = New SqlCommand(str_quer, cn)
             Dim dr As SqlDataReader = cmd.ExecuteReader
             cn.Close()
+            End Using
             ' Defaults are written only after the add batch succeeds, because the UPDATE names
             ' both columns and would fail if either were missing.
             AggiornaValoriNulliIn_CopiaFileInCartellaPredefinita()
@@ -187,13 +192,14 @@ Partial Public Class FormAggiornamenti
         Dim query As String
         query = "SELECT * FROM AZIENDA ORDER BY IDAzienda "
         Dim str_connessione As String = _connectStringBelbeRel()
-        Dim sqlcnn As SqlConnection = New SqlConnection(str_connessione)
-        Dim dataAdapter As New SqlDataAdapter(query, sqlcnn)
-        Dim datasetVirtual As DataSet = New DataSet
-        sqlcnn.Open()
-        dataAdapter.Fill(datasetVirtual, "AZIENDA")
-        sqlcnn.Close()
-        Return datasetVirtual
+        Using sqlcnn As SqlConnection = New SqlConnection(str_connessione)
+            Dim dataAdapter As New SqlDataAdapter(query, sqlcnn)
+            Dim datasetVirtual As DataSet = New DataSet
+            sqlcnn.Open()
+            dataAdapter.Fill(datasetVirtual, "AZIENDA")
+            sqlcnn.Close()
+            Return datasetVirtual
+        End Using
     End Function
 
     ''' <summary>
@@ -220,12 +226,13 @@ Partial Public Class FormAggiornamenti
     ''' while a constraint or index depends on the column, and that error is not caught here.
     ''' </summary>
     Public Sub EliminaColonna_AttivaMultiAzienda_InTabParametri()
-        Dim cn As SqlConnection = New SqlConnection(DB_connessione.GetConnectionString())
+        Using cn As SqlConnection = New SqlConnection(DB_connessione.GetConnectionString())
         cn.Open()
         Dim str_quer As String = "IF EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TAB_PARAMETRI' AND COLUMN_NAME = 'AttivaMultiAzienda') ALTER TABLE TAB_PARAMETRI DROP COLUMN AttivaMultiAzienda "
         Dim cmd As SqlCommand = New SqlCommand(str_quer, cn)
         Dim dr As SqlDataReader = cmd.ExecuteReader
         cn.Close()
+        End Using
     End Sub
 
     ''' <summary>
@@ -248,7 +255,7 @@ Partial Public Class FormAggiornamenti
     ''' </summary>
     Public Sub EliminaECrea_Tab_TipoConto()
         EliminaTab_TipoConto()
-        Dim cn As SqlConnection = New SqlConnection(DB_connessione.GetConnectionString())
+        Using cn As SqlConnection = New SqlConnection(DB_connessione.GetConnectionString())
         cn.Open()
         ' IDTipoConto has no IDENTITY, so every insert must supply its own id. The separate ALTER
         ' in the same batch makes it the primary key, so a duplicate id is rejected.
@@ -263,5 +270,6 @@ Partial Public Class FormAggiornamenti
         Dim cmd As SqlCommand = New SqlCommand(str_quer, cn)
         Dim dr As SqlDataReader = cmd.ExecuteReader
         cn.Close()
+        End Using
     End Sub
 End Class
