@@ -17,7 +17,7 @@ Partial Public Class FormAggiornamenti
             ' Each method builds its own connection from DB_connessione.GetConnectionString and
             ' closes it after one command, so no connection or transaction is shared between
             ' steps. A step that succeeded stays applied even when a later step fails.
-            Dim MyConn As New SqlConnection(DB_connessione.GetConnectionString)
+            Using MyConn As New SqlConnection(DB_connessione.GetConnectionString)
             MyConn.Open()
             ' Each ALTER has its own IF NOT EXISTS guard on INFORMATION_SCHEMA.COLUMNS, so a
             ' database that already has Entrate but not Uscite gets only Uscite. A second run adds
@@ -27,19 +27,20 @@ Partial Public Class FormAggiornamenti
             Dim cmd As New SqlCommand(cmdText, MyConn)
             Dim queryReturnValue As SqlDataReader = cmd.ExecuteReader()
             MyConn.Close()
+            End Using
 
             ' The order is required. The columns must exist before the UPDATE names them, and the
             ' old amounts must be copied before the drop step removes their source columns. SQL
             ' Server compiles a batch before it runs it, so the UPDATE is sent as a separate
             ' command rather than in the same batch as the ALTERs.
             AggiornaValoriIn_TabPrimaNotaContabile()
-            ' AggiornaValoriIn_TabPrimaNotaContabile catches its own exceptions, so this drop step
-            ' runs whether or not the copy succeeded. An exception from the drop itself reaches
+            ' AggiornaValoriIn_TabPrimaNotaContabile passes its exceptions on, so this drop step
+            ' runs only when the copy succeeded. An exception from the drop itself reaches
             ' the Catch below.
             EliminaColonne_InTAbPrimaNOtaCOntabile()
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     Public Sub AggiornaValoriIn_TabPrimaNotaContabile()
@@ -56,12 +57,12 @@ Partial Public Class FormAggiornamenti
             MyConn.Close()
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
     Public Sub EliminaColonne_InTAbPrimaNOtaCOntabile()
-        Dim MyConn As New SqlConnection(DB_connessione.GetConnectionString)
+        Using MyConn As New SqlConnection(DB_connessione.GetConnectionString)
         MyConn.Open()
         ' Six independent guarded drops run in one batch. A column that is already gone is
         ' skipped, so a run that stopped partway can be completed by running it again.
@@ -69,6 +70,7 @@ Partial Public Class FormAggiornamenti
         Dim cmd As New SqlCommand(cmdText, MyConn)
         Dim queryReturnValue As SqlDataReader = cmd.ExecuteReader()
         MyConn.Close()
+        End Using
     End Sub
     Public Sub AddColonnCOntabilità()
         Try
@@ -183,7 +185,7 @@ Partial Public Class FormAggiornamenti
     ''' view means every run replaces the previous definition with the one below.
     ''' </summary>
     Public Sub _CreaVista_CalcGiacenzaArt()
-        Dim MyConn As New SqlConnection(DB_connessione.GetConnectionString)
+        Using MyConn As New SqlConnection(DB_connessione.GetConnectionString)
         MyConn.Open()
         ' A view lists its columns in INFORMATION_SCHEMA.COLUMNS, so matching TABLE_NAME there
         ' detects an existing view. When no view exists, the DROP is skipped.
@@ -203,6 +205,7 @@ Partial Public Class FormAggiornamenti
         Dim cmd2 As New SqlCommand(cmd2Text, MyConn)
         Dim queryReturnValue2 As SqlDataReader = cmd2.ExecuteReader()
         MyConn.Close()
+        End Using
     End Sub
 
     Public Sub AggiornaTabCodificaFattPA()
