@@ -22,7 +22,7 @@ Partial Public Class FormAggiornamenti
     ''' </summary>
     Public Sub AggiornaValoriNulli_NPezzi_in_BARCODE_ARTICOLI()
 
-        Dim cn As New SqlConnection(DB_connessione.GetConnectionString)
+        Using cn As New SqlConnection(DB_connessione.GetConnectionString)
         cn.Open()
         ' Only rows whose NPezzi is NULL change, and the server converts the literal '1' to the
         ' column's type. A second run finds no rows to update.
@@ -33,6 +33,7 @@ Partial Public Class FormAggiornamenti
         Dim comand As New SqlCommand(sqlStr, cn)
         comand.ExecuteReader()
         cn.Close()
+        End Using
     End Sub
 
     ''' <summary>
@@ -43,7 +44,7 @@ Partial Public Class FormAggiornamenti
     Public Sub AddCol_CodIvaImportInTabellaCodiciIva()
 
         Try
-            Dim cn As New SqlConnection(DB_connessione.GetConnectionString)
+            Using cn As New SqlConnection(DB_connessione.GetConnectionString)
             cn.Open()
             Dim sqlStr As String = "IF NOT EXISTS " &
                                     "(SELECT * FROM INFORMATION_SCHEMA.COLUMNS " &
@@ -52,6 +53,7 @@ Partial Public Class FormAggiornamenti
             Dim comand As New SqlCommand(sqlStr, cn)
             comand.ExecuteReader()
             cn.Close()
+            End Using
 
             ' This runs as its own command after the ALTER, so the UPDATE is compiled only once
             ' the column exists.
@@ -160,7 +162,7 @@ Partial Public Class FormAggiornamenti
 
     ''' <summary>
     ''' Adds a Barcode column to BARCODE_ARTICOLI, then seeds it from ARTICOLI. Errors in either
-    ''' step are caught here and not passed on.
+    ''' step are passed on to the caller.
     ''' </summary>
     Public Sub AddColonnaBarcodeInBARCODE_ARTICOLI()
 
@@ -178,7 +180,7 @@ Partial Public Class FormAggiornamenti
             AggiornaValoriNulli_in_BARCODE_ARTICOLI()
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -538,11 +540,12 @@ Partial Public Class FormAggiornamenti
             Dim cn As New SqlConnection(DB_connessione.GetConnectionString)
             cn.Open()
 
-            ' The UPDATE has no WHERE clause, so '/PA' is written on every TAB_PARAMETRI row.
-            ' Example: for rows of company 1 (NULL) and company 2 ('/X') with company 1 current,
-            ' both rows become '/PA'.
+            ' The UPDATE writes '/PA' only on the TAB_PARAMETRI rows whose NumFattPA is empty.
+            ' Example: for rows of company 1 (NULL) and company 2 ('/X'), only company 1's row
+            ' becomes '/PA'.
             Dim sqlStr As String = "UPDATE TAB_PARAMETRI   " &
-                                    "SET [NumFattPA] =  '/PA' "
+                                    "SET [NumFattPA] =  '/PA' " &
+                                    "WHERE ISNULL([NumFattPA], '') = ''"
             Dim comand As New SqlCommand(sqlStr, cn)
             comand.ExecuteReader()
             cn.Close()
