@@ -102,8 +102,11 @@ Partial Public Class FormAggiornamenti
         str_Sql = "IF EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'ARTICOLI' AND COLUMN_NAME = 'IDTaglie')" &
                   " ALTER TABLE ARTICOLI DROP COLUMN IDTaglie "
         Dim my_command As New SqlCommand(str_Sql, connMssql)
-        Dim my_Reader = my_command.ExecuteReader
-        connMssql.Close()
+        Try
+            Dim my_Reader = my_command.ExecuteReader
+        Finally
+            connMssql.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -139,8 +142,11 @@ Partial Public Class FormAggiornamenti
         str_Sql = "IF EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'TabDocumenti' AND COLUMN_NAME = 'Vettore')" &
                   " ALTER TABLE TabDocumenti ALTER COLUMN Vettore nvarchar(300) "
         Dim my_command As New SqlCommand(str_Sql, connMssql)
-        Dim my_Reader = my_command.ExecuteReader
-        connMssql.Close()
+        Try
+            Dim my_Reader = my_command.ExecuteReader
+        Finally
+            connMssql.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -153,10 +159,10 @@ Partial Public Class FormAggiornamenti
         Dim connMssql As New SqlConnection(DB_connessione.GetConnectionString)
         connMssql.Open()
         Dim str_Sql As String
-        ' Each listed column is dropped only while it still exists. Note is on the drop list and
-        ' is then added back as nvarchar(MAX) at the end, so after any run Note exists with that
-        ' type and holds none of its earlier values. The second Note test finds the column already
-        ' gone and does nothing. Code and Code2 are added as nvarchar(500) only when missing.
+        ' Each listed column is dropped only while it still exists. Note is not dropped: when
+        ' present it is converted in place to nvarchar(MAX), and when missing it is added as
+        ' nvarchar(MAX) at the end, so after any run Note exists with that type and keeps its
+        ' earlier values. Code and Code2 are added as nvarchar(500) only when missing.
         str_Sql = "IF EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UTENTI' AND COLUMN_NAME = 'CodiceFiscale')" &
                   " ALTER TABLE UTENTI DROP COLUMN CodiceFiscale " &
                   "IF EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UTENTI' AND COLUMN_NAME = 'Cognome')" &
@@ -182,9 +188,7 @@ Partial Public Class FormAggiornamenti
                   "IF EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UTENTI' AND COLUMN_NAME = 'Mansione')" &
                   " ALTER TABLE UTENTI DROP COLUMN Mansione " &
                   "IF EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UTENTI' AND COLUMN_NAME = 'Note')" &
-                  " ALTER TABLE UTENTI DROP COLUMN Note " &
-                  "IF EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UTENTI' AND COLUMN_NAME = 'Note')" &
-                  " ALTER TABLE UTENTI DROP COLUMN Note " &
+                  " ALTER TABLE UTENTI ALTER COLUMN Note nvarchar(MAX) " &
                   "IF EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UTENTI' AND COLUMN_NAME = 'gestClienti')" &
                   " ALTER TABLE UTENTI DROP COLUMN gestClienti " &
                   "IF EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'UTENTI' AND COLUMN_NAME = 'gestFornitori')" &
@@ -269,8 +273,11 @@ Partial Public Class FormAggiornamenti
         ' column that an index or constraint still uses, and such an error leaves the method here,
         ' before the Code step below.
         Dim my_command As New SqlCommand(str_Sql, connMssql)
-        Dim my_Reader = my_command.ExecuteReader
-        connMssql.Close()
+        Try
+            Dim my_Reader = my_command.ExecuteReader
+        Finally
+            connMssql.Close()
+        End Try
 
         ' The update runs only when Len2 of what SqlCodeInUtenti returns for 1 is zero. Any other
         ' length leaves UTENTI as the batch above left it.
