@@ -85,8 +85,12 @@ Public Class FormInfoArticolo
         Dim objDataAdapter As New SqlDataAdapter(strSQL, objConnectionString)
         Dim objDataSet As New DataSet()
         objConnectionString.Open()
-        objDataAdapter.Fill(objDataSet, "ANAGRAFICA")
-        objConnectionString.Close()
+        Try
+            objDataAdapter.Fill(objDataSet, "ANAGRAFICA")
+        Finally
+            objConnectionString.Close()
+            objConnectionString.Dispose()
+        End Try
         Return objDataSet
     End Function
 
@@ -164,8 +168,12 @@ Public Class FormInfoArticolo
             Dim objDataAdapter As New SqlDataAdapter(strSQL, objConnectionString)
             Dim objDataSet As New DataSet()
             objConnectionString.Open()
-            objDataAdapter.Fill(objDataSet, "TabDocumenti")
-            objConnectionString.Close()
+            Try
+                objDataAdapter.Fill(objDataSet, "TabDocumenti")
+            Finally
+                objConnectionString.Close()
+                objConnectionString.Dispose()
+            End Try
 
             Dim decS1, decS2, decS3, decS4, decS5, decAliquota, decTmpPrzUnitario As Decimal
             Dim decTmpImportoScontoEuro, decPrezzoInIVA, decTmpPrzScontoArt As Decimal
@@ -354,9 +362,9 @@ Public Class FormInfoArticolo
     End Sub
 
     ''' <summary>
-    ''' This writes the selected ID into txtIDFornitore and recomputes. Any exception, such as a
-    ''' SelectedValue that cannot convert to Integer, is swallowed, and the labels keep their
-    ''' previous values.
+    ''' This writes the selected ID into txtIDFornitore and recomputes. A SelectedValue that
+    ''' cannot convert to Integer, as while the list is being bound, is ignored; any other
+    ''' exception is shown to the user.
     ''' </summary>
     Private Sub cmbFornitore_SelectedValueChanged(sender As Object, e As EventArgs) Handles cmbFornitore.SelectedValueChanged
         Try
@@ -373,8 +381,10 @@ Public Class FormInfoArticolo
 
             Filtra()
 
-        Catch ex As Exception
+        Catch ex As InvalidCastException
 
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -398,8 +408,10 @@ Public Class FormInfoArticolo
 
             Filtra()
 
-        Catch ex As Exception
+        Catch ex As InvalidCastException
 
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
