@@ -72,8 +72,8 @@ Public Class FormInsLottiSerialiArtAssembl
 
     Private Sub dgMovimenti_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dgMovimenti.RowEnter
 
-        ' Cell text is converted implicitly into the Integer and Single fields. SerialeLotto may
-        ' hold the placeholder written by CellFormatting rather than an empty value.
+        ' Cell text is converted implicitly into the Integer and Single fields. A null SerialeLotto
+        ' gives an empty string; CellFormatting's placeholder is only displayed.
         intIDart = dgMovimenti.Item("IDArticolo", e.RowIndex).Value.ToString
 
         IntIDtipologiaArt = dgMovimenti.Item("IDTipologiaArticolo", e.RowIndex).Value.ToString
@@ -286,10 +286,12 @@ Public Class FormInsLottiSerialiArtAssembl
                 ' Se nella cella è ancora nullo inserisco sta stringa altrimenti lascio com'è
                 If IsDBNull(dgMovimenti.Item(5, intCont).Value) Then
 
-                    ' Writing the placeholder replaces the null, so later passes see text and skip
-                    ' this block. Indices 5 and 6 are SerialeLotto and Scadenza in the designer's
-                    ' column order.
-                    dgMovimenti.Item(5, intCont).Value = "(Inserire il Seriale)"
+                    ' The placeholder is only displayed; the cell value stays null. Indices 5 and 6
+                    ' are SerialeLotto and Scadenza in the designer's column order.
+                    If e.ColumnIndex = 5 Then
+                        e.Value = "(Inserire il Seriale)"
+                        e.FormattingApplied = True
+                    End If
 
                     dgMovimenti.Rows(intCont).Cells(5).Style.ForeColor = Color.Red
                     dgMovimenti.Rows(intCont).Cells(5).Style.BackColor = Color.LightYellow
@@ -300,7 +302,10 @@ Public Class FormInsLottiSerialiArtAssembl
                 ' GESTIONE DEI LOTTI, SE NEL DATABASE è NULLO LO SPECIFICO
                 RowView.DefaultCellStyle.BackColor = Color.WhiteSmoke
                 If IsDBNull(dgMovimenti.Item(5, intCont).Value) Then
-                    dgMovimenti.Item(5, intCont).Value = "(Inserire il Lotto\Data Scadenza)"
+                    If e.ColumnIndex = 5 Then
+                        e.Value = "(Inserire il Lotto\Data Scadenza)"
+                        e.FormattingApplied = True
+                    End If
                     dgMovimenti.Rows(intCont).Cells(5).Style.ForeColor = Color.Red
                     dgMovimenti.Rows(intCont).Cells(5).Style.BackColor = Color.LightYellow
                 End If
