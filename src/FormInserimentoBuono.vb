@@ -8,9 +8,9 @@ Partial Public Class frmInsBuono
     ''' the expiry-date column edits its date. A grid with no rows does nothing.
     ''' </summary>
     Private Async Sub dgElencoBuoniCliente_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgElencoBuoniCliente.CellDoubleClick
-        If dgElencoBuoniCliente.Rows.Count <> 0 Then
-            Dim Riga As Integer = dgElencoBuoniCliente.CurrentRow.Index
-            Dim ColCorrente As Integer = dgElencoBuoniCliente.CurrentCell.ColumnIndex
+        If dgElencoBuoniCliente.Rows.Count <> 0 AndAlso e.RowIndex >= 0 Then
+            Dim Riga As Integer = e.RowIndex
+            Dim ColCorrente As Integer = e.ColumnIndex
             Dim Id As Integer
             ' A row with no voucher ID gets Id 0, and every query and update below runs with that
             ' 0.
@@ -30,7 +30,12 @@ Partial Public Class frmInsBuono
                             Exit Sub
                         End If
                     End If
-                    SQL_DeleteBuono(Id)
+                    Try
+                        SQL_DeleteBuono(Id)
+                    Catch ex As Exception
+                        MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End Try
                     ' The grid row is removed only after the database delete has returned, so the
                     ' grid and the table stay in step.
                     dgElencoBuoniCliente.Rows.RemoveAt(Riga)
@@ -62,6 +67,7 @@ Partial Public Class frmInsBuono
                 SelezionaData.ShowDialog()
 
                 Dim strDtScad As String = SelezionaData.data
+                SelezionaData.Dispose()
                 ' The dialog's "esci" value leaves both the cell and the database untouched. Any
                 ' other value, including an empty string, is written to both.
                 If strDtScad <> "esci" Then
@@ -119,8 +125,8 @@ Module ModProcedureBuono
         ' The barcode must be read before the voucher row is deleted below, because it can no
         ' longer be found afterwards.
         Dim strBarcode As String = cl.sqlScalar_str("SELECT Barcode FROM TabRegBuonoAcquisti WHERE IDBuono ='" & intIDBuono & "'")
-        ' Each of the two deletes runs in its own Try. A failure is only written to the console,
-        ' so the later steps still run.
+        ' Each of the two deletes runs in its own Try. A failure of the barcode delete is only
+        ' written to the console; a failure of the voucher delete is also passed to the caller.
         Try
             Dim sqlConnection1 As New SqlConnection(DB_connessione.GetConnectionString())
             sqlConnection1.Open()
@@ -142,6 +148,7 @@ Module ModProcedureBuono
             sqlConnection1.Close()
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            Throw
         End Try
         ' Document lines that used the voucher are set back to IDBuono 0, which makes them plain
         ' lines for CalcolaResiduoBuono. This step has no Try, so its errors reach the caller.
