@@ -195,8 +195,8 @@ Public Class FormSpostaTraMagazzini
     End Sub
 
     ''' <summary>
-    ''' Adds the current row of the upper grid to the lower grid. For every type except 4, it first
-    ''' tries to merge with an existing line.
+    ''' Adds the current row of the upper grid to the lower grid. For every type except 2, 3 and 4,
+    ''' it first tries to merge with an existing line.
     ''' </summary>
     Sub VerificaTipologia_E_Aggiungi()
 
@@ -219,10 +219,11 @@ Public Class FormSpostaTraMagazzini
             Exit Sub
         End If
 
-        ' Type 4 rows are always added as new lines. The merge check compares only article and
-        ' source warehouse, so merging would fold different sizes and colours into one line. Other
-        ' types go through VerificaArticoloInserito, which adds one to a matching line.
-        If IntIDTipologiaArt = 4 Then
+        ' Type 2, 3 and 4 rows are always added as new lines. The merge check compares only article
+        ' and source warehouse, so merging would fold different lots, serials, sizes and colours
+        ' into one line. Other types go through VerificaArticoloInserito, which adds one to a
+        ' matching line.
+        If IntIDTipologiaArt = 2 Or IntIDTipologiaArt = 3 Or IntIDTipologiaArt = 4 Then
             Aggiungi_In_dgMagazzinoDest()
         Else
             ' With an empty lower grid there is nothing to merge with, and
@@ -411,6 +412,7 @@ Public Class FormSpostaTraMagazzini
         Dim intColCorrente As Integer
         Dim intRigaCorrente As Integer
 
+        If e.RowIndex < 0 Then Exit Sub
         Dim dgcCell As DataGridViewCell = dgMagazzinoDest.CurrentCell
         intColCorrente = dgcCell.ColumnIndex
         intRigaCorrente = dgcCell.RowIndex
@@ -1003,8 +1005,8 @@ Public Class FormSpostaTraMagazzini
 
             strCodArt = DS.Tables(0).Rows(e)("CodiceArticolo").ToString
             strDescArt = DS.Tables(0).Rows(e)("Descrizione").ToString
-            intIDColore = DS.Tables(0).Rows(e)("IDColore")
-            intIDTaglia = DS.Tables(0).Rows(e)("IDTaglia")
+            intIDColore = If(IsDBNull(DS.Tables(0).Rows(e)("IDColore")), 0, CInt(DS.Tables(0).Rows(e)("IDColore")))
+            intIDTaglia = If(IsDBNull(DS.Tables(0).Rows(e)("IDTaglia")), 0, CInt(DS.Tables(0).Rows(e)("IDTaglia")))
             strColore = DS.Tables(0).Rows(e)("Colore").ToString
             strTaglia = DS.Tables(0).Rows(e)("Taglia").ToString
             valPrezzoUnitario = DS.Tables(0).Rows(e)("PrezzoFornitore")
@@ -1021,6 +1023,8 @@ Public Class FormSpostaTraMagazzini
 
         ' Lot prompts work as in Aggiungi_In_dgMagazzinoDest: type 2 asks for lot and expiry, type
         ' 3 only for the lot.
+        txtDataScadenza.Text = Nothing
+        txtSerialeLotto.Text = Nothing
         If intIDTipologiaArt = 2 Then
             visElencoSerialiLotto(Me, intIDart, intIDTipologiaArt, 0, strDescArt)
             SerialeLotto = Trim(txtSerialeLotto.Text)
@@ -1181,6 +1185,8 @@ Public Class FormSpostaTraMagazzini
             dgMagazzinoOrigine.DataMember = "MovimentazioneArticoli"
 
         Catch ex As Exception
+            dgMagazzinoOrigine.DataSource = Nothing
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
@@ -1228,9 +1234,13 @@ Public Class FormSpostaTraMagazzini
         Dim connessione As New SqlConnection(DB_connessione.GetConnectionString)
         Dim sqlDC As New SqlDataAdapter(Sql, connessione)
         DS = New DataSet
-        connessione.Open()
-        sqlDC.Fill(DS, "MovimentazioneArticoli")
-        connessione.Close()
+        Try
+            connessione.Open()
+            sqlDC.Fill(DS, "MovimentazioneArticoli")
+        Finally
+            connessione.Close()
+            connessione.Dispose()
+        End Try
 
         Return DS
 
@@ -1293,6 +1303,7 @@ Public Class FormSpostaTraMagazzini
         'Eventp che clicca sulla Qta della righa é il seguente
         Dim intRiga As Integer = dgMagazzinoDest.CurrentRow.Index
         Dim intColonnaSel As Integer = dgMagazzinoDest.CurrentCell.ColumnIndex
+        RemoveHandler e.Control.KeyPress, AddressOf TextBox_KeyPress
         If dgMagazzinoDest.Rows(intRiga).Cells("Qta_2").ColumnIndex = intColonnaSel Then
             ' A text column's editing control derives from TextBox, so the cast holds for Qta_2.
             Dim TextBox As TextBox = e.Control
@@ -1309,7 +1320,6 @@ Public Class FormSpostaTraMagazzini
     Private Sub TextBox_KeyPress(sender As Object, e As KeyPressEventArgs)
 
         Dim tB As TextBox = CType(sender, TextBox)
-        AddHandler tB.KeyPress, New KeyPressEventHandler(AddressOf TextBox_KeyPress)
         Dim kc As Short = Asc(e.KeyChar)
 
         ' Codes kept below 48 are 3 (Ctrl+C), 8 (backspace), 22 (Ctrl+V), 24 (Ctrl+X), 44 comma,
@@ -1389,6 +1399,7 @@ Public Class FormSpostaTraMagazzini
                 End If
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
@@ -1536,6 +1547,7 @@ Public Class FormSpostaTraMagazzini
             MessageBox.Show("Non è possibile cambiare il magazzino se sono già presenti articoli da spostare", "Operazione non consentita", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             cmbMagazzinoPrelievo.SelectedValue = _intIDMagPrelievo
         Else
+            _intIDMagPrelievo = cmbMagazzinoPrelievo.SelectedValue
             FiltraRecord()
         End If
     End Sub
@@ -1554,6 +1566,7 @@ Public Class FormSpostaTraMagazzini
         cmbMagazzinoPrelievo.SelectedValue = intIDMagScarico_
         ' The loaded source becomes the one restored if the user later tries to change it.
         _intIDMagPrelievo = intIDMagScarico_
+        FiltraRecord()
         Dim strSQL As String = "SELECT * FROM TabDocumenti WHERE IDDocumento = '" & intIDDocumento & "'"
         Dim schiere As New DataSet
         schiere = cl._DataSet(strSQL, "TabDocumenti")
