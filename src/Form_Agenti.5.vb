@@ -111,8 +111,8 @@ Partial Public Class Form_Agenti
     ''' Fills the whole form for one agent ID. It clears the fields, reads the ANAGRAFICA row,
     ''' copies each column into its control and validates the VAT number and tax code. It then
     ''' switches the form to edit mode and fills the dependent lists (documents, commissions, bank
-    ''' accounts). The whole body is inside a Try with an empty Catch, so any exception silently
-    ''' ends the load and leaves the later fields and lists as they were.
+    ''' accounts). The whole body is inside a Try whose Catch shows the error message, so any
+    ''' exception ends the load and leaves the later fields and lists as they were.
     ''' </summary>
     Public Sub FIltraDatiAgente(ByVal intID As Integer)
 
@@ -131,7 +131,7 @@ Partial Public Class Form_Agenti
         For i = 0 To ds.Tables(0).Rows.Count - 1
             ' Each nullable column is tested against DBNull before use, because assigning DBNull
             ' straight to a Boolean, Integer or SelectedValue would throw and abort the load
-            ' through the empty Catch.
+            ' through the Catch.
             If ds.Tables(0).Rows(i)("bitDisabilita") Is DBNull.Value Then
                 cbdisabilita.Checked = False
             Else
@@ -213,7 +213,7 @@ Partial Public Class Form_Agenti
             Else
                 cmbBanca.SelectedValue = ds.Tables(0).Rows(i)("IDBanca")
                 txtABI.Text = ds.Tables(0).Rows(i)("ABI").ToString
-                txtCAB.Text = ds.Tables(0).Rows(i)("CAB")
+                txtCAB.Text = ds.Tables(0).Rows(i)("CAB").ToString
                 txtCCNum.Text = ds.Tables(0).Rows(i)("CCNum").ToString
                 txtCIN.Text = ds.Tables(0).Rows(i)("CIN").ToString
                 txtIBAN.Text = ds.Tables(0).Rows(i)("IBAN").ToString
@@ -407,6 +407,7 @@ Partial Public Class Form_Agenti
         visualizzaBancaPredefinita(txtIDAgente.Text)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
