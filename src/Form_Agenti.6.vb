@@ -287,8 +287,8 @@ Partial Public Class Form_Agenti
                 Exit Sub
             End If
 
-            ' A non-numeric ID makes Convert.ToInt32 throw. The Catch then ends the handler with
-            ' nothing changed.
+            ' A non-numeric ID makes Convert.ToInt32 throw. The Catch then shows the error and ends
+            ' the handler with nothing changed.
             intIDAgente = Convert.ToInt32(txtIDAgente.Text)
             ' intElementoSel is reset before the list opens and is read back after visElencoBanche
             ' returns. Zero means no bank was picked, so a value left over from an earlier list
@@ -312,6 +312,7 @@ Partial Public Class Form_Agenti
 
             Exit Sub
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -375,12 +376,13 @@ Partial Public Class Form_Agenti
     ''' Reloads the account details of whichever bank is selected, looking it up by IDBanca alone.
     ''' </summary>
     Private Sub cmbBanca_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBanca.SelectedIndexChanged
+        Dim intIDBanca As Integer = 0
         Try
             Dim num As Integer
             ' With no selection, SelectedValue is Nothing and Convert gives 0. A value that is not
             ' a number, such as the row object during binding before ValueMember is set, throws,
             ' and the Catch leaves the fields untouched.
-            Dim intIDBanca As Integer = Convert.ToInt32(cmbBanca.SelectedValue)
+            intIDBanca = Convert.ToInt32(cmbBanca.SelectedValue)
 
             Dim StringaSQL As String = "WHERE IDBanca = '" & intIDBanca & "' "
             Dim ds As DataSet = SQL_DSTabBanche(StringaSQL, "Order by NomeBanca")
@@ -399,6 +401,15 @@ Partial Public Class Form_Agenti
                 txtBIC.Text = ds.Tables.Item(0).Rows(num).Item("BIC").ToString()
             Next
         Catch ex As Exception
+            If intIDBanca <> 0 Then
+                txtABI.Text = vbNullString
+                txtCAB.Text = vbNullString
+                txtCCNum.Text = vbNullString
+                txtCIN.Text = vbNullString
+                txtIBAN.Text = vbNullString
+                txtBIC.Text = vbNullString
+                MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         End Try
     End Sub
 
@@ -461,6 +472,7 @@ Partial Public Class Form_Agenti
                 ' Rebinding resets the grid. The first row is then unselected and the remembered
                 ' position is reselected, so the clicked row stays highlighted.
                 FiltraElencoDocumentiXIDAnagrafica(CInt(txtIDAgente.Text))  'Ripristina l'origine del datagridview  dopo la riduzione del filtro
+                If dgElencoDoc.RowCount = 0 Then Exit Sub
                 dgElencoDoc.Rows(0).Selected = False
                 dgElencoDoc.Rows(rigaSel).Selected = True
                 Exit Sub
@@ -510,6 +522,7 @@ Partial Public Class Form_Agenti
         Catch ex As Exception
             Attendere.Close()
             Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             Exit Sub
         End Try
@@ -537,9 +550,9 @@ Partial Public Class Form_Agenti
                 ' The town is fetched by its ID with an empty name. If several rows came back, the
                 ' last row would be the one left in the fields.
                 For num = 0 To dsT.Tables.Item(0).Rows.Count - 1
-                    txtCittà.Text = dsT.Tables.Item(0).Rows(num).Item("Comune")
-                    txtCapF.Text = dsT.Tables.Item(0).Rows(num).Item("CAP")
-                    txtPrF.Text = dsT.Tables.Item(0).Rows(num).Item("Sigla")
+                    txtCittà.Text = dsT.Tables.Item(0).Rows(num).Item("Comune").ToString()
+                    txtCapF.Text = dsT.Tables.Item(0).Rows(num).Item("CAP").ToString()
+                    txtPrF.Text = dsT.Tables.Item(0).Rows(num).Item("Sigla").ToString()
                 Next
                 ' A town picked from the list always sets the nation to the description stored for
                 ' ISO code IT.
@@ -549,6 +562,7 @@ Partial Public Class Form_Agenti
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
 
 
@@ -582,9 +596,9 @@ Partial Public Class Form_Agenti
                         Dim dsT As DataSet = DSFiltraDatiComune("", intElementoSel)
                         'ricavo il rec del comune scelto
                         For num = 0 To dsT.Tables.Item(0).Rows.Count - 1
-                            txtCittà.Text = dsT.Tables.Item(0).Rows(num).Item("Comune")
-                            txtCapF.Text = dsT.Tables.Item(0).Rows(num).Item("CAP")
-                            txtPrF.Text = dsT.Tables.Item(0).Rows(num).Item("Sigla")
+                            txtCittà.Text = dsT.Tables.Item(0).Rows(num).Item("Comune").ToString()
+                            txtCapF.Text = dsT.Tables.Item(0).Rows(num).Item("CAP").ToString()
+                            txtPrF.Text = dsT.Tables.Item(0).Rows(num).Item("Sigla").ToString()
                         Next
                         Nazione = Trim(SQL_DescrizioneInTab_CodiciISOStati("WHERE CodISO = 'IT'"))
                         txtNazione.Text = Nazione
@@ -604,9 +618,9 @@ Partial Public Class Form_Agenti
                     ' the last row's province and postcode remain.
                     For num = 0 To ds.Tables.Item(0).Rows.Count - 1
 
-                        txtPrF.Text = ds.Tables.Item(0).Rows(num).Item("Sigla")
-                        txtCittà.Text = ds.Tables.Item(0).Rows(num).Item("Comune")
-                        txtCapF.Text = ds.Tables.Item(0).Rows(num).Item("CAP")    'CAP
+                        txtPrF.Text = ds.Tables.Item(0).Rows(num).Item("Sigla").ToString()
+                        txtCittà.Text = ds.Tables.Item(0).Rows(num).Item("Comune").ToString()
+                        txtCapF.Text = ds.Tables.Item(0).Rows(num).Item("CAP").ToString()    'CAP
                     Next
                 End If
 
@@ -706,7 +720,7 @@ Partial Public Class Form_Agenti
 
     ''' <summary>
     ''' Loads every document whose IDAgente matches and binds it to dgElencoDoc. AutoGenerateColumns
-    ''' is False, so only the grid's own columns are shown. Any error leaves the grid as it was.
+    ''' is False, so only the grid's own columns are shown. Any error empties the grid and is shown.
     ''' </summary>
     Public Sub FiltraElencoDocumentiXIDAnagrafica(ByVal intID As Integer)
         Try
@@ -719,8 +733,11 @@ Partial Public Class Form_Agenti
             Dim dsT1 As DataSet = New DataSet()
 
             DbConn.Open()
-            DbAdap.Fill(dsT1, "TabDocumenti")
-            DbConn.Close()
+            Try
+                DbAdap.Fill(dsT1, "TabDocumenti")
+            Finally
+                DbConn.Close()
+            End Try
 
             dgElencoDoc.AutoGenerateColumns = False
 
@@ -728,6 +745,8 @@ Partial Public Class Form_Agenti
             dgElencoDoc.DataMember = "TabDocumenti"
 
         Catch ex As Exception
+            dgElencoDoc.DataSource = Nothing
+            MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
 
 
@@ -782,8 +801,11 @@ Partial Public Class Form_Agenti
         Dim DbAdap As SqlDataAdapter = New SqlDataAdapter(strSQLprovv, DbConn)
         Dim dsT1 As DataSet = New DataSet()
         DbConn.Open()
-        DbAdap.Fill(dsT1, "ARTICOLI")
-        DbConn.Close()
+        Try
+            DbAdap.Fill(dsT1, "ARTICOLI")
+        Finally
+            DbConn.Close()
+        End Try
 
         dgProvvSuArticoli.AutoGenerateColumns = False
         dgProvvSuArticoli.DataSource = dsT1
