@@ -42,8 +42,8 @@ Partial Public Class Form_Agenti
                 command.Parameters.AddWithValue("@ID", intID)
 
                 ' Errors while opening the connection or running the update are caught here and
-                ' ignored. Only failures while building the connection or command reach the outer
-                ' message box.
+                ' shown in a message box. Failures while building the connection or command reach
+                ' the outer message box.
                 Try
                     connection.Open()
                     Dim rowsAffected As Integer = command.ExecuteNonQuery()
@@ -51,6 +51,7 @@ Partial Public Class Form_Agenti
                     ' gives 0 and no message.
                     Console.WriteLine("RowsAffected: {0}", rowsAffected)
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
                 End Try
             End Using
 
@@ -185,6 +186,10 @@ Partial Public Class Form_Agenti
         If Len2(txtPercProvvSuArt.Text) = 0 Then
             sngPerc = 0
         Else
+            If Not IsNumeric(txtPercProvvSuArt.Text) Then
+                MessageBox.Show("Percentuale non valida", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
             sngPerc = CSng(txtPercProvvSuArt.Text)
         End If
 
@@ -494,9 +499,9 @@ Partial Public Class Form_Agenti
     Private Sub txtRicerca_KeyDown(sender As Object, e As KeyEventArgs) Handles txtRicerca.KeyDown
         Select Case e.KeyCode
             Case Keys.Down
-                ' Down opens the dialog empty when txtDescrArticolo is empty. Otherwise it opens
+                ' Down opens the dialog empty when txtRicerca is empty. Otherwise it opens
                 ' with the current search text.
-                If Len2(txtDescrArticolo.Text) = 0 Then
+                If Len2(txtRicerca.Text) = 0 Then
                     ApriDLgRicerca(Nothing)
                     Exit Sub
                 Else
@@ -510,7 +515,7 @@ Partial Public Class Form_Agenti
                 ' Numeric keypad key codes start at 96, so subtracting 48 gives the digit's
                 ' character code. NumPad7 is 103, which becomes 55, the character "7".
                 ApriDLgRicerca(Convert.ToChar(e.KeyCode - 48))
-            Case Else
+            Case Keys.A To Keys.Z, Keys.D0 To Keys.D9
                 ' For letter and digit-row keys the key code equals the uppercase character code,
                 ' so Keys.A (65) becomes "A".
                 ApriDLgRicerca(Convert.ToChar(e.KeyCode))
@@ -758,15 +763,17 @@ Partial Public Class Form_Agenti
                             Dim cmd As SqlCommand
                             Dim StrSQL As String
                             cn = New SqlConnection(DB_connessione.GetConnectionString())
-                            cn.Open()
-                            StrSQL = ("DELETE FROM ARTICOLI_AGENTE  WHERE ID = @ID")
-                            cmd = New SqlCommand(StrSQL, cn)
-                            cmd.Parameters.AddWithValue("@ID", intIDRigaProvv)
-                            ' Database errors during the delete are ignored. The grid row is still
-                            ' removed and the grid reloaded, so the reload shows whether the
-                            ' record really went.
-                            cmd.ExecuteNonQuery()
-                            cn.Close()
+                            Using cn
+                                cn.Open()
+                                StrSQL = ("DELETE FROM ARTICOLI_AGENTE  WHERE ID = @ID")
+                                cmd = New SqlCommand(StrSQL, cn)
+                                cmd.Parameters.AddWithValue("@ID", intIDRigaProvv)
+                                ' Database errors during the delete are ignored. The grid row is still
+                                ' removed and the grid reloaded, so the reload shows whether the
+                                ' record really went.
+                                cmd.ExecuteNonQuery()
+                                cn.Close()
+                            End Using
                         Catch ex As Exception
 
                         End Try
