@@ -42,6 +42,7 @@ Partial Public Class Form_Agenti
 
             FiltraElencoDocumentiXIDAnagrafica(CInt(txtIDAgente.Text))
 
+            If dgElencoDoc.RowCount = 0 Then Exit Sub
             dgElencoDoc.Rows(0).Selected = False
             dgElencoDoc.Rows(lngIndice).Selected = True
 
@@ -83,7 +84,7 @@ Partial Public Class Form_Agenti
             Next
 
         Else
-            posizione = cm.Position + 1
+            posizione = cm.Position
 
         End If
 
