@@ -17,8 +17,8 @@ Public Class Form_AggiornaDatiProdotto
     Public CollElemSelezionati As New Collection
     ''' <summary>
     ''' ID of the price list to round. Load and cmbListinoDaAggiornare_SelectedIndexChanged write it
-    ''' on the UI thread, and BackgroundArrotonda_DoWork reads it on the worker thread for every
-    ''' article.
+    ''' on the UI thread, and btnProcArrotond_Click passes its current value to the worker when
+    ''' rounding starts.
     ''' </summary>
     Private intIDListino As Integer
 
@@ -241,8 +241,8 @@ Public Class Form_AggiornaDatiProdotto
     End Sub
     ''' <summary>
     ''' The update loop and the Catch share one Try. An exception ends the loop, so the articles
-    ''' already done keep the new category and the rest keep the old one. The Catch only restores
-    ''' the cursor and closes Attendere.
+    ''' already done keep the new category and the rest keep the old one. The Catch restores the
+    ''' cursor, closes Attendere and shows the error.
     ''' </summary>
     Private Sub btnConfermaCategoria_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConfermaCategoria.Click
         Try
@@ -270,6 +270,7 @@ Public Class Form_AggiornaDatiProdotto
         Catch ex As Exception
             Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
@@ -463,28 +464,36 @@ Public Class Form_AggiornaDatiProdotto
         Catch ex As Exception
             Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
-    ''' Runs on a worker thread and loops over CollectionArtInDoc, not CollElemSelezionati. Each
-    ''' article's gross price in list intIDListino is rounded to one decimal, and the net price is
-    ''' worked back from it with the article's VAT code.
+    ''' Runs on a worker thread and loops over a copy of CollectionArtInDoc, not CollElemSelezionati,
+    ''' passed in e.Argument with the price list ID. Each article's gross price in that list is
+    ''' rounded to one decimal, and the net price is worked back from it with the article's VAT code.
     ''' </summary>
     Private Sub BackgroundArrotonda_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundArrotonda.DoWork
         BackgroundArrotonda.WorkerReportsProgress = True
         BackgroundArrotonda.WorkerSupportsCancellation = True
-        ' CancellationPending is read only here, before the loop. Once the loop has started, every
-        ' article is processed even after CancelAsync.
+        ' CancellationPending is read here, before the loop, and again before each article.
         If BackgroundArrotonda.CancellationPending Then ' se qualcuno ha cliccato il pulsante Cancel
             e.Cancel = True                             ' setta Cancelled a True nella classe System.ComponentModel.RunWorkerCompletedEventArgs
             ProgressBar2.Value = 0
             Exit Sub
         End If
 
+        Dim argArrotonda As Object() = CType(e.Argument, Object())
+        Dim intIDListinoArr As Integer = CInt(argArrotonda(0))
+        Dim listaArtArr As System.Collections.Generic.List(Of Object) = CType(argArrotonda(1), System.Collections.Generic.List(Of Object))
+
         Dim intCont = 0
-        For Each Elem As Object In CollectionArtInDoc
+        For Each Elem As Object In listaArtArr
+            If BackgroundArrotonda.CancellationPending Then
+                e.Cancel = True
+                Exit Sub
+            End If
             Dim intIDArt As Integer = Convert.ToInt32(Elem)
-            Dim cncPrezzoEsistenteConIva As Decimal = cl._sqlScalar_dec("select PrezzoIvato from TabListiniPrezzi WHERE IDListino = '" & intIDListino & "' AND IDArticolo = '" & intIDArt & "'")
+            Dim cncPrezzoEsistenteConIva As Decimal = cl._sqlScalar_dec("select PrezzoIvato from TabListiniPrezzi WHERE IDListino = '" & intIDListinoArr & "' AND IDArticolo = '" & intIDArt & "'")
             ' Rounds the price to one decimal, with halves going away from zero. For example,
             ' 12.35 becomes 12.40, 12.34 becomes 12.30 and 12.25 becomes 12.30.
             cncPrezzoEsistenteConIva = Math.Round(cncPrezzoEsistenteConIva, 1, MidpointRounding.AwayFromZero) ' tolgo il centesimo dopo l'arrotondamento 
@@ -494,7 +503,7 @@ Public Class Form_AggiornaDatiProdotto
             Dim cncNuovoPrezzoEscluoIva As Decimal = scorporoIVA(cncPrezzoEsistenteConIva, idCodIva1)
 
             Dim strAggiornaPrezzo As String = "UPDATE TabListiniPrezzi SET [Prezzo] = @Prezzo ," & _
-                                          "[PrezzoIvato] = @PrezzoIvato  WHERE IDListino = '" & intIDListino & "' AND IDArticolo = '" & intIDArt & "'"
+                                          "[PrezzoIvato] = @PrezzoIvato  WHERE IDListino = '" & intIDListinoArr & "' AND IDArticolo = '" & intIDArt & "'"
             Dim cmd As SqlClient.SqlCommand = cl._command_for_SqlCommand(strAggiornaPrezzo)
             cmd.Parameters.AddWithValue("@Prezzo", cncNuovoPrezzoEscluoIva)
             cmd.Parameters.AddWithValue("@PrezzoIvato", cncPrezzoEsistenteConIva)
@@ -503,9 +512,10 @@ Public Class Form_AggiornaDatiProdotto
             Try
                 cmd.Connection.Open()
                 cmd.ExecuteNonQuery()
-                cmd.Connection.Close()
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+            Finally
+                cmd.Connection.Close()
             End Try
 
             intCont = intCont + 1
@@ -527,7 +537,7 @@ Public Class Form_AggiornaDatiProdotto
         lblAvanzamento2.Text = "Arrotondamento prezzi: " & e.ProgressPercentage & " / " & CollElemSelezionati.Count
     End Sub
     ''' <summary>
-    ''' e.Cancelled is True only when DoWork set e.Cancel before starting its loop. Otherwise the
+    ''' e.Cancelled is True only when DoWork set e.Cancel after a cancellation request. Otherwise the
     ''' green completion label is shown.
     ''' </summary>
     Private Sub BackgroundArrotonda_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundArrotonda.RunWorkerCompleted
@@ -661,6 +671,7 @@ Public Class Form_AggiornaDatiProdotto
         Catch ex As Exception
             Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -740,7 +751,11 @@ Public Class Form_AggiornaDatiProdotto
     ''' </summary>
     Private Sub btnProcArrotond_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProcArrotond.Click
         If BackgroundArrotonda.IsBusy = False Then
-            BackgroundArrotonda.RunWorkerAsync()
+            Dim listaArt As New System.Collections.Generic.List(Of Object)
+            For Each Elem As Object In CollectionArtInDoc
+                listaArt.Add(Elem)
+            Next
+            BackgroundArrotonda.RunWorkerAsync(New Object() {intIDListino, listaArt})
         End If
     End Sub
     Private Sub btnConfermaEcommerce_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConfermaEcommerce.Click
