@@ -51,8 +51,11 @@ Public Class Form_AggiornaGarsaviaClienti
                     Cmd.Parameters.AddWithValue("@IDAnagrafica", Convert.ToString(elem))
 
                     Cmd.Connection.Open()
-                    Cmd.ExecuteNonQuery()
-                    Cmd.Connection.Close()
+                    Try
+                        Cmd.ExecuteNonQuery()
+                    Finally
+                        Cmd.Connection.Close()
+                    End Try
 
                 Next
 
@@ -64,6 +67,7 @@ Public Class Form_AggiornaGarsaviaClienti
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show(ex.Message, "Aggiornamento Garsavia", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 
@@ -87,10 +91,11 @@ Public Class Form_AggiornaGarsaviaClienti
         If s = 44 And txtGarsavia.Text.IndexOf(",") >= 0 Then
             s = Nothing
         End If
-        ' A paste is kept only if the clipboard text is numeric.
+        ' A paste is kept only if the clipboard text is numeric and adds no second comma to the
+        ' text that stays outside the selection.
         If s = 22 Then
             Dim sTesto As String = My.Computer.Clipboard.GetText
-            If IsNumeric(sTesto) = False Then
+            If IsNumeric(sTesto) = False OrElse (sTesto.IndexOfAny(New Char() {","c, "."c}) >= 0 AndAlso txtGarsavia.Text.Remove(txtGarsavia.SelectionStart, txtGarsavia.SelectionLength).IndexOf(",") >= 0) Then
                 s = Nothing
             End If
 
