@@ -613,7 +613,9 @@ Partial Public Class Form_Articoli
         Dim m As String
 
         m = txtCostoEffettivo.Text
-        m.Replace(".", ",")
+        ' A period is read as the decimal comma only when the text has no comma yet, so a pasted
+        ' "12.5" becomes 12,5 while a formatted "1.234,50" keeps its thousands separator.
+        If m.IndexOf(",") < 0 Then m = m.Replace(".", ",")
         If Len2(txtCostoEffettivo.Text) = 0 Then
             dblQt2 = 0
         ElseIf txtCostoEffettivo.Text = "," Then
@@ -621,7 +623,7 @@ Partial Public Class Form_Articoli
         Else
             ' CDec reads the text with the current culture, so the comma that the key filter
             ' inserts is the decimal separator only where the culture uses one.
-            dblQt2 = CDec(txtCostoEffettivo.Text)
+            dblQt2 = CDec(m)
         End If
         txtCostoEffettivo.Text = FormatNumber(dblQt2, ModSQL_TabParametri.SQL_intNumDecPrz)
     End Sub
@@ -716,13 +718,13 @@ Partial Public Class Form_Articoli
         Dim m As String
 
         m = txtImportoFissoProvvigione.Text
-        m.Replace(".", ",")
+        If m.IndexOf(",") < 0 Then m = m.Replace(".", ",")
         If Len2(txtImportoFissoProvvigione.Text) = 0 Then
             dblQt2 = 0
         ElseIf txtImportoFissoProvvigione.Text = "," Then
             dblQt2 = 0
         Else
-            dblQt2 = CDec(txtImportoFissoProvvigione.Text)
+            dblQt2 = CDec(m)
         End If
         txtImportoFissoProvvigione.Text = FormatNumber(dblQt2, ModSQL_TabParametri.SQL_intNumDecPrz)
     End Sub
