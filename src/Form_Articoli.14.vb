@@ -47,8 +47,11 @@ Partial Public Class Form_Articoli
 
         ' With an empty article ID nothing is queried, and the completion handler then shows zero
         ' movement totals and the earlier values of everything else.
-        If Not Len2(txtIDArticolo.Text) = 0 Then
-            intIDArticolo = Convert.ToInt32(txtIDArticolo.Text)
+        ' The box is read on the UI thread once the form has a window; before that, as when the
+        ' article is loaded ahead of ShowDialog, there is nothing to invoke on and it is read here.
+        Dim strIDArticolo As String = If(IsHandleCreated, CStr(Me.Invoke(New Func(Of String)(Function() txtIDArticolo.Text))), txtIDArticolo.Text)
+        If Not Len2(strIDArticolo) = 0 Then
+            intIDArticolo = Convert.ToInt32(strIDArticolo)
 
             Dim dtsContoAcq As DataSet
             ' If the lookup returns several rows, the loop keeps the values of the last row.
@@ -176,6 +179,10 @@ Partial Public Class Form_Articoli
     ''' Runs after DoWork has finished and copies the shared fields into the controls.
     ''' </summary>
     Private Sub BackgroundWorker_CaricaMagBackup_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker_CaricaMagBackup.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message)
+            Exit Sub
+        End If
 
 
         ' Movement quantities use SQL_intNumDecQta decimals; sales and cost totals use the
@@ -268,6 +275,7 @@ Partial Public Class Form_Articoli
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
