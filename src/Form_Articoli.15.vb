@@ -476,12 +476,13 @@ Partial Public Class Form_Articoli
 
 
             ' When the price list has its own VAT rate, the non-zero rate of the list is used.
-            ' When the list does have its own rate but its ID is 0, intIDCodIva is not changed, so
-            ' the row keeps the value from the previous list, or 0 on the first row. When the list
-            ' has no own rate, the article's VAT code from the combo is used.
+            ' When the list does have its own rate but its ID is 0, or has no own rate, the
+            ' article's VAT code from the combo is used.
             If CBool(DSListini.Tables(0).Rows(i).Item("AssociaAliquota")) = True Then
                 If DSListini.Tables(0).Rows(i).Item("IDCodIvaAssociata") <> 0 Then
                     intIDCodIva = CInt(DSListini.Tables(0).Rows(i).Item("IDCodIvaAssociata"))
+                Else
+                    intIDCodIva = Convert.ToInt32(cmbCodiceIVA.SelectedValue)
                 End If
             Else
                 intIDCodIva = Convert.ToInt32(cmbCodiceIVA.SelectedValue)
@@ -574,11 +575,14 @@ Partial Public Class Form_Articoli
     ''' </summary>
     Private Sub dgListiniPrezzi_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles dgListiniPrezzi.EditingControlShowing
         Dim tb As Control = e.Control
-        ' The editing control is used again between edits, and a new handler is attached each time
-        ' this event fires.
-        AddHandler tb.KeyPress, Sub(s As Object, a As KeyPressEventArgs)
-                                    If a.KeyChar = "."c Then a.KeyChar = ","c
-                                End Sub
+        ' The editing control is used again between edits, so the handler is removed before it is
+        ' attached again each time this event fires.
+        RemoveHandler tb.KeyPress, AddressOf dgListiniPrezzi_EditKeyPress
+        AddHandler tb.KeyPress, AddressOf dgListiniPrezzi_EditKeyPress
+    End Sub
+
+    Private Sub dgListiniPrezzi_EditKeyPress(s As Object, a As KeyPressEventArgs)
+        If a.KeyChar = "."c Then a.KeyChar = ","c
     End Sub
 
 
