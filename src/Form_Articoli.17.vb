@@ -49,9 +49,9 @@ Partial Public Class Form_Articoli
         intIDIva = Convert.ToInt32(cmbCodiceIVA.SelectedValue)
         ' When the 4-decimal net box holds a value, it wins over txtPrezzoAcquisto. For example,
         ' with 10.1234 there and prices shown to 2 decimals, VAT is applied to 10.1234 rather than
-        ' to 10.12. If that box still holds an older figure, it decides the gross price even when
-        ' the user has just changed txtPrezzoAcquisto.
-        If Len2(txtPrzAcq4Dec.Text) = 0 Then
+        ' to 10.12. It is used only while it still rounds to the figure in txtPrezzoAcquisto, so
+        ' a net price the user has just changed decides the gross price.
+        If Len2(txtPrzAcq4Dec.Text) = 0 OrElse FormatNumber(CDec(txtPrzAcq4Dec.Text), SQL_intNumDecPrz()) <> FormatNumber(dblPrzDaIvare, SQL_intNumDecPrz()) Then
             txtPrzAcquistoIvato.Text = FormatNumber(CalcoloIVA(dblPrzDaIvare, intIDIva), SQL_intNumDecPrz())
         Else
             txtPrzAcquistoIvato.Text = FormatNumber(CalcoloIVA(CDec(txtPrzAcq4Dec.Text), intIDIva), SQL_intNumDecPrz())
@@ -250,6 +250,7 @@ Partial Public Class Form_Articoli
             Catch ex As Exception
                 Me.Cursor = Cursors.Default
                 Attendere.Close()
+                MessageBoxAutoClose.Show(ex.Message, "Attenzione")
             End Try
 
         End If
@@ -411,8 +412,8 @@ Partial Public Class Form_Articoli
     End Sub
 
     ''' <summary>
-    ''' Runs the SyncPrestashop tool for the current article, then blocks until that tool's process
-    ''' count is no longer 1. After that it copies the article's saved colour and size combination
+    ''' Runs the SyncPrestashop tool for the current article, then blocks until the process started
+    ''' here exits. After that it copies the article's saved colour and size combination
     ''' into the attribute text boxes.
     ''' </summary>
     Private Sub btnCodProdottoCombinato_Click2(sender As Object, e As EventArgs)
@@ -435,7 +436,7 @@ Partial Public Class Form_Articoli
         ' the bound text box.
         sinfo.Arguments = "FormCombinazioni" & " " & txtIDArticolo.Text
 
-        Process.Start(sinfo)
+        Dim procSync As Process = Process.Start(sinfo)
         Me.Cursor = Cursors.Default
         Attendere.Close()
 
@@ -443,9 +444,8 @@ Partial Public Class Form_Articoli
         nNumIstanzePrgAperte = Process.GetProcessesByName("SyncPrestashop").Length
 
         ' Busy-wait on the UI thread: the form stops responding until the SyncPrestashop process
-        ' count changes from 1, for example to 0 when the tool closes or to 2 if a second copy
-        ' starts.
-        While nNumIstanzePrgAperte = 1
+        ' started above exits.
+        While procSync IsNot Nothing AndAlso Not procSync.HasExited
             nNumIstanzePrgAperte = Process.GetProcessesByName("SyncPrestashop").Length
         End While
 
