@@ -72,6 +72,7 @@ Partial Public Class Form_Articoli
             ' CommandBehavior.CloseConnection ties the connection's lifetime to the reader, so the
             ' connection closes when the reader is closed.
             reader = cl._command_for_SqlDataReader(Sql_str, Nothing, Nothing, 0).ExecuteReader(CommandBehavior.CloseConnection)
+            Try
             While reader.Read
 
                 ' When the parent code is NULL, only the local variable is set to empty.
@@ -152,6 +153,9 @@ Partial Public Class Form_Articoli
                 End If
 
             End While
+            Finally
+                reader.Close()
+            End Try
 
             ' The parent code is looked up by text with quotes doubled, so a code such as A'B is
             ' sent as 'A''B'. Both lookups use the same code, so the ID and the description come
