@@ -73,6 +73,7 @@ Partial Public Class Form_Articoli
             newEditNominativo.Visualizza(Me, Lista, TipoSoggetto)
             newEditNominativo.ShowDialog()
             Dim intIDSoggetto As Integer = newEditNominativo.IndiceSelezionato
+            newEditNominativo.Dispose()
 
             'Popola ed aspetta la scelta
             PopolacmbUltimoFornitore()
@@ -404,7 +405,7 @@ Partial Public Class Form_Articoli
 
     ''' <summary>
     ''' Each supplier change reloads the brand list. The label then records the combo's
-    ''' SelectedIndex, or 0 when the text is empty.
+    ''' SelectedValue, or 0 when the text is empty.
     ''' </summary>
     Private Sub cmbUltimoFornitore_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbUltimoFornitore.SelectedIndexChanged
         Dim intElemento As Integer
@@ -415,7 +416,9 @@ Partial Public Class Form_Articoli
         If VerificaLunghezzaNulla.Len2(cmbUltimoFornitore.Text) = 0 Then
             intElemento = 0
         Else
-            intElemento = System.Convert.ToInt32(cmbUltimoFornitore.SelectedIndex)
+            ' While the list is being bound SelectedValue is still the row itself, so only a
+            ' number is taken as the supplier ID.
+            intElemento = If(IsNumeric(cmbUltimoFornitore.SelectedValue), System.Convert.ToInt32(cmbUltimoFornitore.SelectedValue), 0)
         End If
         lblIDFornitore.Text = $"IDFornitore:{intElemento}"
 
@@ -433,7 +436,7 @@ Partial Public Class Form_Articoli
         If VerificaLunghezzaNulla.Len2(cmbUltimoFornitore.Text) = 0 Then
             intElemento = 0
         Else
-            intElemento = System.Convert.ToInt32(cmbUltimoFornitore.SelectedIndex)
+            intElemento = If(IsNumeric(cmbUltimoFornitore.SelectedValue), System.Convert.ToInt32(cmbUltimoFornitore.SelectedValue), 0)
         End If
         lblIDFornitore.Text = $"IDFornitore:{intElemento}"
 
