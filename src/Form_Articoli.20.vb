@@ -273,8 +273,8 @@ Partial Public Class Form_Articoli
             ' Saved as JPEG whatever the source type or extension, so a .bmp or .gif name holds
             ' JPEG data.
             bigImg.Save(pathFolderDestination & "\" & strNomeFileOrigine, ImageFormat.Jpeg)
-            bigImg.Dispose()
         End If
+        bigImg.Dispose()
     End Sub
 
     ''' <summary>
@@ -309,8 +309,8 @@ Partial Public Class Form_Articoli
     ''' <summary>
     ''' Adds a TabImmaginiProdotto row for the article and image name unless one already exists. It
     ''' uses parameterized commands on two separate connections: a count first, then the insert.
-    ''' When the row already exists nothing is written, so its stored cover flag is not changed by
-    ''' this call.
+    ''' When the row already exists no row is added; its stored cover flag is set only when bitCover
+    ''' is True.
     ''' </summary>
     Sub Sql_RegistraImmagineAllegata(idArt As Integer, bitCover As Boolean, path As String, nameImage As String)
         Dim cont As Integer
@@ -342,6 +342,16 @@ Partial Public Class Form_Articoli
                 Console.WriteLine("RowsAffected: {0}", rowsAffected)
 
                 connection.Close()
+            End Using
+        ElseIf bitCover Then
+            Using connection As New SqlConnection(GetConnectionString())
+                Dim command As New SqlCommand("UPDATE TabImmaginiProdotto SET cover = @cover " _
+                                              & "WHERE Id_Articolo = @Id_Articolo AND name = @name", connection)
+                command.Parameters.AddWithValue("@cover", bitCover)
+                command.Parameters.AddWithValue("@Id_Articolo", idArt)
+                command.Parameters.AddWithValue("@name", If(nameImage, ""))
+                connection.Open()
+                command.ExecuteNonQuery()
             End Using
         End If
     End Sub
@@ -538,8 +548,7 @@ Partial Public Class Form_Articoli
 
     ''' <summary>
     ''' Adds a new image as the cover. Every cover flag of the article is cleared in the grid and
-    ''' the table before the file dialog opens, so cancelling the dialog leaves the article with no
-    ''' cover.
+    ''' the table only after a file has been chosen in the dialog.
     ''' </summary>
     Private Sub btnInsFotoCover_Click(sender As Object, e As EventArgs) Handles btnInsFotoCover.Click
         If Len2(txtIDArticolo.Text) = 0 Then
@@ -548,11 +557,6 @@ Partial Public Class Form_Articoli
         End If
         ' The text is converted implicitly to Integer, which throws if it is not numeric.
         Dim intColonnaTab As Integer = txtIDArticolo.Text
-        For Each oRow As DataGridViewRow In dgImmaginiProdotto.Rows
-            oRow.Cells("cover").Value = False
-            cl._sql_comando(String.Format("UPDATE [TabImmaginiProdotto] SET cover = 'False' WHERE Id_Articolo = '{0}'", intColonnaTab), "")
-
-        Next
         AddImageProduct(True) 'immagine di copertina
 
     End Sub
@@ -629,6 +633,14 @@ Partial Public Class Form_Articoli
                         strPathAllegato = Trim(_pathAllegatiArticoli()) & "\" & int_IDArticolo
                 End Select
                 PathFileAllegato = strPathAllegato & "\" & strNomeFile
+
+                If IsCover = True Then
+                    For Each oRow As DataGridViewRow In dgImmaginiProdotto.Rows
+                        oRow.Cells("cover").Value = False
+                        cl._sql_comando(String.Format("UPDATE [TabImmaginiProdotto] SET cover = 'False' WHERE Id_Articolo = '{0}'", int_IDArticolo), "")
+
+                    Next
+                End If
 
                 ' The copy is made before registering, and the grid is reloaded after registering,
                 ' so the new row can be found in the reload.
