@@ -41,7 +41,7 @@ Partial Public Class Form_Articoli
         Try
             Dim IDCodIVA As Integer = Convert.ToInt32(Me.cmbCodiceIVA.SelectedValue)
             ' Convert.ToInt32 throws on empty or non-numeric text; the exception lands in the
-            ' empty Catch below, so the click ends with no message.
+            ' Catch below, which shows it in a message box.
             Dim intIDArticolo As Integer = Convert.ToInt32(Trim(txtIDArticolo.Text))
 
             ' An ID of 0 stops here before any query runs.
@@ -69,11 +69,11 @@ Partial Public Class Form_Articoli
             PopoladgListiniPrezzi(intIDArticolo)
 
             ' Reached only when every step above succeeded; after an exception the button stays
-            ' visible because the Catch does nothing.
+            ' visible because the Catch only shows the message.
             btnRigeneraListini.Visible = False
 
         Catch ex As Exception
-
+            MessageBox.Show("Errore durante la rigenerazione dei listini." & vbCrLf & ex.Message, "Rigenera listini", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
