@@ -464,7 +464,7 @@ Partial Public Class Form_Articoli
                 If int_IDTipArt <> IDTipArt Then
                     Dim sqlCountMovArt As String = "SELECT COUNT(*) FROM MovimentazioneArticoli WHERE (IDMovArticoli > 0) AND (IDArticolo = " & intIDArticolo & ")"
                     Dim cnt As Integer
-                    If clUSB.USB_Serv_Backup_Active = True Then
+                    If clUSB.USB_Serv_Backup_Active = True AndAlso bln_ArtBackup = True Then
                         If clUSB.USB_Drive_Backup_IsGone() Then
                             If bln_ArtBackup = True Then 'se sto modificando un articolo sul server
                                 cnt = clUSB._sqlScalar_int(sqlCountMovArt)
