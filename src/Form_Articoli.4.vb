@@ -134,11 +134,11 @@ Partial Public Class Form_Articoli
         WhiteColor(txtNoteArticolo)
     End Sub
     Private Sub cmbUM_GotFocus(sender As Object, e As EventArgs) Handles cmbUmDimensione.GotFocus, cmbUM.GotFocus
-        YellowColor(cmbUmDimensione)
+        YellowColor(CType(sender, Control))
     End Sub
 
     Private Sub cmbUM_Leave(sender As Object, e As EventArgs) Handles cmbUmDimensione.Leave, cmbUM.Leave
-        WhiteColor(cmbUmDimensione)
+        WhiteColor(CType(sender, Control))
     End Sub
     ''' <summary>
     ''' Both unit lists are reloaded after the units form closes. Only cmbUmDimensione takes the new
