@@ -96,6 +96,7 @@ Partial Public Class Form_Articoli
             ' With no cost movements, every price label shows 0 at the configured price decimals
             ' and every supplier label is cleared.
             lblCostoUltimo.Text = FormatNumber(0, SQL_intNumDecPrz)
+            lblInfoUPrezzo.Text = FormatNumber(0, SQL_intNumDecPrz)
             lblInfoUPrezzoF.Text = Nothing
             lblInfoPrezzoPiùBasso.Text = FormatNumber(0, SQL_intNumDecPrz)
             lblInfoPrezzoPiùBassoF.Text = Nothing
