@@ -653,9 +653,10 @@ Partial Public Class Form_Articoli
 
         ' se L'articolo che andrà in produzione contiene un seriale non posso assemblarlo più di 1
         If IntTipol = 3 Then
-            ' A quantity above 1 is reset to "1" and the handler stops, so the user has to click
-            ' again to produce.
-            If txtQtaDaProdurre.Text > 1 Then
+            ' A quantity above 1, or one that is not a number, is reset to "1" and the handler
+            ' stops, so the user has to click again to produce.
+            Dim dblQtaDaProdurre As Double
+            If Not Double.TryParse(txtQtaDaProdurre.Text, dblQtaDaProdurre) OrElse dblQtaDaProdurre > 1 Then
                 MessageBoxAutoClose.Show("Non è possibile produrre più di un articolo se il prodotto finito ha un numero seriale!", "Attenzione")
                 txtQtaDaProdurre.Text = "1"
                 txtQtaDaProdurre.Focus()
