@@ -48,7 +48,7 @@ Partial Public Class Form_Articoli
         Dim intIDUtenteProd As Integer
         Dim strNomeMagazzino As String
 
-        intIDUtente = intIDUtenteConnesso
+        intIDUtenteProd = intIDUtenteConnesso
         ' The same warehouse, taken from cmbMagArtComposti, is used both for discharging the
         ' components and for loading the finished article.
         intIDMagazzino = cmbMagArtComposti.SelectedValue
@@ -305,7 +305,7 @@ Partial Public Class Form_Articoli
             intElementoSel = 0
 
             Dim strMagazzino As String
-            strMagazzino = cmbMagazzino.Text
+            strMagazzino = cmbMagArtComposti.Text
 
             Call AperturaForm.visTabMagazzini()
 
@@ -740,6 +740,9 @@ Partial Public Class Form_Articoli
                 If VerificaLunghezzaNulla.Len2(objCell.Value) = 0 Then
                     decPrzNew = 0
                 Else
+                    ' A typed dot is the decimal separator only when the text has none yet, so a
+                    ' formatted "1.234,500" keeps its thousands separator.
+                    If Not objCell.Value.ToString.Contains(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator) Then objCell.Value = objCell.Value.ToString.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     If objCell.Value = "," Then
                         decPrzNew = 0
                     Else
@@ -820,6 +823,7 @@ Partial Public Class Form_Articoli
         'la col 5 è la q.ta
 
         If intC = intCol Or intC = intColPrezzo Then 'q.ta
+            RemoveHandler CType(e.Control, TextBox).KeyPress, AddressOf TextBox_KeyPress
             AddHandler CType(e.Control, TextBox).KeyPress, AddressOf TextBox_KeyPress
             txtDgModifica.Text = Nothing
         End If
