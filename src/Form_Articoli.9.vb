@@ -585,12 +585,15 @@ Partial Public Class Form_Articoli
             Dim nRRigCol As Integer
 
             ' nRccol receives the row index and nRRigCol the column index, matching the
-            ' Item(column, row) order. A colour that is not found gives row 0.
+            ' Item(column, row) order. A colour that is not found gives row 0, so the row's colour
+            ' is checked before the cell is written.
             nRccol = FnumRiga(dgTaglieEColori, nRcolor)
             nRRigCol = FnumCol(dgTaglieEColori, nRtaglia)
 
-            dgTaglieEColori.Item(nRRigCol, nRccol).Value = ValGiacenza
-            dgTaglieEColori.Item(nRRigCol, nRccol).Style.BackColor = Color.LightYellow
+            If nRccol < dgTaglieEColori.RowCount AndAlso CStr(dgTaglieEColori.Item(0, nRccol).Value) = nRcolor Then
+                dgTaglieEColori.Item(nRRigCol, nRccol).Value = ValGiacenza
+                dgTaglieEColori.Item(nRRigCol, nRccol).Style.BackColor = Color.LightYellow
+            End If
 
             ValCarico = CSng(Ds.Tables(0).Rows(i)("Carico"))
             ValScarico = CSng(Ds.Tables(0).Rows(i)("Scarico"))
@@ -598,7 +601,7 @@ Partial Public Class Form_Articoli
 
             qtaCarico = qtaCarico + ValCarico
             qtaScarico = qtaScarico + ValScarico
-            qtaGiacenza = qtaGiacenza + Ds.Tables(0).Rows(i)("Giacenza")
+            qtaGiacenza = qtaGiacenza + ValGiacenza
 
         Next
 
@@ -620,7 +623,9 @@ Partial Public Class Form_Articoli
             nRccol = FnumRiga(dgTaglieEColori, nRcolor)
             nRRigCol = FnumCol(dgTaglieEColori, "Giacenza")
 
-            dgTaglieEColori.Item(nRRigCol, nRccol).Value = ValGiacenza
+            If nRccol < dgTaglieEColori.RowCount AndAlso CStr(dgTaglieEColori.Item(0, nRccol).Value) = nRcolor Then
+                dgTaglieEColori.Item(nRRigCol, nRccol).Value = ValGiacenza
+            End If
 
         Next
 
