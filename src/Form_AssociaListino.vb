@@ -66,10 +66,13 @@ Public Class Form_AssociaListino
                     sqlCommand.Parameters.AddWithValue("@Listino", IDListino)
                     sqlCommand.Parameters.AddWithValue("@IDAnagrafica", Convert.ToString(ElemSelezionato))
                     sqlCommand.Connection.Open()
+                    Try
 
-                    sqlCommand.ExecuteNonQuery()
+                        sqlCommand.ExecuteNonQuery()
 
-                    sqlCommand.Connection.Close()
+                    Finally
+                        sqlCommand.Connection.Close()
+                    End Try
 
                 Next
 
@@ -84,11 +87,13 @@ Public Class Form_AssociaListino
 
         Catch ex As Exception
 
-            ' On error only the cursor and the wait window are restored. No message is shown and
-            ' the form stays open.
+            ' On error the cursor and the wait window are restored and the error is shown. The
+            ' form stays open.
             Cursor = Cursors.Default
 
             Attendere.Close()
+
+            MessageBox.Show(ex.Message, "Aggiornamento Listino", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 
