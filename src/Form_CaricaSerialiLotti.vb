@@ -562,8 +562,11 @@ Public Class Form_CaricaSerialiLotti
         cmd = New SqlClient.SqlCommand(strSql, cn)
         cmd.Parameters.AddWithValue("@Qta", StrQta)
         cmd.Parameters.AddWithValue("@IDMovArticoli", intIDmovimento)
-        cmd.ExecuteReader()
-        cn.Close()
+        Try
+            cmd.ExecuteReader()
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
     Public Function SQL_DSNuovoMovimento(intIDmov As Integer) As DataSet
@@ -745,11 +748,11 @@ Public Class Form_CaricaSerialiLotti
             If Len2(txtBarcode.Text) <> 0 Then
                 Dim strBarCodeProdotto As String = Trim(txtBarcode.Text)
                 If Mod_CreaFileConfig._CaricoScaricoRapidoArtSeriale = True Then
-                    If VerificaCaratteriInStringa(strBarCodeProdotto, "(21)") = True Then
+                    If VerificaCaratteriInStringa(strBarCodeProdotto, "(21)") = True AndAlso strBarCodeProdotto.IndexOf("(17)") >= 0 Then
                         'Lotto
                         Dim lungApice21 As Integer = strBarCodeProdotto.IndexOf("(21)")
                         Dim lungApice17 As Integer = strBarCodeProdotto.IndexOf("(17)")
-                        Dim valDiffCaratteri As Integer = lungApice17 - (lungApice21 + 4)
+                        Dim valDiffCaratteri As Integer = If(lungApice17 > lungApice21, lungApice17, strBarCodeProdotto.Length) - (lungApice21 + 4)
 
                         Dim strCodiceLotto As String = strBarCodeProdotto.Substring(lungApice21 + 4, valDiffCaratteri)
                         Dim lungStringaDatiRimanente As Integer = strBarCodeProdotto.Length - (lungApice17 + 4)
