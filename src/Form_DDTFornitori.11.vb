@@ -84,7 +84,7 @@ Partial Public Class Form_DDTFornitori
             ' scorre le righe della datagridview dei dettagli
             ' in modo da poter trovare le righe appartenenti alla fattura da disinserire
 
-            Do
+            Do While intCont < dgDettagli.RowCount
 
                 idDocRight = dgDettagli.Item(nCol_IDDocIncluso, intCont).Value
                 IDTipoDoc = dgDettagli.Item(nCol_IDTipoDocIncluso, intCont).Value
@@ -101,7 +101,7 @@ Partial Public Class Form_DDTFornitori
                 End If
 
                 intCont = intCont + 1
-            Loop Until intCont = dgDettagli.RowCount
+            Loop
 
             ' Each selected row is removed by its current index.
             For Each Riga As DataGridViewRow In dgDettagli.SelectedRows
@@ -236,7 +236,7 @@ Partial Public Class Form_DDTFornitori
     ''' <summary>
     ''' Lookup pattern shared by the five transport buttons: clear intElementoSel, remember the
     ''' typed text, open the maintenance screen, refill the combo, then select the id the screen
-    ''' left or put back the old text. Any exception is swallowed silently.
+    ''' left or put back the old text. Any exception is shown in a message box.
     ''' </summary>
     Private Sub btnAMezzo_Click(sender As Object, e As EventArgs) Handles btnAMezzo.Click
 
@@ -272,6 +272,7 @@ Partial Public Class Form_DDTFornitori
             End If
 
         Catch ex
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -306,6 +307,7 @@ Partial Public Class Form_DDTFornitori
             End If
 
         Catch ex
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -341,6 +343,7 @@ Partial Public Class Form_DDTFornitori
             End If
 
         Catch ex
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -378,6 +381,7 @@ Partial Public Class Form_DDTFornitori
             End If
 
         Catch ex
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -414,6 +418,7 @@ Partial Public Class Form_DDTFornitori
             End If
 
         Catch ex
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
