@@ -694,13 +694,14 @@ Partial Public Class Form_DDTFornitori
 
             ' For a matching row, the outcome depends on intIDTipologiaArt. Type 2 calls
             ' InserisciArticoloInRiga, which appends a separate row unless bitmodificaInRiga is
-            ' set, and leaves this row's quantity unchanged. Type 3 asks for confirmation and adds
+            ' set, and returns with this row unchanged. Type 3 asks for confirmation and adds
             ' the quantity only on Yes (1 plus 1 gives 2), while No returns with nothing changed.
             ' Any other type keeps the existing quantity.
             qtaEsistente = dgDettagli(nCol_Quantità, intNumRiga).Value
 
             If intIDTipologiaArt = 2 Then
                 InserisciArticoloInRiga(qtaDaInserire, intIDMag, intIDArt, strNumSerialeLotto, dataScadlotto, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, DataProdLotto)
+                Exit Sub
 
             ElseIf intIDTipologiaArt = 3 Then
                 Dim RispInserimSeriale As DialogResult = MessageBox.Show("Seriali caricati più di una volta! " & vbCrLf & "Vuoi procedere comunque?", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -714,7 +715,7 @@ Partial Public Class Form_DDTFornitori
 
 
             ' The quantity is rewritten even when unchanged. Recalculation and selection then run
-            ' on the matched row, not on any row appended above.
+            ' on the matched row.
             dgDettagli(nCol_Quantità, intNumRiga).Value = qtaEsistente
 
             If opzMovimentaMagazzino.Checked = True Then
