@@ -656,9 +656,9 @@ Partial Public Class Form_DDTFornitori
         If VerificaLunghezzaNulla.Len2(txtImportoSpese.Text) = 0 Then
             decImportoSpese = 0
         Else
-            ' CDec parses with the current culture. An empty box is treated as 0 and formatted as
-            ' zero.
-            decImportoSpese = CDec(txtImportoSpese.Text)
+            ' The text is parsed with the current culture. An empty box, or text that does not
+            ' parse, is treated as 0 and formatted as zero.
+            If Not Decimal.TryParse(txtImportoSpese.Text, decImportoSpese) Then decImportoSpese = 0
         End If
         txtImportoSpese.Text = FormatNumber(decImportoSpese, ModSQL_TabParametri.SQL_intNumDecTotDoc)
 
@@ -677,7 +677,7 @@ Partial Public Class Form_DDTFornitori
         If VerificaLunghezzaNulla.Len2(txtAliqIvaSpesa.Text) = 0 Then
             decAliqIvaSpesa = 0
         Else
-            decAliqIvaSpesa = CDec(txtAliqIvaSpesa.Text)
+            If Not Decimal.TryParse(txtAliqIvaSpesa.Text, decAliqIvaSpesa) Then decAliqIvaSpesa = 0
         End If
         txtAliqIvaSpesa.Text = FormatNumber(decAliqIvaSpesa, ModSQL_TabParametri.SQL_intNumDecTotDoc)
 
