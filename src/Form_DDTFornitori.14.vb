@@ -43,7 +43,7 @@ Partial Public Class Form_DDTFornitori
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -490,13 +490,13 @@ Partial Public Class Form_DDTFornitori
             decTemp = dgDettagli(ncol_PrzIvaEscl, numRiga).Value
             decPrzUnitProm = dgDettagli(ncol_PrzIvaIncl, numRiga).Value
 
-            ' Unlike the block above, these reads convert the cell contents directly, with no
-            ' special case for a lone ',' or '-'.
-            decSconto1 = dgDettagli(nCol_Sconto1, numRiga).Value
-            decSconto2 = dgDettagli(nCol_Sconto2, numRiga).Value
-            decSconto3 = dgDettagli(nCol_Sconto3, numRiga).Value
-            decSconto4 = dgDettagli("Sconto4", numRiga).Value
-            decSconto5 = dgDettagli("Sconto5", numRiga).Value
+            ' These reuse the discounts read in the block above, so a lone ',' or '-' counts
+            ' as 0 here too.
+            decSconto1 = dcValSc1
+            decSconto2 = dcValSc2
+            decSconto3 = dcValSc3
+            decSconto4 = dcValSc4
+            decSconto5 = dcValSc5
 
             intTipoIva = dgDettagli("IDCodIva", numRiga).Value
 
