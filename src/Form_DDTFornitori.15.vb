@@ -119,8 +119,8 @@ Partial Public Class Form_DDTFornitori
             Dim ncol As Integer = DgCell.ColumnIndex
             Dim nRow As Integer = DgCell.RowIndex
             ' Row values are read before the edited column is examined; a cell here that cannot
-            ' convert to Integer throws, and the empty Catch then skips the whole update for this
-            ' edit.
+            ' convert to Integer throws, and the Catch then skips the whole update for this edit
+            ' and reports the error.
             Dim intIDCodIva As Integer = dgDettagli.Item(nCol_IDCodIva, nRow).Value
             Dim intIDmagazz As Integer = dgDettagli.Item("colIDMagazzino", nRow).Value
             Dim intIDTipoConto As Integer = dgDettagli.Item(nCol_IDTipoConto, nRow).Value
@@ -386,7 +386,7 @@ Partial Public Class Form_DDTFornitori
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
     End Sub
@@ -426,8 +426,8 @@ Partial Public Class Form_DDTFornitori
             Dim sngQtà As Single
             Dim intIDTipologiaArt As Integer
 
-            ' An empty box counts as 0, but non-numeric text makes Convert throw; the empty Catch
-            ' then leaves every total box showing its previous value.
+            ' An empty box counts as 0, but non-numeric text makes Convert throw; the Catch then
+            ' reports it and leaves every total box showing its previous value.
             If Len2(txtImportoSpese.Text) = 0 Then
                 curSpeseTrasp = 0
             Else
@@ -542,6 +542,7 @@ Partial Public Class Form_DDTFornitori
             RicalcolaSaldoPagamenti()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
         End Try
 
