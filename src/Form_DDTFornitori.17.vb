@@ -424,27 +424,27 @@ Partial Public Class Form_DDTFornitori
 
             colExpInFattPA = ModuloFunzioniVarie2.FnumCol(dgFileAllegati, "col_ExpInFattPA")
 
-            ' Flag and ID are read before the branch. Any exception in this handler ends it with
-            ' no message.
+            ' Flag and ID are read before the branch. Any exception on a data row ends this handler
+            ' with a message.
             blnExpInFattura = dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value
             IDallegato = dgFileAllegati.Item("col_IDallegato", e.RowIndex).Value
 
-            ' The grid cell is always flipped. The table row is updated only when Registra is
-            ' False; when it is True, the change lives only in the grid. Insert and delete follow
-            ' the same Registra rule.
+            ' The grid cell is flipped after the table row is updated. The table row is updated
+            ' only when Registra is False; when it is True, the change lives only in the grid.
+            ' Insert and delete follow the same Registra rule.
             If dgcolumn = colExpInFattPA Then
                 Dim intRiga As Integer = dgFileAllegati.CurrentRow.Index
 
                 If blnExpInFattura = False Then
-                    dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = True
                     If Not Registra Then
                         cl.UpdateQuery("UPDATE TabFileAllegati SET [EsportaInFattPA] = 'True' WHERE IDallegato = '" & IDallegato & "'", Nothing)
                     End If
+                    dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = True
                 Else
-                    dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = False
                     If Not Registra Then
                         cl.UpdateQuery("UPDATE TabFileAllegati SET [EsportaInFattPA] = 'False' WHERE IDallegato = '" & IDallegato & "'", Nothing)
                     End If
+                    dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = False
                 End If
 
             Else
@@ -485,6 +485,7 @@ Partial Public Class Form_DDTFornitori
 
             End If
         Catch ex As Exception
+            If e.RowIndex >= 0 Then MessageBoxAutoClose.Show(ex.Message, "Attenzione")
         End Try
     End Sub
     ''' <summary>
@@ -544,9 +545,9 @@ Partial Public Class Form_DDTFornitori
     ''' grid reloaded. When Registra is True, only an unsaved grid row is added.
     ''' </summary>
     Public Sub SelezionaEInserisciAllegato()
-        ' The document ID is converted before the dialog opens, so a non-numeric txtIDBolla raises
-        ' an error even before a file is chosen.
-        Dim IDBolla As Integer = System.Convert.ToInt32(txtIDBolla.Text)
+        ' Outside Registra mode the document ID is converted before the dialog opens, so a
+        ' non-numeric txtIDBolla raises an error even before a file is chosen.
+        Dim IDBolla As Integer = If(Registra, 0, System.Convert.ToInt32(txtIDBolla.Text))
 
 
         With OpenFileDialog1
@@ -612,11 +613,16 @@ Partial Public Class Form_DDTFornitori
 
                         'Se il percorso del file non è vuoto e il file non esiste nella sottocartella Locale
                         If Not Len2(strPath) = 0 Then
-                            ' A file of the same name already in the archive is not replaced. The
-                            ' new attachment row then points to that existing archived file.
+                            ' A file of the same name already in the archive is not replaced. A file
+                            ' from another folder is copied under a free name, which is then
+                            ' registered; one picked in the archive folder is registered as it is.
                             If Not System.IO.File.Exists(strSorgentePath & "\" & strFileName) Then
                                 'Copia il file nella cartella Locale
                                 System.IO.File.Copy(strPath & "\" & strFileName, strSorgentePath & "\" & strFileName, True)
+                            ElseIf String.Compare(System.IO.Path.GetFullPath(strPath), System.IO.Path.GetFullPath(strSorgentePath), True) <> 0 Then
+                                Dim strNomeOrigine As String = strFileName
+                                strFileName = NomeFileLibero(strSorgentePath, strFileName)
+                                System.IO.File.Copy(strPath & "\" & strNomeOrigine, strSorgentePath & "\" & strFileName, False)
                             End If
                         End If
 
@@ -639,6 +645,10 @@ Partial Public Class Form_DDTFornitori
                             If Not System.IO.File.Exists(strSorgentePath & "\" & strFileName) Then
                                 'Copia il file nella cartella indicata dal Ini Personalizzato
                                 System.IO.File.Copy(strPath & "\" & strFileName, strSorgentePath & "\" & strFileName, True)
+                            ElseIf String.Compare(System.IO.Path.GetFullPath(strPath), System.IO.Path.GetFullPath(strSorgentePath), True) <> 0 Then
+                                Dim strNomeOrigine As String = strFileName
+                                strFileName = NomeFileLibero(strSorgentePath, strFileName)
+                                System.IO.File.Copy(strPath & "\" & strNomeOrigine, strSorgentePath & "\" & strFileName, False)
                             End If
                         End If
 
@@ -690,7 +700,8 @@ Partial Public Class Form_DDTFornitori
 
 
             If dgFileAllegati.RowCount = 0 Then Exit Sub
-            Dim IDtabella As Integer = System.Convert.ToInt32(txtIDBolla.Text)
+            Dim IDtabella As Integer = 0
+            Integer.TryParse(txtIDBolla.Text, IDtabella)
             Dim intRiga As Integer
             'gestione righe selezionate
             Dim RigaSel As New Collection
@@ -788,6 +799,18 @@ Partial Public Class Form_DDTFornitori
             Exit Sub
         End Try
     End Sub
+
+    Private Function NomeFileLibero(ByVal strCartella As String, ByVal strNome As String) As String
+        Dim strBase As String = System.IO.Path.GetFileNameWithoutExtension(strNome)
+        Dim strEst As String = System.IO.Path.GetExtension(strNome)
+        Dim strNuovo As String = strNome
+        Dim n As Integer = 1
+        Do While System.IO.File.Exists(strCartella & "\" & strNuovo)
+            strNuovo = strBase & "_" & n & strEst
+            n += 1
+        Loop
+        Return strNuovo
+    End Function
 #End Region
 
 End Class
