@@ -63,12 +63,16 @@ Partial Public Class Form_DDTFornitori
                         IO.Directory.CreateDirectory(strPathCartella_AllegatiDoc)
                     End If
 
+                    Dim strNomeFileDest As String = strNomeFile
                     If Len2(strPercorso) Then
-                        If Not IO.File.Exists(strPathCartella_AllegatiDoc & "\" & strNomeFile) Then
-                            IO.File.Copy(strPercorso & "\" & strNomeFile, strPathCartella_AllegatiDoc & "\" & strNomeFile, True)
+                        If IO.File.Exists(strPathCartella_AllegatiDoc & "\" & strNomeFile) AndAlso String.Compare(IO.Path.GetFullPath(strPercorso), IO.Path.GetFullPath(strPathCartella_AllegatiDoc), True) <> 0 Then
+                            strNomeFileDest = NomeFileLibero(strPathCartella_AllegatiDoc, strNomeFile)
+                        End If
+                        If Not IO.File.Exists(strPathCartella_AllegatiDoc & "\" & strNomeFileDest) Then
+                            IO.File.Copy(strPercorso & "\" & strNomeFile, strPathCartella_AllegatiDoc & "\" & strNomeFileDest, True)
                         End If
                     End If
-                    Sql_RegistraFileAllegato(strPathCartella_AllegatiDoc, strNomeFile, strNomeTabella, intIDDDT, bitRxpInFattPA)
+                    Sql_RegistraFileAllegato(strPathCartella_AllegatiDoc, strNomeFileDest, strNomeTabella, intIDDDT, bitRxpInFattPA)
 
                 Case "Personalizzato"
                     Dim strPathCartella_AllegatiDoc As String = Mod_CreaFileConfig._pathAllegatoDocumenti
@@ -77,12 +81,16 @@ Partial Public Class Form_DDTFornitori
                     End If
 
                     'Se la stringa 'strPercorso è vuota vuol dire che il file è stato inserito durante l'inserimento del nuovo documento e non è stato salvato nel Database
+                    Dim strNomeFileDest As String = strNomeFile
                     If Len2(strPercorso) Then
-                        If Not IO.File.Exists(strPathCartella_AllegatiDoc & "\" & strNomeFile) Then
-                            IO.File.Copy(strPercorso & "\" & strNomeFile, strPathCartella_AllegatiDoc & "\" & strNomeFile, True)
+                        If IO.File.Exists(strPathCartella_AllegatiDoc & "\" & strNomeFile) AndAlso String.Compare(IO.Path.GetFullPath(strPercorso), IO.Path.GetFullPath(strPathCartella_AllegatiDoc), True) <> 0 Then
+                            strNomeFileDest = NomeFileLibero(strPathCartella_AllegatiDoc, strNomeFile)
+                        End If
+                        If Not IO.File.Exists(strPathCartella_AllegatiDoc & "\" & strNomeFileDest) Then
+                            IO.File.Copy(strPercorso & "\" & strNomeFile, strPathCartella_AllegatiDoc & "\" & strNomeFileDest, True)
                         End If
                     End If
-                    Sql_RegistraFileAllegato(strPathCartella_AllegatiDoc, strNomeFile, strNomeTabella, intIDDDT, bitRxpInFattPA)
+                    Sql_RegistraFileAllegato(strPathCartella_AllegatiDoc, strNomeFileDest, strNomeTabella, intIDDDT, bitRxpInFattPA)
 
             End Select
         Next
@@ -255,6 +263,7 @@ Partial Public Class Form_DDTFornitori
             dgDettagli.Rows.Insert(nRowInd - 1, nRowDest)
             dgDettagli.Rows(nRowInd - 1).Selected = True
             dgDettagli(dgDettagli.Columns("Descrizione").Index, nRowInd - 1).Selected = True  'Seleziona  la cella nella riga selezionata
+            dgDettagli.CurrentCell = dgDettagli(dgDettagli.Columns("Descrizione").Index, nRowInd - 1)
             nRowInd = nRowInd - 1
 
             dgDettagli.Refresh()
@@ -279,6 +288,7 @@ Partial Public Class Form_DDTFornitori
             dgDettagli.Rows.Insert(nRowInd + 1, nRowDest)
             dgDettagli.Rows(nRowInd + 1).Selected = True
             dgDettagli(dgDettagli.Columns("Descrizione").Index, nRowInd + 1).Selected = True  'Seleziona  la cella nella riga selezionata
+            dgDettagli.CurrentCell = dgDettagli(dgDettagli.Columns("Descrizione").Index, nRowInd + 1)
             nRowInd = nRowInd + 1
 
             dgDettagli.Refresh()
@@ -356,6 +366,7 @@ Partial Public Class Form_DDTFornitori
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MessageBoxAutoClose.Show(ex.Message, "Attenzione")
         End Try
     End Sub
     Private Sub MnuStampPerEtichette_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuStampPerEtichette.Click
