@@ -111,8 +111,6 @@ Partial Public Class Form_DDTFornitori
                             dgDettagli.Item("DataScadLotto", intNumRig).Selected = True
                             Return False
                         End If
-                    Else
-                        Return True
                     End If
                 End If
             End If
@@ -408,10 +406,13 @@ Or ColCorr = nCol_Sconto2 Or ColCorr = nCol_Sconto3 Then
                 Dim Chardigitated As Char = Convert.ToChar(e.KeyCode - 48)
                 ApriDLgRicercaArticolo(Chardigitated)
             Case Else
-                ' Any other key, such as a letter, becomes the character with the same code
+                ' A letter, digit or space key becomes the character with the same code
                 ' (Keys.A = 65 = "A") and opens the search seeded with it.
-                Dim ch As Char = Convert.ToChar(e.KeyCode)
-                ApriDLgRicercaArticolo(ch)
+                If (e.KeyCode >= Keys.A And e.KeyCode <= Keys.Z) Or (e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9) _
+                    Or e.KeyCode = Keys.Space Then
+                    Dim ch As Char = Convert.ToChar(e.KeyCode)
+                    ApriDLgRicercaArticolo(ch)
+                End If
         End Select
     End Sub
 
