@@ -94,12 +94,13 @@ Partial Public Class Form_DDTFornitori
                     End If
                 End If
 
-                ' The save runs only if the supplier check passes. In both branches the form keeps
-                ' closing, and the Dispose below is not reached.
+                ' The save runs only if the supplier check passes. If it fails the close is cancelled;
+                ' in neither branch is the Dispose below reached.
                 If VerificaInserimentoFornitore() = True Then
                     RegistraNuovoDoc()
                     Exit Sub
                 Else
+                    e.Cancel = True
                     Exit Sub
                 End If
             ElseIf intRisposta = DialogResult.No Then
