@@ -375,11 +375,11 @@ Partial Public Class Form_DDTFornitori
     Public Sub AggiornaRigaWMS(codArt_WMS As String, qta_WMS As Decimal, numlotto_WMS As String, dataScadLotto_WMS As String)
         For Each dr As DataGridViewRow In Me.dgDettagli.Rows
             Dim intIndex = CInt(dr.Index)
-            ' ToString is called on each of the three cell values, so every scanned row needs
-            ' non-null values in CodArticolo, SerialeLotto and DataScadLotto.
-            Dim strCodArticolo As String = CStr(dr.Cells("CodArticolo").Value.ToString)
-            Dim strNumLotto As String = CStr(dr.Cells("SerialeLotto").Value.ToString)
-            Dim strDataScadLotto As String = CStr(dr.Cells("DataScadLotto").Value.ToString)
+            ' Each of the three cell values is converted to text; an unset cell gives an empty
+            ' string.
+            Dim strCodArticolo As String = CStr(Convert.ToString(dr.Cells("CodArticolo").Value))
+            Dim strNumLotto As String = CStr(Convert.ToString(dr.Cells("SerialeLotto").Value))
+            Dim strDataScadLotto As String = CStr(Convert.ToString(dr.Cells("DataScadLotto").Value))
             ' Matching is on text, so dataScadLotto_WMS must be in exactly the form the cell
             ' value's ToString produces; the same date in another format does not match.
             If strCodArticolo = codArt_WMS And strNumLotto = numlotto_WMS And strDataScadLotto = dataScadLotto_WMS Then
