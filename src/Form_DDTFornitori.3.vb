@@ -303,7 +303,13 @@ Partial Public Class Form_DDTFornitori
         ' the combo is filled only when they are shown.
         If VariabiliGlobali.cl.sqlScalar_bit("SELECT CentriDiCosto FROM TAB_PARAMETRI WHERE IDAzienda ='" & intIDAziendaCorrente & "'") = True Then
 
-            dgDettagli.Columns("CentroDiCosto").Visible = True
+            If intIDTipoDoc = 11 Then
+                dgDettagli.Columns("CentroDiCosto").Visible = _MostraColInFattAcq("vis_CentroDiCosto")
+            ElseIf intIDTipoDoc = 16 Then
+                dgDettagli.Columns("CentroDiCosto").Visible = _MostraColonna("vis_CentroDiCosto", 16)
+            Else
+                dgDettagli.Columns("CentroDiCosto").Visible = True
+            End If
 
             btnCentriDiCosto.Visible = True
             cmbCentriDiCosto.Visible = True
