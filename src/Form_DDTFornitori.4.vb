@@ -302,7 +302,9 @@ Partial Public Class Form_DDTFornitori
 
         WhiteColor(txtPrezzoIvato)
 
-        txtPrezzoIvato.Text.Replace(".", ",")
+        ' A period is taken as the decimal mark only when there is no comma; in a formatted
+        ' "1.234,50" the period groups the thousands and is left alone.
+        If txtPrezzoIvato.Text.IndexOf(",") < 0 Then txtPrezzoIvato.Text = txtPrezzoIvato.Text.Replace(".", ",")
 
         Dim dblPrezzoIvato As Decimal
 
@@ -384,7 +386,9 @@ Partial Public Class Form_DDTFornitori
     Private Sub txtPrezzo_LostFocus(sender As Object, e As EventArgs) Handles txtPrezzo.LostFocus
         WhiteColor(txtPrezzo)
 
-        txtPrezzo.Text.Replace(".", ",")
+        ' A period is taken as the decimal mark only when there is no comma; in a formatted
+        ' "1.234,50" the period groups the thousands and is left alone.
+        If txtPrezzo.Text.IndexOf(",") < 0 Then txtPrezzo.Text = txtPrezzo.Text.Replace(".", ",")
 
         Dim dblPrezzo As Decimal
 
