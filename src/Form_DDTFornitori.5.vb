@@ -78,7 +78,7 @@ Partial Public Class Form_DDTFornitori
             End If
 
             ' A zero or null user id leaves intIDUtente as Nothing.
-            If myReader.Item("IDUtente") = 0 Or myReader.Item("IDUtente") Is DBNull.Value Then
+            If myReader.Item("IDUtente") Is DBNull.Value OrElse myReader.Item("IDUtente") = 0 Then
                 intIDUtente = Nothing
             Else
                 intIDUtente = myReader.Item("IDUtente")
@@ -119,7 +119,7 @@ Partial Public Class Form_DDTFornitori
             ImpostaSpesa = DecImportoSpese * decAliqIVASpesa / 100
 
             ' A zero or null charge id is shown as 0.
-            If myReader.Item("IDSpesaDoc") = 0 Or myReader.Item("IDSpesaDoc") Is DBNull.Value Then
+            If myReader.Item("IDSpesaDoc") Is DBNull.Value OrElse myReader.Item("IDSpesaDoc") = 0 Then
                 txtIdSpesa.Text = 0
             Else
                 txtIdSpesa.Text = myReader.Item("IDSpesaDoc")
@@ -251,6 +251,7 @@ Partial Public Class Form_DDTFornitori
             lnkApriSkFornitore.Visible = True
 
         End While
+        myReader.Close()
         '^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^^
 
         If DatiAnagraficaModificati(intIDFornitore) = True Then
