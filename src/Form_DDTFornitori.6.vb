@@ -424,13 +424,17 @@ Partial Public Class Form_DDTFornitori
 
     ''' <summary>
     ''' Normalises the quantity text when the user leaves the box: empty text, a lone "," or a lone
-    ''' "-" become 0, and anything else is parsed by CSng using the current culture.
+    ''' "-" become 0, and anything else, with dots turned into commas when it has no comma, is
+    ''' parsed using the current culture; text that is not a number becomes 0.
     ''' </summary>
     Private Sub txtQta_LostFocus(sender As Object, e As EventArgs) Handles txtQta.LostFocus
 
         WhiteColor(txtQta)
 
-        Dim xsQta As String = txtQta.Text.Replace(".", ",")
+        ' Dots become commas only when there is no comma; in a pasted "1.234,5" the dot groups
+        ' the thousands and is left alone.
+        Dim xsQta As String = txtQta.Text
+        If xsQta.IndexOf(",") < 0 Then xsQta = xsQta.Replace(".", ",")
 
         Dim sngQta As Single
 
@@ -438,17 +442,16 @@ Partial Public Class Form_DDTFornitori
 
         If Not lngLen = 0 Then
 
-            If txtQta.Text = "," Then
+            If xsQta = "," Then
                 sngQta = 0
 
-            ElseIf txtQta.Text = "-" Then
+            ElseIf xsQta = "-" Then
                 sngQta = 0
 
             Else
 
-                ' CSng throws InvalidCastException on text that is not a number, and this handler
-                ' has no Try around it.
-                sngQta = CSng(txtQta.Text)
+                ' Text that is not a number leaves sngQta at 0.
+                Single.TryParse(xsQta, sngQta)
             End If
         Else
 
@@ -534,7 +537,7 @@ Partial Public Class Form_DDTFornitori
 
 
         Catch ex As Exception
-
+            MessageBox.Show("Errore in btnVisFornitori_Click:" & vbCrLf & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -698,7 +701,7 @@ Partial Public Class Form_DDTFornitori
             txtNoteGeneriche.Text = Trim(NoteGenericheAppoggio)
 
         Catch ex As Exception
-
+            MessageBox.Show("Errore in btnNoteDoc_Click:" & vbCrLf & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -732,7 +735,7 @@ Partial Public Class Form_DDTFornitori
             cmbNotePieDiPagina.SelectedValue = intElementoSel
 
         Catch ex As Exception
-
+            MessageBox.Show("Errore in btnNotePièDiPagina_Click:" & vbCrLf & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
