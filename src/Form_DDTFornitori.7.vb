@@ -274,6 +274,11 @@ Partial Public Class Form_DDTFornitori
 
             If dgDettagli.RowCount = 0 Then Exit Sub
 
+            If dgDettagli.CurrentCell Is Nothing Then
+                MessageBoxAutoClose.Show("Riga non selezionata", "Attenzione")
+                Exit Sub
+            End If
+
             RigaDaEliminare = dgDettagli.CurrentCell.RowIndex
             dgDettagli(nCol_Descrizione, RigaDaEliminare).Selected = True
             dgDettagli.CurrentRow.Selected = True
@@ -298,7 +303,7 @@ Partial Public Class Form_DDTFornitori
             End If
 
         Catch ex As Exception
-
+            MessageBoxAutoClose.Show(ex.Message, "Attenzione")
         End Try
 
     End Sub
@@ -378,6 +383,7 @@ Partial Public Class Form_DDTFornitori
 
             'Richiamo il metodo in maniera modale
             f.ShowDialog()
+            f.Dispose()
 
         End If 'VerificaFornitore 
 
@@ -507,6 +513,7 @@ Partial Public Class Form_DDTFornitori
             End If
 
         Loop
+        Ris.Close()
 
         '*** Calcolo IVA
         SpeseD_Imposta = ((SpeseD_Prezzo * SpeseD_Aliquota) / 100)
@@ -609,6 +616,7 @@ Partial Public Class Form_DDTFornitori
 
                                                                           appoggio = codice.Substring(4, 2)
                                                                           giorno = CInt(appoggio)
+                                                                          If giorno = 0 Then giorno = Date.DaysInMonth(anno, mese)
 
                                                                           Return New Date(anno, mese, giorno)
 
@@ -752,7 +760,7 @@ Partial Public Class Form_DDTFornitori
                                                 Dim NomeFornitoreLotto As String = ""
 
                                                 Dim dsDatiLotto As New DataSet()
-                                                Dim sqlLottoSeriale As String = "SELECT MAX(IDArticolo) AS PrimoID, IdFornitoreRiferimento, NomeFornitoreRiferimento, IDArticolo FROM MovimentazioneArticoli WHERE SerialeLotto LIKE '" & Trim(Mod_FunzioniSQL.Apici(strSerialeLotto)) & "' GROUP BY IdFornitoreRiferimento, NomeFornitoreRiferimento, IDArticolo"
+                                                Dim sqlLottoSeriale As String = "SELECT MAX(IDArticolo) AS PrimoID, IdFornitoreRiferimento, NomeFornitoreRiferimento, IDArticolo FROM MovimentazioneArticoli WHERE SerialeLotto = '" & Trim(Mod_FunzioniSQL.Apici(strSerialeLotto)) & "' GROUP BY IdFornitoreRiferimento, NomeFornitoreRiferimento, IDArticolo"
 
                                                 dsDatiLotto = cl._DataSet(sqlLottoSeriale, "MovimentazioneArticoli")
 
