@@ -100,7 +100,7 @@ Partial Public Class Form_DDTFornitori
 
 
         Catch ex As Exception
-
+            MessageBox.Show("Errore in btnPagamento_Click:" & vbCrLf & ex.Message)
         End Try
     End Sub
 
@@ -500,7 +500,7 @@ Partial Public Class Form_DDTFornitori
             ' With the backup service active, movements are inserted row by row here and the bulk
             ' insert after the loop is skipped. The article's colBACK bit decides whether clUSB or
             ' Modulo_AggQtaDisp does the work.
-            If _Serv_Backup_Active = True Then
+            If _Serv_Backup_Active = True AndAlso intGestioneDati = True AndAlso intIDArt <> 0 AndAlso IdTipologiaArticolo <> 5 Then
                 Dim pippo = cl.sqlScalar_bit("SELECT colBACK FROM ARTICOLI where IDArticolo ='" & intIDArt & "'")
                 Dim strDestConvert As String = Trim(txtNomInModifica.Text)
                 Dim lngDaRetificare As Integer = 0
