@@ -44,7 +44,7 @@ Partial Public Class Form_DDTFornitori
         ' concatenated as its string form into the WHERE clause.
         CaricaAttivo = True
 
-        Dim connection As New SqlConnection(DB_connessione.GetConnectionString)
+        Using connection As New SqlConnection(DB_connessione.GetConnectionString)
         connection.Open()
 
         Dim strSQL As String
@@ -130,7 +130,9 @@ Partial Public Class Form_DDTFornitori
         Dim reader As SqlDataReader
 
         reader = command.ExecuteReader()
+        reader.Close()
         connection.Close()
+        End Using
 
     End Sub
 
@@ -212,8 +214,9 @@ Partial Public Class Form_DDTFornitori
     ''' <summary>
     ''' Counts rows in TabDocumenti with the same supplier note number, note date, supplier and
     ''' document type, leaving out the current document. It returns True and moves the focus to
-    ''' txtNumDDT when a match exists. When the date text is empty, or the query throws, it reaches
-    ''' End Function without a Return and yields False, the Boolean default.
+    ''' txtNumDDT when a match exists. When the date text is empty, it reaches End Function without
+    ''' a Return and yields False, the Boolean default. When the query throws, it returns True and,
+    ''' when asked to warn, shows the error.
     ''' </summary>
     Function SQL_VerifEsistNUmerazDDTFornitore(VisMsgBox As Boolean) As Boolean
 
@@ -239,7 +242,8 @@ Partial Public Class Form_DDTFornitori
         End If
 
         strNumeroDdt = Trim(txtNumDDT.Text)
-        ' The picker's display text, not its Value, is sent as @DataDDT and quoted in the warning.
+        ' The picker's display text is quoted in the warning; @DataDDT gets its date, which is how
+        ' the note date is saved.
         strDataDdt = dteDataDDT.Text
 
 
@@ -266,7 +270,7 @@ Partial Public Class Form_DDTFornitori
         Using connection As New SqlConnection(ConnectionString)
             Dim command As SqlCommand = New SqlCommand(strSQL, connection)
             command.Parameters.AddWithValue("@NumDDT", strNumeroDdt)
-            command.Parameters.AddWithValue("@DataDDT", strDataDdt)
+            command.Parameters.AddWithValue("@DataDDT", dteDataDDT.Value.Date)
             Try
                 connection.Open()
 
@@ -290,6 +294,10 @@ Partial Public Class Form_DDTFornitori
                 End If
 
             Catch ex As Exception
+                If VisMsgBox = True Then
+                    MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+                Return True
             End Try
         End Using
 
