@@ -34,7 +34,7 @@ Public Class Form_DestinazioneMerce
     ''' Entry point for the caller and the refresh step after every insert, update and delete. The
     ''' order matters: the combo is reloaded and Nuovo puts the form in insert mode before the grid
     ''' is bound, so a RowEnter raised by the binding can still switch it to edit mode; the owner's
-    ''' name is written last, so it is what the Denominazione box shows.
+    ''' name is written last only in insert mode, so an entered row keeps its own name.
     ''' </summary>
     Public Sub VisualizzaDati(ByVal intiDCl As Integer)
         intIDCliente = intiDCl
@@ -58,7 +58,7 @@ Public Class Form_DestinazioneMerce
 
         'popoliamo il nominativo in cima
         Dim strNome As String = SQL_RicavaNominativoXID(intIDCliente)
-        txtDenominazione.Text = strNome
+        If Registra Then txtDenominazione.Text = strNome
 
     End Sub
 
@@ -244,9 +244,8 @@ Public Class Form_DestinazioneMerce
         
     End Sub
     ''' <summary>
-    ''' Deletes one row by IDDestinazione on its own connection. There is no error handling here, so
-    ''' a failure reaches EliminaRigaCorrente, which has none either, and goes on to the event
-    ''' handler.
+    ''' Deletes one row by IDDestinazione on its own connection. A failure is shown in a message box,
+    ''' and the connection is closed in every case.
     ''' </summary>
     Public Sub Elimina(ByVal intID As Integer)
         Dim conn As SqlClient.SqlConnection
@@ -254,14 +253,18 @@ Public Class Form_DestinazioneMerce
         Dim strSQL As String
 
         conn = New SqlClient.SqlConnection(DB_connessione.GetConnectionString())
-        conn.Open()
+        Try
+            conn.Open()
 
-        strSQL = "DELETE FROM DestinazioneMerce  WHERE IDDestinazione = '" & intID & "'"
+            strSQL = "DELETE FROM DestinazioneMerce  WHERE IDDestinazione = '" & intID & "'"
 
-        comm = New SqlClient.SqlCommand(strSQL, conn)
-        comm.ExecuteNonQuery()
-
-        conn.Close()
+            comm = New SqlClient.SqlCommand(strSQL, conn)
+            comm.ExecuteNonQuery()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            conn.Close()
+        End Try
 
     End Sub
 
@@ -573,7 +576,7 @@ Public Class Form_DestinazioneMerce
             If e.KeyCode = Keys.Enter Then
                 'dobbiamo contare se il comune digitato è presente 1 sola volta nella tabella Comuni3
                 Dim intNumComuni As Integer = ContaNumRecord_Comuni(cittaN)
-                If intNumComuni <> 0 Then
+                If intNumComuni = 1 Then
                     'vol dire che ce n'è solo uno e si fa in automatico
                     'dobbiamo filtrare
                     Dim ds As DataSet = DSFiltraDatiComune(cittaN, 0)
@@ -586,9 +589,9 @@ Public Class Form_DestinazioneMerce
                     'lanciamo la form con la lista dei comuni che soddisfano la chiave di ricerca
                     intElementoSel = Nothing 'variabile globale
 
-                    ' With no match, the town list opens filtered by the typed text. The chosen
-                    ' town's ID is then read from intElementoSel, which was reset above, so
-                    ' picking nothing reads as 0.
+                    ' With no match or several matches, the town list opens filtered by the typed
+                    ' text. The chosen town's ID is then read from intElementoSel, which was reset
+                    ' above, so picking nothing reads as 0.
                     FiltraElencoComuni(Me, cittaN)
 
                     If intElementoSel = 0 Or intElementoSel = Nothing Then Exit Sub
