@@ -642,6 +642,10 @@ Partial Public Class Form_Documenti
     Public Sub EliminaRiga()
         Try
             If dgDettagli.RowCount = 0 Then Exit Sub
+            If dgDettagli.CurrentCell Is Nothing Then
+                MessageBoxAutoClose.Show("Riga non selezionata", "Attenzione")
+                Exit Sub
+            End If
             Dim intRiga As Integer = dgDettagli.CurrentCell.RowIndex
             dgDettagli(nCol_Descrizione, intRiga).Selected = True
             dgDettagli.CurrentRow.Selected = True
