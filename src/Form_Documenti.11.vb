@@ -80,7 +80,7 @@ Partial Public Class Form_Documenti
         If VerificaLunghezzaNulla.Len2(txtScontoTot.Text) = 0 Then
             myval = 0
         Else
-            myval = Convert.ToSingle(txtScontoTot.Text)
+            myval = Convert.ToDecimal(txtScontoTot.Text)
         End If
         txtScontoTot.Text = FormatNumber(myval, SQL_intNumDecTotDoc, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
     End Sub
@@ -232,6 +232,7 @@ Partial Public Class Form_Documenti
                 x_Importo_spesa = CDec(Dr("Prezzo"))
             End If
         End While
+        Dr.Close()
         ' The tax is computed once, after the loop, from the last values read. For example, a
         ' price of 50 at 22% gives 11.
         x_Imposta = Convert.ToDecimal(x_Importo_spesa * x_aliquota_IVA / 100)
@@ -295,9 +296,13 @@ Partial Public Class Form_Documenti
     End Sub
 
     Public Sub VerificaRitAccontoSelezionata()
-        ' Convert.ToInt32 requires txtIDDoc to contain an integer at this point. The method also
+        ' An empty document ID is taken as 0. The method also
         ' stores that value in intIDDocumento, which btnInsModPagDaElenco_Click relies on later.
-        intIDDocumento = Convert.ToInt32(txtIDDoc.Text)
+        If VerificaLunghezzaNulla.Len2(txtIDDoc.Text) = 0 Then
+            intIDDocumento = 0
+        Else
+            intIDDocumento = Convert.ToInt32(txtIDDoc.Text)
+        End If
         If opzRitenutaAcconto.Checked = True Then
 
             opzRitenutaAcconto.BackColor = Color.Lavender
