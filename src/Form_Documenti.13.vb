@@ -522,6 +522,7 @@ Partial Public Class Form_Documenti
             ' _tipoPag is set before the dialog opens. ShowDialog blocks until the dialog closes,
             ' and only then are the totals recomputed from the grid.
             objPagamento.ShowDialog()
+            objPagamento.Dispose()
 
             RicalcolaSaldoPagamenti()
 
@@ -725,6 +726,7 @@ Partial Public Class Form_Documenti
             ' After the modal dialog closes, the totals and settled state are recomputed from the
             ' grid.
             objPagamento.ShowDialog()
+            objPagamento.Dispose()
 
             RicalcolaSaldoPagamenti()
 
