@@ -114,7 +114,7 @@ Partial Public Class Form_Documenti
 
             bitAcconto = dgRatePagamenti("dgAcconto", intNumeroRata).Value
 
-            If dgRatePagamenti("dgNote", intNumeroRata).Value <> Nothing Then
+            If Not IsDBNull(dgRatePagamenti("dgNote", intNumeroRata).Value) AndAlso dgRatePagamenti("dgNote", intNumeroRata).Value IsNot Nothing Then
                 strNote = dgRatePagamenti("dgNote", intNumeroRata).Value
             Else
                 strNote = ""
@@ -181,7 +181,7 @@ Partial Public Class Form_Documenti
 
                 ' CommandBehavior.CloseConnection ties the connection's lifetime to this reader,
                 ' so the connection closes when the reader does.
-                Dim readerDettPAg As SqlDataReader = SqlCmdDett.ExecuteReader(CommandBehavior.CloseConnection)
+                Using readerDettPAg As SqlDataReader = SqlCmdDett.ExecuteReader(CommandBehavior.CloseConnection)
 
                 While readerDettPAg.Read()
 
@@ -225,6 +225,7 @@ Partial Public Class Form_Documenti
                     End If
 
                 End While
+                End Using
 
             ElseIf intConta = 0 Then
                 ' With no detail rows, only settled instalments are posted. The amount is
@@ -261,9 +262,8 @@ Partial Public Class Form_Documenti
             intNumeroRata = intNumeroRata + 1
         End While
 
-        ' Refreshes the summary form so it shows the new payments. The cast requires Owner to be a
-        ' Form_RiepilogoSaldo whenever a form of that name is open.
-        If VerificaFormAperto("Form_RiepilogoSaldo") Then
+        ' Refreshes the summary form so it shows the new payments, when that form is the owner.
+        If VerificaFormAperto("Form_RiepilogoSaldo") AndAlso TypeOf Owner Is Form_RiepilogoSaldo Then
             CType(Owner, Form_RiepilogoSaldo).filtra()
         End If
     End Sub
@@ -361,7 +361,7 @@ Partial Public Class Form_Documenti
                                         Nothing,
                                         New Dictionary(Of String, Object)() From {{"@IDDocumento", intIDDoc}, {"@IDPagamento", intIDPag}}, 0)
 
-            Dim readerDettPAg As SqlDataReader = SqlCmdDett.ExecuteReader(CommandBehavior.CloseConnection)
+            Using readerDettPAg As SqlDataReader = SqlCmdDett.ExecuteReader(CommandBehavior.CloseConnection)
 
             While readerDettPAg.Read()
 
@@ -406,6 +406,7 @@ Partial Public Class Form_Documenti
                 End If
 
             End While
+            End Using
 
         End If
 
