@@ -297,6 +297,7 @@ Partial Public Class Form_Documenti
                 intVerificaSeCnum = SQL_NuovoNumeroDoc(intAnnoDocumento, Numerazione2, intTipoDocumento)
                 txtNumDoc.Text = intVerificaSeCnum
                 NumeroDocumento = Trim(txtNumDoc.Text) & Trim(txtNumerazAnno.Text) & Trim(Numerazione2)
+                strDescrizioneDocumento = strNomeDocumento & " N° " & NumeroDocumento & " (" & Trim(txtNomInModifica.Text) & ")  - del " & strDataDocumentoAnsiScad
             End If
             ' The same trimmed identifier is written into the header and then used to find that
             ' header's ID.
@@ -365,7 +366,11 @@ Partial Public Class Form_Documenti
             Dim ProvvNumeroDocumento As String = ""
             ' The detail rows receive the document year before the header is written. False stops
             ' the save before any insert.
-            If Not AggiornaAnnoNelleRigheDettaglio(intAnnoDocumento) Then Exit Sub
+            If Not AggiornaAnnoNelleRigheDettaglio(intAnnoDocumento) Then
+                Me.Cursor = Cursors.Default
+                If Not Attendere.IsDisposed Then Attendere.Close()
+                Exit Sub
+            End If
 
             ' Inserts the header row. The call returns no ID, which is why the ID is read back
             ' next.
