@@ -406,6 +406,8 @@ Partial Public Class Form_Documenti
 
             If Not IsDBNull(dgDettagli.Item(ncol_NumColli, NRigaDet).Value) Then
                 NumColli = dgDettagli.Item(ncol_NumColli, NRigaDet).Value
+            Else
+                NumColli = 0
             End If
 
             ' Despite its name, this defaults to 0 and is passed as the IDDicIntento value. The
@@ -441,14 +443,17 @@ Partial Public Class Form_Documenti
             End If
 
             Dim varIDFornRif As Integer
-            ' The reference-supplier ID defaults to 0 when empty. The supplier name on the next
-            ' line is taken as the cell holds it.
+            ' The reference-supplier ID defaults to 0 when empty. The supplier name defaults to
+            ' an empty string when the cell is DBNull.
             If VerificaLunghezzaNulla.Len2(dgDettagli.Item(ncol_IdFornRif, NRigaDet).Value) = 0 Then
                 varIDFornRif = 0
             Else
                 varIDFornRif = dgDettagli.Item(ncol_IdFornRif, NRigaDet).Value
             End If
-            Dim varStrFornRif As String = dgDettagli.Item(ncol_NomeFornRif, NRigaDet).Value
+            Dim varStrFornRif As String = ""
+            If Not IsDBNull(dgDettagli.Item(ncol_NomeFornRif, NRigaDet).Value) Then
+                varStrFornRif = dgDettagli.Item(ncol_NomeFornRif, NRigaDet).Value
+            End If
 
             Dim varProduzione As Integer
             If VerificaLunghezzaNulla.Len2(dgDettagli.Item("colCodProduzione", NRigaDet).Value) = 0 Then
@@ -811,6 +816,7 @@ Partial Public Class Form_Documenti
                         PrezzoUnitario = ListiniScaricaDetrFisc.Tables(0).Rows(c).Item("Prezzo")
                         PrzUnitarioIvato = ListiniScaricaDetrFisc.Tables(0).Rows(c).Item("PrezzoIvato")
                     Next
+                    If ListiniScaricaDetrFisc.Tables(0).Rows.Count = 0 Then Continue For
 
                     ' The total is rebuilt from the list price rather than the document price,
                     ' applying the row's quantity and all five discounts. For example, if the list
