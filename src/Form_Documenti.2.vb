@@ -92,7 +92,7 @@ Partial Public Class Form_Documenti
 
                     ' Single quotes are doubled so a description containing an apostrophe still
                     ' forms a valid SQL string literal.
-                    cl.UpdateQuery("UPDATE TAB_PARAMETRI SET [NumFattPA] = '" & Replace(Trim(celementoSel), "'", "''") & "'")
+                    cl.UpdateQuery("UPDATE TAB_PARAMETRI SET [NumFattPA] = '" & Replace(Trim(celementoSel), "'", "''") & "' WHERE (IDAzienda = " & intIDAziendaCorrente & ")")
 
                     txtNumDoc.Text = SQL_NuovoNumeroDoc(intAnnoDocumento, celementoSel, intTipoDocumento)
 
