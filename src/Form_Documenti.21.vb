@@ -609,7 +609,7 @@ Partial Public Class Form_Documenti
                         ' into the description starts unticked.
                         If calcPrzFinaleXMisuraMinFatt Then
                             Dim mlist = ModSQL_TabListiniDescrizione.RicavaNomeListino(Mlistino)
-                            Dim fm As New insMisureArt
+                            Using fm As New insMisureArt
                             fm.Owner = Me
                             fm.numRiga = NumRigaInseritaNellaGriglia
                             fm.intIDArt = intIDArt
@@ -625,6 +625,7 @@ Partial Public Class Form_Documenti
                             End If
 
                             fm.ShowDialog()
+                            End Using
                         End If
 
                         ' *********
