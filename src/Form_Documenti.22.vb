@@ -470,7 +470,10 @@ Partial Public Class Form_Documenti
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show("Errore durante il calcolo del numero documento." & vbCrLf & ex.Message,
+                    "Numerazione documento",
+                    MessageBoxButtons.OK,
+                    MessageBoxIcon.Error)
         End Try
     End Sub
 
