@@ -303,6 +303,7 @@ Partial Public Class Form_Documenti
                             End If
                         Else
                             MessageBoxAutoClose.Show("Inserimento annullato" + vbCrLf + "Eliminare gli articoli sottoscorta dal documento", "Attenzione")
+                            e.Cancel = True
                             Exit Sub
                         End If
                     Else
@@ -709,7 +710,7 @@ Partial Public Class Form_Documenti
                         Else
 
                             verificaInsDataScadenzaLotto = True
-                            Exit Function
+                            Continue For
 
                         End If
 
