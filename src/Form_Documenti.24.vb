@@ -85,6 +85,8 @@ Partial Public Class Form_Documenti
 
             Dim tb As TextBox = CType(e.Control, TextBox)
             'Riaggancio l'evento
+            RemoveHandler tb.KeyPress, AddressOf TextBox_KeyPress
+            RemoveHandler tb.KeyPress, AddressOf TextBox_sconti_KeyPress
             AddHandler tb.KeyPress, AddressOf TextBox_KeyPress
         Else
 
@@ -92,6 +94,8 @@ Partial Public Class Form_Documenti
             If intNumCol = nCol_Sconto1 Or intNumCol = nCol_Sconto2 Or intNumCol = nCol_Sconto3 Or intNumCol = nCol_Sconto4 Or intNumCol = nCol_Sconto5 Then
                 Dim tb As TextBox = CType(e.Control, TextBox)
                 'Riaggancio l'evento
+                RemoveHandler tb.KeyPress, AddressOf TextBox_KeyPress
+                RemoveHandler tb.KeyPress, AddressOf TextBox_sconti_KeyPress
                 AddHandler tb.KeyPress, AddressOf TextBox_sconti_KeyPress
             End If
         End If
@@ -161,8 +165,8 @@ Partial Public Class Form_Documenti
     ''' without looking at the date.
     ''' </summary>
     Public Function verificaInsDataScadenzaLottoSuRiga(numRiga As Integer) As Boolean
-        If dgDettagli(ncol_IDTipologiaArt, numRiga).Value = 2 Then
-            If Not IsDBNull(dgDettagli(ncol_IDTipologiaArt, numRiga).Value) Then
+        If Not IsDBNull(dgDettagli(ncol_IDTipologiaArt, numRiga).Value) Then
+            If dgDettagli(ncol_IDTipologiaArt, numRiga).Value = 2 Then
                 If Not VerificaInserimentoData(dgDettagli(ncol_DataScadLotto, numRiga).Value) Then
                     MessageBoxAutoClose.Show("Data Scadenza Lotto errata", "Attenzione")
                     ' The columns are made visible so the selected cell can be seen even if the
@@ -385,8 +389,8 @@ Partial Public Class Form_Documenti
             ' the boxes keep their current text.
             Dim dsAna As DataSet = SQL_DSAnagraficaVettore(intElementoSel, 4)
 
-            ' CStr on a DBNull column raises an error. The empty Catch then ends the method with
-            ' only the boxes filled so far and shows no message.
+            ' CStr on a DBNull column raises an error. The Catch then ends the method with
+            ' only the boxes filled so far and shows the error message.
             For intRig As Integer = 0 To dsAna.Tables(0).Rows.Count - 1
 
                 txtVettore.Text = CStr(dsAna.Tables(0).Rows(intRig).Item("DescrizioneNominativo"))
@@ -401,7 +405,7 @@ Partial Public Class Form_Documenti
             Next
 
         Catch ex As Exception
-
+            MessageBoxAutoClose.Show(ex.Message, "Attenzione")
         End Try
     End Sub
     ''' <summary>
