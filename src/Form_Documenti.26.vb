@@ -40,14 +40,14 @@ Partial Public Class Form_Documenti
                     Me.txtCOmuneCommittente.Text = dtb.Tables(0).Rows(z).Item("Città")
                     Me.txtCapCommittente.Text = dtb.Tables(0).Rows(z).Item("Cap")
                     Me.txtProvCommittente.Text = dtb.Tables(0).Rows(z).Item("Provincia")
-                    Me.txtTelCommittente.Text = dtb.Tables(0).Rows(z).Item("Telefono")
-                    Me.txtPivaCommittente.Text = dtb.Tables(0).Rows(z).Item("Piva")
+                    Me.txtTelCommittente.Text = Convert.ToString(dtb.Tables(0).Rows(z).Item("Telefono"))
+                    Me.txtPivaCommittente.Text = Convert.ToString(dtb.Tables(0).Rows(z).Item("Piva"))
                 Next
 
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show("Errore durante il caricamento dei dati del committente." & vbCrLf & ex.Message, "Scheda trasporto", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -84,13 +84,13 @@ Partial Public Class Form_Documenti
                     Me.txtComuneCaricatore.Text = dtb.Tables(0).Rows(z).Item("Città")
                     Me.txtCapCaricatore.Text = dtb.Tables(0).Rows(z).Item("Cap")
                     Me.txtProvCaricatore.Text = dtb.Tables(0).Rows(z).Item("Provincia")
-                    Me.txtTelCaricatore.Text = dtb.Tables(0).Rows(z).Item("Telefono")
-                    Me.txtPivaCaricatore.Text = dtb.Tables(0).Rows(z).Item("Piva")
+                    Me.txtTelCaricatore.Text = Convert.ToString(dtb.Tables(0).Rows(z).Item("Telefono"))
+                    Me.txtPivaCaricatore.Text = Convert.ToString(dtb.Tables(0).Rows(z).Item("Piva"))
                 Next
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Errore durante il caricamento dei dati del caricatore." & vbCrLf & ex.Message, "Scheda trasporto", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 
@@ -127,13 +127,13 @@ Partial Public Class Form_Documenti
                     Me.txtComuneProprietario.Text = dtb.Tables(0).Rows(z).Item("Città")
                     Me.txtCapProprietario.Text = dtb.Tables(0).Rows(z).Item("Cap")
                     Me.txtProvProprietario.Text = dtb.Tables(0).Rows(z).Item("Provincia")
-                    Me.txtTelProprietario.Text = dtb.Tables(0).Rows(z).Item("Telefono")
-                    Me.txtPivaProprietario.Text = dtb.Tables(0).Rows(z).Item("Piva")
+                    Me.txtTelProprietario.Text = Convert.ToString(dtb.Tables(0).Rows(z).Item("Telefono"))
+                    Me.txtPivaProprietario.Text = Convert.ToString(dtb.Tables(0).Rows(z).Item("Piva"))
                 Next
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Errore durante il caricamento dei dati del proprietario." & vbCrLf & ex.Message, "Scheda trasporto", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 
@@ -490,7 +490,7 @@ Partial Public Class Form_Documenti
 
     Private Sub linkModDataSaldoDoc_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkModDataSaldoDoc.LinkClicked
         Try
-            Dim frmSaldo As New FrmAggDataSaldoDoc()
+            Using frmSaldo As New FrmAggDataSaldoDoc()
             Dim intIDDoc As Integer = Mod_SqlDataHelper.DbInteger(txtIDDoc.Text)
             Dim dtSaldo As Date? = Nothing
 
@@ -513,6 +513,7 @@ Partial Public Class Form_Documenti
 
             frmSaldo.Inizializza(Me, intIDDoc, strDataSaldo)
             frmSaldo.ShowDialog()
+            End Using
 
         Catch ex As Exception
             MessageBox.Show("Errore durante l'apertura della modifica data saldo documento." & vbCrLf & ex.Message, "Gestione pagamento", MessageBoxButtons.OK, MessageBoxIcon.Error)
