@@ -479,7 +479,7 @@ ModuloFunzioniVarie2.FnumCol(dgDettagli, "col_ModArticolo")
             .Owner = Me
         }
                 Dlg_Dichiarazioni.Inizializza(Me, intIDCliente, nRow, dt_DichATTive,
-                                      valImponibile, iddichSuReTurn, CDate(DataDoc.Value.ToString("dd/MM/yyyy")))
+                                      valImponibile, iddichSuReTurn, DataDoc.Value.Date)
                 Dlg_Dichiarazioni.ShowDialog()
             End If
 
@@ -500,6 +500,7 @@ ModuloFunzioniVarie2.FnumCol(dgDettagli, "col_ModArticolo")
 
         Dim StrSQL As String = String.Format("SELECT IDRiga FROM TabDocumenti_Dettaglio WHERE IDDocumento = {0} Order By npos", intIDDoc)
         Dim rc As SqlClient.SqlDataReader = VariabiliGlobali.cl._command_for_SqlDataReader(StrSQL, Nothing, Nothing, 0).ExecuteReader(CommandBehavior.CloseConnection)
+        Try
         While rc.Read
 
             intIDRiga = rc("IDRiga")
@@ -507,7 +508,9 @@ ModuloFunzioniVarie2.FnumCol(dgDettagli, "col_ModArticolo")
 
             index += 1
         End While
+        Finally
         rc.Close()
+        End Try
     End Sub
 
     '' SEZIONE DATAGRID ALLEGATI (DocDettagli NON HA IL TAB PER FILE ALLEGATI!!!) - 
