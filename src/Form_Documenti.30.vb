@@ -299,15 +299,19 @@ Partial Public Class Form_Documenti
                     MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                     ' Each saved index is handled with the same immediate-mode or grid-mode choice
                     ' as the single-row case.
+                    Dim colRighe As New Collection
                     For Each intRigaDaElim In colRow
+                        colRighe.Add(dgFileAllegati.Rows(intRigaDaElim))
+                    Next
+                    For Each RwDaElim As DataGridViewRow In colRighe
                         If Registra = False Then
-                            q = dgFileAllegati.Item("col_IDallegato", intRigaDaElim).Value
+                            q = RwDaElim.Cells("col_IDallegato").Value
                             VariabiliGlobali.cl.UpdateQuery(("DELETE FROM TabFileAllegati WHERE IDallegato = " & q) & "", Nothing)
-                            Tab_FileAllegati()
                         Else
-                            dgFileAllegati.Rows.RemoveAt(intRigaDaElim)
+                            dgFileAllegati.Rows.Remove(RwDaElim)
                         End If
                     Next
+                    If Registra = False Then Tab_FileAllegati()
                 Else
                     colRow.Clear()
                     Exit Sub
