@@ -356,12 +356,12 @@ Partial Public Class Form_Documenti
 
     ''' <summary>
     ''' Toggles a check-box cell of the clicked row and refreshes the dependent totals. The row and
-    ''' column are taken from CurrentRow and CurrentCell rather than from the event arguments.
+    ''' column are taken from the event arguments; clicks on the column headers are ignored.
     ''' </summary>
     Private Sub dgDettagli_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgDettagli.CellClick
-        If dgDettagli.Rows.Count = 0 Then Exit Sub
-        Dim IntIndiceRigo As Integer = dgDettagli.CurrentRow.Index
-        Dim intColonna As Integer = dgDettagli.CurrentCell.ColumnIndex
+        If dgDettagli.Rows.Count = 0 OrElse e.RowIndex < 0 Then Exit Sub
+        Dim IntIndiceRigo As Integer = e.RowIndex
+        Dim intColonna As Integer = e.ColumnIndex
 
         'Cliccato sulla colonna della ritenuta d'acconto
         If dgDettagli.Rows(IntIndiceRigo).Cells("CalcRitAcconto").ColumnIndex = intColonna Then
