@@ -80,7 +80,7 @@ Partial Public Class Form_Documenti
         If Len2(txtPercRitAccSuImp.Text) = 0 Then
             dcscnto = 0
         Else
-            dcscnto = Convert.ToSingle(txtPercRitAccSuImp.Text)
+            Single.TryParse(txtPercRitAccSuImp.Text, dcscnto)
         End If
         txtPercRitAccSuImp.Text = FormatNumber(dcscnto, SQL_intNumDecTotDoc)
     End Sub
@@ -198,12 +198,12 @@ Partial Public Class Form_Documenti
             Dim f As New Form_RicercaNominativi
             f.Visualizza(Me, 0, 3)
             f.ShowDialog()
+            f.Dispose()
             ' Nothing for an Integer is 0, so both tests check the same thing: no selection was
             ' made.
             If intElementoSel = 0 Or intElementoSel = Nothing Then
                 txtAgenteInModifica.Text = strAgente
             Else
-                AzzeraProvvigInDatagrid()
                 ' With no detail rows there is nothing to recalculate, so the agent loads without
                 ' asking. Otherwise the user must confirm, because the row commissions will be
                 ' recalculated.
@@ -216,6 +216,7 @@ Partial Public Class Form_Documenti
                                  "Continuare? ", My.Application.Info.Title, MessageBoxButtons.YesNo,
                                  MessageBoxIcon.Question)
                     If ris = DialogResult.Yes Then
+                        AzzeraProvvigInDatagrid()
                         PulisciCampiAgente()
                         CaricaDatiAgente(intElementoSel)
                     Else
@@ -230,6 +231,7 @@ Partial Public Class Form_Documenti
                 CalcolaProvvigioni()
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -401,6 +403,7 @@ Partial Public Class Form_Documenti
         Dim intIDAgente As Integer = txtIDAgente.Text
         Dim nuovo As New FrmArticoliAgente With {.Owner = Me, .intIDAgente = intIDAgente}
         nuovo.ShowDialog()
+        nuovo.Dispose()
     End Sub
 
     ''' <summary>
@@ -433,6 +436,7 @@ Partial Public Class Form_Documenti
              .strDescrizioneCateg = Trim(txtDescrCategProvv.Text)
             }
             nuovo.ShowDialog()
+            nuovo.Dispose()
             CalcolaProvvigioni()
         Else
             MessageBoxAutoClose.Show("Nessuna Categoria Associata" & vbNewLine &
@@ -457,6 +461,7 @@ Partial Public Class Form_Documenti
             }
         nuovo.dgGrid.Columns("col_Condizioni").Visible = False
         nuovo.ShowDialog()
+        nuovo.Dispose()
         ' Nothing for an Integer is 0, so this condition is true whenever intElementoSel is
         ' non-zero.
         If intElementoSel <> 0 Or intElementoSel <> Nothing Then
