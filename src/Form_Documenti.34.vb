@@ -109,6 +109,7 @@ Partial Public Class Form_Documenti
                                             ' The whole-document commission comes from one call on
                                             ' the total imponibile, not from summing rows.
                                             Dim ProvvAgenteTotDoc As Decimal = CalcTotProvvigione(ImportoImp, PercProvv)
+                                            If (intTipoDocumento = 12) Then ProvvAgenteTotDoc = ProvvAgenteTotDoc * -1
                                             Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(ProvvAgenteTotDoc, SQL_intNumDecTotDoc)
                                             ' This loop only sets row percentages. The total has
                                             ' already been worked out above, so row values changed
@@ -144,6 +145,7 @@ Partial Public Class Form_Documenti
                                             End If
                                             Dim PercProvv As Decimal = rsCatProvv.Tables(0).Rows(I)("PercProvvigDaApplicare")
                                             Dim ProvvAgenteTotDoc As Decimal = CalcTotProvvigione(ImportoImp, PercProvv)
+                                            If (intTipoDocumento = 12) Then ProvvAgenteTotDoc = ProvvAgenteTotDoc * -1
                                             Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(ProvvAgenteTotDoc, SQL_intNumDecTotDoc)
                                             ' Updates the rows the same way as the no-condition
                                             ' branch; the total above is already fixed.
@@ -299,13 +301,14 @@ Partial Public Class Form_Documenti
                                         ' 2.50 with quantity 4 adds 10.00 to the running total.
                                         rTotProvvFissaDaAggiungere = rTotProvvFissaDaAggiungere * qta
                                         TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere + rTotProvvFissaDaAggiungere
-                                        Me.dgDettagli.Item("col_ProvvigioneFissa", E_RowFisso).Value = TotProvvFissaDaAggiungere
+                                        Me.dgDettagli.Item("col_ProvvigioneFissa", E_RowFisso).Value = rTotProvvFissaDaAggiungere
                                         E_RowFisso += 1
                                     Loop
                                     ' For intTipoDocumento 12 the fixed total is negated, in the
                                     ' same way as the percentage sums.
                                     If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
                                     Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(TotProvvFissaDaAggiungere, SQL_intNumDecTotDoc)
+                                    If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
                                 Case "Se Importo Tot. Imponibile Documento è Maggiore / Uguale a"
 
                                     valRigaSconto = 0
@@ -330,12 +333,13 @@ Partial Public Class Form_Documenti
                                             rTotProvvFissaDaAggiungere = Me.dgDettagli.Item("col_ProvvigioneFissa", E_RowFisso).Value
                                             rTotProvvFissaDaAggiungere = rTotProvvFissaDaAggiungere * qta
                                             TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere + rTotProvvFissaDaAggiungere
-                                            Me.dgDettagli.Item("col_ProvvigioneFissa", E_RowFisso).Value = TotProvvFissaDaAggiungere
+                                            Me.dgDettagli.Item("col_ProvvigioneFissa", E_RowFisso).Value = rTotProvvFissaDaAggiungere
                                             E_RowFisso += 1
                                         Loop
                                     End If
                                     If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
                                     Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(TotProvvFissaDaAggiungere, SQL_intNumDecTotDoc)
+                                    If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
 
                                 Case "Se Sconto Riga Documento è Maggiore / Uguale a"
 
@@ -354,12 +358,13 @@ Partial Public Class Form_Documenti
                                             rTotProvvFissaDaAggiungere = Me.dgDettagli.Item("col_ProvvigioneFissa", E_RowFisso).Value
                                             rTotProvvFissaDaAggiungere = rTotProvvFissaDaAggiungere * qta
                                             TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere + rTotProvvFissaDaAggiungere
-                                            Me.dgDettagli.Item("col_ProvvigioneFissa", E_RowFisso).Value = TotProvvFissaDaAggiungere
+                                            Me.dgDettagli.Item("col_ProvvigioneFissa", E_RowFisso).Value = rTotProvvFissaDaAggiungere
                                         End If
                                         E_RowFisso += 1
                                     Loop
                                     If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
                                     Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(TotProvvFissaDaAggiungere, SQL_intNumDecTotDoc)
+                                    If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
                                 Case "Se Categoria Merce è uguale a"
                                     valRigaSconto = 0
                                     ' Only rows whose category equals IDCategoriaArt are looked up
@@ -381,6 +386,7 @@ Partial Public Class Form_Documenti
                                     Loop
                                     If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
                                     Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(TotProvvFissaDaAggiungere, SQL_intNumDecTotDoc)
+                                    If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
                             End Select
                     End Select
                 Next I
@@ -434,7 +440,7 @@ Partial Public Class Form_Documenti
                         TotImp = Me.dgDettagli.Item(nCol_TotImponibile, E_RowArticolo).Value()
 
                         ' A nonzero row percentage always takes precedence over the table value.
-                        If VerificaLunghezzaNulla.Len2(Me.dgDettagli.Item(nCol_Provv, E_RowArticolo).Value()) = 0 Or Me.dgDettagli.Item(nCol_Provv, E_RowArticolo).Value = 0 Then
+                        If VerificaLunghezzaNulla.Len2(Me.dgDettagli.Item(nCol_Provv, E_RowArticolo).Value()) = 0 OrElse Me.dgDettagli.Item(nCol_Provv, E_RowArticolo).Value = 0 Then
                             If (_PROVV_IMPOST_IN_TABELLA) Then
                                 ' The lookup is keyed by both agent and article, so the same
                                 ' article can carry different rates for different agents.
