@@ -332,6 +332,7 @@ Partial Public Class Form_Documenti
             chkFattEmessa.Checked = False
             BtnFatturaEmessa.BackgroundImage = My.Resources.img_SelectFalse
             If intIDDocumento = Nothing Then Return
+            If dgRatePagamenti.RowCount <> Nothing Then cl.UpdateQuery("DELETE FROM TabPagamentiPrimaRegistrazione WHERE IDDocumento = " & intIDDocumento & "", Nothing)
             ScriviInTabPagamentiPrimaRegistrazione(intIDDocumento)
             Dim stato As Boolean = False
             'Stato fattura = non emessa
@@ -367,8 +368,8 @@ Partial Public Class Form_Documenti
             ' Writes the grid instalments for the checked state without first deleting stored
             ' ones.
             ScriviInTabPagamentiPrimaRegistrazione(intIDDocumento)
-            Dim stato As Boolean = False
-            'Stato fattura = non emessa
+            Dim stato As Boolean = True
+            'Stato fattura = emessa
             cl.UpdateSql("UPDATE TabDocumenti SET [DocEmesso] = '" & stato & "' WHERE IDDocumento = " & intIDDocumento & "", GetConnectionString)
             opzStampaPagamentiAggiornati.Visible = True
             opzStampaPagPrimaRegistrazione.Visible = True
@@ -475,15 +476,15 @@ Partial Public Class Form_Documenti
                     ' A null OraTrasporto clears the field; otherwise the stored value is copied
                     ' in.
                     If DtsRecordset.Tables(0).Rows(eI)("OraTrasporto") Is System.DBNull.Value Then txtOraTrasporto.Text = Nothing Else txtOraTrasporto.Text = DtsRecordset.Tables(0).Rows(eI)("OraTrasporto")
-                    cmbAMezzo.Text = DtsRecordset.Tables(0).Rows(eI)("SpedizioneMezzo")
-                    cmbCausale.Text = DtsRecordset.Tables(0).Rows(eI)("CausaleTrasporto")
-                    cmbPorto.Text = DtsRecordset.Tables(0).Rows(eI)("Porto")
+                    cmbAMezzo.Text = Convert.ToString(DtsRecordset.Tables(0).Rows(eI)("SpedizioneMezzo"))
+                    cmbCausale.Text = Convert.ToString(DtsRecordset.Tables(0).Rows(eI)("CausaleTrasporto"))
+                    cmbPorto.Text = Convert.ToString(DtsRecordset.Tables(0).Rows(eI)("Porto"))
                     ' If a transport record exists for this ID, CaricaDatiInskTrasporto fills the
                     ' carrier data. Otherwise txtVettore takes the Vettore column.
-                    If True = ModSQL_AggDocumenti.SQL_verEsistIDDocInTAb_SkTrasporto(intIDDocumento) Then CaricaDatiInskTrasporto(intIDDocumento) Else txtVettore.Text = DtsRecordset.Tables(0).Rows(eI)("Vettore")
-                    cmbAspetto.Text = DtsRecordset.Tables(0).Rows(eI)("ColliAspetto")
-                    txtNumColli.Text = DtsRecordset.Tables(0).Rows(eI)("ColliNum")
-                    txtPeso.Text = DtsRecordset.Tables(0).Rows(eI)("Peso")
+                    If True = ModSQL_AggDocumenti.SQL_verEsistIDDocInTAb_SkTrasporto(intIDDocumento) Then CaricaDatiInskTrasporto(intIDDocumento) Else txtVettore.Text = Convert.ToString(DtsRecordset.Tables(0).Rows(eI)("Vettore"))
+                    cmbAspetto.Text = Convert.ToString(DtsRecordset.Tables(0).Rows(eI)("ColliAspetto"))
+                    txtNumColli.Text = Convert.ToString(DtsRecordset.Tables(0).Rows(eI)("ColliNum"))
+                    txtPeso.Text = Convert.ToString(DtsRecordset.Tables(0).Rows(eI)("Peso"))
                     ' When DataTrasporto is null, the picker keeps whatever date it already had.
                     If DtsRecordset.Tables(0).Rows(eI)("DataTrasporto") IsNot System.DBNull.Value Then dteInizioTrasporto.Text = (DtsRecordset.Tables(0).Rows(eI)("DataTrasporto"))
             End Select
