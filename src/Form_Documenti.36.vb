@@ -88,8 +88,8 @@ Partial Public Class Form_Documenti
     ''' Whole-document version of the markup check. The minimum is read once from the configuration,
     ''' every row with a non-zero article is compared, both price cells of a row below the minimum
     ''' turn red, and the other rows are reset to white. Returns True if any row was below and shows
-    ''' no message. An exception stops the loop and returns False, and rows already repainted keep
-    ''' their colour.
+    ''' no message. A row whose check throws, such as one with a supplier price of zero, is skipped
+    ''' and keeps its colour; any other exception returns False.
     ''' </summary>
     Public Function VerificaPercentualeRicaricoMinimoInDoc() As Boolean
         Dim decPercRicMin As Decimal = Mod_CreaFileConfig._VisStatoCampoTesto("txtPercRicaricoMinimo", "")
@@ -103,6 +103,7 @@ Partial Public Class Form_Documenti
                 intIDART = dgDettagli.Item(nCol_IDarticolo, k).Value
                 If intIDART = 0 Then
                 Else
+                    Try
                     Dim decPrzImponib As Decimal = dgDettagli.Item(nCol_PrzIvaEscl, k).Value
                     '1)- Ricavo prezzo fornitore dal sql
                     decPrzFornitore = cl._sqlScalar_dec("SELECT PrezzoFornitore FROM ARTICOLI WHERE IDArticolo = " & intIDART & "")
@@ -117,6 +118,8 @@ Partial Public Class Form_Documenti
                         dgDettagli.Rows(k).Cells("PrzIvaEscl").Style.BackColor = Color.White
                         dgDettagli.Rows(k).Cells("PrzIvaIncl").Style.BackColor = Color.White
                     End If
+                    Catch exRiga As Exception
+                    End Try
                 End If
                 k = k + 1
             Loop
@@ -500,7 +503,7 @@ Partial Public Class Form_Documenti
     ''' True. It reads the customer from txtIDAnagrafica, decides the VAT code, lets
     ''' ClassUltimoPrezzo compute net and gross unit prices from the article row, then picks a
     ''' warehouse and, for document type 4, the reorder quantity. An empty or non-numeric customer
-    ''' ID throws at the conversion, and the empty Catch then leaves every field untouched.
+    ''' ID throws at the conversion; any exception clears the prices and shows a warning.
     ''' </summary>
     Public Sub txtInserimentorapido(intIDArt As Integer)  '--mi serve per la ricerca articoli
         Try
@@ -584,6 +587,14 @@ Partial Public Class Form_Documenti
                 End If
             End If
         Catch ex As Exception
+            txtPrz4Dec.Text = 0
+            txtPrezzo.Text = FormatNumber(0, SQL_intNumDecPrz)
+            txtPrezzoIvato.Text = FormatNumber(0, SQL_intNumDecPrz)
+            If Len2(txtIDAnagrafica.Text) = 0 Then
+                MessageBoxAutoClose.Show("Selezionare o Registrare prima il cliente!", "Attenzione")
+            Else
+                MessageBoxAutoClose.Show(ex.Message, "Attenzione")
+            End If
         End Try
     End Sub
 
