@@ -607,6 +607,12 @@ Partial Public Class Form_Documenti
                     Else
                         dgDettagli.Columns(strColPrzUnitScont).Visible = False
                     End If
+                Case 8 ' Vendita al banco
+                    If _MostraColInVBanco("vis_PrzUnitScontato") = True Then
+                        dgDettagli.Columns(strColPrzUnitScont).Visible = True
+                    Else
+                        dgDettagli.Columns(strColPrzUnitScont).Visible = False
+                    End If
                 Case 9 ' SCONTRINO
                     If _MostraColonna("vis_PrzUnitScontato", "9") = True Then
                         dgDettagli.Columns(strColPrzUnitScont).Visible = True
