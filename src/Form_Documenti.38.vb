@@ -257,6 +257,7 @@ Partial Public Class Form_Documenti
                 RicalcolaSaldoPagamenti()
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Calcoli in dettagli", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -465,6 +466,7 @@ Partial Public Class Form_Documenti
             ' Commissions are calculated only after every total box has been written.
             CalcolaProvvigioni()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Calcolo totali", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
