@@ -389,7 +389,7 @@ Partial Public Class Form_Documenti
             End If
 
         Catch ex As Exception
-
+            MessageBoxAutoClose.Show(ex.Message, "Attenzione")
         End Try
 
     End Sub
@@ -519,15 +519,19 @@ Partial Public Class Form_Documenti
 
                 Try
                     SQL_Conn.Open()
-                    ' The affected-row count is only written to the console. Connection or update
-                    ' errors are shown in the auto-closing message box instead of the success
-                    ' message.
+                    ' The affected-row count is written to the console; a count of 0 is reported
+                    ' instead of the success message. Connection or update errors are shown in the
+                    ' auto-closing message box instead of the success message.
                     Dim RowsAffected As Integer = command.ExecuteNonQuery()
                     Console.WriteLine("RowsAffected: {0}", RowsAffected)
                     SQL_Conn.Close()
 
 
-                    MessageBoxAutoClose.Show("Dati Anagrafici modificati in anagrafica", "Attenzione")
+                    If RowsAffected = 0 Then
+                        MessageBoxAutoClose.Show("Nessun nominativo aggiornato in anagrafica", "Attenzione")
+                    Else
+                        MessageBoxAutoClose.Show("Dati Anagrafici modificati in anagrafica", "Attenzione")
+                    End If
                 Catch ex As Exception
                     MessageBoxAutoClose.Show(ex.Message, "Attenzione")
                 End Try
@@ -567,7 +571,7 @@ Partial Public Class Form_Documenti
                 txtCausaleDocumento.Text = cl.sqlScalar_str("SELECT Descrizione FROM TabCodificaFattPA WHERE IDCodifica = " & intElementoSel & "")
             End If
         Catch ex As Exception
-
+            MessageBoxAutoClose.Show(ex.Message, "Attenzione")
         End Try
 
     End Sub
@@ -630,7 +634,7 @@ Partial Public Class Form_Documenti
             End If
 
         Catch ex As Exception
-
+            MessageBoxAutoClose.Show(ex.Message, "Attenzione")
         End Try
 
 
@@ -640,13 +644,14 @@ Partial Public Class Form_Documenti
 #End Region
 
     Private Sub lblInfoCodici_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblInfoCodici.LinkClicked
+        intElementoSel = 0
         Dim FormInfoCodici As New InfoCodici
         FormInfoCodici.Owner = Me
         FormInfoCodici.ShowDialog()
 
         Dim strDescr As String = Trim(cmbCodiceRit.Text)
-        ' intElementoSel is not reset before this dialog, so the value used is whatever it holds
-        ' on return. A non-zero value is used directly as the combo's SelectedIndex, which means
+        ' intElementoSel is reset before this dialog, so 0 on return means nothing was chosen.
+        ' A non-zero value is used directly as the combo's SelectedIndex, which means
         ' index 0 can never be picked this way.
         If intElementoSel = 0 Or intElementoSel = 0 Then
             cmbCodiceRit.Text = strDescr
