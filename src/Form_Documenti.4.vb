@@ -356,8 +356,8 @@ Partial Public Class Form_Documenti
     ''' <summary>
     ''' Sets the form up for goods returned to a supplier. It hides the price list and customer
     ''' article controls, re-adds the shipping tab and reads columns from the
-    ''' _MostraColInDDTResoAFornitore entries, with notes from the DDT parameters. It never assigns
-    ''' bitMostraGiacenza, so the Giacenza column uses whatever value the field already holds.
+    ''' _MostraColInDDTResoAFornitore entries, with notes from the DDT parameters. It assigns
+    ''' bitMostraGiacenza from the same entries before the Giacenza column reads it.
     ''' </summary>
     Public Sub Impostazioni_DocResoAFornitore()
         cmbListino.Visible = False
@@ -435,8 +435,8 @@ Partial Public Class Form_Documenti
         ' vis_ScaricaMagazzino.
         dgDettagli.Columns("ScaricaMagazzino").Visible = Mod_CreaFileCfgDDT._MostraColInDDTResoAFornitore("vis_ScaricaMagazzino")
 
-        ' bitMostraGiacenza is not refreshed in this method. If no other layout method has run on
-        ' this form instance, it is False and the column is hidden.
+        ' bitMostraGiacenza is refreshed here from the return setting before the column reads it.
+        bitMostraGiacenza = Mod_CreaFileCfgDDT._MostraColInDDTResoAFornitore("vis_Giacenza")
         dgDettagli.Columns("Giacenza").Visible = bitMostraGiacenza ' se iscritto che legge da file vedo la giacenza
 
         If Mod_CreaFileConfig._GestLottiSeriali = True Then ' è attivo
