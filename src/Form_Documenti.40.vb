@@ -461,6 +461,11 @@ Partial Public Class Form_Documenti
     Public Sub InserisciBuonoInRiga(strBarcode As String)
         Dim IdBuono = cl._sqlScalar_int("SELECT IDBuono FROM TabRegBuonoAcquisti WHERE (Barcode = '" & Trim(Apici(strBarcode)) & "')", Nothing)
 
+        If IdBuono = 0 Then
+            MessageBoxAutoClose.Show("Buono Acquisto non trovato!", "Attenzione")
+            Return
+        End If
+
         Dim index As Integer = 0
         ' With an empty grid there is nothing to compare against, so the scan is skipped and the
         ' voucher is added at once.
@@ -548,6 +553,7 @@ AggiungiBuono:   '--------------------------------------------
         Dim strQuery = _
   "SELECT IDAnagrafica, IDCodiceIva, AliquotaIva, TotaleResiduoIvato, DataScadenzaBuono FROM TabRegBuonoAcquisti WHERE IDBuono = " & IdBuono & ""
         Dim sqlReader As SqlClient.SqlDataReader = cl._command_for_SqlDataReader(strQuery, Nothing, Nothing, 0).ExecuteReader(CommandBehavior.CloseConnection)
+        Try
         While sqlReader.Read
             IdCodiceIva = sqlReader("IDCodiceIva")
             AliquotaIva = sqlReader("AliquotaIva")
@@ -565,7 +571,9 @@ AggiungiBuono:   '--------------------------------------------
                 dataScadenzaBuono = sqlReader("DataScadenzaBuono")
             End If
         End While
+        Finally
         sqlReader.Close()
+        End Try
 
         ' For document type 8 the customer data is reloaded from the voucher's owner, so the
         ' document customer becomes the voucher holder.
@@ -725,11 +733,11 @@ AggiungiBuono:   '--------------------------------------------
         Try
             If dgDettagli.RowCount = 0 Then Exit Sub
 
-            rRow = Me.dgDettagli.CurrentCell.RowIndex
             e.Cancel = True
             If dgDettagli.CurrentCell Is Nothing Then
                 MessageBoxAutoClose.Show("Riga non selezionata", "Attenzione")
             Else
+                rRow = Me.dgDettagli.CurrentCell.RowIndex
                 If dgDettagli.CurrentRow.Selected = False Then
                     MessageBoxAutoClose.Show("Riga non selezionata", "Attenzione")
                 Else
