@@ -362,6 +362,7 @@ Partial Public Class Form_Documenti
 
             End If
         Loop
+        cmd_N2.Close()
         'Inserimento rispecificando il numdoc e l'idDoc principali
         strNumDoc = cl.sqlScalar_str("SELECT Numerazione FROM TabDocumenti WHERE IDDocumento = " & intIDDocIncluso & "")
         ' The main document is added last, after the documents it includes, and it is read the
@@ -401,23 +402,24 @@ Partial Public Class Form_Documenti
                 EliminaInRiga_dgDocInclusiFattPA(intIDDocIncluso_dett)
             End If
         Loop
+        cmd_N2.Close()
         ' The document itself is removed last, in the same order that RecuperoDocInterniDocIncluso
         ' added it.
         EliminaInRiga_dgDocInclusiFattPA(intIDDocIncluso)
 
     End Sub
     ''' <summary>
-    ''' For each grid row whose included-document ID matches, deletes the database records with that
-    ''' IDDocIncluso and then removes the row from the grid.
+    ''' For each grid row whose included-document ID matches, deletes the row's own database record
+    ''' and then removes the row from the grid.
     ''' </summary>
     Private Sub EliminaInRiga_dgDocInclusiFattPA(ByVal intIDDocIncluso As Integer)
         Dim index As Integer
-        For Each row1 As DataGridViewRow In dgDocInclusiFattPA.Rows
-            index = row1.Index
+        For index = dgDocInclusiFattPA.Rows.Count - 1 To 0 Step -1
+            Dim row1 As DataGridViewRow = dgDocInclusiFattPA.Rows(index)
             If row1.Cells("PA_IDDocIncluso").Value = intIDDocIncluso Then
-                ' The DELETE filters only on IDDocIncluso and not on IDDocumento, so it removes
-                ' every saved reference to that document in the table.
-                cl._sql_comando("DELETE FROM TabDocInclusiFatturePA WHERE IDDocIncluso = " & intIDDocIncluso & "", "")
+                ' The DELETE filters on the row's own ID, so only this invoice's saved reference
+                ' is removed.
+                cl._sql_comando("DELETE FROM TabDocInclusiFatturePA WHERE ID = " & row1.Cells("PA_ID").Value & "", "")
                 dgDocInclusiFattPA.Rows.RemoveAt(index)
             End If
         Next
