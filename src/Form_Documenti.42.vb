@@ -181,6 +181,7 @@ Partial Public Class Form_Documenti
                                      strCodiceCup, strCodiceCIG)
 
         Loop
+        dbRead2.Close()
         ' Called only after every included row has been added, so it runs against the complete
         ' grid.
         AbilitaDIsabilitaCaselleRIferimento()
@@ -575,6 +576,7 @@ Partial Public Class Form_Documenti
                 txtCodNominativoCommittente.Text = vbNullString
             End If
         Loop
+        dbRead2.Close()
 
     End Sub
 
