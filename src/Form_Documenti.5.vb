@@ -389,7 +389,8 @@ Partial Public Class Form_Documenti
                             'il numero dopo la dicitura (17) contiene la data di scadenza
                             Dim idx21 As Integer = txtBarcodeLetto.IndexOf("(21)")
                             Dim idx17 As Integer = txtBarcodeLetto.IndexOf("(17)")
-                            If idx21 < 0 OrElse idx17 < 0 OrElse idx17 <= idx21 + 4 Then
+                            Dim fineSerialeLotto As Integer = If(idx17 > idx21, idx17, txtBarcodeLetto.Length)
+                            If idx21 < 0 OrElse idx17 < 0 OrElse fineSerialeLotto <= idx21 + 4 Then
                                 lblMsgBarcode.Visible = True
                                 txtBarcode.SelectionStart = 0
                                 txtBarcode.SelectionLength = txtBarcode.Text.Length
@@ -397,7 +398,7 @@ Partial Public Class Form_Documenti
                             End If
 
                             'serialeLotto
-                            Dim lenNumSerialeLotto As Integer = idx17 - (idx21 + 4)
+                            Dim lenNumSerialeLotto As Integer = fineSerialeLotto - (idx21 + 4)
                             Dim serialeLotto As String = txtBarcodeLetto.Substring(idx21 + 4, lenNumSerialeLotto).Trim()
                             'dataScadenza
                             Dim lenDataScadenza As Integer = txtBarcodeLetto.Length - (idx17 + 4)
