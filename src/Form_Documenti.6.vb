@@ -338,8 +338,8 @@ Partial Public Class Form_Documenti
             _123objUltimoPrezzoArticolo.IntTipoDocumento = intTipoDocumento
             ' The same anagrafica id is set as both customer and supplier, so the lookup works for
             ' sales and purchase documents alike.
-            _123objUltimoPrezzoArticolo.IntIDCliente = Convert.ToInt32(txtIDAnagrafica.Text)
-            _123objUltimoPrezzoArticolo.IntIDFornitore = Convert.ToInt32(txtIDAnagrafica.Text)
+            _123objUltimoPrezzoArticolo.IntIDCliente = If(Len2(txtIDAnagrafica.Text) = 0, 0, Convert.ToInt32(txtIDAnagrafica.Text))
+            _123objUltimoPrezzoArticolo.IntIDFornitore = If(Len2(txtIDAnagrafica.Text) = 0, 0, Convert.ToInt32(txtIDAnagrafica.Text))
             _123objUltimoPrezzoArticolo.IntIDArticolo = _123intIDArt
             _123objUltimoPrezzoArticolo.BitIVAPredefinita = _123BitIVAPredefinita
             _123objUltimoPrezzoArticolo.IntIDListino = _123intIDListino
@@ -492,16 +492,23 @@ Partial Public Class Form_Documenti
 
         intIDMag = cmbMagazzino.SelectedValue
 
-        ' An empty quantity is passed as 0; a non-numeric one makes Convert.ToSingle throw.
-        If Len2(txtQta.Text) = 0 Then
-            valQta = 0
-        Else
-            valQta = Convert.ToSingle(txtQta.Text)
-        End If
-        intIDArticolo = Convert.ToInt32(txtIDArticolo.Text)
-        intIDArt = intIDArticolo
+        ' An empty quantity is passed as 0. A non-numeric one, or an error while inserting, shows
+        ' the message and stops the insert with insPrzManuale reset.
+        Try
+            If Len2(txtQta.Text) = 0 Then
+                valQta = 0
+            Else
+                valQta = Convert.ToSingle(txtQta.Text)
+            End If
+            intIDArticolo = Convert.ToInt32(txtIDArticolo.Text)
+            intIDArt = intIDArticolo
 
-        VerificaTipologiaArt(intIDArt, intIDMag, valQta)
+            VerificaTipologiaArt(intIDArt, intIDMag, valQta)
+        Catch ex As Exception
+            insPrzManuale = False
+            MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
 
         txtCodArticolo.Text = Nothing
         ' bitAvviaFiltro stays False while the code and description boxes are emptied, and is set
