@@ -66,6 +66,7 @@ Partial Public Class Form_Documenti
         ' CommandBehavior.CloseConnection ties the connection to the reader, so the Close call
         ' after the loop also releases the connection.
         dtrTabelle = cmd.ExecuteReader(CommandBehavior.CloseConnection)
+        Try
 
         Do While dtrTabelle.Read()
 
@@ -229,13 +230,13 @@ Partial Public Class Form_Documenti
                 _DataDocumentoOriginale = Nothing
             End If
 
-            If dtrTabelle("IDUtente") = 0 Or dtrTabelle("IDUtente") Is DBNull.Value Then
+            If dtrTabelle("IDUtente") Is DBNull.Value OrElse dtrTabelle("IDUtente") = 0 Then
                 intIDUtente = 0
             Else
                 intIDUtente = CInt(dtrTabelle("IDUtente"))
             End If
 
-            If dtrTabelle("IDDestinazione") = 0 Or dtrTabelle("IDDestinazione") Is DBNull.Value Then
+            If dtrTabelle("IDDestinazione") Is DBNull.Value OrElse dtrTabelle("IDDestinazione") = 0 Then
             Else
                 Dim intIDDesSpidezione As Integer = CInt(dtrTabelle("IDDestinazione"))
             End If
@@ -315,26 +316,26 @@ Partial Public Class Form_Documenti
             'Spese:
             ' Per ora FisoGes non gestisce l'iva sulle spese (30/12/2016)
 
-            If Len2(dtrTabelle("DescrizioneSpesa")) = 0 Or dtrTabelle("DescrizioneSpesa") Is DBNull.Value Then
+            If dtrTabelle("DescrizioneSpesa") Is DBNull.Value OrElse Len2(dtrTabelle("DescrizioneSpesa")) = 0 Then
                 txtSpesa.Text = Nothing
             Else
                 txtSpesa.Text = dtrTabelle("DescrizioneSpesa")
             End If
 
-            If Len2(dtrTabelle("PrezzoSpesa")) = 0 Or dtrTabelle("PrezzoSpesa") Is DBNull.Value Then
+            If dtrTabelle("PrezzoSpesa") Is DBNull.Value OrElse Len2(dtrTabelle("PrezzoSpesa")) = 0 Then
                 dblSpese = 0
             Else
                 dblSpese = dtrTabelle("PrezzoSpesa")
             End If
 
-            If Len2(dtrTabelle("AliqIVASpesa")) = 0 Or dtrTabelle("AliqIVASpesa") Is DBNull.Value Then
+            If dtrTabelle("AliqIVASpesa") Is DBNull.Value OrElse Len2(dtrTabelle("AliqIVASpesa")) = 0 Then
                 dblAliquotaIva = 0
             Else
                 dblAliquotaIva = dtrTabelle("AliqIVASpesa")
             End If
 
             ' Spese
-            If dtrTabelle("IDSpesaDoc") = 0 Or dtrTabelle("IDSpesaDoc") Is DBNull.Value Then
+            If dtrTabelle("IDSpesaDoc") Is DBNull.Value OrElse dtrTabelle("IDSpesaDoc") = 0 Then
                 txtIdSpesa.Text = 0
             Else
                 txtIdSpesa.Text = dtrTabelle("IDSpesaDoc")
@@ -633,7 +634,9 @@ Partial Public Class Form_Documenti
 
         Loop
         ' FINE AVVIO --------------
-        dtrTabelle.Close()
+        Finally
+            dtrTabelle.Close()
+        End Try
 
 
         ' This check runs only for a real customer. When the registry data has changed since the
