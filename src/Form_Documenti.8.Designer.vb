@@ -510,7 +510,7 @@ Partial Class Form_Documenti
         DataGridViewTextBoxColumn113.Name = "DataGridViewTextBoxColumn113"
         DataGridViewTextBoxColumn113.Visible = False
         DataGridViewTextBoxColumn113.Width = 80
-        DataGridViewTextBoxColumn114.DataPropertyName = "CodCommessa"
+        DataGridViewTextBoxColumn114.DataPropertyName = "CodiceCIG"
         DataGridViewTextBoxColumn114.HeaderText = "Codice CIG"
         DataGridViewTextBoxColumn114.Name = "DataGridViewTextBoxColumn114"
         DataGridViewTextBoxColumn114.Width = 130
