@@ -830,6 +830,8 @@ Partial Public Class Form_Documenti
             ' the failing row. Rows already added stay in the grid, and the total boxes keep their
             ' earlier values.
             MessageBox.Show("Errore durante il caricamento del dettaglio documento." & vbCrLf & ex.Message, "Caricamento documento", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If dtr IsNot Nothing Then dtr.Close()
         End Try
 
     End Sub
