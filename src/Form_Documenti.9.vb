@@ -275,8 +275,12 @@ Partial Public Class Form_Documenti
                     dblValore = 0
                 Else
                     ' Any other text goes through Visual Basic's implicit String-to-Single
-                    ' conversion; non-numeric text such as "abc" raises InvalidCastException here.
-                    dblValore = txtQta.Text
+                    ' conversion; non-numeric text such as "abc" becomes 0.
+                    Try
+                        dblValore = txtQta.Text
+                    Catch ex As InvalidCastException
+                        dblValore = 0
+                    End Try
                 End If
 
             End If
@@ -458,8 +462,8 @@ Partial Public Class Form_Documenti
     ''' that customer.
     ''' </summary>
     Private Sub btnClienti_Click(sender As Object, e As EventArgs) Handles btnClienti.Click
-        ' An exception from any step ends the handler at that point; the Catch block shows nothing
-        ' and leaves the form as the earlier steps left it.
+        ' An exception from any step ends the handler at that point; the Catch block shows the
+        ' error message and leaves the form as the earlier steps left it.
         Try
             ' intElementoSel is shared with the picker: resetting it before the call means a zero
             ' afterwards signals that no customer was chosen, not a value left from an earlier
@@ -497,7 +501,7 @@ Partial Public Class Form_Documenti
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 
