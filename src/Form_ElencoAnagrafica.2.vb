@@ -70,7 +70,7 @@ Partial Public Class Form_ElencoAnagrafica
     Private Sub Form_ElencoAnagrafica_Load(sender As Object, e As EventArgs) Handles Me.Load
         Icon = CType(IconaProgramma(), Icon)
 
-        txtCercaXRagSociale.Focus()
+        Me.ActiveControl = txtCercaXRagSociale
 
         ' The category combo is filled from the database first. Its Text is then cleared so no
         ' category is preselected when the list opens.
@@ -138,6 +138,7 @@ Partial Public Class Form_ElencoAnagrafica
         ' Index of the last row. With 5 rows in the grid this gives 4.
         NumeroRighe = dgElencoNominativi.Rows.Count - 1
         dgElencoNominativi.DataSource = DSElencoAnagrafica
+        If NumeroRighe < 0 Then Exit Sub
         dgElencoNominativi.Rows(NumeroRighe).Selected = True
         ' Making a cell in that row current moves the grid's focus to it and scrolls it into view,
         ' besides selecting it.
@@ -424,10 +425,13 @@ Partial Public Class Form_ElencoAnagrafica
                     'SELEZIONA LA PRIMA RIGA CHE VA IN TESTA
                     FiltraRecord()
                     ' After refiltering, the first row is selected by default. It is deselected
-                    ' and the saved index is selected instead. This needs the refreshed grid to
-                    ' still have at least intUltimaRiga + 1 rows.
-                    dgElencoNominativi.Rows(0).Selected = False
-                    dgElencoNominativi.Rows(intUltimaRiga).Selected = True
+                    ' and the saved index is selected instead. If the refreshed grid is
+                    ' shorter, its last row is selected.
+                    If dgElencoNominativi.RowCount > 0 Then
+                        intUltimaRiga = Math.Min(intUltimaRiga, dgElencoNominativi.RowCount - 1)
+                        dgElencoNominativi.Rows(0).Selected = False
+                        dgElencoNominativi.Rows(intUltimaRiga).Selected = True
+                    End If
 
                 End If
 
