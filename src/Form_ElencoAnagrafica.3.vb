@@ -207,11 +207,11 @@ Partial Public Class Form_ElencoAnagrafica
         ' Only selected rows contribute addresses, in the order SelectedRows returns them.
         For Each RowDaStampare As DataGridViewRow In Me.dgElencoNominativi.SelectedRows
 
-            ' A row is taken when its address is non-empty or passes ValidaEmail, because the two
-            ' tests are joined with OrElse.
+            ' A row is taken when its address is non-empty and passes ValidaEmail, because the two
+            ' tests are joined with AndAlso.
             stremailDaAggiungere = RowDaStampare.Cells("col_Email").Value
             '-> Aggiunta Email per il controllo
-            If VerificaLunghezzaNulla.Len2(stremailDaAggiungere) <> 0 OrElse ModVerificaURL_Email.ValidaEmail(stremailDaAggiungere) Then
+            If VerificaLunghezzaNulla.Len2(stremailDaAggiungere) <> 0 AndAlso ModVerificaURL_Email.ValidaEmail(stremailDaAggiungere) Then
                 ' intCnt works as a flag: only the first accepted address goes to the recipient
                 ' box, and later ones collect in strIndirizzi, skipping any already contained.
                 ' Example: rows a, b, b give txtDestinatario "a; " and txtCCN "b; ".
@@ -222,7 +222,7 @@ Partial Public Class Form_ElencoAnagrafica
                     intCnt = intCnt + 1
 
                 Else
-                    If strIndirizzi.Contains(stremailDaAggiungere) = False Then
+                    If ("; " & strIndirizzi).Contains("; " & stremailDaAggiungere & "; ") = False Then
                         strIndirizzi = strIndirizzi & stremailDaAggiungere & "; "
                     End If
                 End If
