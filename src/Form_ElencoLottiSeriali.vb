@@ -28,7 +28,7 @@ Public Class Form_ElencoLottiSeriali
     Private Sub Form_ElencoLottiSeriali_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = IconaProgramma()
         ' Focus starts in the filter box, so typing filters the list at once.
-        txtLottoSeriale.Focus()
+        Me.ActiveControl = txtLottoSeriale
     End Sub
     ''' <summary>
     ''' Must run before the user picks a row. It stores the article, type and caller that
@@ -398,10 +398,10 @@ Public Class Form_ElencoLottiSeriali
                 Lotto = dgElencoSerialiLotti.Item("SerialeLotto", x).Value.ToString
                 ' The expiry is turned into the short-date text of the current culture before it
                 ' goes into the query.
-                Scadenza = CDate(dgElencoSerialiLotti.Item("Scadenza", x).Value.ToString).ToShortDateString
+                Scadenza = If(IsDate(dgElencoSerialiLotti.Item("Scadenza", x).Value.ToString), CDate(dgElencoSerialiLotti.Item("Scadenza", x).Value.ToString).ToShortDateString, "")
                 DataProdLotto = dgElencoSerialiLotti.Item("DataProdLotto_", x).Value.ToString
                 ' Read on every row, but used only when the supplier split is on.
-                intIdFornitore = dgElencoSerialiLotti.Item("IdForRiferimento_", x).Value
+                intIdFornitore = If(IsDBNull(dgElencoSerialiLotti.Item("IdForRiferimento_", x).Value), 0, dgElencoSerialiLotti.Item("IdForRiferimento_", x).Value)
 
                 'creo la strringa in base alla visualizzazione dei fornitori
                 If opzVisFornitori.Checked Then
@@ -421,7 +421,7 @@ Public Class Form_ElencoLottiSeriali
                         " FROM TabDocumenti_Dettaglio  " &
                         " GROUP BY IDTipoDocumento, SerialeLotto, Scadenza, DataProduzioneLotto, IDTipoDocumento, IDarticolo  " & StrSqlGroupBy.ToString.Substring(0) &
                         " HAVING  (SerialeLotto = N'" & Replace(Lotto, "'", "''") & "')" &
-                        " AND (Scadenza = N'" & Scadenza & "') " &
+                        If(Len(Scadenza) > 0, " AND (Scadenza = N'" & Scadenza & "') ", " AND (Scadenza IS NULL) ") &
                         " AND (IDTipoDocumento = 5)" &
                         " AND (IDarticolo = " & intID_Art & ") " & StrSqlSelectWhere.ToString.Substring(0)
 
