@@ -230,8 +230,8 @@ Partial Public Class Form_ElencoProvvigioni
             optPeriodo = "AdOggi"
         End If
 
-        ' Unlike FiltraArticoliVendutiPerAgente, "AdOggi" has no Case here, so that option adds no
-        ' date condition to either builder.
+        ' As in FiltraArticoliVendutiPerAgente, "AdOggi" keeps documents dated up to today, in both
+        ' builders.
         Select Case optPeriodo
             Case "MeseCorr"
                 stbPeriodo.Append("AND DATEPART(month, ElencoProvvigioni.DataDoc) = '" & intMeseCorr & "' AND DATEPART(YEAR, ElencoProvvigioni.DataDoc) = '" & intAnnoCorr & "'")
@@ -242,6 +242,9 @@ Partial Public Class Form_ElencoProvvigioni
             Case "PerDate"
                 stbPeriodo.Append("AND ElencoProvvigioni.DataDoc >= '" & FormattaDataISO(DataInizio) & "' AND ElencoProvvigioni.DataDoc <= '" & FormattaDataISO(DataFine) & "'")
                 stbSoloFattureInteramenteSaldate.Append("AND ElencoProvvigioni.DataDoc >= '" & FormattaDataISO(DataInizio) & "' AND ElencoProvvigioni.DataDoc <= '" & FormattaDataISO(DataFine) & "'")
+            Case "AdOggi"
+                stbPeriodo.Append("AND ElencoProvvigioni.DataDoc <= '" & FormattaDataISO(strDataCorrente) & "'")
+                stbSoloFattureInteramenteSaldate.Append("AND ElencoProvvigioni.DataDoc <= '" & FormattaDataISO(strDataCorrente) & "'")
         End Select
 
         If opzTutte.Checked = False Then
