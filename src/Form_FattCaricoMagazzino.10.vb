@@ -49,10 +49,10 @@ Partial Public Class Form_FattCaricoMagazzino
             ' For a new document the lookup gets ID 0 and True; the year used is the one
             ' intAnnoDocumento held before this call.
             If _VerificaNumerazioneEsistente(strDocCompleto, 0, intTipoDocumento, True, intAnnoDocumento) > 0 Then
-                ' On a clash the year comes from today's date, not from the registration picker. A
+                ' On a clash the year comes from the registration picker. A
                 ' fresh number for that year and suffix is written into txtNumDoc, so
                 ' RegistraNuovoDoc reads the replacement number afterwards.
-                DataDocumento = DataNow().Date
+                DataDocumento = Me.dteDataRegDoc.Value.Date
                 intAnnoDocumento = Convert.ToInt32(DataDocumento.Year)
                 ' Here an empty suffix becomes "" rather than Nothing, as SQL_NuovoNumeroDoc
                 ' receives it in btnRegistra_Click too.
@@ -84,7 +84,9 @@ Partial Public Class Form_FattCaricoMagazzino
     ''' Counts TabDocumenti rows of the same document type and supplier with the same supplier
     ''' invoice number and date, leaving out the current document once it has an ID. Returns True
     ''' when any exist, optionally with a message, and focuses the invoice number box. When the date
-    ''' text is empty or the query throws, the function ends without a Return and yields False.
+    ''' text is empty, the function ends without a Return and yields False. When the query throws
+    ''' it yields False too, unless VisMsgBox is set (the save path): then the error is shown and
+    ''' True is returned so that nothing is saved.
     ''' </summary>
     Public Function SQL_VerifEsistFatturaFornitore(VisMsgBox As Boolean) As Boolean
         Dim intVerEsistFatt As Integer
@@ -104,7 +106,7 @@ Partial Public Class Form_FattCaricoMagazzino
         End If
 
         Dim strNumeroFatt As String = Trim(txtNumFatt.Text)
-        ' The invoice date goes to the query as the picker's displayed text, not as a Date value.
+        ' The invoice date goes to the query as the picker's Date value; the text is used for the message.
         Dim strDataFattura As String = dteDataFattura.Text
         If Len2(strDataFattura) = 0 Then Exit Function
         ' When editing, the document's own row is excluded: a saved ID of 40 appends "AND
@@ -125,7 +127,7 @@ Partial Public Class Form_FattCaricoMagazzino
         Using cnNUM
             Dim cmdCnt As SqlCommand = New SqlCommand(SQLCHKEsistDoc, cnNUM)
             cmdCnt.Parameters.AddWithValue("@NumFattFornitore", strNumeroFatt)
-            cmdCnt.Parameters.AddWithValue("@DataFattFornitore", strDataFattura)
+            cmdCnt.Parameters.AddWithValue("@DataFattFornitore", dteDataFattura.Value.Date)
             Try
                 cnNUM.Open()
                 ' A Nothing result counts as 0; otherwise the scalar is converted to the count.
@@ -151,6 +153,12 @@ Partial Public Class Form_FattCaricoMagazzino
                     Return False
                 End If
             Catch ex As Exception
+                ' On the save path (VisMsgBox) a failed check is shown and stops the save.
+                If VisMsgBox Then
+                    MessageBox.Show("Errore durante la verifica della fattura fornitore." & vbCrLf & ex.Message, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    LogErrore(ex)
+                    Return True
+                End If
             End Try
         End Using
 
@@ -163,9 +171,9 @@ Partial Public Class Form_FattCaricoMagazzino
     ''' </summary>
     Private Sub btnRegistra_Click(sender As Object, e As EventArgs) Handles btnRegistra.Click
         Dim intIDDocumento As Integer
-        ' Converted without an empty check, so an empty or non-numeric supplier box throws here
-        ' before any gate runs.
-        Dim intIDFornitore As Integer = Convert.ToInt32(Me.txtIDFornitore.Text)
+        ' An empty or non-numeric supplier box gives 0 here, leaving the supplier gate to warn.
+        Dim intIDFornitore As Integer
+        Integer.TryParse(Me.txtIDFornitore.Text, intIDFornitore)
         ' An empty number or "0" counts as missing. Yes fetches the next number for
         ' intAnnoDocumento and the current suffix; No returns focus to the number box and stops.
         If Len2(txtNumDoc.Text) = 0 Or txtNumDoc.Text = "0" Then
@@ -241,7 +249,7 @@ Partial Public Class Form_FattCaricoMagazzino
         Dim strDocCompleto = Trim(txtNumDoc.Text) & Trim(strSuffisso)
 
         Dim strNumeroFatt As String = Trim(txtNumFatt.Text)
-        ' Re-read because VerificaEsistNumDoc may have set DataDocumento to today while
+        ' Re-read because VerificaEsistNumDoc may have set DataDocumento while
         ' renumbering; the saved date always comes from the picker.
         DataDocumento = Me.dteDataRegDoc.Value.Date
         Dim datDataFattura As Date = dteDataFattura.Value.Date
@@ -255,8 +263,7 @@ Partial Public Class Form_FattCaricoMagazzino
         Dim strDataDocCompleto As String = DataPerDescrizione(DataDocumento)
         Dim strDataFattCompleto As String = DataPerDescrizione(datDataFattura)
 
-        ' The year is recomputed from the registration date, so the stored year follows the picker
-        ' even if renumbering used today's year.
+        ' The year is recomputed from the registration date, so the stored year follows the picker.
         intAnnoDocumento = Convert.ToInt32(DataDocumento.Year)
 
         Dim intIDFornitore = Convert.ToInt32(Me.txtIDFornitore.Text)
