@@ -219,6 +219,7 @@ Partial Public Class Form_FattCaricoMagazzino
 
             Dim cn = New SqlConnection(GetConnectionString())
             cn.Open()
+            cn.Close()
 
             Dim strCtrlAcconto As String = CStr(numAcconto).ToString.Replace(",", ".")
             Dim strCtrlImponibile As String = CStr(numTot4DirittoFissoImponibile).ToString.Replace(",", ".")
