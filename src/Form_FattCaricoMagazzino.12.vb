@@ -507,9 +507,13 @@ Partial Public Class Form_FattCaricoMagazzino
         If Len2(txtIDArticolo.Text) = 0 Then MessageBoxAutoClose.Show("Articolo non caricato correttamente, Provare a selezionarlo dall'elenco a discesa!", "Attenzione") : txtDescrArticolo.Focus() : insPrzManuale = False : Exit Sub
 
         intIDMagazzino = cmbMagazzino.SelectedValue
-        ' An empty quantity box gives quantity 0. Non-numeric text makes Convert.ToSingle throw,
-        ' because no check precedes it.
-        If Len2(txtQta.Text) = 0 Then dblQtaInsArticolo = 0 Else dblQtaInsArticolo = Convert.ToSingle(txtQta.Text)        'legge la quantità immessa
+        ' An empty quantity box gives quantity 0. Non-numeric text shows a message and stops the
+        ' addition.
+        If Len2(txtQta.Text) = 0 Then
+            dblQtaInsArticolo = 0
+        ElseIf Not Single.TryParse(txtQta.Text, dblQtaInsArticolo) Then        'legge la quantità immessa
+            MessageBoxAutoClose.Show("Inserire una quantità valida!", "Attenzione") : txtQta.Focus() : insPrzManuale = False : Exit Sub
+        End If
 
         ' The article ID is stored in intIDArticolo, a variable outside this method, and then
         ' passed on as the argument.
