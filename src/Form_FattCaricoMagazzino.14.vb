@@ -176,10 +176,11 @@ Partial Public Class Form_FattCaricoMagazzino
             Next
 
             ' The nation field is always set from the row whose CodISO is IT, whatever city was
-            ' chosen; any exception in this handler is silently swallowed.
+            ' chosen; any exception in this handler is shown in a message box.
             strSiglaProvincia = Trim(SQL_DescrizioneInTab_CodiciISOStati("WHERE CodISO = '" & "IT" & "'"))
             cmbNazione_D.Text = strSiglaProvincia
         Catch EX As Exception
+            MessageBox.Show(EX.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -437,8 +438,11 @@ Partial Public Class Form_FattCaricoMagazzino
         adpIDDoc_Doc_Det = New System.Data.SqlClient.SqlDataAdapter(strSelIDDoc_Doc_Det, cnsIDDoc_Doc_Det)
         tabIDDoc_Doc_Det = New DataSet
         cnsIDDoc_Doc_Det.Open()
-        adpIDDoc_Doc_Det.Fill(tabIDDoc_Doc_Det, "TabDocumenti_Dettaglio")
-        cnsIDDoc_Doc_Det.Close()
+        Try
+            adpIDDoc_Doc_Det.Fill(tabIDDoc_Doc_Det, "TabDocumenti_Dettaglio")
+        Finally
+            cnsIDDoc_Doc_Det.Close()
+        End Try
 
         ' One group or none both fall to the single-document description.
         If tabIDDoc_Doc_Det.Tables.Item("TabDocumenti_Dettaglio").Rows.Count > 1 Then
@@ -557,6 +561,7 @@ Partial Public Class Form_FattCaricoMagazzino
             txtNumDoc.Text = SQL_NuovoNumeroDoc(intAnnoDocumento, strNumerazione, intTipoDocumento) & "/" & Convert.ToString(intAnnoDocumento)
 
         Catch EX As Exception
+            MessageBox.Show(EX.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -636,7 +641,7 @@ Partial Public Class Form_FattCaricoMagazzino
         If Len2(txtImportoSpese.Text) = Nothing Then
             dcTotImpValuta = 0
         Else
-            dcTotImpValuta = CType(txtImportoSpese.Text, Decimal)
+            If Not Decimal.TryParse(txtImportoSpese.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, dcTotImpValuta) Then dcTotImpValuta = 0
         End If
         ' The amount is shown again with SQL_intNumDecTotDoc digits after the decimal separator;
         ' e.g. "12,5" with two digits becomes "12,50" under a comma-decimal culture.
@@ -651,7 +656,7 @@ Partial Public Class Form_FattCaricoMagazzino
         If Len2(txtAliqIvaSpesa.Text) = Nothing Then
             dcTotImpValuta = 0
         Else
-            dcTotImpValuta = CType(txtAliqIvaSpesa.Text, Decimal)
+            If Not Decimal.TryParse(txtAliqIvaSpesa.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, dcTotImpValuta) Then dcTotImpValuta = 0
         End If
         ' The VAT rate is formatted with the same number of decimals as the document totals, and
         ' the highlight is reset only after formatting.
