@@ -156,7 +156,7 @@ Partial Public Class Form_FattCaricoMagazzino
                     e.Cancel = True
                     Exit Sub
                 End If
-                If Not VerificaInserimentoFornitore() Then Exit Sub
+                If Not VerificaInserimentoFornitore() Then e.Cancel = True : Exit Sub
                 ' A true result from either existence check stops the save and keeps the form open
                 ' on the relevant field.
                 If VerificaEsistNumDoc() Then
@@ -233,7 +233,7 @@ Partial Public Class Form_FattCaricoMagazzino
                             Return False
                         End If
                     Else
-                        Return True
+                        Continue For
                     End If
                 End If
             End If
@@ -502,11 +502,11 @@ Partial Public Class Form_FattCaricoMagazzino
             Dim curPrzUnit As Decimal = dgDettagli.Item(ncol_PrzIvaEscl, numRiga).Value
             Dim curPrzUnitCompl As Decimal = dgDettagli.Item(ncol_PrzIvaIncl, numRiga).Value
 
-            Dim curSconto1Now As Decimal = dgDettagli.Item(nCol_Sconto1, numRiga).Value
-            Dim curSconto2Now As Decimal = dgDettagli.Item(nCol_Sconto2, numRiga).Value
-            Dim curSconto3Now As Decimal = dgDettagli.Item(nCol_Sconto3, numRiga).Value
-            Dim curSconto4Now As Decimal = dgDettagli.Item("Sconto4", numRiga).Value
-            Dim curSconto5Now As Decimal = dgDettagli.Item("Sconto5", numRiga).Value
+            Dim curSconto1Now As Decimal = curSc1
+            Dim curSconto2Now As Decimal = curSc2
+            Dim curSconto3Now As Decimal = curSc3
+            Dim curSconto4Now As Decimal = curSc4
+            Dim curSconto5Now As Decimal = curSc5
 
             Dim curIVA As Decimal = dgDettagli.Item("IDCodIva", numRiga).Value
 
