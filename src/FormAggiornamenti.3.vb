@@ -41,9 +41,11 @@ Partial Public Class FormAggiornamenti
 
             Using proc As Process = Process.Start(psi)
                 ' Both streams are read to the end before WaitForExit, so the call blocks until
-                ' the updater closes its output.
+                ' the updater closes its output. Standard error is read alongside standard output,
+                ' so a full error pipe cannot stop the updater.
+                Dim errTask As System.Threading.Tasks.Task(Of String) = proc.StandardError.ReadToEndAsync()
                 Dim output As String = proc.StandardOutput.ReadToEnd
-                Dim errors As String = proc.StandardError.ReadToEnd
+                Dim errors As String = errTask.Result
                 proc.WaitForExit()
                 If proc.ExitCode <> 0 Then
                     ' Standard error is shown when it has non-blank text; otherwise the standard
@@ -111,7 +113,9 @@ Partial Public Class FormAggiornamenti
 
             ' Type 2 maps the CodDocumento code to a fixed invoice label. Types 7 and 8 become
             ' "Incasso - " and types 3, 10, 12 and 13 become "Pagamento - ", with the label taken
-            ' from DSFiltraDescrDocumento.
+            ' from DSFiltraDescrDocumento. A row that gets no label keeps its Operazione.
+            operazione = ""
+            descrDocumento = ""
             If vTipoDocFor = 2 Then
                 tipoDoc = cl.sqlScalar_str("SELECT CodDocumento FROM TabDocumenti WHERE IDDocumento ='" & vIDDocumentoFor & "'").ToString
                 operazione = "Incasso - "
@@ -146,7 +150,9 @@ Partial Public Class FormAggiornamenti
             ' For example, a type 2 row with code FACC and number 15 gives "Incasso - Fattura
             ' Accompagnatoria N° 15 del " followed by the date text.
             strOperazione = operazione & descrDocumento & " N° " & numeroFatt & " del " & dataFatt
-            cl._sql_comando("UPDATE TabPrimaNotaContabile SET Operazione = '" & Apici(strOperazione) & "' WHERE IDPrimaNotaContabile = '" & vIDPrimaNotaContabileFor & "'", "")
+            If descrDocumento <> "" Then
+                cl._sql_comando("UPDATE TabPrimaNotaContabile SET Operazione = '" & Apici(strOperazione) & "' WHERE IDPrimaNotaContabile = '" & vIDPrimaNotaContabileFor & "'", "")
+            End If
             avanzamento += 1
             ' The value passed is the count of rows processed, not a percentage; with 200 rows,
             ' the 50th report shows the bar at 50 of 200.
@@ -162,10 +168,12 @@ Partial Public Class FormAggiornamenti
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
-        ' On cancel only the warning is shown. Otherwise the cursor is restored, the Attendere
-        ' wait form is closed and this form closes.
+        ' On cancel only the warning is shown, and on error only the error message. Otherwise the
+        ' cursor is restored, the Attendere wait form is closed and this form closes.
         If e.Cancelled = True Then
             MessageBox.Show("Operazione Cancellata", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        ElseIf e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             MessageBox.Show("Aggiornamento Tabelle completato!", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Cursor = Cursors.Default
