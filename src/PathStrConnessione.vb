@@ -459,8 +459,9 @@ Public Class PathStrConnessione
             Using p As Process = Process.Start(psi)
                 ' Both streams are read to the end before WaitForExit, so ExitCode is read only
                 ' after the process has finished.
+                Dim errTask As System.Threading.Tasks.Task(Of String) = p.StandardError.ReadToEndAsync()
                 Dim outText As String = p.StandardOutput.ReadToEnd()
-                Dim errText As String = p.StandardError.ReadToEnd()
+                Dim errText As String = errTask.Result
 
                 p.WaitForExit()
 
