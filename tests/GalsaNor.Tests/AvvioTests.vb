@@ -47,6 +47,34 @@ Public Class AvvioTests
         End Try
     End Sub
 
+    ' Job: the update (FormAggiornamenti.ProceduraAggiornamento, as Aggiorna calls it) on a copy of the archive
+    ' made before the product images table had the e-commerce image id and the USB backup table its inserted
+    ' flag: the update adds both columns, which saving an article's image and the backup service name.
+    <Fact>
+    Public Sub AggiornamentoAggiungeColonneMancanti()
+        Dim connessioneArchivio = DB_connessione.GetConnectionString()
+        Dim copia = IO.Path.Combine(IO.Path.GetTempPath(), ArchivioDiProva.NomeArchivio & "-col.bak")
+        Dim nome = ArchivioDiProva.NomeArchivio & "Col"
+        Try
+            Esegui("BACKUP DATABASE [" & ArchivioDiProva.NomeArchivio & "] TO DISK = N'" & copia & "'")
+            Esegui("IF DB_ID('" & nome & "') IS NOT NULL DROP DATABASE [" & nome & "]")
+            Esegui("RESTORE DATABASE [" & nome & "] FROM DISK = N'" & copia & "'")
+            DB_connessione.AggiornaStringaDiConnessioneSicura(DB_connessione.ChangeDatabaseInConnectionString(connessioneArchivio, nome))
+            Esegui("ALTER TABLE TabImmaginiProdotto DROP COLUMN Id_imagePShop")
+            Esegui("ALTER TABLE TabUSB_Backup DROP COLUMN USB_INSERT_OK")
+            Using r As New RispostaModali, agg As New FormAggiornamenti
+                Assert.True(agg.ProceduraAggiornamento(3020), String.Join(" | ", r.Testi))
+                Assert.Empty(r.Testi)
+            End Using
+            Assert.Equal(1, verificaEsistColonnaInDB("TabImmaginiProdotto", "Id_imagePShop"))
+            Assert.Equal(1, verificaEsistColonnaInDB("TabUSB_Backup", "USB_INSERT_OK"))
+        Finally
+            DB_connessione.AggiornaStringaDiConnessioneSicura(connessioneArchivio)
+            SqlConnection.ClearAllPools()
+            Esegui("IF DB_ID('" & nome & "') IS NOT NULL DROP DATABASE [" & nome & "]")
+        End Try
+    End Sub
+
     ' Job: the connection dialog's "Test DatabaseUpdater" starts DatabaseUpdater.exe beside the program on the
     ' saved connection: on the archive it succeeds with no box; on a server where nothing listens it is refused
     ' and the dialog shows the refusal's box.
