@@ -269,7 +269,12 @@ Public Class frmGestioneBuoni
                     MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
                 End If
 
-                SQL_DeleteBuono(intIDBuono)
+                Try
+                    SQL_DeleteBuono(intIDBuono)
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End Try
                 ' The row is removed from the grid first, then the whole list is reloaded from the
                 ' database.
                 dgElencoBuoni.Rows.RemoveAt(intRigaSelezionata)
