@@ -304,6 +304,7 @@ Public Class frmGestioneBuoni
             If Len2(strDataScadenzaBuono) Then frm.btnCancella.Visible = True
             frm.ShowDialog()
             Dim data As String = frm.data
+            frm.Dispose()
             ' "esci" is the value SelezionaData returns when nothing is chosen. Any other value,
             ' including what its cancel button yields, is written to both the grid cell and the
             ' database.
