@@ -203,8 +203,11 @@ Partial Public Class Form_Articoli
         _valImpTotAcquistatoIvato = 0
 
         ' With no article ID, the decimal totals stay at zero and nothing is queried.
-        If Len2(txtIDArticolo.Text) = 0 Then Exit Sub
-        intIDArticolo = Convert.ToInt32(txtIDArticolo.Text)
+        ' The box is read on the UI thread once the form has a window; before that, as when the
+        ' article is loaded ahead of ShowDialog, there is nothing to invoke on and it is read here.
+        Dim strIDArticolo As String = If(IsHandleCreated, CStr(Me.Invoke(New Func(Of String)(Function() txtIDArticolo.Text))), txtIDArticolo.Text)
+        If Len2(strIDArticolo) = 0 Then Exit Sub
+        intIDArticolo = Convert.ToInt32(strIDArticolo)
 
         '*****************************CARCO MAG***********************************
         'CONTO COSTO
@@ -306,6 +309,11 @@ Partial Public Class Form_Articoli
     ''' currency. Stock-type quantities use _intNumDecQta, and unit costs use the price decimals.
     ''' </summary>
     Private Sub BackgroundWorker_CaricoMag_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker_CaricoMag.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message)
+            Exit Sub
+        End If
+
         lblQtaCaricataAcquistata_Art.Text = FormatNumber(_valQtaCaricataAcquistata, SQL_intNumDecQta)
         lblQtaCaricataPerSpostamento_Art.Text = FormatNumber(_valQtaCaricataPerSpostamento, SQL_intNumDecQta)
         lblQtaScaricataVenduta_Art.Text = FormatNumber(_valQtaScaricataVenduta, SQL_intNumDecQta)
