@@ -216,6 +216,24 @@ Public Class ArticoliMagazzinoTests
         Assert.Equal(attesi.ToArray(), costi)
     End Sub
 
+    ' Job: the article's effective cost and fixed commission (Form_Articoli), on leaving the field: a value pasted with a
+    ' dot (12.2) is 12,2, and one grouped in thousands as the form writes it (1.220,00) stays 1220.
+    <Fact>
+    Public Sub CostoEffettivoEProvvigioneConPuntoOMigliaia()
+        ' Set by PannelloPrincipale_Load at start (single company): where the program's settings file lives.
+        strCartellaArchivio = "Configurazione"
+        ParametriAzienda()
+        Using f As New Form_Articoli
+            For Each campo In {(f.txtCostoEffettivo, "txtCostoEffettivo_LostFocus"), (f.txtImportoFissoProvvigione, "txtImportoFissoProvvigione_LostFocus")}
+                For Each prezzo In {"12.2", "1.220,00"}
+                    campo.Item1.Text = prezzo
+                    GetType(Form_Articoli).GetMethod(campo.Item2, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {campo.Item1, EventArgs.Empty})
+                    Assert.Equal(If(prezzo = "12.2", 12.2D, 1220D), CDec(campo.Item1.Text))
+                Next
+            Next
+        End Using
+    End Sub
+
     ' Job: price list price of an article, recomputed from the base price as the load's
     ' "update price" option and the article form do (Modulo_AggiornaListini).
     ' Company settings as Form_Impostazioni leaves them: prices, quantities and totals with 2 decimals.
