@@ -246,4 +246,19 @@ Public Class AnagraficheTests
         Assert.True(VerificaPartitaIva.Verifica_CodiceFiscale("01234567897"))
         Assert.False(VerificaPartitaIva.Verifica_CodiceFiscale("RSSMRA85T10A562"))
     End Sub
+
+    ' Job: a contact's delivery addresses (Form_DestinazioneMerce as ApriDestinazioneMerce opens it), shown again as the
+    ' refresh after a save does: the address the grid enters keeps its own company name in the Denominazione box.
+    <Fact>
+    Public Sub DestinazioneMerceTieneIlProprioNome()
+        cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, RagSociale, TipoContatto, IDTipologia, IDAzienda, bitCliente, bitDisabilita) VALUES ('TDM Cliente', 'TDM Cliente', 1, 1, " & VariabiliGlobali.intIDAziendaCorrente & ", 1, 0)")
+        Dim id = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA WHERE DescrizioneNominativo = 'TDM Cliente'", Nothing)
+        Using f As New Form_DestinazioneMerce
+            f.lblIDCliente.Text = id : f.VisualizzaDati(id) : f.Show()
+            cl._sql_comando("INSERT INTO DestinazioneMerce (IDAnagrafica, SocietàCL2, Indirizzo2, Città2, Provincia2, CAP2, Nazione2, CodNominativo) VALUES (" & id & ", 'TDM Magazzino Nord', 'Via Roma 1', 'Forlì', 'FC', '47121', 'ITALIA', '')")
+            f.VisualizzaDati(id)
+            Application.DoEvents()
+            Assert.Equal("TDM Magazzino Nord", f.txtDenominazione.Text)
+        End Using
+    End Sub
 End Class
