@@ -285,12 +285,12 @@ Partial Public Class Form_RegNCreditoForn
 
         Dim k As Integer
         k = 0
-        Do
+        Do While k < Me.dgDettagli.RowCount
             If Me.dgDettagli("col_IDDocIncluso", k).Value = IDDocIncluSo And Me.dgDettagli("col_IDTipoDocIncluso", k).Value = IDTipoDocIncluso Then
                 Me.dgDettagli.Rows(k).Selected = True
             End If
             k = k + 1
-        Loop Until k = Me.dgDettagli.RowCount
+        Loop
 
         'CICLO PER CANCELLARE LE RIGHE SELEZIONATE
         Dim row As DataGridViewRow
