@@ -519,7 +519,9 @@ Partial Public Class Form_FattCaricoMagazzino
 
     Private Sub txtPrezzoIvato_LostFocus(sender As Object, e As EventArgs) Handles txtPrezzoIvato.LostFocus
         WhiteColor(txtPrezzoIvato)
-        txtPrezzoIvato.Text.Replace(".", ",")
+        ' A period is taken as the decimal mark only when there is no comma; in a formatted
+        ' "1.234,50" the period groups the thousands and is left alone.
+        If txtPrezzoIvato.Text.IndexOf(",") < 0 Then txtPrezzoIvato.Text = txtPrezzoIvato.Text.Replace(".", ",")
 
         Dim valPrezzoIvato As Decimal
         Dim valPrezzo As Decimal
@@ -613,7 +615,9 @@ Partial Public Class Form_FattCaricoMagazzino
     Private Sub txtPrezzo_LostFocus(sender As Object, e As EventArgs) Handles txtPrezzo.LostFocus
         WhiteColor(txtPrezzo)
 
-        txtPrezzo.Text.Replace(".", ",")
+        ' A period is taken as the decimal mark only when there is no comma; in a formatted
+        ' "1.234,50" the period groups the thousands and is left alone.
+        If txtPrezzo.Text.IndexOf(",") < 0 Then txtPrezzo.Text = txtPrezzo.Text.Replace(".", ",")
 
         Dim valPrezzo As Decimal
         Dim valPrezzoIvato As Decimal
