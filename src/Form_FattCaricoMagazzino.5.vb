@@ -314,9 +314,9 @@ Partial Public Class Form_FattCaricoMagazzino
             ElseIf txtQta.Text = "-" Then
                 fltQta = 0
             Else
-                ' The implicit string-to-Single conversion uses the current culture. Text that is
-                ' not numeric raises an exception, which this handler does not catch.
-                fltQta = txtQta.Text
+                ' The text is parsed with the current culture. Text that is not numeric leaves
+                ' fltQta at 0.
+                Single.TryParse(txtQta.Text, fltQta)
             End If
         Else
             fltQta = 0
