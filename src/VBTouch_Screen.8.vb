@@ -230,7 +230,7 @@ Partial Public Class VBTouch_Screen
                 ds = New DataSet
                 Dim dr As String
 
-                dr = "SELECT MAX(IDArticolo) AS PrimoID, IdFornitoreRiferimento, NomeFornitoreRiferimento, IDArticolo FROM MovimentazioneArticoli WHERE SerialeLotto LIKE '" & Trim(Apici(strSerialeLotto)) & "' GROUP BY IdFornitoreRiferimento, NomeFornitoreRiferimento, IDArticolo"
+                dr = "SELECT MAX(IDArticolo) AS PrimoID, IdFornitoreRiferimento, NomeFornitoreRiferimento, IDArticolo FROM MovimentazioneArticoli WHERE SerialeLotto = '" & Trim(Apici(strSerialeLotto)) & "' GROUP BY IdFornitoreRiferimento, NomeFornitoreRiferimento, IDArticolo"
                 ds = cl._DataSet(dr, "MovimentazioneArticoli")
 
                 If ds IsNot Nothing Then
