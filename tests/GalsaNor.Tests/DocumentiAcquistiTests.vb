@@ -228,4 +228,29 @@ Public Class DocumentiAcquistiTests
         End Using
     End Sub
 
+    ' Job: a new supplier DDT as the panel opens it (NuovoDDTDaFornitore): a net price pasted with a period as its
+    ' decimal mark ("12.5") reads as 12,5 when the box is left, and a price shown with its thousands ("1.234,50")
+    ' keeps its value.
+    <Fact>
+    Public Sub DDTFornitorePrezzoConPuntoDecimale()
+        Dim utentePrima = TabelleBaseTests.UtenteConTuttiIPrivilegi()
+        Using r As New RispostaModali, panel As New Form
+            AperturaForm.NuovoDDTDaFornitore(panel)
+            Dim f = Application.OpenForms.OfType(Of Form_DDTFornitori)().Single()
+            Try
+                f.txtPrz4Dec.Text = ""
+                f.txtPrezzo.Text = "12.5"
+                PagamentiCassaTabelleTests.Esegui(f, "txtPrezzo_LostFocus")
+                Assert.Equal(12.5D, CDec(f.txtPrezzo.Text))
+                f.txtPrz4Dec.Text = ""
+                f.txtPrezzo.Text = "1.234,50"
+                PagamentiCassaTabelleTests.Esegui(f, "txtPrezzo_LostFocus")
+                Assert.Equal(1234.5D, CDec(f.txtPrezzo.Text))
+            Finally
+                f.Dispose()
+                intIDUtenteConnesso = utentePrima
+            End Try
+        End Using
+    End Sub
+
 End Class
