@@ -246,8 +246,8 @@ Partial Public Class Form_FattCaricoMagazzino
             dgDettagli.Columns("Sconto4").Visible = _MostraColInFattAcq("vis_Sconto4")
             dgDettagli.Columns("Sconto5").Visible = _MostraColInFattAcq("vis_Sconto5")
 
-            ' This global CentriDiCosto check is later overridden by the per-company check further
-            ' down, which decides the final visibility of CentroDiCosto.
+            ' This global CentriDiCosto check is repeated per company further down, which decides
+            ' the final visibility of CentroDiCosto.
             If cl.sqlScalar_bit("SELECT CentriDiCosto FROM TAB_PARAMETRI") Then
                 dgDettagli.Columns("CentroDiCosto").Visible = _MostraColInFattAcq("vis_CentroDiCosto")
             Else
@@ -426,7 +426,13 @@ Partial Public Class Form_FattCaricoMagazzino
         ' This check is filtered by the current company and runs after both type branches, so it
         ' gives the final answer for the CentroDiCosto column and the cost-centre controls.
         If cl.sqlScalar_bit("SELECT CentriDiCosto FROM TAB_PARAMETRI WHERE IDAzienda ='" & intIDAziendaCorrente & "'") Then
-            dgDettagli.Columns("CentroDiCosto").Visible = True
+            If intTipoDocumento = 10 Then
+                dgDettagli.Columns("CentroDiCosto").Visible = _MostraColInFattAcq("vis_CentroDiCosto")
+            ElseIf intTipoDocumento = 15 Or intTipoDocumento = 21 Then
+                dgDettagli.Columns("CentroDiCosto").Visible = _MostraColonna("vis_CentroDiCosto", "15")
+            Else
+                dgDettagli.Columns("CentroDiCosto").Visible = True
+            End If
             btnCentriDiCosto.Visible = True
             cmbCentriDiCosto.Visible = True
             lnkcancellaCentriCosto.Visible = True
