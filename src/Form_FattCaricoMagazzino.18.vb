@@ -418,7 +418,8 @@ Partial Public Class Form_FattCaricoMagazzino
         Dim nChar As Integer
 
         Dim IDDoc As Integer
-        IDDoc = Convert.ToInt32(txtIDFattura.Text)
+        ' A new, unsaved document has no number yet, and its attachment only goes into the grid.
+        IDDoc = If(Registra, 0, Convert.ToInt32(txtIDFattura.Text))
         With OpenFileDialog1
             .FileName = ""
             .Filter = "All files (*.*)|*.*"
@@ -462,6 +463,12 @@ Partial Public Class Form_FattCaricoMagazzino
                         If Len2(path) Then
                             If File.Exists(pathDestinazione & "\" & nomeFile) = False Then
                                 File.Copy(path & "\" & nomeFile, pathDestinazione & "\" & nomeFile, True)
+                            ElseIf String.Compare(System.IO.Path.GetFullPath(path), System.IO.Path.GetFullPath(pathDestinazione), True) <> 0 Then
+                                ' Another file of that name is already archived: this one is copied
+                                ' under a free name, which is then registered.
+                                Dim nomeOrigine As String = nomeFile
+                                nomeFile = NomeFileLibero(pathDestinazione, nomeFile)
+                                File.Copy(path & "\" & nomeOrigine, pathDestinazione & "\" & nomeFile, False)
                             End If
                         End If
                         Sql_RegistraFileAllegato(pathDestinazione, nomeFile, "TabDocumenti", IDDoc, False)
@@ -475,6 +482,12 @@ Partial Public Class Form_FattCaricoMagazzino
                         If Len2(path) Then
                             If File.Exists(pathDestinazione & "\" & nomeFile) = False Then
                                 File.Copy(path & "\" & nomeFile, pathDestinazione & "\" & nomeFile, True)
+                            ElseIf String.Compare(System.IO.Path.GetFullPath(path), System.IO.Path.GetFullPath(pathDestinazione), True) <> 0 Then
+                                ' Another file of that name is already archived: this one is copied
+                                ' under a free name, which is then registered.
+                                Dim nomeOrigine As String = nomeFile
+                                nomeFile = NomeFileLibero(pathDestinazione, nomeFile)
+                                File.Copy(path & "\" & nomeOrigine, pathDestinazione & "\" & nomeFile, False)
                             End If
                         End If
 
@@ -516,7 +529,7 @@ Partial Public Class Form_FattCaricoMagazzino
             Dim IDDoc As Integer
             Dim IDallegato As Integer
 
-            IDDoc = Convert.ToInt32(txtIDFattura.Text)
+            Integer.TryParse(txtIDFattura.Text, IDDoc)
 
             Dim sumSelRows As Integer
 
@@ -583,4 +596,16 @@ Partial Public Class Form_FattCaricoMagazzino
         End Try
 
     End Sub
+
+    Private Function NomeFileLibero(ByVal strCartella As String, ByVal strNome As String) As String
+        Dim strBase As String = System.IO.Path.GetFileNameWithoutExtension(strNome)
+        Dim strEst As String = System.IO.Path.GetExtension(strNome)
+        Dim strNuovo As String = strNome
+        Dim n As Integer = 1
+        Do While System.IO.File.Exists(strCartella & "\" & strNuovo)
+            strNuovo = strBase & "_" & n & strEst
+            n += 1
+        Loop
+        Return strNuovo
+    End Function
 End Class
