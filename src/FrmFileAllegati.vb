@@ -157,8 +157,8 @@ Public Class FrmFileAllegati
                 End Try
 
                 ' The destination depends on the owner form's name. A same-named file already in
-                ' the folder is not overwritten, but a new row is still inserted pointing at that
-                ' existing file.
+                ' the folder is not overwritten: a file from another folder is copied under a free
+                ' name, and the new row points at that copy.
                 If Me.Owner.Name = "FrmAnagrafiche" Or Me.Owner.Name = "Form_SchedaVeicoloCliente" Then
                     'registro e COPIO il file nella cartella del cliente
                     Dim strCartellaCliente As String = _PathCartellaClienteLocale
@@ -170,6 +170,12 @@ Public Class FrmFileAllegati
                     If Len2(PercorsoCartellaFile) <> 0 Then
                         If Not File.Exists(strCartellaCliente & "\" & NomeFile) Then
                             File.Copy(PercorsoCartellaFile & "\" & NomeFile, strCartellaCliente & "\" & NomeFile, True)
+                        ElseIf String.Compare(Path.GetFullPath(PercorsoCartellaFile), Path.GetFullPath(strCartellaCliente), True) <> 0 Then
+                            ' Another file of that name is already there: this one is copied under a free
+                            ' name, which is then registered.
+                            Dim NomeOrigine As String = NomeFile
+                            NomeFile = NomeFileLibero(strCartellaCliente, NomeFile)
+                            File.Copy(PercorsoCartellaFile & "\" & NomeOrigine, strCartellaCliente & "\" & NomeFile, False)
                         End If
                     End If
                     Sql_RegistraFileAllegato(strCartellaCliente, NomeFile, NomeTabella, intIDTabella, True)
@@ -189,6 +195,12 @@ Public Class FrmFileAllegati
                             If Len2(PercorsoCartellaFile) <> 0 Then
                                 If Not File.Exists(strCartellaAllegatiDoc & "\" & NomeFile) Then
                                     File.Copy(PercorsoCartellaFile & "\" & NomeFile, strCartellaAllegatiDoc & "\" & NomeFile, True)
+                                ElseIf String.Compare(Path.GetFullPath(PercorsoCartellaFile), Path.GetFullPath(strCartellaAllegatiDoc), True) <> 0 Then
+                                    ' Another file of that name is already there: this one is copied under a free
+                                    ' name, which is then registered.
+                                    Dim NomeOrigine As String = NomeFile
+                                    NomeFile = NomeFileLibero(strCartellaAllegatiDoc, NomeFile)
+                                    File.Copy(PercorsoCartellaFile & "\" & NomeOrigine, strCartellaAllegatiDoc & "\" & NomeFile, False)
                                 End If
                             End If
                             Sql_RegistraFileAllegato(strCartellaAllegatiDoc, NomeFile, NomeTabella, intIDTabella, True)
@@ -200,6 +212,12 @@ Public Class FrmFileAllegati
                             If Len2(PercorsoCartellaFile) <> 0 Then
                                 If Not File.Exists(strCartellaAllegatiDoc & "\" & NomeFile) Then
                                     File.Copy(PercorsoCartellaFile & "\" & NomeFile, strCartellaAllegatiDoc & "\" & NomeFile, True)
+                                ElseIf String.Compare(Path.GetFullPath(PercorsoCartellaFile), Path.GetFullPath(strCartellaAllegatiDoc), True) <> 0 Then
+                                    ' Another file of that name is already there: this one is copied under a free
+                                    ' name, which is then registered.
+                                    Dim NomeOrigine As String = NomeFile
+                                    NomeFile = NomeFileLibero(strCartellaAllegatiDoc, NomeFile)
+                                    File.Copy(PercorsoCartellaFile & "\" & NomeOrigine, strCartellaAllegatiDoc & "\" & NomeFile, False)
                                 End If
                             End If
                             Sql_RegistraFileAllegato(strCartellaAllegatiDoc, NomeFile, NomeTabella, intIDTabella, True)
@@ -463,5 +481,17 @@ Public Class FrmFileAllegati
 
         f.ShowDialog()
     End Sub
+
+    Private Function NomeFileLibero(ByVal strCartella As String, ByVal strNome As String) As String
+        Dim strBase As String = Path.GetFileNameWithoutExtension(strNome)
+        Dim strEst As String = Path.GetExtension(strNome)
+        Dim strNuovo As String = strNome
+        Dim n As Integer = 1
+        Do While File.Exists(strCartella & "\" & strNuovo)
+            strNuovo = strBase & "_" & n & strEst
+            n += 1
+        Loop
+        Return strNuovo
+    End Function
 
 End Class
