@@ -1213,7 +1213,9 @@ Public Class DlgElencoServizi
     ''' </summary>
     Private Sub txtImportoIvato_LostFocus(sender As Object, e As System.EventArgs) Handles txtImportoIvato.LostFocus
         WhiteColor(txtImportoIvato)
-        txtImportoIvato.Text.Replace(".", ",")
+        ' A period is taken as the decimal mark only when there is no comma; in a formatted
+        ' "1.234,50" the period groups the thousands and is left alone.
+        If txtImportoIvato.Text.IndexOf(",") < 0 Then txtImportoIvato.Text = txtImportoIvato.Text.Replace(".", ",")
 
         Dim PrzIvato As Decimal
         If Len2(txtImportoIvato.Text) = 0 Then
