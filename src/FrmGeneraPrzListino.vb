@@ -387,7 +387,9 @@ Public Class FrmGeneraPrzListino
     ''' </summary>
     Private Sub txtPrzBaseIvaEsclusa_LostFocus(sender As Object, e As EventArgs) Handles txtPrzBaseIvaEsclusa.LostFocus
         WhiteColor(txtPrzBaseIvaEsclusa)
-        txtPrzBaseIvaEsclusa.Text.Replace(".", ",")
+        ' A period is taken as the decimal mark only when there is no comma; in a formatted
+        ' "1.234,50" the period groups the thousands and is left alone.
+        If txtPrzBaseIvaEsclusa.Text.IndexOf(",") < 0 Then txtPrzBaseIvaEsclusa.Text = txtPrzBaseIvaEsclusa.Text.Replace(".", ",")
 
         Dim valPreIva As Decimal
 
@@ -428,7 +430,9 @@ Public Class FrmGeneraPrzListino
     ''' </summary>
     Private Sub txtPrzBaseIvato_LostFocus(sender As Object, e As EventArgs) Handles txtPrzBaseIvato.LostFocus
         WhiteColor(txtPrzBaseIvato)
-        txtPrzBaseIvato.Text.Replace(".", ",")
+        ' A period is taken as the decimal mark only when there is no comma; in a formatted
+        ' "1.234,50" the period groups the thousands and is left alone.
+        If txtPrzBaseIvato.Text.IndexOf(",") < 0 Then txtPrzBaseIvato.Text = txtPrzBaseIvato.Text.Replace(".", ",")
 
         Dim valIvato As Decimal
 
