@@ -824,9 +824,15 @@ Partial Public Class Form_RegFatture
 
                     If Len2(strPercorso) Then
                         ' A file with the same name already in the target folder is not
-                        ' overwritten. The record then points to that existing file.
+                        ' overwritten; a file from another folder is copied under a free name.
                         If File.Exists(strPercorsoLoc & "\" & strNomeFile) = False Then
                             File.Copy(strPercorso & "\" & strNomeFile, strPercorsoLoc & "\" & strNomeFile, True)
+                        ElseIf String.Compare(System.IO.Path.GetFullPath(strPercorso), System.IO.Path.GetFullPath(strPercorsoLoc), True) <> 0 Then
+                            ' Another file of that name is already archived: this one is copied under a free
+                            ' name, which is then registered.
+                            Dim strNomeLibero As String = NomeFileLibero(strPercorsoLoc, strNomeFile)
+                            File.Copy(strPercorso & "\" & strNomeFile, strPercorsoLoc & "\" & strNomeLibero, False)
+                            strNomeFile = strNomeLibero
                         End If
                     End If
 
@@ -844,6 +850,12 @@ Partial Public Class Form_RegFatture
                     If Len2(strPercorso) Then
                         If File.Exists(strPercorsoPers & "\" & strNomeFile) = False Then
                             File.Copy(strPercorso & "\" & strNomeFile, strPercorsoPers & "\" & strNomeFile, True)
+                        ElseIf String.Compare(System.IO.Path.GetFullPath(strPercorso), System.IO.Path.GetFullPath(strPercorsoPers), True) <> 0 Then
+                            ' Another file of that name is already archived: this one is copied under a free
+                            ' name, which is then registered.
+                            Dim strNomeLibero As String = NomeFileLibero(strPercorsoPers, strNomeFile)
+                            File.Copy(strPercorso & "\" & strNomeFile, strPercorsoPers & "\" & strNomeLibero, False)
+                            strNomeFile = strNomeLibero
                         End If
                     End If
 
@@ -884,5 +896,17 @@ Partial Public Class Form_RegFatture
         WebBrowser1.Visible = True
         WebBrowser1.Navigate("")
     End Sub
+
+    Private Function NomeFileLibero(ByVal strCartella As String, ByVal strNome As String) As String
+        Dim strBase As String = System.IO.Path.GetFileNameWithoutExtension(strNome)
+        Dim strEst As String = System.IO.Path.GetExtension(strNome)
+        Dim strNuovo As String = strNome
+        Dim n As Integer = 1
+        Do While System.IO.File.Exists(strCartella & "\" & strNuovo)
+            strNuovo = strBase & "_" & n & strEst
+            n += 1
+        Loop
+        Return strNuovo
+    End Function
 
 End Class
