@@ -75,12 +75,18 @@ Partial Public Class Form_RegNCreditoForn
                     End If
 
                     ' The copy is skipped when the source folder is empty or when a file of the
-                    ' same name already exists in the archive. The record is inserted either way,
-                    ' so two documents can end up pointing at the same archived file.
+                    ' same name already exists in the archive; a file from another folder is then
+                    ' copied under a free name. The record is inserted either way.
                     If VerificaLunghezzaNulla.Len2(strPercorso) <> 0 Then
 
                         If Not System.IO.File.Exists(strNomeCartella & "\" & strNomeFileoriginale) Then
                             File.Copy(strPercorso & "\" & strNomeFileoriginale, strNomeCartella & "\" & strNomeFileoriginale, True)
+                        ElseIf String.Compare(System.IO.Path.GetFullPath(strPercorso), System.IO.Path.GetFullPath(strNomeCartella), True) <> 0 Then
+                            ' Another file of that name is already archived: this one is copied under a free
+                            ' name, which is then registered.
+                            Dim strNomeLibero As String = NomeFileLibero(strNomeCartella, strNomeFileoriginale)
+                            File.Copy(strPercorso & "\" & strNomeFileoriginale, strNomeCartella & "\" & strNomeLibero, False)
+                            strNomeFileoriginale = strNomeLibero
                         End If
                     End If
                     Sql_RegistraFileAllegato(strNomeCartella, strNomeFileoriginale, "TabDocumenti", intIDDoc, False)
@@ -97,6 +103,12 @@ Partial Public Class Form_RegNCreditoForn
 
                         If Not System.IO.File.Exists(strNomeCartella & "\" & strNomeFileoriginale) Then
                             File.Copy(strPercorso & "\" & strNomeFileoriginale, strNomeCartella & "\" & strNomeFileoriginale, True)
+                        ElseIf String.Compare(System.IO.Path.GetFullPath(strPercorso), System.IO.Path.GetFullPath(strNomeCartella), True) <> 0 Then
+                            ' Another file of that name is already archived: this one is copied under a free
+                            ' name, which is then registered.
+                            Dim strNomeLibero As String = NomeFileLibero(strNomeCartella, strNomeFileoriginale)
+                            File.Copy(strPercorso & "\" & strNomeFileoriginale, strNomeCartella & "\" & strNomeLibero, False)
+                            strNomeFileoriginale = strNomeLibero
                         End If
                     End If
                     Sql_RegistraFileAllegato(strNomeCartella, strNomeFileoriginale, "TabDocumenti", intIDDoc, False)
@@ -290,6 +302,12 @@ Partial Public Class Form_RegNCreditoForn
                 If VerificaLunghezzaNulla.Len2(STRpERCORSO) <> 0 Then
                     If Not System.IO.File.Exists(strNomeCartella & "\" & StrNomeFile) Then
                         File.Copy(STRpERCORSO & "\" & StrNomeFile, strNomeCartella & "\" & StrNomeFile, True)
+                    ElseIf String.Compare(System.IO.Path.GetFullPath(STRpERCORSO), System.IO.Path.GetFullPath(strNomeCartella), True) <> 0 Then
+                        ' Another file of that name is already archived: this one is copied under a free
+                        ' name, which is then registered.
+                        Dim strNomeLibero As String = NomeFileLibero(strNomeCartella, StrNomeFile)
+                        File.Copy(STRpERCORSO & "\" & StrNomeFile, strNomeCartella & "\" & strNomeLibero, False)
+                        StrNomeFile = strNomeLibero
                     End If
                 End If
                 Sql_RegistraFileAllegato(strNomeCartella, StrNomeFile, StrNomeTabella, intIDDoc, bitRxpInFattPA)
@@ -305,6 +323,12 @@ Partial Public Class Form_RegNCreditoForn
                 If VerificaLunghezzaNulla.Len2(STRpERCORSO) <> 0 Then
                     If Not System.IO.File.Exists(strNomeCartella & "\" & StrNomeFile) Then
                         File.Copy(STRpERCORSO & "\" & StrNomeFile, strNomeCartella & "\" & StrNomeFile, True)
+                    ElseIf String.Compare(System.IO.Path.GetFullPath(STRpERCORSO), System.IO.Path.GetFullPath(strNomeCartella), True) <> 0 Then
+                        ' Another file of that name is already archived: this one is copied under a free
+                        ' name, which is then registered.
+                        Dim strNomeLibero As String = NomeFileLibero(strNomeCartella, StrNomeFile)
+                        File.Copy(STRpERCORSO & "\" & StrNomeFile, strNomeCartella & "\" & strNomeLibero, False)
+                        StrNomeFile = strNomeLibero
                     End If
                 End If
                 Sql_RegistraFileAllegato(strNomeCartella, StrNomeFile, StrNomeTabella, intIDDoc, bitRxpInFattPA)
@@ -793,6 +817,18 @@ Partial Public Class Form_RegNCreditoForn
         txtPercRitAccSuImp.Text = FormatNumber(SglPercSuImpon, 2)
 
     End Sub
+
+    Private Function NomeFileLibero(ByVal strCartella As String, ByVal strNome As String) As String
+        Dim strBase As String = System.IO.Path.GetFileNameWithoutExtension(strNome)
+        Dim strEst As String = System.IO.Path.GetExtension(strNome)
+        Dim strNuovo As String = strNome
+        Dim n As Integer = 1
+        Do While System.IO.File.Exists(strCartella & "\" & strNuovo)
+            strNuovo = strBase & "_" & n & strEst
+            n += 1
+        Loop
+        Return strNuovo
+    End Function
 
 
 #End Region
