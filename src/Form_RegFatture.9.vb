@@ -766,9 +766,9 @@ Partial Public Class Form_RegFatture
     End Sub
 
     Public Sub SelezionaEInserisciAllegato()
-        ' The invoice id is read before the dialog opens, so a non-numeric txtIDFattura throws
-        ' before the user picks anything.
-        Dim intIDFattura As Integer = Convert.ToInt32(txtIDFattura.Text)
+        ' Outside Registra mode the invoice id is read before the dialog opens, so a non-numeric
+        ' txtIDFattura throws before the user picks anything.
+        Dim intIDFattura As Integer = If(Registra, 0, Convert.ToInt32(txtIDFattura.Text))
 
         ' OFD
         With OpenFileDialog1
