@@ -16,7 +16,7 @@ Partial Public Class Form_RegNCreditoForn
     Sub SelezionaEInserisciAllegato()
         'pagina 567 manuale programmazione VB
 
-        Dim intIDDoc As Integer = Convert.ToInt32(txtIDFattura.Text)
+        Dim intIDDoc As Integer = If(Registra, 0, Convert.ToInt32(txtIDFattura.Text))
 
         With OpenFileDialog1
             .FileName = ""
