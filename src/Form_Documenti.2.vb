@@ -422,8 +422,7 @@ Partial Public Class Form_Documenti
 
         dgDettagli.Columns("ScaricaMagazzino").Visible = _MostraColInDDT("vis_ScaricaMagazzino")
 
-        ' Impostazioni_DDT never sets bitMostraGiacenza, so Giacenza follows whatever value that
-        ' field already holds, e.g. the one left by Impostazioni_VenditaABanco on an earlier call.
+        bitMostraGiacenza = _MostraColInDDT("vis_Giacenza")
         dgDettagli.Columns("Giacenza").Visible = bitMostraGiacenza
 
         If DisabilitaPerSmart() = False Then
@@ -505,8 +504,7 @@ Partial Public Class Form_Documenti
         dgDettagli.Columns("Magazzino").Visible = _MostraColInVBanco("vis_Magazzino")
         dgDettagli.Columns("ScaricaMagazzino").Visible = _MostraColInVBanco("vis_ScaricaMagazzino")
 
-        ' Writes the shared bitMostraGiacenza field, so the value also affects the Giacenza column
-        ' in later layouts that only read it, such as Impostazioni_DDT.
+        ' Writes the shared bitMostraGiacenza field, which the Giacenza column reads next.
         bitMostraGiacenza = _MostraColInVBanco("vis_Giacenza")
 
         dgDettagli.Columns("Giacenza").Visible = bitMostraGiacenza
