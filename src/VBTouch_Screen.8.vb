@@ -178,11 +178,12 @@ Partial Public Class VBTouch_Screen
                     Return False
                 End If
 
-                If startScad <= (startRifConf + 4) Then
+                Dim fineSerialeLotto As Integer = If(startScad > startRifConf, startScad, strCodUnico.Length)
+                If fineSerialeLotto <= (startRifConf + 4) Then
                     Return False
                 End If
 
-                lngSerialeLotto = startScad - (startRifConf + 4)
+                lngSerialeLotto = fineSerialeLotto - (startRifConf + 4)
                 If lngSerialeLotto <= 0 Then
                     Return False
                 End If
