@@ -94,7 +94,7 @@ Partial Public Class Form_Movimenti
                         Dim indSerialeLotto As Integer = SerialeLottoFromScanner.IndexOf("(21)")
 
                         ' ricavo lunghezza della sottostringa
-                        Dim lengthSubString As Integer = (SerialeLottoFromScanner.IndexOf("(17)")) - (indSerialeLotto + 4)
+                        Dim lengthSubString As Integer = If(SerialeLottoFromScanner.IndexOf("(17)") > indSerialeLotto, SerialeLottoFromScanner.IndexOf("(17)"), SerialeLottoFromScanner.Length) - (indSerialeLotto + 4)
 
                         'estraopolo la sottoStringa
                         Dim IDArt As String
