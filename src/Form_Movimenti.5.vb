@@ -90,7 +90,7 @@ Partial Public Class Form_Movimenti
 
                         ' recupera la prima pos dopo il 21 sino al prossimo simbolo 
                         Dim pos_start As Integer = _BarcodeArt.IndexOf("(21)")
-                        Dim pos_end As Integer = _BarcodeArt.IndexOf("(17)") - (pos_start + 4)
+                        Dim pos_end As Integer = If(_BarcodeArt.IndexOf("(17)") > pos_start, _BarcodeArt.IndexOf("(17)"), _BarcodeArt.Length) - (pos_start + 4)
 
                         Dim substr As String = _BarcodeArt.Substring(pos_start + 4, pos_end)
 
