@@ -85,6 +85,24 @@ Public Class DocumentiTests
         End Using
     End Sub
 
+    ' Job: a DDT whose header has no user and no expense (NULL columns, as an older release left them) opens
+    ' for viewing with its data, no expense and no error.
+    <Fact>
+    Public Sub DocumentoSenzaSpesaEUtenteSiApre()
+        Using r As New RispostaModali
+            Dim id = RegistraTestata(1, "", 0, "TDOC Cliente Nulli", 9104, 10D, 2.2D)
+            cl._sql_comando("UPDATE TabDocumenti SET IDUtente = NULL, IDDestinazione = NULL, IDSpesaDoc = NULL, DescrizioneSpesa = NULL, " &
+                            "PrezzoSpesa = NULL, AliqIVASpesa = NULL WHERE IDDocumento = " & id, "")
+            Using d As New Form_Documenti With {.Owner = New Form, .Registra = False}
+                d.SelezionaTipoDoc(1, Nothing) : d.PulisciCampi()
+                d.VIsualizzaDocumento(id)
+                Assert.Equal("TDOC Cliente Nulli", Trim(d.txtRagSoc_D.Text))
+                Assert.Equal("0", d.txtIdSpesa.Text)
+                Assert.Equal("", d.txtSpesa.Text)
+            End Using
+        End Using
+    End Sub
+
     ' Job: on an archive without a chart of accounts, Update_Contabilità (run by the main panel)
     ' makes it; a second run adds nothing; a double entry in the journal balances and is removed by document.
     <Fact>
