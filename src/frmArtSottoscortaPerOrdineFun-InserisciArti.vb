@@ -403,6 +403,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
                             End If
 
                             frmIn.ShowDialog()
+                            frmIn.Dispose()
                         End If
                         ' Set before CalcoliInDettagli, so that call sees the flag as True for
                         ' this row.
