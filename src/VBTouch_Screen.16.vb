@@ -254,11 +254,11 @@ Partial Public Class VBTouch_Screen
                 txtNumDoc.Text = SQL_NuovoNumeroDoc(intAnnoDocumento, StrPrefNumDoc, intTipoDocumento)
 
             End If
-            ' Any exception thrown in the handler is caught and ignored, so a failure can leave
+            ' Any exception thrown in the handler is caught and shown, as a failure can leave
             ' cmbNr2 updated while txtNumDoc is not.
             txtBarcode.Focus()
         Catch ex As Exception
-
+            MessageBox.Show("Errore durante il calcolo del numero documento." & vbCrLf & ex.Message, "Numerazione documento", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
