@@ -556,6 +556,10 @@ Partial Public Class VBTouch_Screen
     Public Sub InserisciBuonoInRiga(ByVal strBarcode As String)
 
         Dim intIDBuonoInserito As Integer = cl._sqlScalar_int("SELECT IDBuono FROM TabRegBuonoAcquisti WHERE (Barcode = '" & Trim(Apici(strBarcode)) & "')", Nothing)
+        If intIDBuonoInserito = 0 Then
+            MessageBoxAutoClose.Show("Buono Acquisto non trovato!", "Attenzione")
+            Exit Sub
+        End If
 
         Dim intIDbuono As Integer
         Dim row As Integer = 0
@@ -565,8 +569,8 @@ Partial Public Class VBTouch_Screen
             While Not row = dgDettagli.RowCount
                 intIDbuono = System.Convert.ToInt32(dgDettagli.Item("colIDBuono", row).Value)
                 ' The same-ID test runs before the other-voucher test, so re-scanning the same
-                ' voucher selects it without a warning. If the looked-up ID is 0, the first
-                ' article row, whose colIDBuono is 0, already matches and the method exits.
+                ' voucher selects it without a warning. A looked-up ID of 0 has already left
+                ' above with a message, so an article row, whose colIDBuono is 0, never matches.
                 If intIDBuonoInserito = intIDbuono Then
                     dgDettagli.Rows(row).Selected = True
                     Exit Sub
