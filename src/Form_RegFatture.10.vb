@@ -572,9 +572,9 @@ Partial Public Class Form_RegFatture
     ''' the option off if no row is flagged, and the totals are recalculated.
     ''' </summary>
     Private Sub dgDettagli_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgDettagli.CellClick
-        If dgDettagli.Rows.Count = 0 Then Exit Sub
-        Dim IntRiga As Integer = dgDettagli.CurrentRow.Index
-        Dim intCol As Integer = dgDettagli.CurrentCell.ColumnIndex
+        If dgDettagli.Rows.Count = 0 OrElse e.RowIndex < 0 Then Exit Sub
+        Dim IntRiga As Integer = e.RowIndex
+        Dim intCol As Integer = e.ColumnIndex
         Dim ColRitAcconto As Integer = dgDettagli.Rows(IntRiga).Cells("Col_CalcRitAcconto").ColumnIndex
         If ColRitAcconto = intCol Then
             If dgDettagli.Item("Col_CalcRitAcconto", IntRiga).Value = False Then
