@@ -307,11 +307,11 @@ Partial Public Class frmArtSottoscortaPerOrdine
     End Sub
 
     Private Sub dgDettagli_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgDettagli.CellClick
-        ' With no rows, CurrentRow would be Nothing, so the handler exits first.
-        If dgDettagli.Rows.Count = 0 Then Exit Sub
+        ' With no rows, or on a click in a column header, the handler exits first.
+        If dgDettagli.Rows.Count = 0 OrElse e.RowIndex < 0 Then Exit Sub
 
-        Dim intCurrentRowDg As Integer = dgDettagli.CurrentRow.Index
-        Dim intCurrenColumnDg As Integer = dgDettagli.CurrentCell.ColumnIndex
+        Dim intCurrentRowDg As Integer = e.RowIndex
+        Dim intCurrenColumnDg As Integer = e.ColumnIndex
 
 
         ' Reacts only when the clicked cell is in the selection checkbox column; clicks on other
