@@ -43,15 +43,19 @@ Partial Public Class Form_RegFatture
                 End If
             Else
                 If MessageBox.Show("Procedere con l'eliminazione delle " & colRigheSel.Count & " voci selezionate?", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                    Dim colRighe As New Collection
                     For Each item As Object In colRigheSel
+                        colRighe.Add(dgFileAllegati.Rows(item))
+                    Next
+                    For Each RwDaElim As DataGridViewRow In colRighe
                         If Not Registra Then
-                            Dim IDallegato As Integer = dgFileAllegati.Item("col_IDallegato", item).Value
+                            Dim IDallegato As Integer = RwDaElim.Cells("col_IDallegato").Value
                             cl.UpdateQuery("DELETE FROM TabFileAllegati WHERE IDallegato ='" & IDallegato & "'", Nothing)
-                            Tab_FileAllegati(IDdoc)
                         Else 'sincronizzo la Collection in caso ci sia una sequenza di modifiche da salvare
-                            dgFileAllegati.Rows.RemoveAt(item)
+                            dgFileAllegati.Rows.Remove(RwDaElim)
                         End If
                     Next
+                    If Not Registra Then Tab_FileAllegati(IDdoc)
                 Else
                     colRigheSel.Clear()
                     Exit Sub
