@@ -205,17 +205,19 @@ Partial Public Class Form_RegNCreditoForn
                 If MessageBox.Show("Procedere con l'eliminazione delle " & MyColl.Count & " voci selezionate?", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
 
                     ' Each collected index gets the same per-row action as in the single-row case.
+                    Dim colRighe As New Collection
                     For Each Indice In MyColl
-
-
+                        colRighe.Add(dgFileAllegati.Rows(Indice))
+                    Next
+                    For Each RwDaElim As DataGridViewRow In colRighe
                         If Registra = False Then
-                            Dim intIDallegato As Integer = dgFileAllegati.Item("col_IDallegato", Indice).Value
+                            Dim intIDallegato As Integer = RwDaElim.Cells("col_IDallegato").Value
                             cl.UpdateQuery("DELETE FROM TabFileAllegati WHERE IDallegato ='" & intIDallegato & "'", Nothing)
-                            Tab_FileAllegati(intIDDoc)
                         Else
-                            dgFileAllegati.Rows.RemoveAt(Indice)
+                            dgFileAllegati.Rows.Remove(RwDaElim)
                         End If
                     Next
+                    If Registra = False Then Tab_FileAllegati(intIDDoc)
 
                 Else
                     MyColl.Clear()
