@@ -125,11 +125,15 @@ Partial Public Class frmArtSottoscortaPerOrdine
                     Or numCol = FnumCol(dgDettagli, "PrzIvaEscl") Or numCol = FnumCol(dgDettagli, "PrzIvaIncl") _
                     Or numCol = FnumCol(dgDettagli, "col_ProvvigioneFissa"))) Then
             Dim tb As TextBox = DirectCast(e.Control, TextBox)
+            RemoveHandler tb.KeyPress, AddressOf TextBox_KeyPress
+            RemoveHandler tb.KeyPress, AddressOf TextBox_sconti_KeyPress
             AddHandler tb.KeyPress, AddressOf TextBox_KeyPress
         ElseIf ((numCol = FnumCol(dgDettagli, "Sconto1") Or numCol = FnumCol(dgDettagli, "Sconto2") _
                     Or numCol = FnumCol(dgDettagli, "Sconto3") Or numCol = FnumCol(dgDettagli, "Sconto4") _
                     Or numCol = FnumCol(dgDettagli, "Sconto5"))) Then
             Dim tb As TextBox = DirectCast(e.Control, TextBox)
+            RemoveHandler tb.KeyPress, AddressOf TextBox_KeyPress
+            RemoveHandler tb.KeyPress, AddressOf TextBox_sconti_KeyPress
             AddHandler tb.KeyPress, AddressOf TextBox_sconti_KeyPress
         End If
     End Sub
