@@ -352,4 +352,42 @@ Public Class DocumentiTests
         End Using
     End Sub
 
+    ' Job: an invoice saved with the issued box ticked is stored as issued (DocEmesso), as FatturaEmessa runs after a save.
+    <Fact>
+    Public Sub FatturaEmessaSpuntataRegistrataComeEmessa()
+        Using r As New RispostaModali, d As New Form_Documenti With {.Owner = New Form}
+            Dim id = RegistraTestata(2, "FIMM", 0, "TDOC Cliente Emessa", 9103, 100D, 22D)
+            d.SelezionaTipoDoc(2, "FIMM") : d.NuovoDocumento() : d.Show()
+            d.txtIDDoc.Text = CStr(id)
+            d.chkFattEmessa.Checked = True
+            d.FatturaEmessa()
+            Assert.True(cl.sqlScalar_bit("SELECT DocEmesso FROM TabDocumenti WHERE IDDocumento = " & id))
+            Assert.Empty(r.Testi)
+        End Using
+    End Sub
+
+    ' Job: taking an included document off one invoice removes that invoice's reference only; another
+    ' invoice's saved reference to the same document stays.
+    <Fact>
+    Public Sub DocInclusoToltoDaUnaFatturaRestaNellAltra()
+        Try
+            For Each idFatt In {990201, 990202}
+                cl._ExecuteNonQueryParam("INSERT INTO TabDocInclusiFatturePA (IDDocumento, IDDocIncluso, IDTipoDoc, DescrizioneDoc, NumDoc, DataDoc) VALUES (@f, 990299, 1, 'Doc. di trasporto', '1/TDOC', @d)",
+                                         New Dictionary(Of String, Object) From {{"@f", idFatt}, {"@d", New Date(2026, 3, 10)}})
+            Next
+            Dim idRif = cl._sqlScalar_int("SELECT ID FROM TabDocInclusiFatturePA WHERE IDDocumento = 990201", Nothing)
+            Using r As New RispostaModali, d As New Form_Documenti With {.Owner = New Form}
+                d.SelezionaTipoDoc(2, "FIMM") : d.NuovoDocumento() : d.Show()
+                Dim privato = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                GetType(Form_Documenti).GetMethod("InsIn_dgDocInclusiFattPA", privato).Invoke(d, {idRif, 990299, 1, "Doc. di trasporto", "1/TDOC", "10/03/2026", "", "", "", ""})
+                GetType(Form_Documenti).GetMethod("EliminaInRiga_dgDocInclusiFattPA", privato).Invoke(d, {990299})
+                Assert.Equal(0, d.dgDocInclusiFattPA.RowCount)
+                Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM TabDocInclusiFatturePA WHERE IDDocumento = 990201", Nothing))
+                Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM TabDocInclusiFatturePA WHERE IDDocumento = 990202 AND IDDocIncluso = 990299", Nothing))
+                Assert.Empty(r.Testi)
+            End Using
+        Finally
+            cl._sql_comando("DELETE FROM TabDocInclusiFatturePA WHERE IDDocIncluso = 990299", "")
+        End Try
+    End Sub
 End Class
