@@ -44,10 +44,9 @@ Partial Public Class Form_RegFatture
             ' New-document mode passes 0 as the ID to exclude, so any existing match counts as a
             ' clash.
             If _VerificaNumerazioneEsistente(NrDoc2, 0, intTipoDocumento, True, intAnnoDocumento) > 0 Then
-                ' On renumbering, the year is taken from today's date and no longer from the
-                ' registration date chosen on the form. intAnnoDocumento keeps this value for the
-                ' save that follows.
-                DataDocumento = DataNow.Date
+                ' On renumbering, the year is taken from the registration date chosen on the form.
+                ' intAnnoDocumento keeps this value for the save that follows.
+                DataDocumento = dteDataRegDoc.Value.Date
                 intAnnoDocumento = Convert.ToInt32(DataDocumento.Year)
                 ' The empty-series case uses "" here, not Nothing, when asking for a new number.
                 If VerificaLunghezzaNulla.Len2(cmbNr2.Text) = 0 Then
