@@ -389,7 +389,8 @@ Partial Public Class Form_RegFatture
     ''' <summary>
     ''' Returns True when another document of the same type, for the same supplier, has the same
     ''' supplier invoice number and date. In that case it can show a message and moves focus to the
-    ''' number box. An empty date, or any database error, returns False without reporting anything.
+    ''' number box. An empty date returns False; so does a database error, unless VisMsgBox is set
+    ''' (the save path): then the error is shown and True stops the save.
     ''' </summary>
     Public Function SQL_VerifEsistFatturaFornitore(ByVal VisMsgBox As Boolean) As Boolean
         Dim objSQLConnection As SqlClient.SqlConnection
@@ -435,8 +436,7 @@ Partial Public Class Form_RegFatture
         End If
 
         ' Number and date are parameters, while the supplier and type are concatenated integers.
-        ' The date is sent as the picker's display text, which SQL Server converts to compare with
-        ' DataFattFornitore.
+        ' The date is sent as the picker's Date value; the display text is used for the message.
         sSQL = " SELECT COUNT(*)" &
                " FROM TabDocumenti" &
                " WHERE NumFattFornitore = @NumFattFornitore AND DataFattFornitore = @DataFattFornitore AND IDAnagrafica = " & intIDAnagrafica & "  AND TipoDocumento = " & intTipoDocumento & " " & sStrAddWHERE.ToString.Substring(0)
@@ -445,7 +445,7 @@ Partial Public Class Form_RegFatture
         Using objSQLConnection
             objSQLCommand = New SqlClient.SqlCommand(sSQL, objSQLConnection)
             objSQLCommand.Parameters.AddWithValue("@NumFattFornitore", StrNumeroFatt)
-            objSQLCommand.Parameters.AddWithValue("@DataFattFornitore", strDataFatt)
+            objSQLCommand.Parameters.AddWithValue("@DataFattFornitore", dteDataFattura.Value.Date)
             Try
                 objSQLConnection.Open()
 
@@ -470,7 +470,13 @@ Partial Public Class Form_RegFatture
                 End If
 
             Catch ex As Exception
-                ' Any failure returns False, the same answer as "no duplicate".
+                ' Any failure returns False, the same answer as "no duplicate", except on the
+                ' save path (VisMsgBox), where the error is shown and True stops the save.
+                If VisMsgBox Then
+                    MessageBox.Show("Errore durante la verifica della fattura fornitore." & vbCrLf & ex.Message, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    LogErrore(ex)
+                    Return True
+                End If
                 Exit Function
 
             End Try
