@@ -310,8 +310,7 @@ Partial Public Class Form_RegNCreditoForn
         End If
 
         ' Number and date are parameters, while the supplier and type are concatenated integers.
-        ' The date is sent as the picker's display text, which SQL Server converts to compare with
-        ' DataFattFornitore.
+        ' The date is sent as the picker's Date value; the display text is used for the message.
         sSQL = " SELECT COUNT(*)" &
                " FROM TabDocumenti" &
                " WHERE NumFattFornitore = @NumFattFornitore AND DataFattFornitore = @DataFattFornitore AND IDAnagrafica = " & intIDAnagrafica & "  AND TipoDocumento = " & intTipoDocumento & " " & sStrAddWHERE.ToString.Substring(0)
@@ -320,7 +319,7 @@ Partial Public Class Form_RegNCreditoForn
         Using objSQLConnection
             objSQLCommand = New SqlClient.SqlCommand(sSQL, objSQLConnection)
             objSQLCommand.Parameters.AddWithValue("@NumFattFornitore", StrNumeroFatt)
-            objSQLCommand.Parameters.AddWithValue("@DataFattFornitore", strDataFatt)
+            objSQLCommand.Parameters.AddWithValue("@DataFattFornitore", dteDataFattura.Value.Date)
             Try
                 objSQLConnection.Open()
 
