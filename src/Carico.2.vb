@@ -16,7 +16,7 @@ Partial Public Class Carico
     ''' </summary>
     Private Sub Carico_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Icon = IconaProgramma()
-        Me.txtQtà.Focus()
+        Me.ActiveControl = Me.txtQtà
         Me.opzAggiornaPrezzo.Checked = _VisStatoCheckBox("opzAggiornaPrezzo", Me.Name)
     End Sub
 

@@ -84,7 +84,7 @@ Public Class DlgTipoConto
         Me.Icon = IconaProgramma()
         intElementoSel = 0
         dgGrid.RowTemplate.Height = 22
-        txtFiltraPerDescrizione.Focus()
+        Me.ActiveControl = txtFiltraPerDescrizione
         ' The section combo is still empty at load, so the type combo gets all five entries.
         _SezioneBilancio()
 

@@ -15,7 +15,7 @@ Public Class Elenco_ComuniRegistrati
         dgElenco.AutoGenerateColumns = False
         txtCercaComune.Text = strCOmune
         Filtra()
-        txtCercaComune.Focus()
+        Me.ActiveControl = txtCercaComune
     End Sub
 
     Private Sub Elenco_ComuniRegistrati_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed

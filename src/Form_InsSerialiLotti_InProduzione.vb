@@ -95,7 +95,7 @@ Public Class Form_InsSerialiLotti_InProduzione
 
     Private Sub Form_InsSerialiLotti_InProduzione_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = VariabiliGlobali.IconaProgramma
-        txtLottoSeriale.Focus()
+        Me.ActiveControl = txtLottoSeriale
     End Sub
 
 #End Region

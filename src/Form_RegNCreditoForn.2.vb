@@ -191,7 +191,7 @@ Partial Public Class Form_RegNCreditoForn
         ElseIf _tipologiaPathDocumenti() = "Personalizzato" Then
             lnk_ApriCartellaPredef.Visible = True
         End If
-        txtNomInModifica.Focus()
+        Me.ActiveControl = txtNomInModifica
     End Sub
 
     Public Sub PopolaComboBox()

@@ -60,7 +60,7 @@ Public Class Form_RicercaNominativi
     End Sub
     Private Sub Form_RicercaNominativi_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = IconaProgramma()
-        txtCercaXRagSociale.Focus()
+        Me.ActiveControl = txtCercaXRagSociale
         PopolaCategoriaCliente()
         Me.cmbCategCliente.Text = Nothing
         CheckMostraContattiDisabilitati.Checked = _VisStatoCheckBox("CheckMostraContattiDisabilitati", Me.Name)

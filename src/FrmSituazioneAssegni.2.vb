@@ -49,7 +49,7 @@ Partial Public Class FrmSituazioneAssegni
         dgPagamenti.DefaultCellStyle.WrapMode = DataGridViewTriState.True
 
         bitAvviaFiltro = True
-        Me.txtCercaXNominativo.Focus()
+        Me.ActiveControl = Me.txtCercaXNominativo
         ' The three amount columns share one display format built from SQL_intNumDecTotDoc and
         ' _TipoValuta. Setting it after Filtra still works because the format is applied when
         ' cells are painted.

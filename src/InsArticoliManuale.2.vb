@@ -28,7 +28,7 @@ Partial Public Class InsArticoliManuale
 
         End If
 
-        txtDescrizione.Focus()
+        Me.ActiveControl = txtDescrizione
     End Sub
 
 

@@ -40,7 +40,7 @@ Public Class LoginUtente
             cmbUsername.SelectedValue = _IdUtentePredefinito()
         End If
 
-        cmbUsername.Focus()
+        Me.ActiveControl = cmbUsername
 
     End Sub
     Public Sub PopolacmbNomeUtente() ' addestramento combo di scelta

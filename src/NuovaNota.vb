@@ -45,7 +45,7 @@ Public Class NuovaNota
 
             dteDataMemo.Value = Date.Today
 
-            txtMemo.Focus()
+            Me.ActiveControl = txtMemo
 
         End If
 

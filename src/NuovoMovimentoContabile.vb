@@ -89,7 +89,7 @@ Public Class NuovoMovimentoContabile
     End Sub
     Private Sub NuovoMovimento_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Icon = VariabiliGlobali.IconaProgramma
-        txtCercaPerCodConto.Focus()
+        Me.ActiveControl = txtCercaPerCodConto
     End Sub
     ''' <summary>
     ''' Sequence for a fresh entry: clear fields, select the company's default bank, then force

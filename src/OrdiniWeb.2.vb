@@ -195,7 +195,7 @@ Partial Public Class OrdiniWeb
                 lblStatoServizio.ForeColor = System.Drawing.Color.Red
                 'apro il tab di accesso
                 TabConfigurazione.SelectedIndex = 4
-                txtPivaLoginOrdiniWeb.Focus()
+                Me.ActiveControl = txtPivaLoginOrdiniWeb
                 linkAppWebUrl.Visible = False
             Else
                 lblStatoServizio.Text = "ATTIVO"

@@ -25,7 +25,7 @@ Public Class RettificaGiacenza
     Private Sub RettificaGiacenza_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = VariabiliGlobali.IconaProgramma()
 
-        txtNuovaQta.Focus()
+        Me.ActiveControl = txtNuovaQta
 
     End Sub
 

@@ -24,7 +24,7 @@ Public Class RettificaMultipla
 
         Icon = IconaProgramma()
 
-        txtNuovaQta.Focus()
+        Me.ActiveControl = txtNuovaQta
         lblArtSelezionati.Text = "Articoli Selezionati: " & CollectionArtSelect.Count
 
     End Sub

@@ -87,7 +87,7 @@ Partial Public Class Scarica
     ''' </summary>
     Private Sub Scarica_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = VariabiliGlobali.IconaProgramma()
-        Me.txtQtà.Focus()
+        Me.ActiveControl = Me.txtQtà
         VerificaCampiConversioneScaricoMagazzino()
     End Sub
     ''' <summary>

@@ -58,7 +58,7 @@ Partial Public Class SituazionePagamenti
 
         Filtra()
 
-        txtCercaXNominativo.Focus()
+        Me.ActiveControl = txtCercaXNominativo
         ' All four amount columns share one format, built from the number of decimals used for
         ' document totals and the current currency.
         dgPagamenti.Columns("ncol_ImportoDocumento").DefaultCellStyle.Format = RicavaFormattazioneNumeri(SQL_intNumDecTotDoc, _TipoValuta)

@@ -77,7 +77,7 @@ Partial Public Class VBTouch_Screen
 
         End If
 
-        txtBarcode.Focus()
+        Me.ActiveControl = txtBarcode
 
         ' The default warehouse ID is read from the parameters table. A result of 0 falls back to
         ' warehouse ID 1.

@@ -116,7 +116,7 @@ Public Class dlgAnagrafica
 
     Private Sub dlgAnagrafica_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = IconaProgramma()
-        Me.txtCercaXRagSociale.Focus()
+        Me.ActiveControl = Me.txtCercaXRagSociale
     End Sub
 
     Private Sub txtCercaXRagSociale_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCercaXRagSociale.GotFocus

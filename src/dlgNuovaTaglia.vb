@@ -43,7 +43,7 @@ Public Class dlgNuovaTaglia
 
     Private Sub dlgNuovaTaglia_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Icon = IconaProgramma()
-        txtDescrizioneTaglia.Focus()
+        Me.ActiveControl = txtDescrizioneTaglia
     End Sub
 
     Sub SQL_InserisciInTabTaglie()

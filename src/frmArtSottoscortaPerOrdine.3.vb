@@ -143,7 +143,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
 
         ' Focus goes to the grid last, after it has been filled, so keyboard input starts in the
         ' detail rows.
-        Me.dgDettagli.Focus()
+        Me.ActiveControl = Me.dgDettagli
 
     End Sub
 

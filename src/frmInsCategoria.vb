@@ -77,7 +77,7 @@ Public Class frmInsCategoria
         PopolaNomeCategoria()
         cmbCat.Text = Nothing
         bitFiltra = True
-        cmbCat.Focus()
+        Me.ActiveControl = cmbCat
     End Sub
 
     Public Sub PopolaNomeCategoria()
