@@ -179,6 +179,34 @@ Public Class DocumentiAcquistiTests
         End Using
     End Sub
 
+    ' Job: the purchase invoice with stock load (NuovoRegFattCarico) finds the supplier's invoice already registered
+    ' with the same number and date (a day past the 12th), as its save and its number box check it.
+    <Fact>
+    Public Sub FatturaCaricoTrovaFatturaFornitoreGiaRegistrata()
+        Dim scheda = AnagraficheTests.RegistraNominativo(2, "TD44-F1", "TD44 Fornitore", "")
+        Dim forn = CInt(scheda.txtIDAnagrafica.Text)
+        scheda.Close()
+        Dim id = DocumentiTests.RegistraTestata(10, "", forn, "TD44 Fornitore", 44001, 10D, 2.2D)
+        cl._ExecuteNonQueryParam("UPDATE TabDocumenti SET NumFattFornitore = @n, DataFattFornitore = @d WHERE IDDocumento = @id",
+                                 New Dictionary(Of String, Object) From {{"@n", "TD44-1"}, {"@d", New Date(2026, 3, 15)}, {"@id", id}}, "")
+        Using r As New RispostaModali, panel As New Form
+            Dim utentePrima = TabelleBaseTests.UtenteConTuttiIPrivilegi()
+            AperturaForm.NuovoRegFattCarico(panel, 10)
+            Dim fc = Application.OpenForms.OfType(Of Form_FattCaricoMagazzino)().Single()
+            Try
+                fc.txtIDFornitore.Text = CStr(forn)
+                fc.dteDataFattura.Value = New Date(2026, 3, 15)
+                fc.txtNumFatt.Text = "TD44-1"
+                Assert.True(fc.SQL_VerifEsistFatturaFornitore(False))
+                fc.txtNumFatt.Text = "TD44-2"
+                Assert.False(fc.SQL_VerifEsistFatturaFornitore(False))
+            Finally
+                fc.Dispose()
+                intIDUtenteConnesso = utentePrima
+            End Try
+        End Using
+    End Sub
+
     ' Job: a customer return (type 16) duplicated as the archive does it (DuplicaDocumentoDiVendita) opens as a new
     ' return, type 16, not as a supplier DDT (11).
     <Fact>
