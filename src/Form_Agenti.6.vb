@@ -585,7 +585,7 @@ Partial Public Class Form_Agenti
             Case Keys.Enter
                 '[1]Trovato intDGResult (conta i comuni esatti)
                 Dim intDGResult As Integer = ContaNumRecord_Comuni(strCit)
-                If intDGResult = 0 Then   '[1] 
+                If intDGResult <> 1 Then   '[1] 
                     '[2]Non Trovato
                     intElementoSel = 0
 
@@ -608,14 +608,13 @@ Partial Public Class Form_Agenti
 
                 Else  '[1]Trovato intDGResult
 
-                    ' With at least one exact match, the town is loaded by name with ID 0.
+                    ' With exactly one exact match, the town is loaded by name with ID 0; several
+                    ' matches open the list above.
                     ' txtNazione is left as it was, unlike the list path.
                     Dim ds As DataSet
                     ds = DSFiltraDatiComune(strCit, 0)
 
 
-                    ' If the name matches several towns, each row overwrites the previous one, so
-                    ' the last row's province and postcode remain.
                     For num = 0 To ds.Tables.Item(0).Rows.Count - 1
 
                         txtPrF.Text = ds.Tables.Item(0).Rows(num).Item("Sigla").ToString()
