@@ -259,7 +259,7 @@ Partial Public Class Form_Articoli
     ''' <summary>
     ''' Loads every article ID sorted by description and binds txtIDArticolo to that list through a
     ''' new CurrencyManager stored in cm. It then moves to the article whose ID is intIDArt, or,
-    ''' when intIDArt is 0, to one row past the new manager's position.
+    ''' when intIDArt is 0, to the new manager's position.
     ''' </summary>
     Public Sub filldatasetandview(ByVal intIDArt As Integer)
         Dim myADOds As New DataSet
@@ -285,9 +285,9 @@ Partial Public Class Form_Articoli
                 If myADOds.Tables("ARTICOLI").Rows(i).Item("IDArticolo") = intIDArt Then posizAt = i
             Next
         Else
-            ' A new manager over a non-empty list starts at position 0, so this normally selects
-            ' the second row.
-            posizAt = cm.Position + 1
+            ' A new manager over a non-empty list starts at position 0, the first row; the
+            ' navigation button then moves from there.
+            posizAt = cm.Position
         End If
 
         visPosizioneCorrente(posizAt)
