@@ -596,16 +596,4 @@ Partial Public Class Form_FattCaricoMagazzino
         End Try
 
     End Sub
-
-    Private Function NomeFileLibero(ByVal strCartella As String, ByVal strNome As String) As String
-        Dim strBase As String = System.IO.Path.GetFileNameWithoutExtension(strNome)
-        Dim strEst As String = System.IO.Path.GetExtension(strNome)
-        Dim strNuovo As String = strNome
-        Dim n As Integer = 1
-        Do While System.IO.File.Exists(strCartella & "\" & strNuovo)
-            strNuovo = strBase & "_" & n & strEst
-            n += 1
-        Loop
-        Return strNuovo
-    End Function
 End Class

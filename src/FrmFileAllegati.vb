@@ -482,16 +482,4 @@ Public Class FrmFileAllegati
         f.ShowDialog()
     End Sub
 
-    Private Function NomeFileLibero(ByVal strCartella As String, ByVal strNome As String) As String
-        Dim strBase As String = Path.GetFileNameWithoutExtension(strNome)
-        Dim strEst As String = Path.GetExtension(strNome)
-        Dim strNuovo As String = strNome
-        Dim n As Integer = 1
-        Do While File.Exists(strCartella & "\" & strNuovo)
-            strNuovo = strBase & "_" & n & strEst
-            n += 1
-        Loop
-        Return strNuovo
-    End Function
-
 End Class

@@ -1153,4 +1153,20 @@ Module ModuloFunzioniVarie2
         End If
     End Sub
 
+    ''' <summary>
+    ''' The name under which a file can be copied into a folder without overwriting another: the
+    ''' name itself if it is free, else name_1.ext, name_2.ext and so on.
+    ''' </summary>
+    Public Function NomeFileLibero(ByVal strCartella As String, ByVal strNome As String) As String
+        Dim strBase As String = System.IO.Path.GetFileNameWithoutExtension(strNome)
+        Dim strEst As String = System.IO.Path.GetExtension(strNome)
+        Dim strNuovo As String = strNome
+        Dim n As Integer = 1
+        Do While System.IO.File.Exists(strCartella & "\" & strNuovo)
+            strNuovo = strBase & "_" & n & strEst
+            n += 1
+        Loop
+        Return strNuovo
+    End Function
+
 End Module
