@@ -302,9 +302,7 @@ Partial Public Class Form_DDTFornitori
 
         WhiteColor(txtPrezzoIvato)
 
-        ' A period is taken as the decimal mark only when there is no comma; in a formatted
-        ' "1.234,50" the period groups the thousands and is left alone.
-        If txtPrezzoIvato.Text.IndexOf(",") < 0 Then txtPrezzoIvato.Text = txtPrezzoIvato.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPrezzoIvato)
 
         Dim dblPrezzoIvato As Decimal
 
@@ -386,9 +384,7 @@ Partial Public Class Form_DDTFornitori
     Private Sub txtPrezzo_LostFocus(sender As Object, e As EventArgs) Handles txtPrezzo.LostFocus
         WhiteColor(txtPrezzo)
 
-        ' A period is taken as the decimal mark only when there is no comma; in a formatted
-        ' "1.234,50" the period groups the thousands and is left alone.
-        If txtPrezzo.Text.IndexOf(",") < 0 Then txtPrezzo.Text = txtPrezzo.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPrezzo)
 
         Dim dblPrezzo As Decimal
 

@@ -519,9 +519,7 @@ Partial Public Class Form_FattCaricoMagazzino
 
     Private Sub txtPrezzoIvato_LostFocus(sender As Object, e As EventArgs) Handles txtPrezzoIvato.LostFocus
         WhiteColor(txtPrezzoIvato)
-        ' A period is taken as the decimal mark only when there is no comma; in a formatted
-        ' "1.234,50" the period groups the thousands and is left alone.
-        If txtPrezzoIvato.Text.IndexOf(",") < 0 Then txtPrezzoIvato.Text = txtPrezzoIvato.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPrezzoIvato)
 
         Dim valPrezzoIvato As Decimal
         Dim valPrezzo As Decimal
@@ -615,9 +613,7 @@ Partial Public Class Form_FattCaricoMagazzino
     Private Sub txtPrezzo_LostFocus(sender As Object, e As EventArgs) Handles txtPrezzo.LostFocus
         WhiteColor(txtPrezzo)
 
-        ' A period is taken as the decimal mark only when there is no comma; in a formatted
-        ' "1.234,50" the period groups the thousands and is left alone.
-        If txtPrezzo.Text.IndexOf(",") < 0 Then txtPrezzo.Text = txtPrezzo.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPrezzo)
 
         Dim valPrezzo As Decimal
         Dim valPrezzoIvato As Decimal

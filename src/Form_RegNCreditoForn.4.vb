@@ -88,9 +88,7 @@ Partial Public Class Form_RegNCreditoForn
 
     Private Sub txtImporto_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtImporto.LostFocus
         WhiteColor(txtImporto)
-        ' A period is taken as the decimal mark only when there is no comma; in a formatted
-        ' "1.234,50" the period groups the thousands and is left alone.
-        If txtImporto.Text.IndexOf(",") < 0 Then txtImporto.Text = txtImporto.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtImporto)
         Dim [cDec] As Decimal
 
         ' An empty box, a lone comma or a lone minus, all allowed by txtImporto_KeyPress, become

@@ -1260,9 +1260,7 @@ Public Class Form_SpeseCalcolate
     ''' </summary>
     Private Sub txtImporto_LostFocus(sender As Object, e As EventArgs) Handles txtImporto.LostFocus
         WhiteColor(txtImporto)
-        ' A period is taken as the decimal mark only when there is no comma; in a formatted
-        ' "1.234,50" the period groups the thousands and is left alone.
-        If txtImporto.Text.IndexOf(",") < 0 Then txtImporto.Text = txtImporto.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtImporto)
 
         Dim Prezzo As Decimal
         If Len2(txtImporto.Text) = 0 Then
@@ -1294,9 +1292,7 @@ Public Class Form_SpeseCalcolate
     ''' </summary>
     Private Sub txtImportoIvato_LostFocus(sender As Object, e As EventArgs) Handles txtImportoIvato.LostFocus
         WhiteColor(txtImportoIvato)
-        ' A period is taken as the decimal mark only when there is no comma; in a formatted
-        ' "1.234,50" the period groups the thousands and is left alone.
-        If txtImportoIvato.Text.IndexOf(",") < 0 Then txtImportoIvato.Text = txtImportoIvato.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtImportoIvato)
 
         Dim PrzIvato As Decimal
         If Len2(txtImportoIvato.Text) = 0 Then

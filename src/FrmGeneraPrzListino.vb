@@ -387,9 +387,7 @@ Public Class FrmGeneraPrzListino
     ''' </summary>
     Private Sub txtPrzBaseIvaEsclusa_LostFocus(sender As Object, e As EventArgs) Handles txtPrzBaseIvaEsclusa.LostFocus
         WhiteColor(txtPrzBaseIvaEsclusa)
-        ' A period is taken as the decimal mark only when there is no comma; in a formatted
-        ' "1.234,50" the period groups the thousands and is left alone.
-        If txtPrzBaseIvaEsclusa.Text.IndexOf(",") < 0 Then txtPrzBaseIvaEsclusa.Text = txtPrzBaseIvaEsclusa.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPrzBaseIvaEsclusa)
 
         Dim valPreIva As Decimal
 
@@ -430,9 +428,7 @@ Public Class FrmGeneraPrzListino
     ''' </summary>
     Private Sub txtPrzBaseIvato_LostFocus(sender As Object, e As EventArgs) Handles txtPrzBaseIvato.LostFocus
         WhiteColor(txtPrzBaseIvato)
-        ' A period is taken as the decimal mark only when there is no comma; in a formatted
-        ' "1.234,50" the period groups the thousands and is left alone.
-        If txtPrzBaseIvato.Text.IndexOf(",") < 0 Then txtPrzBaseIvato.Text = txtPrzBaseIvato.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPrzBaseIvato)
 
         Dim valIvato As Decimal
 
