@@ -425,7 +425,7 @@ Partial Public Class Form_DDTFornitori
                 Me.cmbNazione_D.Text = sNazione
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -551,6 +551,8 @@ Partial Public Class Form_DDTFornitori
 
             End If
         Catch ex As Exception
+            MessageBox.Show("Errore durante il calcolo del numero documento." & vbCrLf & ex.Message,
+                            "Numerazione documento", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
