@@ -281,8 +281,11 @@ Partial Public Class Form_DDTFornitori
         Dim dsDoc As New DataSet()
 
         cn.Open()
-        cm.Fill(dsDoc, "TabDocumenti_Dettaglio")
-        cn.Close()
+        Try
+            cm.Fill(dsDoc, "TabDocumenti_Dettaglio")
+        Finally
+            cn.Close()
+        End Try
 
         ' Two or more referencing documents give "più Documenti". One, or none, gives
         ' strDescrizioneDocumento. For example, an order taken into two delivery notes yields two
