@@ -718,6 +718,13 @@ Partial Public Class Form_DDTFornitori
 
         colonnacorrente = dgDettagli.CurrentCell.ColumnIndex
 
+        If TypeOf e.Control Is TextBox Then
+            textbx = e.Control
+            RemoveHandler textbx.KeyPress, AddressOf TextBox_KeyPress
+            RemoveHandler textbx.KeyPress, AddressOf TextBox_sconti_KeyPress
+            RemoveHandler textbx.KeyPress, AddressOf MaskedtxtBox_KeyPress
+        End If
+
         If colonnacorrente = nCol_Quantità Or colonnacorrente = ncol_PrzIvaEscl Or colonnacorrente = ncol_PrzIvaIncl Then
             textbx = e.Control     ' memorizza l'oggetto puntato in TextBox 
             AddHandler textbx.KeyPress, AddressOf TextBox_KeyPress    ' intercetta il TextBox
