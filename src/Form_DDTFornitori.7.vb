@@ -706,11 +706,12 @@ Partial Public Class Form_DDTFornitori
                             Dim posSerialeLotto As Integer = strBarcode.IndexOf("(21)")
                             Dim posDataScad As Integer = strBarcode.IndexOf("(17)")
 
-                            If posSerialeLotto < 0 OrElse posDataScad < 0 OrElse posDataScad <= (posSerialeLotto + 4) Then
+                            Dim fineSerialeLotto As Integer = If(posDataScad > posSerialeLotto, posDataScad, strBarcode.Length)
+                            If posSerialeLotto < 0 OrElse posDataScad < 0 OrElse fineSerialeLotto <= (posSerialeLotto + 4) Then
                                 SubSelezionaTutto()
                             Else
 
-                                Dim lunSerialeLotto As Integer = posDataScad - (posSerialeLotto + 4)
+                                Dim lunSerialeLotto As Integer = fineSerialeLotto - (posSerialeLotto + 4)
 
                                 If lunSerialeLotto <= 0 Then
                                     SubSelezionaTutto()
