@@ -428,7 +428,7 @@ Partial Public Class Form_DDTFornitori
         If Len2(txtScontoTot.Text) = 0 Then
             valuta = 0
         Else
-            valuta = Convert.ToSingle(txtScontoTot.Text)
+            valuta = Convert.ToDecimal(txtScontoTot.Text)
         End If
         '*** Assegna il valore alla maschera e formatto il numero dei decimali **********************************************************
         txtScontoTot.Text = FormatNumber(valuta, SQL_intNumDecTotDoc)
