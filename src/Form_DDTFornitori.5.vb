@@ -99,17 +99,17 @@ Partial Public Class Form_DDTFornitori
 
             ' For each spesa column, both an empty value and DBNull count as missing, so
             ' description becomes Nothing and amounts become 0.
-            If (Len2(myReader.Item("DescrizioneSpesa")) = 0 Or myReader.Item("DescrizioneSpesa") Is DBNull.Value) Then
+            If (myReader.Item("DescrizioneSpesa") Is DBNull.Value OrElse Len2(myReader.Item("DescrizioneSpesa")) = 0) Then
                 txtSpesa.Text = Nothing
             Else
                 txtSpesa.Text = myReader.Item("DescrizioneSpesa")
             End If
-            If (Len2(myReader.Item("PrezzoSpesa")) = 0 Or myReader.Item("PrezzoSpesa") Is DBNull.Value) Then
+            If (myReader.Item("PrezzoSpesa") Is DBNull.Value OrElse Len2(myReader.Item("PrezzoSpesa")) = 0) Then
                 DecImportoSpese = 0
             Else
                 DecImportoSpese = myReader.Item("PrezzoSpesa")
             End If
-            If (Len2(myReader.Item("AliqIVASpesa")) = 0 Or myReader.Item("AliqIVASpesa") Is DBNull.Value) Then
+            If (myReader.Item("AliqIVASpesa") Is DBNull.Value OrElse Len2(myReader.Item("AliqIVASpesa")) = 0) Then
                 decAliqIVASpesa = 0
             Else
                 decAliqIVASpesa = myReader.Item("AliqIVASpesa")
@@ -137,7 +137,7 @@ Partial Public Class Form_DDTFornitori
             txtImpostaSpesa.Text = FormatNumber(ImpostaSpesa, SQL_intNumDecTotDoc)
 
             ' A missing discount is shown as zero formatted to the document decimals.
-            If (Len2(myReader.Item("Sconto")) = 0 Or myReader.Item("Sconto") Is DBNull.Value) Then
+            If (myReader.Item("Sconto") Is DBNull.Value OrElse Len2(myReader.Item("Sconto")) = 0) Then
                 txtScontoTot.Text = FormatNumber(0, SQL_intNumDecTotDoc)
             Else
                 txtScontoTot.Text = FormatNumber(myReader.Item("Sconto"), SQL_intNumDecTotDoc)
@@ -191,7 +191,7 @@ Partial Public Class Form_DDTFornitori
             ' makes overrides it.
             FiltraPagamentiAlFornitore(intIDDoc, intTipoDocumento)
 
-            If (Len2(myReader.Item("Acconto")) = 0 Or myReader.Item("Acconto") Is DBNull.Value) Then
+            If (myReader.Item("Acconto") Is DBNull.Value OrElse Len2(myReader.Item("Acconto")) = 0) Then
             Else
                 Dim decTotalePagato As Decimal
                 decTotalePagato = myReader.Item("Acconto")
