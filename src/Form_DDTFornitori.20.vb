@@ -549,8 +549,8 @@ Partial Public Class Form_DDTFornitori
         ' ID and False.
         If Registra Then
             If Mod_FunzioniSQL._VerificaNumerazioneEsistente(strNumDocFatt, 0, intTipoDocumento, True, intAnnoDocumento) > 0 Then
-                ' Renumbering uses today's year, not the year the document had before.
-                DataDocumento = VariabiliGlobali.DataNow().Date
+                ' Renumbering uses the year of the registration date the document is saved with.
+                DataDocumento = dteDataRegDoc.Value.Date
                 intAnnoDocumento = DataDocumento.Year
                 If VerificaLunghezzaNulla.Len2(cmbNr2.Text) = 0 Then
                     strNr2 = ""
