@@ -142,8 +142,11 @@ Partial Public Class Form_DDTFornitori
             '*** Conversione variabile QUANTITA *********************************************************************************
             If Len2(txtQta.Text) = 0 Then
                 QuantitaInRiga = 0
-            Else
-                QuantitaInRiga = Convert.ToSingle(txtQta.Text)
+            ElseIf Not Single.TryParse(txtQta.Text, QuantitaInRiga) Then
+                MessageBoxAutoClose.Show("Inserire una quantità valida!", "Attenzione")
+                txtQta.Focus()
+                insPrzManuale = False
+                Exit Sub
             End If
 
             '**********************************************************************************************************************
