@@ -139,11 +139,6 @@ Partial Public Class Form_DDTFornitori
             Dim intIDarticolo As Integer
             Dim intIDTipologiaArt As Integer
 
-            curSconto1 = dgDettagli.Item(nCol_Sconto1, nRow).Value
-            curSconto2 = dgDettagli.Item(nCol_Sconto2, nRow).Value
-            curSconto3 = dgDettagli.Item(nCol_Sconto3, nRow).Value
-            curSconto4 = dgDettagli.Item(nCol_Sconto4, nRow).Value
-            curSconto5 = dgDettagli.Item(nCol_Sconto5, nRow).Value
             intIDarticolo = dgDettagli.Item(nCol_IDarticolo, nRow).Value
 
             If ncol = nCol_Quantità Then
