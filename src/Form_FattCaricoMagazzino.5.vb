@@ -962,9 +962,9 @@ Partial Public Class Form_FattCaricoMagazzino
         If Len2(txtScontoTot.Text) = 0 Then
             dcScontoTot = 0
         Else
-            ' Text that is not numeric makes Convert.ToSingle raise an exception, which this
+            ' Text that is not numeric makes Convert.ToDecimal raise an exception, which this
             ' handler does not catch.
-            dcScontoTot = Convert.ToSingle(txtScontoTot.Text)
+            dcScontoTot = Convert.ToDecimal(txtScontoTot.Text)
         End If
 
         ' The discount is rewritten with SQL_intNumDecTotDoc decimal places. For example, "10"
