@@ -799,6 +799,10 @@ Partial Public Class Form_FattCaricoMagazzino
 
             ' An empty grid has nothing to delete.
             If dgDettagli.RowCount = 0 Then Exit Sub
+            If dgDettagli.CurrentCell Is Nothing Then
+                MessageBoxAutoClose.Show("Riga non selezionata", "Attenzione")
+                Exit Sub
+            End If
             ' The row to delete is the one holding the current cell. Its description cell is then
             ' marked as selected.
             Dim intIdxGriglia As Integer = dgDettagli.CurrentCell.RowIndex
@@ -806,11 +810,6 @@ Partial Public Class Form_FattCaricoMagazzino
 
             dgDettagli.Item(nCol_Descrizione, intIdxGriglia).Selected = True
             dgDettagli.CurrentRow.Selected = True
-
-            If dgDettagli.CurrentCell Is Nothing Then
-                MessageBoxAutoClose.Show("Riga non selezionata", "Attenzione")
-                Exit Sub
-            End If
 
             If dgDettagli.CurrentRow.Selected = False Then
                 MessageBoxAutoClose.Show("Riga non selezionata", "Attenzione")
