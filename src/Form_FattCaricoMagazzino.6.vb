@@ -64,6 +64,7 @@ Partial Public Class Form_FattCaricoMagazzino
             End If
 
         Loop
+        dr.Close()
 
         ' Worked example: price 100 and rate 22 give 100 × 22 / 100 = 22. The value is not rounded
         ' here; FormatNumber rounds it only for display, to SQL_intNumDecTotDoc decimals.
