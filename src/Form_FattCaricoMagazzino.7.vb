@@ -610,6 +610,7 @@ Partial Public Class Form_FattCaricoMagazzino
             ' whether or not a row was inserted.
             frmPagamento.CalcolaRataInizialePerInserimento()
             frmPagamento.ShowDialog()
+            frmPagamento.Dispose()
             RicalcolaSaldoPagamenti()
         Catch ex As Exception
             MessageBox.Show("Errore durante l'aggiunta dell'acconto/scadenza." & vbCrLf & ex.Message, "Gestione pagamento", MessageBoxButtons.OK, MessageBoxIcon.Error)
