@@ -187,6 +187,7 @@ Partial Public Class Form_FattCaricoMagazzino
             ' ShowDialog blocks until the user closes the dialog, so the recalculation below
             ' always runs afterwards, whether or not the user confirmed a change.
             frm.ShowDialog()
+            frm.Dispose()
 
             RicalcolaSaldoPagamenti()
 
