@@ -315,7 +315,7 @@ Partial Public Class Form_FattCaricoMagazzino
             dataVersAssegni = ToNullableDate(dgRatePagamenti.Item("ColDataVersAssegni", counter1).Value)
             bitAcconto = CBool(dgRatePagamenti.Item("dgAcconto", counter1).Value)
 
-            If dgRatePagamenti.Item("dgNote", counter1).Value <> Nothing Then
+            If Not IsDBNull(dgRatePagamenti.Item("dgNote", counter1).Value) AndAlso dgRatePagamenti.Item("dgNote", counter1).Value IsNot Nothing Then
                 strNote = CStr(dgRatePagamenti.Item("dgNote", counter1).Value)
             Else
                 strNote = ""
