@@ -34,13 +34,14 @@ Partial Public Class Form_FattCaricoMagazzino
             ' Starting quantity of the matched row; it is written back unchanged unless the
             ' typology-3 branch adds to it.
             a = dgDettagli.Item(nCol_Quantità, IDRigaArtIns).Value
-            ' Typology 2 leaves the matched row's quantity as it was and adds a separate row
-            ' through InserisciArticoloInRiga; any other value except 3 only refreshes the stock
-            ' flag and totals of the matched row.
+            ' Typology 2 adds a separate row through InserisciArticoloInRiga and returns with the
+            ' matched row unchanged; any other value except 3 only refreshes the stock flag and
+            ' totals of the matched row.
             If intIDTipologiaArt = 2 Then
                 '--Inserimento solo quantità corrispondente al seriale 
                 InserisciArticoloInRiga(qtaDaInserire, intIDMag, intIDArt, strNumSerialeLotto, dataScadlotto, Nothing, Nothing, _
                                         Nothing, Nothing, Nothing, Nothing, DataProdLotto)
+                Exit Sub
             ElseIf intIDTipologiaArt = 3 Then
                 '--verifica la presenza uguale
                 If MessageBox.Show("Seriali caricati più di una volta! " & vbCrLf & "Vuoi procedere comunque?", My.Application.Info.Title, _
