@@ -575,6 +575,7 @@ Partial Public Class Form_FattCaricoMagazzino
                     conta += 1
 
                 Loop  '(dr3.Read()
+                dr3.Close()
 
             End If
 
