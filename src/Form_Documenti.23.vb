@@ -420,8 +420,7 @@ Partial Public Class Form_Documenti
 
     ''' <summary>
     ''' Restores the colour, then rewrites the amount with the number of decimals set for document
-    ''' totals. Empty text becomes 0. Other text is converted implicitly to Decimal, which throws on
-    ''' text that is not numeric.
+    ''' totals. Empty text, and text that is not a number such as a lone "-", becomes 0.
     ''' </summary>
     Private Sub txtImportoSpese_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtImportoSpese.LostFocus
 
@@ -432,7 +431,7 @@ Partial Public Class Form_Documenti
         If VerificaLunghezzaNulla.Len2(txtImportoSpese.Text) = 0 Then
             doubValore = 0
         Else
-            doubValore = txtImportoSpese.Text
+            If Not Decimal.TryParse(txtImportoSpese.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, doubValore) Then doubValore = 0
         End If
 
         txtImportoSpese.Text = FormatNumber(doubValore, ModSQL_TabParametri.SQL_intNumDecTotDoc(), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
@@ -454,7 +453,7 @@ Partial Public Class Form_Documenti
         If VerificaLunghezzaNulla.Len2(txtAliqIvaSpesa.Text) = 0 Then
             doubValore = 0
         Else
-            doubValore = txtAliqIvaSpesa.Text
+            If Not Decimal.TryParse(txtAliqIvaSpesa.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, doubValore) Then doubValore = 0
         End If
 
         txtAliqIvaSpesa.Text = FormatNumber(doubValore, ModSQL_TabParametri.SQL_intNumDecTotDoc(), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
