@@ -284,8 +284,11 @@ Partial Public Class Form_Documenti
         ds = New DataSet
 
         cn.Open()
-        da.Fill(ds, "TabDocumenti_Dettaglio")
-        cn.Close()
+        Try
+            da.Fill(ds, "TabDocumenti_Dettaglio")
+        Finally
+            cn.Close()
+        End Try
 
         If ds.Tables("TabDocumenti_Dettaglio").Rows.Count > 1 Then
             strStatoDocIncluso = "più Documenti"
