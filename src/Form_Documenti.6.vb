@@ -545,8 +545,7 @@ Partial Public Class Form_Documenti
     ''' <summary>
     ''' Fills the first delivery address from the municipality chosen in Elenco_ComuniRegistrati,
     ''' which reports its choice through intElementoSel. The country is always set to the
-    ''' description stored for ISO code IT. Any error is swallowed, leaving whatever was filled so
-    ''' far.
+    ''' description stored for ISO code IT. Any error is shown, leaving whatever was filled so far.
     ''' </summary>
     Private Sub btnComuneD1_Click(sender As Object, e As System.EventArgs) Handles btnComuneD1.Click
         Try
@@ -579,6 +578,7 @@ Partial Public Class Form_Documenti
             cmbNazione_D.Text = stringaNazione
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         ' ------------------------------------------
@@ -612,6 +612,7 @@ Partial Public Class Form_Documenti
             Dim stringaNazione As String = Trim(SQL_DescrizioneInTab_CodiciISOStati("WHERE CodISO = 'IT'"))
             cmbNazione_D2.Text = stringaNazione
         Catch ex As Exception
+            MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 
