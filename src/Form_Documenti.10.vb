@@ -362,7 +362,7 @@ Partial Public Class Form_Documenti
     ''' The four lookup buttons share one pattern. The shared intElementoSel is reset, the current
     ''' text is remembered, and the lookup form is opened. The combo is then refilled, and finally
     ''' either the ID picked there is selected or the old text is put back. Any exception is caught
-    ''' and discarded.
+    ''' and its message shown.
     ''' </summary>
     Private Sub btnAMezzo_Click(sender As Object, e As EventArgs) Handles btnAMezzo.Click
         Try
@@ -386,6 +386,7 @@ Partial Public Class Form_Documenti
                 cmbAMezzo.SelectedValue = intElementoSel
             End If
         Catch ex As Exception
+            MessageBoxAutoClose.Show(ex.Message, "Attenzione")
         End Try
     End Sub
 
@@ -409,6 +410,7 @@ Partial Public Class Form_Documenti
                 cmbCausale.SelectedValue = intElementoSel
             End If
         Catch ex As Exception
+            MessageBoxAutoClose.Show(ex.Message, "Attenzione")
         End Try
     End Sub
 
@@ -432,6 +434,7 @@ Partial Public Class Form_Documenti
                 cmbPorto.SelectedValue = intElementoSel
             End If
         Catch ex As Exception
+            MessageBoxAutoClose.Show(ex.Message, "Attenzione")
         End Try
     End Sub
 
@@ -454,6 +457,7 @@ Partial Public Class Form_Documenti
                 cmbAspetto.SelectedValue = intElementoSel
             End If
         Catch ex As Exception
+            MessageBoxAutoClose.Show(ex.Message, "Attenzione")
         End Try
     End Sub
 #End Region
