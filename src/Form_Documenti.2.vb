@@ -323,10 +323,31 @@ Partial Public Class Form_Documenti
 
         End Select
 
-        ' Runs after the per-type setup, so when cost centres are enabled the CentroDiCosto column
-        ' is forced visible regardless of the setting applied in Impostazioni_DDT.
+        ' Runs after the per-type setup; when cost centres are enabled for the company the
+        ' CentroDiCosto column follows the per-type setting (counter sales have none and show it).
         If cl.sqlScalar_bit("SELECT CentriDiCosto FROM TAB_PARAMETRI WHERE IDAzienda = " & intIDAziendaCorrente & "") = True Then
-            dgDettagli.Columns("CentroDiCosto").Visible = True
+            Select Case intTipoDocumento
+                Case eTipoDoc.Ddt
+                    dgDettagli.Columns("CentroDiCosto").Visible = _MostraColInDDT("vis_CentroDiCosto")
+                Case eTipoDoc.Fatture
+                    dgDettagli.Columns("CentroDiCosto").Visible = _MostraColInFattureV("vis_CentroDiCosto")
+                Case eTipoDoc.FatturaProforma
+                    dgDettagli.Columns("CentroDiCosto").Visible = _MostraColInFattProforma("vis_CentroDiCosto")
+                Case eTipoDoc.OrdineAlFornitore
+                    dgDettagli.Columns("CentroDiCosto").Visible = Mod_CreaFileCfgORDACQ._MostraColInOrdineAcq("vis_CentroDiCosto")
+                Case eTipoDoc.OrdiniCliente
+                    dgDettagli.Columns("CentroDiCosto").Visible = Mod_CreaFileCfgORDVEN._MostraColInOrdineV("vis_CentroDiCosto")
+                Case eTipoDoc.Preventivi
+                    dgDettagli.Columns("CentroDiCosto").Visible = _MostraColInPrev("vis_CentroDiCosto")
+                Case eTipoDoc.RicevuteFiscale
+                    dgDettagli.Columns("CentroDiCosto").Visible = _MostraColonna("vis_CentroDiCosto", "9")
+                Case eTipoDoc.notediAccredito
+                    dgDettagli.Columns("CentroDiCosto").Visible = Mod_CreaFileCfgNC._MostraColInFattureNC("vis_CentroDiCosto")
+                Case eTipoDoc.DocumentoDiTrasportoFornitore
+                    dgDettagli.Columns("CentroDiCosto").Visible = Mod_CreaFileCfgDDT._MostraColInDDTResoAFornitore("vis_CentroDiCosto")
+                Case Else
+                    dgDettagli.Columns("CentroDiCosto").Visible = True
+            End Select
             btnCentriDiCosto.Visible = True
             cmbCentriDiCosto.Visible = True
             lnkcancellaCentriCosto.Visible = True
