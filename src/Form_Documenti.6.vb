@@ -48,9 +48,9 @@ Partial Public Class Form_Documenti
 #Region "Gestione Prezzo IVATO"
     Private Sub txtPrezzoIvato_LostFocus(sender As Object, e As System.EventArgs) Handles txtPrezzoIvato.LostFocus
         VariabiliGlobali.WhiteColor(txtPrezzoIvato)
-        ' Both separators are accepted, but the text is normalised to a comma before the
-        ' string-to-Decimal conversion below.
-        txtPrezzoIvato.Text = txtPrezzoIvato.Text.Replace(".", ",")
+        ' Both separators are accepted: a dot is read as the decimal comma before the
+        ' string-to-Decimal conversion below, unless the text is grouped in thousands.
+        PuntoComeVirgolaDecimale(txtPrezzoIvato)
 
         Dim valPrezzo_TB As Decimal
         If Len2(txtPrezzoIvato.Text) Then
@@ -136,7 +136,7 @@ Partial Public Class Form_Documenti
 
     Private Sub txtPrezzo_LostFocus(sender As Object, e As System.EventArgs) Handles txtPrezzo.LostFocus
         WhiteColor(txtPrezzo)
-        txtPrezzo.Text = txtPrezzo.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPrezzo)
 
         Dim valPrezzo_TB As Decimal
         ' Same parsing rules as the gross field: empty text, a lone "," or a lone "-" gives 0.
