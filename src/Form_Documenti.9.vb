@@ -259,10 +259,11 @@ Partial Public Class Form_Documenti
         ' dblValore is a Single, so about seven significant digits survive: typing "1234567,89"
         ' comes back as "1234568".
         Dim dblValore As Single
-        ' Points become commas before conversion, so "2.5" becomes "2,5"; the number this gives
-        ' depends on the current culture's decimal separator, and with a comma separator it is
-        ' 2.5.
-        txtQta.Text = txtQta.Text.Replace(".", ",")
+        ' Points become commas before conversion when the text has no comma, so "2.5" becomes
+        ' "2,5"; the number this gives depends on the current culture's decimal separator, and
+        ' with a comma separator it is 2.5. In "1.234,50" the period groups the thousands and is
+        ' left alone.
+        If txtQta.Text.IndexOf(",") < 0 Then txtQta.Text = txtQta.Text.Replace(".", ",")
         ' Empty text, a lone comma and a lone minus sign are partial entries that would not
         ' convert, so each becomes 0.
         If Len2(txtQta.Text) = 0 Then
