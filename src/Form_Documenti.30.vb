@@ -148,11 +148,11 @@ Partial Public Class Form_Documenti
     End Sub
 
     ''' <summary>
-    ''' txtIDDoc is converted before the dialog opens, so text that is not an integer throws at once
-    ''' and no file is chosen.
+    ''' Outside Registra mode txtIDDoc is converted before the dialog opens, so text that is not an
+    ''' integer throws at once and no file is chosen.
     ''' </summary>
     Sub SelezionaEInserisciAllegato()
-        Dim intIDAllegato As Integer = Convert.ToInt32(txtIDDoc.Text)
+        Dim intIDAllegato As Integer = If(Registra, 0, Convert.ToInt32(txtIDDoc.Text))
 
         With OpenFileDialog1
             .FileName = ""
@@ -199,9 +199,15 @@ Partial Public Class Form_Documenti
                         If Not System.IO.Directory.Exists(strpath) Then IO.Directory.CreateDirectory(strpath)
                         If Len2(dir) <> 0 Then
                             ' A file with the same name already in the destination is not
-                            ' replaced, and the new record then points at that existing file.
+                            ' replaced. A file from another folder is copied under a free name,
+                            ' which is registered; one picked in the destination is registered
+                            ' as it is.
                             If Not System.IO.File.Exists(strpath + "\" + nomefile) Then
                                 System.IO.File.Copy((dir + "\" + nomefile), (strpath + "\" + nomefile), True)
+                            ElseIf String.Compare(System.IO.Path.GetFullPath(dir), System.IO.Path.GetFullPath(strpath), True) <> 0 Then
+                                Dim strNomeOrigine As String = nomefile
+                                nomefile = NomeFileLibero(strpath, nomefile)
+                                System.IO.File.Copy((dir + "\" + strNomeOrigine), (strpath + "\" + nomefile), False)
                             End If
                         End If
                         Sql_RegistraFileAllegato(strpath, nomefile, "TabDocumenti", intIDAllegato, False)
@@ -214,6 +220,10 @@ Partial Public Class Form_Documenti
                         If Len2(dir) <> 0 Then
                             If Not System.IO.File.Exists(strpath + "\" + nomefile) Then
                                 System.IO.File.Copy((dir + "\" + nomefile), (strpath + "\" + nomefile), True)
+                            ElseIf String.Compare(System.IO.Path.GetFullPath(dir), System.IO.Path.GetFullPath(strpath), True) <> 0 Then
+                                Dim strNomeOrigine As String = nomefile
+                                nomefile = NomeFileLibero(strpath, nomefile)
+                                System.IO.File.Copy((dir + "\" + strNomeOrigine), (strpath + "\" + nomefile), False)
                             End If
                         End If
                         Sql_RegistraFileAllegato(strpath, nomefile, "TabDocumenti", intIDAllegato, False)
@@ -260,7 +270,7 @@ Partial Public Class Form_Documenti
         Try
 
             If dgFileAllegati.RowCount = 0 Then Exit Sub
-            Dim intIDAllegato As Integer = Convert.ToInt32(txtIDDoc.Text)
+            Dim intIDAllegato As Integer = If(Registra, 0, Convert.ToInt32(txtIDDoc.Text))
 
             Dim colRow As New Collection
             colRow.Clear()
@@ -401,10 +411,14 @@ Partial Public Class Form_Documenti
                     If Not System.IO.Directory.Exists(strpath1) Then IO.Directory.CreateDirectory(strpath1)
                     If Len2(strPathAllegato) <> 0 Then
                         ' As on insert, an existing destination file with the same name is kept
-                        ' and the record points at it.
+                        ' and a file from another folder is copied and registered under a free name.
                         If Not System.IO.File.Exists(strpath1 + "\" + nomefileDest) Then
                             System.IO.File.Copy((strPathAllegato + "\" + nomefileDest), (strpath1 + "\" + nomefileDest),
                                                                                         True)
+                        ElseIf String.Compare(System.IO.Path.GetFullPath(strPathAllegato), System.IO.Path.GetFullPath(strpath1), True) <> 0 Then
+                            Dim strNomeOrigine As String = nomefileDest
+                            nomefileDest = NomeFileLibero(strpath1, nomefileDest)
+                            System.IO.File.Copy((strPathAllegato + "\" + strNomeOrigine), (strpath1 + "\" + nomefileDest), False)
                         End If
                     End If
                     Sql_RegistraFileAllegato(strpath1, nomefileDest, strNomeTab, IDDoc, bitExpInFatt)
@@ -415,6 +429,10 @@ Partial Public Class Form_Documenti
                         If Not System.IO.File.Exists(strpath1 + "\" + nomefileDest) Then
                             System.IO.File.Copy((strPathAllegato + "\" + nomefileDest), (strpath1 + "\" + nomefileDest),
                                                                                    True)
+                        ElseIf String.Compare(System.IO.Path.GetFullPath(strPathAllegato), System.IO.Path.GetFullPath(strpath1), True) <> 0 Then
+                            Dim strNomeOrigine As String = nomefileDest
+                            nomefileDest = NomeFileLibero(strpath1, nomefileDest)
+                            System.IO.File.Copy((strPathAllegato + "\" + strNomeOrigine), (strpath1 + "\" + nomefileDest), False)
                         End If
                     End If
                     Sql_RegistraFileAllegato(strpath1, nomefileDest, strNomeTab, IDDoc, bitExpInFatt)
