@@ -504,9 +504,9 @@ Partial Public Class Form_Documenti
         For Each row As DataGridViewRow In dgDettagli.Rows
 
             indice = row.Index
-            codArt_DOC = row.Cells("CodArticolo").Value.ToString
-            LottoDOC = row.Cells("SerialeLotto").Value.ToString
-            dataScadLotto_DOC = row.Cells("DataScadLotto").Value.ToString
+            codArt_DOC = Convert.ToString(row.Cells("CodArticolo").Value)
+            LottoDOC = Convert.ToString(row.Cells("SerialeLotto").Value)
+            dataScadLotto_DOC = Convert.ToString(row.Cells("DataScadLotto").Value)
 
             If codArt_DOC = codArt_WMS And LottoDOC = numlotto_WMS And dataScadLotto_DOC = dataScadLotto_WMS Then
                 ' The quantity is set and the row is recalculated immediately through
