@@ -616,14 +616,7 @@ Partial Public Class Form_DDTFornitori
                             ' A file of the same name already in the archive is not replaced. A file
                             ' from another folder is copied under a free name, which is then
                             ' registered; one picked in the archive folder is registered as it is.
-                            If Not System.IO.File.Exists(strSorgentePath & "\" & strFileName) Then
-                                'Copia il file nella cartella Locale
-                                System.IO.File.Copy(strPath & "\" & strFileName, strSorgentePath & "\" & strFileName, True)
-                            ElseIf String.Compare(System.IO.Path.GetFullPath(strPath), System.IO.Path.GetFullPath(strSorgentePath), True) <> 0 Then
-                                Dim strNomeOrigine As String = strFileName
-                                strFileName = NomeFileLibero(strSorgentePath, strFileName)
-                                System.IO.File.Copy(strPath & "\" & strNomeOrigine, strSorgentePath & "\" & strFileName, False)
-                            End If
+                            strFileName = CopiaAllegatoInCartella(strPath, strSorgentePath, strFileName)
                         End If
 
                         'Registra Allegato 
@@ -642,14 +635,7 @@ Partial Public Class Form_DDTFornitori
 
                         'Se il percorso del file non è vuoto e il file non esiste nella cartella di destinazione
                         If Not Len2(strPath) = 0 Then
-                            If Not System.IO.File.Exists(strSorgentePath & "\" & strFileName) Then
-                                'Copia il file nella cartella indicata dal Ini Personalizzato
-                                System.IO.File.Copy(strPath & "\" & strFileName, strSorgentePath & "\" & strFileName, True)
-                            ElseIf String.Compare(System.IO.Path.GetFullPath(strPath), System.IO.Path.GetFullPath(strSorgentePath), True) <> 0 Then
-                                Dim strNomeOrigine As String = strFileName
-                                strFileName = NomeFileLibero(strSorgentePath, strFileName)
-                                System.IO.File.Copy(strPath & "\" & strNomeOrigine, strSorgentePath & "\" & strFileName, False)
-                            End If
+                            strFileName = CopiaAllegatoInCartella(strPath, strSorgentePath, strFileName)
                         End If
 
                         'Registra Allegato 

@@ -63,16 +63,10 @@ Partial Public Class Form_DDTFornitori
                         IO.Directory.CreateDirectory(strPathCartella_AllegatiDoc)
                     End If
 
-                    Dim strNomeFileDest As String = strNomeFile
                     If Len2(strPercorso) Then
-                        If IO.File.Exists(strPathCartella_AllegatiDoc & "\" & strNomeFile) AndAlso String.Compare(IO.Path.GetFullPath(strPercorso), IO.Path.GetFullPath(strPathCartella_AllegatiDoc), True) <> 0 Then
-                            strNomeFileDest = NomeFileLibero(strPathCartella_AllegatiDoc, strNomeFile)
-                        End If
-                        If Not IO.File.Exists(strPathCartella_AllegatiDoc & "\" & strNomeFileDest) Then
-                            IO.File.Copy(strPercorso & "\" & strNomeFile, strPathCartella_AllegatiDoc & "\" & strNomeFileDest, True)
-                        End If
+                        strNomeFile = CopiaAllegatoInCartella(strPercorso, strPathCartella_AllegatiDoc, strNomeFile)
                     End If
-                    Sql_RegistraFileAllegato(strPathCartella_AllegatiDoc, strNomeFileDest, strNomeTabella, intIDDDT, bitRxpInFattPA)
+                    Sql_RegistraFileAllegato(strPathCartella_AllegatiDoc, strNomeFile, strNomeTabella, intIDDDT, bitRxpInFattPA)
 
                 Case "Personalizzato"
                     Dim strPathCartella_AllegatiDoc As String = Mod_CreaFileConfig._pathAllegatoDocumenti
@@ -81,16 +75,10 @@ Partial Public Class Form_DDTFornitori
                     End If
 
                     'Se la stringa 'strPercorso è vuota vuol dire che il file è stato inserito durante l'inserimento del nuovo documento e non è stato salvato nel Database
-                    Dim strNomeFileDest As String = strNomeFile
                     If Len2(strPercorso) Then
-                        If IO.File.Exists(strPathCartella_AllegatiDoc & "\" & strNomeFile) AndAlso String.Compare(IO.Path.GetFullPath(strPercorso), IO.Path.GetFullPath(strPathCartella_AllegatiDoc), True) <> 0 Then
-                            strNomeFileDest = NomeFileLibero(strPathCartella_AllegatiDoc, strNomeFile)
-                        End If
-                        If Not IO.File.Exists(strPathCartella_AllegatiDoc & "\" & strNomeFileDest) Then
-                            IO.File.Copy(strPercorso & "\" & strNomeFile, strPathCartella_AllegatiDoc & "\" & strNomeFileDest, True)
-                        End If
+                        strNomeFile = CopiaAllegatoInCartella(strPercorso, strPathCartella_AllegatiDoc, strNomeFile)
                     End If
-                    Sql_RegistraFileAllegato(strPathCartella_AllegatiDoc, strNomeFileDest, strNomeTabella, intIDDDT, bitRxpInFattPA)
+                    Sql_RegistraFileAllegato(strPathCartella_AllegatiDoc, strNomeFile, strNomeTabella, intIDDDT, bitRxpInFattPA)
 
             End Select
         Next

@@ -202,13 +202,7 @@ Partial Public Class Form_Documenti
                             ' replaced. A file from another folder is copied under a free name,
                             ' which is registered; one picked in the destination is registered
                             ' as it is.
-                            If Not System.IO.File.Exists(strpath + "\" + nomefile) Then
-                                System.IO.File.Copy((dir + "\" + nomefile), (strpath + "\" + nomefile), True)
-                            ElseIf String.Compare(System.IO.Path.GetFullPath(dir), System.IO.Path.GetFullPath(strpath), True) <> 0 Then
-                                Dim strNomeOrigine As String = nomefile
-                                nomefile = NomeFileLibero(strpath, nomefile)
-                                System.IO.File.Copy((dir + "\" + strNomeOrigine), (strpath + "\" + nomefile), False)
-                            End If
+                            nomefile = CopiaAllegatoInCartella(dir, strpath, nomefile)
                         End If
                         Sql_RegistraFileAllegato(strpath, nomefile, "TabDocumenti", intIDAllegato, False)
                         Exit Select
@@ -218,13 +212,7 @@ Partial Public Class Form_Documenti
                         Dim strpath As String = _pathAllegatoDocumenti()
                         If Not System.IO.Directory.Exists(strpath) Then IO.Directory.CreateDirectory(strpath)
                         If Len2(dir) <> 0 Then
-                            If Not System.IO.File.Exists(strpath + "\" + nomefile) Then
-                                System.IO.File.Copy((dir + "\" + nomefile), (strpath + "\" + nomefile), True)
-                            ElseIf String.Compare(System.IO.Path.GetFullPath(dir), System.IO.Path.GetFullPath(strpath), True) <> 0 Then
-                                Dim strNomeOrigine As String = nomefile
-                                nomefile = NomeFileLibero(strpath, nomefile)
-                                System.IO.File.Copy((dir + "\" + strNomeOrigine), (strpath + "\" + nomefile), False)
-                            End If
+                            nomefile = CopiaAllegatoInCartella(dir, strpath, nomefile)
                         End If
                         Sql_RegistraFileAllegato(strpath, nomefile, "TabDocumenti", intIDAllegato, False)
                         Exit Select
@@ -412,28 +400,14 @@ Partial Public Class Form_Documenti
                     If Len2(strPathAllegato) <> 0 Then
                         ' As on insert, an existing destination file with the same name is kept
                         ' and a file from another folder is copied and registered under a free name.
-                        If Not System.IO.File.Exists(strpath1 + "\" + nomefileDest) Then
-                            System.IO.File.Copy((strPathAllegato + "\" + nomefileDest), (strpath1 + "\" + nomefileDest),
-                                                                                        True)
-                        ElseIf String.Compare(System.IO.Path.GetFullPath(strPathAllegato), System.IO.Path.GetFullPath(strpath1), True) <> 0 Then
-                            Dim strNomeOrigine As String = nomefileDest
-                            nomefileDest = NomeFileLibero(strpath1, nomefileDest)
-                            System.IO.File.Copy((strPathAllegato + "\" + strNomeOrigine), (strpath1 + "\" + nomefileDest), False)
-                        End If
+                        nomefileDest = CopiaAllegatoInCartella(strPathAllegato, strpath1, nomefileDest)
                     End If
                     Sql_RegistraFileAllegato(strpath1, nomefileDest, strNomeTab, IDDoc, bitExpInFatt)
                 Case "Personalizzato"
                     Dim strpath1 As String = _pathAllegatoDocumenti()
                     If Not System.IO.Directory.Exists(strpath1) Then IO.Directory.CreateDirectory(strpath1)
                     If Len2(strPathAllegato) <> 0 Then
-                        If Not System.IO.File.Exists(strpath1 + "\" + nomefileDest) Then
-                            System.IO.File.Copy((strPathAllegato + "\" + nomefileDest), (strpath1 + "\" + nomefileDest),
-                                                                                   True)
-                        ElseIf String.Compare(System.IO.Path.GetFullPath(strPathAllegato), System.IO.Path.GetFullPath(strpath1), True) <> 0 Then
-                            Dim strNomeOrigine As String = nomefileDest
-                            nomefileDest = NomeFileLibero(strpath1, nomefileDest)
-                            System.IO.File.Copy((strPathAllegato + "\" + strNomeOrigine), (strpath1 + "\" + nomefileDest), False)
-                        End If
+                        nomefileDest = CopiaAllegatoInCartella(strPathAllegato, strpath1, nomefileDest)
                     End If
                     Sql_RegistraFileAllegato(strpath1, nomefileDest, strNomeTab, IDDoc, bitExpInFatt)
             End Select

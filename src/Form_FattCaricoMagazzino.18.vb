@@ -461,15 +461,7 @@ Partial Public Class Form_FattCaricoMagazzino
                         End If
 
                         If Len2(path) Then
-                            If File.Exists(pathDestinazione & "\" & nomeFile) = False Then
-                                File.Copy(path & "\" & nomeFile, pathDestinazione & "\" & nomeFile, True)
-                            ElseIf String.Compare(System.IO.Path.GetFullPath(path), System.IO.Path.GetFullPath(pathDestinazione), True) <> 0 Then
-                                ' Another file of that name is already archived: this one is copied
-                                ' under a free name, which is then registered.
-                                Dim nomeOrigine As String = nomeFile
-                                nomeFile = NomeFileLibero(pathDestinazione, nomeFile)
-                                File.Copy(path & "\" & nomeOrigine, pathDestinazione & "\" & nomeFile, False)
-                            End If
+                            nomeFile = CopiaAllegatoInCartella(path, pathDestinazione, nomeFile)
                         End If
                         Sql_RegistraFileAllegato(pathDestinazione, nomeFile, "TabDocumenti", IDDoc, False)
                     Case "Personalizzato"
@@ -480,15 +472,7 @@ Partial Public Class Form_FattCaricoMagazzino
                         End If
 
                         If Len2(path) Then
-                            If File.Exists(pathDestinazione & "\" & nomeFile) = False Then
-                                File.Copy(path & "\" & nomeFile, pathDestinazione & "\" & nomeFile, True)
-                            ElseIf String.Compare(System.IO.Path.GetFullPath(path), System.IO.Path.GetFullPath(pathDestinazione), True) <> 0 Then
-                                ' Another file of that name is already archived: this one is copied
-                                ' under a free name, which is then registered.
-                                Dim nomeOrigine As String = nomeFile
-                                nomeFile = NomeFileLibero(pathDestinazione, nomeFile)
-                                File.Copy(path & "\" & nomeOrigine, pathDestinazione & "\" & nomeFile, False)
-                            End If
+                            nomeFile = CopiaAllegatoInCartella(path, pathDestinazione, nomeFile)
                         End If
 
                         Sql_RegistraFileAllegato(pathDestinazione, nomeFile, "TabDocumenti", IDDoc, False)

@@ -58,17 +58,7 @@ Partial Public Class Form_FattCaricoMagazzino
                     'COPIO IL FILE SELEZIONATO NELLA NUOVA CARTELLA e registro il documento nel db
                     If Len2(strPercorso) <> 0 Then
                         'prima di registrare verifico che il file non sia già stato copiato nel percorso
-                        If Not IO.File.Exists(newPathCartellaAllegati & "\" & strNomeFileOrigine) Then
-                            ' The source is built as folder & "\" & name, so col_Percorso supplies
-                            ' only the folder and col_NomeFile supplies the file name.
-                            System.IO.File.Copy(strPercorso & "\" & strNomeFileOrigine, newPathCartellaAllegati & "\" & strNomeFileOrigine, True)
-                        ElseIf String.Compare(IO.Path.GetFullPath(strPercorso), IO.Path.GetFullPath(newPathCartellaAllegati), True) <> 0 Then
-                            ' Another file of that name is already archived: this one is copied
-                            ' under a free name, which is then registered.
-                            Dim strNomeLibero As String = NomeFileLibero(newPathCartellaAllegati, strNomeFileOrigine)
-                            System.IO.File.Copy(strPercorso & "\" & strNomeFileOrigine, newPathCartellaAllegati & "\" & strNomeLibero, False)
-                            strNomeFileOrigine = strNomeLibero
-                        End If
+                        strNomeFileOrigine = CopiaAllegatoInCartella(strPercorso, newPathCartellaAllegati, strNomeFileOrigine)
                     End If
                     Sql_RegistraFileAllegato(newPathCartellaAllegati, strNomeFileOrigine, strNomeTabella, intIDDoc, bitExportaInFattPA)
                 Case "Personalizzato"
@@ -82,15 +72,7 @@ Partial Public Class Form_FattCaricoMagazzino
                     'COPIO IL FILE SELEZIONATO NELLA NUOVA CARTELLA e registro il documento nel db
                     If Len2(strPercorso) <> 0 Then
                         'prima di registrare verifico che il file non sia già stato copiato nel percorso
-                        If Not IO.File.Exists(newPathCartellaAllegati & "\" & strNomeFileOrigine) Then
-                            System.IO.File.Copy(strPercorso & "\" & strNomeFileOrigine, newPathCartellaAllegati & "\" & strNomeFileOrigine, True)
-                        ElseIf String.Compare(IO.Path.GetFullPath(strPercorso), IO.Path.GetFullPath(newPathCartellaAllegati), True) <> 0 Then
-                            ' Another file of that name is already archived: this one is copied
-                            ' under a free name, which is then registered.
-                            Dim strNomeLibero As String = NomeFileLibero(newPathCartellaAllegati, strNomeFileOrigine)
-                            System.IO.File.Copy(strPercorso & "\" & strNomeFileOrigine, newPathCartellaAllegati & "\" & strNomeLibero, False)
-                            strNomeFileOrigine = strNomeLibero
-                        End If
+                        strNomeFileOrigine = CopiaAllegatoInCartella(strPercorso, newPathCartellaAllegati, strNomeFileOrigine)
                     End If
                     Sql_RegistraFileAllegato(newPathCartellaAllegati, strNomeFileOrigine, strNomeTabella, intIDDoc, bitExportaInFattPA)
             End Select

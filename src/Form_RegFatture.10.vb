@@ -123,15 +123,7 @@ Partial Public Class Form_RegFatture
                         ' If a file with the same name is already in the archive, it is kept, and a
                         ' file from another folder is copied under a free name. The overwrite flag
                         ' on Copy is therefore never reached for an existing name.
-                        If Not System.IO.File.Exists(dirLocaleDoc & "\" & strNomeFileOrigine) Then
-                            System.IO.File.Copy(strPathFileFrom & "\" & strNomeFileOrigine, dirLocaleDoc & "\" & strNomeFileOrigine, True)
-                        ElseIf String.Compare(System.IO.Path.GetFullPath(strPathFileFrom), System.IO.Path.GetFullPath(dirLocaleDoc), True) <> 0 Then
-                            ' Another file of that name is already archived: this one is copied under a free
-                            ' name, which is then registered.
-                            Dim strNomeLibero As String = NomeFileLibero(dirLocaleDoc, strNomeFileOrigine)
-                            System.IO.File.Copy(strPathFileFrom & "\" & strNomeFileOrigine, dirLocaleDoc & "\" & strNomeLibero, False)
-                            strNomeFileOrigine = strNomeLibero
-                        End If
+                        strNomeFileOrigine = CopiaAllegatoInCartella(strPathFileFrom, dirLocaleDoc, strNomeFileOrigine)
                     End If
                     Sql_RegistraFileAllegato(dirLocaleDoc, strNomeFileOrigine, NomeTabella, IDdoc, bitRxpInFattPA)
                 Case "Personalizzato"
@@ -141,15 +133,7 @@ Partial Public Class Form_RegFatture
                         System.IO.Directory.CreateDirectory(dirLocaleDoc)
                     End If
                     If Len2(strPathFileFrom) <> 0 Then
-                        If Not System.IO.File.Exists(dirLocaleDoc & "\" & strNomeFileOrigine) Then
-                            System.IO.File.Copy(strPathFileFrom & "\" & strNomeFileOrigine, dirLocaleDoc & "\" & strNomeFileOrigine, True)
-                        ElseIf String.Compare(System.IO.Path.GetFullPath(strPathFileFrom), System.IO.Path.GetFullPath(dirLocaleDoc), True) <> 0 Then
-                            ' Another file of that name is already archived: this one is copied under a free
-                            ' name, which is then registered.
-                            Dim strNomeLibero As String = NomeFileLibero(dirLocaleDoc, strNomeFileOrigine)
-                            System.IO.File.Copy(strPathFileFrom & "\" & strNomeFileOrigine, dirLocaleDoc & "\" & strNomeLibero, False)
-                            strNomeFileOrigine = strNomeLibero
-                        End If
+                        strNomeFileOrigine = CopiaAllegatoInCartella(strPathFileFrom, dirLocaleDoc, strNomeFileOrigine)
                     End If
                     Sql_RegistraFileAllegato(dirLocaleDoc, strNomeFileOrigine, NomeTabella, IDdoc, bitRxpInFattPA)
             End Select

@@ -825,15 +825,7 @@ Partial Public Class Form_RegFatture
                     If Len2(strPercorso) Then
                         ' A file with the same name already in the target folder is not
                         ' overwritten; a file from another folder is copied under a free name.
-                        If File.Exists(strPercorsoLoc & "\" & strNomeFile) = False Then
-                            File.Copy(strPercorso & "\" & strNomeFile, strPercorsoLoc & "\" & strNomeFile, True)
-                        ElseIf String.Compare(System.IO.Path.GetFullPath(strPercorso), System.IO.Path.GetFullPath(strPercorsoLoc), True) <> 0 Then
-                            ' Another file of that name is already archived: this one is copied under a free
-                            ' name, which is then registered.
-                            Dim strNomeLibero As String = NomeFileLibero(strPercorsoLoc, strNomeFile)
-                            File.Copy(strPercorso & "\" & strNomeFile, strPercorsoLoc & "\" & strNomeLibero, False)
-                            strNomeFile = strNomeLibero
-                        End If
+                        strNomeFile = CopiaAllegatoInCartella(strPercorso, strPercorsoLoc, strNomeFile)
                     End If
 
                     'Ins. del file nella repository
@@ -848,15 +840,7 @@ Partial Public Class Form_RegFatture
                     End If
 
                     If Len2(strPercorso) Then
-                        If File.Exists(strPercorsoPers & "\" & strNomeFile) = False Then
-                            File.Copy(strPercorso & "\" & strNomeFile, strPercorsoPers & "\" & strNomeFile, True)
-                        ElseIf String.Compare(System.IO.Path.GetFullPath(strPercorso), System.IO.Path.GetFullPath(strPercorsoPers), True) <> 0 Then
-                            ' Another file of that name is already archived: this one is copied under a free
-                            ' name, which is then registered.
-                            Dim strNomeLibero As String = NomeFileLibero(strPercorsoPers, strNomeFile)
-                            File.Copy(strPercorso & "\" & strNomeFile, strPercorsoPers & "\" & strNomeLibero, False)
-                            strNomeFile = strNomeLibero
-                        End If
+                        strNomeFile = CopiaAllegatoInCartella(strPercorso, strPercorsoPers, strNomeFile)
                     End If
 
                     'Ins. del file nella repository

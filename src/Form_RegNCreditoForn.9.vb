@@ -79,15 +79,7 @@ Partial Public Class Form_RegNCreditoForn
                     ' copied under a free name. The record is inserted either way.
                     If VerificaLunghezzaNulla.Len2(strPercorso) <> 0 Then
 
-                        If Not System.IO.File.Exists(strNomeCartella & "\" & strNomeFileoriginale) Then
-                            File.Copy(strPercorso & "\" & strNomeFileoriginale, strNomeCartella & "\" & strNomeFileoriginale, True)
-                        ElseIf String.Compare(System.IO.Path.GetFullPath(strPercorso), System.IO.Path.GetFullPath(strNomeCartella), True) <> 0 Then
-                            ' Another file of that name is already archived: this one is copied under a free
-                            ' name, which is then registered.
-                            Dim strNomeLibero As String = NomeFileLibero(strNomeCartella, strNomeFileoriginale)
-                            File.Copy(strPercorso & "\" & strNomeFileoriginale, strNomeCartella & "\" & strNomeLibero, False)
-                            strNomeFileoriginale = strNomeLibero
-                        End If
+                        strNomeFileoriginale = CopiaAllegatoInCartella(strPercorso, strNomeCartella, strNomeFileoriginale)
                     End If
                     Sql_RegistraFileAllegato(strNomeCartella, strNomeFileoriginale, "TabDocumenti", intIDDoc, False)
 
@@ -101,15 +93,7 @@ Partial Public Class Form_RegNCreditoForn
 
                     If VerificaLunghezzaNulla.Len2(strPercorso) <> 0 Then
 
-                        If Not System.IO.File.Exists(strNomeCartella & "\" & strNomeFileoriginale) Then
-                            File.Copy(strPercorso & "\" & strNomeFileoriginale, strNomeCartella & "\" & strNomeFileoriginale, True)
-                        ElseIf String.Compare(System.IO.Path.GetFullPath(strPercorso), System.IO.Path.GetFullPath(strNomeCartella), True) <> 0 Then
-                            ' Another file of that name is already archived: this one is copied under a free
-                            ' name, which is then registered.
-                            Dim strNomeLibero As String = NomeFileLibero(strNomeCartella, strNomeFileoriginale)
-                            File.Copy(strPercorso & "\" & strNomeFileoriginale, strNomeCartella & "\" & strNomeLibero, False)
-                            strNomeFileoriginale = strNomeLibero
-                        End If
+                        strNomeFileoriginale = CopiaAllegatoInCartella(strPercorso, strNomeCartella, strNomeFileoriginale)
                     End If
                     Sql_RegistraFileAllegato(strNomeCartella, strNomeFileoriginale, "TabDocumenti", intIDDoc, False)
 
@@ -302,15 +286,7 @@ Partial Public Class Form_RegNCreditoForn
                 End If
 
                 If VerificaLunghezzaNulla.Len2(STRpERCORSO) <> 0 Then
-                    If Not System.IO.File.Exists(strNomeCartella & "\" & StrNomeFile) Then
-                        File.Copy(STRpERCORSO & "\" & StrNomeFile, strNomeCartella & "\" & StrNomeFile, True)
-                    ElseIf String.Compare(System.IO.Path.GetFullPath(STRpERCORSO), System.IO.Path.GetFullPath(strNomeCartella), True) <> 0 Then
-                        ' Another file of that name is already archived: this one is copied under a free
-                        ' name, which is then registered.
-                        Dim strNomeLibero As String = NomeFileLibero(strNomeCartella, StrNomeFile)
-                        File.Copy(STRpERCORSO & "\" & StrNomeFile, strNomeCartella & "\" & strNomeLibero, False)
-                        StrNomeFile = strNomeLibero
-                    End If
+                    StrNomeFile = CopiaAllegatoInCartella(STRpERCORSO, strNomeCartella, StrNomeFile)
                 End If
                 Sql_RegistraFileAllegato(strNomeCartella, StrNomeFile, StrNomeTabella, intIDDoc, bitRxpInFattPA)
 
@@ -323,15 +299,7 @@ Partial Public Class Form_RegNCreditoForn
                 End If
 
                 If VerificaLunghezzaNulla.Len2(STRpERCORSO) <> 0 Then
-                    If Not System.IO.File.Exists(strNomeCartella & "\" & StrNomeFile) Then
-                        File.Copy(STRpERCORSO & "\" & StrNomeFile, strNomeCartella & "\" & StrNomeFile, True)
-                    ElseIf String.Compare(System.IO.Path.GetFullPath(STRpERCORSO), System.IO.Path.GetFullPath(strNomeCartella), True) <> 0 Then
-                        ' Another file of that name is already archived: this one is copied under a free
-                        ' name, which is then registered.
-                        Dim strNomeLibero As String = NomeFileLibero(strNomeCartella, StrNomeFile)
-                        File.Copy(STRpERCORSO & "\" & StrNomeFile, strNomeCartella & "\" & strNomeLibero, False)
-                        StrNomeFile = strNomeLibero
-                    End If
+                    StrNomeFile = CopiaAllegatoInCartella(STRpERCORSO, strNomeCartella, StrNomeFile)
                 End If
                 Sql_RegistraFileAllegato(strNomeCartella, StrNomeFile, StrNomeTabella, intIDDoc, bitRxpInFattPA)
 

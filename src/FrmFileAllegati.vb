@@ -168,15 +168,7 @@ Public Class FrmFileAllegati
                         Directory.CreateDirectory(strCartellaCliente)
                     End If
                     If Len2(PercorsoCartellaFile) <> 0 Then
-                        If Not File.Exists(strCartellaCliente & "\" & NomeFile) Then
-                            File.Copy(PercorsoCartellaFile & "\" & NomeFile, strCartellaCliente & "\" & NomeFile, True)
-                        ElseIf String.Compare(Path.GetFullPath(PercorsoCartellaFile), Path.GetFullPath(strCartellaCliente), True) <> 0 Then
-                            ' Another file of that name is already there: this one is copied under a free
-                            ' name, which is then registered.
-                            Dim NomeOrigine As String = NomeFile
-                            NomeFile = NomeFileLibero(strCartellaCliente, NomeFile)
-                            File.Copy(PercorsoCartellaFile & "\" & NomeOrigine, strCartellaCliente & "\" & NomeFile, False)
-                        End If
+                        NomeFile = CopiaAllegatoInCartella(PercorsoCartellaFile, strCartellaCliente, NomeFile)
                     End If
                     Sql_RegistraFileAllegato(strCartellaCliente, NomeFile, NomeTabella, intIDTabella, True)
                 Else
@@ -193,15 +185,7 @@ Public Class FrmFileAllegati
                                 Directory.CreateDirectory(strCartellaAllegatiDoc)
                             End If
                             If Len2(PercorsoCartellaFile) <> 0 Then
-                                If Not File.Exists(strCartellaAllegatiDoc & "\" & NomeFile) Then
-                                    File.Copy(PercorsoCartellaFile & "\" & NomeFile, strCartellaAllegatiDoc & "\" & NomeFile, True)
-                                ElseIf String.Compare(Path.GetFullPath(PercorsoCartellaFile), Path.GetFullPath(strCartellaAllegatiDoc), True) <> 0 Then
-                                    ' Another file of that name is already there: this one is copied under a free
-                                    ' name, which is then registered.
-                                    Dim NomeOrigine As String = NomeFile
-                                    NomeFile = NomeFileLibero(strCartellaAllegatiDoc, NomeFile)
-                                    File.Copy(PercorsoCartellaFile & "\" & NomeOrigine, strCartellaAllegatiDoc & "\" & NomeFile, False)
-                                End If
+                                NomeFile = CopiaAllegatoInCartella(PercorsoCartellaFile, strCartellaAllegatiDoc, NomeFile)
                             End If
                             Sql_RegistraFileAllegato(strCartellaAllegatiDoc, NomeFile, NomeTabella, intIDTabella, True)
                         Case "Personalizzato"
@@ -210,15 +194,7 @@ Public Class FrmFileAllegati
                                 Directory.CreateDirectory(strCartellaAllegatiDoc)
                             End If
                             If Len2(PercorsoCartellaFile) <> 0 Then
-                                If Not File.Exists(strCartellaAllegatiDoc & "\" & NomeFile) Then
-                                    File.Copy(PercorsoCartellaFile & "\" & NomeFile, strCartellaAllegatiDoc & "\" & NomeFile, True)
-                                ElseIf String.Compare(Path.GetFullPath(PercorsoCartellaFile), Path.GetFullPath(strCartellaAllegatiDoc), True) <> 0 Then
-                                    ' Another file of that name is already there: this one is copied under a free
-                                    ' name, which is then registered.
-                                    Dim NomeOrigine As String = NomeFile
-                                    NomeFile = NomeFileLibero(strCartellaAllegatiDoc, NomeFile)
-                                    File.Copy(PercorsoCartellaFile & "\" & NomeOrigine, strCartellaAllegatiDoc & "\" & NomeFile, False)
-                                End If
+                                NomeFile = CopiaAllegatoInCartella(PercorsoCartellaFile, strCartellaAllegatiDoc, NomeFile)
                             End If
                             Sql_RegistraFileAllegato(strCartellaAllegatiDoc, NomeFile, NomeTabella, intIDTabella, True)
                     End Select

@@ -1154,18 +1154,22 @@ Module ModuloFunzioniVarie2
     End Sub
 
     ''' <summary>
-    ''' The name under which a file can be copied into a folder without overwriting another: the
-    ''' name itself if it is free, else name_1.ext, name_2.ext and so on.
+    ''' Copies a file chosen as an attachment from strDaCartella into the attachments folder
+    ''' strCartella and returns the name to register. A file of that name already there is not
+    ''' replaced: a file picked in that folder itself is registered as it is, one from another
+    ''' folder is copied under the first free name (name_1.ext, name_2.ext and so on).
     ''' </summary>
-    Public Function NomeFileLibero(ByVal strCartella As String, ByVal strNome As String) As String
-        Dim strBase As String = System.IO.Path.GetFileNameWithoutExtension(strNome)
-        Dim strEst As String = System.IO.Path.GetExtension(strNome)
+    Public Function CopiaAllegatoInCartella(ByVal strDaCartella As String, ByVal strCartella As String, ByVal strNome As String) As String
         Dim strNuovo As String = strNome
-        Dim n As Integer = 1
-        Do While System.IO.File.Exists(strCartella & "\" & strNuovo)
-            strNuovo = strBase & "_" & n & strEst
-            n += 1
-        Loop
+        If System.IO.File.Exists(strCartella & "\" & strNome) Then
+            If String.Compare(System.IO.Path.GetFullPath(strDaCartella), System.IO.Path.GetFullPath(strCartella), True) = 0 Then Return strNome
+            Dim n As Integer = 1
+            Do While System.IO.File.Exists(strCartella & "\" & strNuovo)
+                strNuovo = System.IO.Path.GetFileNameWithoutExtension(strNome) & "_" & n & System.IO.Path.GetExtension(strNome)
+                n += 1
+            Loop
+        End If
+        System.IO.File.Copy(strDaCartella & "\" & strNome, strCartella & "\" & strNuovo, True)
         Return strNuovo
     End Function
 
