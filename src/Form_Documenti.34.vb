@@ -304,11 +304,9 @@ Partial Public Class Form_Documenti
                                         Me.dgDettagli.Item("col_ProvvigioneFissa", E_RowFisso).Value = rTotProvvFissaDaAggiungere
                                         E_RowFisso += 1
                                     Loop
-                                    ' For intTipoDocumento 12 the fixed total is negated, in the
+                                    ' For intTipoDocumento 12 the fixed total is shown negated, in the
                                     ' same way as the percentage sums.
-                                    If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
-                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(TotProvvFissaDaAggiungere, SQL_intNumDecTotDoc)
-                                    If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
+                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(If(intTipoDocumento = 12, -TotProvvFissaDaAggiungere, TotProvvFissaDaAggiungere), SQL_intNumDecTotDoc)
                                 Case "Se Importo Tot. Imponibile Documento è Maggiore / Uguale a"
 
                                     valRigaSconto = 0
@@ -337,9 +335,7 @@ Partial Public Class Form_Documenti
                                             E_RowFisso += 1
                                         Loop
                                     End If
-                                    If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
-                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(TotProvvFissaDaAggiungere, SQL_intNumDecTotDoc)
-                                    If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
+                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(If(intTipoDocumento = 12, -TotProvvFissaDaAggiungere, TotProvvFissaDaAggiungere), SQL_intNumDecTotDoc)
 
                                 Case "Se Sconto Riga Documento è Maggiore / Uguale a"
 
@@ -362,9 +358,7 @@ Partial Public Class Form_Documenti
                                         End If
                                         E_RowFisso += 1
                                     Loop
-                                    If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
-                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(TotProvvFissaDaAggiungere, SQL_intNumDecTotDoc)
-                                    If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
+                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(If(intTipoDocumento = 12, -TotProvvFissaDaAggiungere, TotProvvFissaDaAggiungere), SQL_intNumDecTotDoc)
                                 Case "Se Categoria Merce è uguale a"
                                     valRigaSconto = 0
                                     ' Only rows whose category equals IDCategoriaArt are looked up
@@ -384,9 +378,7 @@ Partial Public Class Form_Documenti
                                         End If
                                         E_RowFisso += 1
                                     Loop
-                                    If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
-                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(TotProvvFissaDaAggiungere, SQL_intNumDecTotDoc)
-                                    If (intTipoDocumento = 12) Then TotProvvFissaDaAggiungere = TotProvvFissaDaAggiungere * -1
+                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(If(intTipoDocumento = 12, -TotProvvFissaDaAggiungere, TotProvvFissaDaAggiungere), SQL_intNumDecTotDoc)
                             End Select
                     End Select
                 Next I
