@@ -128,12 +128,18 @@ Partial Public Class Form_FattCaricoMagazzino
         ' being shown.
         intColIndice = dgDettagli.CurrentCell.ColumnIndex
 
+        ' The editing TextBox is reused across cells, so filters attached for an earlier cell are detached first.
+        Dim tbEdit As TextBox = TryCast(e.Control, TextBox)
+        If tbEdit IsNot Nothing Then
+            RemoveHandler tbEdit.KeyPress, AddressOf TextBox_KeyPress
+            RemoveHandler tbEdit.KeyPress, AddressOf TextBox_sconti_KeyPress
+            RemoveHandler tbEdit.KeyPress, AddressOf MaskedtxtBox_KeyPress
+        End If
+
         ' Quantity and both price columns get TextBox_KeyPress. The five discount columns get the
         ' discount filter.
         If intColIndice = nCol_Quantità Or intColIndice = ncol_PrzIvaEscl Or intColIndice = ncol_PrzIvaIncl Then
             Dim tb As TextBox = CType(e.Control, TextBox)
-            RemoveHandler tb.KeyPress, AddressOf TextBox_KeyPress
-            RemoveHandler tb.KeyPress, AddressOf TextBox_sconti_KeyPress
             AddHandler tb.KeyPress, AddressOf TextBox_KeyPress
 
             ' The scratch box is emptied at the start of each quantity or price edit.
@@ -142,8 +148,6 @@ Partial Public Class Form_FattCaricoMagazzino
         ElseIf intColIndice = nCol_Sconto1 Or intColIndice = nCol_Sconto2 Or intColIndice = nCol_Sconto3 Or intColIndice = nCol_Sconto4 Or intColIndice = nCol_Sconto5 Then
             'e.Control attribuisce come tipo TextBox per le colonne sconto TextBox_KeyPress_per le colonne prezzo.
             Dim tb As TextBox = CType(e.Control, TextBox)
-            RemoveHandler tb.KeyPress, AddressOf TextBox_KeyPress
-            RemoveHandler tb.KeyPress, AddressOf TextBox_sconti_KeyPress
             AddHandler tb.KeyPress, AddressOf TextBox_sconti_KeyPress
         End If
 
@@ -151,14 +155,12 @@ Partial Public Class Form_FattCaricoMagazzino
         If intColIndice = ncol_DataScadLotto Then
             ' Both lot date columns get the same date-key filter and clear the mirrored date box.
             Dim tb As TextBox = CType(e.Control, TextBox)
-            RemoveHandler tb.KeyPress, AddressOf MaskedtxtBox_KeyPress
             AddHandler tb.KeyPress, AddressOf MaskedtxtBox_KeyPress
             txtDataScadenza.Text = ""
         End If
 
         If intColIndice = nCol_DataProdLotto Then
             Dim tb As TextBox = CType(e.Control, TextBox)
-            RemoveHandler tb.KeyPress, AddressOf MaskedtxtBox_KeyPress
             AddHandler tb.KeyPress, AddressOf MaskedtxtBox_KeyPress
             txtDataScadenza.Text = ""
         End If
