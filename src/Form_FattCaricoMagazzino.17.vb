@@ -399,9 +399,10 @@ Partial Public Class Form_FattCaricoMagazzino
                     sqlConnection1.Close()
 
                 Catch ex As Exception
-                    ' After a failed update only this message is shown. The steps below still
-                    ' overwrite the text boxes, hide the panel and show the success message.
+                    ' After a failed update only this message is shown. The steps below do not
+                    ' run, so the text boxes, the panel and the success message are left alone.
                     MessageBoxAutoClose.Show(ex.Message, "Attenzione")
+                    Exit Sub
                 End Try
             End Using
 
@@ -446,6 +447,7 @@ Partial Public Class Form_FattCaricoMagazzino
             Dim f As New DlgCentriDiCosto
             f.Owner = Me
             f.ShowDialog()
+            f.Dispose()
 
             ' Taken before the list is reloaded, so the old text can be restored when nothing was
             ' chosen.
