@@ -332,6 +332,7 @@ Partial Public Class Form_FattCaricoMagazzino
 
             ' The Descrizione column index is looked up by name, so reordering the columns does
             ' not change which cell gets selected.
+            dgDettagli.CurrentCell = dgDettagli.Item(dgDettagli.Columns("Descrizione").Index, currentRowIndex - 1)
             dgDettagli.Item(dgDettagli.Columns("Descrizione").Index, currentRowIndex - 1).Selected = True
             currentRowIndex = currentRowIndex - 1
             dgDettagli.Refresh()
@@ -368,6 +369,7 @@ Partial Public Class Form_FattCaricoMagazzino
             ' Seleziona la riga spostata
             dgDettagli.Rows(currentRowIndex + 1).Selected = True
 
+            dgDettagli.CurrentCell = dgDettagli.Item(dgDettagli.Columns("Descrizione").Index, currentRowIndex + 1)
             dgDettagli.Item(dgDettagli.Columns("Descrizione").Index, currentRowIndex + 1).Selected = True
             currentRowIndex = currentRowIndex + 1
             dgDettagli.Refresh()
@@ -440,8 +442,8 @@ Partial Public Class Form_FattCaricoMagazzino
     End Sub
     ''' <summary>
     ''' Sends every detail row whose IDarticolo is not 0 to StampaEtichettePOS with its quantity,
-    ''' size, colour and type, then shows that form. Any exception only resets the cursor and shows
-    ''' no message.
+    ''' size, colour and type, then shows that form. Any exception resets the cursor and shows its
+    ''' message.
     ''' </summary>
     Private Sub MnuStampA4_Click(sender As Object, e As EventArgs) Handles MnuStampA4.Click
         Me.Cursor = Cursors.WaitCursor
@@ -449,7 +451,7 @@ Partial Public Class Form_FattCaricoMagazzino
             Dim intIDMagazzino As Integer
             Dim intQuantita As Integer
             ' The date text is converted to Date implicitly. If the conversion fails, the handler
-            ' ends silently in the Catch.
+            ' ends in the Catch, which shows the error.
             Dim dataFatt As Date = dteDataFattura.Text
             If Len2(txtIDFattura.Text) <> 0 Then
                 ' intIDFattura is a form-level field refreshed here from the text box, with an
@@ -496,6 +498,7 @@ Partial Public Class Form_FattCaricoMagazzino
             VisEtic.ShowDialog()
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MessageBoxAutoClose.Show(ex.Message, "Attenzione")
         End Try
     End Sub
     ''' <summary>
@@ -603,7 +606,7 @@ Partial Public Class Form_FattCaricoMagazzino
                 'verifico se il barcode è inserito
                 For k As Integer = 0 To dsScalPack.Tables(0).Rows.Count - 1
 
-                    strArt_Barcode = dsScalPack.Tables(0).Rows(k).Item("Barcode")
+                    strArt_Barcode = dsScalPack.Tables(0).Rows(k).Item("Barcode").ToString
                     Dim IsBarcodeInserito As Boolean = VerificaBarcodeInserito(strArt_Barcode)
 
                     ' Entries whose barcode is empty by Len2, or already listed in _ArrayBarcode,

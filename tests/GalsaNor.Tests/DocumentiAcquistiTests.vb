@@ -207,6 +207,55 @@ Public Class DocumentiAcquistiTests
         End Using
     End Sub
 
+    ' Job: the purchase invoice with stock load (NuovoRegFattCarico): the third of three article rows, moved up twice by
+    ' its button, goes first.
+    <Fact>
+    Public Sub FatturaCaricoSpostaRigaInAltoDueVolte()
+        Dim scheda = AnagraficheTests.RegistraNominativo(2, "TD46-F1", "TD46 Fornitore", "")
+        Dim forn = CInt(scheda.txtIDAnagrafica.Text)
+        scheda.Close()
+        Dim codici = {"TD46-A", "TD46-B", "TD46-C"}
+        For Each codice In codici
+            ArticoliMagazzinoTests.RegistraArticolo(codice, "Articolo " & codice, "", 1, 0)
+        Next
+        Using r As New RispostaModali, panel As New Form
+            r.Risposta = Function(f)
+                             If TypeOf f Is Form_RicercaNominativi Then
+                                 Dim el = DirectCast(f, Form_RicercaNominativi)
+                                 el.dgElencoNominativi.CurrentCell = el.dgElencoNominativi.Rows.Cast(Of DataGridViewRow)().First(Function(x) CInt(x.Cells("IDAnagrafica_").Value) = forn).Cells("IDAnagrafica_")
+                                 el.SelezionaVoce()
+                             ElseIf TypeOf f Is selezionaArt Then
+                                 Dim sel = DirectCast(f, selezionaArt)
+                                 sel.cmbMagazzino.SelectedValue = 1
+                                 For Each codice In codici
+                                     sel.txtCodArticolo.Text = codice : sel.txtQtaDaCar.Text = "1" : sel.OK_Button.PerformClick()
+                                 Next
+                                 sel.Close()
+                             Else
+                                 Return False
+                             End If
+                             Return True
+                         End Function
+            Dim utentePrima = TabelleBaseTests.UtenteConTuttiIPrivilegi()
+            AperturaForm.NuovoRegFattCarico(panel, 10)
+            Dim fc = Application.OpenForms.OfType(Of Form_FattCaricoMagazzino)().Single()
+            Try
+                fc.btnVisFornitori.PerformClick()
+                fc.txtNumFatt.Text = "TD46-1"
+                fc.btnArticoli.PerformClick()
+                Assert.Equal(3, fc.dgDettagli.Rows.Count)
+                fc.dgDettagli.CurrentCell = fc.dgDettagli.Item("Descrizione", 2)
+                fc.btnSpostaRigaSu.PerformClick()
+                fc.btnSpostaRigaSu.PerformClick()
+                Assert.Equal("TD46-C", CStr(fc.dgDettagli.Item("CodArticolo", 0).Value))
+                Assert.Empty(r.Testi)
+            Finally
+                fc.Dispose()
+                intIDUtenteConnesso = utentePrima
+            End Try
+        End Using
+    End Sub
+
     ' Job: a customer return (type 16) duplicated as the archive does it (DuplicaDocumentoDiVendita) opens as a new
     ' return, type 16, not as a supplier DDT (11).
     <Fact>
