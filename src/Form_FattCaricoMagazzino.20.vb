@@ -415,7 +415,7 @@ Partial Public Class Form_FattCaricoMagazzino
         ' Back clears the selected article and resets the prices to 0 and the quantity to 1. Down
         ' opens the search, filtered by the current text when there is any. Enter opens the search
         ' when no article is set; otherwise it records txtFocusSu and moves to the next control.
-        ' Any other key opens the search seeded with that key.
+        ' Any other letter, digit or space key opens the search seeded with that key.
         Select Case e.KeyCode
             Case Keys.Back
                 txtDescrArticolo.Text = Nothing
@@ -452,7 +452,7 @@ Partial Public Class Form_FattCaricoMagazzino
                 ' example, NumPad5 (101) becomes 53, which is '5'.
                 ApriDLgRicercaArticolo(Convert.ToChar(e.KeyCode - 48))
             Case Else
-                If e.KeyCode <> Keys.Back Then
+                If (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.Z) OrElse (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) OrElse e.KeyCode = Keys.Space Then
                     ' For letter keys the key code equals the uppercase character code, so
                     ' pressing 'a' seeds the search with "A".
                     ApriDLgRicercaArticolo(Convert.ToChar(e.KeyCode))
@@ -538,7 +538,7 @@ Partial Public Class Form_FattCaricoMagazzino
                 " FROM ARTICOLI WHERE IDArticolo = '" & intIDArt & "'"
 
             Dim cmd As SqlCommand = cl._command_for_SqlDataReader(sql, Nothing, Nothing, 0)
-            Dim reader As SqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
+            Using reader As SqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
             ' ClassUltimoPrezzo turns the ARTICOLI row into unit prices. If no row is read, both
             ' prices stay 0. Without the supplier default, the VAT code it settles on replaces the
             ' price-list one.
@@ -562,6 +562,7 @@ Partial Public Class Form_FattCaricoMagazzino
                 End If
 
             Loop
+            End Using
 
             Dim L_intIDMagazzino As Integer = cl._sqlScalar_int("SELECT IDMagazzinoAssociato FROM ARTICOLI WHERE IDArticolo = '" & intIDArt & "'", Nothing)
 
