@@ -295,6 +295,7 @@ Partial Public Class Form_FattCaricoMagazzino
                 _valPrzBase = sqlReader!Prezzo
                 bitAggAutDaPrzBaseAttivo = sqlReader!AggAutomDaPrzBase
             Loop
+            sqlReader.Close()
 
             If bitAggAutDaPrzBaseAttivo Then
                 ' With IDPrzBase 0 the new supplier price becomes the base. For example, a new
@@ -550,7 +551,7 @@ Partial Public Class Form_FattCaricoMagazzino
             If dgDettagli.RowCount = 0 Then Exit Sub
 
             Dim indexRiga As Integer
-            indexRiga = dgDettagli.CurrentCell.RowIndex
+            indexRiga = e.Row.Index
             ' Because the cancel is set before any check, an early exit leaves every row in place.
             e.Cancel = True
 
