@@ -395,7 +395,7 @@ Partial Public Class Form_FattCaricoMagazzino
     ''' <summary>
     ''' Opens the payment method list and then repopulates the combo. On no selection the text typed
     ''' before is put back; otherwise the chosen method is selected and its bank applied. Any
-    ''' exception ends the handler with no message.
+    ''' exception ends the handler after showing its message.
     ''' </summary>
     Private Sub btnPagamento_Click(sender As Object, e As EventArgs) Handles btnPagamento.Click
         Try
@@ -420,7 +420,7 @@ Partial Public Class Form_FattCaricoMagazzino
                 SelezionaBancaAssociataModalità(intElementoSel)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 
