@@ -201,6 +201,7 @@ Partial Public Class Form_FattCaricoMagazzino
 
         ' The query filters on one IDDocumento, so the loop body normally runs once. If it ran for
         ' more rows, the last row would decide the values left in the controls.
+        Try
         Do While da.Read
 
             ' OrElse keeps the = 0 comparison from running on DBNull. A missing or zero anagrafica
@@ -419,6 +420,9 @@ Partial Public Class Form_FattCaricoMagazzino
             ' read.
             lnkApriSkFornitore.Visible = True
         Loop
+        Finally
+            da.Close()
+        End Try
 
         '--- Caricamento info nota di accredito
         Dim idDocAccredito As Integer
