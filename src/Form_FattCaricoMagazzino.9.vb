@@ -665,7 +665,8 @@ Partial Public Class Form_FattCaricoMagazzino
     ''' Inserts all movements of a saved document in one INSERT ... SELECT. The rows come from
     ''' TabDocumenti_Dettaglio, joined to ARTICOLI for the unloading conversion factor. Header data
     ''' such as date, counterpart, description, user, company and contact type come in as
-    ''' parameters, while per-line values come from the detail columns.
+    ''' parameters, while per-line values come from the detail columns; for type 21 the
+    ''' counterpart is each row's reference supplier.
     ''' </summary>
     Sub procedAggMovimenti(ByVal intIDDOc As Integer, ByVal strTipoMovimento As String, ByVal intIDAnagrafica As Integer, ByVal strRagSocCL As String,
                            ByVal strDescrizioneDoc As String, ByVal intIDUtenteCorrente As Integer, ByVal intIDTipoContatto As Integer, ByVal dteDataOperazione As Date)
@@ -736,8 +737,8 @@ Partial Public Class Form_FattCaricoMagazzino
                   "D.IDArticolo, " &
                   "D.CodiceArticolo, " &
                   "D.Descrizione, " &
-                  "@IDAnagrafica, " &
-                  "@RagSocCL, " &
+                  If(intTipoDocumento = 21, "ISNULL(D.IdFornitoreRiferimento, 0), ", "@IDAnagrafica, ") &
+                  If(intTipoDocumento = 21, "ISNULL(D.NomeFornitoreRiferimento, ''), ", "@RagSocCL, ") &
                   strCaricato & ", " &
                   strScaricato & ", " &
                   "D.PrezzoAcquisto, " &
