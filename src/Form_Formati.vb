@@ -377,37 +377,37 @@ Public Class Form_Formati
         Else
             dati.IDFormato = 0
         End If
-        If Not IsDBNull(dgFormati.Item("col_Peso", RR).Value) And Len2(CStr(dgFormati.Item("col_Peso", RR).Value)) <> 0 Then
+        If Not IsDBNull(dgFormati.Item("col_Peso", RR).Value) AndAlso Len2(CStr(dgFormati.Item("col_Peso", RR).Value)) <> 0 Then
             dati.Peso = FormatNumber(dgFormati.Item("col_Peso", RR).Value, 2)
         Else
-            dati.Peso = CDec("")
+            dati.Peso = CDec(0)
         End If
-        If Not IsDBNull(dgFormati.Item("col_UmPeso", RR).Value) And Len2(CStr(dgFormati.Item("col_UmPeso", RR).Value)) <> 0 Then
+        If Not IsDBNull(dgFormati.Item("col_UmPeso", RR).Value) AndAlso Len2(CStr(dgFormati.Item("col_UmPeso", RR).Value)) <> 0 Then
             dati.UmPeso = CStr(dgFormati.Item("col_UmPeso", RR).Value)
         Else
             dati.UmPeso = ""
         End If
-        If Not IsDBNull(dgFormati.Item("col_Lunghezza", RR).Value) And Len2(CStr(dgFormati.Item("col_Lunghezza", RR).Value)) <> 0 Then
+        If Not IsDBNull(dgFormati.Item("col_Lunghezza", RR).Value) AndAlso Len2(CStr(dgFormati.Item("col_Lunghezza", RR).Value)) <> 0 Then
             dati.Lunghezza = FormatNumber(dgFormati.Item("col_Lunghezza", RR).Value, 2)
         Else
-            dati.Lunghezza = CDec("")
+            dati.Lunghezza = CDec(0)
         End If
-        If Not IsDBNull(dgFormati.Item("col_Profondità", RR).Value) And Len2(CStr(dgFormati.Item("col_Profondità", RR).Value)) <> 0 Then
+        If Not IsDBNull(dgFormati.Item("col_Profondità", RR).Value) AndAlso Len2(CStr(dgFormati.Item("col_Profondità", RR).Value)) <> 0 Then
             dati.Profondità = FormatNumber(dgFormati.Item("col_Profondità", RR).Value, 2)
         Else
-            dati.Profondità = CDec("")
+            dati.Profondità = CDec(0)
         End If
-        If Not IsDBNull(dgFormati.Item("col_Altezza", RR).Value) And Len2(CStr(dgFormati.Item("col_Altezza", RR).Value)) <> 0 Then
+        If Not IsDBNull(dgFormati.Item("col_Altezza", RR).Value) AndAlso Len2(CStr(dgFormati.Item("col_Altezza", RR).Value)) <> 0 Then
             dati.Altezza = FormatNumber(dgFormati.Item("col_Altezza", RR).Value, 2)
         Else
-            dati.Altezza = CDec("")
+            dati.Altezza = CDec(0)
         End If
-        If Not IsDBNull(dgFormati.Item("col_Diametro", RR).Value) And Len2(CStr(dgFormati.Item("col_Diametro", RR).Value)) <> 0 Then
+        If Not IsDBNull(dgFormati.Item("col_Diametro", RR).Value) AndAlso Len2(CStr(dgFormati.Item("col_Diametro", RR).Value)) <> 0 Then
             dati.Diametro = FormatNumber(dgFormati.Item("col_Diametro", RR).Value, 2)
         Else
-            dati.Diametro = CDec("")
+            dati.Diametro = CDec(0)
         End If
-        If Not IsDBNull(dgFormati.Item("col_UmDimensione", RR).Value) And Len2(CStr(dgFormati.Item("col_UmDimensione", RR).Value)) <> 0 Then
+        If Not IsDBNull(dgFormati.Item("col_UmDimensione", RR).Value) AndAlso Len2(CStr(dgFormati.Item("col_UmDimensione", RR).Value)) <> 0 Then
             dati.UmDimensione = CStr(dgFormati.Item("col_UmDimensione", RR).Value)
         Else
             dati.UmDimensione = ""
