@@ -156,12 +156,11 @@ Partial Public Class Form_Impostazioni
                 System.IO.Directory.CreateDirectory(PercorsoCopiaLocale)
             End If
 
-            ' The copy needs a non-empty source path. It also happens only when no file with that
-            ' name is already in the folder, so a different image saved under an existing name
-            ' leaves the old file in place. The overwrite flag of File.Copy therefore never takes
-            ' effect here.
+            ' The copy needs a non-empty source path. It is skipped only when the source already is
+            ' the file in the folder, so a different image saved under an existing name replaces
+            ' the old file through the overwrite flag of File.Copy.
             If Len2(pathLogo) <> 0 Then
-                If File.Exists(PercorsoCopiaLocale & "\" & nomeLogoLocale) = False Then
+                If Not String.Equals(Path.GetFullPath(pathLogo), Path.GetFullPath(PercorsoCopiaLocale & "\" & nomeLogoLocale), StringComparison.OrdinalIgnoreCase) Then
                     File.Copy(pathLogo, PercorsoCopiaLocale & "\" & nomeLogoLocale, True)
                 End If
             End If
