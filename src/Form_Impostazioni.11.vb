@@ -535,7 +535,11 @@ Partial Public Class Form_Impostazioni
             If txtCapitaleSociale.Text = "," Then
                 CapSoc = 0
             Else
-                CapSoc = CDec(txtCapitaleSociale.Text)
+                Try
+                    CapSoc = CDec(txtCapitaleSociale.Text)
+                Catch ex As InvalidCastException
+                    CapSoc = 0
+                End Try
             End If
         End If
         txtCapitaleSociale.Text = FormatNumber(CapSoc, 2)
