@@ -821,6 +821,8 @@ Partial Public Class Form_Impostazioni
 
         Dim rowindex As Integer
 
+        If e.RowIndex < 0 Then Exit Sub
+
         ' Any exception, such as a click while there is no current cell, is silently ignored.
         Try
             Dim intColIndex = dgListiniPrezzi.CurrentCell.ColumnIndex
@@ -875,7 +877,9 @@ Partial Public Class Form_Impostazioni
                 End If
             End If
 
-            If intColIndex = NumColAssocIva Then
+            ' The column is read-only in the designer, as the cell is toggled here by hand; a
+            ' disabled list keeps its VAT association, as its other cells are locked too.
+            If intColIndex = NumColAssocIva AndAlso dgRow.Cells(6).Value = True Then
 
                 rowindex = dgListiniPrezzi.CurrentRow.Index
                 ' Turning the association on unlocks only the VAT ID and description cells.

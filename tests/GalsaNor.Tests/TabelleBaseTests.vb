@@ -312,6 +312,36 @@ Public Class TabelleBaseTests
         End Try
     End Sub
 
+    ' Job: a price list's VAT association in company settings (Form_Impostazioni, price-list tab): a click on the
+    ' cell of an enabled list turns it on and off again; once the list is disabled, a click leaves it as it is.
+    <Fact>
+    Public Sub AssociazioneIvaSoloSuListinoAbilitato()
+        Dim f As New Form_Impostazioni
+        Try
+            Using r As New RispostaModali
+                f.Show() : f.DatiScheda3()
+                Dim g = f.dgListiniPrezzi
+                Dim colIva = g.Columns("nCol_associaAliqIva").Index
+                Dim clic = Sub(col As Integer)
+                               g.CurrentCell = g(col, 0)
+                               PagamentiCassaTabelleTests.Esegui(f, "dgListiniPrezzi_CellClick", New DataGridViewCellEventArgs(col, 0))
+                           End Sub
+                If Not CBool(g(6, 0).Value) Then clic(6)
+                Dim prima = CBool(If(g(colIva, 0).Value, False))
+                clic(colIva)
+                Assert.Equal(Not prima, CBool(g(colIva, 0).Value))
+                clic(colIva)
+                Assert.Equal(prima, CBool(g(colIva, 0).Value))
+                clic(6)
+                Assert.False(CBool(g(6, 0).Value))
+                clic(colIva)
+                Assert.Equal(prima, CBool(g(colIva, 0).Value))
+            End Using
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
     ' Job: a commission category saved in its list (DlgCategProvvigioni) with the code the list proposes: past
     ' CP9 the next code is CP10, then CP11, and no code is given twice.
     <Fact>
