@@ -53,11 +53,14 @@ Partial Public Class Form_Impostazioni
             ' Every returned row overwrites both fields, so the last row wins; with no rows the ID
             ' and name keep their previous values, while the name has already been trimmed.
             For i = 0 To ds.Tables(0).Rows.Count - 1 Step +1
-                txtIDCategPredef.Text = ds.Tables(0).Rows(i)("IDcategorie")
-                txtCategPredef.Text = ds.Tables(0).Rows(i)("categoria")
+                Dim strIDCateg As String = ds.Tables(0).Rows(i)("IDcategorie")
+                Dim strCateg As String = ds.Tables(0).Rows(i)("categoria")
+                txtIDCategPredef.Text = strIDCateg
+                txtCategPredef.Text = strCateg
             Next i
             ds = Nothing
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
