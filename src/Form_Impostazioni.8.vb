@@ -109,8 +109,8 @@ Partial Class Form_Impostazioni
         opzNascondiDataScadLotto.Checked = False
         opzNascondiDataProdLotto.Checked = False
         opzMOstraSkInteroVB.Checked = False
-        ' Branch 10 enables this box and loads it from _bitImpostaPrzAcqAutomatic. Branch 11 loads
-        ' the same value while setting Visible.
+        ' Branch 10 enables this box and loads it from _bitImpostaPrzAcqAutomatic. Branch 11 does
+        ' the same while also setting Visible.
         chk_AggPrzAcq.Checked = False
         chk_AggPrzAcq.Enabled = False
         ' Touch mode is enabled and loaded only in the counter-sale branch.
@@ -577,6 +577,7 @@ Partial Class Form_Impostazioni
                 btnNoteGenerali.Visible = False
 
                 chk_AggPrzAcq.Visible = True
+                chk_AggPrzAcq.Enabled = True
                 chk_AggPrzAcq.Checked = _bitImpostaPrzAcqAutomatic()
                 pan_opzRegFattFornitore.Visible = True
                 If _VisStatoCampoTesto("PrezzoArticoloInDocAcquisto", "") = "opzPrezziEScontiAcqDaAnagrafica" Then
