@@ -16,6 +16,7 @@ Partial Public Class Form_Impostazioni
             .intIDTipoDOc = idTipoDoc
         }
         imp.ShowDialog()
+        imp.Dispose()
 
     End Sub
 
@@ -86,7 +87,7 @@ Partial Public Class Form_Impostazioni
             If bitAttivaModificaInSkDoc = True Then AggiornaImpostazioniDoc()
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "ATTENZIONE", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 
@@ -160,11 +161,11 @@ Partial Public Class Form_Impostazioni
     Private Sub btnPagPredefVb_Click(sender As Object, e As EventArgs) Handles btnPagPredefVB.Click
         intElementoSel = 0
 
+        Dim testoInCorso As String = cmbPagPredefVB.Text
+
         visModPagamento(Me)
 
         PopolaPagPredefVb()
-
-        Dim testoInCorso As String = cmbPagPredefVB.Text
 
         If intElementoSel = 0 Or intElementoSel = Nothing Then
             If Len2(cmbPagPredefVB.Text) = 0 Then
