@@ -106,7 +106,7 @@ Public Class Form_InsSerialiLotti_InProduzione
     ''' The 17-pixel picker sits over the right end of the masked box (490 to 507 against 409 to
     ''' 507) and acts as a calendar button. Its Short-format text is copied into the box.
     ''' </summary>
-    Private Sub dteDataProd_ValueChanged(sender As Object, e As EventArgs) Handles dteDataProd.ValueChanged
+    Private Sub dteDataProd_ValueChanged(sender As Object, e As EventArgs) Handles dteDataProd.ValueChanged, dteDataProd.CloseUp
         txtDataProdLotto.Text = dteDataProd.Text
     End Sub
 
@@ -122,7 +122,7 @@ Public Class Form_InsSerialiLotti_InProduzione
 
 #Region "Data Scadenza Lotto"
 
-    Private Sub dteDataScad_ValueChanged(sender As Object, e As EventArgs) Handles dteDataScad.ValueChanged
+    Private Sub dteDataScad_ValueChanged(sender As Object, e As EventArgs) Handles dteDataScad.ValueChanged, dteDataScad.CloseUp
         txtDataScadenza.Text = dteDataScad.Text
     End Sub
 
