@@ -133,9 +133,12 @@ Partial Public Class Form_Movimenti
         End If
 
         ' The last warehouse text saved for this form under "ultimaSelezioneMagazzino_Movimenti"
-        ' is read back and written into cmbMagazzino as the final step of Load.
-        XMagaz = _VisStatoCampoTesto("ultimaSelezioneMagazzino_Movimenti", Me.Name)
-        cmbMagazzino.Text = XMagaz
+        ' is read back and written into cmbMagazzino as the final step of Load, when no warehouse
+        ' is tied to the user.
+        If XIDMagaz = 0 Then
+            XMagaz = _VisStatoCampoTesto("ultimaSelezioneMagazzino_Movimenti", Me.Name)
+            cmbMagazzino.Text = XMagaz
+        End If
         '..........................................................................................
 
     End Sub
