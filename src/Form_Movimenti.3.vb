@@ -130,13 +130,15 @@ Partial Public Class Form_Movimenti
                     strIDUtente = Convert.ToString(intIDUtenteConnesso)
                     Dim cnSQL As SqlClient.SqlConnection
                     cnSQL = New SqlClient.SqlConnection(_USB_ConnStringDb)
-                    cnSQL.Open()
-                    sCmd = "DELETE FROM MovimentazioneArticoli WHERE IDMovArticoli = @IDMovArticoli"
-                    Dim cmdSQL As New SqlClient.SqlCommand(sCmd, cnSQL)
-                    ' The ID is passed as a parameter, not joined into the SQL text.
-                    cmdSQL.Parameters.AddWithValue("@IDMovArticoli", intIDMOv)
-                    cmdSQL.ExecuteNonQuery()
-                    cnSQL.Close()
+                    Using cnSQL
+                        cnSQL.Open()
+                        sCmd = "DELETE FROM MovimentazioneArticoli WHERE IDMovArticoli = @IDMovArticoli"
+                        Dim cmdSQL As New SqlClient.SqlCommand(sCmd, cnSQL)
+                        ' The ID is passed as a parameter, not joined into the SQL text.
+                        cmdSQL.Parameters.AddWithValue("@IDMovArticoli", intIDMOv)
+                        cmdSQL.ExecuteNonQuery()
+                        cnSQL.Close()
+                    End Using
 
                     ' Only the one article is refreshed on the backup side; main-database stock is
                     ' recomputed once by Elimina after the loop.
@@ -148,12 +150,14 @@ Partial Public Class Form_Movimenti
                     Dim cnSQL As SqlClient.SqlConnection
                     cnSQL = New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
 
-                    cnSQL.Open()
-                    sCmd = "DELETE FROM MovimentazioneArticoli WHERE IDMovArticoli = @IDMovArticoli"
-                    Dim cmdSQL As New SqlClient.SqlCommand(sCmd, cnSQL)
-                    cmdSQL.Parameters.AddWithValue("@IDMovArticoli", intIDMOv)
-                    cmdSQL.ExecuteNonQuery()
-                    cnSQL.Close()
+                    Using cnSQL
+                        cnSQL.Open()
+                        sCmd = "DELETE FROM MovimentazioneArticoli WHERE IDMovArticoli = @IDMovArticoli"
+                        Dim cmdSQL As New SqlClient.SqlCommand(sCmd, cnSQL)
+                        cmdSQL.Parameters.AddWithValue("@IDMovArticoli", intIDMOv)
+                        cmdSQL.ExecuteNonQuery()
+                        cnSQL.Close()
+                    End Using
                 End If
             Else
                 'SE SERVER BACKUP NON COLLEGATO
@@ -161,12 +165,14 @@ Partial Public Class Form_Movimenti
                 Dim cnSQL As SqlClient.SqlConnection
                 cnSQL = New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
 
-                cnSQL.Open()
-                sCmd = "DELETE FROM MovimentazioneArticoli WHERE IDMovArticoli = @IDMovArticoli"
-                Dim cmdSQL As New SqlClient.SqlCommand(sCmd, cnSQL)
-                cmdSQL.Parameters.AddWithValue("@IDMovArticoli", intIDMOv)
-                cmdSQL.ExecuteNonQuery()
-                cnSQL.Close()
+                Using cnSQL
+                    cnSQL.Open()
+                    sCmd = "DELETE FROM MovimentazioneArticoli WHERE IDMovArticoli = @IDMovArticoli"
+                    Dim cmdSQL As New SqlClient.SqlCommand(sCmd, cnSQL)
+                    cmdSQL.Parameters.AddWithValue("@IDMovArticoli", intIDMOv)
+                    cmdSQL.ExecuteNonQuery()
+                    cnSQL.Close()
+                End Using
             End If
 
 
