@@ -398,7 +398,7 @@ Partial Public Class Form_Movimenti
     ''' </summary>
     Private Sub dgMovimenti_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dgMovimenti.RowEnter
 
-        If CInt(dgMovimenti.Item("IDDocumento", e.RowIndex).Value) > 0 Then
+        If Not IsDBNull(dgMovimenti.Item("IDDocumento", e.RowIndex).Value) AndAlso CInt(dgMovimenti.Item("IDDocumento", e.RowIndex).Value) > 0 Then
             btnModifica.Enabled = True
             btnModifica.BackColor = Color.GhostWhite
         Else
@@ -431,7 +431,7 @@ Partial Public Class Form_Movimenti
         ' The current cell's column index is compared with the index of the Causale column, looked
         ' up by name, so the check still works if the columns are reordered.
         If dgMovimenti.Rows(intRiga).Cells("Causale").ColumnIndex = intColonna Then
-            intIDDoc = dgMovimenti.Item("IDDocumento", intRiga).Value
+            If Not IsDBNull(dgMovimenti.Item("IDDocumento", intRiga).Value) Then intIDDoc = dgMovimenti.Item("IDDocumento", intRiga).Value
             intIDmovarticoli = dgMovimenti.Item("IDMovArticoli", intRiga).Value
 
             If intIDDoc > 0 Then
