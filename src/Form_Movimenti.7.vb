@@ -260,6 +260,7 @@ Partial Public Class Form_Movimenti
         frm._numRIga = numRiga
         frm.intIDMovArticoli = IDMovArticoli
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 
@@ -377,6 +378,7 @@ Partial Public Class Form_Movimenti
                 dlgUpdateInMov._USB_ConnStringDb = _USB_ConnStringDb
                 dlgUpdateInMov.StartUpdate()
                 dlgUpdateInMov.ShowDialog()
+                dlgUpdateInMov.Dispose()
 
 
             Else
