@@ -255,10 +255,11 @@ Partial Public Class Form_Pagamento
 
             'Se il pagamento va in una nota di CREDITO FORNITORE
         ElseIf IntTipoDoc = 13 Then
-            ' Code 13 routes to Form_RegNCreditoForn. This branch adds no row: intIdxRiga is still
-            ' 0, so every value is written into the first row of that grid, which must already
-            ' exist. dgEntrata, dgUscita, dgAcconto, dgTipoDocumento and dgDescrizioneDoc keep
-            ' whatever that row already holds.
+            ' Code 13 routes to Form_RegNCreditoForn. A new row is appended at the current
+            ' RowCount index. dgEntrata, dgUscita, dgAcconto, dgTipoDocumento and dgDescrizioneDoc
+            ' are not written in this branch.
+            intIdxRiga = CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.RowCount
+            CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Rows.Add()
             CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Item("dgIDModPagamento", intIdxRiga).Value = intIDmodPagamento
             CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Item("dgDataRata", intIdxRiga).Value = strData
             CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Item("dgImportoRata", intIdxRiga).Value = decImportoRata
@@ -267,7 +268,7 @@ Partial Public Class Form_Pagamento
             'Se il documento è saldato
             If opzStatoSaldo.Checked = True Then
                 bitSaldato = True
-                ' As elsewhere, only a paid installment gets a payment date in row 0; otherwise
+                ' As elsewhere, only a paid installment gets a payment date in the new row; otherwise
                 ' the cell is cleared to Nothing.
                 CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Item("dgDataPagamento", intIdxRiga).Value = dteDataPagamento.Text
 
@@ -280,7 +281,7 @@ Partial Public Class Form_Pagamento
             Else
                 bitSaldato = False
                 CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Item("dgDataPagamento", intIdxRiga).Value = Nothing
-                ' The paid amount becomes 0 for an unpaid row, so row 0's residual equals the
+                ' The paid amount becomes 0 for an unpaid row, so the new row's residual equals the
                 ' installment amount.
                 decImportoTotale = 0
             End If
@@ -294,7 +295,7 @@ Partial Public Class Form_Pagamento
             CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Item("dgImportoSaldato", intIdxRiga).Value = decImportoTotale
             CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Item("dgImportoResiduo", intIdxRiga).Value = decResiduo
 
-            ' Company bank cells in row 0 follow the same "Banca" rule as the other branches.
+            ' Company bank cells in the new row follow the same "Banca" rule as the other branches.
             If cmbAccreditoIn.Text = "Banca" Then
                 CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Item("dgIDBancaAzienda", intIdxRiga).Value = intIDBancaAziendaInserita
                 CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Item("dgDescrBancaAzienda", intIdxRiga).Value = Trim(txtBancaAzienda.Text) & " " & Trim(lblValIban.Text)
@@ -310,7 +311,7 @@ Partial Public Class Form_Pagamento
             CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Item("dgTipoPagamento", intIdxRiga).Value = Trim(cmbTipoPagamento.Text)
             CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Item("ColDataVersAssegni", intIdxRiga).Value = strDataVersAssegni
             CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Item("ColAssegnoIncassato", intIdxRiga).Value = bitAssegnoIncassato
-            ' Repaints the credit-note grid so the overwritten first row shows its new values.
+            ' Repaints the credit-note grid so the new row shows its values.
             CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Refresh()
 
             'Se il pagamento va in fattura vendita
