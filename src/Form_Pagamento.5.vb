@@ -10,18 +10,25 @@ Partial Public Class Form_Pagamento
     ''' leaves no detail rows at all.
     ''' </summary>
     Private Sub AggiornaTabPagamentiDettagli()
-        ' Both IDs are concatenated as integers. With _IDDocumento 15 and _IDPagamento 3 the
-        ' condition reads IDDocumento = 15 AND IDPagamento = 3.
-        cl._sql_comando("DELETE FROM TabPagamentiDettagli WHERE IDDocumento = " & _IDDocumento & " AND IDPagamento = " & _IDPagamento, "")
-
         Dim ddoc_Pag As DateTime
         Dim ddor_descr As String
         Dim ddor_pag As Decimal
 
+        ' Every row is converted once before the delete, so text that is not a date or number
+        ' throws while the stored details are still in place.
+        For Each riga As DataGridViewRow In dgDettParziali.Rows
+            ddoc_Pag = CDate(riga.Cells("col_DataPagamento").Value)
+            ddor_pag = CDec(riga.Cells("col_ImportoPagato").Value)
+        Next
+
+        ' Both IDs are concatenated as integers. With _IDDocumento 15 and _IDPagamento 3 the
+        ' condition reads IDDocumento = 15 AND IDPagamento = 3.
+        cl._sql_comando("DELETE FROM TabPagamentiDettagli WHERE IDDocumento = " & _IDDocumento & " AND IDPagamento = " & _IDPagamento, "")
+
         ' Rows are visited in grid order, so the inserts follow the order the user sees.
         For Each riga As DataGridViewRow In dgDettParziali.Rows
             ' CDate and CDec turn a Nothing cell into the default date and 0. Text that is not a
-            ' date or number throws and ends the loop partway, after the delete has already run.
+            ' date or number was already rejected by the loop before the delete.
             ddoc_Pag = CDate(riga.Cells("col_DataPagamento").Value)
             ' Assigned without conversion, so a Nothing description cell passes Nothing on to the
             ' insert.
@@ -176,11 +183,12 @@ Partial Public Class Form_Pagamento
                 bitStatoSaldo = True
                 CType(Owner, Form_Documenti).dgRatePagamenti.Item("dgDataPagamento", intNumRiga).Value = strDataPagamento 'data pagamento
 
-                If bitAcconto = True Then
-                    ' CDbl of the owner's text plus a Decimal gives a Double, written back as
+                If bitAcconto = True AndAlso Not DbBoolean(CType(Owner, Form_Documenti).dgRatePagamenti.Item("dgSaldato", intNumRiga).Value) Then
+                    ' A row already marked paid added its amount on an earlier save. CDec of the
+                    ' owner's text plus dData gives a Decimal, written back as
                     ' current-culture text. With the owner showing 100 and dData 50.25, it shows
-                    ' 150.25 (150,25 in Italian). Empty owner text makes CDbl throw.
-                    CType(Owner, Form_Documenti).txtAcconto.Text = CDbl(CType(Owner, Form_Documenti).txtAcconto.Text) + dData 'aggiorno l'acconto
+                    ' 150.25 (150,25 in Italian). Empty owner text makes CDec throw.
+                    CType(Owner, Form_Documenti).txtAcconto.Text = CDec(CType(Owner, Form_Documenti).txtAcconto.Text) + dData 'aggiorno l'acconto
                 End If
             Else
                 bitStatoSaldo = False
