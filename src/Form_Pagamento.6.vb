@@ -15,6 +15,8 @@ Partial Public Class Form_Pagamento
         If _IDDocumento <> 0 AndAlso dgDettParziali.RowCount > 0 And opzStatoSaldo.Checked = True Then
             MessageBox.Show("La modifica dell'importo rata non è possibile se sono presenti pagamenti parziali, oppure la rata è stata già saldata!", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             iAsc = 0
+            e.KeyChar = Chr(iAsc)
+            Return
         End If
 
         If iAsc < 48 And iAsc <> 24 And iAsc <> 8 And e.KeyChar <> "." And e.KeyChar <> "," Then
@@ -250,18 +252,16 @@ Partial Public Class Form_Pagamento
     End Sub
 
     Sub FiltraBancaAssociata(intConto As Integer)
-        ' If some TabBanche row references the account, the bank ID, name and IBAN are copied from
-        ' it. Otherwise the three fields are cleared. The IBAN goes to lblIban, while
-        ' DatiBancaNsAzienda writes lblValIban and lblValCCNum.
+        ' If some TabBanche row references the account, DatiBancaNsAzienda copies that bank's ID,
+        ' name, IBAN and account number, as the bank picker does. Otherwise the fields are cleared.
         If cl._sqlScalar_int("SELECT COUNT(*) FROM TabBanche WHERE IDConto = '" & intConto & "'", Nothing) > 0 Then
-            txtIDBancaNs.Text = cl._sqlScalar_int("SELECT IDBanca FROM TabBanche WHERE IDConto = '" & intConto & "'", Nothing)
-            txtBancaAzienda.Text = Trim(cl.sqlScalar_str("SELECT NomeBanca FROM TabBanche WHERE IDConto = '" & intConto & "'"))
-            lblIban.Text = Trim(cl.sqlScalar_str("SELECT IBAN FROM TabBanche WHERE IDConto = '" & intConto & "'"))
+            DatiBancaNsAzienda(cl._sqlScalar_int("SELECT IDBanca FROM TabBanche WHERE IDConto = '" & intConto & "'", Nothing))
 
         Else
             txtIDBancaNs.Text = Nothing
             txtBancaAzienda.Text = Nothing
-            lblIban.Text = Nothing
+            lblValIban.Text = Nothing
+            lblValCCNum.Text = Nothing
 
         End If
     End Sub
@@ -429,7 +429,12 @@ Partial Public Class Form_Pagamento
         ' Both amounts are parsed with the current culture. The residual comes from
         ' txtImportoResiduo, which RicalcolaStatoRata and CalcolaRataSaldata_NonSaldata keep up to
         ' date.
-        Dim valImporto As Decimal = Convert.ToDecimal(txtImportoPagato.Text)
+        Dim valImporto As Decimal
+        If Not Decimal.TryParse(txtImportoPagato.Text, valImporto) Then
+            MessageBoxAutoClose.Show("Inserire l'importo", "Attenzione")
+            txtImportoPagato.Focus()
+            Exit Sub
+        End If
 
         Dim valImportoResiduo As Decimal = Convert.ToDecimal(txtImportoResiduo.Text)
 
@@ -516,7 +521,7 @@ Partial Public Class Form_Pagamento
         ' Example: with an installment of 100 and rows of 40 and 60, the residual is 0. The
         ' installment is marked settled on the 60 row's date, and dteDataPagamento takes that
         ' date.
-        If valResiduo = 0 Then
+        If valResiduo = 0 AndAlso dgDettParziali.RowCount > 0 Then
             Dim strDataSaldo As String = CStr(DataSaldo.ToShortDateString)
 
             _ObjRataSaldata(strDataSaldo)
@@ -607,7 +612,7 @@ Partial Public Class Form_Pagamento
 
         ' For a document with no ID, or a payment with no ID, only the totals are recomputed.
         If _IDDocumento = 0 Then
-            CalcolaRataSaldata_NonSaldata()
+            RicalcolaStatoRata()
             Return
         End If
 
@@ -618,7 +623,7 @@ Partial Public Class Form_Pagamento
             ' shows a message.
             InsRIgaSaldo()
         Else
-            CalcolaRataSaldata_NonSaldata()
+            RicalcolaStatoRata()
         End If
 
 
