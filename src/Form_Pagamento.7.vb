@@ -2,9 +2,6 @@ Partial Public Class Form_Pagamento
     Inherits System.Windows.Forms.Form
 
     Private Sub btnbancaRifInformazioni_Click(sender As Object, e As EventArgs) Handles btnbancaRifInformazioni.Click
-        Dim ClienteID As Integer = Convert.ToInt32(txtIDCliente.Text)
-        Dim RifornitoreID As Integer = Convert.ToInt32(txtIDFornitore.Text)
-
         ' Clearing intElementoSel first means the bank block below runs only if visElencoBanche
         ' leaves a nonzero value in it.
         intElementoSel = 0
