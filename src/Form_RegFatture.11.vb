@@ -446,6 +446,7 @@ Partial Public Class Form_RegFatture
         FormDlg.Owner = Me
         FormDlg._TipoVoce = tipoVoce
         FormDlg.ShowDialog()
+        FormDlg.Dispose()
         Exit Sub
 
     End Sub
@@ -490,12 +491,12 @@ Partial Public Class Form_RegFatture
         Try
             If dgDettagli.RowCount = 0 Then Exit Sub
 
-            Dim intRigaDg As Integer = dgDettagli.CurrentCell.RowIndex
             e.Cancel = True
             If dgDettagli.CurrentCell Is Nothing Then
                 MessageBox.Show("Riga non selezionata", "", MessageBoxButtons.OK)
                 Exit Sub
             End If
+            Dim intRigaDg As Integer = dgDettagli.CurrentCell.RowIndex
             ' controlla che ci sia la riga selezionata
             If Not dgDettagli.CurrentRow.Selected Then
                 MessageBox.Show("Riga non selezionata", "", MessageBoxButtons.OK)
