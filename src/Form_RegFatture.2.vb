@@ -162,7 +162,7 @@ Partial Public Class Form_RegFatture
         End If
         ' Reached only on the stored-document path, because every answer in the unsaved branch
         ' exits earlier.
-        MyBase.Dispose()
+        Me.BeginInvoke(New MethodInvoker(AddressOf MyBase.Dispose))
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
@@ -221,14 +221,15 @@ Partial Public Class Form_RegFatture
 
             ' The chosen supplier is stored in the field and mirrored in txtIDFornitore. Their
             ' data is loaded, and only after that are the default payments added. Any exception
-            ' thrown in this chain is caught and discarded, so fields already set stay as they
-            ' are.
+            ' thrown in this chain is caught and shown to the user; fields already set stay as
+            ' they are.
             intIDFornitore = intElementoSel
             txtIDFornitore.Text = intIDFornitore
             FiltraDatiFornitore(intElementoSel)
             InserisciPagamentiPredefinitiAutom()
             '-------------------------------------------------
         Catch ex As Exception
+            MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
