@@ -28,10 +28,12 @@ Partial Public Class Form_RegFatture
                 cmbPagamento.SelectedValue = intIDModPagamento
 
             End If
-            ' A null cost centre leaves cmbCentriDiCosto on whatever it showed before. Only a
-            ' stored code changes the selection.
+            ' A null cost centre clears the selection in cmbCentriDiCosto. A stored code selects
+            ' the matching item.
             If dsFornitore.Tables(0).Rows(i).Item("CodCentroDiCosto") Is DBNull.Value Then
                 strCentroDiCosto = Nothing
+                cmbCentriDiCosto.Text = Nothing
+                cmbCentriDiCosto.Text = Nothing ' again: under Mono the first clear of a bound list selects its first item
             Else
                 strCentroDiCosto = dsFornitore.Tables(0).Rows(i).Item("CodCentroDiCosto").ToString
 

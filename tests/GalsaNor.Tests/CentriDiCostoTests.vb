@@ -97,4 +97,27 @@ Public Class CentriDiCostoTests
         End Try
     End Sub
 
+    ' Job: in a new supplier invoice, a supplier with a centre's code brings that centre; a supplier with no
+    ' centre code (NULL) chosen after it leaves no centre chosen, so the next rows do not carry the first one's.
+    <Fact>
+    Public Sub FatturaFornitoreCentroPoiFornitoreSenzaCentro()
+        Dim cc = CentriDiProva(True)
+        Try
+            Dim fornitori = {AnagraficheTests.RegistraNominativo(2, "TCC-F2", "TCC Fornitore centro", ""), AnagraficheTests.RegistraNominativo(2, "TCC-F1", "TCC Fornitore", "")}
+            cl._ExecuteNonQueryParam("UPDATE ANAGRAFICA SET CodCentroDiCosto = 'TCC2' WHERE Codice = @c", New Dictionary(Of String, Object) From {{"@c", "TCC-F2"}}, "")
+            cl._ExecuteNonQueryParam("UPDATE ANAGRAFICA SET CodCentroDiCosto = NULL WHERE Codice = @c", New Dictionary(Of String, Object) From {{"@c", "TCC-F1"}}, "")
+            Using r As New RispostaModali, f As New Form_RegFatture With {.Owner = New Form}
+                f.TipoDoc(3) : f.PopolaComboBox() : f.PulisciCampi() : f.NuovoDocumento() : f.Show()
+                Dim centri As New List(Of String)
+                For Each fo In fornitori
+                    f.FiltraDatiFornitore(CInt(fo.txtIDAnagrafica.Text)) : fo.Close()
+                    centri.Add(f.cmbCentriDiCosto.Text)
+                Next
+                Assert.Equal({"TCC Ufficio", ""}, centri)
+            End Using
+        Finally
+            CentriDiProva(False)
+        End Try
+    End Sub
+
 End Class
