@@ -184,6 +184,7 @@ Partial Public Class Form_RegFatture
                 Else
                     opzRitenutaAcconto.BackColor = Color.Lavender
                     opzRitenutaAcconto.Checked = True
+                    txtPercRitAcconto.Text = soloDecimale(r("percRitAcconto")).ToString
                     txtRitAccontoSuImp.Text = soloNumero(r("RitAcconto"))
                     txtNettoAPagare.Text = soloNumero(r("NettoAPagare"))
                     txtPercRitAccSuImp.Text = soloDecimale(r("percSuImponRitAcc")).ToString
@@ -361,6 +362,7 @@ Partial Public Class Form_RegFatture
                 cmbIVA.SelectedValue = VariabiliGlobali.intElementoSel
             End If
         Catch ex As Exception
+            MessageBox.Show("Errore durante il caricamento dei codici IVA." & vbCrLf & ex.Message, "Codici IVA", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
