@@ -53,9 +53,9 @@ Partial Public Class Form_RegFatture
         Me.dgDettagli.Rows.Add()
 
         Me.dgDettagli.Item(1, RowIndex).Value = 0
-        ' The cell receives a string formatted to SQL_intNumDecPrz() decimals. CalcoliInDettagli
+        ' The cell receives a string formatted to 4 decimals. CalcoliInDettagli
         ' converts it back to Decimal with CType.
-        Me.dgDettagli.Item(nCol_Importo4Dec, RowIndex).Value = FormatNumber(decPrz, SQL_intNumDecPrz())
+        Me.dgDettagli.Item(nCol_Importo4Dec, RowIndex).Value = FormatNumber(decPrz, 4)
         Me.dgDettagli.Item(6, RowIndex).Value = Trim(Me.txtDescrizione.Text)
 
         Me.dgDettagli.Item(nCol_IDTipoConto, RowIndex).Value = intIDConto
@@ -115,6 +115,7 @@ Partial Public Class Form_RegFatture
     ''' EliminaRiga refuses to delete unless CurrentRow.Selected is True.
     ''' </summary>
     Public Sub SelezionaRigaInserita(intIDIndice As Integer)
+        Me.dgDettagli.CurrentCell = Me.dgDettagli.Item(3, intIDIndice)
         Me.dgDettagli.Item(3, intIDIndice).Selected = True
         Me.dgDettagli.CurrentRow.Selected = True
 
@@ -257,15 +258,16 @@ Partial Public Class Form_RegFatture
     End Sub
 
     ''' <summary>
-    ''' On leaving, empty text, a lone "," or a lone "-" becomes 0; any other text is converted to
-    ''' Decimal. The field is then rewritten formatted with SQL_intNumDecPrz() decimals, so 12.5
+    ''' On leaving, a dot is read as the decimal comma (PuntoComeVirgolaDecimale); empty text, a
+    ''' lone "," or a lone "-" becomes 0, and any other text is converted to Decimal, or 0 if it is
+    ''' not numeric. The field is then rewritten formatted with SQL_intNumDecPrz() decimals, so 12.5
     ''' with 2 decimals shows as 12.50 in the current culture's separators.
     ''' </summary>
     Private Sub txtImporto_LostFocus(sender As Object, e As EventArgs) Handles txtImporto.LostFocus
         WhiteColor(Me.txtImporto)
 
+        PuntoComeVirgolaDecimale(Me.txtImporto)
         Dim dblImporto As Decimal
-        Dim strImporto As String = Me.txtImporto.Text.Replace(".", ",")
 
         If Len2(Me.txtImporto.Text) = 0 Then
             dblImporto = 0
@@ -275,8 +277,8 @@ Partial Public Class Form_RegFatture
             ElseIf Me.txtImporto.Text = "-" Then
                 dblImporto = 0
             Else
-                ' The implicit String-to-Decimal conversion throws if the text is not numeric.
-                dblImporto = Me.txtImporto.Text
+                ' Text that is not numeric becomes 0.
+                If Not Decimal.TryParse(Me.txtImporto.Text, dblImporto) Then dblImporto = 0
             End If
 
         End If
@@ -487,7 +489,10 @@ Partial Public Class Form_RegFatture
                 ElseIf dgCella.Value.ToString = "," Or dgCella.Value.ToString = "-" Then
                     decImportoAggiornato = 0
                 Else
-                    decImportoAggiornato = CType(dgDettagli.Item(3, numRow).Value, Decimal)
+                    If Not Decimal.TryParse(CStr(dgDettagli.Item(3, numRow).Value), decImportoAggiornato) Then
+                        CalcoliInDettagli(numRow)
+                        Exit Sub
+                    End If
 
                 End If
                 ' The exclusive copy is kept at 4 decimals, independent of the display setting.
@@ -531,6 +536,7 @@ Partial Public Class Form_RegFatture
     Private Sub dgDettagli_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles dgDettagli.EditingControlShowing
         If dgDettagli.CurrentCell.ColumnIndex = Me.ncol_Importo Then
             Dim textBox1 As TextBox = DirectCast(e.Control, TextBox)
+            RemoveHandler textBox1.KeyPress, AddressOf TextBox_KeyPress
             AddHandler textBox1.KeyPress, AddressOf TextBox_KeyPress
             Me.txtDgModifica.Text = Nothing
         End If

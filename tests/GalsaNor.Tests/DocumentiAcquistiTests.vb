@@ -330,4 +330,27 @@ Public Class DocumentiAcquistiTests
         End Using
     End Sub
 
+    ' Job: a new supplier invoice as the panel opens it (NuovaFatturaFornitore): an amount pasted with a period as
+    ' its decimal mark ("12.5") reads as 12,5 when the box is left, and an amount shown with its thousands
+    ' ("1.234,50") keeps its value.
+    <Fact>
+    Public Sub FatturaFornitoreImportoConPuntoDecimale()
+        Dim utentePrima = TabelleBaseTests.UtenteConTuttiIPrivilegi()
+        Using r As New RispostaModali, panel As New Form
+            AperturaForm.NuovaFatturaFornitore(panel)
+            Dim f = Application.OpenForms.OfType(Of Form_RegFatture)().Single()
+            Try
+                f.txtImporto.Text = "12.5"
+                PagamentiCassaTabelleTests.Esegui(f, "txtImporto_LostFocus")
+                Assert.Equal(12.5D, CDec(f.txtImporto.Text))
+                f.txtImporto.Text = "1.234,50"
+                PagamentiCassaTabelleTests.Esegui(f, "txtImporto_LostFocus")
+                Assert.Equal(1234.5D, CDec(f.txtImporto.Text))
+            Finally
+                f.Dispose()
+                intIDUtenteConnesso = utentePrima
+            End Try
+        End Using
+    End Sub
+
 End Class
