@@ -386,6 +386,13 @@ Partial Public Class Form_RegFatture
 
         Catch ex As Exception
 
+            MessageBox.Show(
+                "Errore durante l'aggiornamento delle modalità di pagamento." & vbCrLf &
+                ex.Message,
+                "Modalità di pagamento",
+                MessageBoxButtons.OK,
+                MessageBoxIcon.Error)
+
         End Try
 
     End Sub
@@ -484,7 +491,7 @@ Partial Public Class Form_RegFatture
             decImportoResiduo = dcImportoRata - decImportoSaldato
 
             dtDataPagamento = ToNullableDate(dgRatePagamenti("dgDataPagamento", rigaDocNelloStorico).Value)
-            dtDataRata = Convert.ToDateTime(dgRatePagamenti("dgDataRata", rigaDocNelloStorico).Value)
+            dtDataRata = ToNullableDate(dgRatePagamenti("dgDataRata", rigaDocNelloStorico).Value)
             dtDataVersAssegno = ToNullableDate(dgRatePagamenti("ColDataVersAssegni", rigaDocNelloStorico).Value)
 
             bAcconto = dgRatePagamenti("dgAcconto", rigaDocNelloStorico).Value
@@ -538,7 +545,7 @@ Partial Public Class Form_RegFatture
 
                 If bUscita = True Then
                     ' --- Il movimento in primanota è in USCITA... --- '
-                    SQL_RegistraPrimaNOtaContabile("Uscita", dtDataPagamento.Value, "Pagamento - " & strAcconto &
+                    SQL_RegistraPrimaNOtaContabile("Uscita", dtDataPagamento.GetValueOrDefault(Date.Today), "Pagamento - " & strAcconto &
                                                    strDescrizioneDoc & " N° " & strNum_Doc_Fornitore & " del " & strdataFattura,
                                                    Convert.ToDecimal(txtTotImportoPagamento.Text), strDescrPagamento, intIDUtenteConnesso, intIDBancaAzienda,
                                                    strDescrBancaAzienda, intAnnoDocumento, intIDDoc, strNaccreditoInConto, intIDPagamRegistr,
@@ -547,7 +554,7 @@ Partial Public Class Form_RegFatture
                 Else
                     ' --- Il movimento è in ENTRATA... --- '
                     ' --- Scrivo il movimento in Primanota --- '
-                    SQL_RegistraPrimaNOtaContabile("Entrata", dtDataPagamento.Value, "Incasso - " & strAcconto &
+                    SQL_RegistraPrimaNOtaContabile("Entrata", dtDataPagamento.GetValueOrDefault(Date.Today), "Incasso - " & strAcconto &
                                                    strDescrizioneDoc & " N° " & strNum_Doc_Fornitore & " del " & strdataFattura,
                                                    Convert.ToDecimal(txtTotImportoPagamento.Text), strDescrPagamento, intIDUtenteConnesso, intIDBancaAzienda,
                                                    strDescrBancaAzienda, intAnnoDocumento, intIDDoc, strNaccreditoInConto, intIDPagamRegistr,
@@ -566,17 +573,20 @@ Partial Public Class Form_RegFatture
 
         Dim intIDPagamento As Integer
         Dim intRiga As Integer
-        Dim strSQL As String = "SELECT IDPagamento FROM TabPagamenti WHERE IDDocumento = " & intIDDoc
+        Dim strSQL As String = "SELECT IDPagamento FROM TabPagamenti WHERE IDDocumento = " & intIDDoc &
+            " AND TipoDocumento = " & intTipoDocumento & " ORDER BY IDPagamento"
         Dim cmds = cl._command_for_SqlDataReader(strSQL, Nothing, Nothing, 0)
         Dim rsDoc = cmds.ExecuteReader(CommandBehavior.CloseConnection)
 
-        While rsDoc.Read
-            intIDPagamento = rsDoc("IDPagamento")
-            dgRatePagamenti("dgIDPagamento", intRiga).Value = intIDPagamento
-            intRiga += 1
-        End While
-
-        rsDoc.Close()
+        Try
+            While rsDoc.Read AndAlso intRiga < dgRatePagamenti.RowCount
+                intIDPagamento = rsDoc("IDPagamento")
+                dgRatePagamenti("dgIDPagamento", intRiga).Value = intIDPagamento
+                intRiga += 1
+            End While
+        Finally
+            rsDoc.Close()
+        End Try
 
     End Sub
 
