@@ -190,6 +190,7 @@ Partial Public Class Form_RegFatture
             ' ShowDialog blocks until the dialog closes. The recalculation below therefore sees
             ' whatever the dialog changed.
             formPagamento.ShowDialog()
+            formPagamento.Dispose()
 
             ' Balances are recalculated even if the user closed the dialog without confirming.
             RicalcolaSaldoPagamenti()
@@ -474,6 +475,7 @@ Partial Public Class Form_RegFatture
 
         If dgRatePagamenti.RowCount = 0 Then Exit Sub
         If MessageBox.Show("Vuoi eliminare la riga selezionata?", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+            If dgRatePagamenti.CurrentCell Is Nothing OrElse dgRatePagamenti.Rows(dgRatePagamenti.CurrentCell.RowIndex).IsNewRow Then Exit Sub
             numRiga = dgRatePagamenti.CurrentCell.RowIndex
             dgRatePagamenti.Rows.RemoveAt(numRiga)
             RicalcolaSaldoPagamenti()
@@ -585,9 +587,9 @@ Partial Public Class Form_RegFatture
         ' mode's bank, credit target, description and extra-day settings, with DBNull treated as
         ' False or 0.
         For i = 0 To ds.Tables(0).Rows.Count - 1
-            intIDBanca = ds.Tables(0).Rows(i)("IDBanca")
-            strAccreditoIn = ds.Tables(0).Rows(i)("AccreditoIn")
-            strCausale = ds.Tables(0).Rows(i)("descrizione")
+            intIDBanca = DbInteger(ds.Tables(0).Rows(i)("IDBanca"))
+            strAccreditoIn = SafeText(ds.Tables(0).Rows(i)("AccreditoIn"))
+            strCausale = SafeText(ds.Tables(0).Rows(i)("descrizione"))
             If (ds.Tables(0).Rows(i)("opzGiorniAdd") Is DBNull.Value) Then
                 bitAdd = False
             Else
@@ -604,7 +606,7 @@ Partial Public Class Form_RegFatture
         DataDocumento = Convert.ToDateTime(dteDataFattura.Value)
 
         intIDTipoConto = IDContoPerModalitàPag(IDmodPagamento)
-        intIDFornitore = Convert.ToInt32(txtIDFornitore.Text)
+        intIDFornitore = DbInteger(txtIDFornitore.Text)
 
         srtSQL = ModSQL_AggDocumenti.DSFiltraDescrDocumento(intTipoDocumento)
         ' The description combines the document-type text, invoice number, supplier name, invoice
@@ -647,6 +649,7 @@ Partial Public Class Form_RegFatture
             ' With CommandBehavior.CloseConnection, closing the reader also closes its connection.
             Dim dr As SqlDataReader = cmd1.ExecuteReader(CommandBehavior.CloseConnection)
 
+            Try
             While dr.Read
                 If dr("PagFineMese") Is DBNull.Value Then
                     PagFineMeseRata = False
@@ -709,8 +712,10 @@ Partial Public Class Form_RegFatture
                 InserisciRateInDataGrid(NumRata, IDmodPagamento, CDate(strDatarata), valRata, strCausale, StrDescrDoc, ImportoRateDaSaldare, strAccreditoIn, intIDTipoConto)
                 NumRata = NumRata + 1
             End While
+            Finally
             ' Closing the reader here releases the connection it opened.
             dr.Close()
+            End Try
         End If
     End Sub
 End Class
