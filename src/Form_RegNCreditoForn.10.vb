@@ -557,7 +557,6 @@ Partial Public Class Form_RegNCreditoForn
         Try
             If dgDettagli.RowCount = 0 Then Exit Sub
             Dim riga As Integer
-            riga = dgDettagli.CurrentCell.RowIndex
             e.Cancel = True
 
             If dgDettagli.CurrentCell Is Nothing Then
@@ -574,6 +573,8 @@ Partial Public Class Form_RegNCreditoForn
 
             End If
 
+
+            riga = dgDettagli.CurrentCell.RowIndex
 
             Dim Messaggio As String
             Messaggio = "Vuoi eliminare la riga selezionata?"
