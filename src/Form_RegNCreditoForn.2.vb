@@ -219,11 +219,12 @@ Partial Public Class Form_RegNCreditoForn
                 intIDFornitore = intElementoSel
                 txtIDFornitore.Text = CStr(intIDFornitore)
                 ' The supplier data is loaded before its default payments are inserted. Any
-                ' exception raised along this path ends the handler without a message.
+                ' exception raised along this path ends the handler with an error message.
                 FiltraDatiFornitore(intElementoSel)
                 InserisciPagamentiPredefinitiAutom()
             End If
         Catch ex As Exception
+            MessageBox.Show("Errore durante il caricamento dei dati del fornitore:" & vbCrLf & ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 
