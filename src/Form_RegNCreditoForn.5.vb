@@ -39,7 +39,7 @@ Partial Public Class Form_RegNCreditoForn
       ' Walks backwards so that removing row i does not shift the indices of rows still to be
       ' visited.
       For i As Integer = dgRatePagamenti.Rows.Count - 1 To 0 Step -1
-        If dgRatePagamenti.Item("dgSaldato", i).Value = False Then
+        If Not dgRatePagamenti.Rows(i).IsNewRow AndAlso dgRatePagamenti.Item("dgSaldato", i).Value = False Then
           dgRatePagamenti.Rows.Remove(dgRatePagamenti.Rows(i))
         End If
       Next
@@ -80,8 +80,8 @@ Partial Public Class Form_RegNCreditoForn
 
     valTotImportoPagamento = valTotImportoPagamento - valOldPagato
 
-    ' Only an exact zero stops here; a negative remainder goes on and generates rows.
-    If valTotImportoPagamento = 0 Then
+    ' A zero or negative remainder only refreshes the balance.
+    If valTotImportoPagamento <= 0 Then
       Call RicalcolaSaldoPagamenti()
       Exit Sub
     End If
@@ -140,10 +140,8 @@ Partial Public Class Form_RegNCreditoForn
       dataPagamento = DataScadenza.ToShortDateString
       Dim intN_Riga_dgM_Scad As Integer
       With dgRatePagamenti
-        ' The index is taken before Add; if it lands on the grid's new-row placeholder,
-        ' InserisciRateInDataGrid appends another row and fills that one instead.
-        intN_Riga_dgM_Scad = .Rows.Count
-        .Rows.Add()
+        ' The index is the one returned by Add, so the row just added is the one filled.
+        intN_Riga_dgM_Scad = .Rows.Add()
         InserisciRateInDataGrid(intN_Riga_dgM_Scad, IDModPagamento, CDate(dataPagamento), valImportoRata, strDescrPagamento, strDescrizionePagamento, valTotImportoPagamento, strAccreditoIn, IDContoPerModPag)
         intN_Riga_dgM_Scad = intN_Riga_dgM_Scad + 1
       End With
@@ -161,7 +159,7 @@ Partial Public Class Form_RegNCreditoForn
       '   aggiunge le rate automatiche
       sSQL = "SELECT * FROM TabRatePagamenti WHERE IDModPagamento = '" & IDModPagamento & "'"
       ' CommandBehavior.CloseConnection closes the connection as soon as the reader is closed.
-      Dim Tabella As SqlDataReader = VariabiliGlobali.cl._command_for_SqlDataReader(sSQL, Nothing, Nothing, 0).ExecuteReader(CommandBehavior.CloseConnection)
+      Using Tabella As SqlDataReader = VariabiliGlobali.cl._command_for_SqlDataReader(sSQL, Nothing, Nothing, 0).ExecuteReader(CommandBehavior.CloseConnection)
       Do While Tabella.Read
         Dim nGiorniScad As Integer
         Dim rateGiorni As Decimal
@@ -192,8 +190,7 @@ Partial Public Class Form_RegNCreditoForn
 
         dataPagamento = DataScadenza.ToShortDateString
 
-        intN_Riga_dgM_Scad = dgRatePagamenti.Rows.Count
-        dgRatePagamenti.Rows.Add()
+        intN_Riga_dgM_Scad = dgRatePagamenti.Rows.Add()
 
         valResiduo = valResiduo + valImportoRata
         ' 1-based number of the instalment being built, passed so CalcolaUltimaRata can tell which
@@ -222,6 +219,7 @@ Partial Public Class Form_RegNCreditoForn
 
         intN_Riga_dgM_Scad = intN_Riga_dgM_Scad + 1
       Loop
+      End Using
 
     End If
   End Sub
@@ -534,6 +532,7 @@ Partial Public Class Form_RegNCreditoForn
   Private Sub btnEliminaPagamento_Click(sender As Object, e As EventArgs) Handles btnEliminaPagamento.Click
     ' Nothing to delete in an empty grid; otherwise the user must confirm.
     If Me.dgRatePagamenti.RowCount = 0 Then Exit Sub
+    If dgRatePagamenti.CurrentCell Is Nothing OrElse dgRatePagamenti.Rows(dgRatePagamenti.CurrentCell.RowIndex).IsNewRow Then Exit Sub
     If MessageBox.Show("Vuoi eliminare la riga selezionata?", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> System.Windows.Forms.DialogResult.Yes Then Exit Sub
 
     ' Removes the row holding the current cell, paid or not, then refreshes the balance.
