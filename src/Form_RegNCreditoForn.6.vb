@@ -507,7 +507,7 @@ Partial Public Class Form_RegNCreditoForn
       Dim bitAcconto As Boolean = CBool(dgRatePagamenti.Item("dgAcconto", i).Value)
       Dim StrNotePagamento As String
       ' A missing note is saved as an empty string.
-      If dgRatePagamenti.Item("dgNote", i).Value <> Nothing Then
+      If dgRatePagamenti.Item("dgNote", i).Value IsNot Nothing AndAlso Not IsDBNull(dgRatePagamenti.Item("dgNote", i).Value) Then
         StrNotePagamento = CStr(dgRatePagamenti.Item("dgNote", i).Value)
       Else
         StrNotePagamento = ""
@@ -590,13 +590,13 @@ Partial Public Class Form_RegNCreditoForn
     sql = "SELECT IDPagamento FROM TabPagamenti WHERE IDDocumento = '" & intIDDoc & "'"
     Dim command As SqlCommand = VariabiliGlobali.cl._command_for_SqlDataReader(sql, Nothing, Nothing, 0)
     ' With CloseConnection, closing the reader also closes its connection.
-    Dim Reader As SqlDataReader = command.ExecuteReader(CommandBehavior.CloseConnection)
+    Using Reader As SqlDataReader = command.ExecuteReader(CommandBehavior.CloseConnection)
     While Reader.Read()
       numIDPagam = Reader("IDPagamento")
       dgRatePagamenti.Item("dgIDPagamento", i).Value = numIDPagam
       i = i + 1
     End While
-    Reader.Close()
+    End Using
 
   End Sub
 
