@@ -600,10 +600,12 @@ Partial Public Class Form_RegNCreditoForn
                 SQL_AggiornaDataSaldoTotNeiDoc(intIDRegDoc, curNettoAPagare, dataSaldoTotFattNC)
 
                 If VerificaFormAperto("Form_RiepilogoSaldo") = True Then
-                    ' The owner form is taken to be the balance summary and refreshed. This call
+                    ' The owner form is refreshed only when it is the balance summary. This call
                     ' is not wrapped in a Try.
-                    Dim vis As Form_RiepilogoSaldo = Me.Owner
-                    vis.filtra()
+                    Dim vis As Form_RiepilogoSaldo = TryCast(Me.Owner, Form_RiepilogoSaldo)
+                    If vis IsNot Nothing Then
+                        vis.filtra()
+                    End If
                 End If
 
                 Dim numdoc As String = Trim(Me.txtNumDoc.Text)
