@@ -248,10 +248,10 @@ Il documento verrà salvato conservando le scadenze esistenti.", My.Application.
         Dim curAliquotaIVA As Decimal = 0
         Dim curImportoIva As Decimal = 0
 
-        ' Converted implicitly from the text box. The same text is then subtracted from the grand
-        ' total, replacing the net to pay read from txtNettoAPagare. For example, 1220 minus 200
-        ' gives 1020.
-        Dim curDO_RIGA_IA As Decimal = txtRitAccontoSuImp.Text
+        ' Converted from the text box, with empty text read as 0. The same value is then subtracted
+        ' from the grand total, replacing the net to pay read from txtNettoAPagare. For example,
+        ' 1220 minus 200 gives 1020.
+        Dim curDO_RIGA_IA As Decimal = If(VerificaLunghezzaNulla.Len2(txtRitAccontoSuImp.Text) = 0, 0D, Convert.ToDecimal(txtRitAccontoSuImp.Text))
 
         Dim curDO_RIGA_SOC As Decimal = 0
 
@@ -264,7 +264,7 @@ Il documento verrà salvato conservando le scadenze esistenti.", My.Application.
         Dim intTipoSelezionePeriodo As New Integer
 
         '*********************************************************************************
-        cur_NET_To_PAY = cur_G_TOT_DOC - txtRitAccontoSuImp.Text
+        cur_NET_To_PAY = cur_G_TOT_DOC - curDO_RIGA_IA
 
         ' The wait cursor and the Attendere form stay up until the refresh steps near the end,
         ' where both are restored.
