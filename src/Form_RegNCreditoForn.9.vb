@@ -370,8 +370,7 @@ Partial Public Class Form_RegNCreditoForn
                     strCartella = strPath
             End Select
 
-            If Not Directory.Exists(My.Application.Info.DirectoryPath & "\" &
-                                    Mod_CreaFileConfig.strCartellaArchivio & "\" & "AllegatiDoc") Then
+            If strCartella IsNot Nothing AndAlso Not Directory.Exists(strCartella) Then
                 Directory.CreateDirectory(strCartella)
             End If
 
