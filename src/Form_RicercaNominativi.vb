@@ -279,7 +279,7 @@ Public Class Form_RicercaNominativi
 
 
         Catch ex As Exception
-
+            MessageBox.Show("Errore in: Sub Filtra" & vbNewLine & ex.Message)
         End Try
     End Sub
     Private Sub cmbTipoContatto_GotFocus(sender As Object, e As EventArgs) Handles cmbTipoContatto.GotFocus
@@ -473,6 +473,7 @@ Public Class Form_RicercaNominativi
             CollectionClientiSelect.Clear()
 
         Catch ex As Exception
+            CollectionClientiSelect.Clear()
             MessageBox.Show("Errore in: Sub btnElimina_Click" & vbNewLine & ex.Message)
         End Try
 
