@@ -310,6 +310,7 @@ Partial Public Class Form_RiepilogoSaldo
                 strCriteri.Append(FiltroDataDaA("DataSaldoDoc", DataInizio.Date, DataFine.Date))
             End If
 
+            strCercaNumFattFornit = Trim(txtNumFattFornitore.Text)
             If strCercaNumFattFornit <> Nothing Then
                 strCriteri.Append(" AND Numerazione LIKE @NumFattFornit + '%'")
             End If
@@ -350,7 +351,11 @@ Partial Public Class Form_RiepilogoSaldo
             Dim DSCercaDoc As New DataSet
             ' Fill loads the grouped rows into a table named "TabDocumenti", which is the name the
             ' rest of the screen reads.
-            ConnectString01.Open() : MyCommand01.Fill(DSCercaDoc, "TabDocumenti") : ConnectString01.Close()
+            Try
+                ConnectString01.Open() : MyCommand01.Fill(DSCercaDoc, "TabDocumenti")
+            Finally
+                ConnectString01.Dispose()
+            End Try
 
             ' Assigned only after Fill succeeds. On an exception the old grouped dataset is kept.
             DSRaggruppaPagamenti = DSCercaDoc
@@ -635,6 +640,7 @@ Partial Public Class Form_RiepilogoSaldo
         End If
         ' Modal, so this screen stays blocked until the print form is closed.
         Frmstamp.ShowDialog()
+        Frmstamp.Dispose()
     End Sub
 
 
