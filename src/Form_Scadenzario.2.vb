@@ -18,11 +18,11 @@ Partial Public Class Form_Scadenzario
         ' The placeholder text is written to row 0, so this relies on the grid having no rows
         ' before this call.
         dgScadenzeEntrata.Rows.Add()
-        dgScadenzeEntrata.Item(ncol_Descrizione, 0).Value = "...nessun pagamento in entrata"
+        dgScadenzeEntrata.Item("DescrizioneE", 0).Value = "...nessun pagamento in entrata"
         dgScadenzeEntrata.Refresh()
         'uscite
         dgScadenzeUscite.Columns("col_immagineU").Visible = False
-        dgScadenzeUscite.RowTemplate.Height = dgScadenzeEntrata.Height
+        dgScadenzeUscite.RowTemplate.Height = dgScadenzeUscite.Height
         dgScadenzeUscite.Rows.Add()
         dgScadenzeUscite.Item("DescrizioneU", 0).Value = "...nessun pagamento in uscita"
         dgScadenzeUscite.Refresh()
@@ -248,8 +248,9 @@ Partial Public Class Form_Scadenzario
             End If
 
         Catch ex As Exception
-            ' Any error is dropped without a message; only the cursor is put back.
+            ' Any error puts the cursor back and is shown in a message box.
             Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     ''' <summary>
