@@ -418,7 +418,7 @@ Partial Public Class Form_Scadenzario
             If intIDDoc <> 0 Then
                 strTipoFatt = SQL_RicavaTipoFatt(intIDDoc)
                 ' The wait cursor is reset both after the Select and in the Catch, so a failing
-                ' opener does not leave it showing. Any exception is otherwise dropped.
+                ' opener does not leave it showing. The Catch also shows the error message.
                 Cursor = Cursors.WaitCursor
                 ' Types 12, 14 and unlisted types open as sales documents with no code; type 2
                 ' passes the code from SQL_RicavaTipoFatt.
@@ -448,6 +448,7 @@ Partial Public Class Form_Scadenzario
             End If
         Catch ex As Exception
             Cursor = Cursors.Default
+            MessageBox.Show("Errore in TreeView2_NodeMouseDoubleClick:" & vbNewLine & ex.Message)
         End Try
 
     End Sub
