@@ -318,11 +318,11 @@ Partial Public Class Form_Scadenzario
             dgScadenzeEntrata.Refresh()
         End If
 
-        ' Same empty-grid handling for outgoing items, but here the row height is taken from
-        ' dgScadenzeEntrata's Height.
+        ' Same empty-grid handling for outgoing items, with the row height taken from
+        ' dgScadenzeUscite's own Height.
         If dgScadenzeUscite.RowCount = 0 Then
             dgScadenzeUscite.Columns("col_immagineU").Visible = False
-            dgScadenzeUscite.RowTemplate.Height = dgScadenzeEntrata.Height
+            dgScadenzeUscite.RowTemplate.Height = dgScadenzeUscite.Height
             Dim rowC As Integer = 0
             rowC = dgScadenzeUscite.RowCount 'conto il numero di righe
             dgScadenzeUscite.Rows.Add()
@@ -356,10 +356,12 @@ Partial Public Class Form_Scadenzario
         If Me.InvokeRequired Then
             Try
                 ' Invoke rethrows on this thread any exception raised inside _Scad_PagRaggruppati.
-                ' The empty Catch discards it along with failures of Invoke itself, and the thread
-                ' then ends.
+                ' The Catch shows its message unless the form is closing, and the thread then ends.
                 Me.Invoke(mydel)
             Catch ex As Exception
+                If Not Me.IsDisposed AndAlso Not Me.Disposing Then
+                    MessageBox.Show(ex.Message, "Scadenzario", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
             End Try
         End If
     End Sub
