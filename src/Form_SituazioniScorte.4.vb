@@ -526,8 +526,8 @@ Partial Public Class Form_SituazioniScorte
 
     ''' <summary>
     ''' Clears CollectionArtInDoc and builds two clause buffers. sb1 filters the outer query by
-    ''' warehouse, supplier, barcode, code and description; sb2 adds the date range to the HAVING of
-    ''' the load subquery. It then fills a new DataSet and binds dgAndamentoScorte to its "ARTICOLI"
+    ''' warehouse, supplier, barcode, code and description; sb2 adds the date range as a WHERE of
+    ''' the load and unload subqueries. It then fills a new DataSet and binds dgAndamentoScorte to its "ARTICOLI"
     ''' table.
     ''' </summary>
     Public Sub FiltraAndamentoScorte()
@@ -605,10 +605,9 @@ Partial Public Class Form_SituazioniScorte
         If opzDate.Checked = True Then
             ' Both bounds are inclusive and written as ISO dates taken from DataInizio and
             ' DataFine.
-            sb2.Append(" AND (DataOperazione >= '" & FormattaDataISO(DataInizio) & "') AND (DataOperazione <= '" & FormattaDataISO(DataFine) & "') ")
-            ' DataOperazione is added to GROUP BY so the HAVING clause may test it. The load
-            ' figures are then split into one row per operation date.
-            DataRiferimento = " , DataOperazione "
+            sb2.Append(" WHERE (DataOperazione >= '" & FormattaDataISO(DataInizio) & "') AND (DataOperazione <= '" & FormattaDataISO(DataFine) & "') ")
+            ' The range limits the movements before grouping, so load and unload figures stay
+            ' totals over the period.
         End If
 
         Dim sqlArticoli As String
@@ -622,10 +621,10 @@ Partial Public Class Form_SituazioniScorte
             "VGF.GiacenzaForn,   VGF.ImportoTotaleAcquistato, VGF.GiacenzaForn * VGF.PrezzoUnitarioMedio AS ValoreMerceMag, ISNULL(VVF.ImportoTotaleScaricato, 0) AS ImportoTotaleScaricato, ISNULL(VVF.TotImponibileRicavo, 0) " &
             "AS TotImponibileRicavo,   VGF.IdFornitoreRiferimento, VGF.IDMagazzino, AN.DescrizioneNominativo  FROM (SELECT TOP (100) PERCENT IDArticolo, AVG(PrezzoUnitario) AS PrezzoUnitarioMedio, SUM(Caricato) AS Caricato, " &
             "SUM(ImportoTotale) AS ImportoTotaleAcquistato, IDMagazzino,  (SELECT SUM(Caricato - Scaricato) AS giacenzaxForn  FROM MovimentazioneArticoli  WHERE (IdFornitoreRiferimento = M.IdFornitoreRiferimento) AND " &
-            "(IDArticolo = M.IDArticolo)) AS GiacenzaForn, IdFornitoreRiferimento  FROM MovimentazioneArticoli AS M  GROUP BY TipoMovimento, IdFornitoreRiferimento, IDArticolo, IDMagazzino " & DataRiferimento & " HAVING " &
-            "(TipoMovimento = N'carico') " + sb2.ToString.Substring(0) & " ) AS VGF INNER JOIN  ARTICOLI AS AR ON VGF.IDArticolo = AR.IDArticolo INNER JOIN  ANAGRAFICA AS AN ON VGF.IdFornitoreRiferimento = AN.IDAnagrafica " &
+            "(IDArticolo = M.IDArticolo)) AS GiacenzaForn, IdFornitoreRiferimento  FROM MovimentazioneArticoli AS M " & sb2.ToString() & " GROUP BY TipoMovimento, IdFornitoreRiferimento, IDArticolo, IDMagazzino " & DataRiferimento & " HAVING " &
+            "(TipoMovimento = N'carico')  ) AS VGF INNER JOIN  ARTICOLI AS AR ON VGF.IDArticolo = AR.IDArticolo INNER JOIN  ANAGRAFICA AS AN ON VGF.IdFornitoreRiferimento = AN.IDAnagrafica " &
             "LEFT OUTER JOIN  (SELECT TOP (100) PERCENT IDArticolo, SUM(Scaricato) AS Scaricato, SUM(ImportoTotale) AS ImportoTotaleScaricato, SUM(TotImponibileRicavo) AS TotImponibileRicavo, IdFornitoreRiferimento  " &
-            "FROM  MovimentazioneArticoli AS M  GROUP BY TipoMovimento, IdFornitoreRiferimento, IDArticolo  HAVING (TipoMovimento = N'SCARICO')) AS VVF ON VGF.IDArticolo = VVF.IDArticolo AND " &
+            "FROM  MovimentazioneArticoli AS M " & sb2.ToString() & " GROUP BY TipoMovimento, IdFornitoreRiferimento, IDArticolo  HAVING (TipoMovimento = N'SCARICO')) AS VVF ON VGF.IDArticolo = VVF.IDArticolo AND " &
             "VGF.IdFornitoreRiferimento = VVF.IdFornitoreRiferimento  WHERE  (VGF.IDArticolo > 0) AND (VGF.Caricato > 0) " + sb1.ToString.Substring(0)
 
         Dim cn As SqlClient.SqlConnection
@@ -634,9 +633,12 @@ Partial Public Class Form_SituazioniScorte
         Dim da As New SqlClient.SqlDataAdapter(sqlArticoli, cn)
         da.SelectCommand.Parameters.AddRange(parametri.ToArray())
         Dim ds As New System.Data.DataSet
-        cn.Open()
-        da.Fill(ds, "ARTICOLI")
-        cn.Close()
+        Try
+            cn.Open()
+            da.Fill(ds, "ARTICOLI")
+        Finally
+            cn.Close()
+        End Try
 
         ' With AutoGenerateColumns off, only the grid's predefined columns are shown.
         dgAndamentoScorte.AutoGenerateColumns = False

@@ -356,6 +356,35 @@ Public Class ArticoliMagazzinoTests
         End Using
     End Sub
 
+    ' Rule: Form_SituazioniScorte "Andamento scorte" over a date range (opzDate, btnCercaPerDate) shows one row per
+    ' article and supplier, with the loads and unloads of the period summed, whatever the days they fall on.
+    <Fact>
+    Public Sub AndamentoScortePerDateSommaICarichiDelPeriodo()
+        cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, RagSociale, TipoContatto, IDTipologia, IDAzienda, bitFornitore, bitDisabilita) VALUES ('AND-T01 Fornitore', 'AND-T01 Fornitore', 2, 1, " & VariabiliGlobali.intIDAziendaCorrente & ", 1, 0)")
+        Dim forn = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA", Nothing)
+        Dim id = RegistraArticolo("AND-T01", "Andamento AND-T01", "", 1, 0, fornitore:=forn)
+        Carica(id, "2")
+        Carica(id, "3")
+        ' The two loads fall on two days of the period, both bought from the supplier.
+        Dim movimenti = cl._DataTable("SELECT IDMovArticoli FROM MovimentazioneArticoli WHERE IDArticolo = " & id & " ORDER BY IDMovArticoli", DB_connessione.GetConnectionString())
+        For i = 0 To 1
+            cl._sql_comando("UPDATE MovimentazioneArticoli SET IdFornitoreRiferimento = " & forn & ", DataOperazione = '" & FormattaDataISO(Date.Today.AddDays(i - 5)) & "' WHERE IDMovArticoli = " & CInt(movimenti.Rows(i)("IDMovArticoli")))
+        Next
+        Dim frm As New Form_SituazioniScorte
+        Using r As New RispostaModali
+            frm.Show()
+            frm.TabControl1.SelectedTab = frm.TabAndamento
+            frm.opzDate.PerformClick()
+            frm.dteDataInizio.Value = Date.Today.AddDays(-10)
+            frm.dteDataFine.Value = Date.Today.AddDays(-1)
+            frm.SelezionaRicercaDate()
+            Dim righe = DirectCast(frm.dgAndamentoScorte.DataSource, DataSet).Tables("ARTICOLI").Select("IDArticolo = " & id)
+            frm.Close()
+            Assert.Equal(1, righe.Length)
+            Assert.Equal(5D, CDec(righe(0)("Caricato")))
+        End Using
+    End Sub
+
     ' Job: the article picker (selezionaArt as visArtInSelArt opens it from a DDT row, after the
     ' DDT's SelezionaTipoDoc) lists the articles found by code and by description, none for a code
     ' that matches nothing.
