@@ -108,7 +108,7 @@ Public Class Form_StornaInFatturaForn
         ' An empty year box gives 0; cmbAnno1_TextChanged refills the box with the current year
         ' when it is cleared.
         If Len2(cmbAnno1.Text) <> 0 Then
-            intAnno1 = Convert.ToInt32(cmbAnno1.Text)
+            Integer.TryParse(cmbAnno1.Text, intAnno1)
         Else
             intAnno1 = 0
         End If
@@ -154,8 +154,11 @@ Public Class Form_StornaInFatturaForn
         Dim filtraDS = New DataSet
 
         filtraCN.Open()
-        filtraDC.Fill(filtraDS, "TabDocumenti")
-        filtraCN.Close()
+        Try
+            filtraDC.Fill(filtraDS, "TabDocumenti")
+        Finally
+            filtraCN.Close()
+        End Try
 
         ' Only the designer's columns are shown; they bind through DataPropertyName to the columns
         ' the query returns.
