@@ -378,12 +378,19 @@ Public Class Form_TraceLottiSeriali
     Private Sub AddRowsChild(Sql As String, ByRef nPosRiga As Integer, intIDMovPadre As Integer)
 
         Dim cmd As SqlCommand
+        ' The grid sort is cleared so that grid rows follow the table order again, and the
+        ' parent's grid index is turned into its table index.
+        Dim dtMov As DataTable = CType(dgSerialiLotti.DataSource, DataTable)
+        Dim rigaPadre As DataRow = CType(dgSerialiLotti.Rows(nPosRiga).DataBoundItem, DataRowView).Row
+        dtMov.DefaultView.Sort = String.Empty
+        nPosRiga = dtMov.Rows.IndexOf(rigaPadre)
         ' apriamo la connessione con il db
 
         cmd = cl._command_for_SqlDataReader(Sql, Nothing, Nothing, 0)
         ' CloseConnection ties the connection's life to the reader, so reader.Close at the end
         ' also closes the connection.
         Dim reader As SqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
+        Try
 
         ' leggiamo il risultato della query
         While reader.Read
@@ -502,8 +509,9 @@ Public Class Form_TraceLottiSeriali
             End With
 
         End While
-
-        reader.Close()
+        Finally
+            reader.Close()
+        End Try
 
     End Sub
 
@@ -529,6 +537,8 @@ Public Class Form_TraceLottiSeriali
 
         Catch ex As Exception
 
+        Finally
+            myConn.Dispose()
         End Try
 
         Return descrizione
@@ -628,11 +638,11 @@ Public Class Form_TraceLottiSeriali
                 Exit Sub
             Case Else
                 ' Numeric keypad codes sit 48 above the digit characters: NumPad5 is 101, and 101
-                ' - 48 = 53, which is '5'. Other keys are converted directly, so Keys.A (65) seeds
-                ' the search with 'A'.
+                ' - 48 = 53, which is '5'. Letter, digit and space keys are converted directly, so
+                ' Keys.A (65) seeds the search with 'A'; other keys open nothing.
                 If e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9 Then
                     ApriDLgRicercaArticolo(Convert.ToChar(e.KeyCode - 48))
-                Else
+                ElseIf (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.Z) OrElse (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) OrElse e.KeyCode = Keys.Space Then
                     ApriDLgRicercaArticolo(Convert.ToChar(e.KeyCode))
                 End If
                 Exit Sub
