@@ -101,6 +101,8 @@ Public Class Form_Utenti
         lblUtente.Text = Nothing
 
         txtIDUtente2.Clear()
+        txtNominativo.Clear()
+        txtNote.Clear()
         opzSospendiAccount.Checked = False
         txtUserName.Clear()
         txtPassword.Clear()
@@ -581,7 +583,7 @@ Public Class Form_Utenti
     End Sub
     Private Sub SelezionaOpzAmministratore()
 
-        If panPrivilegi.Enabled = False Then
+        If opzAmministratore.Checked = False Then
             panPrivilegi.Enabled = True
 
             DeselezionaTUttiIPrivilegi()
@@ -593,6 +595,7 @@ Public Class Form_Utenti
 
             If intIDutente <> 0 Then
                 FiltraDati(intIDutente)
+                opzAmministratore.Checked = False
             End If
             Exit Sub
 
@@ -751,7 +754,7 @@ Public Class Form_Utenti
 chiamaFunzione:
             FiltraDati(intIDUtente)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -959,6 +962,7 @@ chiamaFunzione:
                         PopolaUsername()
                         PulisciCampi()
                         btnInserisci.Text = "Salva"
+                        Registra = True
 
 
                     Case vbNo
@@ -968,7 +972,7 @@ chiamaFunzione:
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -995,7 +999,7 @@ chiamaFunzione:
                 txtMagazzino.Text = rst.Tables(0).Rows(i)("Magazzino")
             Next
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 

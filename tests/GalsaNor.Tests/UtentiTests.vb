@@ -81,4 +81,48 @@ Public Class UtentiTests
             f.Close()
         End Try
     End Sub
+
+    ' A user looked up, then New: name and note start empty. A user deleted, then a new one typed in and saved:
+    ' it is inserted as a new user.
+    <Fact>
+    Public Sub NuovoUtenteDopoVisualizzazioneEDopoEliminazione()
+        strCartellaArchivio = "Configurazione"
+        Dim f As New Form_Utenti
+        f.Show()
+        Try
+            Using r As New RispostaModali
+                ' Answers Yes to the confirmation of the delete.
+                r.Risposta = Function(m)
+                                 If m.Text <> "conferma eliminazione" Then Return False
+                                 m.DialogResult = DialogResult.Yes
+                                 Return True
+                             End Function
+                f.txtNominativo.Text = "Marco Bianchi"
+                f.txtUserName.Text = "tutenti-mbianchi"
+                f.txtPassword.Text = "pw-bianchi"
+                f.txtNote.Text = "Magazzino"
+                f.btnInserisci.PerformClick()
+                Application.DoEvents()
+                f.btnNuovo.PerformClick()
+                Assert.Equal("", f.txtNominativo.Text)
+                Assert.Equal("", f.txtNote.Text)
+
+                f.cmbUsername.SelectedIndex = f.cmbUsername.FindStringExact("tutenti-mbianchi")
+                f.btnRicerca.PerformClick()
+                Assert.Equal("Marco Bianchi", f.txtNominativo.Text)
+                f.btnElimina.PerformClick()
+                Application.DoEvents()
+                Assert.Equal(0, SQL_ContaNumRecord_UTENTI(" WHERE NomeUtente = 'tutenti-mbianchi'"))
+
+                f.txtNominativo.Text = "Paola Gialli"
+                f.txtUserName.Text = "tutenti-pgialli"
+                f.txtPassword.Text = "pw-gialli"
+                f.btnInserisci.PerformClick()
+                Application.DoEvents()
+            End Using
+            Assert.Equal(1, SQL_ContaNumRecord_UTENTI(" WHERE NomeUtente = 'tutenti-pgialli'"))
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class
