@@ -78,6 +78,7 @@ Public Class Form_popup_OrdiniArrivo
 
 #Region "TIMER CAMBIO IMMAGINE"
     Private Sub Timer2_Tick(sender As System.Object, e As System.EventArgs) Handles TimerCambioImmagine.Tick
+        Dim immaginePrecedente As Image = PictureBox1.Image
         If contatic = 0 Then
             PictureBox1.Image = My.Resources.info_icon
             contatic = 1
@@ -85,6 +86,7 @@ Public Class Form_popup_OrdiniArrivo
             PictureBox1.Image = My.Resources.info_icon_yellow
             contatic = 0
         End If
+        If immaginePrecedente IsNot Nothing Then immaginePrecedente.Dispose()
     End Sub
 #End Region
 
