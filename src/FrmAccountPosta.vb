@@ -133,6 +133,7 @@ Public Class FrmAccountPosta
             frm.intIDServerPosta = intIDServerPosta
             frm.bitRegistra = False
             frm.ShowDialog()
+            frm.Dispose()
         End If
     End Sub
 
@@ -175,6 +176,7 @@ Public Class FrmAccountPosta
         frm.Owner = Me
         frm.NUovoAccount()
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 End Class
