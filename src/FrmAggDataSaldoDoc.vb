@@ -18,6 +18,10 @@ Public Class FrmAggDataSaldoDoc
     ''' </summary>
     Private strAggData As String
     ''' <summary>
+    ''' True only when the last UPDATE in SQL_ModificaDataSaldoTotNelDoc completed.
+    ''' </summary>
+    Private blnAggiornato As Boolean
+    ''' <summary>
     ''' numRigaDg and intID are used only for a frmVeicoli owner and must be set before Conferma.
     ''' </summary>
     Public numRigaDg As Integer
@@ -54,8 +58,8 @@ Public Class FrmAggDataSaldoDoc
     End Sub
 
     ''' <summary>
-    ''' Any exception is only shown in a message box, so Conferma still updates the caller even when
-    ''' the UPDATE failed.
+    ''' Any exception is shown in a message box and leaves blnAggiornato False, so Conferma does not
+    ''' update the caller when the UPDATE failed.
     ''' </summary>
     Public Sub SQL_ModificaDataSaldoTotNelDoc()
         Dim cmd As SqlCommand
@@ -75,8 +79,10 @@ Public Class FrmAggDataSaldoDoc
             Try
                 cn.Open()
                 cmd.ExecuteNonQuery()
+                blnAggiornato = True
                 cn.Close()
             Catch ex As Exception
+                blnAggiornato = False
                 MessageBox.Show(ex.Message())
             End Try
         End Using
@@ -87,15 +93,17 @@ Public Class FrmAggDataSaldoDoc
     Private Sub btnConferma_Click(sender As Object, e As EventArgs) Handles btnConferma.Click
 
         Dim dtaDoc As Date = dteDataSaldoDoc.Value
-        ' This one dd/MM/yyyy string is saved, shown in the caller's box and parsed back by CDate
-        ' for frmVeicoli.
+        ' This one dd/MM/yyyy string is saved and shown in the caller's box; frmVeicoli gets the
+        ' picked date itself.
         Dim strDataSaldo As String = dtaDoc.ToString("dd/MM/yyyy")
 
         ' Replaces the Inizializza value, so from Conferma the column always gets the picked date,
         ' never NULL.
         strAggData = strDataSaldo
 
+        blnAggiornato = False
         SQL_ModificaDataSaldoTotNelDoc()
+        If Not blnAggiornato Then Exit Sub
 
         ' A Form_GestionePagamenti caller gets only the database update, with no text box
         ' refreshed.
@@ -129,7 +137,7 @@ Public Class FrmAggDataSaldoDoc
         If Owner.Name = "frmVeicoli" Then
             Dim info As frmVeicoli
             info = Owner
-            info.AggiornaDataScadenza(Me.intID, CDate(strDataSaldo), Me.numRigaDg)
+            info.AggiornaDataScadenza(Me.intID, dtaDoc.Date, Me.numRigaDg)
         End If
 
         '############################## modifica 13/04/2017 #############################
