@@ -117,8 +117,6 @@ Public Class FrmAggiornaConfig
         csb.IntegratedSecurity = True
         csb.ConnectTimeout = 5
         csb.Pooling = True
-        csb.MaxPoolSize = 200
-        csb.MultipleActiveResultSets = False
         csb.Encrypt = False
         csb.TrustServerCertificate = True
 
