@@ -13,8 +13,8 @@ Imports Bukimedia.PrestaSharp.Factories
 Public Class FrmAggiornaListini
     ''' <summary>
     ''' intIDListino is the target list, kept in step with cmbListinoDaAggiornare. indicePrzBase is
-    ''' the SelectedIndex of cmbCopiaPrezziDa: 0 means the supplier price, and any n above 0 is used
-    ''' unchanged as the IDListino of the source list. intIDCodiceIva is the VAT code applied when
+    ''' the SelectedIndex of cmbCopiaPrezziDa: 0 means the supplier price, and any n above 0 is the
+    ''' position of the source list, whose IDListino RicavaIDListinoDaIndice looks up. intIDCodiceIva is the VAT code applied when
     ''' opzAggAliqIva is checked. The workers read these fields from their background threads, so
     ''' they must not change while a pass is running.
     ''' </summary>
@@ -218,6 +218,15 @@ Public Class FrmAggiornaListini
         ' Mirrors the current index into the hidden txtIndicePrzBase.
         txtIndicePrzBase.Text = indicePrzBase
     End Sub
+
+    ''' <summary>
+    ''' Returns the IDListino of the list shown at position indice (above 0) of cmbCopiaPrezziDa.
+    ''' </summary>
+    Private Function RicavaIDListinoDaIndice(ByVal indice As Integer) As Integer
+        Dim Abilitato As Boolean = True
+        Dim dsListini As DataSet = ModSQL_TabListiniDescrizione.SQL_DSTabListiniDescrizione(" AND abilitato = '" & Abilitato & "'")
+        Return CInt(dsListini.Tables(0).Rows(indice - 1).Item("IDListino"))
+    End Function
 
     ''' <summary>
     ''' Keeps intIDListino in step with the target combo, including selection changes made by data
@@ -484,7 +493,7 @@ Public Class FrmAggiornaListini
 
         Dim valuta As Decimal
         WhiteColor(txtPercRicarico)
-        txtPercRicarico.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPercRicarico)
 
         If VerificaLunghezzaNulla.Len2(txtPercRicarico.Text) = 0 Then
             valuta = 0
@@ -512,7 +521,7 @@ Public Class FrmAggiornaListini
         Dim valuta As Decimal
 
         WhiteColor(txtRicaricoFisso)
-        txtRicaricoFisso.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtRicaricoFisso)
 
         If VerificaLunghezzaNulla.Len2(txtRicaricoFisso.Text) = 0 Then
             valuta = 0
@@ -534,7 +543,7 @@ Public Class FrmAggiornaListini
     Private Sub txtSconto_LostFocus(sender As Object, e As EventArgs) Handles txtSconto.LostFocus
         Dim valuta As Single
         WhiteColor(txtSconto)
-        txtSconto.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtSconto)
 
         If VerificaLunghezzaNulla.Len2(txtSconto.Text) = 0 Then
             valuta = 0
@@ -862,8 +871,8 @@ Public Class FrmAggiornaListini
                 If opzCopiaPrezzoDa.Checked = True Then
 
                     ' There are three possible sources. Index 0 takes ARTICOLI.PrezzoFornitore,
-                    ' and index n above 0 takes this article's Prezzo in the list whose IDListino
-                    ' is n. When the option is unchecked, the article's current Prezzo in the
+                    ' and index n above 0 takes this article's Prezzo in the list shown at
+                    ' position n of cmbCopiaPrezziDa. When the option is unchecked, the article's current Prezzo in the
                     ' target list is used, so the markup builds on the existing price. If the
                     ' source row is missing, the subquery yields NULL and so does the computed
                     ' price.
@@ -875,7 +884,7 @@ Public Class FrmAggiornaListini
                     Else
 
                         strFonte = "(SELECT Prezzo FROM TabListiniPrezzi WHERE IDArticolo = '" & intIDArt & "'" _
-                            & " AND TabListiniPrezzi.IDListino = '" & indicePrzBase & "')"
+                            & " AND TabListiniPrezzi.IDListino = '" & RicavaIDListinoDaIndice(indicePrzBase) & "')"
 
                     End If
 
@@ -943,6 +952,7 @@ Public Class FrmAggiornaListini
                 Dim Conn As SqlConnection
                 ' A new connection is opened and closed for every article.
                 Conn = New SqlConnection(GetConnectionString())
+                Try
                 Conn.Open()
 
                 Dim CommandText As String
@@ -962,7 +972,7 @@ Public Class FrmAggiornaListini
                     & "',[sconto2] = '" & StrSconto2 _
                     & "',[sconto3] = '" & StrSconto3 _
                     & "',[AggAutomDaPrzBase] = '" & System.Convert.ToBoolean(opzAggAutomPrezzo.Checked) _
-                    & "',[IDPrzBase] = '" & indicePrzBase _
+                    & "',[IDPrzBase] = '" & If(indicePrzBase > 0, RicavaIDListinoDaIndice(indicePrzBase), 0) _
                     & "',[Manuale] = '" & boolManuale _
                     & "',[PrzBaseSelezionato] = '" & System.Convert.ToBoolean(boolPrzBase) _
                     & "',[AliquotaIva] = " & VirgolaAliquotaIva _
@@ -970,7 +980,9 @@ Public Class FrmAggiornaListini
 
                 Dim Command As New SqlCommand(CommandText, Conn)
                 Command.ExecuteNonQuery()
+                Finally
                 Conn.Close()
+                End Try
                 ' This count of processed articles, not a percentage, is what ReportProgress
                 ' passes on.
                 intProgBar = intProgBar + 1
@@ -1009,21 +1021,27 @@ Public Class FrmAggiornaListini
     End Sub
 
     ''' <summary>
-    ''' With rounding off, the chain ends here with the completion message, and BackgroundPrzVB is
-    ''' not started. With rounding on, BackgroundArrotonda runs and then starts BackgroundPrzVB
-    ''' itself.
+    ''' With rounding off, BackgroundPrzVB starts directly. With rounding on, BackgroundArrotonda
+    ''' runs and then starts BackgroundPrzVB itself.
     ''' </summary>
     Private Sub BcgPrzBaseNoFornitore_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BcgPrzBaseNoFornitore.RunWorkerCompleted
         ' e.Cancelled is True only when DoWork set e.Cancel, which happens only if cancellation
         ' was pending before the loop.
         If e.Cancelled Then
             MessageBox.Show("Operazione Cancellata", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        ElseIf e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
 
             If chkArrotonda.Checked = False Then
 
                 lblCompletato.Visible = True
-                MessageBox.Show("Aggiornamento Listini eseguito!", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+
+                If Not BackgroundPrzVB.IsBusy = True Then
+
+                    ' Start the asynchronous operation.
+                    BackgroundPrzVB.RunWorkerAsync()
+                End If
 
             Else
 
@@ -1237,6 +1255,7 @@ Public Class FrmAggiornaListini
             'UPDATE TabListiniPrezzi
             Dim Conn As SqlConnection
             Conn = New SqlConnection(GetConnectionString())
+            Try
             Conn.Open()
 
             Dim CommandText As String
@@ -1265,6 +1284,7 @@ Public Class FrmAggiornaListini
             ' the collection keep seleziona = 0 and are left alone.
             Command.ExecuteNonQuery()
 
+            Finally
             ' After the connection is closed, every row's seleziona is reset to 0, so the next run
             ' starts with no marks.
             Conn.Close()
@@ -1272,6 +1292,7 @@ Public Class FrmAggiornaListini
             'AZZERO COLONNA SELEZIONA DA TABLISTINIPREZZI
             VariabiliGlobali.cl.UpdateSql("UPDATE TabListiniPrezzi " _
                                   & "SET [seleziona] = 0 ", GetConnectionString())
+            End Try
 
             '*******************************************************************************************
             '*******************************************************************************************
@@ -1302,6 +1323,8 @@ Public Class FrmAggiornaListini
     Private Sub BckPrzBaseFornitore_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BckPrzBaseFornitore.RunWorkerCompleted
         If e.Cancelled Then
             MessageBox.Show("Operazione Cancellata", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        ElseIf e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
 
             If chkArrotonda.Checked = False Then
@@ -1416,6 +1439,8 @@ Public Class FrmAggiornaListini
                     ' A failure shows its message, and the loop continues with the next article;
                     ' progress still advances.
                     MessageBox.Show(ex.Message)
+                Finally
+                    CmdOldNonAr.Connection.Close()
                 End Try
 
                 intProgBar = intProgBar + 1
@@ -1451,6 +1476,8 @@ Public Class FrmAggiornaListini
     Private Sub BackgroundArrotonda_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundArrotonda.RunWorkerCompleted
         If e.Cancelled Then
             MessageBox.Show("Operazione Cancellata", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        ElseIf e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
 
             lblCompletato2.Visible = True
@@ -1557,6 +1584,8 @@ Public Class FrmAggiornaListini
     Private Sub BackgroundPrzVB_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundPrzVB.RunWorkerCompleted
         If e.Cancelled Then
             MessageBox.Show("Operazione Cancellata", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        ElseIf e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
 
             lblCompletatoVB.Visible = True
@@ -1629,8 +1658,8 @@ Public Class FrmAggiornaListini
     ''' from the RunWorkerCompleted handlers.
     ''' </summary>
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-        ' Refuses a copy source equal to the target, comparing indicePrzBase as an IDListino.
-        If indicePrzBase = intIDListino Then
+        ' Refuses a copy source equal to the target, comparing the source list's IDListino.
+        If indicePrzBase > 0 AndAlso RicavaIDListinoDaIndice(indicePrzBase) = intIDListino Then
             MessageBox.Show("Impossibile impostare come base il Listino stesso!" & vbNewLine _
                         & "Selezionare un prezzo di partenza differente!", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
