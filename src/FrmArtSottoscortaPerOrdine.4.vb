@@ -193,8 +193,8 @@ Partial Public Class frmArtSottoscortaPerOrdine
     ''' Recomputes one row after an edit. Blank quantity and discount cells are reset to 0 and
     ''' written back. Net, tax and gross totals come from either the VAT-excluded or the
     ''' VAT-included price. Then it computes the remaining quantity, the discounted unit prices and,
-    ''' for rows with an account type, the margin, and finally refreshes the totals. Every exception
-    ''' is swallowed, so a bad cell leaves the row partly updated with no message.
+    ''' for rows with an account type, the margin, and finally refreshes the totals. Any exception
+    ''' is reported in a message box, and a bad cell leaves the row partly updated.
     ''' </summary>
     Public Sub CalcoliInDettagli(ByVal numRiga As Integer)
         Try
@@ -223,7 +223,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
                     Qtsingolo = 0
                 Else
                     ' Converted implicitly using the current culture. Text that is not a number
-                    ' throws, and the catch silently ends the recalculation.
+                    ' throws, and the catch ends the recalculation with a message.
                     Qtsingolo = (dgDettagli("Quantità", numRiga).Value)
                 End If
 
@@ -429,6 +429,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
             ' matches the last edit.
             CalcoloTotali()
         Catch ex As Exception
+            MessageBox.Show("Errore in CalcoliInDettagli:" & vbCrLf & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
