@@ -136,7 +136,7 @@ Public Class FrmArticoliAgente
     '----------------------------------------------------------------------------------------------------
     Public Sub ModificaRigaCorrente(intID As Integer, percProvv As Single)
         ' Updates one assignment by its primary key ID. Errors raised while opening or executing
-        ' are caught by the inner Try and are not shown. Only failures outside it reach the
+        ' are caught by the inner Try and shown. Failures outside it reach the outer
         ' message box.
         Try
             '=====================================================================================================
@@ -155,6 +155,7 @@ Public Class FrmArticoliAgente
                     intRowAffected = comm.ExecuteNonQuery()
                     Console.WriteLine("RowsAffected: {0}", intRowAffected)
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
                 End Try
             End Using
         Catch ex As Exception
@@ -170,10 +171,10 @@ Public Class FrmArticoliAgente
         CollectionArtInDoc.Clear()
         '--------------------------------------------------------------------------------------------------------
         visElencoArticoli(Me)
-        ' The combo is rebound here. Its text is read only after rebinding, then trimmed and
+        ' The combo is rebound here. Its text is read before rebinding, then trimmed and
         ' written back when no product was returned.
-        PopolaArticoliAssoc()
         Dim strDescrArt As String = Trim(cmbDescrArticolo.Text)
+        PopolaArticoliAssoc()
         If intElementoSel = 0 Or intElementoSel = 0 Then
             If Len2(strDescrArt) = 0 Then
                 cmbDescrArticolo.Text = Nothing
@@ -243,7 +244,12 @@ Public Class FrmArticoliAgente
         If Len2(txtPercProvvSuArt.Text) = 0 Then
             percProvv = 0
         Else
-            percProvv = CSng(txtPercProvvSuArt.Text)
+            Try
+                percProvv = CSng(txtPercProvvSuArt.Text)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+                Exit Sub
+            End Try
         End If
         '--------------------------------------------------------------------------------------------------------------------------
         Dim strSQL As String = "INSERT INTO ARTICOLI_AGENTE ([IDAgente], [IDArticolo], [percProvv]) " &
@@ -316,8 +322,12 @@ Public Class FrmArticoliAgente
         da.SelectCommand.Parameters.AddWithValue("@IDAgente", intID_Agente)
         Dim ds As New DataSet
         conn.Open()
-        da.Fill(ds, "ARTICOLI")
-        conn.Close()
+        Try
+            da.Fill(ds, "ARTICOLI")
+        Finally
+            conn.Close()
+            conn.Dispose()
+        End Try
         ' With AutoGenerateColumns off, only the Designer columns appear, filled through
         ' DataPropertyName. A new DataSet replaces the previous binding on every call.
         dgProvvSuArticoli.AutoGenerateColumns = False
@@ -357,6 +367,7 @@ Public Class FrmArticoliAgente
                 Exit Sub
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     '----------------------------------------------------------------------------------------------------------
