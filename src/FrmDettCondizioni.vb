@@ -541,7 +541,7 @@ Public Class FrmDettCondizioni
         End If
     End Sub
     Private Sub dgGrid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgGrid.CellClick
-        If dgGrid.Rows.Count = 0 Then Exit Sub
+        If dgGrid.Rows.Count = 0 OrElse e.RowIndex < 0 Then Exit Sub
 
         Dim riga As Integer
         Dim colonna As Integer
@@ -554,13 +554,13 @@ Public Class FrmDettCondizioni
         ' Only clicks in the Abilita column act. Because the grid is read-only, a click never
         ' flips the checkbox, so the value read next is the state from before the click.
         If dgGrid.Rows(riga).Cells("col_Abilita").ColumnIndex = colonna Then
-            ' Turning a row on first clears Abilitato on every row whose IDDettCateg differs, then
+            ' Turning a row on first clears Abilitato on every other row of this category, then
             ' sets it on this one, so afterwards it is the only enabled row; turning a row off
             ' leaves no row enabled.
             If dgGrid.Item("col_Abilita", riga).Value = False Then
                 selectedRow.DefaultCellStyle.ForeColor = Color.Gray
                 cl.UpdateSql("UPDATE TabCategoriaDettProvvigione SET [Abilitato] = 'False' " &
-                             "WHERE IDDettCateg <>'" & iid & "'", DB_connessione.GetConnectionString())
+                             "WHERE IDDettCateg <>'" & iid & "' AND CodCateg = (SELECT CodCateg FROM TabCategoriaDettProvvigione WHERE IDDettCateg ='" & iid & "')", DB_connessione.GetConnectionString())
                 cl.UpdateSql("UPDATE TabCategoriaDettProvvigione SET [Abilitato] = 'True' " &
                              "WHERE IDDettCateg ='" & iid & "'", DB_connessione.GetConnectionString())
             Else

@@ -384,4 +384,27 @@ Public Class TabelleBaseTests
             cl._sql_comando("DELETE FROM TabCodificaFattPA WHERE Codifica = 'TCD'", "")
         End Try
     End Sub
+
+    ' Job: the enabled condition of a commission category (FrmDettCondizioni, as the agent form opens it): a
+    ' click in its Abilita column enables that condition alone in its category and leaves another category's.
+    <Fact>
+    Public Sub CondizioneAbilitataLasciaLeAltreCategorie()
+        For Each riga In {("CT46A", False), ("CT46B", True)}
+            cl._ExecuteNonQueryParam("INSERT INTO TabCategoriaDettProvvigione (CodCateg, CalcoloProvvSu, PercProvvigDaApplicare, IDCategoriaArt, Abilitato) VALUES (@c, 'Documento', 5, 0, @a)",
+                New Dictionary(Of String, Object) From {{"@c", riga.Item1}, {"@a", riga.Item2}}, "")
+        Next
+        Try
+            Using r As New RispostaModali, f As New FrmDettCondizioni With {.strCategProvv = "CT46A", .strDescrizioneCateg = "Prova T46"}
+                f.Show()
+                Dim cella = f.dgGrid.Rows(0).Cells("col_Abilita")
+                f.dgGrid.CurrentCell = cella
+                PagamentiCassaTabelleTests.Esegui(f, "dgGrid_CellClick", New DataGridViewCellEventArgs(cella.ColumnIndex, 0))
+                Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM TabCategoriaDettProvvigione WHERE CodCateg = 'CT46A' AND Abilitato = 1", Nothing))
+                Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM TabCategoriaDettProvvigione WHERE CodCateg = 'CT46B' AND Abilitato = 1", Nothing))
+                Assert.Empty(r.Testi)
+            End Using
+        Finally
+            cl._sql_comando("DELETE FROM TabCategoriaDettProvvigione WHERE CodCateg IN ('CT46A', 'CT46B')", "")
+        End Try
+    End Sub
 End Class
