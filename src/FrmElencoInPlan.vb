@@ -238,6 +238,7 @@ Public Class FrmElencoInPlan
             dlg1.strTipologia = "Risorse Impiegate / Nominativi"
             dlg1.panAggiungi.Visible = True
             dlg1.ShowDialog()
+            dlg1.Dispose()
 
             Dim x As String
             ' The typed text is saved first because PopolacmbRisorse rebinds the combo and resets
@@ -279,6 +280,7 @@ Public Class FrmElencoInPlan
             dlg1.strTipologia = "Attività / Luogo / Evento"
             dlg1.panAggiungi.Visible = True
             dlg1.ShowDialog()
+            dlg1.Dispose()
 
             Dim x As String
             x = Trim(cmbAttivitàEvento.Text)
@@ -337,6 +339,7 @@ Public Class FrmElencoInPlan
         End If
 
         dlgStampaEmail.ShowDialog()
+        dlgStampaEmail.Dispose()
         Exit Sub
     End Sub
 
@@ -510,10 +513,8 @@ Public Class FrmElencoInPlan
             Case Is = "MeseCorr"
                 sbFiltriPlanning.Append(" AND DATEPART(month, Data) = '" & mese & "' AND DATEPART(YEAR, Data) = '" & anno & "'")
             Case Is = "PerDate"
-                ' This uses DataInizio and DataFine, which only change when a picker fires
-                ' ValueChanged, with an inclusive Data <= end. FiltraRecord instead reads the
-                ' pickers directly.
-                sbFiltriPlanning.Append(" AND Data >= '" & FormattaDataISO(DataInizio) & "' AND Data <= '" & FormattaDataISO(DataFine) & "'")
+                ' This reads the pickers directly and builds the same range as FiltraRecord.
+                sbFiltriPlanning.Append(FiltroDataDaA("Data", dteDataInizio.Value.Date, dteDataFine.Value.Date.AddDays(1)))
             Case Is = "AdOggi"
         End Select
 
@@ -542,12 +543,12 @@ Public Class FrmElencoInPlan
                 intIDPlanning = dsORASELEZ.Tables(0).Rows(N)("IDPlanning")
                 intIDRisorsa = dsORASELEZ.Tables(0).Rows(N)("IDRisorsa").ToString()
                 intIDAttivitàEvento = dsORASELEZ.Tables(0).Rows(N)("IDAttivitàEvento").ToString()
-                dtData = dsORASELEZ.Tables(0).Rows(N)("Data")
-                strOraInizio = dsORASELEZ.Tables(0).Rows(N)("OraInizio")
-                strOraFine = dsORASELEZ.Tables(0).Rows(N)("OraFine")
-                strNomeAttivitàEvento = dsORASELEZ.Tables(0).Rows(N)("NomeAttivitàEvento")
-                strNomeRisorsa = dsORASELEZ.Tables(0).Rows(N)("NomeRisorsa")
-                strDescrAttivitàDaSvolgere = dsORASELEZ.Tables(0).Rows(N)("DescrAttivitàDaSvolgere")
+                If Not IsDBNull(dsORASELEZ.Tables(0).Rows(N)("Data")) Then dtData = dsORASELEZ.Tables(0).Rows(N)("Data")
+                strOraInizio = dsORASELEZ.Tables(0).Rows(N)("OraInizio").ToString()
+                strOraFine = dsORASELEZ.Tables(0).Rows(N)("OraFine").ToString()
+                strNomeAttivitàEvento = dsORASELEZ.Tables(0).Rows(N)("NomeAttivitàEvento").ToString()
+                strNomeRisorsa = dsORASELEZ.Tables(0).Rows(N)("NomeRisorsa").ToString()
+                strDescrAttivitàDaSvolgere = dsORASELEZ.Tables(0).Rows(N)("DescrAttivitàDaSvolgere").ToString()
 
 
                 '-----------------inserisci dati extra nelle colonne non vita aggiunte
@@ -555,7 +556,7 @@ Public Class FrmElencoInPlan
 
                 If dsORASELEZ.Tables(0).Rows(N)("Data") Is System.DBNull.Value Then
                     strDataC = Nothing
-                    rig("Data") = ""
+                    rig("Data") = System.DBNull.Value
                 Else
                     strDataC = dsORASELEZ.Tables(0).Rows(N)("Data")
                     rig("Data") = CType(strDataC, Date).ToShortDateString
@@ -564,7 +565,7 @@ Public Class FrmElencoInPlan
                 rig("IDPlanning") = intIDPlanning
                 rig("IDRisorsa") = intIDRisorsa
                 rig("IDAttivitàEvento") = intIDAttivitàEvento
-                rig("Data") = dtData
+                If Not IsDBNull(dsORASELEZ.Tables(0).Rows(N)("Data")) Then rig("Data") = dtData
                 rig("OraInizio") = strOraInizio
                 rig("OraFine") = strOraFine
                 rig("NomeAttivitàEvento") = strNomeAttivitàEvento
@@ -607,10 +608,9 @@ Public Class FrmElencoInPlan
                 ' Datafin = 11th 00:00.
                 Dim Datafin As Date = dteDataFine.Value.Date.AddDays(1) 'aggiungo un giorno così comprendo anche tutta la giornata odierna
 
-                ' Because Datafin is already one day later, equal dates pass. A start one day
-                ' after the end also passes: start 10th and end 9th give 10th > 10th, which is
-                ' False. Only a start two or more days later shows the error.
-                If Dataini > Datafin Then
+                ' The check uses the end date as picked, so equal dates pass and any start
+                ' later than the end shows the error.
+                If Dataini > dteDataFine.Value.Date Then
                     MessageBox.Show("La data Inizio non può essere maggiore della data Fine ricerca!", "Errore criterio ricerca", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     ' Leaving here skips the rebinding, so the grid keeps the previous results.
                     Exit Sub
