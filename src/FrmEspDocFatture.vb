@@ -57,8 +57,11 @@ Public Class FrmEspDocFatture
 
         objcn.Open()
 
-        adpDbTable.Fill(objDS, "TabDocumenti")
-        objcn.Close()
+        Try
+            adpDbTable.Fill(objDS, "TabDocumenti")
+        Finally
+            objcn.Close()
+        End Try
 
         Dim intNumAnag As Integer
 
