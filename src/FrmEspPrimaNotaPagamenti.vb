@@ -118,10 +118,10 @@ Public Class FrmEspPrimaNotaPagamenti
             If _bitEsportaPerSelezione Then
 
                 dt = objDataSet.Tables("Table1")
-                ExpCsv(dt, nomeFile, True)
+                If Not ExpCsv(dt, nomeFile, True) Then Exit Sub
             Else
                 dt = objDataSet.Tables("TabPrimaNotaContabile")
-                ExpCsv(dt, nomeFile, True)
+                If Not ExpCsv(dt, nomeFile, True) Then Exit Sub
             End If
 
 
@@ -188,12 +188,14 @@ Public Class FrmEspPrimaNotaPagamenti
 
         ExpCsv = False
 
+        Dim objWriter As System.IO.StreamWriter = Nothing
+
         Try
             ' FACOLTATIVO, è possibile lavorare direttamente sullo stream di scrittura
             Dim dato As String
             ' The False argument opens the file for overwrite, so an existing file at that path is
             ' replaced.
-            Dim objWriter As New System.IO.StreamWriter(CsvPathAndFileName, False)
+            objWriter = New System.IO.StreamWriter(CsvPathAndFileName, False)
 
             dato = "" 'variabile temporanea 
 
@@ -216,12 +218,12 @@ Public Class FrmEspPrimaNotaPagamenti
             For Each dr As DataRow In dt.Rows 'stampa ogni singola cella del datatable a prescindere se sia di tipo stringa o numerica e relativi apici
                 dato = ""
                 For intColNum As Integer = 0 To intNumColonne - 1
-                    ' Values are written with ToString and no quoting or escaping. A DBNull
-                    ' becomes an empty field, so a row ending in empty cells, such as "a;b;;"
-                    ' before trimming, is written as "a;b".
-                    dato &= dr(intColNum).ToString & ";"
+                    ' Values are written with ToString and quoted when they contain a separator,
+                    ' a quote or a line break. A DBNull becomes an empty field, and only the last
+                    ' separator is removed, so empty trailing cells keep their fields.
+                    dato &= CampoCsv(dr(intColNum).ToString) & ";"
                 Next
-                dato = dato.TrimEnd(";"c)
+                If dato.Length > 0 Then dato = dato.Remove(dato.Length - 1)
 
                 objWriter.WriteLine(dato) 'scrittura della linea nello streaming di scrittura
             Next
@@ -232,9 +234,22 @@ Public Class FrmEspPrimaNotaPagamenti
 
         Catch ex As Exception
             ExpCsv = False
+            If objWriter IsNot Nothing Then
+                Try
+                    objWriter.Close()
+                Catch
+                End Try
+            End If
             MsgBox(ex.Message)
         End Try
 
+    End Function
+
+    Private Function CampoCsv(ByVal valore As String) As String
+        If valore.IndexOfAny(New Char() {";"c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then
+            Return """" & valore.Replace("""", """""") & """"
+        End If
+        Return valore
     End Function
 
     Private Sub btnAnnulla_Click(sender As Object, e As EventArgs) Handles btnAnnulla.Click
