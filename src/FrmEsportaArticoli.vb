@@ -366,12 +366,13 @@ Public Class FrmEsportaArticoli
 
             mDataTable = objDataSet.Tables("ARTICOLI")
             ' ExpCsv shows its own message box if writing fails.
-            Call ExpCsv(mDataTable, filename, True)
+            If ExpCsv(mDataTable, filename, True) Then
 
-            MessageBox.Show("Esportazione Dati completata!", Application.ProductName, MessageBoxButtons.OK)
-            ' The form must have been shown with an Owner of type Elenco_Articoli for this cast;
-            ' it runs only on the OK path.
-            CType(Me.Owner, Elenco_Articoli).FiltraRecord()
+                MessageBox.Show("Esportazione Dati completata!", Application.ProductName, MessageBoxButtons.OK)
+                ' The form must have been shown with an Owner of type Elenco_Articoli for this cast;
+                ' it runs only on the OK path.
+                CType(Me.Owner, Elenco_Articoli).FiltraRecord()
+            End If
         Else
             MessageBox.Show("Esportazione Dati annullata!", Application.ProductName, MessageBoxButtons.OK)
         End If
@@ -411,7 +412,7 @@ Public Class FrmEsportaArticoli
                 For Each dr As DataRow In dt.Rows
                     strTextline = ""
                     For i = 0 To colsCount - 1
-                        strTextline &= (dr(i).ToString & ";")
+                        strTextline &= (CsvCampo(dr(i).ToString) & ";")
                     Next
 
                     strTextline = strTextline.TrimEnd(";")
@@ -432,6 +433,17 @@ Public Class FrmEsportaArticoli
             MsgBox(ex.Message)
         End Try
         Return ExpCsv
+    End Function
+
+    ''' <summary>
+    ''' Encloses a field in double quotes when it contains the separator or a quote, doubling any
+    ''' quotes inside it.
+    ''' </summary>
+    Private Function CsvCampo(ByVal valore As String) As String
+        If valore.Contains(";") OrElse valore.Contains("""") Then
+            Return """" & valore.Replace("""", """""") & """"
+        End If
+        Return valore
     End Function
 
     ''' <summary>

@@ -555,4 +555,21 @@ Public Class ArticoliMagazzinoTests
         Assert.Equal(2, cl._sqlScalar_int("SELECT COUNT(*) FROM TabDocumenti_Dettaglio D JOIN TabDocumenti T ON T.IDDocumento = D.IDDocumento " &
                                           "WHERE T.TipoDocumento = 4 AND T.IDAnagrafica = " & forn & " AND D.CodiceArticolo LIKE 'ORD-T1%'", Nothing))
     End Sub
+
+    ' Job: the articles' CSV file as FrmEsportaArticoli writes it (ExpCsv): a value holding the separator stays one
+    ' field, and a row whose last cell is empty keeps all its fields under the header.
+    <Fact>
+    Public Sub EsportaArticoliCsvCampoConSeparatoreEUltimoVuoto()
+        Dim dt As New DataTable("ARTICOLI")
+        For Each c In {"Codice", "Descrizione", "Note"}
+            dt.Columns.Add(c)
+        Next
+        dt.Rows.Add("TCSV1", "Vite; M6", DBNull.Value)
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "articoli-" & Guid.NewGuid().ToString("N") & ".csv")
+        Using f As New FrmEsportaArticoli
+            Assert.True(f.ExpCsv(dt, file, True))
+        End Using
+        Assert.Equal({"Codice;Descrizione;Note", "TCSV1;""Vite; M6"";"}, IO.File.ReadAllLines(file))
+        IO.File.Delete(file)
+    End Sub
 End Class
