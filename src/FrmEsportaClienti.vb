@@ -62,9 +62,15 @@ Public Class FrmEsportaClienti
         ' counter and advance it once per written row.
         Dim intRiga As Integer = 2
         Dim objExcel As Object = CreateObject("Excel.Application")
+        ' Snapshot taken right after CreateObject: the Excel this export started is in it and not
+        ' in processoExcel, while an Excel the user opens later is in neither.
+        Dim processiDopoAvvio() As Process = System.Diagnostics.Process.GetProcessesByName("EXCEL")
         'Applicazione Excel senza visibilita
-        Dim objWorkbook As Object = objExcel.Workbooks.Add
-        Dim objWorksheet As Object = objWorkbook.Worksheets(1)
+        Dim objWorkbook As Object = Nothing
+        Dim objWorksheet As Object = Nothing
+        Try
+        objWorkbook = objExcel.Workbooks.Add
+        objWorksheet = objWorkbook.Worksheets(1)
 
         objWorksheet.Range("A1").Value = "IDAnagrafica"
         objWorksheet.Range("B1").Value = "Codice"
@@ -186,13 +192,14 @@ Public Class FrmEsportaClienti
                 NomeFile = "\" & strTipo_Contatto
             End If
             Dim Estensione As String = NomeFile & strEstensionefile
-            objWorkbook.SaveAs(pathfile & Estensione)
+            objWorkbook.SaveAs(pathfile & Estensione, If(strEstensionefile = ".xls", 56, 51))
         End If
 
         ' Shown on both paths, including when the folder dialog was cancelled and nothing was
         ' saved.
         MessageBox.Show("Esportazione Dati completata!", Application.ProductName, MessageBoxButtons.OK)
 
+        Finally
         objExcel.Quit()    ' quit Excel (must do this)
         If System.Runtime.InteropServices.Marshal.IsComObject(objExcel) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(objExcel)
         objExcel = Nothing
@@ -211,17 +218,18 @@ Public Class FrmEsportaClienti
         Dim processiAttualiExcel() As Process = System.Diagnostics.Process.GetProcessesByName("EXCEL")
         Dim IDProcesso As Integer
 
-        ' With no Excel running before the export, any Excel found now is taken as this one; if
-        ' several exist, the last enumerated is chosen.
+        ' With no Excel running before the export, only an Excel already running right after
+        ' CreateObject is taken.
         If processoExcel.Length = 0 Then
 
             For Each processo As Process In processiAttualiExcel
-                IDProcesso = processo.Id
+                If processiDopoAvvio.Any(Function(p) p.Id = processo.Id) Then IDProcesso = processo.Id
             Next
         Else
 
-            ' A process counts as new only when its Id is missing from the earlier snapshot. If
-            ' several are new, the last one enumerated is the one kept.
+            ' A process counts as new only when its Id is missing from the earlier snapshot and was
+            ' already running right after CreateObject. If several are new, the last one
+            ' enumerated is the one kept.
             For Each processo As Process In processiAttualiExcel
 
                 bitKill = True
@@ -231,7 +239,7 @@ Public Class FrmEsportaClienti
                         bitKill = False
                     End If
                 Next
-                If bitKill = True Then IDProcesso = processo.Id
+                If bitKill = True AndAlso processiDopoAvvio.Any(Function(p) p.Id = processo.Id) Then IDProcesso = processo.Id
             Next
 
         End If
@@ -239,6 +247,7 @@ Public Class FrmEsportaClienti
         ' IDProcesso stays 0 when no candidate was found, for example when Excel had already
         ' exited, so nothing is killed then.
         If IDProcesso <> 0 Then Process.GetProcessById(IDProcesso).Kill()
+        End Try
 
     End Sub
     Public Sub KillProcessExcel()

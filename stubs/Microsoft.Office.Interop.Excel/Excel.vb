@@ -75,7 +75,8 @@ Namespace Microsoft.Office.Interop.Excel
             SaveAs(_path)
         End Sub
 
-        Public Sub SaveAs(Filename As String)
+        ''' <summary>FileFormat is taken and ignored: the file is always written as .xlsx.</summary>
+        Public Sub SaveAs(Filename As String, Optional FileFormat As Object = Nothing)
             Using content As New MemoryStream()
                 _book.SaveAs(content)
                 File.WriteAllBytes(Filename, content.ToArray())
