@@ -671,7 +671,7 @@ Public Class FrmEsportaDocXDatev
                 SQL.Append(" AND DATEPART(month, DataDocumento) = '" & CStr(intMeseCorr) & "' AND DATEPART(YEAR, DataDocumento) = '" & CStr(intAnnoCorr) & "'")
 
             Case "PerAnno"
-                SQL.Append(" AND DATEPART(YEAR, DataDocumento) = '" & CStr(intAnnoCorr) & "'")
+                SQL.Append(" AND DATEPART(YEAR, DataDocumento) = '" & CStr(intAnnoDoc) & "'")
 
             Case "PerDate"
                 SQL.Append(" AND DataDocumento >= '" & FormattaDataISO(Data_Inizio) & "' AND DataDocumento <= '" & FormattaDataISO(Data_fine) & "'")
@@ -714,15 +714,15 @@ Public Class FrmEsportaDocXDatev
 
         ' Issued documents use type codes 2 (opzEsportafattImmAcc) and 12 (opzEsportaNC). Received
         ' ones use 3 and 10 (opzEsportaRegFattcaricoMag) and 13 (opzEsportaRegNC). With both boxes
-        ' off, TipoDocumento '0' is requested. After each OR the period and export text is
-        ' appended again, so that alternative is restricted by the same filters.
+        ' off, TipoDocumento '0' is requested. Alternatives joined by OR are enclosed in
+        ' parentheses, so the company, period and export tests apply to each of them.
         If cmbTipoDoc.Text = "Documenti Emessi" Then
 
             If opzEsportafattImmAcc.Checked = True And opzEsportaNC.Checked = True Then
                 ' Example: Giorno corrente with only visNonEsportati ticked and both boxes on
-                ' gives "<day, month and year clauses> AND Esportato = 'False' AND TipoDocumento =
-                ' '2' OR TipoDocumento = '12' <the same clauses again>".
-                strCondizWhere = SQL.ToString.Substring(0) & " AND TipoDocumento = '2' " & " OR TipoDocumento = '12' " & SQL.ToString.Substring(0)
+                ' gives "<day, month and year clauses> AND Esportato = 'False' AND (TipoDocumento =
+                ' '2' OR TipoDocumento = '12')".
+                strCondizWhere = SQL.ToString.Substring(0) & " AND (TipoDocumento = '2' " & " OR TipoDocumento = '12') "
             ElseIf opzEsportafattImmAcc.Checked = True And opzEsportaNC.Checked = False Then
                 strCondizWhere = SQL.ToString.Substring(0) & " AND TipoDocumento = '2' "
             ElseIf opzEsportafattImmAcc.Checked = False And opzEsportaNC.Checked = True Then
@@ -732,9 +732,9 @@ Public Class FrmEsportaDocXDatev
             End If
         Else
             If opzEsportaRegFattcaricoMag.Checked = True And opzEsportaRegNC.Checked = True Then
-                strCondizWhere = SQL.ToString.Substring(0) & " AND TipoDocumento = '3' " & " OR TipoDocumento = '10' " & SQL.ToString.Substring(0) & " OR TipoDocumento = '13' " & SQL.ToString.Substring(0)
+                strCondizWhere = SQL.ToString.Substring(0) & " AND (TipoDocumento = '3' " & " OR TipoDocumento = '10' " & " OR TipoDocumento = '13') "
             ElseIf opzEsportaRegFattcaricoMag.Checked = True And opzEsportaRegNC.Checked = False Then
-                strCondizWhere = SQL.ToString.Substring(0) & " AND TipoDocumento = '3' " & " OR TipoDocumento = '10' " & SQL.ToString.Substring(0)
+                strCondizWhere = SQL.ToString.Substring(0) & " AND (TipoDocumento = '3' " & " OR TipoDocumento = '10') "
             ElseIf opzEsportaRegFattcaricoMag.Checked = False And opzEsportaRegNC.Checked = True Then
                 strCondizWhere = SQL.ToString.Substring(0) & " AND TipoDocumento = '13' "
             ElseIf opzEsportaRegFattcaricoMag.Checked = False And opzEsportaRegNC.Checked = False Then
@@ -1167,6 +1167,7 @@ Public Class FrmEsportaDocXDatev
         ' StreamWriter with only a path overwrites any existing file and writes UTF-8 without a
         ' byte order mark.
         Dim objwriter As New System.IO.StreamWriter(strPercorsoeNomeFile)
+        Try
         objwriter.WriteLine("Codice;Codice fiscale;Tipologia;Natura Giuridica;Denominazione;Cognome;Nome;Partita IVA;Indirizzo residenza;Comune residenza;Prov. residenza;Cap residenza;Nazione;Nazione residenza estera;Localita res. estera;Indirizzo res. estera;Zip res. estera")
 
         For i = 0 To ds2Exp.Tables(0).Rows.Count - 1
@@ -1184,20 +1185,20 @@ Public Class FrmEsportaDocXDatev
                 strDenominazione = ""
             End If
 
-            Dim strCognome As String = ds2Exp.Tables(0).Rows(i)("Cognome")
-            Dim strNome As String = ds2Exp.Tables(0).Rows(i)("Nome")
-            Dim strPIva As String = ds2Exp.Tables(0).Rows(i)("Piva")
-            Dim strIndirizzoResidenza As String = ds2Exp.Tables(0).Rows(i)("Indirizzo")
-            Dim strComuneResidenza As String = ds2Exp.Tables(0).Rows(i)("Città")
-            Dim strProvResidenza As String = ds2Exp.Tables(0).Rows(i)("Provincia")
-            Dim StrCapResidenza As String = ds2Exp.Tables(0).Rows(i)("Cap")
-            Dim strNazziosneResidenza As String = ds2Exp.Tables(0).Rows(i)("Nazione")
+            Dim strCognome As String = ds2Exp.Tables(0).Rows(i)("Cognome").ToString()
+            Dim strNome As String = ds2Exp.Tables(0).Rows(i)("Nome").ToString()
+            Dim strPIva As String = ds2Exp.Tables(0).Rows(i)("Piva").ToString()
+            Dim strIndirizzoResidenza As String = ds2Exp.Tables(0).Rows(i)("Indirizzo").ToString()
+            Dim strComuneResidenza As String = ds2Exp.Tables(0).Rows(i)("Città").ToString()
+            Dim strProvResidenza As String = ds2Exp.Tables(0).Rows(i)("Provincia").ToString()
+            Dim StrCapResidenza As String = ds2Exp.Tables(0).Rows(i)("Cap").ToString()
+            Dim strNazziosneResidenza As String = ds2Exp.Tables(0).Rows(i)("Nazione").ToString()
             ' The four foreign-residence columns are always written empty.
             Dim strNazioneResEst As String = ""
             Dim strLocalitaResEst As String = ""
             Dim strIndirizzoResEst As String = ""
             Dim strCapResEst As String = ""
-            Dim intNaturaGiuridica As Integer
+            Dim intNaturaGiuridica As Integer = 0
             ' The third CSV column is a code derived from IDTipologia (1→9, 2→3, 13→1); the fourth
             ' is the stored IDNaturaGiuridica unchanged.
             Select Case IntTipoContatto
@@ -1214,7 +1215,9 @@ Public Class FrmEsportaDocXDatev
             ProgressBar1.Increment(1)
         Next
 
-        objwriter.Close()
+        Finally
+            objwriter.Close()
+        End Try
     End Sub
     Public Sub EsportaDocumenti(ByVal strPercorsoeNomeFile As String)
         ''aGGIORNO CAMPI DI CAUSALE E REG. IVA
@@ -1406,8 +1409,8 @@ Public Class FrmEsportaDocXDatev
             ' all have IDCodiceIva 0 gets only its header line.
             For f = 0 To DatiIVA.Tables(0).Rows.Count - 1
                 ''Calcolo decImporto
-                Dim dectotImporto As Single = FormatNumber(DatiIVA.Tables(0).Rows(f)("TotaleImponibile"), 2)
-                Dim decImpostaRiga As Single = FormatNumber(DatiIVA.Tables(0).Rows(f)("TotaleImposta"), 2)
+                Dim dectotImporto As Decimal = Math.Round(CDec(DatiIVA.Tables(0).Rows(f)("TotaleImponibile")), 2, MidpointRounding.AwayFromZero)
+                Dim decImpostaRiga As Decimal = Math.Round(CDec(DatiIVA.Tables(0).Rows(f)("TotaleImposta")), 2, MidpointRounding.AwayFromZero)
                 decAliquotaIVA = DatiIVA.Tables(0).Rows(f)("AliquotaIVA")
                 Dim intIDCodiceIva As Integer = DatiIVA.Tables(0).Rows(f)("IDCodiceIva")
                 ' The account code comes from the row's IDTipoConto through

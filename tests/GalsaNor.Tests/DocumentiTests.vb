@@ -181,6 +181,25 @@ Public Class DocumentiTests
         Next
     End Sub
 
+    ' Job: the DATEV export list (FrmEsportaDocXDatev as ApriFormExportDatev opens it), Per Anno on a past year:
+    ' the issued credit notes of that year, of the current company only.
+    <Fact>
+    Public Sub DatevElencaDocumentiDellAnnoEDellAzienda()
+        Using r As New RispostaModali
+            Dim nostra = RegistraTestata(12, "TDOC", 0, "TDOC Datev Nostra", 9201, 10D, 2D)
+            Dim altra = RegistraTestata(12, "TDOC", 0, "TDOC Datev Altra", 9202, 10D, 2D)
+            cl._sql_comando("UPDATE TabDocumenti SET DataDocumento = '2025-03-10' WHERE IDDocumento IN (" & nostra & ", " & altra & ")")
+            cl._sql_comando("UPDATE TabDocumenti SET IDAzienda = " & (intIDAziendaCorrente + 1) & " WHERE IDDocumento = " & altra)
+            Dim f As New FrmEsportaDocXDatev
+            f.ApriTipoArchivio(12)
+            Dim ds = f.DSDocExportDatev(12, "PerAnno", "", "", "", Date.Today, Date.Today, 2025, 0, Nothing, "", "", "", "")
+            Dim ids = ds.Tables(0).Rows.Cast(Of DataRow)().Select(Function(x) CInt(x("IDDocumento"))).ToList()
+            Assert.Contains(nostra, ids)
+            Assert.DoesNotContain(altra, ids)
+            f.Close()
+        End Using
+    End Sub
+
     ' Job: the RiBa file as FrmEsportaRIBA.GeneraInvio writes it: IB, one 14..70 group per bill, EF;
     ' every record 120 characters, EF counts the bills, their total in cents and all records.
     <Fact>
