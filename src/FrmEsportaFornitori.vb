@@ -1,6 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.IO
 Imports System.Data.OleDb
+Imports System.Globalization
 ''' <summary>
 ''' Exports every row of the FORNITORI table either as a comma-separated file or as a workbook built
 ''' through late-bound Excel automation. On load, the whole table is read into the shared objDataSet
@@ -42,10 +43,14 @@ Public Class FrmEsportaFornitori
             objDataAdapter.SelectCommand.Connection = cnnQuery
             objDataAdapter.SelectCommand.CommandText = strSelect
             cnnQuery.Open()
+            Try
             ' The table name given to Fill is the one that DataMember must match when the grid is
             ' bound below.
             objDataAdapter.Fill(objDataSet, "FORNITORI")
-            cnnQuery.Close()
+            Finally
+                cnnQuery.Close()
+                cnnQuery.Dispose()
+            End Try
 
             DGrid.AutoGenerateColumns = True
             DGrid.DataSource = objDataSet
@@ -104,6 +109,8 @@ Public Class FrmEsportaFornitori
                                     s = s & """" & r(i).ToString & ""","
                                 ElseIf r(i).GetType Is i.GetType Then
                                     s = s & r(i).ToString & ","
+                                Else
+                                    s = s & Convert.ToString(r(i), CultureInfo.InvariantCulture) & ","
                                 End If
                             Next
                             ' When the For loop ends, i holds Count - 1, so this step writes the
@@ -113,7 +120,8 @@ Public Class FrmEsportaFornitori
                                 s = s & """" & r(i).ToString & """"
                             ElseIf r(i).GetType Is i.GetType Then
                                 s = s & r(i).ToString
-
+                            Else
+                                s = s & Convert.ToString(r(i), CultureInfo.InvariantCulture)
                             End If
 
                             w.WriteLine(s)
@@ -162,6 +170,7 @@ Public Class FrmEsportaFornitori
             Dim strquery As String
             Dim cnnQuery As New SqlConnection(GetConnectionString)
             cnnQuery.Open()
+            Try
             Dim totRecord As Integer
             ' The count runs to completion before the reader opens, which lets both commands share
             ' one open connection.
@@ -170,6 +179,7 @@ Public Class FrmEsportaFornitori
             strquery = "SELECT * FROM FORNITORI"
             Dim selectCMD As New SqlCommand(strquery, cnnQuery)
             Dim oReader As SqlDataReader = selectCMD.ExecuteReader()
+            Try
             ProgressBar1.Minimum = 0   'Estremo inferiore
             ProgressBar1.Value = ProgressBar1.Minimum   ' Posizione iniziale (coincide con il minimo)
             ProgressBar1.Maximum = totRecord 'Estremo superiore
@@ -228,10 +238,14 @@ Public Class FrmEsportaFornitori
                 ' throwing.
                 ProgressBar1.Value = Math.Min(j, ProgressBar1.Maximum)  'Aumenta la barra di avanzamento
             Loop
-            oReader.Close()
+            Finally
+                oReader.Close()
+            End Try
             ' The reader and the connection are closed before the folder dialog opens, so the
             ' database is not held while the user chooses a folder.
-            cnnQuery.Close()
+            Finally
+                cnnQuery.Close()
+            End Try
             Dim folderDlg1 As New System.Windows.Forms.FolderBrowserDialog
             folderDlg1.Description = "Salva il file .xls in: "
             If folderDlg1.ShowDialog() = DialogResult.OK Then
