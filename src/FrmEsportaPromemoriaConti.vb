@@ -62,7 +62,7 @@ Public Class FrmEsportaPromemoriaConti
 
             fg.Range("A2:B2:C2:D2:E2").Font.Bold = True
 
-            Dim objConnection As New SqlConnection(strConnesione)
+            Using objConnection As New SqlConnection(strConnesione)
             objConnection.Open()
 
             Dim strsql100 = "SELECT * FROM TabPromemoriaConti WHERE IDAnagrafica = @IDAnagrafica"
@@ -84,11 +84,11 @@ Public Class FrmEsportaPromemoriaConti
                 fg.Cells(x, 2).ColumnWidth = 43.29
 
                 fg.Cells(x, 3).NumberFormat = "€ #.##0,00"
-                fg.Cells(x, 3).Value = Convert.ToSingle(objreader100("TotAcquistato"))
+                fg.Cells(x, 3).Value = Convert.ToDouble(objreader100("TotAcquistato"))
                 fg.Cells(x, 3).ColumnWidth = 15.29
 
                 fg.Cells(x, 4).NumberFormat = "€ #.##0,00"
-                fg.Cells(x, 4).Value = Convert.ToSingle(objreader100("TotSaldato"))
+                fg.Cells(x, 4).Value = Convert.ToDouble(objreader100("TotSaldato"))
                 fg.Cells(x, 4).ColumnWidth = 15.29
 
                 x = x + 1
@@ -120,6 +120,7 @@ Public Class FrmEsportaPromemoriaConti
 
             objreader100.Close()
             objConnection.Close()
+            End Using
 
             Dim savefile As New FolderBrowserDialog
             savefile.Description = "Salva il file .xls in: "
@@ -143,10 +144,9 @@ Public Class FrmEsportaPromemoriaConti
 
                 wb.SaveAs(strPath & strNomefileconestensione)
 
+                MessageBox.Show("Esportazione Dati completata!", Application.ProductName, MessageBoxButtons.OK)
+
             End If
-
-
-            MessageBox.Show("Esportazione Dati completata!", Application.ProductName, MessageBoxButtons.OK)
 
             ' The references are dropped and a garbage collection is forced so the COM objects are
             ' released before the leftover processes are killed.
