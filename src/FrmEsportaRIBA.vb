@@ -423,7 +423,7 @@ Public Class FrmEsportaRIBA
         ' False overwrites any file that already has this name. Code page 1252 writes one byte per
         ' character, so accented letters such as "à" each take a single byte in the fixed-width
         ' records.
-        Using invio = New StreamWriter(strPathCartellaSpecifica & "\" & strNomeFileRibaTXT & strDataCreazione, False, Encoding.GetEncoding(1252))
+        Using invio = New StreamWriter(strPathCartellaSpecifica & "\" & strNomeFileRibaTXT & strDataCreazione & ".txt", False, Encoding.GetEncoding(1252))
 
             'Verifica dati Azienda
             Dim datIB As DateTime = CDate(dteDataCreazione.Text)
@@ -776,7 +776,7 @@ Public Class FrmEsportaRIBA
         Dim CellSel As DataGridViewCell = dgRiba.CurrentCell
         Dim intcolonna As Integer = CellSel.ColumnIndex
         Dim intRiga As Integer = CellSel.RowIndex
-        Dim strValore As String = CellSel.Value
+        Dim strValore As String = Convert.ToString(CellSel.Value)
 
         ' The cell position comes from CurrentCell, not from e, so it reflects the cell the click
         ' just made current.
@@ -845,7 +845,7 @@ Public Class FrmEsportaRIBA
                 Filtra()
                 ' Rebinding selects row 0, so that row is deselected and the previous row index is
                 ' selected again. If the refreshed list is shorter than that index, the indexer
-                ' throws and the Catch only resets the cursor and Attendere.
+                ' throws and the Catch resets the cursor and Attendere and shows the error.
                 dgRiba.Rows(0).Selected = False
                 dgRiba.Rows(intVisRow).Selected = True
             ElseIf intcolonna = dgRiba.Rows(intRiga).Cells("DescrizioneNominativo").ColumnIndex Then
@@ -876,9 +876,10 @@ Public Class FrmEsportaRIBA
             End If
 
         Catch ex As Exception
-            ' Every error is swallowed here after the wait cursor and Attendere are restored.
+            ' Every error is shown here after the wait cursor and Attendere are restored.
             Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -1071,7 +1072,7 @@ Public Class FrmEsportaRIBA
     ''' <summary>
     ''' Opens the list of all contacts and then reads the shared intElementoSel. With a selection,
     ''' it stores the ID in the hidden box, fills in the name from ANAGRAFICA and re-queries. Any
-    ''' error is swallowed silently.
+    ''' error is shown in a message.
     ''' </summary>
     Private Sub btnClienti_Click(sender As Object, e As EventArgs) Handles btnClienti.Click
         Try
@@ -1091,7 +1092,7 @@ Public Class FrmEsportaRIBA
                 Filtra()
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
