@@ -66,13 +66,17 @@ Public Class FrmFileAllegati
                 ' Flips both the cell and the stored EsportaInFattPA, so the grid shows the new
                 ' state without a reload: an unchecked row becomes checked and its row is set to
                 ' 'True'.
-                If bitRxpInFattPA = False Then
-                    dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = True
-                    cl.UpdateQuery("UPDATE TabFileAllegati SET [EsportaInFattPA] = 'True' WHERE IDallegato = '" & intIDallegato & "'", Nothing)
-                Else
-                    dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = False
-                    cl.UpdateQuery("UPDATE TabFileAllegati SET [EsportaInFattPA] = 'False' WHERE IDallegato = '" & intIDallegato & "'", Nothing)
-                End If
+                Try
+                    If bitRxpInFattPA = False Then
+                        cl.UpdateQuery("UPDATE TabFileAllegati SET [EsportaInFattPA] = 'True' WHERE IDallegato = '" & intIDallegato & "'", Nothing)
+                        dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = True
+                    Else
+                        cl.UpdateQuery("UPDATE TabFileAllegati SET [EsportaInFattPA] = 'False' WHERE IDallegato = '" & intIDallegato & "'", Nothing)
+                        dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = False
+                    End If
+                Catch exUpd As Exception
+                    MessageBox.Show(exUpd.Message)
+                End Try
             Else
                 'ALTRIMENTI SE HA CLICCATO SU UNA RIGA E POI UNA COLONNA QUALSIASI, FA PARTIRE L'ANTEPRIMA!
                 Dim strPercorso As String = dgFileAllegati.Item("col_Percorso", e.RowIndex).Value
@@ -206,7 +210,9 @@ Public Class FrmFileAllegati
                 ' Column 1 (col_Percorso) is used because column 0 is hidden, and WinForms refuses
                 ' to make a hidden cell current.
                 Dim CurrentRow = dgFileAllegati.RowCount - 1
-                dgFileAllegati.CurrentCell = dgFileAllegati.Item(1, CurrentRow)
+                If CurrentRow >= 0 Then
+                    dgFileAllegati.CurrentCell = dgFileAllegati.Item(1, CurrentRow)
+                End If
             End If
         End With
     End Sub
@@ -422,7 +428,7 @@ Public Class FrmFileAllegati
             ' The folder opened is the one stored in TAB_PARAMETRI. It is created when the
             ' existence check fails, then opened, and any error is shown.
             Dim strPathCartellaAllegatiDoc As String = cl.sqlScalar_str("SELECT PathCartellaAllegatiDoc FROM TAB_PARAMETRI").ToString
-            If Not Directory.Exists(My.Application.Info.DirectoryPath & "\" & strCartellaArchivio & "\AllegatiDoc") Then
+            If Not Directory.Exists(strPathCartellaAllegatiDoc) Then
                 Directory.CreateDirectory(strPathCartellaAllegatiDoc)
             End If
             Process.Start(strPathCartellaAllegatiDoc)
