@@ -371,7 +371,7 @@ Public Class FrmGeneraFattura
 
 
         If Len2(cmbAnno1.Text) <> 0 Then
-            intAnno = Convert.ToInt32(cmbAnno1.Text)
+            If Not Integer.TryParse(cmbAnno1.Text, intAnno) Then intAnno = 0
         Else
             intAnno = 0
         End If
@@ -634,6 +634,7 @@ Public Class FrmGeneraFattura
 
             Dim dsDocHeader As DataSet = DSTabDocumenti(intIDDocHeader)
             Dim RigaHeader As Integer
+            decImportoAcconto = Nothing
             For RigaHeader = 0 To dsDocHeader.Tables(0).Rows.Count - 1
                 intIDtipoDoc = dsDocHeader.Tables(0).Rows(RigaHeader)("TipoDocumento")
                 strRagSociale = dsDocHeader.Tables(0).Rows(RigaHeader)("RagSociale_Nominativo")
@@ -661,7 +662,7 @@ Public Class FrmGeneraFattura
             strDescTipoDocumento = DSFiltraDescrDocumento(intIDtipoDoc)
 
             dlgFrmDocumenti.InserisciRifDocIncluso(0, intIDDocHeader, intIDtipoDoc, strRagSociale, strDescTipoDocumento,
-                                                   strNumerazione, strDataDoc, intIDAnagraficaSel2, decTotIvato,
+                                                   strNumerazione, strDataDoc, intIDAnagrafica, decTotIvato,
                                                    decImportoAcconto)
             Dim dsDattagliDoc As DataSet
 
@@ -753,18 +754,18 @@ Public Class FrmGeneraFattura
                     chkSelDettagli.Checked = False
                     CheckDettagli()
                 Else
-                    dgDoc.Rows(intRowIndex).Cells("ScegliDoc").Value = True
                     intSelIDRiga = CInt(dgDoc.Item(0, intRowIndex).Value)
 
                     Dim strSelIDRiga As String = Convert.ToString(intSelIDRiga)
                     CollectionDocSelezionati.Add(intSelIDRiga, strSelIDRiga)
+                    dgDoc.Rows(intRowIndex).Cells("ScegliDoc").Value = True
                     dgDoc.Rows(intRowIndex).DefaultCellStyle.BackColor = Lavender
                     chkSelDettagli.Checked = True
                     CheckDettagli()
                 End If
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
