@@ -413,12 +413,12 @@ Public Class FrmGestPartite
     End Sub
 
     ''' <summary>
-    ''' Closes at once when the first stage is idle; otherwise it asks for confirmation first. Only
-    ''' Thread_Elaborazione is checked here. Rows already written stay in the work tables until the
-    ''' next load or the next start deletes them.
+    ''' Closes at once when no stage is running; otherwise it asks for confirmation first and
+    ''' cancels the running stage. Rows already written stay in the work tables until the next load
+    ''' or the next start deletes them.
     ''' </summary>
     Private Sub btnCloseCL_Click(sender As Object, e As EventArgs) Handles btnCloseCL.Click
-        If Thread_Elaborazione.IsBusy = False Then
+        If Thread_Elaborazione.IsBusy = False AndAlso ThreadMovimenti.IsBusy = False AndAlso ThreadReport.IsBusy = False Then
             Me.Close()
         Else
             If MessageBox.Show("Fermare la procedura non annullerà l'associazione degli articoli eseguita fino a questo momento." & vbCrLf &
@@ -432,6 +432,8 @@ Public Class FrmGestPartite
                         Me.Thread_Elaborazione.CancelAsync()
                     End If
                 End If
+                If Me.ThreadMovimenti.IsBusy = True Then Me.ThreadMovimenti.CancelAsync()
+                If Me.ThreadReport.IsBusy = True Then Me.ThreadReport.CancelAsync()
                 lblAvanzamento.Visible = False
                 ProgressBar1.Visible = False
                 Me.Close()
@@ -484,7 +486,7 @@ Public Class FrmGestPartite
     ''' <summary>
     ''' Starts the three-stage run. It sets the period and the mode, discards the previous report,
     ''' empties all four work tables and starts Thread_Elaborazione. Clicks while the first stage is
-    ''' busy do nothing, and exceptions are caught and ignored.
+    ''' busy do nothing, and exceptions are caught and shown in a message box.
     ''' </summary>
     Private Sub btnAvviaElab_Click(sender As Object, e As EventArgs) Handles btnAvviaElab.Click
         Try
@@ -533,7 +535,9 @@ Public Class FrmGestPartite
                 Thread_Elaborazione.RunWorkerAsync()
             End If
         Catch ex As Exception
-
+            ProgressBar1.Visible = False
+            lblAvanzamento.Visible = False
+            MessageBox.Show(ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -620,19 +624,19 @@ Public Class FrmGestPartite
 
             Dim DireaderSaldoIniziale As SqlDataReader =
                 cl._command_for_SqlDataReader(sqlSaldoIniCliente).ExecuteReader(CommandBehavior.CloseConnection)
-            ' Progress total for this stage: the scalar of a per-account document count plus the
+            ' Progress total for this stage: the account groups of the type-2 and type-12 passes plus the
             ' number of accounts with cash-book rows.
             sSQL = "SELECT COUNT(*) FROM TabDocumenti WHERE TipoDocumento IN (2, 12) " & FiltroDataFinoA("DataDocumento", DATAINIZIALE) & ModifStr & " GROUP BY IDAnagrafica"
             Dim righeDaelaborareSaldoIniz As Integer = cl._sqlScalar_int("select count(*) from(" & sqlMovimentiDurantQuestAnno & ") AS src")
             ' Set before the first ReportProgress, because the progress handler reads it as the
             ' bar maximum.
-            _RigheElaborate = cl._sqlScalar_int(sSQL) + righeDaelaborareSaldoIniz
+            _RigheElaborate = cl._sqlScalar_int("select count(*) from(" & sqlSaldoIniCliente & ") AS src") + cl._sqlScalar_int("select count(*) from(" & sqlSaldoIniNotaCredCliente & ") AS src") + righeDaelaborareSaldoIniz
             Dim CountSaldoIni As Integer = 0
 
             ' First customer pass. TOTALEMOVA gets the type-2 sum, and TOTALEMOVD comes from any
             ' row already stored for the account. SALDOINIZIALE is TOTALEMOVA minus TOTALEMOVD.
             ' Example: a type-2 sum of 1000 and no stored TOTALEMOVD gives 1000 / 0 / 1000.
-            While DireaderSaldoIniziale.Read
+            While Not Thread_Elaborazione.CancellationPending AndAlso DireaderSaldoIniziale.Read
                 Dim intIDANAGRAFICA As Integer
                 Dim curTotaleDocFatt As Decimal
                 Dim curTotaleDocNotaCred As Decimal
@@ -678,15 +682,17 @@ Public Class FrmGestPartite
                     ' keeps whatever an earlier pass wrote.
                     cmdFatt.Connection.Open()
                     cmdFatt.ExecuteNonQuery()
-                    cmdFatt.Connection.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                Finally
+                    cmdFatt.Connection.Close()
                 End Try
                 ' The counter continues through all the passes of this stage, so the bar moves
                 ' forward without restarting.
                 CountSaldoIni += 1
                 Thread_Elaborazione.ReportProgress(CountSaldoIni)
             End While
+            DireaderSaldoIniziale.Close()
 
             'QUERRY PER LE NOTE DI CREDITO DEI CLIENTI
             Dim DireaderNoteCreditoCliente As SqlDataReader =
@@ -696,7 +702,7 @@ Public Class FrmGestPartite
             ' read back from the first pass. Continuing the example, a type-12 sum of 200 gives
             ' 1000 / 200 / 800. An account that has only type-12 documents gets a newly inserted
             ' row.
-            While DireaderNoteCreditoCliente.Read
+            While Not Thread_Elaborazione.CancellationPending AndAlso DireaderNoteCreditoCliente.Read
                 Dim intIDANAGRAFICA As Integer
                 Dim curTotaleNotaCred As Decimal
                 Dim curTotaleMovA As Decimal
@@ -731,13 +737,15 @@ Public Class FrmGestPartite
                 Try
                     cmdNotaCred.Connection.Open()
                     cmdNotaCred.ExecuteNonQuery()
-                    cmdNotaCred.Connection.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                Finally
+                    cmdNotaCred.Connection.Close()
                 End Try
                 CountSaldoIni += 1
                 Thread_Elaborazione.ReportProgress(CountSaldoIni)
             End While
+            DireaderNoteCreditoCliente.Close()
 
             'QUERRY PER I MOVIMENTI IN DARE E AVERE DI QUESTO ANNO DEI CLIENTI
             Dim DireaderMovimentiDurantQuestAnno_cliente As SqlDataReader =
@@ -745,7 +753,7 @@ Public Class FrmGestPartite
 
             ' Third customer pass, which folds the net cash-book amount into one of the two
             ' totals. Its sign decides which total changes and which columns the statement writes.
-            While DireaderMovimentiDurantQuestAnno_cliente.Read
+            While Not Thread_Elaborazione.CancellationPending AndAlso DireaderMovimentiDurantQuestAnno_cliente.Read
                 Dim intIDANAGRAFICA As Integer
                 Dim curTotaleDocFatt As Decimal
                 Dim curTotaleDocNotaCred As Decimal
@@ -795,16 +803,17 @@ Public Class FrmGestPartite
                     Try
                         cmdFatt.Connection.Open()
                         cmdFatt.ExecuteNonQuery()
-                        cmdFatt.Connection.Close()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
+                    Finally
+                        cmdFatt.Connection.Close()
                     End Try
                 Else
-                    ' A negative net is added to TOTALEMOVA, which lowers it. Example: with 1000 /
-                    ' 200 and a net of -100, TOTALEMOVA becomes 900 and SALDOINIZIALE 900 - 200 =
-                    ' 700.
+                    ' A negative net is subtracted from TOTALEMOVA, which raises it. Example: with 1000 /
+                    ' 200 and a net of -100, TOTALEMOVA becomes 1100 and SALDOINIZIALE 1100 - 200 =
+                    ' 900.
                     sTotDare = curTotaleDocNotaCred
-                    sTotAvere = SAldoIniDB + curTotaleDocFatt
+                    sTotAvere = SAldoIniDB - curTotaleDocFatt
                     sSalIni = sTotAvere - curTotaleDocNotaCred
 
                     If conteggioRec = 0 Then
@@ -832,9 +841,10 @@ Public Class FrmGestPartite
                     Try
                         cmdFatt.Connection.Open()
                         cmdFatt.ExecuteNonQuery()
-                        cmdFatt.Connection.Close()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
+                    Finally
+                        cmdFatt.Connection.Close()
                     End Try
                 End If
 
@@ -842,6 +852,7 @@ Public Class FrmGestPartite
                 CountSaldoIni += 1
                 Thread_Elaborazione.ReportProgress(CountSaldoIni)
             End While
+            DireaderMovimentiDurantQuestAnno_cliente.Close()
         Else
             'QUERRY PER I SALDI INIZIALI DEI FORNITORI
             Dim DireaderSaldoInizialeForn As SqlDataReader =
@@ -850,13 +861,13 @@ Public Class FrmGestPartite
             ' of two.
             sSQL = "SELECT COUNT(*) FROM TabDocumenti WHERE TipoDocumento IN (3, 10, 13) " & FiltroDataFinoA("DataDocumento", DATAINIZIALE) & ModifStr & " GROUP BY IDAnagrafica"
             Dim righeDaelaborareSaldoIniz As Integer = cl._sqlScalar_int("select count(*) from(" & sqlMovimentiDurantQuestAnno_Forni & ") AS src")
-            _RigheElaborate = cl._sqlScalar_int(sSQL) + righeDaelaborareSaldoIniz
+            _RigheElaborate = cl._sqlScalar_int("select count(*) from(" & sSQL & ") AS src") + righeDaelaborareSaldoIniz
             Dim CountSaldoIniForn As Integer = 0
 
             ' First supplier pass. TOTALEMOVA gets the combined sum of types 3, 10 and 13,
             ' TOTALEMOVD comes from any stored row, and SALDOINIZIALE is the difference. Example:
             ' documents worth 1500 give 1500 / 0 / 1500.
-            While DireaderSaldoInizialeForn.Read
+            While Not Thread_Elaborazione.CancellationPending AndAlso DireaderSaldoInizialeForn.Read
                 Dim intIDANAGRAFICA As Integer
                 Dim curTotaleDocFatt As Decimal
                 Dim curTotaleDocNotaCred As Decimal
@@ -893,13 +904,15 @@ Public Class FrmGestPartite
                 Try
                     cmdFatt.Connection.Open()
                     cmdFatt.ExecuteNonQuery()
-                    cmdFatt.Connection.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                Finally
+                    cmdFatt.Connection.Close()
                 End Try
                 CountSaldoIniForn += 1
                 Thread_Elaborazione.ReportProgress(CountSaldoIniForn)
             End While
+            DireaderSaldoInizialeForn.Close()
 
             'QUERRY PER I MOVIMENTI IN DARE E AVERE DI QUESTO ANNO DEI FORNITORI
             Dim DireaderMovimentiDurantQuestAnno_fornitore As SqlDataReader =
@@ -907,8 +920,8 @@ Public Class FrmGestPartite
 
             ' Second supplier pass, applying the customer rule to Uscite minus Entrate. Example:
             ' with 1500 / 0, payments of 600 give TOTALEMOVD 600 and SALDOINIZIALE 900. A net of
-            ' -100 would instead give TOTALEMOVA 1400 and SALDOINIZIALE 1400.
-            While DireaderMovimentiDurantQuestAnno_fornitore.Read
+            ' -100 would instead give TOTALEMOVA 1600 and SALDOINIZIALE 1600.
+            While Not Thread_Elaborazione.CancellationPending AndAlso DireaderMovimentiDurantQuestAnno_fornitore.Read
                 Dim intIDANAGRAFICA As Integer
                 Dim curTotaleDocAvere As Decimal
                 Dim curTotaleDocDare As Decimal
@@ -954,13 +967,14 @@ Public Class FrmGestPartite
                     Try
                         cmdFatt.Connection.Open()
                         cmdFatt.ExecuteNonQuery()
-                        cmdFatt.Connection.Close()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
+                    Finally
+                        cmdFatt.Connection.Close()
                     End Try
                 Else
                     sTotDare = curTotaleDocDare
-                    sTotAvere = SAldoIniDB + curTotaleDocAvere
+                    sTotAvere = SAldoIniDB - curTotaleDocAvere
                     sSalIni = sTotAvere - curTotaleDocDare
 
                     If conteggioRec = 0 Then
@@ -988,17 +1002,20 @@ Public Class FrmGestPartite
                     Try
                         cmdFatt.Connection.Open()
                         cmdFatt.ExecuteNonQuery()
-                        cmdFatt.Connection.Close()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
+                    Finally
+                        cmdFatt.Connection.Close()
                     End Try
                 End If
 
                 CountSaldoIniForn += 1
                 Thread_Elaborazione.ReportProgress(CountSaldoIniForn)
             End While
+            DireaderMovimentiDurantQuestAnno_fornitore.Close()
 
         End If
+        e.Cancel = Thread_Elaborazione.CancellationPending
     End Sub
 
     ''' <summary>
@@ -1038,17 +1055,23 @@ Public Class FrmGestPartite
     End Sub
 
     ''' <summary>
-    ''' After the first stage, a cancelled run only shows a warning. Otherwise "Completato!" is
+    ''' After the first stage, a cancelled run only shows a warning and a failed run shows its error. Otherwise "Completato!" is
     ''' shown for 1.5 seconds and then the second stage starts.
     ''' </summary>
     Private Sub Thread_Elaborazione_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles Thread_Elaborazione.RunWorkerCompleted
 
         If (e.Cancelled) Then
             MessageBox.Show("Operazione Annullata!", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        ElseIf e.Error IsNot Nothing Then
+            ProgressBar1.Visible = False
+            lblAvanzamento.Visible = False
+            MessageBox.Show(e.Error.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
 
             lblCompletato.Visible = True
             wait(1.5)
+            ' Chiudi may be clicked during the pause: the next stage is then not started.
+            If Me.IsDisposed Then Exit Sub
             ProgressBar1.Visible = False
             lblAvanzamento.Visible = False
             lblCompletato.Visible = False
@@ -1092,7 +1115,7 @@ Public Class FrmGestPartite
     End Sub
 
     ''' <summary>
-    ''' Closing the window asks only the first stage to cancel.
+    ''' Closing the window asks the running stage to cancel.
     ''' </summary>
     Private Sub FrmGestPartite_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If Me.Thread_Elaborazione.IsBusy = True Then
@@ -1100,6 +1123,8 @@ Public Class FrmGestPartite
                 Me.Thread_Elaborazione.CancelAsync()
             End If
         End If
+        If Me.ThreadMovimenti.IsBusy = True Then Me.ThreadMovimenti.CancelAsync()
+        If Me.ThreadReport.IsBusy = True Then Me.ThreadReport.CancelAsync()
 
     End Sub
 
@@ -1179,7 +1204,7 @@ Public Class FrmGestPartite
             ' DATAINIZIALE.
             Dim direaderPulisciDB_Saldiinizialilement As SqlDataReader =
                 cl._command_for_SqlDataReader("SELECT * FROM SALDO_INIZIALE_CLIENTI" & strCodHD).ExecuteReader(CommandBehavior.CloseConnection)
-            While direaderPulisciDB_Saldiinizialilement.Read
+            While Not ThreadMovimenti.CancellationPending AndAlso direaderPulisciDB_Saldiinizialilement.Read
                 Dim intIDANAGRAFICA As Integer
                 intIDANAGRAFICA = direaderPulisciDB_Saldiinizialilement("IDAnagrafica")
                 Dim nomecliente As String = cl.sqlScalar_str("SELECT DescrizioneNominativo FROM ANAGRAFICA WHERE IDAnagrafica = '" & intIDANAGRAFICA & "'")
@@ -1228,22 +1253,24 @@ Public Class FrmGestPartite
                     Try
                         cmdMovim.Connection.Open()
                         cmdMovim.ExecuteNonQuery()
-                        cmdMovim.Connection.Close()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
+                    Finally
+                        cmdMovim.Connection.Close()
                     End Try
                 End If
 
                 CountMovim += 1
                 ThreadMovimenti.ReportProgress(CountMovim)
             End While
+            direaderPulisciDB_Saldiinizialilement.Close()
 
             'QUERRY PER I MOVIMENTI IN DARE E AVERE DI QUESTO ANNO DEI CLIENTI
             Dim direaderMov_ListinoClienti As SqlDataReader =
                 cl._command_for_SqlDataReader(sqlMovimentiDurant_Cliente_Semplice).ExecuteReader(CommandBehavior.CloseConnection)
             ' Second pass: one row per type-2 document, with TotaleIvato in Dare. Columns left out
             ' of the insert stay NULL, and ThreadReport shows them as blank.
-            While direaderMov_ListinoClienti.Read
+            While Not ThreadMovimenti.CancellationPending AndAlso direaderMov_ListinoClienti.Read
                 Dim intIDANAGRAFICA As Integer
                 Dim nomecliente As String
                 Dim strDataDocumento As Date
@@ -1281,21 +1308,23 @@ Public Class FrmGestPartite
                     Try
                         cmdMovim.Connection.Open()
                         cmdMovim.ExecuteNonQuery()
-                        cmdMovim.Connection.Close()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
+                    Finally
+                        cmdMovim.Connection.Close()
                     End Try
                 End If
 
                 CountMovim += 1
                 ThreadMovimenti.ReportProgress(CountMovim)
             End While
+            direaderMov_ListinoClienti.Close()
 
             'QUERRY PER I MOVIMENTI PN IN DARE E AVERE DI QUESTO ANNO DEI CLIENTI CHE SONO NOTE DI CREDITO
             Dim direaderMov_NoteCreditoClienti As SqlDataReader =
                 cl._command_for_SqlDataReader(sqlMovimentiDurant_Cliente_PN).ExecuteReader(CommandBehavior.CloseConnection)
             ' Third pass: one row per type-12 document, with TotaleIvato in Avere.
-            While direaderMov_NoteCreditoClienti.Read
+            While Not ThreadMovimenti.CancellationPending AndAlso direaderMov_NoteCreditoClienti.Read
                 Dim intIDANAGRAFICA As Integer
                 Dim nomecliente As String
                 Dim strDataDocumento As Date
@@ -1332,15 +1361,17 @@ Public Class FrmGestPartite
                     Try
                         cmdMovim.Connection.Open()
                         cmdMovim.ExecuteNonQuery()
-                        cmdMovim.Connection.Close()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
+                    Finally
+                        cmdMovim.Connection.Close()
                     End Try
                 End If
 
                 CountMovim += 1
                 ThreadMovimenti.ReportProgress(CountMovim)
             End While
+            direaderMov_NoteCreditoClienti.Close()
 
             'QUERRY PER I MOVIMENTI PN IN DARE E AVERE DEI CLIENTI ( ENTRATE ed USCITE)
             Dim direaderMov_EntrateUscite As SqlDataReader =
@@ -1348,7 +1379,7 @@ Public Class FrmGestPartite
             ' Fourth pass: cash-book entries. Uscite goes to Dare and Entrate to Avere, and the
             ' description joins Operazione and Note with " - ". Example: Entrate 500 gives Dare 0,
             ' Avere 500.
-            While direaderMov_EntrateUscite.Read
+            While Not ThreadMovimenti.CancellationPending AndAlso direaderMov_EntrateUscite.Read
                 Dim intIDANAGRAFICA As Integer
                 Dim nomecliente As String
                 Dim strDatainserim As Date
@@ -1382,9 +1413,9 @@ Public Class FrmGestPartite
 
                     If curUscite <> 0 Then
                         cmdMovim.Parameters.AddWithValue("@MOVIMENTID", curUscite)
-                        cmdMovim.Parameters.AddWithValue("@MOVIMENTIA", 0)
+                        cmdMovim.Parameters.AddWithValue("@MOVIMENTIA", curEntrate)
                     End If
-                    If curEntrate <> 0 Then
+                    If curEntrate <> 0 And curUscite = 0 Then
                         cmdMovim.Parameters.AddWithValue("@MOVIMENTID", 0)
                         cmdMovim.Parameters.AddWithValue("@MOVIMENTIA", curEntrate)
                     End If
@@ -1399,15 +1430,17 @@ Public Class FrmGestPartite
                     Try
                         cmdMovim.Connection.Open()
                         cmdMovim.ExecuteNonQuery()
-                        cmdMovim.Connection.Close()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
+                    Finally
+                        cmdMovim.Connection.Close()
                     End Try
                 End If
 
                 CountMovim += 1
                 ThreadMovimenti.ReportProgress(CountMovim)
             End While
+            direaderMov_EntrateUscite.Close()
 
             ' Last pass, which depends on the three before it. It gives each account that has
             ' movements but no opening balance an opening row with Dare 0. Every account in the
@@ -1415,7 +1448,7 @@ Public Class FrmGestPartite
             ' shows the account name.
             Dim direaderSaldoIniCliE As SqlDataReader =
                 cl._command_for_SqlDataReader(sqlClientiDAEscludere).ExecuteReader(CommandBehavior.CloseConnection)
-            While direaderSaldoIniCliE.Read
+            While Not ThreadMovimenti.CancellationPending AndAlso direaderSaldoIniCliE.Read
                 Dim sSqlClientiSaldoIniz As String = "INSERT INTO REPORTCLIENTI" & strCodHD & " ([IDANAGRAFICA],[RAGSOCIALE1],[RAGSOCIALE],[DATA], [MOVIMENTID], [DESCRIZIONE])" &
                                            " VALUES (@IDANAGRAFICA, @RAGSOCIALE1, @RAGSOCIALE, @DATA, @MOVIMENTID, @DESCRIZIONE) "
 
@@ -1431,14 +1464,16 @@ Public Class FrmGestPartite
                 Try
                     cmdMovim.Connection.Open()
                     cmdMovim.ExecuteNonQuery()
-                    cmdMovim.Connection.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                Finally
+                    cmdMovim.Connection.Close()
                 End Try
 
                 CountMovim += 1
                 ThreadMovimenti.ReportProgress(CountMovim)
             End While
+            direaderSaldoIniCliE.Close()
 
         Else
             'FORNITORI
@@ -1483,7 +1518,7 @@ Public Class FrmGestPartite
             ' Supplier opening rows use the opposite sign to customers. SALDOINIZIALE is stored
             ' negated, and a positive balance goes to Avere. Example: 900 gives SALDOINIZIALE -900
             ' and Avere 900, and -200 gives SALDOINIZIALE 200 and Dare 200.
-            While direaderPulisciDB_Saldiinizialilement.Read
+            While Not ThreadMovimenti.CancellationPending AndAlso direaderPulisciDB_Saldiinizialilement.Read
                 Dim intIDANAGRAFICA As Integer
                 intIDANAGRAFICA = direaderPulisciDB_Saldiinizialilement("IDAnagrafica")
                 Dim nomecliente As String = cl.sqlScalar_str("SELECT DescrizioneNominativo FROM ANAGRAFICA WHERE IDAnagrafica = '" & intIDANAGRAFICA & "'")
@@ -1520,14 +1555,16 @@ Public Class FrmGestPartite
                     Try
                         cmdMovim.Connection.Open()
                         cmdMovim.ExecuteNonQuery()
-                        cmdMovim.Connection.Close()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
+                    Finally
+                        cmdMovim.Connection.Close()
                     End Try
                 End If
                 CountMovim += 1
                 ThreadMovimenti.ReportProgress(CountMovim)
             End While
+            direaderPulisciDB_Saldiinizialilement.Close()
 
             'QUERRY PER I MOVIMENTI IN DARE E AVERE DI QUESTO ANNO DEI FORNITORI
             Dim direaderMov_ListinoFornitori As SqlDataReader =
@@ -1535,7 +1572,7 @@ Public Class FrmGestPartite
             ' Supplier documents: a total of zero or more goes to Avere, and a negative total goes
             ' to Dare with its sign removed. Example: 1500 gives Avere 1500, and -100 gives Dare
             ' 100.
-            While direaderMov_ListinoFornitori.Read
+            While Not ThreadMovimenti.CancellationPending AndAlso direaderMov_ListinoFornitori.Read
                 Dim intIDANAGRAFICA As Integer
                 Dim nomeFornitore As String
                 Dim strDataDocumento As Date
@@ -1579,21 +1616,23 @@ Public Class FrmGestPartite
                     Try
                         cmdMovim.Connection.Open()
                         cmdMovim.ExecuteNonQuery()
-                        cmdMovim.Connection.Close()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
+                    Finally
+                        cmdMovim.Connection.Close()
                     End Try
                 End If
                 CountMovim += 1
                 ThreadMovimenti.ReportProgress(CountMovim)
             End While
+            direaderMov_ListinoFornitori.Close()
 
             'QUERRY PER I MOVIMENTI PN IN DARE E AVERE DEI FORNITORI ( ENTRATE ed USCITE)
             Dim direaderMov_Fornitori_EntrateUscite As SqlDataReader =
                 cl._command_for_SqlDataReader(sqlMovimentiDurant_Fornitore_PN_EntrateUscite).ExecuteReader(CommandBehavior.CloseConnection)
             ' Supplier cash-book entries follow the customer mapping. Example: a payment with
             ' Uscite 600 gives Dare 600, which balances a document of 600 in Avere.
-            While direaderMov_Fornitori_EntrateUscite.Read
+            While Not ThreadMovimenti.CancellationPending AndAlso direaderMov_Fornitori_EntrateUscite.Read
                 Dim intIDANAGRAFICA As Integer
                 Dim nomeFornitore As String
                 Dim strDatainserim As Date
@@ -1626,9 +1665,9 @@ Public Class FrmGestPartite
 
                     If curUscite <> 0 Then
                         cmdMovim.Parameters.AddWithValue("@MOVIMENTID", curUscite)
-                        cmdMovim.Parameters.AddWithValue("@MOVIMENTIA", 0)
+                        cmdMovim.Parameters.AddWithValue("@MOVIMENTIA", curEntrate)
                     End If
-                    If curEntrate <> 0 Then
+                    If curEntrate <> 0 And curUscite = 0 Then
                         cmdMovim.Parameters.AddWithValue("@MOVIMENTID", 0)
                         cmdMovim.Parameters.AddWithValue("@MOVIMENTIA", curEntrate)
                     End If
@@ -1642,21 +1681,23 @@ Public Class FrmGestPartite
                     Try
                         cmdMovim.Connection.Open()
                         cmdMovim.ExecuteNonQuery()
-                        cmdMovim.Connection.Close()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
+                    Finally
+                        cmdMovim.Connection.Close()
                     End Try
                 End If
 
                 CountMovim += 1
                 ThreadMovimenti.ReportProgress(CountMovim)
             End While
+            direaderMov_Fornitori_EntrateUscite.Close()
 
             ' Zero opening rows for suppliers that have movements but no opening balance, for the
             ' same reason as with customers.
             Dim direaderSaldoIniForn As SqlDataReader =
                 cl._command_for_SqlDataReader(sqlfornitoredaescludere).ExecuteReader(CommandBehavior.CloseConnection)
-            While direaderSaldoIniForn.Read
+            While Not ThreadMovimenti.CancellationPending AndAlso direaderSaldoIniForn.Read
                 Dim sSqlClientiSaldoIniz As String = "INSERT INTO REPORTFORNITORI" & strCodHD & " ([IDANAGRAFICA],[RAGSOCIALE1],[RAGSOCIALE],[DATA], [MOVIMENTID], [DESCRIZIONE])" &
                                            " VALUES (@IDANAGRAFICA, @RAGSOCIALE1, @RAGSOCIALE, @DATA, @MOVIMENTID, @DESCRIZIONE) "
 
@@ -1672,16 +1713,19 @@ Public Class FrmGestPartite
                 Try
                     cmdMovim.Connection.Open()
                     cmdMovim.ExecuteNonQuery()
-                    cmdMovim.Connection.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                Finally
+                    cmdMovim.Connection.Close()
                 End Try
 
                 CountMovim += 1
                 ThreadMovimenti.ReportProgress(CountMovim)
             End While
+            direaderSaldoIniForn.Close()
         End If
 
+        e.Cancel = ThreadMovimenti.CancellationPending
     End Sub
 
     ''' <summary>
@@ -1709,16 +1753,21 @@ Public Class FrmGestPartite
     End Sub
 
     ''' <summary>
-    ''' After the second stage, a cancelled run only shows a warning. Otherwise the completion label
+    ''' After the second stage, a cancelled run only shows a warning and a failed run shows its error. Otherwise the completion label
     ''' is shown briefly and the third stage is started. Any exception here is caught and ignored.
     ''' </summary>
     Private Sub ThreadMovimenti_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ThreadMovimenti.RunWorkerCompleted
         Try
             If (e.Cancelled) Then
                 MessageBox.Show("Operazione Annullata!", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ElseIf e.Error IsNot Nothing Then
+                ProgressBar1.Visible = False
+                lblAvanzamento.Visible = False
+                MessageBox.Show(e.Error.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
                 lblCompletato.Visible = True
                 wait(1.5)
+                If Me.IsDisposed Then Exit Sub
                 ProgressBar1.Visible = False
                 lblAvanzamento.Visible = False
                 lblCompletato.Visible = False
@@ -1771,7 +1820,7 @@ Public Class FrmGestPartite
 
         Dim direaderGestPartite As SqlDataReader = cl._command_for_SqlDataReader(sqlretrive).ExecuteReader(CommandBehavior.CloseConnection)
         Dim countMovim As Integer = 0
-        While direaderGestPartite.Read
+        While Not ThreadReport.CancellationPending AndAlso direaderGestPartite.Read
             Dim IDAnagrafica As Integer = direaderGestPartite("IDANAGRAFICA")
             ' Each account's rows are sorted by DATA. Opening rows are dated DATAINIZIALE and
             ' every movement falls on a later day, so the opening row comes first.
@@ -1889,11 +1938,13 @@ Public Class FrmGestPartite
             ' Progress advances once per account, after both total rows have been added.
             ThreadReport.ReportProgress(countMovim)
         End While
+        direaderGestPartite.Close()
 
         ' The table is added to the DataSet and the binding is built here, on the worker thread.
         ' The grid is bound only on completion, on the UI thread.
         dsElenco.Tables.Add(dtReportDareAvere)
         bsDati = New BindingSource(dsElenco, "TabReportDareAvere")
+        e.Cancel = ThreadReport.CancellationPending
 
     End Sub
 
@@ -1922,11 +1973,19 @@ Public Class FrmGestPartite
     End Sub
 
     ''' <summary>
-    ''' Binds the grid on the UI thread. With AutoGenerateColumns off, only the designer columns
+    ''' Binds the grid on the UI thread, unless the stage was cancelled or failed, which shows its error. With AutoGenerateColumns off, only the designer columns
     ''' appear, matched to the report by DataPropertyName.
     ''' </summary>
     Private Sub ThreadReport_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles ThreadReport.RunWorkerCompleted
 
+        If (e.Cancelled) Then
+            MessageBox.Show("Operazione Annullata!", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         dgReport.AutoGenerateColumns = False
         dgReport.DataSource = bsDati
 
@@ -1944,6 +2003,8 @@ Public Class FrmGestPartite
 
     End Sub
 
+    Private ReadOnly fntGrassetto As New Font("Microsoft Sans Serif", 8.25!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+
     ''' <summary>
     ''' Styles the report by matching the texts ThreadReport wrote. Opening rows get a bold font and
     ''' a grey background. The label cells are bold, as are numeric cells in the balance column,
@@ -1954,25 +2015,25 @@ Public Class FrmGestPartite
             Dim Indice As Integer = e.RowIndex
             If dgReport.Columns(e.ColumnIndex).Name = "colDescrizione" Then
                 If CStr(e.Value) = "APERTURA CONTI" Then
-                    e.CellStyle.Font = New Font("Microsoft Sans Serif", 8.25!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+                    e.CellStyle.Font = fntGrassetto
                     ' Setting the row's DefaultCellStyle carries the opening-row look across all
                     ' its cells, not just the description cell being formatted.
                     dgReport.Rows(Indice).DefaultCellStyle.BackColor = SystemColors.ControlLight
-                    dgReport.Rows(Indice).DefaultCellStyle.Font = New Font("Microsoft Sans Serif", 8.25!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+                    dgReport.Rows(Indice).DefaultCellStyle.Font = fntGrassetto
                 End If
             ElseIf dgReport.Columns(e.ColumnIndex).Name = "colDare" Then
                 If CStr(e.Value) = "Totale Dare" Then
-                    e.CellStyle.Font = New Font("Microsoft Sans Serif", 8.25!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+                    e.CellStyle.Font = fntGrassetto
                 End If
             ElseIf dgReport.Columns(e.ColumnIndex).Name = "colAvere" Then
                 If CStr(e.Value) = "Totale Avere" Then
-                    e.CellStyle.Font = New Font("Microsoft Sans Serif", 8.25!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+                    e.CellStyle.Font = fntGrassetto
                 End If
             ElseIf dgReport.Columns(e.ColumnIndex).Name = "colSaldoIniziale" Then
                 Dim saldo As String = CStr(e.Value)
                 ' The same test bolds both the "SALDO FINALE" label and the numbers under it.
                 If saldo = "SALDO FINALE" Or IsNumeric(saldo) Then
-                    e.CellStyle.Font = New Font("Microsoft Sans Serif", 8.25!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+                    e.CellStyle.Font = fntGrassetto
                 End If
             End If
 

@@ -181,6 +181,44 @@ Public Class DocumentiTests
         Next
     End Sub
 
+    ' Job: the ledger (FrmGestPartite) of two customers, each with a 1000 invoice before the period: one has a cash-book entry in
+    ' the period with both an incoming 500 and an outgoing 100, the other a refund of 100 paid out before the period. The entry
+    ' is listed and counted (1000 + 100 - 500), and the refund raises the opening balance as its Dare does in the report (1100).
+    <Fact>
+    Public Sub PartitarioIncassoConUsciteERimborsoPrimaDelPeriodo()
+        Dim conti As New List(Of Integer)
+        For Each c In {("TDOC Partite Misto", 9421, New Date(2026, 9, 10), 500D, 100D), ("TDOC Partite Rimborso", 9422, New Date(2026, 4, 10), 0D, 100D)}
+            cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, TipoContatto) VALUES ('" & c.Item1 & "', 1)")
+            conti.Add(cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA", Nothing))
+            Dim idDoc = RegistraTestata(2, "FIMM", conti.Last(), c.Item1, c.Item2, 1000D, 0D)
+            Dim cmd = cl._command_for_SqlCommand("INSERT INTO TabPrimaNotaContabile (Data, Entrate, Uscite, IDDocumento, IDAnagrafica, Operazione, Note) " &
+                                                 "VALUES (@Data, @Entrate, @Uscite, @IDDocumento, @IDAnagrafica, 'Pagamento', 'TDOC')")
+            cmd.Parameters.AddWithValue("@Data", c.Item3)
+            cmd.Parameters.AddWithValue("@Entrate", c.Item4)
+            cmd.Parameters.AddWithValue("@Uscite", c.Item5)
+            cmd.Parameters.AddWithValue("@IDDocumento", idDoc)
+            cmd.Parameters.AddWithValue("@IDAnagrafica", conti.Last())
+            cmd.Connection.Open()
+            cmd.ExecuteNonQuery()
+            cmd.Connection.Close()
+        Next
+        Dim f As New FrmGestPartite
+        Using r As New RispostaModali
+            f.Show()
+            f.dteDataRif.Value = New Date(2027, 6, 30)
+            f.btnAvviaElab.PerformClick()
+            StatisticheTests.Attendi(Function() f.dgReport.DataSource IsNot Nothing, 60)
+            Dim righe = f.dgReport.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Select(Function(x) String.Join("|", x.Cells.Cast(Of Windows.Forms.DataGridViewCell)().Select(Function(y) y.Value))).ToList()
+            For Each conto In {(conti(0), 4, 600D), (conti(1), 3, 1100D)}
+                Dim mie = righe.Where(Function(x) x.StartsWith(conto.Item1 & "|")).ToList()
+                Assert.Equal(conto.Item2, mie.Count)
+                Assert.EndsWith(Format(conto.Item3, RicavaFormattazioneNumeri(SQL_intNumDecTotDoc(), _TipoValuta())), mie.Last())
+            Next
+            Assert.Empty(r.Testi)
+            f.Close()
+        End Using
+    End Sub
+
     ' Job: the DATEV export list (FrmEsportaDocXDatev as ApriFormExportDatev opens it), Per Anno on a past year:
     ' the issued credit notes of that year, of the current company only.
     <Fact>
