@@ -6,8 +6,9 @@ Partial Public Class FrmImpostaCol
     ''' the grid and the configuration file stay in step.
     ''' </summary>
     Private Sub dgElenco_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgElenco.CellClick
-        Dim colIndex As Integer = dgElenco.CurrentCell.ColumnIndex
-        Dim rowIndex As Integer = dgElenco.CurrentRow.Index
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+        Dim colIndex As Integer = e.ColumnIndex
+        Dim rowIndex As Integer = e.RowIndex
         Dim r0 = dgElenco.Rows(rowIndex)
 
         If colIndex = dgElenco.Rows(rowIndex).Cells("col_Abilita").ColumnIndex Then
