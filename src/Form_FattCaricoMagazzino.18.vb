@@ -326,11 +326,11 @@ Partial Public Class Form_FattCaricoMagazzino
             If intCol = nColExportaInFatturaPA Then         '-- CAMBIA VALORE ESPORTA IN FATTURAPA.
                 Dim riga As Integer = dgFileAllegati.CurrentRow.Index
                 If EsportaInFatturaPA = False Then
-                    Me.dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = True
                     If Not Registra Then cl.UpdateQuery("UPDATE TabFileAllegati SET [EsportaInFattPA] = 'True' WHERE IDallegato = '" & CStr(IDallegato) & "'", Nothing)
+                    Me.dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = True
                 Else
-                    Me.dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = False
                     If Not Registra Then cl.UpdateQuery("UPDATE TabFileAllegati SET [EsportaInFattPA] = 'False' WHERE IDallegato = '" & CStr(IDallegato) & "'", Nothing)
+                    Me.dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = False
                 End If
             Else
 
@@ -360,6 +360,7 @@ Partial Public Class Form_FattCaricoMagazzino
                 End If
             End If
         Catch ex As Exception
+            If e.RowIndex >= 0 Then MessageBoxAutoClose.Show(ex.Message, "Attenzione")
         End Try
 
     End Sub
