@@ -47,7 +47,7 @@ Partial Public Class Form_FattCaricoMagazzino
         Dim singScontoTot As Single
         Dim dcScontoTot As Decimal
 
-        ' Any exception ends the recalculation without a message. Text boxes already written keep
+        ' Any exception ends the recalculation with a message. Text boxes already written keep
         ' their new values and the later ones keep their old ones.
         Try
 
@@ -216,6 +216,7 @@ Partial Public Class Form_FattCaricoMagazzino
 
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Finally
 
         End Try
@@ -712,9 +713,8 @@ Partial Public Class Form_FattCaricoMagazzino
     Public Sub SelezionaRigaInserita(intIDIndice As Integer)
         ' Marking a cell as selected does not move the grid's current cell.
         dgDettagli.Item(nCol_Descrizione, intIDIndice).Selected = True
-        ' The row marked here is the grid's current row, so it matches intIDIndice only when that
-        ' row is current.
-        dgDettagli.CurrentRow.Selected = True
+        ' The row marked here is the row at intIDIndice.
+        dgDettagli.Rows(intIDIndice).Selected = True
     End Sub
 
     '*************************************************************************************
@@ -913,6 +913,7 @@ Partial Public Class Form_FattCaricoMagazzino
             frmSpeseCalcolate.DocAttivo(intIDDoc, intTipoDocumento)
 
             frmSpeseCalcolate.ShowDialog()
+            frmSpeseCalcolate.Dispose()
         End If
     End Sub
 
@@ -990,11 +991,10 @@ Partial Public Class Form_FattCaricoMagazzino
 
         '*** Salvo il Valore della Spesa
         strSpesa = Trim(txtSpesa.Text)
-        ' These implicit conversions require all three expense boxes to hold numeric text, because
-        ' empty text cannot be converted to Decimal.
-        dcImportoSpesa = txtImportoSpese.Text
-        dcAliqSpesa = txtAliqIvaSpesa.Text
-        dcImpostaSpesa = txtImpostaSpesa.Text
+        ' An empty expense box counts as zero; any other text must be numeric.
+        dcImportoSpesa = If(Len2(txtImportoSpese.Text) = 0, 0D, CDec(txtImportoSpese.Text))
+        dcAliqSpesa = If(Len2(txtAliqIvaSpesa.Text) = 0, 0D, CDec(txtAliqIvaSpesa.Text))
+        dcImpostaSpesa = If(Len2(txtImpostaSpesa.Text) = 0, 0D, CDec(txtImpostaSpesa.Text))
 
         'Apro la Form di visualizzazione delle spese
         '=================================================================================
