@@ -555,10 +555,8 @@ Partial Public Class Form_FattCaricoMagazzino
 
 
                     If PagFineMese Then
-                        ' Builds the text "day/month/year" for the month's last day and parses it
-                        ' with the current culture. It yields that day only where the culture
-                        ' reads the day first.
-                        Dim lastdayofmonth As DateTime = DateTime.Parse((DateTime.DaysInMonth(DataScadenza.Year, DataScadenza.Month) & "/" & DataScadenza.Month & "/" & DataScadenza.Year))
+                        ' Builds the month's last day directly from the year and month.
+                        Dim lastdayofmonth As DateTime = New DateTime(DataScadenza.Year, DataScadenza.Month, DateTime.DaysInMonth(DataScadenza.Year, DataScadenza.Month))
 
                         ' With the extra-days option, nGiorniAdd days are added after the month
                         ' end. For example, a month end on day 31 plus 10 days lands on day 10 of
