@@ -406,14 +406,17 @@ Partial Public Class Form_FattCaricoMagazzino
         Dim myData3 As SqlDataReader
         ' CloseConnection makes closing the reader also close its connection.
         myData3 = VariabiliGlobali.cl._command_for_SqlDataReader(cercaNumPagamenti, Nothing, Nothing, 0).ExecuteReader(CommandBehavior.CloseConnection)
-        Do While myData3.Read()
-            iID_Pagamento = CInt(myData3("IDPagamento"))
-            ' The nth record read goes into the nth grid row, so the count and order of returned
-            ' rows must match the grid; extra records would index past the last row.
-            dgRatePagamenti("dgIDPagamento", irighe).Value = iID_Pagamento
-            irighe = irighe + 1
-        Loop
-        myData3.Close()
+        Try
+            Do While myData3.Read()
+                iID_Pagamento = CInt(myData3("IDPagamento"))
+                ' The nth record read goes into the nth grid row, so the count and order of returned
+                ' rows must match the grid; extra records would index past the last row.
+                dgRatePagamenti("dgIDPagamento", irighe).Value = iID_Pagamento
+                irighe = irighe + 1
+            Loop
+        Finally
+            myData3.Close()
+        End Try
     End Sub
 
 
