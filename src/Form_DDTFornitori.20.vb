@@ -212,6 +212,7 @@ Partial Public Class Form_DDTFornitori
 
                 CalcoloListiniSNcond = sqlSelPrezzo("AggAutomDaPrzBase")
             End While
+            sqlSelPrezzo.Close()
 
             ' Only lists flagged for automatic update from the base price are recomputed. The
             ' others keep whatever price they already hold.
