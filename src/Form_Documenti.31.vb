@@ -284,6 +284,7 @@ Partial Public Class Form_Documenti
             Me.dgDettagli.Rows.Insert(IntIndiceRigo - 1, riga)
 
             dgDettagli.Rows(IntIndiceRigo - 1).Selected = True
+            dgDettagli.CurrentCell = dgDettagli.Item(dgDettagli.Columns("Descrizione").Index, IntIndiceRigo - 1)
             dgDettagli.Item(dgDettagli.Columns("Descrizione").Index, IntIndiceRigo - 1).Selected = True
             IntIndiceRigo = IntIndiceRigo - 1
 
@@ -315,6 +316,7 @@ Partial Public Class Form_Documenti
             Me.dgDettagli.Rows.Insert(IntIndiceRigo + 1, riga)
 
             dgDettagli.Rows(IntIndiceRigo + 1).Selected = True
+            dgDettagli.CurrentCell = dgDettagli.Item(dgDettagli.Columns("Descrizione").Index, IntIndiceRigo + 1)
             dgDettagli.Item(dgDettagli.Columns("Descrizione").Index, IntIndiceRigo + 1).Selected = True
             IntIndiceRigo = IntIndiceRigo + 1
 
