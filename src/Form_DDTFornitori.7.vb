@@ -188,7 +188,7 @@ Partial Public Class Form_DDTFornitori
     '******************************************************************************************************
     Public Sub SelezionaRigaInserita(ByVal intIDIndice As Integer)
         dgDettagli(nCol_Descrizione, intIDIndice).Selected = True
-        dgDettagli.CurrentRow.Selected = True
+        dgDettagli.Rows(intIDIndice).Selected = True
     End Sub
 
     '****************************************
