@@ -551,7 +551,7 @@ Partial Public Class Form_Documenti
     ''' </summary>
     Public Sub SelezionaRigaInserita(intIDIndice As Integer)
         dgDettagli.Item(nCol_Descrizione, intIDIndice).Selected = True
-        dgDettagli.CurrentRow.Selected = True
+        dgDettagli.Rows(intIDIndice).Selected = True
     End Sub
 
     Private Sub btnArticoli_Click(sender As Object, e As EventArgs) Handles btnArticoli.Click
