@@ -360,8 +360,8 @@ Partial Public Class Form_RegFatture
             NrSerDoc2 = Trim(cmbNr2.Text)
         End If
 
-        ' Built once, here, from the current number text. A renumbering later in
-        ' VerificaEsistNumDoc does not change this string.
+        ' Built here from the current number text, and built again after
+        ' VerificaEsistNumDoc so that a renumbering there is reflected.
         Dim NrDoc2 As String = Trim(txtNumDoc.Text) & Trim(NrSerDoc2)
 
         Dim NumeroDocFornitore As String = Trim(txtNumFatt.Text)
@@ -380,18 +380,19 @@ Partial Public Class Form_RegFatture
         End If
         opzPagato.Checked = SaldatoManualmente
 
-        ' The description, built from the current control texts, is handed to ScriviNeiPagamenti
-        ' as the text for the payment rows.
+        ' The description, built from the current control texts once the clash check below has
+        ' run, is handed to ScriviNeiPagamenti as the text for the payment rows.
         Dim NomeDocumento As String = DSFiltraDescrDocumento(intTipoDocumento)
         Dim DescrDocumento As String
-
-        DescrDocumento = NomeDocumento & " N° " & Trim(txtNumFatt.Text) & " (" & Trim(txtNomInModifica.Text) & ")  del " & dteDataFattura.Text & " - Reg. Doc. N. " & txtNumDoc.Text & _
-                         " effettuato il " & dteDataRegDoc.Text
-
 
         ' Saving continues only when no blocking clash is reported. In new mode this is always the
         ' case, possibly after renumbering.
         If VerificaEsistNumDoc() = False Then
+
+            NrDoc2 = Trim(txtNumDoc.Text) & Trim(NrSerDoc2)
+
+            DescrDocumento = NomeDocumento & " N° " & Trim(txtNumFatt.Text) & " (" & Trim(txtNomInModifica.Text) & ")  del " & dteDataFattura.Text & " - Reg. Doc. N. " & txtNumDoc.Text & _
+                             " effettuato il " & dteDataRegDoc.Text
 
             Dim DataFatt As String = ""
             Dim NrFattura As String = ""
@@ -415,7 +416,7 @@ Partial Public Class Form_RegFatture
 
             ' Net to pay is always recalculated as the gross total minus the withholding, which
             ' overrides the box. For example, a gross of 1220 with 200 withheld gives 1020.
-            dcmNettoAPagare = decImponibileLordo - CDbl(txtRitAccontoSuImp.Text)
+            dcmNettoAPagare = decImponibileLordo - If(VerificaLunghezzaNulla.Len2(txtRitAccontoSuImp.Text) = 0, 0D, Convert.ToDecimal(txtRitAccontoSuImp.Text))
 
             Dim dtmScadenzaDocumento As Date? = Nothing
 
