@@ -642,9 +642,12 @@ Partial Public Class Form_RegFatture
             If dgFileAllegati.RowCount = 0 Then
                 Exit Sub
             End If
+            If e.RowIndex < 0 Then
+                Exit Sub
+            End If
 
             ' The column comes from CurrentCell, while the row comes from e.RowIndex. A header
-            ' click gives a row index of −1, and the resulting exception ends in the empty Catch.
+            ' click gives a row index of −1 and is ignored.
             Dim intIndCol = dgFileAllegati.CurrentCell.ColumnIndex
             Dim col_Incrocia = FnumCol(dgFileAllegati, "col_ExpInFattPA")
             Dim blnEsportaInFattPA As Boolean = dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value
@@ -656,15 +659,15 @@ Partial Public Class Form_RegFatture
                 Dim intIndRiga As Integer = dgFileAllegati.CurrentRow.Index
 
                 If blnEsportaInFattPA = False Then
-                    dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = True
                     If Registra = False Then
                         cl.UpdateQuery("UPDATE TabFileAllegati SET [EsportaInFattPA] = 'True' WHERE IDallegato = '" & intIDAllegato & "'", Nothing)
                     End If
+                    dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = True
                 Else
-                    dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = False
                     If Registra = False Then
                         cl.UpdateQuery("UPDATE TabFileAllegati SET [EsportaInFattPA] = 'False' WHERE IDallegato = '" & intIDAllegato & "'", Nothing)
                     End If
+                    dgFileAllegati.Item("col_ExpInFattPA", e.RowIndex).Value = False
                 End If
 
             Else
@@ -696,7 +699,10 @@ Partial Public Class Form_RegFatture
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show("Errore durante la gestione dell'allegato." & vbCrLf & ex.Message,
+                            "Allegati",
+                            MessageBoxButtons.OK,
+                            MessageBoxIcon.Error)
         End Try
 
     End Sub
