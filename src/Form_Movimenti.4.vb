@@ -144,17 +144,17 @@ Partial Public Class Form_Movimenti
             If Trim(Me.txtLottoSeriale.Text) <> String.Empty Then
 
                 If Me.opzCheiniziaPer_SerialeLotto.Checked = True Then
-                    condizioneFiltro.Append(" AND MovimentazioneArticoli.SerialeLotto LIKE '" & Trim(Mod_FunzioniSQL.Apici(Me.txtLottoSeriale.Text)) & "%'")
+                    condizioneFiltro.Append(" AND (MovimentazioneArticoli.SerialeLotto LIKE '" & Trim(Mod_FunzioniSQL.Apici(Me.txtLottoSeriale.Text)) & "%')")
                 ElseIf Me.opzUgualeA_SerialeLotto.Checked = True Then
-                    condizioneFiltro.Append(" AND MovimentazioneArticoli.SerialeLotto = '" & Trim(Mod_FunzioniSQL.Apici(Me.txtLottoSeriale.Text)) & "'")
+                    condizioneFiltro.Append(" AND (MovimentazioneArticoli.SerialeLotto = '" & Trim(Mod_FunzioniSQL.Apici(Me.txtLottoSeriale.Text)) & "')")
                 End If
 
                 If Me.opzMostraComponProdottoFinito.Checked = True Then
 
                     If Me.opzCheiniziaPer_SerialeLotto.Checked = True Then
-                        condizioneFiltro.Append(" OR MovimentazioneArticoli.SerialeLottoPadre LIKE '" & Trim(Mod_FunzioniSQL.Apici(Me.txtLottoSeriale.Text)) & "%'")
+                        condizioneFiltro.Insert(condizioneFiltro.Length - 1, " OR MovimentazioneArticoli.SerialeLottoPadre LIKE '" & Trim(Mod_FunzioniSQL.Apici(Me.txtLottoSeriale.Text)) & "%'")
                     ElseIf Me.opzUgualeA_SerialeLotto.Checked = True Then
-                        condizioneFiltro.Append(" OR MovimentazioneArticoli.SerialeLottoPadre = '" & Trim(Mod_FunzioniSQL.Apici(Me.txtLottoSeriale.Text)) & "'")
+                        condizioneFiltro.Insert(condizioneFiltro.Length - 1, " OR MovimentazioneArticoli.SerialeLottoPadre = '" & Trim(Mod_FunzioniSQL.Apici(Me.txtLottoSeriale.Text)) & "'")
                     End If
                 End If
 
@@ -487,6 +487,8 @@ Partial Public Class Form_Movimenti
             If VerificaFormAperto("Attendere") = True Then
                 Me.Cursor = Cursors.Default
             End If
+            Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
