@@ -152,11 +152,11 @@ Partial Public Class Form_Movimenti
                 _SerialeLotto = Trim(Apici(txtLottoSeriale.Text))
                 If opzCheiniziaPer_SerialeLotto.Checked = True Then
 
-                    sqlWhere.Append(" AND MovimentazioneArticoli.SerialeLotto LIKE '" & _SerialeLotto & "%'")
+                    sqlWhere.Append(" AND (MovimentazioneArticoli.SerialeLotto LIKE '" & _SerialeLotto & "%'")
 
                 ElseIf opzUgualeA_SerialeLotto.Checked = True Then
 
-                    sqlWhere.Append(" AND MovimentazioneArticoli.SerialeLotto = '" & _SerialeLotto & "'")
+                    sqlWhere.Append(" AND (MovimentazioneArticoli.SerialeLotto = '" & _SerialeLotto & "'")
 
                 End If
 
@@ -172,6 +172,10 @@ Partial Public Class Form_Movimenti
 
                     End If
 
+                End If
+
+                If opzCheiniziaPer_SerialeLotto.Checked = True Or opzUgualeA_SerialeLotto.Checked = True Then
+                    sqlWhere.Append(")")
                 End If
 
 
@@ -419,6 +423,8 @@ Partial Public Class Form_Movimenti
             If VerificaFormAperto("Attendere") = True Then
                 Cursor = Cursors.Default
             End If
+            Cursor = Cursors.Default
+            MessageBox.Show(ex.Message, "Movimenti", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
         End Try
 
