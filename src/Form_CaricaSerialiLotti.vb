@@ -101,7 +101,7 @@ Public Class Form_CaricaSerialiLotti
         End If
     End Sub
 
-    Private Sub dteDataProd_ValueChanged(sender As Object, e As EventArgs) Handles dteDataProd.ValueChanged
+    Private Sub dteDataProd_ValueChanged(sender As Object, e As EventArgs) Handles dteDataProd.ValueChanged, dteDataProd.CloseUp
         txtDataProdLotto.Text = dteDataProd.Text
     End Sub
 
@@ -113,7 +113,7 @@ Public Class Form_CaricaSerialiLotti
         WhiteColor(txtDataProdLotto)
     End Sub
 
-    Private Sub dteDataScad_ValueChanged(sender As Object, e As EventArgs) Handles dteDataScad.ValueChanged
+    Private Sub dteDataScad_ValueChanged(sender As Object, e As EventArgs) Handles dteDataScad.ValueChanged, dteDataScad.CloseUp
         txtDataScadenza.Text = dteDataScad.Text
     End Sub
 
