@@ -375,11 +375,11 @@ Public Class serialeXarticolo
 
             Case Else
                 ' Number-pad digits 96 to 105 are shifted down by 48 to the codes of the
-                ' characters '0' to '9', so NumPad5 (101) seeds the search with "5"; other keys
-                ' use their own code, so the A key (65) seeds "A".
+                ' characters '0' to '9', so NumPad5 (101) seeds the search with "5"; letter, digit
+                ' and space keys use their own code, so the A key (65) seeds "A"; other keys open nothing.
                 If e.KeyCode >= 96 AndAlso e.KeyCode <= 105 Then
                     ApriDLgRicercaArticolo(System.Convert.ToChar(e.KeyCode - 48))
-                Else
+                ElseIf (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.Z) OrElse (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) OrElse e.KeyCode = Keys.Space Then
                     ApriDLgRicercaArticolo(System.Convert.ToChar(e.KeyCode))
                 End If
         End Select
