@@ -72,6 +72,7 @@ Public Class Form_popup_Agg
     End Sub
 
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles TimerCambioImmagine.Tick
+        Dim immaginePrecedente As Image = Me.PictureBox1.Image
         If contatic = 0 Then
             Me.PictureBox1.Image = My.Resources.info_icon
             contatic = 1
@@ -79,6 +80,7 @@ Public Class Form_popup_Agg
             Me.PictureBox1.Image = My.Resources.info_icon_yellow
             contatic = 0
         End If
+        If immaginePrecedente IsNot Nothing Then immaginePrecedente.Dispose()
 
     End Sub
 
