@@ -588,6 +588,7 @@ Public Class frmImpostazioniEmail
     End Sub
 
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles TimerCambioImmagine.Tick
+        Dim immaginePrecedente As Image = Me.Btninfo.BackgroundImage
         If contatic = 0 Then
             Me.Btninfo.BackgroundImage = My.Resources.info_icon
             contatic = 1
@@ -595,6 +596,7 @@ Public Class frmImpostazioniEmail
             Me.Btninfo.BackgroundImage = My.Resources.info_icon_yellow
             contatic = 0
         End If
+        If immaginePrecedente IsNot Nothing Then immaginePrecedente.Dispose()
     End Sub
 
 
