@@ -64,6 +64,7 @@ Public Class Form_TipoDestinazione
 
         If Registra = True Then
             Inserisci()
+            If CampiOK = False Then Exit Sub
             txtDescrizione.Clear()
             txtID.Clear()
             txtDescrizione.Focus()
@@ -86,10 +87,11 @@ Public Class Form_TipoDestinazione
         End If
     End Sub
     ''' <summary>
-    ''' The trimmed description is inserted. If opening or executing fails, the message is shown and
-    ''' the grid is still reloaded.
+    ''' The trimmed description is inserted. If opening or executing fails, the message is shown,
+    ''' the grid is not reloaded and CampiOK stays False, so the caller keeps the typed text.
     ''' </summary>
     Public Sub Inserisci()
+        CampiOK = False
         Try
             Dim strDescrizione As String = Trim(txtDescrizione.Text)
             Dim strSQL As String = "INSERT INTO DestinazioneTipo ([TipoDestinazione]) VALUES (@TipoDestinazione) "
@@ -98,10 +100,12 @@ Public Class Form_TipoDestinazione
                 sqlCmd.Parameters.AddWithValue("@TipoDestinazione", strDescrizione)
                 Try
                     sqlConn.Open() : Dim rowsAffected As Integer = sqlCmd.ExecuteNonQuery()
+                    CampiOK = True
                     Console.WriteLine("RowsAffected: {0}", rowsAffected)
                     sqlConn.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Exit Sub
                 End Try
             End Using
             VisTutto()
@@ -171,9 +175,14 @@ Public Class Form_TipoDestinazione
         End Select
     End Sub
     Public Sub Elimina(intID As Integer)
-        Dim mySqlConnection As New SqlConnection(DB_connessione.GetConnectionString())
-        mySqlConnection.Open() : Dim StrSQL As String = "DELETE FROM DestinazioneTipo  WHERE IDTipoDestinazione = @IDTipoDestinazione"
-        Dim cmdSQL As New SqlCommand(StrSQL, mySqlConnection) : cmdSQL.Parameters.AddWithValue("@IDTipoDestinazione", intID) : cmdSQL.ExecuteNonQuery() : mySqlConnection.Close()
+        Using mySqlConnection As New SqlConnection(DB_connessione.GetConnectionString())
+            Try
+                mySqlConnection.Open() : Dim StrSQL As String = "DELETE FROM DestinazioneTipo  WHERE IDTipoDestinazione = @IDTipoDestinazione"
+                Dim cmdSQL As New SqlCommand(StrSQL, mySqlConnection) : cmdSQL.Parameters.AddWithValue("@IDTipoDestinazione", intID) : cmdSQL.ExecuteNonQuery() : mySqlConnection.Close()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
+        End Using
     End Sub
     ''' <summary>
     ''' Needs at least one row; on an empty grid the index is -1.
