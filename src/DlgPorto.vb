@@ -87,6 +87,7 @@ Public Class DlgPorto
 
         If Registra = True Then 'inserimento
             Inserisci()
+            If CampiOK = False Then Exit Sub
             txtDescrizione.Clear()
             txtID.Clear()
             txtDescrizione.Focus()
@@ -115,6 +116,7 @@ Public Class DlgPorto
         Dim OldNumRighe As Integer
         Dim sDescrizione As String = ""
 
+        CampiOK = False
         Try
             ' The text is trimmed first, and that trimmed value is what the table receives. The
             ' TextBox already caps input at 30 characters.
@@ -130,8 +132,8 @@ Public Class DlgPorto
 
                 'Esegui connessione
                 Try
-                    ' A failure while opening or executing is only shown in a message box.
-                    ' Execution then continues, so the grid is still refreshed below.
+                    ' A failure while opening or executing is shown in a message box and ends
+                    ' the insert with CampiOK False, so the caller keeps the typed text.
                     DBMcSql.Open()
 
                     Dim rowsAffected As Integer
@@ -140,8 +142,10 @@ Public Class DlgPorto
 
                     Console.WriteLine("RowsAffected: {0}", rowsAffected)
                     DBMcSql.Close()
+                    CampiOK = True
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Exit Sub
                 End Try
             End Using
 
