@@ -244,10 +244,10 @@ Partial Public Class Form_Pagamento
             If opzStatoSaldo.Checked = True Then
                 bitStatoSaldo = True
                 CType(Owner, Form_RegFatture).dgRatePagamenti.Item("dgDataPagamento", intNumRiga).Value = strDataPagamento 'data pagamento
-                If bitAcconto = True Then
+                If bitAcconto = True AndAlso Not DbBoolean(CType(Owner, Form_RegFatture).dgRatePagamenti.Item("dgSaldato", intNumRiga).Value) Then
                     ' Same deposit rule as the sales branch, applied to this owner's own
                     ' txtAcconto: the owner box must already hold a number.
-                    CType(Owner, Form_RegFatture).txtAcconto.Text = CDbl(CType(Owner, Form_RegFatture).txtAcconto.Text) + dData 'aggiorno l'acconto
+                    CType(Owner, Form_RegFatture).txtAcconto.Text = CDec(CType(Owner, Form_RegFatture).txtAcconto.Text) + dData 'aggiorno l'acconto
                 End If
             Else
                 bitStatoSaldo = False
@@ -292,10 +292,10 @@ Partial Public Class Form_Pagamento
             If opzStatoSaldo.Checked = True Then
                 bitStatoSaldo = True
                 CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Item("dgDataPagamento", intNumRiga).Value = strDataPagamento 'data pagamento
-                If bitAcconto = True Then
+                If bitAcconto = True AndAlso Not DbBoolean(CType(Owner, Form_RegNCreditoForn).dgRatePagamenti.Item("dgSaldato", intNumRiga).Value) Then
                     ' The deposit amount is added, not subtracted, for credit notes just as for
                     ' invoices.
-                    CType(Owner, Form_RegNCreditoForn).txtAcconto.Text = CDbl(CType(Owner, Form_RegNCreditoForn).txtAcconto.Text) + dData 'aggiorno l'acconto
+                    CType(Owner, Form_RegNCreditoForn).txtAcconto.Text = CDec(CType(Owner, Form_RegNCreditoForn).txtAcconto.Text) + dData 'aggiorno l'acconto
                 End If
             Else
                 bitStatoSaldo = False
@@ -339,10 +339,10 @@ Partial Public Class Form_Pagamento
                 If opzStatoSaldo.Checked = True Then
                     bitStatoSaldo = True
                     CType(Owner, VBTouch_Screen).dgRatePagamenti.Item("dgDataPagamento", intNumRiga).Value = strDataPagamento 'data pagamento
-                    If bitAcconto = True Then
+                    If bitAcconto = True AndAlso Not DbBoolean(CType(Owner, VBTouch_Screen).dgRatePagamenti.Item("dgSaldato", intNumRiga).Value) Then
                         ' The touch screen's own txtAcconto receives the deposit and must already
                         ' hold a number.
-                        CType(Owner, VBTouch_Screen).txtAcconto.Text = CDbl(CType(Owner, VBTouch_Screen).txtAcconto.Text) + dData 'aggiorno l'acconto
+                        CType(Owner, VBTouch_Screen).txtAcconto.Text = CDec(CType(Owner, VBTouch_Screen).txtAcconto.Text) + dData 'aggiorno l'acconto
                     End If
                 Else
                     bitStatoSaldo = False
@@ -386,8 +386,8 @@ Partial Public Class Form_Pagamento
                     bitStatoSaldo = True
                     CType(Owner, Form_Documenti).dgRatePagamenti.Item("dgDataPagamento", intNumRiga).Value = strDataPagamento 'data pagamento
 
-                    If bitAcconto = True Then
-                        CType(Owner, Form_Documenti).txtAcconto.Text = CDbl(CType(Owner, Form_Documenti).txtAcconto.Text) + dData 'aggiorno l'acconto
+                    If bitAcconto = True AndAlso Not DbBoolean(CType(Owner, Form_Documenti).dgRatePagamenti.Item("dgSaldato", intNumRiga).Value) Then
+                        CType(Owner, Form_Documenti).txtAcconto.Text = CDec(CType(Owner, Form_Documenti).txtAcconto.Text) + dData 'aggiorno l'acconto
                     End If
                 Else
                     bitStatoSaldo = False
@@ -435,10 +435,10 @@ Partial Public Class Form_Pagamento
                 bitStatoSaldo = True
                 CType(Owner, Form_FattCaricoMagazzino).dgRatePagamenti.Item("dgDataPagamento", intNumRiga).Value = strDataPagamento 'data pagamento
 
-                If bitAcconto = True Then
+                If bitAcconto = True AndAlso Not DbBoolean(CType(Owner, Form_FattCaricoMagazzino).dgRatePagamenti.Item("dgSaldato", intNumRiga).Value) Then
                     ' The deposit total on the stock form grows by dData under the same
                     ' paid-and-deposit condition as the other branches.
-                    CType(Owner, Form_FattCaricoMagazzino).txtAcconto.Text = CDbl(CType(Owner, Form_FattCaricoMagazzino).txtAcconto.Text) + dData 'aggiorno l'acconto
+                    CType(Owner, Form_FattCaricoMagazzino).txtAcconto.Text = CDec(CType(Owner, Form_FattCaricoMagazzino).txtAcconto.Text) + dData 'aggiorno l'acconto
                 End If
             Else
                 bitStatoSaldo = False
