@@ -449,7 +449,7 @@ Partial Public Class Form_Scadenzario
                 End With
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Errore in dgScadenzeUscite_CellDoubleClick:" & vbCrLf & ex.Message)
         End Try
     End Sub
 
@@ -481,7 +481,7 @@ Partial Public Class Form_Scadenzario
                 End With
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Errore in dgScadenze_CellDoubleClick:" & vbCrLf & ex.Message)
         End Try
     End Sub
 
