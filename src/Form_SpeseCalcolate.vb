@@ -5,7 +5,7 @@ Imports System.Data.SqlClient
 ''' into a new detail row of the document form that owns this window. Load fills the VAT combo and
 ''' the grid, then Nuovo puts the editor in insert mode. Entering a grid row loads that record
 ''' through PopolaTextBox and clears Registra, so Salva runs an UPDATE instead of an INSERT. The
-''' field intIDSpeseC carries the current record's key into update, delete and reload, and the
+''' field intIDSpeseC carries the current record's key into update and reload, and the
 ''' shared intElementoSel carries picked ids between this form and the lookup windows it opens.
 ''' DocAttivo must be called before "Scegli", because AggiungiInDoc casts Owner to a form type
 ''' chosen by the document type it stored.
@@ -19,8 +19,8 @@ Public Class Form_SpeseCalcolate
     Dim VoceSelezionata As Boolean
     ''' <summary>
     ''' Key of the record shown in the editor. Nothing, which is 0 for an Integer, means no record,
-    ''' and DS_SpeseC then finds no rows. The UPDATE and DELETE statements use this key in their
-    ''' WHERE clause.
+    ''' and DS_SpeseC then finds no rows. The UPDATE statement uses this key in its WHERE clause;
+    ''' the delete takes the key of the current grid row.
     ''' </summary>
     Dim intIDSpeseC As Integer
     ''' <summary>
@@ -225,8 +225,9 @@ Public Class Form_SpeseCalcolate
         Try
 
             If Registra = True Then
+                CampiOK = True
                 Call SQL_InserisciSpeseCalcolate()
-                Call Nuovo()
+                If CampiOK Then Call Nuovo()
 
             Else
                 ' The DialogResult is stored as text and compared with vbYes and vbNo through the
@@ -312,8 +313,8 @@ Public Class Form_SpeseCalcolate
                 cmdSQL.Parameters.AddWithValue("@Importo", Importo)
                 cmdSQL.Parameters.AddWithValue("@RitAcconto", RitAcc)
                 cmdSQL.Parameters.AddWithValue("@IDTipoConto", intIDConto)
-                ' This inner Try reports a database error in its own message box, and the code
-                ' below still runs and reloads the grid.
+                ' This inner Try reports a database error in its own message box, and the method
+                ' then ends without reloading the grid, so the editor keeps the entry.
                 Try
                     conSQL.Open()
 
@@ -322,6 +323,8 @@ Public Class Form_SpeseCalcolate
                     conSQL.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    CampiOK = False
+                    Exit Sub
                 End Try
             End Using
 
@@ -443,8 +446,8 @@ Public Class Form_SpeseCalcolate
         dgSpese.CurrentCell = dgSpese(1, rowValue)
     End Sub
     ''' <summary>
-    ''' After the user confirms, deletes the record whose key is in intIDSpeseC, which RowEnter set
-    ''' from the current row. It then reloads the grid, clears the editor and the key, and calls
+    ''' After the user confirms, deletes the record of the current grid row, read from its hidden
+    ''' column 0. It then reloads the grid, clears the editor and the key, and calls
     ''' Nuovo. Answering No leaves everything as it was.
     ''' </summary>
     Sub EliminaRigaCorrente()
@@ -452,8 +455,11 @@ Public Class Form_SpeseCalcolate
         Dim risposta As String = MessageBox.Show("vuoi eliminare il record corrente?", "conferma eliminazione", MessageBoxButtons.YesNo)
         If risposta = vbYes Then
 
+            If dgSpese.CurrentRow Is Nothing Then
+                Exit Sub
+            End If
             Dim riga As Integer = dgSpese.CurrentRow.Index
-            Call SQL_Elimina_InSpeseCalcolate(intIDSpeseC)
+            Call SQL_Elimina_InSpeseCalcolate(dgSpese.Item(0, riga).Value)
             dgSpese.CurrentCell = dgSpese(1, riga)
             Filtra_SpeseCalcolate(Nothing)
             txtID.Clear()
@@ -481,13 +487,18 @@ Public Class Form_SpeseCalcolate
 
         Dim strSQL As String
         Dim cn As New SqlConnection(GetConnectionString)
-        cn.Open()
-        strSQL = "DELETE FROM SpeseCalcolate  WHERE IDSpesaC = '" & intID & "'"
-        Dim cmd As New SqlCommand(strSQL, cn)
-        cmd.ExecuteNonQuery()
-        cn.Close()
+        Try
+            cn.Open()
+            strSQL = "DELETE FROM SpeseCalcolate  WHERE IDSpesaC = '" & intID & "'"
+            Dim cmd As New SqlCommand(strSQL, cn)
+            cmd.ExecuteNonQuery()
+            cmd = Nothing
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
-        cmd = Nothing
     End Sub
 
 
@@ -555,7 +566,8 @@ Public Class Form_SpeseCalcolate
 
     ''' <summary>
     ''' RowEnter does not fire when the row clicked is already current. This handler therefore also
-    ''' puts the form in edit mode on such clicks.
+    ''' puts the form in edit mode on such clicks, and loads the row when the editor holds another
+    ''' key, as after Load or Nuovo.
     ''' </summary>
     Private Sub dgSpese_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgSpese.CellClick
 
@@ -565,6 +577,11 @@ Public Class Form_SpeseCalcolate
 
         Registra = False
         Dim riga As Integer = dgSpese.CurrentRow.Index
+        If intIDSpeseC <> dgSpese.Item(0, riga).Value Then
+            intIDSpeseC = dgSpese.Item(0, riga).Value
+            txtID.Text = intIDSpeseC
+            Call PopolaTextBox()
+        End If
         btnInsert.Text = "Modifica"
     End Sub
     ''' <summary>
@@ -595,7 +612,7 @@ Public Class Form_SpeseCalcolate
     ''' </summary>
     Private Sub txtpercSuTotale_LostFocus(sender As Object, e As EventArgs) Handles txtpercSuTotale.LostFocus
         WhiteColor(txtpercSuTotale)
-        txtpercSuTotale.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtpercSuTotale)
 
         Dim Prezzo As Single
         If Len2(txtpercSuTotale.Text) = 0 Then
@@ -628,6 +645,13 @@ Public Class Form_SpeseCalcolate
         VoceSelezionata = True
         Dim riga As Integer = dgSpese.CurrentRow.Index
         intElementoSel = dgSpese.Item(0, riga).Value
+        If intIDSpeseC <> intElementoSel Then
+            intIDSpeseC = intElementoSel
+            txtID.Text = intIDSpeseC
+            Registra = False
+            Call PopolaTextBox()
+            btnInsert.Text = "Modifica"
+        End If
 
         If Len2(cmbIVA.Text) = 0 Then
             MessageBox.Show("Selezionare l'aliquota iva!", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -1281,8 +1305,10 @@ Public Class Form_SpeseCalcolate
         End If
         txtImporto.Text = FormatNumber(Prezzo, SQL_intNumDecPrz())
 
-        'scorpora iva per inserimento nella tabella prezzilistini
-        txtPrzAcq4Dec.Text = FormatNumber(scorporoIVA(CDec(txtImportoIvato.Text), codIvaSel), 4)
+        'importo a 4 decimali per inserimento nella tabella prezzilistini
+        If Len2(txtPrzAcq4Dec.Text) = 0 Then
+            txtPrzAcq4Dec.Text = FormatNumber(Prezzo, 4)
+        End If
 
     End Sub
     ''' <summary>

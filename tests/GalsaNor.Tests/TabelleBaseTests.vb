@@ -407,4 +407,34 @@ Public Class TabelleBaseTests
             cl._sql_comando("DELETE FROM TabCategoriaDettProvvigione WHERE CodCateg IN ('CT46A', 'CT46B')", "")
         End Try
     End Sub
+
+    ' Job: calculated costs (Form_SpeseCalcolate, as a document's "Spese" opens it): Elimina on the row the list
+    ' highlights when it opens, confirmed with Yes, deletes that row's cost.
+    <Fact>
+    Public Sub SpesaCalcolataEliminataAllApertura()
+        For Each nome In {"TSC Spesa uno", "TSC Spesa due"}
+            cl._ExecuteNonQueryParam("INSERT INTO SpeseCalcolate (Descrizione, percSuTotale, AliquotaIVA, IDCodiceIva, CalcolaSuImponibile, CalcolaSuTotale, Importo, RitAcconto, IDTipoConto) " &
+                                     "VALUES (@d, 0, 22, 0, 'False', 'False', 5, 0, 0)", New Dictionary(Of String, Object) From {{"@d", nome}}, "")
+        Next
+        Try
+            Using r As New RispostaModali
+                r.Risposta = Function(f)
+                                 Dim si = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse {"YES", "SÌ", "SI"}.Contains(b.Text.Replace("&", "").ToUpperInvariant()))
+                                 If si Is Nothing Then Return False
+                                 si.PerformClick()
+                                 Return True
+                             End Function
+                Dim sc As New Form_SpeseCalcolate : sc.Show()
+                Application.DoEvents()
+                Dim evidenziata = CInt(sc.dgSpese.CurrentRow.Cells(0).Value)
+                sc.btnDel.PerformClick()
+                Application.DoEvents()
+                Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM SpeseCalcolate WHERE IDSpesaC = " & evidenziata, Nothing))
+                Assert.Empty(r.Testi)
+                sc.Close()
+            End Using
+        Finally
+            cl._sql_comando("DELETE FROM SpeseCalcolate WHERE Descrizione LIKE 'TSC %'", "")
+        End Try
+    End Sub
 End Class
