@@ -32,15 +32,17 @@ Public Class FrmGeneraPrzListino
         Me.Icon = IconaProgramma()
 
         ' indicePrzBase is only set by FiltraListino, so the price loaded here depends on
-        ' FiltraListino having run first. With the field still 0, or with opzPrzBase unchecked,
-        ' the helper gives the purchase price or 0.
-        Dim prezzoBase As Decimal = RecuperaPrezzoBaseXIndiceBase(indicePrzBase)
-        ' The hidden 4-decimal box is the value the final calculation reads. The visible boxes are
-        ' rounded to SQL_intNumDecPrz only for display.
-        txtPrzBase4Dec.Text = FormatNumber(prezzoBase, 4)
+        ' FiltraListino having run first. With the field still 0 the helper gives the purchase
+        ' price. With opzPrzBase unchecked the base seeded by FiltraListino for manual mode stays.
+        If Me.opzPrzBase.Checked Then
+            Dim prezzoBase As Decimal = RecuperaPrezzoBaseXIndiceBase(indicePrzBase)
+            ' The hidden 4-decimal box is the value the final calculation reads. The visible boxes
+            ' are rounded to SQL_intNumDecPrz only for display.
+            txtPrzBase4Dec.Text = FormatNumber(prezzoBase, 4)
 
-        txtPrzBaseIvaEsclusa.Text = FormatNumber(prezzoBase, SQL_intNumDecPrz)
-        txtPrzBaseIvato.Text = FormatNumber(CalcoloIVA(prezzoBase, intIDCodiceIva), SQL_intNumDecPrz)
+            txtPrzBaseIvaEsclusa.Text = FormatNumber(prezzoBase, SQL_intNumDecPrz)
+            txtPrzBaseIvato.Text = FormatNumber(CalcoloIVA(prezzoBase, intIDCodiceIva), SQL_intNumDecPrz)
+        End If
 
         CalcolaPrezzoLisitinoFinale()
     End Sub
@@ -205,7 +207,7 @@ Public Class FrmGeneraPrzListino
                 Dim rw As Integer = 0
                 ' Searches the owner grid for the row whose dgList_IDListino equals the requested
                 ' index. numRW starts at 0, so row 0 is used unless a match is stored.
-                Do Until rw = CType(Me.Owner, Form_Articoli).dgListiniPrezzi.Item("dgList_IDListino", rw).Value
+                Do Until rw = CType(Me.Owner, Form_Articoli).dgListiniPrezzi.Rows.Count
                     If CInt(CType(Me.Owner, Form_Articoli).dgListiniPrezzi.Item("dgList_IDListino", rw).Value) = indicePrzBase Then
                         numRW = rw
                         Exit Do
@@ -268,7 +270,7 @@ Public Class FrmGeneraPrzListino
             If indicePrzBase = 0 Then
                 cmbPrzBase.Text = "Prezzo Acquisto"
             Else
-                cmbPrzBase.Text = RicavaNomeListino(Convert.ToInt32(intIDListino))
+                cmbPrzBase.Text = RicavaNomeListino(Convert.ToInt32(indicePrzBase))
             End If
 
             ' Reads SelectedValue after the Text assignment above, so the base price follows
