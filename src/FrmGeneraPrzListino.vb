@@ -774,7 +774,7 @@ Public Class FrmGeneraPrzListino
     ''' </summary>
     Private Sub txtPercRicarico_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtPercRicarico.LostFocus
         WhiteColor(txtPercRicarico)
-        txtPercRicarico.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPercRicarico)
 
         Dim val As Decimal
 
@@ -799,7 +799,7 @@ Public Class FrmGeneraPrzListino
     ''' </summary>
     Private Sub txtRicaricoFisso_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtRicaricoFisso.LostFocus
         WhiteColor(txtRicaricoFisso)
-        txtRicaricoFisso.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtRicaricoFisso)
 
         Dim val As Decimal
         If Len2(txtRicaricoFisso.Text) = 0 Then
@@ -823,7 +823,7 @@ Public Class FrmGeneraPrzListino
     ''' </summary>
     Private Sub txtSconto_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtSconto.LostFocus
         WhiteColor(txtSconto)
-        txtSconto.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtSconto)
 
         Dim val As Single
         If Len2(txtSconto.Text) = 0 Then
