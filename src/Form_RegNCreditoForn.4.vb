@@ -417,13 +417,15 @@ Partial Public Class Form_RegNCreditoForn
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show("Importo non valido." & vbCrLf & ex.Message, "Dettagli", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
     Private Sub dgDettagli_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgDettagli.EditingControlShowing
         ' Only when the amount column is edited is TextBox_KeyPress attached to the grid's editing
-        ' text box, and txtDgModifica is cleared.
+        ' text box, and txtDgModifica is cleared. The editing box is reused, so the handler
+        ' attached for an earlier amount edit is detached first.
+        RemoveHandler e.Control.KeyPress, AddressOf TextBox_KeyPress
         If dgDettagli.CurrentCell.ColumnIndex = ncol_Importo Then
             Dim tb As TextBox = CType(e.Control, TextBox)
             AddHandler tb.KeyPress, AddressOf TextBox_KeyPress
