@@ -519,7 +519,7 @@ Partial Public Class Form_RegNCreditoForn
                 Dim DatSpeseTrasp As String = ""
                 Dim dblCalcContrTrasp As Decimal = 0
                 Dim decCalcIvaContrTrasp As Decimal = 0
-                Dim decRitAccontoInSoloImp As Decimal = CDec(txtRitAccontoSuImp.Text)
+                Dim decRitAccontoInSoloImp As Decimal = If(Len2(txtRitAccontoSuImp.Text) = 0, 0D, CDec(txtRitAccontoSuImp.Text))
                 Dim decRitAccMaggiorato As Decimal = 0
                 Dim decRitAccAggiuntiva As Decimal = 0
                 Dim decSaldato As Decimal = Convert.ToDecimal(txtSaldato.Text)
@@ -529,7 +529,7 @@ Partial Public Class Form_RegNCreditoForn
                 ' The net amount read earlier is replaced here: VAT-inclusive total minus the
                 ' withholding on the taxable amount. For example, 1220,00 minus 40,00 gives
                 ' 1180,00.
-                curNettoAPagare = curTotIvato - txtRitAccontoSuImp.Text
+                curNettoAPagare = curTotIvato - decRitAccontoInSoloImp
 
                 ' The number is fetched again at save time and written back to txtNumDoc. The
                 ' registration ID is then rebuilt from it, for example "15" with suffix "/A" gives
