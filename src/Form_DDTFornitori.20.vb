@@ -586,7 +586,6 @@ Partial Public Class Form_DDTFornitori
     Private Sub dgDettagli_UserDeletingRow(sender As Object, e As DataGridViewRowCancelEventArgs) Handles dgDettagli.UserDeletingRow
         Try
             If dgDettagli.RowCount = 0 Then Exit Sub
-            Dim currRow As Integer = dgDettagli.CurrentCell.RowIndex
             e.Cancel = True
 
             If dgDettagli.CurrentCell Is Nothing Then
@@ -597,6 +596,7 @@ Partial Public Class Form_DDTFornitori
                 MessageBoxAutoClose.Show("Riga non selezionata", "Attenzione")
                 Exit Sub
             End If
+            Dim currRow As Integer = dgDettagli.CurrentCell.RowIndex
             Dim result As Integer = MessageBox.Show("Vuoi eliminare la riga selezionata?", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If result = DialogResult.Yes Then
                 dgDettagli.Rows.RemoveAt(currRow)
