@@ -157,7 +157,7 @@ Partial Public Class InsArticoliManuale
 
 
         WhiteColor(txtPrezzoVendita)
-        txtPrezzoVendita.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPrezzoVendita)
 
         Dim Prezzo As Decimal
 
@@ -201,7 +201,7 @@ Partial Public Class InsArticoliManuale
         'qui dobbiamo vedere prima lo scorporo
 
         WhiteColor(txtPrzVenditaIVATO)
-        txtPrzVenditaIVATO.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPrzVenditaIVATO)
 
         Dim PrzVendIVATO As Decimal
 
