@@ -250,7 +250,7 @@ Partial Public Class InsArticoliManuale
         'bianca
         WhiteColor(txtPrzAcqIvaEscl)
 
-        txtPrzAcqIvaEscl.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPrzAcqIvaEscl)
 
         ' Empty text, a lone comma or a lone minus counts as 0. Any other text is converted
         ' implicitly, so it must parse as a Decimal in the current culture.
@@ -347,7 +347,7 @@ Partial Public Class InsArticoliManuale
         'bianca
         WhiteColor(txtPrzAcqIvaIncl)
 
-        txtPrzAcqIvaIncl.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPrzAcqIvaIncl)
 
         ' Same handling of empty text, a lone comma or a lone minus as in the net price box.
         If Len2(txtPrzAcqIvaIncl.Text) = 0 Then
