@@ -434,7 +434,7 @@ Public Class ModificaInRiga
     Private Sub txtScontoAcq1_LostFocus(sender As Object, e As EventArgs) Handles txtSconto1.LostFocus
         Dim valore As Decimal
         WhiteColor(txtSconto1)
-        txtSconto1.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtSconto1)
         ' Len2 is what this form uses for every emptiness test, so an empty box and a Nothing text
         ' take the same branch.
         If Len2(txtSconto1.Text) = 0 Then
@@ -457,7 +457,7 @@ Public Class ModificaInRiga
     Private Sub txtScontoAcq2_LostFocus(sender As Object, e As EventArgs) Handles txtSconto2.LostFocus
         Dim valore As Decimal
         WhiteColor(txtSconto2)
-        txtSconto2.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtSconto2)
         If Len2(txtSconto2.Text) = 0 Then
             valore = 0
         Else
@@ -479,7 +479,7 @@ Public Class ModificaInRiga
     Private Sub txtScontoAcq3_LostFocus(sender As Object, e As EventArgs) Handles txtSconto3.LostFocus
         Dim valore As Decimal
         WhiteColor(txtSconto3)
-        txtSconto3.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtSconto3)
         If Len2(txtSconto3.Text) = 0 Then
             valore = 0
         Else
@@ -502,7 +502,7 @@ Public Class ModificaInRiga
     Private Sub txtScontoAcq4_LostFocus(sender As Object, e As EventArgs) Handles txtSconto4.LostFocus
         Dim valore As Decimal
         WhiteColor(txtSconto4)
-        txtSconto4.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtSconto4)
         If Len2(txtSconto4.Text) = 0 Then
             valore = 0
         Else
@@ -524,7 +524,7 @@ Public Class ModificaInRiga
     Private Sub txtScontoAcq5_LostFocus(sender As Object, e As EventArgs) Handles txtSconto5.LostFocus
         Dim valore As Decimal
         WhiteColor(txtSconto5)
-        txtSconto5.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtSconto5)
         If Len2(txtSconto5.Text) = 0 Then
             valore = 0
         Else
@@ -699,7 +699,7 @@ Public Class ModificaInRiga
     ''' </summary>
     Private Sub txtPrezzoVendita_LostFocus(sender As Object, e As EventArgs) Handles txtPrezzoVendita.LostFocus
         WhiteColor(txtPrezzoVendita)
-        txtPrezzoVendita.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPrezzoVendita)
         Dim valore As Decimal
         If Len2(txtPrezzoVendita.Text) = 0 Then
             valore = 0
@@ -732,7 +732,7 @@ Public Class ModificaInRiga
     ''' </summary>
     Private Sub txtPrzVenditaIVATO_LostFocus(sender As Object, e As EventArgs) Handles txtPrzVenditaIVATO.LostFocus
         WhiteColor(txtPrzVenditaIVATO)
-        txtPrzVenditaIVATO.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPrzVenditaIVATO)
         Dim valore As Decimal
         If Len2(txtPrzVenditaIVATO.Text) = 0 Then
             valore = 0
