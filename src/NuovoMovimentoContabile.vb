@@ -765,7 +765,7 @@ Public Class NuovoMovimentoContabile
             intIDIVA = Convert.ToInt32(txtIDCodIva.Text)
         End If
 
-        txtImporto.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtImporto)
         If Len2(txtImporto.Text) = 0 Then
             txtImportoTotale = 0
         ElseIf txtImporto.Text = "," Then
