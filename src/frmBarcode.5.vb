@@ -572,7 +572,7 @@ Partial Public Class frmBarcode
     ''' code reflects the new share.
     ''' </summary>
     Private Sub txtPercTrasporto_LostFocus(sender As Object, e As System.EventArgs) Handles txtPercTrasporto.LostFocus
-        txtPercTrasporto.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPercTrasporto)
 
         Dim decSpeseTrasporto As Decimal
         If Len2(txtPercTrasporto.Text) = 0 Then
