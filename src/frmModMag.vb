@@ -294,7 +294,7 @@ Public Class frmModMag
     Private Sub txtImporto_LostFocus(sender As Object, e As EventArgs) Handles txtImporto.LostFocus
         WhiteColor(txtImporto)
 
-        txtImporto.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtImporto)
         Dim decImporto As Decimal
 
         If Len2(txtImporto.Text) = 0 Then
