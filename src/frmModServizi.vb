@@ -332,7 +332,7 @@ Public Class frmModServizi
     ''' </summary>
     Private Sub txtCompenso_LostFocus(sender As Object, e As EventArgs) Handles txtCompenso.LostFocus
         WhiteColor(txtCompenso)
-        txtCompenso.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtCompenso)
         Dim Compenso As Decimal
         If Len2(txtCompenso.Text) = 0 Then
             Compenso = 0
@@ -534,7 +534,7 @@ Public Class frmModServizi
     Private Sub txtImporto_LostFocus(sender As Object, e As EventArgs) Handles txtImporto.LostFocus
         WhiteColor(txtImporto)
 
-        txtImporto.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtImporto)
         Dim Imponibile As Decimal
         If Len2(txtImporto.Text) = 0 Then
             Imponibile = 0
@@ -564,7 +564,7 @@ Public Class frmModServizi
     Private Sub txtImportoIvato_LostFocus(sender As Object, e As EventArgs) Handles txtImportoIvato.LostFocus
         WhiteColor(txtImportoIvato)
 
-        txtImportoIvato.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtImportoIvato)
         Dim ImportoIv As Decimal
         If Len2(txtImportoIvato.Text) = 0 Then
             ImportoIv = 0
