@@ -685,7 +685,7 @@ Public Class insMisureArt
     Private Sub txtSconto1_LostFocus(sender As Object, e As EventArgs) Handles txtSconto1.LostFocus
         WhiteColor(txtSconto1)
         'qui verifico se è stata inserita la virgola come separatore decimale al posto del punto
-        txtSconto1.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtSconto1)
 
         Dim DecSconto As Decimal
         If Len2(txtSconto1.Text) = 0 Then
@@ -706,7 +706,7 @@ Public Class insMisureArt
     Private Sub txtSconto2_LostFocus(sender As Object, e As EventArgs) Handles txtSconto2.LostFocus
         WhiteColor(txtSconto2)
         'qui verifico se è stata inserita la virgola come separatore decimale al posto del punto
-        txtSconto2.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtSconto2)
 
         Dim DecSconto As Decimal
         If Len2(txtSconto2.Text) = 0 Then
@@ -726,7 +726,7 @@ Public Class insMisureArt
     Private Sub txtSconto3_LostFocus(sender As Object, e As EventArgs) Handles txtSconto3.LostFocus
         WhiteColor(txtSconto3)
         'qui verifico se è stata inserita la virgola come separatore decimale al posto del punto
-        txtSconto3.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtSconto3)
 
         Dim DecSconto As Decimal
         If Len2(txtSconto3.Text) = 0 Then
@@ -746,7 +746,7 @@ Public Class insMisureArt
     Private Sub txtSconto4_LostFocus(sender As Object, e As EventArgs) Handles txtSconto4.LostFocus
         WhiteColor(txtSconto4)
         'qui verifico se è stata inserita la virgola come separatore decimale al posto del punto
-        txtSconto4.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtSconto4)
 
         Dim DecSconto As Decimal
         If Len2(txtSconto4.Text) = 0 Then
@@ -766,7 +766,7 @@ Public Class insMisureArt
     Private Sub txtSconto5_LostFocus(sender As Object, e As EventArgs) Handles txtSconto5.LostFocus
         WhiteColor(txtSconto5)
         'qui verifico se è stata inserita la virgola come separatore decimale al posto del punto
-        txtSconto5.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtSconto5)
 
         Dim DecSconto As Decimal
         If Len2(txtSconto5.Text) = 0 Then
@@ -786,7 +786,7 @@ Public Class insMisureArt
     Private Sub txtPrzListinoUnit_LostFocus(sender As Object, e As EventArgs) Handles txtPrzListinoUnit.LostFocus
         WhiteColor(txtPrzListinoUnit)
         'Qui verifico se è stata inserita la virgola come separatore decimale al posto del punto
-        txtPrzListinoUnit.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPrzListinoUnit)
 
         Dim decPrz As Decimal
 
@@ -819,7 +819,7 @@ Public Class insMisureArt
     Private Sub txtPrzListinoUnitIvato_LostFocus(sender As Object, e As EventArgs) Handles txtPrzListinoIvato.LostFocus
         WhiteColor(txtPrzListinoIvato)
         'Qui verifico se è stata inserita la virgola come separatore decimale al posto del punto
-        txtPrzListinoIvato.Text.Replace(".", ",")
+        PuntoComeVirgolaDecimale(txtPrzListinoIvato)
 
         Dim decPrz As Decimal
 
