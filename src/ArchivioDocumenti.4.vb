@@ -582,7 +582,7 @@ Partial Public Class ArchivioDocumenti
 
                 Dim intAnnoDoc As Integer
                 If Len2(cmbAnno1.Text) Then
-                    intAnnoDoc = Convert.ToInt32(cmbAnno1.Text)
+                    Integer.TryParse(cmbAnno1.Text, intAnnoDoc)
                 Else
                     intAnnoDoc = 0
                 End If
@@ -648,10 +648,10 @@ Partial Public Class ArchivioDocumenti
                     strNumDoc = Nothing
                 End If
 
-                ' The year is read again with the same rule as above. Empty text gives 0, and
-                ' non-numeric text makes Convert.ToInt32 throw.
+                ' The year is read again with the same rule as above. Empty or non-numeric
+                ' text gives 0.
                 If Len2(cmbAnno1.Text) Then
-                    intAnnoDoc = Convert.ToInt32(cmbAnno1.Text)
+                    Integer.TryParse(cmbAnno1.Text, intAnnoDoc)
                 Else
                     intAnnoDoc = 0
                 End If
