@@ -54,9 +54,9 @@ Partial Public Class Form_ElencoProvvigioni
         strDataCorrente = Convert.ToDateTime(strDataCorrente)
 
         ' An empty year box gives 0, and "PerAnno" then asks for DATEPART(YEAR) = '0', which no
-        ' document date matches. Non-numeric text makes Convert.ToInt32 throw.
+        ' document date matches. Non-numeric text gives 0 as well.
         If VerificaLunghezzaNulla.Len2(cmbAnno1.Text) <> 0 Then
-            intAnnoDoc = Convert.ToInt32(cmbAnno1.Text)
+            Integer.TryParse(cmbAnno1.Text, intAnnoDoc)
         Else
             intAnnoDoc = 0
         End If
@@ -212,7 +212,7 @@ Partial Public Class Form_ElencoProvvigioni
         strDataCorrente = Convert.ToDateTime(strDataCorrente)
 
         If VerificaLunghezzaNulla.Len2(cmbAnno1.Text) <> 0 Then
-            intAnnoDoc = Convert.ToInt32(cmbAnno1.Text)
+            Integer.TryParse(cmbAnno1.Text, intAnnoDoc)
         Else
             intAnnoDoc = 0
         End If
@@ -396,7 +396,7 @@ Partial Public Class Form_ElencoProvvigioni
         Dim intAnnoDoc As Integer
 
         If VerificaLunghezzaNulla.Len2(cmbAnno1.Text) <> 0 Then
-            intAnnoDoc = Convert.ToInt32(cmbAnno1.Text)
+            Integer.TryParse(cmbAnno1.Text, intAnnoDoc)
         End If
         If opzMeseCorrente.Checked = True Then
             strPeriodo = "Periodo riferimento: Mese Corrente"
