@@ -294,9 +294,9 @@ Partial Public Class PrimaNotaContabile
         Dim intGiornoCorrente As String = FormattaDataISO(Date.Today)
 
         ' A blank year combo gives 0, so the year option with no year selected filters
-        ' DATEPART(YEAR) = '0'. Non-numeric text makes Convert.ToInt32 throw.
+        ' DATEPART(YEAR) = '0'. Non-numeric text gives 0 as well.
         If Len2(cmbAnno1.Text) Then
-            intAnno = Convert.ToInt32(cmbAnno1.Text)
+            Integer.TryParse(cmbAnno1.Text, intAnno)
         Else
             intAnno = 0
         End If
@@ -530,7 +530,7 @@ Partial Public Class PrimaNotaContabile
             txtDTPINIZIO = Convert.ToDateTime(Convert.ToString(anno) & "/" & Convert.ToString(mese) & "/" & Convert.ToString(giorno))
 
             If Len2(cmbAnno1.Text) Then
-                intAnno = Convert.ToInt32(cmbAnno1.Text)
+                Integer.TryParse(cmbAnno1.Text, intAnno)
             Else
                 intAnno = 0
             End If
