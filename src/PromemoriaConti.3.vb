@@ -149,7 +149,7 @@ Partial Public Class PromemoriaConti
 
             'ANNO FILTRO
             If Len2(cmbAnno1.Text) Then
-                intAnnoFiltro = Convert.ToInt32(cmbAnno1.Text)
+                Integer.TryParse(cmbAnno1.Text, intAnnoFiltro)
             Else
                 intAnnoFiltro = 0
             End If
