@@ -290,7 +290,7 @@ Partial Public Class frmItinerarioSpedizioni
 
         ' A blank year gives AnnoScelto 0, which the year clause would then compare against.
         If Len2(cmbAnno1.Text) <> 0 Then
-            AnnoScelto = Convert.ToInt32(cmbAnno1.Text)
+            Integer.TryParse(cmbAnno1.Text, AnnoScelto)
         Else
             AnnoScelto = 0
         End If
