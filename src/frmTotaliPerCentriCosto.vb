@@ -415,7 +415,7 @@ Public Class frmTotaliPerCentriCosto
 
         ' An empty year becomes 0. The "Per Anno" clause then compares against year 0.
         If Len2(cmbAnno1.Text) <> 0 Then
-            intAnno = Convert.ToInt32(cmbAnno1.Text)
+            Integer.TryParse(cmbAnno1.Text, intAnno)
         Else
             intAnno = Nothing
         End If
@@ -595,7 +595,7 @@ Public Class frmTotaliPerCentriCosto
         Dim intAnno As Integer
 
         If Len2(cmbAnno1.Text) <> 0 Then
-            intAnno = Convert.ToInt32(cmbAnno1.Text)
+            Integer.TryParse(cmbAnno1.Text, intAnno)
         Else
             intAnno = Nothing
         End If
