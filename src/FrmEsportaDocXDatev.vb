@@ -1231,6 +1231,7 @@ Public Class FrmEsportaDocXDatev
         strCodregivaCessCompens = VariabiliGlobali.cl.sqlScalar_str("SELECT CodRegIvaCessCompens FROM TAB_PARAMETRI")
 
         Dim objwriter As New System.IO.StreamWriter(strPercorsoeNomeFile)
+        Try
         objwriter.WriteLine("Num.movimento;Num.riga movim.;ragione sociale cli-for;data registrazione;data documento;Num.Doc;codice causale;indicatore esigibilità differita;Tipo pagamento;Mod. pagamento;Codice registro IVA;Protocollo iva;Importo ritenuta;Importo enasarco;Tipo Riga;Codice del conto;Codice fiscale del nominativo cli-for;Importo da imputare al conto;Importo IVA corrispondente;Codice norma IVA;Centro di costo;Cod. Registro Iva CES.COMP")
         Dim intProgressivoMovimento As Integer = 0
 
@@ -1434,8 +1435,10 @@ Public Class FrmEsportaDocXDatev
                 intProgrParzialeRigaMovimento = intProgrParzialeRigaMovimento + 1
             Next
         Next
-        objwriter.Close()
 
+        Finally
+            objwriter.Close()
+        End Try
     End Sub
 
     ''' <summary>
