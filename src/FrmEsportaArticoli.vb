@@ -415,7 +415,8 @@ Public Class FrmEsportaArticoli
                         strTextline &= (CsvCampo(dr(i).ToString) & ";")
                     Next
 
-                    strTextline = strTextline.TrimEnd(";")
+                    ' Only the last separator is removed, so empty trailing cells keep their fields.
+                    If strTextline.Length > 0 Then strTextline = strTextline.Remove(strTextline.Length - 1)
                     ' CR and LF are removed from the whole line after joining, so a multi-line
                     ' value cannot split a record over two lines of the file.
                     strTextline = strTextline.ToString.Replace(vbCr, "")
