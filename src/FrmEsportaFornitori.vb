@@ -259,7 +259,7 @@ Public Class FrmEsportaFornitori
                 ' Uses the same separator rule as the CSV export; the extension comes from
                 ' strEstensionefile, which btnOK_Click set before calling this method.
                 Dim strNomeExcellPREDEFINITO As String = nomefile & strEstensionefile
-                objBookEXCEL.SaveAs(folderPath & strNomeExcellPREDEFINITO)
+                objBookEXCEL.SaveAs(folderPath & strNomeExcellPREDEFINITO, If(strEstensionefile = ".xls", 56, 51))
             End If
             MessageBox.Show("Esportazione Dati completata!", Application.ProductName, MessageBoxButtons.OK)
             objSheetEXCEL = Nothing
