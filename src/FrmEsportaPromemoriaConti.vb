@@ -142,7 +142,7 @@ Public Class FrmEsportaPromemoriaConti
 
                 Dim strNomefileconestensione As String = strNomefile & strEstensionefile
 
-                wb.SaveAs(strPath & strNomefileconestensione)
+                wb.SaveAs(strPath & strNomefileconestensione, If(strEstensionefile = ".xls", 56, 51))
 
                 MessageBox.Show("Esportazione Dati completata!", Application.ProductName, MessageBoxButtons.OK)
 
