@@ -119,9 +119,10 @@ Partial Public Class PannelloPrincipale
             If sfdResoContable.ShowDialog = DialogResult.OK Then
                 Dim f = sfdResoContable.FileName
                 ' The grid's DataSource is passed as a DataTable, so the grid needs to be bound to
-                ' a DataTable here; the completion message is shown whatever ExpCsv returns.
-                ExpCsv(dgArticoliAndamentoVendita.DataSource, f, True)
-                MessageBoxAutoClose.Show("Esportazione Dati completata!", "Info")
+                ' a DataTable here; the completion message is shown only when ExpCsv succeeds.
+                If ExpCsv(dgArticoliAndamentoVendita.DataSource, f, True) Then
+                    MessageBoxAutoClose.Show("Esportazione Dati completata!", "Info")
+                End If
             End If
         Else
             MessageBoxAutoClose.Show("Avviare analisi", "Attenzione")
