@@ -410,8 +410,9 @@ Partial Public Class frmItinerarioSpedizioni
 
             If saveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 Dim destinazione As String = saveFileDialog1.FileName
-                ExpCsv(dgViaggiSpedizioni.DataSource, destinazione, True)
-                MessageBoxAutoClose.Show("Esportazione Dati completata!", "Info")
+                If ExpCsv(dgViaggiSpedizioni.DataSource, destinazione, True) Then
+                    MessageBoxAutoClose.Show("Esportazione Dati completata!", "Info")
+                End If
             End If
         Else
             MessageBoxAutoClose.Show("Non sono presenti dati da esportare", "Attenzione")
