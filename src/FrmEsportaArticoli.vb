@@ -168,6 +168,8 @@ Public Class FrmEsportaArticoli
             ' ObjWorkbook and objSheet is resolved at run time, so member names are not checked
             ' when compiling.
             Dim objExcel = CreateObject("Excel.Application")
+            ' Snapshot taken right after CreateObject: an Excel the user opens later is not in it.
+            Dim prcDopoAvvio() As Process = Process.GetProcessesByName("EXCEL")
             Dim ObjWorkbook = objExcel.Workbooks.Add
             Dim objSheet = ObjWorkbook.Worksheets(1)
 
@@ -307,13 +309,14 @@ Public Class FrmEsportaArticoli
             ' Second snapshot, taken after Quit, to compare with prc.
             prc2 = Process.GetProcessesByName("EXCEL")
             Dim ID0 As Integer = 0
-            ' With no Excel running beforehand, every process found now counts as created here,
-            ' and ID0 ends up holding the Id of the last one listed.
+            ' With no Excel running beforehand, every process found now that was already running
+            ' right after CreateObject counts as created here, and ID0 ends up holding the Id of
+            ' the last one listed.
             If prc.Length = 0 Then
                 'Nessuna instance di Excel aperta
                 'Eseguo il processo di Killing
                 For Each p As Process In prc2
-                    ID0 = p.Id
+                    If prcDopoAvvio.Any(Function(x) x.Id = p.Id) Then ID0 = p.Id
                 Next
             Else
                 ' Otherwise a process is chosen only if its Id is absent from the first snapshot.
@@ -328,7 +331,7 @@ Public Class FrmEsportaArticoli
                             Kill = False
                         End If
                     Next
-                    If Kill Then
+                    If Kill AndAlso prcDopoAvvio.Any(Function(x) x.Id = p.Id) Then
                         ID0 = p.Id
                     End If
                 Next
