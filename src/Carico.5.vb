@@ -381,7 +381,7 @@ Partial Public Class Carico
         '-------------------------------------------
     End Sub
 
-    Private Sub dteDataProd_ValueChanged(sender As Object, e As EventArgs) Handles dteDataProd.ValueChanged
+    Private Sub dteDataProd_ValueChanged(sender As Object, e As EventArgs) Handles dteDataProd.ValueChanged, dteDataProd.CloseUp
         ' The picker writes its text into the masked box, so a picked date and a typed date end up
         ' in the one field MovimentaMag parses.
         txtDataProdLotto.Text = dteDataProd.Text
@@ -395,7 +395,7 @@ Partial Public Class Carico
         WhiteColor(txtDataProdLotto)
     End Sub
 
-    Private Sub dteDataScad_ValueChanged(sender As Object, e As EventArgs) Handles dteDataScad.ValueChanged
+    Private Sub dteDataScad_ValueChanged(sender As Object, e As EventArgs) Handles dteDataScad.ValueChanged, dteDataScad.CloseUp
         ' As for the production date, the masked box is the only value MovimentaMag reads for
         ' expiry.
         txtDataScadenza.Text = dteDataScad.Text
