@@ -424,7 +424,7 @@ Partial Public Class Scarica
     ''' Picking a date in the picker copies its text into the masked box, which is the text
     ''' btnScarica_Click reads.
     ''' </summary>
-    Private Sub dteDataProd_ValueChanged(sender As Object, e As System.EventArgs) Handles dteDataProd.ValueChanged
+    Private Sub dteDataProd_ValueChanged(sender As Object, e As System.EventArgs) Handles dteDataProd.ValueChanged, dteDataProd.CloseUp
         txtDataProdLotto.Text = dteDataProd.Text
     End Sub
 
@@ -440,7 +440,7 @@ Partial Public Class Scarica
         Call WhiteColor(txtDataProdLotto)
     End Sub
 
-    Private Sub dteDataScad_ValueChanged(sender As Object, e As System.EventArgs) Handles dteDataScad.ValueChanged
+    Private Sub dteDataScad_ValueChanged(sender As Object, e As System.EventArgs) Handles dteDataScad.ValueChanged, dteDataScad.CloseUp
         txtDataScadenza.Text = dteDataScad.Text
     End Sub
 
