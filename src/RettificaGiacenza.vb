@@ -720,7 +720,7 @@ Public Class RettificaGiacenza
     ''' The small pickers only fill their masked boxes with the picked date text, so the masked box
     ''' stays the value that is validated and saved.
     ''' </summary>
-    Private Sub dteDataScad_ValueChanged(sender As Object, e As EventArgs) Handles dteDataScad.ValueChanged
+    Private Sub dteDataScad_ValueChanged(sender As Object, e As EventArgs) Handles dteDataScad.ValueChanged, dteDataScad.CloseUp
         txtDataScadenza.Text = dteDataScad.Text
     End Sub
 
@@ -766,7 +766,7 @@ Public Class RettificaGiacenza
         End If
     End Sub
 
-    Private Sub dteDataProd_ValueChanged(sender As Object, e As EventArgs) Handles dteDataProd.ValueChanged
+    Private Sub dteDataProd_ValueChanged(sender As Object, e As EventArgs) Handles dteDataProd.ValueChanged, dteDataProd.CloseUp
         txtDataProdLotto.Text = dteDataProd.Text
 
     End Sub
