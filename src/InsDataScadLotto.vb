@@ -77,7 +77,7 @@ Public Class InsDataScadLotto
     ''' The picker is sized as a narrow calendar button beside the masked box, and picking a date
     ''' copies its short-format text into the box.
     ''' </summary>
-    Private Sub dteDataScad_ValueChanged(sender As Object, e As System.EventArgs) Handles dteDataScad.ValueChanged
+    Private Sub dteDataScad_ValueChanged(sender As Object, e As System.EventArgs) Handles dteDataScad.ValueChanged, dteDataScad.CloseUp
         txtDataScadenza.Text = dteDataScad.Text
     End Sub
 
