@@ -497,7 +497,7 @@ Partial Public Class frmInsBuono
     ''' <summary>
     ''' Copies the picker's text into the masked box that shows the expiry on the form.
     ''' </summary>
-    Private Sub dteDataScad_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dteDataScad.ValueChanged
+    Private Sub dteDataScad_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dteDataScad.ValueChanged, dteDataScad.CloseUp
         txtDataScadenza.Text = dteDataScad.Text
     End Sub
 
