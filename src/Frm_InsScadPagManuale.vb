@@ -502,7 +502,7 @@ Public Class Frm_InsScadPagManuale
         WhiteColor(cmbAccreditoIn)
     End Sub
 
-    Private Sub dteDataversAssegni_ValueChanged(sender As Object, e As EventArgs) Handles dteDataversAssegni.ValueChanged
+    Private Sub dteDataversAssegni_ValueChanged(sender As Object, e As EventArgs) Handles dteDataversAssegni.ValueChanged, dteDataversAssegni.CloseUp
         ' The picker is 17 px wide and overlaps the end of the masked box, so it acts as a
         ' calendar button whose value is copied in as short-date text.
         txtDataVersAssegno.Text = dteDataversAssegni.Text
