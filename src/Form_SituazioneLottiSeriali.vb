@@ -169,6 +169,11 @@ Public Class Form_SituazioneLottiSeriali
         If bitAvviaFiltro Then FiltraRecord()
     End Sub
 
+    Private Sub dteDataScad_CloseUp(sender As Object, e As EventArgs) Handles dteDataScad.CloseUp
+        ' Picking the date the picker already holds (today at first) raises no ValueChanged.
+        If txtDataScadenza.Text <> dteDataScad.Text Then dteDataScad_ValueChanged(sender, e)
+    End Sub
+
     Private Sub txtDataScadenza_GotFocus(sender As Object, e As EventArgs) Handles txtDataScadenza.GotFocus
         YellowColor(txtDataScadenza)
     End Sub
@@ -839,6 +844,10 @@ Public Class Form_SituazioneLottiSeriali
         txtDataScadenzaFIssa.Focus()
         If bitAvviaFiltro Then FiltraRecord()
 
+    End Sub
+
+    Private Sub dteDataScadFissa_CloseUp(sender As Object, e As EventArgs) Handles dteDataScadFissa.CloseUp
+        If txtDataScadenzaFIssa.Text <> dteDataScadFissa.Text Then dteDataScadFissa_ValueChanged(sender, e)
     End Sub
 
     ''' <summary>
