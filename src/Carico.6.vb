@@ -257,8 +257,8 @@ Partial Public Class Carico
     End Sub
 
     ''' <summary>
-    ''' Search keys go to ApriDLgRicerca. The Down arrow on an empty field opens it with Nothing;
-    ''' otherwise the key code is passed as a character.
+    ''' Search keys go to ApriDLgRicerca. The Down arrow opens it with the field's text (Nothing
+    ''' when empty); letter, digit and space keys pass their character, other keys open nothing.
     ''' </summary>
     Private Sub txtFornitore_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFornitore.KeyDown
         Dim strCarattere As String
@@ -271,12 +271,15 @@ Partial Public Class Carico
                 If Len2(txtFornitore.Text) = 0 Then
                     ApriDLgRicerca(Nothing)
                 Else
+                    ApriDLgRicerca(txtFornitore.Text)
+                End If
+            Case Else
+                If e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9 Then
+                    ApriDLgRicerca(Convert.ToChar(e.KeyCode - 48))
+                ElseIf (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.Z) OrElse (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) OrElse e.KeyCode = Keys.Space Then
                     strCarattere = Convert.ToChar(e.KeyCode)
                     ApriDLgRicerca(strCarattere)
                 End If
-            Case Else
-                strCarattere = Convert.ToChar(e.KeyCode)
-                ApriDLgRicerca(strCarattere)
         End Select
     End Sub
 
