@@ -214,8 +214,9 @@ Partial Public Class Scarica
     End Sub
 
     ''' <summary>
-    ''' Backspace clears the name and its ID. Down arrow on an empty box opens the search with no
-    ''' text; any other key passes its code, as a character, to ApriDLgRicerca.
+    ''' Backspace clears the name and its ID. Down arrow opens the search with the box's text (none
+    ''' when empty); letter, digit and space keys pass their character to ApriDLgRicerca, other
+    ''' keys open nothing.
     ''' </summary>
     Private Sub txtNominativo_KeyDown(sender As Object, e As KeyEventArgs) Handles txtNominativo.KeyDown
         Select Case e.KeyCode
@@ -226,10 +227,14 @@ Partial Public Class Scarica
                 If (Len2(txtNominativo.Text) = 0) Then    'ProgrammaSCarica ListFornitori
                     ApriDLgRicerca(Nothing)                'ProgrammaSCarica ListFornitori
                 Else
-                    ApriDLgRicerca(Convert.ToChar(e.KeyCode))
+                    ApriDLgRicerca(txtNominativo.Text)
                 End If
             Case Else
-                ApriDLgRicerca(Convert.ToChar(e.KeyCode))
+                If e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9 Then
+                    ApriDLgRicerca(Convert.ToChar(e.KeyCode - 48))
+                ElseIf (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.Z) OrElse (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) OrElse e.KeyCode = Keys.Space Then
+                    ApriDLgRicerca(Convert.ToChar(e.KeyCode))
+                End If
         End Select
     End Sub
 
