@@ -130,6 +130,7 @@ Public Class DlgMarche
 
         If Registra = True Then
             Inserisci()
+            If CampiOK = False Then Exit Sub
             txtDescrizione.Clear()
             txtID.Clear()
             txtDescrizione.Focus()
@@ -151,11 +152,12 @@ Public Class DlgMarche
 
 
     ''' <summary>
-    ''' The name goes in as a trimmed parameter. If the command fails, the error message is shown
-    ''' and the grid is still refreshed. The Using block disposes the connection even when
-    ''' ExecuteNonQuery throws.
+    ''' The name goes in as a trimmed parameter. If the command fails, the error message is shown,
+    ''' the grid is not refreshed and CampiOK stays False, so the caller keeps the typed name. The
+    ''' Using block disposes the connection even when ExecuteNonQuery throws.
     ''' </summary>
     Public Sub Inserisci()
+        CampiOK = False
 
         Dim sSQL As String
 
@@ -173,11 +175,13 @@ Public Class DlgMarche
             Try
                 connection.Open()
                 Dim rowsAffected As Integer = command.ExecuteNonQuery()
+                CampiOK = True
                 Console.WriteLine("RowsAffected: {0}", rowsAffected)
                 connection.Close()
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                Exit Sub
             End Try
         End Using
 
