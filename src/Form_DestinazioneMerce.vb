@@ -12,8 +12,8 @@ Public Class Form_DestinazioneMerce
     ''' <summary>
     ''' Form state shared by the handlers: intIDDestinazioneMerce is the IDDestinazione of the row
     ''' last entered in the grid (0 when none), Registra is True in insert mode and False in edit
-    ''' mode, CampiOK holds the result of the last controllaDati, numRiga the last grid row used,
-    ''' and intIDCliente the owner passed to VisualizzaDati.
+    ''' mode, CampiOK holds the result of the last controllaDati or Inserisci, numRiga the last
+    ''' grid row used, and intIDCliente the owner passed to VisualizzaDati.
     ''' </summary>
     Dim intIDDestinazioneMerce As Integer, Registra As Boolean, CampiOK As Boolean, numRiga As Integer, intIDCliente As Integer
    
@@ -75,6 +75,7 @@ Public Class Form_DestinazioneMerce
         If Registra = True Then
             'NUOVO RECORD
             Inserisci()
+            If CampiOK = False Then Exit Sub
             txtIndirizzo.Text = vbNullString
             txtCittà.Text = vbNullString
             txtProvincia.Text = vbNullString
@@ -106,10 +107,11 @@ Public Class Form_DestinazioneMerce
     ''' <summary>
     ''' Adds a new address for intIDCliente from the panel fields, each trimmed and passed as a
     ''' parameter. TipoDestinazione stores the combo's visible text, not its IDTipoDestinazione
-    ''' value. A database error is shown in a message box, and the grid is still refreshed
-    ''' afterwards.
+    ''' value. A database error is shown in a message box; the grid is then not refreshed and
+    ''' CampiOK is False, so the caller keeps the typed fields.
     ''' </summary>
     Public Sub Inserisci()
+        CampiOK = False
         Try
             Dim strSQL As String
             strSQL = "INSERT INTO DestinazioneMerce ([IDAnagrafica],[SocietàCL2],[Indirizzo2],[Città2],[Provincia2],[CAP2],[Nazione2],[TipoDestinazione],[Telefono],[Telefono2],[Fax], [CodNominativo]) VALUES (@IDAnagrafica,@SocietàCL2,@Indirizzo2,@Città2,@Provincia2,@CAP2,@Nazione2,@TipoDestinazione,@Telefono,@Telefono2,@Fax, @CodNominativo) "
@@ -131,10 +133,12 @@ Public Class Form_DestinazioneMerce
                 Try
                     connection.Open()
                     Dim rowsAffected As Integer = command.ExecuteNonQuery()
+                    CampiOK = True
                     Console.WriteLine("RowsAffected: {0}", rowsAffected)
                     connection.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Exit Sub
                 End Try
             End Using
             ' Rebinding reloads the grid so the new row appears; it also calls Nuovo, so the panel
