@@ -139,6 +139,7 @@ Public Class frmAutisti
             '*** e cambia il colore della barra del titolo
 
             Inserisci()
+            If CampiOK = False Then Exit Sub
             txtCognome.Clear()
             txtID.Clear()
             txtCognome.Focus()
@@ -180,6 +181,7 @@ Public Class frmAutisti
         Dim strNote As String
         Dim strNPatente As String
 
+        CampiOK = False
         strCognome = Trim(txtCognome.Text)
         strNome = Trim(txtNome.Text)
         strTelefono = Trim(txtTelefono.Text)
@@ -216,6 +218,7 @@ Public Class frmAutisti
             '*** Apre la connessione SQL ed esegue il comando
             conn.Open()
             Dim rowsAffected = comm.ExecuteNonQuery()
+            CampiOK = True
             Console.WriteLine("RowsAffected: {0}", rowsAffected)
             conn.Close()
 
