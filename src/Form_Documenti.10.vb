@@ -57,11 +57,12 @@ Partial Public Class Form_Documenti
                 End If
 
 
-                ' A null cost centre code leaves cmbCentriDiCosto as it was; it is not cleared. A
-                ' code is looked up by exact text in TabRifCodici, and the ID found becomes the
-                ' combo's value.
+                ' A null cost centre code clears cmbCentriDiCosto. A code is looked up by exact
+                ' text in TabRifCodici, and the ID found becomes the combo's value.
                 If dsAnagrafica.Tables(0).Rows(y)("CodCentroDiCosto") Is DBNull.Value Then
                     strCodiceCentroDidcosto = Nothing
+                    cmbCentriDiCosto.Text = Nothing
+                    cmbCentriDiCosto.Text = Nothing ' again: under Mono the first clear of a bound list selects its first item
                 Else
                     strCodiceCentroDidcosto = dsAnagrafica.Tables(0).Rows(y)("CodCentroDiCosto").ToString
                     intIDCentroDiCosto = cl._sqlScalar_int("SELECT ID FROM TabRifCodici WHERE Codice ='" & Apici(strCodiceCentroDidcosto) & "'", Nothing)
