@@ -606,12 +606,14 @@ Partial Public Class Form_DDTFornitori
                 cmbPagamento.SelectedValue = intIDPagamentoPredefinito
             End If
 
-            ' A NULL cost centre code leaves the cost centre combo unchanged. Otherwise the code
-            ' is turned into a TabRifCodici ID, with single quotes doubled inside the literal, and
-            ' that ID is selected.
+            ' A NULL cost centre code clears the cost centre combo. Otherwise the code is turned
+            ' into a TabRifCodici ID, with single quotes doubled inside the literal, and that ID
+            ' is selected.
             If Mydataset.Tables(0).Rows(Myrow)("CodCentroDiCosto") Is DBNull.Value Then
 
                 strCodiceCentroDiCosto = Nothing
+                cmbCentriDiCosto.Text = Nothing
+                cmbCentriDiCosto.Text = Nothing ' again: under Mono the first clear of a bound list selects its first item
 
             Else
                 strCodiceCentroDiCosto = Mydataset.Tables(0).Rows(Myrow)("CodCentroDiCosto").ToString
