@@ -481,11 +481,13 @@ Partial Public Class Form_FattCaricoMagazzino
 
             If dsValKM.Tables(0).Rows(j)("CodCentroDiCosto") Is DBNull.Value Then
                 strCentroDiCosto = Nothing
+                Me.cmbCentriDiCosto.Text = Nothing
+                Me.cmbCentriDiCosto.Text = Nothing ' again: under Mono the first clear of a bound list selects its first item
             Else
                 strCentroDiCosto = dsValKM.Tables(0).Rows(j)("CodCentroDiCosto").ToString()
                 ' The cost-centre code is translated to its TabRifCodici ID, with quotes doubled
-                ' inside the query string. When the code is null, cmbCentriDiCosto keeps its
-                ' previous selection.
+                ' inside the query string. When the code is null, cmbCentriDiCosto is cleared
+                ' above.
                 Dim intIDCentroDiCosto As Integer = cl._sqlScalar_int("SELECT ID FROM TabRifCodici WHERE Codice ='" & Replace(strCentroDiCosto, "'", "''") & "'", Nothing)
                 Me.cmbCentriDiCosto.SelectedValue = intIDCentroDiCosto
                 Me.cmbCentriDiCosto.SelectedValue = intIDCentroDiCosto ' again: under Mono a first set to an ID of no centre (an empty code) selects the bound list's first item
