@@ -152,7 +152,7 @@ Partial Public Class Form_RegNCreditoForn
             End If
         End If
 
-        Me.Dispose()
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
     End Sub
 
     ''' <summary>
