@@ -186,7 +186,7 @@ Partial Public Class Form_FattCaricoMagazzino
             End If
         End If
 
-        Call Me.Dispose()
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
 
     End Sub
 
