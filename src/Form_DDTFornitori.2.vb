@@ -124,7 +124,7 @@ Partial Public Class Form_DDTFornitori
         End If
 
         ' Reached only on the existing-document path, after the optional automatic save.
-        Me.Dispose()
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
     End Sub
 
 #End Region
