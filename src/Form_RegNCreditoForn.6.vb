@@ -579,19 +579,20 @@ Partial Public Class Form_RegNCreditoForn
   End Sub
 
   ''' <summary>
-  ''' Reads the payment IDs of a document and writes them into the grid by position. The nth ID
-  ''' returned by the reader goes into the nth grid row.
+  ''' Reads the payment IDs of this document and type in ID order and writes them into the grid by
+  ''' position. The nth ID returned by the reader goes into the nth grid row; IDs past the last row
+  ''' are not read.
   ''' </summary>
   Public Sub AggiornaIDPagamentiInDg(intIDDoc As Integer)
 
     Dim numIDPagam As Integer
     Dim i As Integer
     Dim sql As String
-    sql = "SELECT IDPagamento FROM TabPagamenti WHERE IDDocumento = '" & intIDDoc & "'"
+    sql = "SELECT IDPagamento FROM TabPagamenti WHERE IDDocumento = '" & intIDDoc & "' AND TipoDocumento = '" & intTipoDocumento & "' ORDER BY IDPagamento"
     Dim command As SqlCommand = VariabiliGlobali.cl._command_for_SqlDataReader(sql, Nothing, Nothing, 0)
     ' With CloseConnection, closing the reader also closes its connection.
     Using Reader As SqlDataReader = command.ExecuteReader(CommandBehavior.CloseConnection)
-    While Reader.Read()
+    While Reader.Read() AndAlso i < dgRatePagamenti.RowCount
       numIDPagam = Reader("IDPagamento")
       dgRatePagamenti.Item("dgIDPagamento", i).Value = numIDPagam
       i = i + 1
