@@ -384,9 +384,9 @@ Partial Public Class Form_FattCaricoMagazzino
         Next
 
 
-        ' When the balance summary form is open, the owner is cast to it and refiltered; the cast
-        ' expects that form to be this form's owner.
-        If VerificaFormAperto("Form_RiepilogoSaldo") = True Then
+        ' When the balance summary form is open and is this form's owner, it is refiltered so it
+        ' shows the new payments.
+        If VerificaFormAperto("Form_RiepilogoSaldo") = True AndAlso TypeOf Me.Owner Is Form_RiepilogoSaldo Then
             CType(Me.Owner, Form_RiepilogoSaldo).filtra()
         End If
 
