@@ -422,6 +422,7 @@ Partial Public Class Form_FattCaricoMagazzino
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
 
         End Try
