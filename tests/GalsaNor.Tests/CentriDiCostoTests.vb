@@ -120,4 +120,50 @@ Public Class CentriDiCostoTests
         End Try
     End Sub
 
+    ' Job: in a new sales invoice, a customer with a centre's code brings that centre; a customer with no
+    ' centre code (NULL) chosen after it leaves no centre chosen, so the next rows do not carry the first one's.
+    <Fact>
+    Public Sub FatturaClienteCentroPoiClienteSenzaCentro()
+        Dim cc = CentriDiProva(True)
+        Try
+            Dim clienti = {AnagraficheTests.RegistraNominativo(1, "TCC-C4", "TCC Cliente centro 2", ""), AnagraficheTests.RegistraNominativo(1, "TCC-C3", "TCC Cliente 2", "")}
+            cl._ExecuteNonQueryParam("UPDATE ANAGRAFICA SET CodCentroDiCosto = 'TCC2' WHERE Codice = @c", New Dictionary(Of String, Object) From {{"@c", "TCC-C4"}}, "")
+            cl._ExecuteNonQueryParam("UPDATE ANAGRAFICA SET CodCentroDiCosto = NULL WHERE Codice = @c", New Dictionary(Of String, Object) From {{"@c", "TCC-C3"}}, "")
+            Using r As New RispostaModali, d As New Form_Documenti With {.Owner = New Form}
+                d.SelezionaTipoDoc(2, "FIMM") : d.NuovoDocumento() : d.Show()
+                Dim centri As New List(Of String)
+                For Each c In clienti
+                    d.FiltraDatiCliente(CInt(c.txtIDAnagrafica.Text)) : c.Close()
+                    centri.Add(d.cmbCentriDiCosto.Text)
+                Next
+                Assert.Equal({"TCC Ufficio", ""}, centri)
+            End Using
+        Finally
+            CentriDiProva(False)
+        End Try
+    End Sub
+
+    ' Job: in a new stock-load purchase invoice, a supplier with a centre's code brings that centre; a supplier
+    ' with no centre code (NULL) chosen after it leaves no centre chosen.
+    <Fact>
+    Public Sub FatturaCaricoCentroPoiFornitoreSenzaCentro()
+        Dim cc = CentriDiProva(True)
+        Try
+            Dim fornitori = {AnagraficheTests.RegistraNominativo(2, "TCC-F4", "TCC Fornitore centro 2", ""), AnagraficheTests.RegistraNominativo(2, "TCC-F3", "TCC Fornitore 2", "")}
+            cl._ExecuteNonQueryParam("UPDATE ANAGRAFICA SET CodCentroDiCosto = 'TCC2' WHERE Codice = @c", New Dictionary(Of String, Object) From {{"@c", "TCC-F4"}}, "")
+            cl._ExecuteNonQueryParam("UPDATE ANAGRAFICA SET CodCentroDiCosto = NULL WHERE Codice = @c", New Dictionary(Of String, Object) From {{"@c", "TCC-F3"}}, "")
+            Using r As New RispostaModali, f As New Form_FattCaricoMagazzino With {.Owner = New Form, .Registra = True, .intTipoDocumento = 10}
+                f.SelezionaTipoDoc() : f.PulisciCampi() : f.NuovoDocumento() : f.Show()
+                Dim centri As New List(Of String)
+                For Each fo In fornitori
+                    f.FiltraDatiFornitore(CInt(fo.txtIDAnagrafica.Text)) : fo.Close()
+                    centri.Add(f.cmbCentriDiCosto.Text)
+                Next
+                Assert.Equal({"TCC Ufficio", ""}, centri)
+            End Using
+        Finally
+            CentriDiProva(False)
+        End Try
+    End Sub
+
 End Class
