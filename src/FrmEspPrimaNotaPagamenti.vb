@@ -245,13 +245,6 @@ Public Class FrmEspPrimaNotaPagamenti
 
     End Function
 
-    Private Function CampoCsv(ByVal valore As String) As String
-        If valore.IndexOfAny(New Char() {";"c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then
-            Return """" & valore.Replace("""", """""") & """"
-        End If
-        Return valore
-    End Function
-
     Private Sub btnAnnulla_Click(sender As Object, e As EventArgs) Handles btnAnnulla.Click
         Me.Close()
     End Sub

@@ -415,7 +415,7 @@ Public Class FrmEsportaArticoli
                 For Each dr As DataRow In dt.Rows
                     strTextline = ""
                     For i = 0 To colsCount - 1
-                        strTextline &= (CsvCampo(dr(i).ToString) & ";")
+                        strTextline &= (CampoCsv(dr(i).ToString) & ";")
                     Next
 
                     ' Only the last separator is removed, so empty trailing cells keep their fields.
@@ -437,17 +437,6 @@ Public Class FrmEsportaArticoli
             MsgBox(ex.Message)
         End Try
         Return ExpCsv
-    End Function
-
-    ''' <summary>
-    ''' Encloses a field in double quotes when it contains the separator or a quote, doubling any
-    ''' quotes inside it.
-    ''' </summary>
-    Private Function CsvCampo(ByVal valore As String) As String
-        If valore.Contains(";") OrElse valore.Contains("""") Then
-            Return """" & valore.Replace("""", """""") & """"
-        End If
-        Return valore
     End Function
 
     ''' <summary>

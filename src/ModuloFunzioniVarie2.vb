@@ -1154,6 +1154,17 @@ Module ModuloFunzioniVarie2
     End Sub
 
     ''' <summary>
+    ''' One field of a CSV row with ";" as separator: a value holding ";", a quote or a line break is
+    ''' written between quotes, with its quotes doubled, so it stays one field under its header.
+    ''' </summary>
+    Public Function CampoCsv(ByVal valore As String) As String
+        If valore.IndexOfAny(New Char() {";"c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then
+            Return """" & valore.Replace("""", """""") & """"
+        End If
+        Return valore
+    End Function
+
+    ''' <summary>
     ''' Copies a file chosen as an attachment from strDaCartella into the attachments folder
     ''' strCartella and returns the name to register. A file of that name already there is not
     ''' replaced: a file picked in that folder itself is registered as it is, one from another
