@@ -159,9 +159,9 @@ Partial Public Class PannelloPrincipale
                 For Each r As DataRow In dt.Rows
                     line = ""
                     For b = 0 To numcol - 1
-                        line = line & r(b).ToString & ";"
+                        line = line & CampoCsv(r(b).ToString) & ";"
                     Next
-                    line = line.TrimEnd(";")
+                    If line.Length > 0 Then line = line.Remove(line.Length - 1)
                     ' Carriage returns and line feeds inside values are removed, so each DataRow
                     ' stays on exactly one CSV line.
                     line = line.ToString.Replace(vbCr, "")
@@ -190,9 +190,9 @@ Partial Public Class PannelloPrincipale
                 For Each rws As DataGridViewRow In dgAndamentoRicavo.SelectedRows
                     ln = ""
                     For n = 1 To numCols - 1
-                        ln = ln & rws.Cells(n).Value.ToString & ";"
+                        ln = ln & CampoCsv(rws.Cells(n).Value.ToString) & ";"
                     Next
-                    ln = ln.TrimEnd(";")
+                    If ln.Length > 0 Then ln = ln.Remove(ln.Length - 1)
                     ln = ln.ToString.Replace(vbCr, "")
                     ln = ln.ToString.Replace(vbLf, "")
                     ' Data starts at column 1, so a leading ";" adds an empty first field. This
