@@ -437,9 +437,9 @@ Partial Public Class frmItinerarioSpedizioni
                 For Each drRow As DataRow In dt.Rows
                     sFRow = ""
                     For index = 1 To DtCol - 1
-                        sFRow += drRow(index).ToString & ";"
+                        sFRow += CampoCsv(drRow(index).ToString) & ";"
                     Next
-                    sFRow = sFRow.TrimEnd(";")
+                    If sFRow.Length > 0 Then sFRow = sFRow.Remove(sFRow.Length - 1)
                     sFRow = sFRow.ToString().Replace(ControlChars.Cr, "")
                     sFRow = sFRow.ToString().Replace(ControlChars.Lf, "")
                     swr.WriteLine(sFRow)
