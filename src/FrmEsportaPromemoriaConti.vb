@@ -7,7 +7,7 @@ Imports System.Data.SqlClient
 ''' strEstensionefile, then calls EsportaPROMEMORIA_EXCEL. That method fills the sheet from a
 ''' SqlDataReader, adds SUM formulas under the purchase and payment columns, and saves the workbook
 ''' in a folder the user picks. It then quits Excel and calls ChiudiApplicazioneExcel, which kills
-''' any EXCEL process still running.
+''' an EXCEL process this export started that is still running.
 ''' </summary>
 Public Class FrmEsportaPromemoriaConti
     Dim PrcProcesso() As Process
@@ -49,6 +49,9 @@ Public Class FrmEsportaPromemoriaConti
 
             ' The Excel object is late-bound, so its members are checked only at run time and no
             ' interop reference is needed.
+            ' The Excel processes already running are listed first, so that only the one this export
+            ' starts is killed at the end.
+            PrcProcesso = Process.GetProcessesByName("EXCEL")
             Dim app = CreateObject("Excel.Application") 'OTTENGO UN RIFERIMENTO ALL'APPLICAZIONE EXCEL
 
             Dim wb = app.Workbooks.Add() 'OTTENGO IL WorkBook
@@ -172,21 +175,14 @@ Public Class FrmEsportaPromemoriaConti
     End Sub
 
     ''' <summary>
-    ''' Kills every running process named EXCEL, one per pass, and waits 300 ms after each kill
-    ''' before listing the processes again.
+    ''' Kills the running processes named EXCEL that were not listed in PrcProcesso before the
+    ''' export started, so an Excel the user had open keeps its work.
     ''' </summary>
     Sub ChiudiApplicazioneExcel()
 
-        Do
-
-            PrcProcesso = Process.GetProcessesByName("EXCEL")
-
-            If PrcProcesso.Length > 0 Then
-                PrcProcesso(0).Kill()
-                Threading.Thread.Sleep(300)
-            End If
-
-        Loop Until PrcProcesso.Length = 0
+        For Each processo As Process In Process.GetProcessesByName("EXCEL")
+            If Not PrcProcesso.Any(Function(p) p.Id = processo.Id) Then processo.Kill()
+        Next
 
     End Sub
 
