@@ -353,7 +353,7 @@ Partial Public Class Form_RegFatture
                 InserisciPagamentiPredefinitiAutom()
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
