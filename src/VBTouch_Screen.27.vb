@@ -319,7 +319,7 @@ Partial Public Class VBTouch_Screen
             End If
 
         Catch ex As Exception
-
+            MessageBoxAutoClose.Show(ex.Message, "Attenzione")
         End Try
 
     End Sub
