@@ -342,7 +342,7 @@ Handles txtNoteGeneriche.GotFocus
             txtBarcode.Focus()
 
         Catch ex As Exception
-
+            MessageBoxAutoClose.Show(ex.Message, "Attenzione")
         End Try
 
     End Sub
