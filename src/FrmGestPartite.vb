@@ -626,7 +626,6 @@ Public Class FrmGestPartite
                 cl._command_for_SqlDataReader(sqlSaldoIniCliente).ExecuteReader(CommandBehavior.CloseConnection)
             ' Progress total for this stage: the account groups of the type-2 and type-12 passes plus the
             ' number of accounts with cash-book rows.
-            sSQL = "SELECT COUNT(*) FROM TabDocumenti WHERE TipoDocumento IN (2, 12) " & FiltroDataFinoA("DataDocumento", DATAINIZIALE) & ModifStr & " GROUP BY IDAnagrafica"
             Dim righeDaelaborareSaldoIniz As Integer = cl._sqlScalar_int("select count(*) from(" & sqlMovimentiDurantQuestAnno & ") AS src")
             ' Set before the first ReportProgress, because the progress handler reads it as the
             ' bar maximum.
@@ -857,11 +856,10 @@ Public Class FrmGestPartite
             'QUERRY PER I SALDI INIZIALI DEI FORNITORI
             Dim DireaderSaldoInizialeForn As SqlDataReader =
                 cl._command_for_SqlDataReader(sqlSaldoIniFornitore).ExecuteReader(CommandBehavior.CloseConnection)
-            ' Progress total for suppliers, counted over the three supplier document types instead
-            ' of two.
-            sSQL = "SELECT COUNT(*) FROM TabDocumenti WHERE TipoDocumento IN (3, 10, 13) " & FiltroDataFinoA("DataDocumento", DATAINIZIALE) & ModifStr & " GROUP BY IDAnagrafica"
+            ' Progress total for suppliers: the account groups of the first supplier pass plus the
+            ' number of accounts with cash-book rows.
             Dim righeDaelaborareSaldoIniz As Integer = cl._sqlScalar_int("select count(*) from(" & sqlMovimentiDurantQuestAnno_Forni & ") AS src")
-            _RigheElaborate = cl._sqlScalar_int("select count(*) from(" & sSQL & ") AS src") + righeDaelaborareSaldoIniz
+            _RigheElaborate = cl._sqlScalar_int("select count(*) from(" & sqlSaldoIniFornitore & ") AS src") + righeDaelaborareSaldoIniz
             Dim CountSaldoIniForn As Integer = 0
 
             ' First supplier pass. TOTALEMOVA gets the combined sum of types 3, 10 and 13,
@@ -1411,20 +1409,9 @@ Public Class FrmGestPartite
                     cmdMovim.Parameters.AddWithValue("@RAGSOCIALE", nomecliente)
                     cmdMovim.Parameters.AddWithValue("@DATA", strDatainserim)
 
-                    If curUscite <> 0 Then
-                        cmdMovim.Parameters.AddWithValue("@MOVIMENTID", curUscite)
-                        cmdMovim.Parameters.AddWithValue("@MOVIMENTIA", curEntrate)
-                    End If
-                    If curEntrate <> 0 And curUscite = 0 Then
-                        cmdMovim.Parameters.AddWithValue("@MOVIMENTID", 0)
-                        cmdMovim.Parameters.AddWithValue("@MOVIMENTIA", curEntrate)
-                    End If
-                    ' When both amounts are zero, both parameters are still supplied, because the
-                    ' insert names both columns.
-                    If curEntrate = 0 And curUscite = 0 Then
-                        cmdMovim.Parameters.AddWithValue("@MOVIMENTIA", 0)
-                        cmdMovim.Parameters.AddWithValue("@MOVIMENTID", 0)
-                    End If
+                    ' Uscite goes to Dare and Entrate to Avere, an entry with both amounts writing both.
+                    cmdMovim.Parameters.AddWithValue("@MOVIMENTID", curUscite)
+                    cmdMovim.Parameters.AddWithValue("@MOVIMENTIA", curEntrate)
                     cmdMovim.Parameters.AddWithValue("@DESCRIZIONE", strOpe_Note)
 
                     Try
@@ -1663,18 +1650,9 @@ Public Class FrmGestPartite
                     cmdMovim.Parameters.AddWithValue("@RAGSOCIALE", nomeFornitore)
                     cmdMovim.Parameters.AddWithValue("@DATA", strDatainserim)
 
-                    If curUscite <> 0 Then
-                        cmdMovim.Parameters.AddWithValue("@MOVIMENTID", curUscite)
-                        cmdMovim.Parameters.AddWithValue("@MOVIMENTIA", curEntrate)
-                    End If
-                    If curEntrate <> 0 And curUscite = 0 Then
-                        cmdMovim.Parameters.AddWithValue("@MOVIMENTID", 0)
-                        cmdMovim.Parameters.AddWithValue("@MOVIMENTIA", curEntrate)
-                    End If
-                    If curEntrate = 0 And curUscite = 0 Then
-                        cmdMovim.Parameters.AddWithValue("@MOVIMENTIA", 0)
-                        cmdMovim.Parameters.AddWithValue("@MOVIMENTID", 0)
-                    End If
+                    ' Uscite goes to Dare and Entrate to Avere, an entry with both amounts writing both.
+                    cmdMovim.Parameters.AddWithValue("@MOVIMENTID", curUscite)
+                    cmdMovim.Parameters.AddWithValue("@MOVIMENTIA", curEntrate)
 
                     cmdMovim.Parameters.AddWithValue("@DESCRIZIONE", strOpe_Note)
 
