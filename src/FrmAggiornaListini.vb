@@ -797,6 +797,9 @@ Public Class FrmAggiornaListini
 
             Dim intProgBar As Integer = 0
 
+            ' The IDListino of the source list, looked up once for the whole run.
+            Dim intIDListinoBase As Integer = If(indicePrzBase > 0, RicavaIDListinoDaIndice(indicePrzBase), 0)
+
             For Each intIDArt In VariabiliGlobali.CollectionArtInDoc
 
                 ' These values feed only the INSERT below, for articles that have no row yet. The
@@ -884,7 +887,7 @@ Public Class FrmAggiornaListini
                     Else
 
                         strFonte = "(SELECT Prezzo FROM TabListiniPrezzi WHERE IDArticolo = '" & intIDArt & "'" _
-                            & " AND TabListiniPrezzi.IDListino = '" & RicavaIDListinoDaIndice(indicePrzBase) & "')"
+                            & " AND TabListiniPrezzi.IDListino = '" & intIDListinoBase & "')"
 
                     End If
 
@@ -972,7 +975,7 @@ Public Class FrmAggiornaListini
                     & "',[sconto2] = '" & StrSconto2 _
                     & "',[sconto3] = '" & StrSconto3 _
                     & "',[AggAutomDaPrzBase] = '" & System.Convert.ToBoolean(opzAggAutomPrezzo.Checked) _
-                    & "',[IDPrzBase] = '" & If(indicePrzBase > 0, RicavaIDListinoDaIndice(indicePrzBase), 0) _
+                    & "',[IDPrzBase] = '" & If(indicePrzBase > 0, intIDListinoBase, 0) _
                     & "',[Manuale] = '" & boolManuale _
                     & "',[PrzBaseSelezionato] = '" & System.Convert.ToBoolean(boolPrzBase) _
                     & "',[AliquotaIva] = " & VirgolaAliquotaIva _
