@@ -408,8 +408,7 @@ Or ColCorr = nCol_Sconto2 Or ColCorr = nCol_Sconto3 Then
             Case Else
                 ' A letter, digit or space key becomes the character with the same code
                 ' (Keys.A = 65 = "A") and opens the search seeded with it.
-                If (e.KeyCode >= Keys.A And e.KeyCode <= Keys.Z) Or (e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9) _
-                    Or e.KeyCode = Keys.Space Then
+                If TastoDiRicerca(e.KeyCode) Then
                     Dim ch As Char = Convert.ToChar(e.KeyCode)
                     ApriDLgRicercaArticolo(ch)
                 End If

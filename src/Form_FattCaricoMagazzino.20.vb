@@ -452,7 +452,7 @@ Partial Public Class Form_FattCaricoMagazzino
                 ' example, NumPad5 (101) becomes 53, which is '5'.
                 ApriDLgRicercaArticolo(Convert.ToChar(e.KeyCode - 48))
             Case Else
-                If (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.Z) OrElse (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) OrElse e.KeyCode = Keys.Space Then
+                If TastoDiRicerca(e.KeyCode) Then
                     ' For letter keys the key code equals the uppercase character code, so
                     ' pressing 'a' seeds the search with "A".
                     ApriDLgRicercaArticolo(Convert.ToChar(e.KeyCode))

@@ -642,7 +642,7 @@ Public Class Form_TraceLottiSeriali
                 ' Keys.A (65) seeds the search with 'A'; other keys open nothing.
                 If e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9 Then
                     ApriDLgRicercaArticolo(Convert.ToChar(e.KeyCode - 48))
-                ElseIf (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.Z) OrElse (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) OrElse e.KeyCode = Keys.Space Then
+                ElseIf TastoDiRicerca(e.KeyCode) Then
                     ApriDLgRicercaArticolo(Convert.ToChar(e.KeyCode))
                 End If
                 Exit Sub

@@ -1154,6 +1154,14 @@ Module ModuloFunzioniVarie2
     End Sub
 
     ''' <summary>
+    ''' True for the keys that open an article or contact search seeded with their own character:
+    ''' a letter, a digit of the main row or the space bar (their key code is that character's code).
+    ''' </summary>
+    Public Function TastoDiRicerca(ByVal tasto As Keys) As Boolean
+        Return (tasto >= Keys.A AndAlso tasto <= Keys.Z) OrElse (tasto >= Keys.D0 AndAlso tasto <= Keys.D9) OrElse tasto = Keys.Space
+    End Function
+
+    ''' <summary>
     ''' One field of a CSV row with ";" as separator: a value holding ";", a quote or a line break is
     ''' written between quotes, with its quotes doubled, so it stays one field under its header.
     ''' </summary>

@@ -232,7 +232,7 @@ Partial Public Class Scarica
             Case Else
                 If e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9 Then
                     ApriDLgRicerca(Convert.ToChar(e.KeyCode - 48))
-                ElseIf (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.Z) OrElse (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) OrElse e.KeyCode = Keys.Space Then
+                ElseIf TastoDiRicerca(e.KeyCode) Then
                     ApriDLgRicerca(Convert.ToChar(e.KeyCode))
                 End If
         End Select

@@ -379,7 +379,7 @@ Public Class serialeXarticolo
                 ' and space keys use their own code, so the A key (65) seeds "A"; other keys open nothing.
                 If e.KeyCode >= 96 AndAlso e.KeyCode <= 105 Then
                     ApriDLgRicercaArticolo(System.Convert.ToChar(e.KeyCode - 48))
-                ElseIf (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.Z) OrElse (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) OrElse e.KeyCode = Keys.Space Then
+                ElseIf TastoDiRicerca(e.KeyCode) Then
                     ApriDLgRicercaArticolo(System.Convert.ToChar(e.KeyCode))
                 End If
         End Select
