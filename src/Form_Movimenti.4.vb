@@ -484,9 +484,6 @@ Partial Public Class Form_Movimenti
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
-            If VerificaFormAperto("Attendere") = True Then
-                Me.Cursor = Cursors.Default
-            End If
             Me.Cursor = Cursors.Default
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

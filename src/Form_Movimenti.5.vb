@@ -420,9 +420,6 @@ Partial Public Class Form_Movimenti
             Cursor = Cursors.Default
 
         Catch ex As Exception
-            If VerificaFormAperto("Attendere") = True Then
-                Cursor = Cursors.Default
-            End If
             Cursor = Cursors.Default
             MessageBox.Show(ex.Message, "Movimenti", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
