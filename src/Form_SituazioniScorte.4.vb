@@ -539,7 +539,6 @@ Partial Public Class Form_SituazioniScorte
         Dim sb2 As New System.Text.StringBuilder
         Dim parametri As New List(Of SqlClient.SqlParameter)
 
-        Dim DataRiferimento As String = String.Empty
         Dim cmbMagazzino2Selindex As Integer
         Dim chiave As Integer
 
@@ -621,7 +620,7 @@ Partial Public Class Form_SituazioniScorte
             "VGF.GiacenzaForn,   VGF.ImportoTotaleAcquistato, VGF.GiacenzaForn * VGF.PrezzoUnitarioMedio AS ValoreMerceMag, ISNULL(VVF.ImportoTotaleScaricato, 0) AS ImportoTotaleScaricato, ISNULL(VVF.TotImponibileRicavo, 0) " &
             "AS TotImponibileRicavo,   VGF.IdFornitoreRiferimento, VGF.IDMagazzino, AN.DescrizioneNominativo  FROM (SELECT TOP (100) PERCENT IDArticolo, AVG(PrezzoUnitario) AS PrezzoUnitarioMedio, SUM(Caricato) AS Caricato, " &
             "SUM(ImportoTotale) AS ImportoTotaleAcquistato, IDMagazzino,  (SELECT SUM(Caricato - Scaricato) AS giacenzaxForn  FROM MovimentazioneArticoli  WHERE (IdFornitoreRiferimento = M.IdFornitoreRiferimento) AND " &
-            "(IDArticolo = M.IDArticolo)) AS GiacenzaForn, IdFornitoreRiferimento  FROM MovimentazioneArticoli AS M " & sb2.ToString() & " GROUP BY TipoMovimento, IdFornitoreRiferimento, IDArticolo, IDMagazzino " & DataRiferimento & " HAVING " &
+            "(IDArticolo = M.IDArticolo)) AS GiacenzaForn, IdFornitoreRiferimento  FROM MovimentazioneArticoli AS M " & sb2.ToString() & " GROUP BY TipoMovimento, IdFornitoreRiferimento, IDArticolo, IDMagazzino HAVING " &
             "(TipoMovimento = N'carico')  ) AS VGF INNER JOIN  ARTICOLI AS AR ON VGF.IDArticolo = AR.IDArticolo INNER JOIN  ANAGRAFICA AS AN ON VGF.IdFornitoreRiferimento = AN.IDAnagrafica " &
             "LEFT OUTER JOIN  (SELECT TOP (100) PERCENT IDArticolo, SUM(Scaricato) AS Scaricato, SUM(ImportoTotale) AS ImportoTotaleScaricato, SUM(TotImponibileRicavo) AS TotImponibileRicavo, IdFornitoreRiferimento  " &
             "FROM  MovimentazioneArticoli AS M " & sb2.ToString() & " GROUP BY TipoMovimento, IdFornitoreRiferimento, IDArticolo  HAVING (TipoMovimento = N'SCARICO')) AS VVF ON VGF.IDArticolo = VVF.IDArticolo AND " &
