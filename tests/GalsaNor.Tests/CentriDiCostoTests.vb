@@ -97,23 +97,30 @@ Public Class CentriDiCostoTests
         End Try
     End Sub
 
+    ' Registers two contacts of the given type, the first with centre code TCC2, the second with none (NULL), loads
+    ' them one after the other into a new document through carica and returns the centre shown after each.
+    Private Shared Function CentriDopoDueContatti(tipo As Integer, codici As String(), nomi As String(), carica As Action(Of Integer), centro As Func(Of String)) As List(Of String)
+        Dim schede = {AnagraficheTests.RegistraNominativo(tipo, codici(0), nomi(0), ""), AnagraficheTests.RegistraNominativo(tipo, codici(1), nomi(1), "")}
+        cl._ExecuteNonQueryParam("UPDATE ANAGRAFICA SET CodCentroDiCosto = 'TCC2' WHERE Codice = @c", New Dictionary(Of String, Object) From {{"@c", codici(0)}}, "")
+        cl._ExecuteNonQueryParam("UPDATE ANAGRAFICA SET CodCentroDiCosto = NULL WHERE Codice = @c", New Dictionary(Of String, Object) From {{"@c", codici(1)}}, "")
+        Dim centri As New List(Of String)
+        For Each scheda In schede
+            carica(CInt(scheda.txtIDAnagrafica.Text)) : scheda.Close()
+            centri.Add(centro())
+        Next
+        Return centri
+    End Function
+
     ' Job: in a new supplier invoice, a supplier with a centre's code brings that centre; a supplier with no
     ' centre code (NULL) chosen after it leaves no centre chosen, so the next rows do not carry the first one's.
     <Fact>
     Public Sub FatturaFornitoreCentroPoiFornitoreSenzaCentro()
         Dim cc = CentriDiProva(True)
         Try
-            Dim fornitori = {AnagraficheTests.RegistraNominativo(2, "TCC-F2", "TCC Fornitore centro", ""), AnagraficheTests.RegistraNominativo(2, "TCC-F1", "TCC Fornitore", "")}
-            cl._ExecuteNonQueryParam("UPDATE ANAGRAFICA SET CodCentroDiCosto = 'TCC2' WHERE Codice = @c", New Dictionary(Of String, Object) From {{"@c", "TCC-F2"}}, "")
-            cl._ExecuteNonQueryParam("UPDATE ANAGRAFICA SET CodCentroDiCosto = NULL WHERE Codice = @c", New Dictionary(Of String, Object) From {{"@c", "TCC-F1"}}, "")
             Using r As New RispostaModali, f As New Form_RegFatture With {.Owner = New Form}
                 f.TipoDoc(3) : f.PopolaComboBox() : f.PulisciCampi() : f.NuovoDocumento() : f.Show()
-                Dim centri As New List(Of String)
-                For Each fo In fornitori
-                    f.FiltraDatiFornitore(CInt(fo.txtIDAnagrafica.Text)) : fo.Close()
-                    centri.Add(f.cmbCentriDiCosto.Text)
-                Next
-                Assert.Equal({"TCC Ufficio", ""}, centri)
+                Assert.Equal({"TCC Ufficio", ""}, CentriDopoDueContatti(2, {"TCC-F2", "TCC-F1"}, {"TCC Fornitore centro", "TCC Fornitore"},
+                                                                         Sub(id) f.FiltraDatiFornitore(id), Function() f.cmbCentriDiCosto.Text))
             End Using
         Finally
             CentriDiProva(False)
@@ -126,17 +133,10 @@ Public Class CentriDiCostoTests
     Public Sub FatturaClienteCentroPoiClienteSenzaCentro()
         Dim cc = CentriDiProva(True)
         Try
-            Dim clienti = {AnagraficheTests.RegistraNominativo(1, "TCC-C4", "TCC Cliente centro 2", ""), AnagraficheTests.RegistraNominativo(1, "TCC-C3", "TCC Cliente 2", "")}
-            cl._ExecuteNonQueryParam("UPDATE ANAGRAFICA SET CodCentroDiCosto = 'TCC2' WHERE Codice = @c", New Dictionary(Of String, Object) From {{"@c", "TCC-C4"}}, "")
-            cl._ExecuteNonQueryParam("UPDATE ANAGRAFICA SET CodCentroDiCosto = NULL WHERE Codice = @c", New Dictionary(Of String, Object) From {{"@c", "TCC-C3"}}, "")
             Using r As New RispostaModali, d As New Form_Documenti With {.Owner = New Form}
                 d.SelezionaTipoDoc(2, "FIMM") : d.NuovoDocumento() : d.Show()
-                Dim centri As New List(Of String)
-                For Each c In clienti
-                    d.FiltraDatiCliente(CInt(c.txtIDAnagrafica.Text)) : c.Close()
-                    centri.Add(d.cmbCentriDiCosto.Text)
-                Next
-                Assert.Equal({"TCC Ufficio", ""}, centri)
+                Assert.Equal({"TCC Ufficio", ""}, CentriDopoDueContatti(1, {"TCC-C4", "TCC-C3"}, {"TCC Cliente centro 2", "TCC Cliente 2"},
+                                                                         Sub(id) d.FiltraDatiCliente(id), Function() d.cmbCentriDiCosto.Text))
             End Using
         Finally
             CentriDiProva(False)
@@ -149,21 +149,13 @@ Public Class CentriDiCostoTests
     Public Sub FatturaCaricoCentroPoiFornitoreSenzaCentro()
         Dim cc = CentriDiProva(True)
         Try
-            Dim fornitori = {AnagraficheTests.RegistraNominativo(2, "TCC-F4", "TCC Fornitore centro 2", ""), AnagraficheTests.RegistraNominativo(2, "TCC-F3", "TCC Fornitore 2", "")}
-            cl._ExecuteNonQueryParam("UPDATE ANAGRAFICA SET CodCentroDiCosto = 'TCC2' WHERE Codice = @c", New Dictionary(Of String, Object) From {{"@c", "TCC-F4"}}, "")
-            cl._ExecuteNonQueryParam("UPDATE ANAGRAFICA SET CodCentroDiCosto = NULL WHERE Codice = @c", New Dictionary(Of String, Object) From {{"@c", "TCC-F3"}}, "")
             Using r As New RispostaModali, f As New Form_FattCaricoMagazzino With {.Owner = New Form, .Registra = True, .intTipoDocumento = 10}
                 f.SelezionaTipoDoc() : f.PulisciCampi() : f.NuovoDocumento() : f.Show()
-                Dim centri As New List(Of String)
-                For Each fo In fornitori
-                    f.FiltraDatiFornitore(CInt(fo.txtIDAnagrafica.Text)) : fo.Close()
-                    centri.Add(f.cmbCentriDiCosto.Text)
-                Next
-                Assert.Equal({"TCC Ufficio", ""}, centri)
+                Assert.Equal({"TCC Ufficio", ""}, CentriDopoDueContatti(2, {"TCC-F4", "TCC-F3"}, {"TCC Fornitore centro 2", "TCC Fornitore 2"},
+                                                                         Sub(id) f.FiltraDatiFornitore(id), Function() f.cmbCentriDiCosto.Text))
             End Using
         Finally
             CentriDiProva(False)
         End Try
     End Sub
-
 End Class
