@@ -432,8 +432,8 @@ Public Class frmInviaEmail
                 intServerPortSMTP = Trim(dtSet.Tables(0).Rows(indice).Item("PortaSMTP").ToString)
                 ' Re-reads EmailMIttente without Trim, replacing the trimmed value read above.
                 ' "EmailMIttente".ToString is just the column name.
-                strEmailMittente = dtSet.Tables(0).Rows(indice).Item("EmailMIttente".ToString)
-                strNomeMittente = dtSet.Tables(0).Rows(indice).Item("NomeMittente".ToString)
+                strEmailMittente = dtSet.Tables(0).Rows(indice).Item("EmailMIttente".ToString).ToString
+                strNomeMittente = dtSet.Tables(0).Rows(indice).Item("NomeMittente".ToString).ToString
 
                 ' A DBNull in EnableSSL or Credenziali counts as False, because assigning Nothing
                 ' to a Boolean gives False.
@@ -674,6 +674,8 @@ Public Class frmInviaEmail
             ' Closing StatoInvio in Finally removes the progress window after success, cancel or
             ' any error.
             StatoInvio.Close()
+            message.Dispose()
+            client.Dispose()
         End Try
     End Sub
 
@@ -923,17 +925,24 @@ Public Class frmInviaEmail
             End If
         Else
             ' The chosen contact's Email is appended, followed by "; ", only if it is not empty
-            ' and not already in the box. Contains is a case-sensitive substring test on the whole
-            ' text, and comparing its Boolean result with Nothing tests for False.
+            ' and not already in the box. Each ';'-separated entry is compared, trimmed and
+            ' case-sensitive, with the selected address.
             Dim strstrDestinatarioSel As String = VariabiliGlobali.cl.sqlScalar_str("select Email from ANAGRAFICA WHERE IDAnagrafica = '" & VariabiliGlobali.intElementoSel & "'")
             If VerificaLunghezzaNulla.Len2(strstrDestinatarioSel) <> Nothing Then
-                If strDestinatario.Contains(strstrDestinatarioSel) = Nothing Then
+                If ContieneIndirizzo(strDestinatario, strstrDestinatarioSel) = False Then
                     txtDestinatario.Text = strDestinatario & strstrDestinatarioSel & "; "
                 End If
             End If
         End If
         VariabiliGlobali.intElementoSel = Nothing
     End Sub
+
+    Private Function ContieneIndirizzo(ByVal strTesto As String, ByVal strIndirizzo As String) As Boolean
+        For Each strParte As String In strTesto.Split(";"c)
+            If Trim(strParte) = Trim(strIndirizzo) Then Return True
+        Next
+        Return False
+    End Function
 
     Private Sub btnCC_Click(sender As Object, e As EventArgs) Handles btnCC.Click
         VariabiliGlobali.intElementoSel = Nothing
@@ -948,7 +957,7 @@ Public Class frmInviaEmail
         Else
             Dim strstrDestinatarioSel As String = VariabiliGlobali.cl.sqlScalar_str("select Email from ANAGRAFICA WHERE IDAnagrafica = '" & VariabiliGlobali.intElementoSel & "'")
             If VerificaLunghezzaNulla.Len2(strstrDestinatarioSel) <> Nothing Then
-                If strDestinatario.Contains(strstrDestinatarioSel) = Nothing Then
+                If ContieneIndirizzo(strDestinatario, strstrDestinatarioSel) = False Then
                     txtCC.Text = strDestinatario & strstrDestinatarioSel & "; "
                 End If
             End If
@@ -969,7 +978,7 @@ Public Class frmInviaEmail
         Else
             Dim strstrDestinatarioSel As String = VariabiliGlobali.cl.sqlScalar_str("select Email from ANAGRAFICA WHERE IDAnagrafica = '" & VariabiliGlobali.intElementoSel & "'")
             If VerificaLunghezzaNulla.Len2(strstrDestinatarioSel) <> Nothing Then
-                If strDestinatario.Contains(strstrDestinatarioSel) = Nothing Then
+                If ContieneIndirizzo(strDestinatario, strstrDestinatarioSel) = False Then
                     txtCCN.Text = strDestinatario & strstrDestinatarioSel & "; "
                 End If
             End If
@@ -1097,7 +1106,7 @@ Public Class frmInviaEmail
         Dim strDestinatario As String = txtDestinatario.Text
         Dim strstrDestinatarioSel As String = VariabiliGlobali.cl.sqlScalar_str("select DestinatariPredefiniti from TabServerEmail WHERE IDServerPosta = '" & intIDServerPosta & "'")
         If VerificaLunghezzaNulla.Len2(strstrDestinatarioSel) <> Nothing Then
-            If strDestinatario.Contains(strstrDestinatarioSel) = Nothing Then
+            If ContieneIndirizzo(strDestinatario, strstrDestinatarioSel) = False Then
                 txtDestinatario.Text = strDestinatario & strstrDestinatarioSel & "; "
             End If
         End If
