@@ -150,13 +150,13 @@ Public Class FrmModelliEmail
     ''' with an empty subject, body and attachment path, ready to be filled in.
     ''' </summary>
     Private Sub btnNuovoModello_Click(sender As Object, e As EventArgs) Handles btnNuovoModello.Click ' aggiungi
-        txtOggetto.Clear()
-        txtTestoEmail.Clear()
         Dim NomeNuovoModello As String = InputBox("Inserire la descrizione del modello di E-mail: ", "Descrizione / Modello E-mail")
 
         ' InputBox returns an empty string both on Cancel and on empty input, and either case
-        ' stops here without inserting. The boxes stay cleared.
+        ' stops here without inserting. The boxes keep the current template.
         If NomeNuovoModello = "" Or Len2(NomeNuovoModello) = 0 Then Exit Sub
+        txtOggetto.Clear()
+        txtTestoEmail.Clear()
         Dim strsqlInsert As String
         strsqlInsert = "INSERT INTO TabModelliEmail ([ModelloEmail],[Oggetto], [TestoEmail], [PathPredefinitoAllegato]) " _
                         & "VALUES (@ModelloEmail, @Oggetto, @TestoEmail, @PathPredefinitoAllegato) "
@@ -242,7 +242,7 @@ Public Class FrmModelliEmail
     ''' <summary>
     ''' On Yes, deletes the template and then every TabFileAllegati row paired with its ID and
     ''' NomeTabella, so no attachment rows stay linked to a removed template. Then the list is
-    ''' reloaded and both text boxes are cleared.
+    ''' reloaded, both text boxes are cleared and then refilled from the row that becomes current.
     ''' </summary>
     Private Sub btnEliminaModello_Click(sender As Object, e As EventArgs) Handles btnEliminaModello.Click
         If dgElenco.RowCount = 0 Then Exit Sub
@@ -260,6 +260,9 @@ Public Class FrmModelliEmail
                 popolaDGElenco()
                 txtOggetto.Clear()
                 txtTestoEmail.Clear()
+                If dgElenco.CurrentRow IsNot Nothing Then
+                    dgElenco_RowEnter(dgElenco, New DataGridViewCellEventArgs(1, dgElenco.CurrentRow.Index))
+                End If
 
             Case vbNo
         End Select
@@ -686,6 +689,10 @@ Public Class FrmModelliEmail
                 myclient.Port = Port
 
                 '-----------------AGGIUNGE GLI ALLEGATI ALL'EMAIL DA INVIARE--------------------------------------------------
+                For Each vecchioAllegato As System.Net.Mail.Attachment In myMail.Attachments
+                    vecchioAllegato.Dispose()
+                Next
+                myMail.Attachments.Clear()
                 For i As Integer = 0 To dgFileAllegati.RowCount - 1
                     Dim stringaPathFile As String = dgFileAllegati.Item("col_Percorso", i).Value.ToString + "\" + dgFileAllegati.Item("col_NomeFile", i).Value.ToString
                     myMail.Attachments.Add(New System.Net.Mail.Attachment(stringaPathFile))
@@ -694,6 +701,8 @@ Public Class FrmModelliEmail
 
                 myMail.From = New MailAddress(From, NOminativoMittente)
                 myMail.Sender = New MailAddress(From, NOminativoMittente)
+                myMail.To.Clear()
+                myMail.ReplyToList.Clear()
                 myMail.To.Add(New MailAddress(strEmailDestinatario, strNOminativoDestinatario))
                 myMail.ReplyToList.Add(New MailAddress(From, NOminativoMittente))
                 myMail.Subject = strOggetto
@@ -780,6 +789,8 @@ Public Class FrmModelliEmail
 
         Finally
             StatoInvio.Close()
+            myMail.Dispose()
+            myclient.Dispose()
         End Try
 
     End Sub

@@ -61,4 +61,35 @@ Public Class BackupEmailTests
             Assert.Equal(0, Conta("SELECT COUNT(*) FROM TabServerEmail WHERE DescrizioneAccount = @v AND PortaSMTP = '2525'", "Posta T4"))
         End Using
     End Sub
+    ' E-mail templates (FrmModelliEmail): a new template whose name prompt is cancelled, or a deleted template, leaves
+    ' the boxes on the current template, so leaving a box (Validated saves them) keeps its subject and body.
+    <Fact>
+    Public Sub ModelliEmailNonSovrascritti()
+        GalsaNor.cl._sql_comando("INSERT INTO TabModelliEmail (ModelloEmail, Oggetto, TestoEmail, PathPredefinitoAllegato) VALUES ('T48 Primo', 'Oggetto primo', 'Testo primo', '')", "")
+        GalsaNor.cl._sql_comando("INSERT INTO TabModelliEmail (ModelloEmail, Oggetto, TestoEmail, PathPredefinitoAllegato) VALUES ('T48 Secondo', 'Oggetto secondo', 'Testo secondo', '')", "")
+        Using r As New RispostaModali, f As New GalsaNor.FrmModelliEmail
+            ' Answers Yes to the delete's confirmation; the name prompt is closed, as a cancel.
+            r.Risposta = Function(w)
+                             Dim si = w.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse {"YES", "SÌ", "SI"}.Contains(b.Text.Replace("&", "").ToUpperInvariant()))
+                             If si Is Nothing Then Return False
+                             si.PerformClick()
+                             Return True
+                         End Function
+            f.Show()
+            Dim riga = Function(nome As String) f.dgElenco.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells("ModelloEmail").Value) = nome)
+            f.dgElenco.CurrentCell = riga("T48 Primo").Cells(1)
+            Dim idPrimo = CInt(riga("T48 Primo").Cells("ID").Value)
+            f.btnNuovoModello.PerformClick()
+            f.SalvaMOdello()
+            Assert.Equal("Oggetto primo", GalsaNor.cl.sqlScalar_str("SELECT Oggetto FROM TabModelliEmail WHERE ID = " & idPrimo))
+            f.dgElenco.CurrentCell = riga("T48 Secondo").Cells(1)
+            f.btnEliminaModello.PerformClick()
+            Dim idCorrente = CInt(f.dgElenco.CurrentRow.Cells("ID").Value)
+            Dim oggetto = GalsaNor.cl.sqlScalar_str("SELECT Oggetto FROM TabModelliEmail WHERE ID = " & idCorrente)
+            f.SalvaMOdello()
+            Assert.Equal(0, GalsaNor.cl._sqlScalar_int("SELECT COUNT(*) FROM TabModelliEmail WHERE ModelloEmail = 'T48 Secondo'", Nothing))
+            Assert.NotEqual("", oggetto)
+            Assert.Equal(oggetto, GalsaNor.cl.sqlScalar_str("SELECT Oggetto FROM TabModelliEmail WHERE ID = " & idCorrente))
+        End Using
+    End Sub
 End Class
