@@ -104,27 +104,24 @@ Public Class FrmModifArtAssoc
     Private Sub txtArticoloDaAssociare_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtArticoloDaAssociare.KeyPress
         ' *** Levo il BIP del WINDOWS
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
-        ' Characters below '0' are rejected except codes 24 and 8, '.', ',' and '-'; anything
-        ' above '9' is rejected too, so letters cannot be typed into this description box. A
+        ' Control characters below a space are rejected except codes 24 and 8; letters, digits,
+        ' spaces and punctuation can be typed into this description box. A
         ' rejected key is turned into character 0 rather than being marked as handled.
-        If KeyAscii < 48 And Not KeyAscii = 24 And Not KeyAscii = 8 And Not e.KeyChar = "." And Not e.KeyChar = "," And Not e.KeyChar = "-" Then '24=CTRL+V, ,
-            KeyAscii = 0
-        ElseIf (KeyAscii > 57) Then
+        If KeyAscii < 32 And Not KeyAscii = 24 And Not KeyAscii = 8 And Not e.KeyChar = "." And Not e.KeyChar = "," And Not e.KeyChar = "-" Then '24=CTRL+V, ,
             KeyAscii = 0
         End If
 
         ' ** trasformo il . in VIRGOLA
         If e.KeyChar = "." Then KeyAscii = 44
 
-        ' The comma checks on this line and the next look at the price box's text, not the
-        ' description box's.
-        If txtPrezzoArtDaAssoc.TextLength = 0 And KeyAscii = 44 Then KeyAscii = 0
-        If KeyAscii = 44 And txtPrezzoArtDaAssoc.Text.IndexOf(",") > 0 Then
+        ' The comma checks on this line and the next look at the description box's own text.
+        If txtArticoloDaAssociare.TextLength = 0 And KeyAscii = 44 Then KeyAscii = 0
+        If KeyAscii = 44 And txtArticoloDaAssociare.Text.IndexOf(",") > 0 Then
             KeyAscii = 0
         End If
 
-        ' The filtered code goes back into KeyChar; for example, typing 'a' (97) becomes 0 and '.'
-        ' (46) becomes ','.
+        ' The filtered code goes back into KeyChar; for example, a control code such as 1 becomes
+        ' 0 and '.' (46) becomes ','.
         e.KeyChar = Chr(KeyAscii)
     End Sub
 
@@ -144,12 +141,12 @@ Public Class FrmModifArtAssoc
     Private Sub txtPrezzoArtDaAssoc_LostFocus(sender As Object, e As EventArgs) Handles txtPrezzoArtDaAssoc.LostFocus
         VariabiliGlobali.WhiteColor(txtPrezzoArtDaAssoc)
 
-        Dim sngCostoUnit As Single
+        Dim sngCostoUnit As Decimal
         ' An empty price becomes 0 before formatting, so leaving the box blank shows a zero price.
         If VerificaLunghezzaNulla.Len2(txtPrezzoArtDaAssoc.Text) = 0 Then
             sngCostoUnit = 0
         Else
-            ' Implicit string-to-Single conversion of the typed text; the value is then
+            ' Implicit string-to-Decimal conversion of the typed text; the value is then
             ' reformatted with the configured number of price decimals. The new text raises
             ' TextChanged and so recomputes the discounted price.
             sngCostoUnit = txtPrezzoArtDaAssoc.Text
@@ -341,19 +338,19 @@ Public Class FrmModifArtAssoc
         End If
 
         ' *** SCONTI
-        If VerificaLunghezzaNulla.Len2(txtScontoAssociato1.Text) = 0 Then
+        If VerificaLunghezzaNulla.Len2(txtScontoAssociato1.Text) = 0 Or txtScontoAssociato1.Text = "," Then
             dcSConto1 = 0
         Else
-            ' Convert.ToDecimal parses with the current culture, so a text that is not a number,
-            ' such as a lone ',', throws here.
+            ' Convert.ToDecimal parses with the current culture; a lone ',' is treated as 0 above,
+            ' as in the LostFocus handlers.
             dcSConto1 = Convert.ToDecimal(txtScontoAssociato1.Text)
         End If
-        If VerificaLunghezzaNulla.Len2(txtScontoAssociato2.Text) = 0 Then
+        If VerificaLunghezzaNulla.Len2(txtScontoAssociato2.Text) = 0 Or txtScontoAssociato2.Text = "," Then
             dcSConto2 = 0
         Else
             dcSConto2 = Convert.ToDecimal(txtScontoAssociato2.Text)
         End If
-        If VerificaLunghezzaNulla.Len2(txtScontoAssociato3.Text) = 0 Then
+        If VerificaLunghezzaNulla.Len2(txtScontoAssociato3.Text) = 0 Or txtScontoAssociato3.Text = "," Then
             dcSConto3 = 0
         Else
             dcSConto3 = Convert.ToDecimal(txtScontoAssociato3.Text)
