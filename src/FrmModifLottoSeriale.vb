@@ -108,6 +108,7 @@ Public Class FrmModifLottoSeriale
                 frm_ModMag.ValintIDTipoDocumento = intIDTipoDoc
 
                 frm_ModMag.ShowDialog()
+                frm_ModMag.Dispose()
             Else
                 Call VisualizzaDoc(intIDDoc, intIDTipoDoc)
             End If
