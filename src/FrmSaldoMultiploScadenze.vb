@@ -488,6 +488,7 @@ Public Class FrmSaldoMultiploScadenze
         intDgCol = dgElencoScad.CurrentCell.ColumnIndex
         intValContCol = FnumCol(dgElencoScad, "col_valoreInserito")
         If intDgCol = intValContCol Then
+            RemoveHandler CType(e.Control, TextBox).KeyPress, AddressOf TextBox_KeyPress
             AddHandler CType(e.Control, TextBox).KeyPress, New KeyPressEventHandler(AddressOf TextBox_KeyPress)
         End If
     End Sub
@@ -672,8 +673,8 @@ Public Class FrmSaldoMultiploScadenze
     End Sub
     ''' <summary>
     ''' Settles one instalment. If TabPagamentiDettagli already holds rows for this document and
-    ''' instalment, the stored residual is booked as a final detail row, the instalment and document
-    ''' are closed and a cash-book entry is posted; with no detail rows the work goes to
+    ''' instalment, the stored residual is booked as a final detail row, the instalment is closed, the
+    ''' document's totals are summed from its instalments and a cash-book entry is posted; with no detail rows the work goes to
     ''' Modificapagamento. Nothing is written when bitImpostaStatoPag is False.
     ''' </summary>
     Private Sub _ConfermaPagato(intIDPag As Integer, intIDDoc As Integer, bitImpostaStatoPag As Boolean, valoreIns As Decimal)
@@ -717,8 +718,8 @@ Public Class FrmSaldoMultiploScadenze
 
                 Dim decImportoRata As Decimal
                 decImportoRata = 0
-                ' ImportoRata becomes the instalment's ImportoSaldato and the document's
-                ' TotaleSaldato, and both residuals are set to 0.
+                ' ImportoRata becomes the instalment's ImportoSaldato and its residual is set to 0;
+                ' the document totals are then summed from all of its instalments.
                 decImportoRata = cl._sqlScalar_dec(String.Format("select ImportoRata from TabPagamenti where IDPagamento = {0} AND IDDocumento = {1}", intIDPag, intIDDoc))
                 cl.UpdateQuery("UPDATE TabPagamenti 
                                 SET Saldato = @Saldato, DataPagamento = @DataPagamento, AccreditoIn = @AccreditoIn, TipoPagamento = @TipoPagamento,
@@ -734,15 +735,14 @@ Public Class FrmSaldoMultiploScadenze
                                 {"@IDPagamento", intIDPag}
                             })
 
-                ' The document row is marked Pagato with the same date string used for the
-                ' instalment.
+                ' The document row is marked Pagato, with the same date string used for the
+                ' instalment, once none of its instalments is left open.
                 cl.UpdateQuery("UPDATE TabDocumenti 
-                                SET TotaleSaldato = @TotaleSaldato, TotaleSaldoResiduo = @TotaleSaldoResiduo, Pagato = @Pagato,
-                                        DataSaldoDoc = @DataSaldoDoc
+                                SET TotaleSaldato = (SELECT ISNULL(SUM(ImportoSaldato), 0) FROM TabPagamenti WHERE IDDocumento = @IDDocumento),
+                                        TotaleSaldoResiduo = (SELECT ISNULL(SUM(ImportoResiduo), 0) FROM TabPagamenti WHERE IDDocumento = @IDDocumento),
+                                        Pagato = CASE WHEN EXISTS (SELECT 1 FROM TabPagamenti WHERE IDDocumento = @IDDocumento AND Saldato = 'False') THEN 0 ELSE 1 END,
+                                        DataSaldoDoc = CASE WHEN EXISTS (SELECT 1 FROM TabPagamenti WHERE IDDocumento = @IDDocumento AND Saldato = 'False') THEN DataSaldoDoc ELSE @DataSaldoDoc END
                                 WHERE IDDocumento = @IDDocumento", New Dictionary(Of String, Object) From {
-                                {"@TotaleSaldato", decImportoRata},
-                                {"@TotaleSaldoResiduo", 0},
-                                {"@Pagato", bitImpostaStatoPag},
                                 {"@DataSaldoDoc", strDataPagamento},
                                 {"@IDDocumento", intIDDoc}
                             })

@@ -154,6 +154,32 @@ Public Class PagamentiCassaTabelleTests
         s.Close()
     End Sub
 
+    ' Job: multiple settlement (FrmSaldoMultiploScadenze) of the first of two instalments (60 and 40) of a
+    ' document, the first already partly paid (a detail row of 20): the document is paid 60, keeps a residue
+    ' of 40 and stays unpaid.
+    <Fact>
+    Public Sub SaldoDiUnaRataSuDueLasciaIlResiduoDelDocumento()
+        Dim idCliente = NuovoCliente("TPC-SM1", "TPC Saldo Multiplo")
+        cl._sql_comando("INSERT INTO TabDocumenti (IDAnagrafica, TipoDocumento, TotaleIvato, TotaleSaldato, TotaleSaldoResiduo, Pagato) VALUES (" & idCliente & ", 2, 100, 20, 80, 0)")
+        Dim idDoc = cl._sqlScalar_int("SELECT MAX(IDDocumento) FROM TabDocumenti WHERE IDAnagrafica = " & idCliente, Nothing)
+        For Each rata In {"60, 20, 40", "40, 0, 40"}
+            cl._sql_comando("INSERT INTO TabPagamenti (IDAnagrafica, TipoDocumento, IDDocumento, NumeroDocumento, DataFattura, ImportoDocumento, ImportoRata, ImportoSaldato, ImportoResiduo, " &
+                            "Saldato, Entrata, Uscita, Acconto, IDTipoConto, IDBancaAzienda, RagSociale_Nominativo, DescrizionePagamento, DataScadenzaRata) VALUES (" &
+                            idCliente & ", 2, " & idDoc & ", '1', '2024-01-10', 100, " & rata & ", 0, 1, 0, 0, 0, 0, 'TPC Saldo Multiplo', 'Rimessa diretta', '2024-02-10')")
+        Next
+        Dim idPag = cl._sqlScalar_int("SELECT MIN(IDPagamento) FROM TabPagamenti WHERE IDDocumento = " & idDoc, Nothing)
+        cl._sql_comando("INSERT INTO TabPagamentiDettagli (IDPagamento, IDDocumento, DataPagamento, DescrizionePagamento, ImportoPagato) VALUES (" & idPag & ", " & idDoc & ", '2024-01-20', 'Acconto', 20)")
+        Using r As New RispostaModali, f As New FrmSaldoMultiploScadenze
+            f.Show()
+            f.cmbTipoPagamento.Text = "Contanti"
+            f.GetType().GetMethod("_ConfermaPagato", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {idPag, idDoc, True, 40D})
+            Assert.Empty(r.Testi)
+        End Using
+        Assert.Equal(60D, cl._sqlScalar_dec("SELECT TotaleSaldato FROM TabDocumenti WHERE IDDocumento = " & idDoc))
+        Assert.Equal(40D, cl._sqlScalar_dec("SELECT TotaleSaldoResiduo FROM TabDocumenti WHERE IDDocumento = " & idDoc))
+        Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM TabDocumenti WHERE IDDocumento = " & idDoc & " AND Pagato = 1", Nothing))
+    End Sub
+
     ' Job: web orders open; Load clears this workstation's article selection column ("select_" and the disk
     ' serial, as the article list names it) and the cloud service's refusal is shown, with no SQL error.
     <Fact>
