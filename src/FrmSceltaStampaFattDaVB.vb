@@ -36,7 +36,6 @@ Public Class FrmSceltaStampaFattDaVB
         Dim frm As VBTouch_Screen = Me.Owner
         ' The owner form drives the fiscal register with the "Fattura" command.
         Call frm.EseguiComandiECR("Fattura", Nothing, 0)
-        frm.NuovoDocumento()
         Me.Close()
     End Sub
 
@@ -52,13 +51,13 @@ Public Class FrmSceltaStampaFattDaVB
 
     ''' <summary>
     ''' Fires once RefreshReport in StampaDocFattura has rendered the report; any error from the
-    ''' print dialog is swallowed.
+    ''' print dialog is shown to the user.
     ''' </summary>
     Private Sub rptFattAcc_RenderingComplete(sender As Object, e As RenderingCompleteEventArgs) Handles rptFattAccRitAcc.RenderingComplete
         Try
             Me.rptFattAccRitAcc.PrintDialog()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
