@@ -310,12 +310,12 @@ Public Class FrmSelezionaArchiviDB
                 ' Cambio stringa di connessione in DbConnection.xml di SyncPrestashop
                 If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\SyncPrestashop\SyncPrestashop.exe") = True Then
                     ' Overwrites DbConnection.xml with the current connection string placed inside
-                    ' the XML text. LoadXml parses that text, so characters such as & or < in the
-                    ' connection string would raise an error, which goes to the Catch below.
+                    ' the XML text. Characters such as & or < in the connection string are escaped
+                    ' first, so LoadXml can parse that text.
                     Dim pathCartellaDBSyncPrestashop = My.Application.Info.DirectoryPath & "\SyncPrestashop\DbConnection.xml"
                     Dim xDoc As New System.Xml.XmlDocument
                     Dim str As String = "<?xml version=" & Chr(34) & "1.0" & Chr(34) & " encoding=" & Chr(34) & "utf-8" & Chr(34) & " ?> " _
-                    & "<Parametri>  <connectStringBelbeRel>" & DB_connessione.GetConnectionString & "</connectStringBelbeRel>  </Parametri>"
+                    & "<Parametri>  <connectStringBelbeRel>" & System.Security.SecurityElement.Escape(DB_connessione.GetConnectionString) & "</connectStringBelbeRel>  </Parametri>"
                     xDoc.LoadXml(str)
                     xDoc.Save(pathCartellaDBSyncPrestashop)
                 End If
@@ -412,8 +412,8 @@ Public Class FrmSelezionaArchiviDB
 
     ''' <summary>
     ''' Looks up the company ID by archive name with a parameter, passing an empty string when the
-    ''' name is Nothing. It returns 0 when no row matches, and also when any error occurs, because
-    ''' the exception is swallowed.
+    ''' name is Nothing. It returns 0 when no row matches; on any error it closes the connection
+    ''' and passes the exception on to the caller.
     ''' </summary>
     Public Function SQL_IDAziendaDaNomeArchivio(strNomeArchivio As String) As Integer
         Dim SqlIDAzienda As String = "SELECT IDAzienda FROM AZIENDA WHERE NomeArchivio = @NomeArchivio"
@@ -432,6 +432,8 @@ Public Class FrmSelezionaArchiviDB
 
             cn.Close()
         Catch ex As Exception
+            cn.Close()
+            Throw
         End Try
         Return intIdAziendaDaNomeArchivio
     End Function
@@ -489,8 +491,8 @@ Public Class FrmSelezionaArchiviDB
     ''' <summary>
     ''' Deletes the selected archive's registration. The first registered company is refused, the
     ''' user must confirm, the selected archive must have an administrator password, and an
-    ''' administrator login against that archive must succeed. Any exception silently ends the
-    ''' deletion without a message.
+    ''' administrator login against that archive must succeed. Any exception ends the deletion
+    ''' and its message is shown to the user.
     ''' </summary>
     Public Sub EliminaArchivio()
         '------------------- SELEZIONA ARCHIVIO -------------------------------
@@ -558,7 +560,7 @@ Public Class FrmSelezionaArchiviDB
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Eliminazione Archivi Azienda ", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -566,8 +568,8 @@ Public Class FrmSelezionaArchiviDB
 
     ''' <summary>
     ''' Returns an empty string for both DBNull and no row, and the query can run up to three times.
-    ''' On any error it calls Application.Exit, which does not stop execution at once, so the
-    ''' function then falls through and returns Nothing.
+    ''' On any error it calls Application.Exit, which does not stop execution at once, and then
+    ''' passes the exception on to the caller.
     ''' </summary>
     Public Function sqlScalar_str(sql As String, strStringaConn As String) As String
         Using cn As New SqlConnection(strStringaConn)
@@ -593,6 +595,7 @@ Public Class FrmSelezionaArchiviDB
                 GC.WaitForPendingFinalizers()
                 'apri wizard connessione a pathConfig        
                 Application.Exit()
+                Throw
             End Try
         End Using
     End Function

@@ -427,7 +427,7 @@ Partial Public Class PannelloPrincipale
                 Dim xmlDB As New XmlDocument
                 Dim myconnessione As String = "<?xml version=" & Chr(34) & "1.0" & Chr(34) & " encoding=" & Chr(34) & "utf-8" & Chr(34) & " ?>" &
                   " <Parametri>" &
-                    "  <connectStringBelbeRel>" & DB_connessione.GetConnectionString & "</connectStringBelbeRel>" &
+                    "  <connectStringBelbeRel>" & System.Security.SecurityElement.Escape(DB_connessione.GetConnectionString) & "</connectStringBelbeRel>" &
                   "  </Parametri>"
 
                 xmlDB.LoadXml(myconnessione)
