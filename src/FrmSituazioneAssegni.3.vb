@@ -436,6 +436,7 @@ Partial Public Class FrmSituazioneAssegni
                 ' cheques of 100 and 200 from one customer deposited on the same day give one row
                 ' with ImportoRata 300, while a third cheque deposited on another day gives a
                 ' second row. Payments with IDAnagrafica 0 or below are left out.
+                Dim OrderByRaggruppa As String = OrderBy.Replace("P.DataFattura", "MAX(P.DataFattura)").Replace("P.DescrizionePagamento", "MAX(P.DescrizionePagamento)").Replace("P.DataScadenzaRata", "MAX(P.DataScadenzaRata)")
                 sqlFilter = "SELECT " &
                                             "P.IDAnagrafica, " &
                                             "P.RagSociale_Nominativo, " &
@@ -450,7 +451,7 @@ Partial Public Class FrmSituazioneAssegni
                                               strTipoDocumento &
                                               strTipoPagamento &
                                         " GROUP BY P.IDAnagrafica, P.RagSociale_Nominativo, P.DataVersamentoAssegno " &
-                                        OrderBy
+                                        OrderByRaggruppa
 
                 DSDettagliAssegni = cl._DataSet(sqlFilter, "TabPagamenti")
                 ' IDAnagrafica stays in the table but its column mapping is set to Hidden.
