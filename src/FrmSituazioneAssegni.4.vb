@@ -165,7 +165,7 @@ Partial Public Class FrmSituazioneAssegni
                 " FROM TabPagamenti INNER JOIN  TabDocumenti ON TabPagamenti.IDDocumento = TabDocumenti.IDDocumento " & _
                 " Where (TabPagamenti.IDAnagrafica > 0) " & strSQL.ToString.Substring(0) & strCondizTipoDocumento & strCondizTipoPagamento & _
                 " GROUP BY  TabPagamenti.IDAnagrafica, TabPagamenti.RagSociale_Nominativo,  " & _
-                " TabPagamenti.DataVersamentoAssegno " & strOrderBY
+                " TabPagamenti.DataVersamentoAssegno " & If(lngSubject = 0 OrElse lngSubject = 1 OrElse lngSubject = 8, strOrderBY, "")
 
             ' DSDettagliAssegni is the form-level dataset the grid is bound to. It is replaced on
             ' every call in both modes.
@@ -332,7 +332,7 @@ Partial Public Class FrmSituazioneAssegni
         Dim ImportoAssegniIncassDare As Decimal
         Dim ImportoAssegniDaIncassDare As Decimal
 
-        ' Any exception ends the method silently. Labels set before the failure keep their new
+        ' Any exception ends the method and its message is shown. Labels set before the failure keep their new
         ' text; the rest keep the previous run's values.
         Try
             ' Example: two customer rows of 100 (cashed) and 250 (not cashed) give 350 total, 100
@@ -340,7 +340,7 @@ Partial Public Class FrmSituazioneAssegni
             ' by the query results.
             For i As Integer = 0 To DSTot.Tables(0).Rows.Count - 1
                 ' Late-bound addition of the ImportoRata value. A DBNull amount raises an
-                ' exception that the empty Catch absorbs.
+                ' exception that the Catch reports.
                 ImportoAssegni += DSTot.Tables(0).Rows(i)("ImportoRata")
                 ' The Boolean value is used directly; True counts the rata as cashed.
                 If DSTot.Tables(0).Rows(i)("AssegnoIncassato") Then
@@ -379,36 +379,36 @@ Partial Public Class FrmSituazioneAssegni
             Else
 
                 'rate da avere: cliente
-                strSQL = "SELECT SUM(ImportoRata) AS Somma FROM TabPagamenti INNER JOIN TabDocumenti ON TabPagamenti.IDDocumento = TabDocumenti.IDDocumento WHERE (TabPagamenti.IDPagamento > 0) " & substring & " AND (TabPagamenti.TipoDocumento = 2  OR TabPagamenti.TipoDocumento = 8 OR TabPagamenti.TipoDocumento = 9 OR TabPagamenti.TipoDocumento = 13) " & strCondPagAssegni
+                strSQL = "SELECT SUM(ImportoRata) AS Somma FROM TabPagamenti INNER JOIN TabDocumenti ON TabPagamenti.IDDocumento = TabDocumenti.IDDocumento WHERE (TabPagamenti.IDPagamento > 0) " & substring & " AND (TabPagamenti.TipoDocumento = 2 OR TabPagamenti.TipoDocumento = 12 OR TabPagamenti.TipoDocumento = 8) " & strCondPagAssegni
                 ' The filter fragment goes right after IDPagamento > 0. The type list ends with ")
                 ' ", which supplies the space strCondPagAssegni needs before its leading AND.
                 ImportoAssegni = cl._sqlScalar_dec(strSQL)
                 lblTotImportoAssegniAvere.Text = FormatNumber(ImportoAssegni, SQL_intNumDecTotDoc)
 
                 'rate da dare: fornitore
-                strSQL = "SELECT SUM(ImportoRata) AS Somma FROM TabPagamenti INNER JOIN TabDocumenti ON TabPagamenti.IDDocumento = TabDocumenti.IDDocumento WHERE (TabPagamenti.IDPagamento > 0) " & substring & " AND (TabPagamenti.TipoDocumento = 3 OR TabPagamenti.TipoDocumento = 10 OR TabPagamenti.TipoDocumento = 12 OR TabPagamenti.TipoDocumento = 14) " & strCondPagAssegni
+                strSQL = "SELECT SUM(ImportoRata) AS Somma FROM TabPagamenti INNER JOIN TabDocumenti ON TabPagamenti.IDDocumento = TabDocumenti.IDDocumento WHERE (TabPagamenti.IDPagamento > 0) " & substring & " AND (TabPagamenti.TipoDocumento = 3 OR TabPagamenti.TipoDocumento = 10 OR TabPagamenti.TipoDocumento = 13 OR TabPagamenti.TipoDocumento = 14) " & strCondPagAssegni
                 ImportoAssegniDare = cl._sqlScalar_dec(strSQL)
                 lblTotImportoAssegniDare.Text = FormatNumber(ImportoAssegniDare, SQL_intNumDecTotDoc)
 
                 'rate da avere: cliente
-                strSQL = "SELECT SUM(ImportoRata) AS Somma FROM TabPagamenti INNER JOIN TabDocumenti ON TabPagamenti.IDDocumento = TabDocumenti.IDDocumento WHERE (TabPagamenti.IDPagamento > 0) AND AssegnoIncassato = 'True' " & substring & " AND (TabPagamenti.TipoDocumento = 2 OR TabPagamenti.TipoDocumento = 8 OR TabPagamenti.TipoDocumento = 9 OR TabPagamenti.TipoDocumento = 13) " & strCondPagAssegni
+                strSQL = "SELECT SUM(ImportoRata) AS Somma FROM TabPagamenti INNER JOIN TabDocumenti ON TabPagamenti.IDDocumento = TabDocumenti.IDDocumento WHERE (TabPagamenti.IDPagamento > 0) AND AssegnoIncassato = 'True' " & substring & " AND (TabPagamenti.TipoDocumento = 2 OR TabPagamenti.TipoDocumento = 12 OR TabPagamenti.TipoDocumento = 8) " & strCondPagAssegni
                 ' AssegnoIncassato is compared with the string 'True'. SQL Server converts 'True'
                 ' and 'False' to the bit values 1 and 0.
                 ImportoAssegniIncass = cl._sqlScalar_dec(strSQL)
                 lblTotAssegniIncassatiAvere.Text = FormatNumber(ImportoAssegniIncass, SQL_intNumDecTotDoc)
 
                 'rate da dare: fornitore
-                strSQL = "SELECT SUM(ImportoRata) AS Somma FROM TabPagamenti INNER JOIN TabDocumenti ON TabPagamenti.IDDocumento = TabDocumenti.IDDocumento WHERE (TabPagamenti.IDPagamento > 0) AND AssegnoIncassato = 'True' " & substring & " AND (TabPagamenti.TipoDocumento = 3 OR TabPagamenti.TipoDocumento = 10 OR TabPagamenti.TipoDocumento = 12 OR TabPagamenti.TipoDocumento = 14) " & strCondPagAssegni
+                strSQL = "SELECT SUM(ImportoRata) AS Somma FROM TabPagamenti INNER JOIN TabDocumenti ON TabPagamenti.IDDocumento = TabDocumenti.IDDocumento WHERE (TabPagamenti.IDPagamento > 0) AND AssegnoIncassato = 'True' " & substring & " AND (TabPagamenti.TipoDocumento = 3 OR TabPagamenti.TipoDocumento = 10 OR TabPagamenti.TipoDocumento = 13 OR TabPagamenti.TipoDocumento = 14) " & strCondPagAssegni
                 ImportoAssegniIncassDare = cl._sqlScalar_dec(strSQL)
                 lblTotAssegniIncassatiDare.Text = FormatNumber(ImportoAssegniIncassDare, SQL_intNumDecTotDoc)
 
                 'rate da avere: cliente
-                strSQL = "SELECT SUM(ImportoRata) AS Somma FROM TabPagamenti INNER JOIN TabDocumenti ON TabPagamenti.IDDocumento = TabDocumenti.IDDocumento WHERE (TabPagamenti.IDPagamento > 0) AND AssegnoIncassato = 'False' " & substring & " AND (TabPagamenti.TipoDocumento = 2 OR TabPagamenti.TipoDocumento = 8 OR TabPagamenti.TipoDocumento = 9 OR TabPagamenti.TipoDocumento = 13) " & strCondPagAssegni
+                strSQL = "SELECT SUM(ImportoRata) AS Somma FROM TabPagamenti INNER JOIN TabDocumenti ON TabPagamenti.IDDocumento = TabDocumenti.IDDocumento WHERE (TabPagamenti.IDPagamento > 0) AND AssegnoIncassato = 'False' " & substring & " AND (TabPagamenti.TipoDocumento = 2 OR TabPagamenti.TipoDocumento = 12 OR TabPagamenti.TipoDocumento = 8) " & strCondPagAssegni
                 ImportoAssegniDaIncass = cl._sqlScalar_dec(strSQL)
                 lblAssegniDaIncassareAvere.Text = FormatNumber(ImportoAssegniDaIncass, SQL_intNumDecTotDoc)
 
                 'rate da dare: fornitore
-                strSQL = "SELECT SUM(ImportoRata) AS Somma FROM TabPagamenti INNER JOIN TabDocumenti ON TabPagamenti.IDDocumento = TabDocumenti.IDDocumento WHERE (TabPagamenti.IDPagamento > 0) AND AssegnoIncassato = 'False' " & substring & " AND (TabPagamenti.TipoDocumento = 3 OR TabPagamenti.TipoDocumento = 10 OR TabPagamenti.TipoDocumento = 12 OR TabPagamenti.TipoDocumento = 14) " & strCondPagAssegni
+                strSQL = "SELECT SUM(ImportoRata) AS Somma FROM TabPagamenti INNER JOIN TabDocumenti ON TabPagamenti.IDDocumento = TabDocumenti.IDDocumento WHERE (TabPagamenti.IDPagamento > 0) AND AssegnoIncassato = 'False' " & substring & " AND (TabPagamenti.TipoDocumento = 3 OR TabPagamenti.TipoDocumento = 10 OR TabPagamenti.TipoDocumento = 13 OR TabPagamenti.TipoDocumento = 14) " & strCondPagAssegni
                 ImportoAssegniDaIncassDare = cl._sqlScalar_dec(strSQL)
                 lblAssegniDaIncassareDare.Text = FormatNumber(ImportoAssegniDaIncassDare, SQL_intNumDecTotDoc)
 
@@ -424,6 +424,7 @@ Partial Public Class FrmSituazioneAssegni
             lblTotaleImporto.Text = FormatNumber((CDbl(lblTotImportoAssegniAvere.Text) - CDbl(lblTotImportoAssegniDare.Text)), SQL_intNumDecTotDoc)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
 
