@@ -70,7 +70,7 @@ Partial Public Class FrmSituazioneAssegni
             lblTotaleImporto.Text = FormatNumber((CDbl(lblTotImportoAssegniAvere.Text) - CDbl(lblTotImportoAssegniDare.Text)), SQL_intNumDecTotDoc)
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -152,7 +152,7 @@ Partial Public Class FrmSituazioneAssegni
         Dim DGVC As DataGridViewCell = dgPagamenti.CurrentCell
         Dim inticol As Integer = DGVC.ColumnIndex
         Dim introw As Integer = DGVC.RowIndex
-        Dim strText As String = DGVC.Value
+        Dim strText As String = Convert.ToString(DGVC.Value)
 
         Dim IDDoc As Integer
         Dim tipoDoc As Integer
@@ -209,7 +209,8 @@ Partial Public Class FrmSituazioneAssegni
     ''' <summary>
     ''' Double-click does the same type dispatch as btnApriDoc_Click, but only on the document
     ''' description or name column, and a row without a document is ignored silently instead of
-    ''' warned about. Any exception raised while opening is caught and discarded.
+    ''' warned about. Any exception raised while opening is caught, the wait state is cleared and
+    ''' the error is shown.
     ''' </summary>
     Private Sub dgPagamenti_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgPagamenti.CellDoubleClick
         Try
@@ -217,7 +218,7 @@ Partial Public Class FrmSituazioneAssegni
             Dim DGVC As DataGridViewCell = dgPagamenti.CurrentCell
             Dim inticol As Integer = DGVC.ColumnIndex
             Dim introw As Integer = DGVC.RowIndex
-            Dim strText As String = DGVC.Value
+            Dim strText As String = Convert.ToString(DGVC.Value)
 
             Dim IDDoc As Integer
             Dim tipoDoc As Integer
@@ -267,7 +268,9 @@ Partial Public Class FrmSituazioneAssegni
             End If
 
         Catch ex As Exception
-
+            Me.Cursor = Cursors.Default
+            Attendere.Close()
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
