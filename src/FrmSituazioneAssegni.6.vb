@@ -3,6 +3,8 @@ Imports System.Data.SqlClient
 Partial Public Class FrmSituazioneAssegni
     Inherits System.Windows.Forms.Form
 
+    Private fntNominativoSottolineato As Font
+
     ''' <summary>
     ''' nPosRiga enters as the grid index of the parent customer row and leaves as the index of the
     ''' last detail row inserted, so with the parent at 3 and three cheques returned, the rows go to
@@ -76,9 +78,13 @@ Partial Public Class FrmSituazioneAssegni
                 dgPagamenti.Rows(nPosRiga).DefaultCellStyle.BackColor = Color.LightCyan
 
                 dgPagamenti.Item("col_nominativo", nPosRiga).Style.ForeColor = Color.Blue
-                ' A new underlined Font is built from the grid's default font for each inserted
-                ' row.
-                dgPagamenti.Item("col_nominativo", nPosRiga).Style.Font = New Font(dgPagamenti.DefaultCellStyle.Font, FontStyle.Underline)
+                ' A single underlined Font built from the grid's default font is shared by all
+                ' inserted rows.
+                If fntNominativoSottolineato Is Nothing Then
+                    fntNominativoSottolineato = New Font(dgPagamenti.DefaultCellStyle.Font, FontStyle.Underline)
+                    AddHandler Me.Disposed, Sub(s, e) fntNominativoSottolineato.Dispose()
+                End If
+                dgPagamenti.Item("col_nominativo", nPosRiga).Style.Font = fntNominativoSottolineato
 
             Loop
 
