@@ -26,7 +26,7 @@ Public Class FrmStampaInventario
         Parametri.Add(New ReportParameter("par_DatiAzienda", DatiAzienda))
         Parametri.Add(New ReportParameter("par_FormattaTotali", RicavaFormattazioneNumeri(SQL_intNumDecTotDoc, _TipoValuta)))                         'NumDec Totale
 
-        Dim cn1 As New SqlConnection(GetConnectionString)
+        Using cn1 As New SqlConnection(GetConnectionString)
 
         Dim da1 As New SqlDataAdapter(sql, cn1)
 
@@ -40,6 +40,7 @@ Public Class FrmStampaInventario
         rptInventario.LocalReport.SetParameters(Parametri)
         rptInventario.SetDisplayMode(DisplayMode.PrintLayout)
         rptInventario.RefreshReport()
+        End Using
 
 
     End Sub
