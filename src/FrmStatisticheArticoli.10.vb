@@ -382,7 +382,7 @@ Partial Public Class FrmStatisticheArticoli
 
             Case "Data Operazione"
                 If bitRaggruppaDati = False Then
-                    strOrdinamento = " ORDER BY MovimentazioneArticoli.DataOperazione"
+                    strOrdinamento = " ORDER BY MAX(MovimentazioneArticoli.DataOperazione)"
 
                 Else
                     strOrdinamento = Nothing
@@ -390,11 +390,11 @@ Partial Public Class FrmStatisticheArticoli
 
 
             Case "Fornitore di riferimento"
-                strOrdinamento = " ORDER BY MovimentazioneArticoli.NomeFornitoreRiferimento"
+                strOrdinamento = " ORDER BY MAX(MovimentazioneArticoli.NomeFornitoreRiferimento)"
 
 
             Case "Rag.Sociale"
-                strOrdinamento = " ORDER BY MovimentazioneArticoli.RagSociale_DescNominativo"
+                strOrdinamento = " ORDER BY MAX(MovimentazioneArticoli.RagSociale_DescNominativo)"
 
 
 
@@ -491,9 +491,9 @@ Partial Public Class FrmStatisticheArticoli
             Else
                 Query_Selezionata = strSql3
             End If
-            DTStatistiche = VariabiliGlobali.cl._DataTable(Query_Selezionata, DB_connessione.GetConnectionString)
+            DTStatistiche = Await Task.Run(Function() VariabiliGlobali.cl._DataTable(Query_Selezionata, DB_connessione.GetConnectionString))
 
-            dgStatistiche.DataSource = Await Task.Run(Function() DTStatistiche)
+            dgStatistiche.DataSource = DTStatistiche
 
             '-----------------------------------------------------------------------------------------
 
@@ -515,7 +515,7 @@ Partial Public Class FrmStatisticheArticoli
             SumTotali(_dt)
 
         Catch ex As Exception
-
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
 
 
