@@ -82,7 +82,7 @@ Partial Public Class FrmStatisticheArticoli
             Case "PerDate"
 
 
-                strFiltro.Append("AND (MovimentazioneArticoli.DataOperazione >= '" & FormattaDataISO(DataInizio) & "') AND (MovimentazioneArticoli.DataOperazione <= '" & FormattaDataISO(DataFine) & "')")
+                strFiltro.Append("AND (MovimentazioneArticoli.DataOperazione >= '" & FormattaDataISO(Data_Inizio) & "') AND (MovimentazioneArticoli.DataOperazione <= '" & FormattaDataISO(Data_fine) & "')")
 
                 strFiltro_RaggruppaDati.Append(" , MovimentazioneArticoli.DataOperazione ")
 

@@ -356,10 +356,10 @@ Partial Public Class FrmStatisticheArticoli
 
 
             Case "PerDate"
-                ' Both bounds are inclusive and are written as ISO text from DataInizio and
-                ' DataFine. This string has no leading space; it relies on the text before it
+                ' Both bounds are inclusive and are written as ISO text from Data_Inizio and
+                ' Data_fine. This string has no leading space; it relies on the text before it
                 ' ending in a space or parenthesis.
-                strListaWhere.Append("AND (MovimentazioneArticoli.DataOperazione >= '" & FormattaDataISO(DataInizio) & "') AND (MovimentazioneArticoli.DataOperazione <= '" & FormattaDataISO(DataFine) & "')")
+                strListaWhere.Append("AND (MovimentazioneArticoli.DataOperazione >= '" & FormattaDataISO(Data_Inizio) & "') AND (MovimentazioneArticoli.DataOperazione <= '" & FormattaDataISO(Data_fine) & "')")
                 strGruppoBy.Append(" , MovimentazioneArticoli.DataOperazione ")
         End Select
 
@@ -647,7 +647,7 @@ Partial Public Class FrmStatisticheArticoli
                 ' it would be rejected. The sort is dropped instead, and the grouped rows come
                 ' back in no set order.
                 If bitRaggruppaDati = False Then
-                    strOrdinamento = " ORDER BY MovimentazioneArticoli.DataOperazione"
+                    strOrdinamento = " ORDER BY MAX(MovimentazioneArticoli.DataOperazione)"
                 Else
                     strOrdinamento = Nothing
                 End If
@@ -732,8 +732,11 @@ Partial Public Class FrmStatisticheArticoli
         da.SelectCommand.Parameters.AddRange(parametri.ToArray())
         Dim ds As New DataSet
         dr.Open()
-        da.Fill(ds, "ARTICOLI")
-        dr.Close()
+        Try
+            da.Fill(ds, "ARTICOLI")
+        Finally
+            dr.Close()
+        End Try
         backup_DTStatisticheVendita = ds
 
     End Function

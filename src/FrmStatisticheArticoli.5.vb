@@ -98,9 +98,9 @@ Partial Public Class FrmStatisticheArticoli
                 Exit Select
             Case "PerAnno"
             Case "PerDate"
-                ' Bounds come from VariabiliGlobali.DataInizio and DataFine, formatted by
+                ' Bounds come from Data_Inizio and Data_fine, formatted by
                 ' FormattaDataISO, and both ends are inclusive.
-                str.Append("AND (MovimentazioneArticoli.DataOperazione >= '" & Mod_FunzioniSQL.FormattaDataISO(VariabiliGlobali.DataInizio) & "') AND (MovimentazioneArticoli.DataOperazione <= '" & Mod_FunzioniSQL.FormattaDataISO(VariabiliGlobali.DataFine) & "')")
+                str.Append("AND (MovimentazioneArticoli.DataOperazione >= '" & Mod_FunzioniSQL.FormattaDataISO(Data_Inizio) & "') AND (MovimentazioneArticoli.DataOperazione <= '" & Mod_FunzioniSQL.FormattaDataISO(Data_fine) & "')")
                 strGroup.Append(" , MovimentazioneArticoli.DataOperazione ")
 
         End Select
@@ -385,7 +385,7 @@ Partial Public Class FrmStatisticheArticoli
                 ' The grouped GROUP BY holds DataOperazione only when a period filter added it
                 ' through strGroup. For that reason, ordering by date is dropped in grouped mode.
                 If bitRaggruppaDati = False Then
-                    strOrdinamento = " ORDER BY MovimentazioneArticoli.DataOperazione"
+                    strOrdinamento = " ORDER BY MAX(MovimentazioneArticoli.DataOperazione)"
                 Else
                     strOrdinamento = Nothing
                 End If

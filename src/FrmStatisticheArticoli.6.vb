@@ -114,7 +114,7 @@ Partial Public Class FrmStatisticheArticoli
             Case "PerDate"
                 ' Both bounds are inclusive, and the dates are written into the text after
                 ' formatting by FormattaDataISO.
-                strGenericCond.Append("AND (MovimentazioneArticoli.DataOperazione >= '" & FormattaDataISO(DataInizio) & "') AND (MovimentazioneArticoli.DataOperazione <= '" & FormattaDataISO(DataFine) & "')")
+                strGenericCond.Append("AND (MovimentazioneArticoli.DataOperazione >= '" & FormattaDataISO(Data_Inizio) & "') AND (MovimentazioneArticoli.DataOperazione <= '" & FormattaDataISO(Data_fine) & "')")
                 stb2.Append(" , MovimentazioneArticoli.DataOperazione ")
         End Select
 
@@ -405,7 +405,7 @@ Partial Public Class FrmStatisticheArticoli
                 If bitRaggruppaDati = True Then
                     strOrdinamento = Nothing
                 Else
-                    strOrdinamento = " ORDER BY MovimentazioneArticoli.DataOperazione"
+                    strOrdinamento = " ORDER BY MAX(MovimentazioneArticoli.DataOperazione)"
                 End If
             Case "Fornitore di riferimento"
                 strOrdinamento = " ORDER BY MovimentazioneArticoli.NomeFornitoreRiferimento"
