@@ -270,7 +270,7 @@ Partial Public Class FrmStatisticheArticoli
             MovimentazioneArticoli.PrzUnitarioIvato,
             MovimentazioneArticoli.TotImponibileRicavo,
             MovimentazioneArticoli.ImportoTotale,
-            MovimentazioneArticoli.ImportoTotaleIvato,
+            MovimentazioneArticoli.ImportoTotIvato,
 
             MovimentazioneArticoli.Caricato,
             MovimentazioneArticoli.Scaricato,
@@ -292,12 +292,12 @@ Partial Public Class FrmStatisticheArticoli
             Case "Data Operazione"
                 'qui non ordino se sono raggruppati per data operazione
                 If bitRaggruppaDati = False Then
-                    strSQLOrderBy.AppendLine(" ORDER BY MovimentazioneArticoli.DataOperazione")
+                    strSQLOrderBy.AppendLine(" ORDER BY MAX(MovimentazioneArticoli.DataOperazione)")
                 End If
             Case "Fornitore di riferimento"
-                strSQLOrderBy.AppendLine(" ORDER BY MovimentazioneArticoli.NomeFornitoreRiferimento")
+                strSQLOrderBy.AppendLine(" ORDER BY MAX(MovimentazioneArticoli.NomeFornitoreRiferimento)")
             Case "Rag.Sociale"
-                strSQLOrderBy.AppendLine(" ORDER BY MovimentazioneArticoli.RagSociale_DescNominativo")
+                strSQLOrderBy.AppendLine(" ORDER BY MAX(MovimentazioneArticoli.RagSociale_DescNominativo)")
         End Select
         Dim strSQLFrom As New System.Text.StringBuilder
         ' Every query shape reads from the same joins; the WHERE clause refers to ARTICOLI and,
@@ -320,12 +320,15 @@ Partial Public Class FrmStatisticheArticoli
         ' The adapter named codiciSconti runs the assembled SELECT on cn4.
         Dim codiciSconti As New SqlDataAdapter(SQLD4, cn4)
         Dim ds4 As New DataSet
-        cn4.Open()
-        ' Callers read the rows from the table named "ARTICOLI". Fill leaves an already open
-        ' connection open, so the Close below is what releases it.
-        codiciSconti.Fill(ds4, "ARTICOLI")
-
-        cn4.Close()
+        Try
+            cn4.Open()
+            ' Callers read the rows from the table named "ARTICOLI". Fill leaves an already open
+            ' connection open, so the Close below is what releases it.
+            codiciSconti.Fill(ds4, "ARTICOLI")
+        Finally
+            cn4.Close()
+            codiciSconti.Dispose()
+        End Try
         Return ds4
 
     End Function
