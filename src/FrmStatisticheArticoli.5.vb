@@ -390,9 +390,9 @@ Partial Public Class FrmStatisticheArticoli
                     strOrdinamento = Nothing
                 End If
             Case "Fornitore di riferimento"
-                strOrdinamento = " ORDER BY MovimentazioneArticoli.NomeFornitoreRiferimento"
+                strOrdinamento = If(bitRaggruppaDati, " ORDER BY MAX(MovimentazioneArticoli.NomeFornitoreRiferimento)", " ORDER BY MovimentazioneArticoli.NomeFornitoreRiferimento")
             Case "Rag.Sociale"
-                strOrdinamento = " ORDER BY MovimentazioneArticoli.RagSociale_DescNominativo"
+                strOrdinamento = If(bitRaggruppaDati, " ORDER BY MAX(MovimentazioneArticoli.RagSociale_DescNominativo)", " ORDER BY MovimentazioneArticoli.RagSociale_DescNominativo")
         End Select
 
         ' MAX(DISTINCT ...) turns the account-type description into an aggregate, so both SELECT
@@ -444,10 +444,13 @@ Partial Public Class FrmStatisticheArticoli
         ' The rows land in a single table named ARTICOLI inside the new DataSet.
         _DSStatisticheVendita = New DataSet
         myConnection.Open()
-        myCommand.Fill(_DSStatisticheVendita, "ARTICOLI")
+        Try
+            myCommand.Fill(_DSStatisticheVendita, "ARTICOLI")
 
 
-        myConnection.Close()
+        Finally
+            myConnection.Close()
+        End Try
         Return _DSStatisticheVendita
 
     End Function
