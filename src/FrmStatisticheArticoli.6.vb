@@ -466,11 +466,14 @@ Partial Public Class FrmStatisticheArticoli
         da.SelectCommand.Parameters.AddRange(parametri.ToArray())
         ds = New DataSet
         ' The connection is opened just before Fill and closed right after it.
-        dbConnection.Open()
-        ' The results land in a table named "ARTICOLI" inside the new DataSet, and callers read
-        ' that table by this name.
-        da.Fill(ds, "ARTICOLI")
-        dbConnection.Close()
+        Try
+            dbConnection.Open()
+            ' The results land in a table named "ARTICOLI" inside the new DataSet, and callers read
+            ' that table by this name.
+            da.Fill(ds, "ARTICOLI")
+        Finally
+            dbConnection.Close()
+        End Try
         Return ds
 
     End Function
