@@ -89,20 +89,20 @@ Partial Public Class FrmStatisticheArticoli
                     DblImportoCaricoivato += DSSTatistiche.Tables(0).Rows(i)("ImportoTotIvato")
                 End If
 
-                ' The per-account entry totals always add, even for type 12. For example, SOST
-                ' rows loading 10 (type 2) and 4 (type 12) give a goods-in total of 6 but an
-                ' account 1 total of 14. The code comparison is case-sensitive, so "InVisione"
+                ' The per-account entry totals are signed the same way. For example, SOST rows
+                ' loading 10 (type 2) and 4 (type 12) give a goods-in total of 6 and an
+                ' account 1 total of 6. The code comparison is case-sensitive, so "InVisione"
                 ' must match exactly, and other codes fall into no account slot.
                 If strCodiceConto = "SOST" Then
-                    DblTotQtaEntrataConto1 = (DblTotQtaEntrataConto1 + +DSSTatistiche.Tables(0).Rows(i)("Caricato"))
+                    DblTotQtaEntrataConto1 = (DblTotQtaEntrataConto1 + If(intIDTipoDoc = 12, -1D, 1D) * DSSTatistiche.Tables(0).Rows(i)("Caricato"))
                 ElseIf strCodiceConto = "RESIV" Then
-                    DblTotQtaEntrataConto2 = (DblTotQtaEntrataConto2 + +DSSTatistiche.Tables(0).Rows(i)("Caricato"))
+                    DblTotQtaEntrataConto2 = (DblTotQtaEntrataConto2 + If(intIDTipoDoc = 12, -1D, 1D) * DSSTatistiche.Tables(0).Rows(i)("Caricato"))
                 ElseIf strCodiceConto = "COMG" Then
-                    DblTotQtaEntrataConto3 = (DblTotQtaEntrataConto3 + +DSSTatistiche.Tables(0).Rows(i)("Caricato"))
+                    DblTotQtaEntrataConto3 = (DblTotQtaEntrataConto3 + If(intIDTipoDoc = 12, -1D, 1D) * DSSTatistiche.Tables(0).Rows(i)("Caricato"))
                 ElseIf strCodiceConto = "USOINT" Then
-                    DblTotQtaEntrataConto4 = (DblTotQtaEntrataConto4 + +DSSTatistiche.Tables(0).Rows(i)("Caricato"))
+                    DblTotQtaEntrataConto4 = (DblTotQtaEntrataConto4 + If(intIDTipoDoc = 12, -1D, 1D) * DSSTatistiche.Tables(0).Rows(i)("Caricato"))
                 ElseIf strCodiceConto = "InVisione" Then
-                    DblTotQtaEntrataConto5 = (DblTotQtaEntrataConto5 + +DSSTatistiche.Tables(0).Rows(i)("Caricato"))
+                    DblTotQtaEntrataConto5 = (DblTotQtaEntrataConto5 + If(intIDTipoDoc = 12, -1D, 1D) * DSSTatistiche.Tables(0).Rows(i)("Caricato"))
                 End If
 
             ElseIf strTipoMovimento = "SCARICO" Then
