@@ -421,9 +421,12 @@ Partial Public Class FrmStatisticheArticoli
         If Len2(Me.txtNumArt.Text) = 0 = True Then
             Filtro_NumArt = 0
         Else
-            ' Text that is not a number makes Convert.ToInt32 throw here, before the Try block, so
-            ' the message box below does not report it.
-            Filtro_NumArt = Convert.ToInt32(Me.txtNumArt.Text)
+            ' Text that is not a whole number within Integer range is reported to the user here,
+            ' before the Try block, and the reload is skipped.
+            If Not Integer.TryParse(Me.txtNumArt.Text, Filtro_NumArt) Then
+                MessageBox.Show("Numero articoli non valido.", "Statistiche articoli", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
         End If
 
         ' Today's date with the time cut off is passed on its own, apart from the

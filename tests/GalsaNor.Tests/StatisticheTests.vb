@@ -62,6 +62,23 @@ Public Class StatisticheTests
         End Using
     End Sub
 
+    ' Job: an article count that is not a whole number ("12," as the box's key filter lets through) is
+    ' reported in a message box and the statistics stay loaded, instead of an unhandled error.
+    <Fact>
+    Public Sub NumeroArticoliNonValidoSegnalato()
+        Mod_CreaFileConfig.strCartellaArchivio = "Configurazione"
+        Using r As New RispostaModali
+            Dim frm As New FrmStatisticheArticoli
+            frm.Show()
+            Attendi(Function() frm.dgStatistiche.DataSource IsNot Nothing)
+            frm.txtNumArt.Text = "12,"
+            Attendi(Function() r.Testi.Count > 0, 5)
+            frm.Close()
+            ' The warning box (its text is drawn, not a control's, so only caption and button show here).
+            Assert.Equal("Statistiche articoli: OK", r.Testi.Single())
+        End Using
+    End Sub
+
     ' Job: with the accounting tables and default accounts the panel's start makes (Update_Contabilità),
     ' a DDT of two article rows saved in Form_Documenti as the panel opens it shows both unloads in the statistics.
     <Fact>
