@@ -407,9 +407,10 @@ ORDER BY Descrizione, CodiceArticolo, IDArticolo {10}
                 strPeriodoDiRiferimento = "Fino alla data " & dataRiferimento.ToString("dd/MM/yyyy")
             Case "FiltraFinoAllAnno"
                 Dim annoConsentito As Integer
-                ' Non-numeric text or a year before 1900 falls back to the current year, which is
+                ' Non-numeric text or a year before 1900 or beyond the last year DateTime supports
+                ' falls back to the current year, which is
                 ' written back into the combo. The cutoff is the last day of that year.
-                If Not Integer.TryParse(cmbAnno1.Text, annoConsentito) OrElse annoConsentito < 1900 Then
+                If Not Integer.TryParse(cmbAnno1.Text, annoConsentito) OrElse annoConsentito < 1900 OrElse annoConsentito > DateTime.MaxValue.Year Then
                     annoConsentito = Date.Today.Year
                     cmbAnno1.Text = annoConsentito.ToString()
                 End If
