@@ -109,7 +109,7 @@ Partial Public Class Frm_Inventario
                 FiltraRecord(False)
                 If (dgInventario.RowCount <> 0) Then
                     dgInventario.Rows(0).Selected = False
-                    dgInventario.Rows(intidRigaArt).Selected = True
+                    dgInventario.Rows(Math.Min(intidRigaArt, dgInventario.RowCount - 1)).Selected = True
                 End If
             End If
         Else
@@ -561,6 +561,10 @@ Partial Public Class Frm_Inventario
                 FiltraRecord(False)
             End If
         Catch ex As Exception
+            MessageBox.Show("Errore durante la selezione del nominativo." & vbCrLf & ex.Message, _
+                            "Inventario di magazzino", _
+                            MessageBoxButtons.OK, _
+                            MessageBoxIcon.Error)
 
         End Try
     End Sub
