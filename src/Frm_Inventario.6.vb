@@ -35,7 +35,7 @@ Partial Public Class Frm_Inventario
 
                 If indexArticolo_Rif > 0 Then
 
-                    Dim dllArticolo = New Form_Articoli
+                    Using dllArticolo As New Form_Articoli
 
                     ' The form is already created when the privilege check runs; if the check
                     ' fails the method returns and the form is never shown.
@@ -55,6 +55,7 @@ Partial Public Class Frm_Inventario
                     dllArticolo.FIltraArticolo(indexArticolo)
                     dllArticolo.MOdalitaMOdificaInDocumento()
                     dllArticolo.ShowDialog()
+                    End Using
 
                 Else
                     MessageBoxAutoClose.Show("L'articolo non è più disponibile ", "Attenzione")
@@ -90,9 +91,10 @@ Partial Public Class Frm_Inventario
 
                     ' The movements window receives only the article id and the backup choice. It
                     ' is modal, so the inventory grid is not touched while it is open.
-                    Dim dlgMov As New MovimPerMag(indexArticolo, BckUsBck_seAttivo)
+                    Using dlgMov As New MovimPerMag(indexArticolo, BckUsBck_seAttivo)
                     dlgMov.Owner = Me
                     dlgMov.ShowDialog()
+                    End Using
                 End If
 
             End If
