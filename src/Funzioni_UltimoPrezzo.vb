@@ -53,16 +53,16 @@ Module Funzioni_UltimoPrezzo
 
     ''' <summary>
     ''' Unlike the price and VAT lookups, the discount is read from MovimentazioneArticoli alone,
-    ''' filtered by that table's own IDAnagrafica and IDArticolo, with no TOP or ORDER BY, so it
-    ''' does not go through the detail row the price came from.
+    ''' filtered by that table's own IDAnagrafica and IDArticolo, taking the highest IDDocumento,
+    ''' so it does not go through the detail row the price came from.
     ''' </summary>
     Public Function SQL_UltimoSconto1_FatturaFornitore(ByVal intIDFornitore As Integer, ByVal intIDArticolo As Integer, UltimaDataFatt As String, strUltimoNumFatt As String) As Decimal
 
         Dim MyQueryPrezzo As String
 
-        MyQueryPrezzo = "SELECT Sconto1 " &
+        MyQueryPrezzo = "SELECT TOP (1) Sconto1 " &
           "FROM  MovimentazioneArticoli " &
-          "WHERE (IDAnagrafica = '" & intIDFornitore & "') AND (IDArticolo = '" & intIDArticolo & "') AND (DataFattFornitore = '" & FormattaDataISO(UltimaDataFatt) & "') AND (NumFattFornitore = '" & Replace(strUltimoNumFatt, "'", "''") & "')"
+          "WHERE (IDAnagrafica = '" & intIDFornitore & "') AND (IDArticolo = '" & intIDArticolo & "') AND (DataFattFornitore = '" & FormattaDataISO(UltimaDataFatt) & "') AND (NumFattFornitore = '" & Replace(strUltimoNumFatt, "'", "''") & "') ORDER BY IDDocumento DESC"
         SQL_UltimoSconto1_FatturaFornitore = CDec(cl._sqlScalar_dbl(MyQueryPrezzo))
 
     End Function
@@ -76,9 +76,9 @@ Module Funzioni_UltimoPrezzo
 
         Dim MyQueryPrezzo As String
 
-        MyQueryPrezzo = "SELECT Sconto2 " &
+        MyQueryPrezzo = "SELECT TOP (1) Sconto2 " &
           "FROM  MovimentazioneArticoli " &
-          "WHERE (IDAnagrafica = '" & intIDFornitore & "') AND (IDArticolo = '" & intIDArticolo & "') AND (DataFattFornitore = '" & FormattaDataISO(UltimaDataFatt) & "') AND (NumFattFornitore = '" & Replace(strUltimoNumFatt, "'", "''") & "')"
+          "WHERE (IDAnagrafica = '" & intIDFornitore & "') AND (IDArticolo = '" & intIDArticolo & "') AND (DataFattFornitore = '" & FormattaDataISO(UltimaDataFatt) & "') AND (NumFattFornitore = '" & Replace(strUltimoNumFatt, "'", "''") & "') ORDER BY IDDocumento DESC"
         SQL_UltimoSconto2_FatturaFornitore = CDec(cl._sqlScalar_dbl(MyQueryPrezzo))
 
     End Function
@@ -87,9 +87,9 @@ Module Funzioni_UltimoPrezzo
 
         Dim MyQueryPrezzo As String
 
-        MyQueryPrezzo = "SELECT Sconto3 " &
+        MyQueryPrezzo = "SELECT TOP (1) Sconto3 " &
           "FROM  MovimentazioneArticoli " &
-          "WHERE (IDAnagrafica = '" & intIDFornitore & "') AND (IDArticolo = '" & intIDArticolo & "') AND (DataFattFornitore = '" & FormattaDataISO(UltimaDataFatt) & "') AND (NumFattFornitore = '" & Replace(strUltimoNumFatt, "'", "''") & "')"
+          "WHERE (IDAnagrafica = '" & intIDFornitore & "') AND (IDArticolo = '" & intIDArticolo & "') AND (DataFattFornitore = '" & FormattaDataISO(UltimaDataFatt) & "') AND (NumFattFornitore = '" & Replace(strUltimoNumFatt, "'", "''") & "') ORDER BY IDDocumento DESC"
         SQL_UltimoSconto3_FatturaFornitore = CDec(cl._sqlScalar_dbl(MyQueryPrezzo))
 
     End Function
@@ -98,9 +98,9 @@ Module Funzioni_UltimoPrezzo
 
         Dim MyQueryPrezzo As String
 
-        MyQueryPrezzo = "SELECT Sconto4 " &
+        MyQueryPrezzo = "SELECT TOP (1) Sconto4 " &
           "FROM  MovimentazioneArticoli " &
-          "WHERE (IDAnagrafica = '" & intIDFornitore & "') AND (IDArticolo = '" & intIDArticolo & "') AND (DataFattFornitore = '" & FormattaDataISO(UltimaDataFatt) & "') AND (NumFattFornitore = '" & Replace(strUltimoNumFatt, "'", "''") & "')"
+          "WHERE (IDAnagrafica = '" & intIDFornitore & "') AND (IDArticolo = '" & intIDArticolo & "') AND (DataFattFornitore = '" & FormattaDataISO(UltimaDataFatt) & "') AND (NumFattFornitore = '" & Replace(strUltimoNumFatt, "'", "''") & "') ORDER BY IDDocumento DESC"
         SQL_UltimoSconto4_FatturaFornitore = CDec(cl._sqlScalar_dbl(MyQueryPrezzo))
 
     End Function
@@ -115,9 +115,9 @@ Module Funzioni_UltimoPrezzo
 
         Dim MyQueryPrezzo As String
 
-        MyQueryPrezzo = "SELECT Sconto5 " &
+        MyQueryPrezzo = "SELECT TOP (1) Sconto5 " &
           "FROM  MovimentazioneArticoli " &
-          "WHERE (IDAnagrafica = '" & intIDFornitore & "') AND (IDArticolo = '" & intIDArticolo & "') AND (DataFattFornitore = '" & FormattaDataISO(UltimaDataFatt) & "') AND (NumFattFornitore = '" & Replace(strUltimoNumFatt, "'", "''") & "')"
+          "WHERE (IDAnagrafica = '" & intIDFornitore & "') AND (IDArticolo = '" & intIDArticolo & "') AND (DataFattFornitore = '" & FormattaDataISO(UltimaDataFatt) & "') AND (NumFattFornitore = '" & Replace(strUltimoNumFatt, "'", "''") & "') ORDER BY IDDocumento DESC"
         SQL_UltimoSconto5_FatturaFornitore = CDec(cl._sqlScalar_dbl(MyQueryPrezzo))
 
     End Function
