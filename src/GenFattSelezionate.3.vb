@@ -157,8 +157,11 @@ Partial Public Class GenFattSelezionate
         sqlCmd.Parameters.AddWithValue("@Note", strNote)
 
         sqlConn.Open()
-        sqlCmd.ExecuteNonQuery()
-        sqlConn.Close()
+        Try
+            sqlCmd.ExecuteNonQuery()
+        Finally
+            sqlConn.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -245,23 +248,23 @@ Partial Public Class GenFattSelezionate
             Dim token As String = Trim(_ricavaTag(postResult, "token"))
             ' The token is stored before the return code is checked, so it is recorded even for
             ' rejected uploads. Single quotes are doubled to fit inside the SQL literal.
-            cl._sql_comando("UPDATE TabElencoFatturePA SET [token] = '" & token.Replace("'", "''") & "' WHERE IDDocumento = '" & intIDDocumento & "'", "")
+            cl._sql_comando("UPDATE TabElencoFatturePA SET [token] = '" & token.Replace("'", "''") & "' WHERE IDDocumento = '" & intIDDoc & "'", "")
             Select Case _returnCodeError
                 ' Code 0 marks the row as sent. For loadDocument, a getStatus call with the new
                 ' token fetches status and status_desc, and both are stored.
                 Case 0
-                    cl._sql_comando("UPDATE TabElencoFatturePA SET [XMLInviato] = 'True' WHERE IDDocumento = '" & intIDDocumento & "'", "")
+                    cl._sql_comando("UPDATE TabElencoFatturePA SET [XMLInviato] = 'True' WHERE IDDocumento = '" & intIDDoc & "'", "")
                     If actioone = "loadDocument" Then
                         postResult = _postXMLFattPro(apikey, eencod, "getStatus", token)
                         Dim statusStringa As String = Trim(_ricavaTag(postResult, "status"))
                         Dim status_desc As String = Trim(_ricavaTag(postResult, "status_desc"))
-                        cl._sql_comando("UPDATE TabElencoFatturePA SET [status] = '" & statusStringa.Replace("'", "''") & "' WHERE IDDocumento = '" & intIDDocumento & "'", "")
-                        cl._sql_comando("UPDATE TabElencoFatturePA SET [status_desc] = '" & status_desc.Replace("'", "''") & "' WHERE IDDocumento = '" & intIDDocumento & "'", "")
+                        cl._sql_comando("UPDATE TabElencoFatturePA SET [status] = '" & statusStringa.Replace("'", "''") & "' WHERE IDDocumento = '" & intIDDoc & "'", "")
+                        cl._sql_comando("UPDATE TabElencoFatturePA SET [status_desc] = '" & status_desc.Replace("'", "''") & "' WHERE IDDocumento = '" & intIDDoc & "'", "")
                     End If
                 ' Code 9 still marks the row as sent, but adds an entry to the error log so the
                 ' user sees it was accepted with errors.
                 Case 9
-                    cl._sql_comando("UPDATE TabElencoFatturePA SET [XMLInviato] = 'True' WHERE IDDocumento = '" & intIDDocumento & "'", "")
+                    cl._sql_comando("UPDATE TabElencoFatturePA SET [XMLInviato] = 'True' WHERE IDDocumento = '" & intIDDoc & "'", "")
                     Dim testoAllarme As String = Trim(clFatt.strDescrizioneDoc) & vbCrLf & "Inviata alla piattaforma con errori " & vbCrLf
                     CreaFileLogErrori(testoAllarme)
                 ' Any other code leaves XMLInviato unchanged and logs the service description
