@@ -60,8 +60,8 @@ Partial Public Class GenFattSelezionate
         Dim _strTipologiaSoggetto As String = Trim(cl.sqlScalar_str("SELECT Descrizione FROM Tab_TipologiaSoggetto WHERE IDTipologia= '" & _IDTipologiaSoggetto & "'"))
 
         ' The recipient code checks form one ElseIf chain, so at most one message comes out of it.
-        ' FPA12 needs exactly 6 characters: "ABC1234" (7) fails. FPR12 needs at least 7: "ABCDEF"
-        ' (6) fails. Longer FPR12 codes pass this length test.
+        ' FPA12 needs exactly 6 characters: "ABC1234" (7) fails. FPR12 needs exactly 7: "ABCDEF"
+        ' (6) fails, and so do longer FPR12 codes.
         If Len2(_strCodUfficioPA) = 0 Then
             strErroriDatiInseriti.Append("- Codice Destinatario non inserito")
             strErroriDatiInseriti.Append(vbCrLf)
@@ -70,7 +70,7 @@ Partial Public Class GenFattSelezionate
             strErroriDatiInseriti.Append("- Codice Destinatario non corretto: per la pubblica amministrazione il codice destinatario è di 6 cifre")
             strErroriDatiInseriti.Append(vbCrLf)
             bitDatiCompleti = False
-        ElseIf _FormatoTrasmissione = "FPR12" And Len2(_strCodUfficioPA) < 7 Then
+        ElseIf _FormatoTrasmissione = "FPR12" And Len2(_strCodUfficioPA) <> 7 Then
             strErroriDatiInseriti.Append("- Codice Destinatario non corretto: per i privati il codice destinatario è di 7 cifre")
             strErroriDatiInseriti.Append(vbCrLf)
             bitDatiCompleti = False
@@ -460,7 +460,8 @@ Partial Public Class GenFattSelezionate
     ''' default.
     ''' </summary>
     Private Sub txtNumProgressivoFIle_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNumProgressivoFIle.Validated
-        If Len2(txtNumProgressivoFIle.Text) = 0 Then
+        Dim _numDigitato As Integer
+        If Len2(txtNumProgressivoFIle.Text) = 0 OrElse Not Integer.TryParse(txtNumProgressivoFIle.Text, _numDigitato) Then
             txtNumProgressivoFIle.Text = intIDnumProgressivo
         Else
             'verifica che non sia gia stato utilizzato
@@ -629,6 +630,7 @@ Partial Public Class GenFattSelezionate
             Console.WriteLine(objFile.Name)
 
         Loop
+        objFile.Close()
         Console.ReadLine()
 
     End Sub
