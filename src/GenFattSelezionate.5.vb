@@ -477,6 +477,7 @@ Partial Public Class GenFattSelezionate
                     End If
                     numLinea += 1
                 End While
+                rsOADet.Close()
                 DatiOrdiAcq.IdDocumento = strNumDocIncl
 
                 ' Optional fields are copied only when non-empty; the date must parse with CDate,
@@ -647,6 +648,7 @@ Partial Public Class GenFattSelezionate
                     End If
                     numLinea5 += 1
                 End While
+                rsDDTDet.Close()
 
                 DatiDDT.NumeroDDT = strNumDocIncl
 
@@ -658,6 +660,7 @@ Partial Public Class GenFattSelezionate
                 DatiGenBody.DatiDDT = DatiDDTs
             End If
         End While
+        rsDocIncl.Close()
 
 
         'Fine Dati DDT/Ordini dei campi DatiGeneraliDocumento
@@ -961,10 +964,17 @@ Partial Public Class GenFattSelezionate
                         DettLine.Descrizione = strDescrizioneLinea
                     Else
                         ' Any other case (intUltimaRiga when there are several real rows, or row 0
-                        ' when intUltimaRiga stayed 0) appends strContaDescLotti after the
-                        ' description and resets it, so the lots text is used once.
-                        strDescrizioneLinea = SafeXmlDescrizioneFattura(StrDescr & strSeparatore & strContaDescLotti, strSeparatore)
+                        ' when intUltimaRiga stayed 0) puts the buffered descriptive rows before the
+                        ' description, appends strContaDescLotti after it and resets both, so each
+                        ' text is used once.
+                        Dim StrDescrPrecedenti As String = ""
+                        For Each SingolaRiga In arrListaDescrizioniLineeFattura
+                            Dim SingolaRigaDescrizione As String = SafeXmlDescrizioneFattura(SingolaRiga, strSeparatore)
+                            If VerificaLunghezzaNulla.Len2(SingolaRigaDescrizione) <> 0 Then StrDescrPrecedenti = StrDescrPrecedenti & SingolaRigaDescrizione & strSeparatore
+                        Next
+                        strDescrizioneLinea = SafeXmlDescrizioneFattura(StrDescrPrecedenti & StrDescr & strSeparatore & strContaDescLotti, strSeparatore)
                         DettLine.Descrizione = strDescrizioneLinea
+                        arrListaDescrizioniLineeFattura.Clear()
                         arrListaDescrizioniLotti.Clear()
                         strContaDescLotti = Nothing
                     End If
@@ -1164,10 +1174,9 @@ Partial Public Class GenFattSelezionate
             'Gestione Ritenute al livello linea (caso linea di Enasarco) al 4.12.19
             If DS_Linee.Tables(0).Rows(contadini31)("CalcRitAcconto") IsNot DBNull.Value Then
 
-                ' Ritenuta is set to SI whenever the CalcRitAcconto column holds any value,
-                ' whatever that value is.
+                ' Ritenuta is set to SI when the CalcRitAcconto column holds true.
                 Dim boolCalcRitAcconto As Boolean = (DS_Linee.Tables(0).Rows(contadini31)("CalcRitAcconto"))
-                DettLine.Ritenuta = "SI"
+                If boolCalcRitAcconto Then DettLine.Ritenuta = "SI"
             End If
 
             'Natura

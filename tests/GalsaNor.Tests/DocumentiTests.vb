@@ -327,6 +327,59 @@ Public Class DocumentiTests
         End Using
     End Sub
 
+    ' Job: the optimized e-invoice XML of an invoice whose rows carry no withholding (CalcRitAcconto False) and
+    ' a descriptive row before the last real row and one after it: no line is marked Ritenuta, and each text is kept.
+    <Fact>
+    Public Sub FatturaElettronicaXMLOttimizzataRigheDescrittive()
+        Using r As New RispostaModali
+            cl._sql_comando("UPDATE AZIENDA SET Denominazione = 'TDOC Azienda', PartitaIVA = '01234567890', CodiceFiscale = '01234567890', Indirizzo = 'Via Po 2', " &
+                            "Città = 'Torino', Cap = '10100', Provincia = 'TO', Nazione = 'Italia', CodStato = 'IT', CodRegimeFiscale = 'RF01' WHERE IDAzienda = " & intIDAziendaCorrente)
+            cl._sql_comando("INSERT INTO Tab_TipologiaSoggetto (Descrizione, Note) VALUES ('Società', 'TDOC2')")
+            Dim idTipologia = cl._sqlScalar_int("SELECT MAX(IDTipologia) FROM Tab_TipologiaSoggetto WHERE Note = 'TDOC2'", Nothing)
+            cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, Piva, CodiceFiscale, Indirizzo, Città, Provincia, Cap, Nazione, CodUfficioPA, IDTipologia) " &
+                            "VALUES ('TDOC Cliente XML2', '09876543217', '09876543217', 'Via Roma 1', 'Milano', 'MI', '20100', 'Italia', 'ABC1234', " & idTipologia & ")")
+            Dim idAnag = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA WHERE DescrizioneNominativo = 'TDOC Cliente XML2'", Nothing)
+            If cl._sqlScalar_int("SELECT COUNT(*) FROM TabCodificaFattPA WHERE Codifica = 'MP01'", Nothing) = 0 Then cl._sql_comando("INSERT INTO TabCodificaFattPA (Codifica, Descrizione, TipoCodifica) VALUES ('MP01', 'Contanti', 'MP')")
+            cl._sql_comando("INSERT INTO TabModalitaPagamento (IDModPagamento, TipoPagamento, descrizione) VALUES (9902, 'Contanti', 'TDOC Contanti 2')")
+            Dim id = RegistraTestata(2, "FIMM", idAnag, "TDOC Cliente XML2", 9104, 150D, 33D, 9902)
+            RegistraRiga(id, 2, "TDOC-R1", 22D, 1, 1, 100D)
+            RegistraRiga(id, 2, "TDOC-N1", 22D, 1, 1, 0D)
+            RegistraRiga(id, 2, "TDOC-R2", 22D, 1, 1, 50D)
+            RegistraRiga(id, 2, "TDOC-N2", 22D, 1, 1, 0D)
+            Dim codici = {"TDOC-R1", "TDOC-N1", "TDOC-R2", "TDOC-N2"}
+            For i = 0 To 3
+                cl._sql_comando("UPDATE TabDocumenti_Dettaglio SET CalcRitAcconto = 'False', nPos = " & (i + 1) & If(i Mod 2 = 1, ", IDTipologiaArticolo = 99", "") &
+                                " WHERE IDDocumento = " & id & " AND CodiceArticolo = '" & codici(i) & "'")
+            Next
+            Dim oggi = Date.Today
+            Dim gen As New GenFattSelezionate
+            gen.clFatt.RegistrafatturaPA(id, "Fattura Immediata", New Date(2026, 3, 10), "9104", False, False, oggi, oggi, 0, "", "", "", "",
+                                         "TP02", "", "I", "", "", "", "", "", "FPR12", "EUR", "", 0D, "", 0D, 0D, 0D, 0D, "", "", "", "", "TD01")
+            ' The optimized file asks for the document's causal.
+            cl._sql_comando("UPDATE TabElencoFatturePA SET CausaleFatturaPA = 'Vendita' WHERE IDDocumento = " & id)
+            Dim progressivo = cl._sqlScalar_int("SELECT NumProgressivo FROM TabElencoFatturePA WHERE IDDocumento = " & id, Nothing)
+            gen.CollectionDocSelect.Add(CStr(id))
+            gen.chkFIleOttimizzato.Checked = True
+            IO.Directory.CreateDirectory(Trim(_pathFileFattPA()))
+            Dim file = Trim(_pathFileFattPA()) & "\" & "IT01234567890_" & progressivo.ToString("00000") & ".xml"
+            If IO.File.Exists(file) Then IO.File.Delete(file)
+            Dim lavoro = GetType(GenFattSelezionate).GetMethod("BackGroundWorkerFatt_DoWork", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            lavoro.Invoke(gen, {gen.BackGroundWorkerFatt, New System.ComponentModel.DoWorkEventArgs(Nothing)})
+
+            Dim log = IO.Path.Combine(pathCartellaConfig(), "FileLog", "ErrFatturaElettr.log")
+            Assert.True(IO.File.Exists(file), String.Join(" | ", r.Testi) & If(IO.File.Exists(log), IO.File.ReadAllText(log), ""))
+            Dim x As New Xml.XmlDocument
+            x.Load(file)
+            Dim linee = x.DocumentElement.SelectNodes("FatturaElettronicaBody/DatiBeniServizi/DettaglioLinee")
+            Assert.Equal(2, linee.Count)
+            Assert.Empty(x.DocumentElement.SelectNodes("FatturaElettronicaBody/DatiBeniServizi/DettaglioLinee/Ritenuta").Cast(Of Xml.XmlNode)())
+            Dim ultima = linee(1).SelectSingleNode("Descrizione").InnerText
+            Assert.Contains("Articolo TDOC-N1", ultima)
+            Assert.Contains("Articolo TDOC-R2", ultima)
+            Assert.Contains("Articolo TDOC-N2", ultima)
+        End Using
+    End Sub
+
     ' Job: the chart of accounts' "Nuovo" with a base account as the current row (DlgTipoConto as the panel's menu opens it):
     ' RegistraConto opens with the row's section and type, and the account typed there is saved.
     <Fact>
