@@ -73,6 +73,7 @@ Partial Public Class GenFattSelezionate
             xmlDoc.Save(pathAndFIleXML)
         Catch e As Exception
             Console.WriteLine(e.Message)
+            Throw
         End Try
     End Sub
     Public Shared Sub SignXml(xmlDoc As XmlDocument, Key As RSA)
@@ -155,6 +156,7 @@ Partial Public Class GenFattSelezionate
             _CodRifAmministrativoCedente = rsPA.Item("CodRifAmministrativoCedente").ToString
 
         End While
+        rsPA.Close()
 
 
     End Sub
@@ -241,8 +243,11 @@ Module ModFatturaPro
             writer1.Close()
 
             'Get fattPro response
-            Dim reader1 As New StreamReader(oHTTPRequest.GetResponse.GetResponseStream)
-            responseData = reader1.ReadToEnd
+            Using response1 As WebResponse = oHTTPRequest.GetResponse
+                Using reader1 As New StreamReader(response1.GetResponseStream)
+                    responseData = reader1.ReadToEnd
+                End Using
+            End Using
 
 
             _ApiKeyFattPro = _ricavaTag(responseData, "key")
@@ -422,11 +427,14 @@ Module ModFatturaPro
 
         stream.Close()
 
-        Dim response As Net.WebResponse = oHTTPRequest.GetResponse()
+        Using response As Net.WebResponse = oHTTPRequest.GetResponse()
 
-        stream = response.GetResponseStream()
+            stream = response.GetResponseStream()
 
-        Return (New StreamReader(stream)).ReadToEnd
+            Using reader As New StreamReader(stream)
+                Return reader.ReadToEnd
+            End Using
+        End Using
 
 
     End Function
