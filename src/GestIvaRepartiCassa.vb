@@ -70,9 +70,10 @@ Public Class GestIvaRepartiCassa
             End Using
 
         Catch ex As Exception
-            ' After an error the function ends without a Return and gives the Integer default 0,
-            ' which the duplicate checks read as no matching rows.
+            ' After an error the exception is passed on to the caller, so a failed count is never
+            ' read as no matching rows.
             Console.WriteLine(ex.Message)
+            Throw
 
         End Try
 
@@ -112,8 +113,9 @@ Public Class GestIvaRepartiCassa
                 Return lastMax
 
             Catch ex As Exception
-                ' On error the function falls through and returns 0.
+                ' On error the exception is passed on to the caller.
                 Console.WriteLine(ex.Message)
+                Throw
             End Try
         End Using
 
@@ -136,7 +138,12 @@ Public Class GestIvaRepartiCassa
         Dim intDatoId As Integer
         ' For code 4 this counts rows with "WHERE IDCodiceIva = '4'". Any count above zero stops
         ' the insert, keeping one department per VAT code.
-        intDatoId = SQL_ContaRecord_ARTICOLI_REPARTI("WHERE IDCodiceIva = '" & (intIDCodIva) & "'")
+        Try
+            intDatoId = SQL_ContaRecord_ARTICOLI_REPARTI("WHERE IDCodiceIva = '" & (intIDCodIva) & "'")
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Return
+        End Try
 
         If intDatoId > 0 Then
             MessageBox.Show("Un codice iva può essere associato ad un solo reparto.",
@@ -150,7 +157,12 @@ Public Class GestIvaRepartiCassa
         ' reading the VAT table.
         decAliqIva = Mod_TabCodiciIva.SQL_RicavaAliqIva(intIDCodIva) 'ricava l'aliquota iva del codice iva selezionato
         'ricava il prossimo numero disponibile
-        intReparto = SQL_NuovoNumeroReparto()
+        Try
+            intReparto = SQL_NuovoNumeroReparto()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Return
+        End Try
 
         ' Inserisci writes the row, reloads the grid and selects the new row.
         Call Inserisci(intReparto, intIDCodIva, decAliqIva) 'inserisce nella tabella il nuovo reparto presente nella combobox
@@ -228,10 +240,14 @@ Public Class GestIvaRepartiCassa
         connection = New SqlConnection(DB_connessione.GetConnectionString())
         adapter = New SqlDataAdapter(strsql, connection)
 
-        connection.Open()
-        ' The table name given here is the one VisReparti uses as DataMember.
-        adapter.Fill(dataset, "ARTICOLI_REPARTI")
-        connection.Close()
+        Try
+            connection.Open()
+            ' The table name given here is the one VisReparti uses as DataMember.
+            adapter.Fill(dataset, "ARTICOLI_REPARTI")
+            connection.Close()
+        Finally
+            connection.Dispose()
+        End Try
         Return dataset
     End Function
 
@@ -300,16 +316,22 @@ Public Class GestIvaRepartiCassa
             Dim Comand As SqlCommand
 
             cn = New SqlConnection(DB_connessione.GetConnectionString())
-            cn.Open()
+            Try
+                cn.Open()
 
-            ' For ID 12 the statement is "DELETE FROM ARTICOLI_REPARTI  WHERE ID = '12'".
-            cnString = "DELETE FROM ARTICOLI_REPARTI  WHERE ID = '" + CType(strID, String) + "'"
+                ' For ID 12 the statement is "DELETE FROM ARTICOLI_REPARTI  WHERE ID = '12'".
+                cnString = "DELETE FROM ARTICOLI_REPARTI  WHERE ID = '" + CType(strID, String) + "'"
 
-            Comand = New SqlCommand(cnString, cn)
+                Comand = New SqlCommand(cnString, cn)
 
-            Comand.ExecuteNonQuery()
+                Comand.ExecuteNonQuery()
 
-            cn.Close()
+                cn.Close()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            Finally
+                cn.Close()
+            End Try
 
             ' Reloading removes the deleted row from the grid.
             Call VisReparti()
@@ -338,7 +360,7 @@ Public Class GestIvaRepartiCassa
             connection.Open()
             ' When no row matches, ExecuteScalar returns Nothing and the result is 0. Otherwise
             ' the query runs again and the first row's NumReparto is converted. Errors are
-            ' swallowed and also return 0.
+            ' passed on to the caller after the connection is closed.
             If command.ExecuteScalar = Nothing Then
                 datoID = 0
             Else
@@ -346,7 +368,9 @@ Public Class GestIvaRepartiCassa
             End If
             connection.Close()
         Catch ex As Exception
-
+            Throw
+        Finally
+            connection.Close()
         End Try
         Return datoID
     End Function
@@ -360,8 +384,8 @@ Public Class GestIvaRepartiCassa
 
         Try
             connection.Open()
-            ' This follows the same pattern as SQL_Seleziona_NumReparto: no matching row or an
-            ' error gives 0, otherwise the stored IDCodiceIva is returned.
+            ' This follows the same pattern as SQL_Seleziona_NumReparto: no matching row gives 0,
+            ' an error is passed on to the caller, otherwise the stored IDCodiceIva is returned.
             If command.ExecuteScalar = Nothing Then
                 datoID = 0
             Else
@@ -369,7 +393,9 @@ Public Class GestIvaRepartiCassa
             End If
             connection.Close()
         Catch ex As Exception
-
+            Throw
+        Finally
+            connection.Close()
         End Try
         Return datoID
     End Function
@@ -420,8 +446,8 @@ Public Class GestIvaRepartiCassa
                         Return
                     End If
                     'verifica che il numero nn sia zero
-                    If strValCella = "0" Then
-                        ' Department number 0 is refused by comparing the text with "0".
+                    If strValCella.Trim("0"c, ","c, "."c) = "" Then
+                        ' Department number 0 is refused when the text holds only zeros and separators.
                         dgReparti(columnIndex, rowIndex).Value = FormatNumber(txtValoreCella.Text, 0)
                         Return
                     End If
@@ -484,7 +510,7 @@ Public Class GestIvaRepartiCassa
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub

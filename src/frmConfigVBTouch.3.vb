@@ -448,7 +448,7 @@ Partial Public Class frmConfigVBTouch
     ''' <summary>
     ''' Counts department rows matching strCondiz, which is added as-is after the table name, so it
     ''' must be empty or start with WHERE. If anything throws, the message goes to the console and
-    ''' the function returns 0, so a duplicate check that hits an error lets the change through.
+    ''' the error is passed on, so a duplicate check that hits an error never reads it as no rows.
     ''' </summary>
     Public Function SQL_ContaRecord_ARTICOLI_REPARTI(ByVal strCondiz As String) As Integer
         Try
@@ -466,13 +466,14 @@ Partial Public Class frmConfigVBTouch
             End Using
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            Throw
         End Try
     End Function
 
     ''' <summary>
     ''' Next department number is the highest stored one plus 1, so numbers 1, 2 and 5 give 6; gaps
     ''' are never reused. An empty table makes MAX return NULL, which comes back as DBNull and gives
-    ''' 1. On error the message is printed and 0 is returned.
+    ''' 1. On error the message is printed and the error is passed on.
     ''' </summary>
     Public Function SQL_NuovoNumeroReparto() As Integer
         Dim sSQL As String
@@ -494,6 +495,7 @@ Partial Public Class frmConfigVBTouch
                 Return intNumReparto
             Catch ex As Exception
                 Console.WriteLine(ex.Message)
+                Throw
             End Try
         End Using
     End Function
@@ -510,7 +512,14 @@ Partial Public Class frmConfigVBTouch
 
         intIDCodIva = Convert.ToInt32(Me.cmbCodiceIVA.SelectedValue)
 
-        If SQL_ContaRecord_ARTICOLI_REPARTI("WHERE IDCodiceIva = '" & intIDCodIva & "'") > 0 Then
+        Dim intContaIva As Integer
+        Try
+            intContaIva = SQL_ContaRecord_ARTICOLI_REPARTI("WHERE IDCodiceIva = '" & intIDCodIva & "'")
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Exit Sub
+        End Try
+        If intContaIva > 0 Then
             MessageBox.Show("Un codice iva può essere associato ad un solo reparto.", "ATTENZIONE: Codice Iva già associato!", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             Exit Sub
@@ -520,7 +529,12 @@ Partial Public Class frmConfigVBTouch
         ' on the owner's button.
         aliqIva = Mod_TabCodiciIva.SQL_RicavaAliqIva(intIDCodIva)
 
-        intNumRep = SQL_NuovoNumeroReparto()
+        Try
+            intNumRep = SQL_NuovoNumeroReparto()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Exit Sub
+        End Try
 
         Me.Inserisci(intNumRep, intIDCodIva, aliqIva)
 
@@ -599,9 +613,13 @@ Partial Public Class frmConfigVBTouch
         Dim dbConn As New SqlConnection(GetConnectionString())
         Dim sqlDA As SqlDataAdapter = New SqlDataAdapter(sSQL, dbConn)
         Dim GestDS As New DataSet
-        dbConn.Open()
-        sqlDA.Fill(GestDS, "ARTICOLI_REPARTI")
-        dbConn.Close()
+        Try
+            dbConn.Open()
+            sqlDA.Fill(GestDS, "ARTICOLI_REPARTI")
+            dbConn.Close()
+        Finally
+            dbConn.Dispose()
+        End Try
 
         Return GestDS
     End Function
@@ -667,6 +685,7 @@ Partial Public Class frmConfigVBTouch
             'ELIMINAZIONE DEL RECORD DAL DB
             Dim dbConn As SqlConnection
             dbConn = New SqlConnection(GetConnectionString())
+            Try
             dbConn.Open()
             ' The delete matches on NumReparto rather than ID, so the number-uniqueness check in
             ' the edit handler is what keeps this to one row.
@@ -674,7 +693,12 @@ Partial Public Class frmConfigVBTouch
             Dim cmd As SqlCommand
             cmd = New SqlCommand(sSQL, dbConn)
             cmd.ExecuteNonQuery()
-            dbConn.Close()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+                Exit Sub
+            Finally
+                dbConn.Close()
+            End Try
 
             If Me.Owner.Name = "VBTouch_Screen" Then
                 If intNumReparto = 1 Then
@@ -705,7 +729,7 @@ Partial Public Class frmConfigVBTouch
 
     ''' <summary>
     ''' Returns the NumReparto from the first row matching strCondiz, or 0 when the query yields
-    ''' nothing or any error occurs. The condition is added as given, so it must start with WHERE.
+    ''' nothing; an error is passed on after the connection is closed. The condition is added as given, so it must start with WHERE.
     ''' </summary>
     Public Function SQL_Seleziona_NumReparto(ByVal strCondiz As String) As Integer
 
@@ -728,6 +752,9 @@ Partial Public Class frmConfigVBTouch
             dbConn.Close()
 
         Catch ex As Exception
+            Throw
+        Finally
+            dbConn.Close()
         End Try
 
         Return NumReparto
@@ -735,8 +762,8 @@ Partial Public Class frmConfigVBTouch
     End Function
 
     ''' <summary>
-    ''' Returns the IDCodiceIva from the first row matching strCondiz, with the same 0 fallback on
-    ''' no result or error as SQL_Seleziona_NumReparto.
+    ''' Returns the IDCodiceIva from the first row matching strCondiz, with the same 0 on no
+    ''' result and the same error handling as SQL_Seleziona_NumReparto.
     ''' </summary>
     Public Function SQL_Seleziona_IDCodiceIva(ByVal strCondiz As String) As Integer
 
@@ -759,6 +786,9 @@ Partial Public Class frmConfigVBTouch
             dbConn.Close()
 
         Catch ex As Exception
+            Throw
+        Finally
+            dbConn.Close()
         End Try
 
         Return iDCodiceIva
@@ -769,7 +799,7 @@ Partial Public Class frmConfigVBTouch
     ''' Validates and saves a grid edit as soon as the cell turns dirty. Column 1 changes the
     ''' department number and column 3 changes the VAT code. Each is checked against the other rows
     ''' before being written, and rejected values are put back in the cell. Any exception is
-    ''' ignored.
+    ''' shown to the user.
     ''' </summary>
     Private Sub dgReparti_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgReparti.CurrentCellDirtyStateChanged
         Try
@@ -817,7 +847,7 @@ Partial Public Class frmConfigVBTouch
                         Exit Sub
                     End If
 
-                    If valcellaCor = "0" Then
+                    If valcellaCor.Trim("0"c, ","c, "."c) = "" Then
                         dgReparti.Item(intColIndex, rigaIndex).Value = FormatNumber(txtValoreCella.Text, 0)
                         Exit Sub
                     End If
@@ -879,6 +909,7 @@ Partial Public Class frmConfigVBTouch
             End Select
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
