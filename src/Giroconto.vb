@@ -303,9 +303,9 @@ Public Class Giroconto
     ''' </summary>
     Public Sub INSERISCI_MOVIMENTI()
 
-        intAnnoCorr = CInt(DataDoc.Year)
-
         DataDoc = dteDataOperazione.Text
+
+        intAnnoCorr = CInt(DataDoc.Year)
         Dim DescOpe As String = Trim(txtDescOperazione.Text)
         Dim intRefNum As Integer = 0
         Dim intposizione As Integer = 0
@@ -425,12 +425,12 @@ Public Class Giroconto
 
     ''' <summary>
     ''' Runs the checks in order and stops at the first failure with a message and campiOK False.
-    ''' campiOK becomes True only after every check passes. The amount check compares the text
-    ''' exactly with "0,00".
+    ''' campiOK becomes True only after every check passes. The amount check rejects an empty box
+    ''' or an amount that parses as zero.
     ''' </summary>
     Sub controllaCampi()
         'Controlla che ci sia inserita la modalità di pagamento
-        If txtImporto.Text = "0,00" Then
+        If Len2(txtImporto.Text) = 0 OrElse CDec(txtImporto.Text) = 0 Then
             MessageBox.Show("Campo Importo obbligatorio!")
             txtImporto.Focus()
             campiOK = False
@@ -709,7 +709,7 @@ Public Class Giroconto
     ''' <summary>
     ''' The current text is saved before the list opens, because rebinding afterwards resets the
     ''' selection. If no bank was picked (intElementoSel is 0), the old text is put back; otherwise
-    ''' the picked id is selected. The account is then reloaded from intElementoSel. Exceptions are
+    ''' the picked id is selected and its account is reloaded from intElementoSel. Exceptions are
     ''' swallowed.
     ''' </summary>
     Private Sub btnBancaVersamento_Click(sender As Object, e As EventArgs) Handles btnBancaVersamento.Click
@@ -728,13 +728,13 @@ Public Class Giroconto
                 End If
             Else
                 cmbBancaVersamento.SelectedValue = intElementoSel
+                ContoAssociato_BancaVersamento(intElementoSel)
             End If
-            ContoAssociato_BancaVersamento(intElementoSel)
 
             'Verifica se è aperto il form Prima Nota Contabile
             ' e aggiorna il BindingNAvigator
             If VerificaFormAperto("PrimaNotaContabile") = True Then
-                Dim frmPrimaNotaContabile As New PrimaNotaContabile
+                Dim frmPrimaNotaContabile As PrimaNotaContabile = DirectCast(System.Windows.Forms.Application.OpenForms("PrimaNotaContabile"), PrimaNotaContabile)
                 frmPrimaNotaContabile.PopolaBanche()
                 frmPrimaNotaContabile.cmbNsBanca.Refresh()
                 frmPrimaNotaContabile.Refresh()
@@ -774,15 +774,14 @@ Public Class Giroconto
                 End If
             Else
                 cmbBancaPrelievo.SelectedValue = intElementoSel
+                ContoAssociato_BancaPrelievo(intElementoSel)
             End If
-
-            ContoAssociato_BancaPrelievo(intElementoSel)
 
 
             'Verifica se è aperto il form Prima Nota Contabile
             ' e aggiorna il BindingNAvigator
             If VerificaFormAperto("PrimaNotaContabile") = True Then
-                Dim frmPrimaNotaContabile As New PrimaNotaContabile
+                Dim frmPrimaNotaContabile As PrimaNotaContabile = DirectCast(System.Windows.Forms.Application.OpenForms("PrimaNotaContabile"), PrimaNotaContabile)
                 frmPrimaNotaContabile.PopolaBanche()
                 frmPrimaNotaContabile.cmbNsBanca.Refresh()
                 frmPrimaNotaContabile.Refresh()
@@ -908,6 +907,7 @@ Public Class Giroconto
     Private Sub btnApriElenco_Click(sender As Object, e As EventArgs) Handles btnApriElenco.Click
 
         'Tipo Conto
+        intElementoSel = 0
         AperturaForm.visTipoConto("", Me)
 
         PopolaDatiContoPredefinito(intElementoSel)
@@ -968,6 +968,7 @@ Public Class Giroconto
     Private Sub btnApriElenco2_Click(sender As Object, e As EventArgs) Handles btnApriElenco2.Click
 
         'Tipo Conto
+        intElementoSel = 0
         AperturaForm.visTipoConto("", Me)
 
         PopolaDatiContoPredefinito2(intElementoSel)

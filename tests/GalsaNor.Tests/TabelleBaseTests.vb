@@ -158,6 +158,29 @@ Public Class TabelleBaseTests
             Assert.Equal(prima + 2, cl._sqlScalar_int("SELECT COUNT(*) FROM TabPrimaNotaContabile", Nothing))
         End Using
     End Sub
+    ' Job: a giro transfer whose amount is a plain zero is refused and writes nothing; one dated in the previous
+    ' year is saved with that year.
+    <Fact>
+    Public Sub GirocontoImportoZeroEAnnoDellaData()
+        Using r As New RispostaModali
+            Dim cont As New ClScrittureContabili
+            cont.Update_Contabilità()
+            InserisciinTabBanche(True, "Banca giroconto anno", "IT60X0542811101000000123457", "X", "05428", "11101", "123457", "", 0, 0, "", "", "")
+            Dim prima = cl._sqlScalar_int("SELECT COUNT(*) FROM TabPrimaNotaContabile", Nothing)
+            Dim g As New Giroconto
+            g.popolaComboBox() : g.NuovoMovimento(New Form) : g.Show()
+            g.cmbPagamento.SelectedValue = 11
+            g.txtImporto.Text = "0"
+            g.btnConferma.PerformClick()
+            Assert.Equal(prima, cl._sqlScalar_int("SELECT COUNT(*) FROM TabPrimaNotaContabile", Nothing))
+            Dim anno = Today.Year - 1
+            g.dteDataOperazione.Value = New Date(anno, 6, 15)
+            g.txtImporto.Text = "80,00"
+            g.btnConferma.PerformClick()
+            Assert.Equal(prima + 2, cl._sqlScalar_int("SELECT COUNT(*) FROM TabPrimaNotaContabile", Nothing))
+            Assert.Equal(2, cl._sqlScalar_int("SELECT COUNT(*) FROM TabPrimaNotaContabile WHERE Anno = " & anno & " AND IDPrimaNotaContabile > " & (cl._sqlScalar_int("SELECT MAX(IDPrimaNotaContabile) FROM TabPrimaNotaContabile", Nothing) - 2), Nothing))
+        End Using
+    End Sub
     ' Job: an article with two components is saved, listed again by the article form and its bill
     ' of materials read.
     <Fact>
