@@ -20,8 +20,8 @@ Partial Public Class ImportaArticoli
     End Sub
 
     ''' <summary>
-    ''' Excel process IDs are recorded before the Application object exists, so that afterwards the
-    ''' one process absent from that record can be taken as the instance started here and killed. In
+    ''' Excel process IDs are recorded before the Application object exists, and the ID of the instance
+    ''' started here is also read from its window handle, so that afterwards only that one is killed. In
     ''' between, three cells of the file are written and saved, and A1 to A10 are read back into
     ''' txtCodExc.
     ''' </summary>
@@ -33,6 +33,9 @@ Partial Public Class ImportaArticoli
         Dim percorsoFile As String = Trim(txtPercorsoFile.Text)
 
         Dim oApp As New Microsoft.Office.Interop.Excel.Application
+        Dim oIDExcelAvviato As Integer
+        If oApp.Hwnd <> 0 Then GetWindowThreadProcessId(New IntPtr(oApp.Hwnd), oIDExcelAvviato)
+        Try
         Dim oBook As Microsoft.Office.Interop.Excel.Workbook = oApp.Workbooks.Add
         Dim oSheet As Microsoft.Office.Interop.Excel.Worksheet = oApp.ActiveSheet
         ' oBook is reassigned to the workbook opened from the path, so every later write, save and
@@ -109,11 +112,26 @@ Partial Public Class ImportaArticoli
 
         End If
 
+        If oIDExcelAvviato <> 0 Then oIDNuovoProcesso = oIDExcelAvviato
+        If oIDNuovoProcesso <> 0 Then
         newProcessoExcel = Process.GetProcessById(oIDNuovoProcesso)
         ' The instance is ended by killing its process, not by asking Excel to quit.
         newProcessoExcel.Kill()
+        End If
+
+        Catch
+            If oIDExcelAvviato <> 0 Then
+                Try
+                    Process.GetProcessById(oIDExcelAvviato).Kill()
+                Catch
+                End Try
+            End If
+            Throw
+        End Try
 
     End Sub
+
+    Private Declare Function GetWindowThreadProcessId Lib "user32" (ByVal hWnd As IntPtr, ByRef lpdwProcessId As Integer) As Integer
 
 
     Private Sub btnLeggiExcelEChiudiProcesso_Click(sender As Object, e As EventArgs) Handles btnLeggiExcelEChiudiProcesso.Click
@@ -125,12 +143,14 @@ Partial Public Class ImportaArticoli
         End If
 
         ' The button stays disabled for the whole synchronous run and is enabled again only after
-        ' the method returns.
+        ' the method ends.
         btnLeggiExcelEChiudiProcesso.Enabled = False
 
-        ScriviLeggiFileExcelEChiudiProcesso()
-
-        btnLeggiExcelEChiudiProcesso.Enabled = True
+        Try
+            ScriviLeggiFileExcelEChiudiProcesso()
+        Finally
+            btnLeggiExcelEChiudiProcesso.Enabled = True
+        End Try
 
     End Sub
 End Class

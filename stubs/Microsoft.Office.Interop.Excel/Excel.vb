@@ -21,6 +21,13 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
+        ''' <summary>No Excel window exists here, so its handle is 0.</summary>
+        Public ReadOnly Property Hwnd As Integer
+            Get
+                Return 0
+            End Get
+        End Property
+
         ''' <summary>No Excel process runs, so there is nothing to end.</summary>
         Public Sub Quit()
         End Sub
