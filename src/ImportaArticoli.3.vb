@@ -14,20 +14,31 @@ Partial Public Class ImportaArticoli
     ''' </summary>
     Sub LeggiFileExcel()
         Dim objApp As New Microsoft.Office.Interop.Excel.Application
-        Dim objBook As Microsoft.Office.Interop.Excel.Workbook =
-        objApp.Workbooks.Open("C:\Esempio.xlsx")
-        objBook.Activate()
-        ' Cells is indexed relative to the top-left cell of the range (A1), so Cells(3, 1) reaches
-        ' A3 even though the range itself spans only A1:A2.
-        Dim objSheet As Microsoft.Office.Interop.Excel.Range = objBook.Worksheets(1)("A1", "A2")
-        For rIndex As Object = 1 To 3 Step 1
-            txtCodExc.Text = txtCodExc.Text & objSheet.Cells(rIndex, 1).value & vbCrLf
-        Next
-        objSheet = Nothing
-        ' Quit ends the Excel instance created by New Application above; the workbook and
-        ' application references are not used after this point.
-        objApp.Quit()
-        objApp = Nothing
+        Dim objBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim objSheet As Microsoft.Office.Interop.Excel.Range = Nothing
+        Try
+            objBook = objApp.Workbooks.Open("C:\Esempio.xlsx")
+            objBook.Activate()
+            ' Cells is indexed relative to the top-left cell of the range (A1), so Cells(3, 1) reaches
+            ' A3 even though the range itself spans only A1:A2.
+            objSheet = objBook.Worksheets(1)("A1", "A2")
+            For rIndex As Object = 1 To 3 Step 1
+                txtCodExc.Text = txtCodExc.Text & objSheet.Cells(rIndex, 1).value & vbCrLf
+            Next
+        Finally
+            If objSheet IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(objSheet)
+            objSheet = Nothing
+            If objBook IsNot Nothing Then
+                objBook.Close(False)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(objBook)
+            End If
+            objBook = Nothing
+            ' Quit ends the Excel instance created by New Application above; the workbook and
+            ' application references are not used after this point.
+            objApp.Quit()
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(objApp)
+            objApp = Nothing
+        End Try
     End Sub
 
     Sub ScriviInTabellaArticoli()
@@ -230,6 +241,8 @@ Partial Public Class ImportaArticoli
             End If
             If valPrezzoFornitore <> 0 Then
                 command.Parameters.AddWithValue("@PrezzoFornitore", valPrezzoFornitore)
+            End If
+            If valPrezzoFornitoreIvato <> 0 Then
                 command.Parameters.AddWithValue("@PrezzoFornitoreIvato", valPrezzoFornitoreIvato)
             End If
             If Len2(strUltimoFornitore) <> 0 Then
@@ -487,6 +500,8 @@ Partial Public Class ImportaArticoli
         cmbCollezione.Items.Clear()
         cmbUltimoFornitore.Items.Clear()
         cmbMarca.Items.Clear()
+        cmbCodContropartitaAcq.Items.Clear()
+        cmbCodContropartitaVen.Items.Clear()
         cmbTipologiaArt.Items.Clear()
         cmbGiacenza.Items.Clear()
         cmbListino1.Items.Clear()
@@ -532,7 +547,7 @@ Partial Public Class ImportaArticoli
         cmbSottoCategoria.Items.Add("")
         cmbCollezione.Items.Add("")
         cmbUltimoFornitore.Items.Add("")
-        cmbMarca.Items.Clear()
+        cmbMarca.Items.Add("")
 
         cmbCodContropartitaAcq.Items.Add("")
         cmbCodContropartitaVen.Items.Add("")
@@ -634,9 +649,11 @@ Partial Public Class ImportaArticoli
             ' RowCount includes the new-row placeholder when the grid allows users to add rows.
             txtNumRighe.Text = DataGridView1.RowCount
 
+        Catch ex As OleDbException
+            MessageBox.Show(ex.Message)
         Catch ex As Exception
-            ' Every exception from the read is handled as a missing ACE provider, and the user is
-            ' offered the installer.
+            ' Any other exception from the read is handled as a missing ACE provider, and the user
+            ' is offered the installer.
             Dim rispostaConf As System.Windows.Forms.DialogResult
             rispostaConf = MessageBox.Show("Il motore di database Microsoft Access (Microsoft.ACE.OLEDB.12.0) non è presente nel computer locale." & vbCrLf &
                               "Scaricare e installare AccessDatabaseEngine per Office2007" & vbCrLf &

@@ -1242,9 +1242,11 @@ Public Class ImportaInAnagrafica
             txtNumRighe.Text = DataGridView1.RowCount
             lbl_selezionati.Text = DataGridView1.RowCount
 
+        Catch ex As OleDbException
+            MessageBox.Show(ex.Message)
         Catch ex As Exception
 
-            ' Every exception from the load leads to this prompt, whatever its cause.
+            ' Any other exception from the load leads to this prompt.
             Select Case MessageBox.Show("Il motore di database Microsoft Access (Microsoft.ACE.OLEDB.12.0) non è presente nel computer locale." & vbCrLf &
                        "Scaricare e installare AccessDatabaseEngine per Office2007" & vbCrLf &
                        "Si desidera scaricarlo e installarlo?", "Attenzione", MessageBoxButtons.YesNo, MessageBoxIcon.Information)

@@ -90,6 +90,11 @@ Namespace Microsoft.Office.Interop.Excel
             End Using
             _path = Filename
         End Sub
+
+        ''' <summary>Saves first when SaveChanges is True; nothing else stays open.</summary>
+        Public Sub Close(Optional SaveChanges As Object = Nothing)
+            If SaveChanges IsNot Nothing AndAlso CBool(SaveChanges) Then Save()
+        End Sub
     End Class
 
     Public Class Sheets

@@ -597,4 +597,17 @@ Public Class ArticoliMagazzinoTests
         Assert.Equal({"Codice;Descrizione;Note", "TCSV1;""Vite; M6"";"}, IO.File.ReadAllLines(file))
         IO.File.Delete(file)
     End Sub
+
+    ' Job: articles imported from a sheet (ImportaArticoli, the panel's import button): a row whose code is already
+    ' on file updates that article (SQL_UpdateARTICOLI), here with only the VAT-included purchase price in the sheet.
+    <Fact>
+    Public Sub ImportaArticoloEsistenteConSoloPrezzoAcquistoIvato()
+        Dim id = RegistraArticolo("ART-IMP1", "Articolo da importare", "", 1, 0)
+        Using f As New ImportaArticoli
+            f.SQL_UpdateARTICOLI("ART-IMP1", "", "", "Articolo reimportato", "", 0D, "", 0, 0D, 0D, 0D, 0D, 24.4D, "", 0)
+        End Using
+        Dim riga = ModSQL_ARTICOLI.SQL_DSArticoli("AND IDArticolo = " & id & " ", id).Tables(0).Rows(0)
+        Assert.Equal("Articolo reimportato", Trim(riga("Descrizione")))
+        Assert.Equal(24.4D, CDec(riga("PrezzoFornitoreIvato")))
+    End Sub
 End Class
