@@ -694,15 +694,14 @@ Partial Public Class ImportaArticoli
                         ' VAT is resolved by which columns are mapped. With neither mapped, the
                         ' default VAT code is used with its rate and code text. With the rate
                         ' only, the ID is found from the rate. With the VAT code only, it is
-                        ' matched on CodIvaImport. When both are mapped, no branch runs, so
-                        ' IDCodIVA_ART, valAliqIva and strCodIva keep their earlier values.
+                        ' matched on CodIvaImport. When both are mapped, the rate is used.
                         If Len2(strCmbAliqIva) = 0 And Len2(strCmbCodiciIva) = 0 Then
                             IDCodIVA_ART = SQL_RecuperaIDCodIvaIvaPredef()
                             valAliqIva = SQL_RicavaAliqIva(IDCodIVA_ART)
                             strCodIva = SQL_RicavaCodiceIva(IDCodIVA_ART)
 
 
-                        ElseIf Len2(strCmbAliqIva) <> 0 And Len2(strCmbCodiciIva) = 0 Then
+                        ElseIf Len2(strCmbAliqIva) <> 0 Then
 
                             If Not IsDBNull(DataGridView1.Item(Me.ncol_AliqIva, riga).Value) Then
                                 ' A DBNull rate cell counts as a 0 rate, and the VAT ID is then
@@ -726,16 +725,18 @@ Partial Public Class ImportaArticoli
                             End If
 
                             ' The spreadsheet's code is matched against CodIvaImport, not the
-                            ' internal code; a match supplies the ID and rate. Without a match,
-                            ' the ID comes from valAliqIva, which this branch does not read from
-                            ' the row. strCodIva is not set in this branch.
+                            ' internal code; a match supplies the ID, rate and code text. Without
+                            ' a match, the default VAT code is used with its rate and code text.
                             If cl._sqlScalar_int("SELECT COUNT(*) FROM TabellaCodiciIva WHERE CodIvaImport = '" & Apici(strCampoID) & "'", Nothing) <> 0 Then
                                 IDCodIVA_ART = cl._sqlScalar_int("SELECT IDCodiceIva FROM TabellaCodiciIva WHERE CodIvaImport =  '" & Apici(strCampoID) & "'", Nothing)
                                 valAliqIva = SQL_RicavaAliqIva(IDCodIVA_ART)
+                                strCodIva = SQL_RicavaCodiceIva(IDCodIVA_ART)
 
                             Else
 
-                                IDCodIVA_ART = SQL_RicavaIDDaAliqIva_InImportArticoli(valAliqIva)
+                                IDCodIVA_ART = SQL_RecuperaIDCodIvaIvaPredef()
+                                valAliqIva = SQL_RicavaAliqIva(IDCodIVA_ART)
+                                strCodIva = SQL_RicavaCodiceIva(IDCodIVA_ART)
 
                             End If
                         End If
@@ -759,8 +760,7 @@ Partial Public Class ImportaArticoli
 
                             ' The type cell is compared with the labels returned by the
                             ' _Associazione_* functions and mapped to 0 through 4. Text matching
-                            ' none of them leaves intIDTipologiaArt unchanged, since there is no
-                            ' Case Else.
+                            ' none of them gives 0.
                             If Not IsDBNull(DataGridView1.Item(Me.ncol_IDTipologiaArt, riga).Value) Then
                                 strtipologiaArt = DataGridView1.Item(Me.ncol_IDTipologiaArt, riga).Value
                                 Select Case strtipologiaArt
@@ -774,6 +774,8 @@ Partial Public Class ImportaArticoli
                                         intIDTipologiaArt = 3
                                     Case _Associazione_ArtTaglieEColori()
                                         intIDTipologiaArt = 4
+                                    Case Else
+                                        intIDTipologiaArt = 0
 
                                 End Select
                             Else
@@ -818,7 +820,7 @@ Partial Public Class ImportaArticoli
                         ' name. An empty cell clears the name but leaves the form's ID in
                         ' intIDUltimoFornitore.
                         If Len2(strcmbUltimoFornitore) = 0 Then
-                            strUltimoFornitore = ""
+                            If intIDUltimoFornitore = 0 Then strUltimoFornitore = ""
                         Else
 
 
@@ -931,14 +933,15 @@ Partial Public Class ImportaArticoli
                                 Dim intIDArticolo_Giac As Integer
 
                                 ' New articles use the ID returned at insert. Updated ones re-read
-                                ' the code cell, without Trim or the 50-character cut, and look up
+                                ' the code cell, trimmed and cut to 50 characters, and look up
                                 ' the ID by exact match on that text.
                                 If bitAggiornaDati = False Then
                                     intIDArticolo_Giac = intIDArticolo
                                 Else
                                     If Len2(strCmbCodArticolo) <> 0 Then
                                         If Not IsDBNull(DataGridView1.Item(Me.ncol_CodArticolo, riga).Value) Then
-                                            strCodArticolo = DataGridView1.Item(Me.ncol_CodArticolo, riga).Value.ToString
+                                            strCodArticolo = DataGridView1.Item(Me.ncol_CodArticolo, riga).Value.ToString.Trim
+                                            If strCodArticolo.Length > 50 Then strCodArticolo = strCodArticolo.Substring(0, 50)
                                         End If
                                     End If
                                     intIDArticolo_Giac = cl._sqlScalar_int("SELECT IDArticolo FROM ARTICOLI WHERE CodiceArticolo = '" & Apici(strCodArticolo) & "'", Nothing)
@@ -1030,7 +1033,7 @@ Partial Public Class ImportaArticoli
                                 Dim strCodSerialeArticolo As String = ""
                                 Dim strLottoArticolo As String = ""
                                 Dim strScadenzaArticolo As String = ""
-                                Dim strDataDocumento As String
+                                Dim strDataDocumento As String = datMovimentoGiacenza_data.ToShortDateString
 
                                 Dim intIDCliFor_ART As Integer = 0
                                 Dim strCliFor_Art As String = ""
