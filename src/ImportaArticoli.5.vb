@@ -163,7 +163,7 @@ Partial Public Class ImportaArticoli
     ''' Rounds the VAT-inclusive price of each of the ten lists of the article to one decimal and
     ''' makes the net price consistent with it. The row of list x must already exist, written by
     ''' InserisciListini or AggiornaListini; when it is missing, the UPDATE matches no row. The VAT
-    ''' code used is the one passed in for the article, not a per-list code.
+    ''' code used is the one stored on each list row, falling back to the one passed in when it is 0.
     ''' </summary>
     Public Sub AggiornaEArrotondaPrezziListini(intIDArticolo As Integer, intIDCodIva As Integer)
         Dim valPrzIvato1Arrotondato, valPrzScorporato As Decimal
@@ -175,7 +175,11 @@ Partial Public Class ImportaArticoli
             valPrzIvato1Arrotondato = Math.Round(valPrzIvato1Arrotondato, 1, MidpointRounding.AwayFromZero)
             ' The net price is derived back from the rounded gross value, so Prezzo and
             ' PrezzoIvato stay paired after rounding rather than keeping the unrounded net.
-            valPrzScorporato = scorporoIVA(valPrzIvato1Arrotondato, intIDCodIva)
+            Dim idIvaRiga As Integer = cl._ScalarIntParam("SELECT ISNULL(IDCodiceIva, 0) FROM TabListiniPrezzi WHERE IDListino = @IDListino AND IDArticolo = @IDArticolo", New Dictionary(Of String, Object) From {{"@IDListino", x}, {"@IDArticolo", intIDArticolo}})
+            If idIvaRiga = 0 Then
+                idIvaRiga = intIDCodIva
+            End If
+            valPrzScorporato = scorporoIVA(valPrzIvato1Arrotondato, idIvaRiga)
 
             ' Here the values go in as SqlCommand parameters, so no comma-to-dot conversion is
             ' needed, unlike the statements built as text elsewhere in this form.
@@ -188,9 +192,10 @@ Partial Public Class ImportaArticoli
             Try
                 c.Connection.Open()
                 c.ExecuteNonQuery()
-                c.Connection.Close()
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+            Finally
+                c.Connection.Close()
             End Try
 
         Next x

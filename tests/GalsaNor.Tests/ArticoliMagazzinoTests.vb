@@ -257,6 +257,35 @@ Public Class ArticoliMagazzinoTests
         Assert.Equal(18.67D, cl._sqlScalar_dec("SELECT PrezzoIvato FROM TabListiniPrezzi WHERE IDListino = 1 AND IDArticolo = " & id))
     End Sub
 
+    ' The import's lists of a new article (InserisciListini) and its rounding pass (AggiornaEArrotondaPrezziListini),
+    ' with list 1 set to its own VAT code (10%) and the article on 22%.
+    <Fact>
+    Public Sub ImportaArticoliArrotondaIlListinoConLaSuaIva()
+        ParametriAzienda()
+        Dim id = RegistraArticolo("ART-IMP2", "Articolo listino Iva 10", "", 1, 0)
+        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabellaCodiciIva WHERE AliquotaIva = 10", Nothing) = 0 Then
+            cl._sql_comando("INSERT INTO TabellaCodiciIva (CodiceIva, AliquotaIva, Descrizione) VALUES ('i10', 10, 'Aliquota 10%')", "")
+        End If
+        Dim iva10 = cl._sqlScalar_int("SELECT MIN(IDCodiceIva) FROM TabellaCodiciIva WHERE AliquotaIva = 10", Nothing)
+        Dim iva22 = cl._sqlScalar_int("SELECT MIN(IDCodiceIva) FROM TabellaCodiciIva WHERE AliquotaIva = 22", Nothing)
+        cl._sql_comando("UPDATE TabListiniDescrizione SET IDCodIvaAssociata = " & iva10 & " WHERE IDListino = 1")
+        Try
+            Using f As New ImportaArticoli
+                f.InserisciListini(id, iva22, 10D, 0D, 0D, 0D, 0D, 0D, 0D, 0D, 0D, 0D, 0D)
+                f.AggiornaEArrotondaPrezziListini(id, iva22)
+            End Using
+        Finally
+            cl._sql_comando("UPDATE TabListiniDescrizione SET IDCodIvaAssociata = 0 WHERE IDListino = 1")
+        End Try
+        ' After rounding each list's net price is its rounded gross price less that list's own VAT: list 1 at 10%
+        ' (10 net, 11.0 with VAT), list 2 at the article's 22%.
+        Assert.Equal(11D, cl._sqlScalar_dec("SELECT PrezzoIvato FROM TabListiniPrezzi WHERE IDListino = 1 AND IDArticolo = " & id))
+        For Each l In {(1, 1.1D), (2, 1.22D)}
+            Dim ivato = cl._sqlScalar_dec("SELECT PrezzoIvato FROM TabListiniPrezzi WHERE IDListino = " & l.Item1 & " AND IDArticolo = " & id)
+            Assert.Equal(ivato, Math.Round(cl._sqlScalar_dec("SELECT Prezzo FROM TabListiniPrezzi WHERE IDListino = " & l.Item1 & " AND IDArticolo = " & id) * l.Item2, 2))
+        Next
+    End Sub
+
     ' The code a label image holds, read back by a barcode reader.
     Private Shared Function LeggiBarcode(file As String) As String
         Using bmp As New Drawing.Bitmap(file)
