@@ -28,7 +28,7 @@ Partial Public Class ImportaArticoli
             ' WorkerSupportsCancellation, or the library throws.
             BackgroundWorker1.WorkerSupportsCancellation = True
             ' aggiorna stato 
-            If opzVisualizzafileExcel.Checked = True Then FileExceliNDatagrid()
+            If opzVisualizzafileExcel.Checked = True Then Me.Invoke(New MethodInvoker(AddressOf FileExceliNDatagrid))
 
             ' The loop ends when riga reaches RowCount. riga is advanced at the end of every pass,
             ' including rows that fail the required-field check, so each grid row is visited at
@@ -805,9 +805,9 @@ Partial Public Class ImportaArticoli
                         ' The supplier picked on the form is the default last supplier for every
                         ' row. It applies only when both its ID box and its name box are filled,
                         ' and Val turns a non-numeric ID box into 0.
-                        If Len2(txtIDAnagr.Text) <> 0 And Len2(txtCercaXNominativo.Text) <> 0 Then
-                            intIDUltimoFornitore = CInt(Val(txtIDAnagr.Text))
-                            strUltimoFornitore = txtCercaXNominativo.Text
+                        If Len2(strIDAnagrScelto) <> 0 And Len2(strNominativoScelto) <> 0 Then
+                            intIDUltimoFornitore = CInt(Val(strIDAnagrScelto))
+                            strUltimoFornitore = strNominativoScelto
 
                         Else
                             intIDUltimoFornitore = 0
@@ -1045,12 +1045,12 @@ Partial Public Class ImportaArticoli
                                 If Len2(strUltimoFornitore) <> 0 Then
                                     intIDCliFor_ART = cl._sqlScalar_int("SELECT IDAnagrafica FROM ANAGRAFICA WHERE DescrizioneNominativo = '" & Trim(Apici(strUltimoFornitore)) & "'", Nothing)
                                     strCliFor_Art = Trim(Apici(strUltimoFornitore))
-                                ElseIf Len2(txtIDAnagr.Text) <> 0 And Len2(txtCercaXNominativo.Text) <> 0 Then
+                                ElseIf Len2(strIDAnagrScelto) <> 0 And Len2(strNominativoScelto) <> 0 Then
                                     ' The ID box text is converted implicitly to Integer here, so
                                     ' non-numeric text throws and ends the import through the
                                     ' outer handler.
-                                    intIDCliFor_ART = txtIDAnagr.Text
-                                    strCliFor_Art = txtCercaXNominativo.Text
+                                    intIDCliFor_ART = strIDAnagrScelto
+                                    strCliFor_Art = strNominativoScelto
                                 End If
 
 

@@ -547,6 +547,7 @@ Partial Public Class ImportaArticoli
         End Try
     End Sub
 
+    Private strIDAnagrScelto, strNominativoScelto As String
     ''' <summary>
     ''' When a VAT-rate column is mapped, AliquoteIvaNonPresenti returning True stops the import
     ''' before anything is written.
@@ -595,6 +596,8 @@ Partial Public Class ImportaArticoli
         strcmbListino8 = Trim(cmbListino8.Text)
         strcmbListino9 = Trim(cmbListino9.Text)
         strcmbListino10 = Trim(cmbListino10.Text)
+        strIDAnagrScelto = txtIDAnagr.Text
+        strNominativoScelto = txtCercaXNominativo.Text
 
         If Len2(txtPercorsoFile.Text) = 0 Then
             MessageBox.Show("Selezionare il file excel da leggere!", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -45,7 +45,7 @@ Public Class ImportaInAnagrafica
     ''' </summary>
     Dim strCmbRagSocNominativo, strCmbCodice, strCmbCognome, strCmbRifPersona, strCmbNome, strCmbdataDiNascita, strCmbComuneNascita, strCmbNote, strCmbPiva, strCmbCF,
         strCmbPEC, strCmbCodiceDestinatario, strCmbIndirizzo, strCmbCAP, strCmbCittà, strCmbProvincia, strCmbTelefono, strCmbTel2, strCmbCellulare, strCmbFax, strCmbEmail, strCmbWeb,
-        strCmbStato, strCmbScontoSuTotDoc, strCmbBanca, strCmbTipoContatto As String
+        strCmbStato, strCmbScontoSuTotDoc, strCmbBanca, strCmbTipoContatto, strCmbIBAN As String
     ''' <summary>
     ''' Selected payment method id. The value 0 means none is selected, and it also keeps
     ''' IDModPagamento out of the UPDATE.
@@ -126,7 +126,7 @@ Public Class ImportaInAnagrafica
         ' When the option is checked, the sheet is reloaded into the grid first. Otherwise the
         ' rows already shown by btnVisualizzaDati are the ones imported.
         If opzVisualizzaFileExcel.Checked = True Then
-            FileExcelInDatagrid()
+            Me.Invoke(New MethodInvoker(AddressOf FileExcelInDatagrid))
         End If
 
 
@@ -242,7 +242,7 @@ Public Class ImportaInAnagrafica
                 Dim numcol As Integer = FnumCol(DataGridView1, strCmbComuneNascita)
 
                 If IsDBNull(DataGridView1.Item(numcol, a).Value.ToString.Trim) = False Then
-                    strComuneDINascita = DataGridView1.Item(numColCap, a).Value.ToString.Trim
+                    strComuneDINascita = DataGridView1.Item(numcol, a).Value.ToString.Trim
                 Else
                     strComuneDINascita = ""
                 End If
@@ -483,13 +483,13 @@ Public Class ImportaInAnagrafica
 
             End If
 
-            ' The IBAN mapping is read from cmbIBAN at each row, not from a field copied before
-            ' the worker started.
-            If Len2(cmbIBAN.Text) = 0 Then
+            ' The IBAN mapping is read from strCmbIBAN, copied from cmbIBAN before the worker
+            ' started.
+            If Len2(strCmbIBAN) = 0 Then
                 strIBAN = ""
             Else
 
-                Dim numcol As Integer = FnumCol(DataGridView1, cmbIBAN.Text)
+                Dim numcol As Integer = FnumCol(DataGridView1, strCmbIBAN)
 
                 If Len2(DataGridView1.Item(numcol, a).Value.ToString.Trim) = 0 _
                     Or DataGridView1.Item(numcol, a).Value.ToString.Trim = Nothing Then
@@ -853,7 +853,7 @@ Public Class ImportaInAnagrafica
 
         ' valScontoSuTot is valScTot from DoWork, converted with CDec. This is the only place the
         ' mapped discount reaches the database.
-        If Len2(CStr(valScontoSuTot)) <> 0 Then
+        If valScontoSuTot <> 0 Then
             sqlString.Append(",[Sconto] = @Sconto ")
         End If
 
@@ -951,7 +951,7 @@ Public Class ImportaInAnagrafica
                 cmd.Parameters.AddWithValue("@Nazione", strNazione)
             End If
 
-            If Len2(CStr(valScontoSuTot)) <> 0 Then
+            If valScontoSuTot <> 0 Then
                 cmd.Parameters.AddWithValue("@Sconto", valScontoSuTot)
             End If
             If Len2(strBanca) <> 0 Then
@@ -1008,10 +1008,12 @@ Public Class ImportaInAnagrafica
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object,
     ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _
     BackgroundWorker1.RunWorkerCompleted
-        ' e.Cancelled is True only when DoWork set e.Cancel after CancelAsync. Every other outcome
-        ' shows the completion message.
+        ' e.Cancelled is True only when DoWork set e.Cancel after CancelAsync. e.Error is set when
+        ' DoWork threw. Every other outcome shows the completion message.
         If e.Cancelled = True Then
             MessageBox.Show("Operazione Cancellata", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        ElseIf e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             lblCompletato.Visible = True
             MessageBox.Show("Importazione completata eseguito!", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -1320,7 +1322,7 @@ Public Class ImportaInAnagrafica
     End Sub
     ''' <summary>
     ''' Copies every mapping choice and option from the controls into class fields on the UI thread,
-    ''' then starts the worker. Apart from the IBAN combo and the grid, the worker reads only these
+    ''' then starts the worker. Apart from the grid, the worker reads only these
     ''' fields. Clicking while a run is active requests cancellation instead of starting a second
     ''' run.
     ''' </summary>
@@ -1365,6 +1367,7 @@ Public Class ImportaInAnagrafica
         strCmbStato = Trim(cmbStato.Text)
         strCmbScontoSuTotDoc = Trim(cmbScontoSuTotDoc.Text)
         strCmbBanca = Trim(cmbBanca.Text)
+        strCmbIBAN = cmbIBAN.Text
         strCmbCodiceDestinatario = Trim(cmbCodiceDestinatario.Text)
         strCmbPEC = Trim(cmbPEC.Text)
         ' The items are Cliente, Fornitore, Agente and Vettore, giving 1 to 4. An index of -1,

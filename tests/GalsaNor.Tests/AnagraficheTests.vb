@@ -261,4 +261,32 @@ Public Class AnagraficheTests
             Assert.Equal("TDM Magazzino Nord", f.txtDenominazione.Text)
         End Using
     End Sub
+
+    ' Job: contacts imported from a sheet (ImportaInAnagrafica, the panel's import button) once its rows are shown in
+    ' the grid and its columns matched; the same sheet imported again updates the contact found by its code.
+    <Fact>
+    Public Sub ImportaAnagraficaComuneDiNascitaEScontoDelContatto()
+        Dim foglio As New DataTable
+        For Each c In {"Codice", "Nominativo", "Nato a"} : foglio.Columns.Add(c) : Next
+        foglio.Rows.Add("TIMP-1", "Importato Rossi", "Bologna")
+        Dim file = IO.Path.GetTempFileName()
+        Using f As New ImportaInAnagrafica, r As New RispostaModali
+            f.Show()
+            f.DataGridView1.DataSource = foglio
+            f.poopolaNOmiDiCoonna()
+            f.txtPercorsoFile.Text = file
+            f.cmbCodice.Text = "Codice" : f.cmbRagSocNominativo.Text = "Nominativo" : f.cmbComuneNascita.Text = "Nato a"
+            f.cmbCondizUpdate.Text = "Codice"
+            For giro = 1 To 2
+                f.btnImportaDati.PerformClick()
+                Dim fine = Now.AddSeconds(30)
+                Do : Application.DoEvents() : Loop Until r.Testi.Count = giro OrElse Now > fine
+                If giro = 1 Then cl._sql_comando("UPDATE ANAGRAFICA SET Sconto = 5 WHERE Codice = 'TIMP-1'")
+            Next
+            Assert.Equal(2, r.Testi.Count)
+        End Using
+        IO.File.Delete(file)
+        Assert.Equal("Bologna", cl.sqlScalar_str("SELECT ComuneNascita FROM ANAGRAFICA WHERE Codice = 'TIMP-1'"))
+        Assert.Equal(5D, cl._sqlScalar_dec("SELECT Sconto FROM ANAGRAFICA WHERE Codice = 'TIMP-1'"))
+    End Sub
 End Class
