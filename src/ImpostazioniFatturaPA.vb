@@ -154,9 +154,13 @@ Public Class ImpostazioniFatturaPA
         ' The connection stays open only around ExecuteNonQuery, and the affected-row count goes
         ' only to the console, so an update matching no rows raises nothing here.
         command.Connection.Open()
-        Righe = command.ExecuteNonQuery
-        Console.WriteLine("RowsAffected: {0}", Righe)
-        command.Connection.Close()
+        Try
+            Righe = command.ExecuteNonQuery
+            Console.WriteLine("RowsAffected: {0}", Righe)
+        Finally
+            command.Connection.Close()
+            command.Dispose()
+        End Try
     End Sub
     ''' <summary>
     ''' A tax regime is picked from the RF codification list; the chosen IDCodifica comes back
@@ -201,6 +205,7 @@ Public Class ImpostazioniFatturaPA
 
             Next
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
 
         End Try
 
@@ -249,7 +254,7 @@ Public Class ImpostazioniFatturaPA
         ElseIf myval = "," Then
             newValue = 0
         Else
-            newValue = CDec(myval)
+            If IsNumeric(myval) Then newValue = CDec(myval)
         End If
 
         txtCapSociale__Cedente.Text = FormatNumber(newValue, 2)
