@@ -211,7 +211,7 @@ Partial Public Class InsArticoliManuale
 
         Try
             Dim iva As Integer
-            Dim prezzo As Single
+            Dim prezzo As Decimal
 
             If Len2(cmbCodiceIVA.Text) = 0 Then
                 iva = 0
@@ -220,7 +220,7 @@ Partial Public Class InsArticoliManuale
                 SQL_RicavaAliqIva(iva)
             End If
 
-            ' The net price text is converted to Single implicitly. If the text is empty or not a
+            ' The net price text is converted to Decimal implicitly. If the text is empty or not a
             ' number, the conversion throws, the empty Catch absorbs it, and the VAT-inclusive box
             ' keeps its previous value.
             prezzo = txtPrezzoVendita.Text
@@ -241,7 +241,7 @@ Partial Public Class InsArticoliManuale
 
         Try
             Dim iva As Integer
-            Dim prezzo As Single
+            Dim prezzo As Decimal
 
             If Len2(cmbCodiceIVA.Text) = 0 Then
                 iva = 0
@@ -293,8 +293,8 @@ Partial Public Class InsArticoliManuale
 
     ''' <summary>
     ''' Normalizes the discount when the box loses focus. Periods become commas, and an empty box or
-    ''' a lone separator becomes 0. Any other text goes through CDec and is reformatted with
-    ''' _NumDecSconti decimals. For example, "12.5" becomes "12,5", which under a comma-decimal
+    ''' a lone separator becomes 0, and so does text that is not a number. Any other text goes
+    ''' through CDec and is reformatted with _NumDecSconti decimals. For example, "12.5" becomes "12,5", which under a comma-decimal
     ''' culture is 12.5 and, with two decimals, shows as "12,50".
     ''' </summary>
     Private Sub txtScontoAcq1_LostFocus(sender As Object, e As EventArgs) Handles txtScontoAcq1.LostFocus
@@ -312,8 +312,10 @@ Partial Public Class InsArticoliManuale
             decSconto = 0
         ElseIf strStringa = "," Then
             decSconto = 0
-        Else
+        ElseIf IsNumeric(strStringa) Then
             decSconto = CDec(strStringa)
+        Else
+            decSconto = 0
         End If
 
         txtScontoAcq1.Text = FormatNumber(decSconto, _NumDecSconti(), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
@@ -340,8 +342,10 @@ Partial Public Class InsArticoliManuale
             decSconto = 0
         ElseIf strStringa = "," Then
             decSconto = 0
-        Else
+        ElseIf IsNumeric(strStringa) Then
             decSconto = CDec(strStringa)
+        Else
+            decSconto = 0
         End If
 
         txtScontoAcq2.Text = FormatNumber(decSconto, _NumDecSconti(), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
@@ -368,8 +372,10 @@ Partial Public Class InsArticoliManuale
             decSconto = 0
         ElseIf strStringa = "," Then
             decSconto = 0
-        Else
+        ElseIf IsNumeric(strStringa) Then
             decSconto = CDec(strStringa)
+        Else
+            decSconto = 0
         End If
 
         txtScontoAcq3.Text = FormatNumber(decSconto, _NumDecSconti(), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
@@ -396,8 +402,10 @@ Partial Public Class InsArticoliManuale
             decSconto = 0
         ElseIf strStringa = "," Then
             decSconto = 0
-        Else
+        ElseIf IsNumeric(strStringa) Then
             decSconto = CDec(strStringa)
+        Else
+            decSconto = 0
         End If
 
         txtScontoAcq4.Text = FormatNumber(decSconto, _NumDecSconti(), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
@@ -424,8 +432,10 @@ Partial Public Class InsArticoliManuale
             decSconto = 0
         ElseIf strStringa = "," Then
             decSconto = 0
-        Else
+        ElseIf IsNumeric(strStringa) Then
             decSconto = CDec(strStringa)
+        Else
+            decSconto = 0
         End If
 
         txtScontoAcq5.Text = FormatNumber(decSconto, _NumDecSconti(), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)

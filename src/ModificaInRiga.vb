@@ -429,7 +429,7 @@ Public Class ModificaInRiga
     ''' Normalises the first discount when focus leaves. Empty text or a lone comma becomes 0;
     ''' anything else goes through CDec, and the value is rewritten with _NumDecSconti decimals, so
     ''' "5" becomes "5,00" with two decimals. The rewrite fires txtSconto1_TextChanged, which
-    ''' recomputes the totals. Text that CDec cannot parse raises an exception out of this handler.
+    ''' recomputes the totals. Text that CDec cannot parse, pasted in, becomes 0 too.
     ''' </summary>
     Private Sub txtScontoAcq1_LostFocus(sender As Object, e As EventArgs) Handles txtSconto1.LostFocus
         Dim valore As Decimal
@@ -442,8 +442,10 @@ Public Class ModificaInRiga
         Else
             If txtSconto1.Text = "," Then
                 valore = 0
-            Else
+            ElseIf IsNumeric(txtSconto1.Text) Then
                 valore = CDec(txtSconto1.Text)
+            Else
+                valore = 0
             End If
         End If
         txtSconto1.Text = FormatNumber(valore, _NumDecSconti)
@@ -463,8 +465,10 @@ Public Class ModificaInRiga
         Else
             If txtSconto2.Text = "," Then
                 valore = 0
-            Else
+            ElseIf IsNumeric(txtSconto2.Text) Then
                 valore = CDec(txtSconto2.Text)
+            Else
+                valore = 0
             End If
         End If
         txtSconto2.Text = FormatNumber(valore, _NumDecSconti)
@@ -485,8 +489,10 @@ Public Class ModificaInRiga
         Else
             If txtSconto3.Text = "," Then
                 valore = 0
-            Else
+            ElseIf IsNumeric(txtSconto3.Text) Then
                 valore = CDec(txtSconto3.Text)
+            Else
+                valore = 0
             End If
         End If
         txtSconto3.Text = FormatNumber(valore, _NumDecSconti)
@@ -508,8 +514,10 @@ Public Class ModificaInRiga
         Else
             If txtSconto4.Text = "," Then
                 valore = 0
-            Else
+            ElseIf IsNumeric(txtSconto4.Text) Then
                 valore = CDec(txtSconto4.Text)
+            Else
+                valore = 0
             End If
         End If
         txtSconto4.Text = FormatNumber(valore, _NumDecSconti)
@@ -530,8 +538,10 @@ Public Class ModificaInRiga
         Else
             If txtSconto5.Text = "," Then
                 valore = 0
-            Else
+            ElseIf IsNumeric(txtSconto5.Text) Then
                 valore = CDec(txtSconto5.Text)
+            Else
+                valore = 0
             End If
         End If
         txtSconto5.Text = FormatNumber(valore, _NumDecSconti)

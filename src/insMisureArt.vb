@@ -692,8 +692,10 @@ Public Class insMisureArt
             DecSconto = 0
         ElseIf txtSconto1.Text = "," Then
             DecSconto = 0
-        Else
+        ElseIf IsNumeric(txtSconto1.Text) Then
             DecSconto = txtSconto1.Text
+        Else
+            DecSconto = 0
         End If
 
         txtSconto1.Text = FormatNumber(DecSconto, _NumDecSconti)
@@ -713,8 +715,10 @@ Public Class insMisureArt
             DecSconto = 0
         ElseIf txtSconto2.Text = "," Then
             DecSconto = 0
-        Else
+        ElseIf IsNumeric(txtSconto2.Text) Then
             DecSconto = txtSconto2.Text
+        Else
+            DecSconto = 0
         End If
         txtSconto2.Text = FormatNumber(DecSconto, _NumDecSconti)
     End Sub
@@ -733,8 +737,10 @@ Public Class insMisureArt
             DecSconto = 0
         ElseIf txtSconto3.Text = "," Then
             DecSconto = 0
-        Else
+        ElseIf IsNumeric(txtSconto3.Text) Then
             DecSconto = txtSconto3.Text
+        Else
+            DecSconto = 0
         End If
         txtSconto3.Text = FormatNumber(DecSconto, _NumDecSconti)
     End Sub
@@ -753,8 +759,10 @@ Public Class insMisureArt
             DecSconto = 0
         ElseIf txtSconto4.Text = "," Then
             DecSconto = 0
-        Else
+        ElseIf IsNumeric(txtSconto4.Text) Then
             DecSconto = txtSconto4.Text
+        Else
+            DecSconto = 0
         End If
         txtSconto4.Text = FormatNumber(DecSconto, _NumDecSconti)
     End Sub
@@ -773,8 +781,10 @@ Public Class insMisureArt
             DecSconto = 0
         ElseIf txtSconto5.Text = "," Then
             DecSconto = 0
-        Else
+        ElseIf IsNumeric(txtSconto5.Text) Then
             DecSconto = txtSconto5.Text
+        Else
+            DecSconto = 0
         End If
         txtSconto5.Text = FormatNumber(DecSconto, _NumDecSconti)
     End Sub
