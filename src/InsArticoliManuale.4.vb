@@ -138,6 +138,8 @@ Partial Public Class InsArticoliManuale
 
         If Len2(txtPrzAcqIvaEscl.Text) = 0 Then
             curPrzAcquistoEscl = 0
+        ElseIf Len2(txtPrzAcq4Dec.Text) = 0 Then
+            curPrzAcquistoEscl = txtPrzAcqIvaEscl.Text
         Else
             curPrzAcquistoEscl = txtPrzAcq4Dec.Text
         End If
