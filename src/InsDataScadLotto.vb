@@ -58,7 +58,7 @@ Public Class InsDataScadLotto
 
         txtLottoSeriale.Text = Trim$(strLottoSeriale)
 
-        Mod_FunzioniSQL.SQL_RicavaDescrizArt(intIDart)
+        strDescrizioneArt = Mod_FunzioniSQL.SQL_RicavaDescrizArt(intIDart)
 
         ' Type 2 is handled as a lot with a code and an expiry date. Type 3 is a serial number,
         ' with the date fields disabled. Any other value keeps the designer labels and leaves the
