@@ -292,8 +292,7 @@ Public Class InsDettaglioProvv
             commandUPD.Parameters.AddWithValue("@IDDettCateg", intIDDettCateg)
 
             ' Any exception from opening the connection or running the command is caught and
-            ' discarded. Control then goes on to refresh the owner and close, whether or not the
-            ' row changed.
+            ' shown to the user. The form then stays open and the owner is not refreshed.
             Try
                 connectionW.Open()
                 ' The affected-row count is only written to the console. The user is never told
@@ -302,6 +301,8 @@ Public Class InsDettaglioProvv
                 Console.WriteLine("RowsAffected: {0}", rowsAffected)
 
             Catch ex As Exception
+                MessageBox.Show("Errore durante il salvataggio: " & ex.Message, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return
             End Try
 
         End Using
@@ -476,15 +477,15 @@ Public Class InsDettaglioProvv
     End Sub
 
     ''' <summary>
-    ''' Reformats the percentage with two decimals when the box loses focus. Empty text becomes 0,
-    ''' and text that does not convert to Decimal throws.
+    ''' Reformats the percentage with two decimals when the box loses focus. Empty text or a lone
+    ''' minus sign becomes 0, and other text that does not convert to Decimal throws.
     ''' </summary>
     Private Sub txtPercProvvigDaApplicare_LostFocus(sender As Object, e As EventArgs) Handles txtPercProvvigDaApplicare.LostFocus
         WhiteColor(txtPercProvvigDaApplicare)
 
         Dim _perccProvig As Decimal
 
-        If Len2(Me.txtPercProvvigDaApplicare.Text) = 0 Then
+        If Len2(Me.txtPercProvvigDaApplicare.Text) = 0 OrElse Me.txtPercProvvigDaApplicare.Text = "-" Then
             _perccProvig = Nothing
         Else
             _perccProvig = CType(Me.txtPercProvvigDaApplicare.Text, Decimal)
