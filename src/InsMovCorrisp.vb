@@ -433,7 +433,7 @@ Public Class InsMovCorrisp
     Private Sub btnElencoCodIva_Click(sender As Object, e As EventArgs) Handles btnElencoCodIva.Click
         Dim strChe_cosa, strLblDescrCodIva As String
 
-        ' Errors raised by the list or by the lookup are caught and ignored. The fields keep
+        ' Errors raised by the list or by the lookup are caught and shown in a message. The fields keep
         ' whatever state they had reached when the error occurred.
         Try
             ' --- Utilizzo intElementoSel per impedirne il doppio doc dopo la chiamata
@@ -457,6 +457,7 @@ Public Class InsMovCorrisp
             FiltraAliqIva(intElementoSel)
 
         Catch ex As Exception
+            MessageBox.Show("Errore in btnElencoCodIva_Click:" & vbCrLf & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
 
         End Try
@@ -478,6 +479,8 @@ Public Class InsMovCorrisp
         Dim intIDImportoRiga As Integer = ModuloFunzioniVarie2.FnumCol(dgCorrispettivi, "Col_Importo_" & strCodIva)
 
         ' --- l'if mi permette di verificare quando sono dentro il campo Col_Importo_
+        Dim txtEdit As TextBox = TryCast(e.Control, TextBox)
+        If txtEdit IsNot Nothing Then RemoveHandler txtEdit.KeyPress, AddressOf TextBox_KeyPress
         If intIndColCorr = intIDImportoRiga Then
             'aggiungo l'evento di validazione che permette d'intercettare i caratteri inseriti
             AddHandler CType(e.Control, TextBox).KeyPress, AddressOf TextBox_KeyPress
@@ -1133,6 +1136,7 @@ Public Class InsMovCorrisp
         frmStampaCorrMens.StampaCorrispettivi(_DSStampaCorrispettivi(), _DSStampaTotaliCorrispettivi(), listaParametri)
 
         frmStampaCorrMens.ShowDialog()
+        frmStampaCorrMens.Dispose()
 
     End Sub
 
@@ -1807,6 +1811,7 @@ Public Class InsMovCorrisp
                 frm.strData = dataVal.Value.ToString("dd/MM/yyyy")
                 ' Modal; the grid is not reloaded after the form closes.
                 frm.ShowDialog()
+                frm.Dispose()
 
                 Exit Sub
             End If
