@@ -64,6 +64,7 @@ Public Class InsnuovoArchivio
     ''' </summary>
     Private Sub CreaArchivio()
         Try
+            If BackgroundWorker1.IsBusy Then Return
             strNomeNuovoArchivio = Trim(txtNomeArchivio.Text)
 
             ' The name is trimmed first, so a name made only of spaces counts as empty here.
@@ -259,7 +260,7 @@ Public Class InsnuovoArchivio
             ' Cancel the asynchronous operation.
             If BackgroundWorker1.CancellationPending Then
                 e.Cancel = True
-                ProgressBar1.Value = 0
+                BackgroundWorker1.ReportProgress(0)
                 Exit Sub
             End If
 
@@ -302,10 +303,10 @@ Public Class InsnuovoArchivio
         End Try
     End Sub
     ''' <summary>
-    ''' Runs on the UI thread after DoWork ends. When the run was not cancelled, it creates the
-    ''' archive folder, writes all config files, releases pooled connections, confirms and closes
-    ''' the dialog. Any exception in this sequence is caught and ignored, so later files are not
-    ''' written and the dialog stays open.
+    ''' Runs on the UI thread after DoWork ends. When the run was neither cancelled nor failed, it
+    ''' creates the archive folder, writes all config files, releases pooled connections, confirms
+    ''' and closes the dialog. Any exception in this sequence is caught and shown, so later files
+    ''' are not written and the dialog stays open.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
@@ -313,6 +314,10 @@ Public Class InsnuovoArchivio
             If e.Cancelled = True Then
 
                 MessageBox.Show("Operazione Annullata!", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+
+            ElseIf e.Error IsNot Nothing Then
+
+                MessageBox.Show(e.Error.Message, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             Else
 
@@ -355,7 +360,7 @@ Public Class InsnuovoArchivio
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message) 'Visualizza l'errore
         End Try
     End Sub
 #End Region
