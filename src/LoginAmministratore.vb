@@ -55,14 +55,16 @@ Public Class LoginAmministratore
 
             Try
                 cn.Open()
-                If (cm.ExecuteScalar = Nothing) Then
+                Dim res As Object = cm.ExecuteScalar
+                If res Is Nothing OrElse IsDBNull(res) Then
                     sqlScalar_int = 0
                 Else
-                    sqlScalar_int = CInt(cm.ExecuteScalar)
+                    sqlScalar_int = CInt(res)
                 End If
                 cn.Close()
                 Return sqlScalar_int
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
                 cn.Close()
                 System.GC.Collect()
                 System.GC.WaitForPendingFinalizers()
@@ -86,10 +88,12 @@ Public Class LoginAmministratore
                     End If
                     Return CInt(res)
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
                     cn.Close()
                     System.GC.Collect()
                     System.GC.WaitForPendingFinalizers()
                     System.Windows.Forms.Application.Exit()
+                    Return -1
                 End Try
             End Using
         End Using
@@ -107,7 +111,9 @@ Public Class LoginAmministratore
         Dim ris As Integer
         ris = ContaCredenziali(strUsername, strPassword)
 
-        If ris = 0 Then
+        If ris < 0 Then
+            LoginOK = False
+        ElseIf ris = 0 Then
             MessageBox.Show("Nome utente e/o password non corretti!")
             LoginOK = False
         Else
