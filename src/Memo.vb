@@ -85,9 +85,10 @@ Public Class Memo
     Private Sub btStampa_Click(sender As Object, e As EventArgs) Handles btStampa.Click
         ' An empty grid opens no preview.
         If DgMemo.RowCount = Nothing Then Exit Sub
-        Dim StampaNote As New StampaMemo
-        StampaNote.Stampa_Memo(DSStampaMemo)
-        StampaNote.ShowDialog()
+        Using StampaNote As New StampaMemo
+            StampaNote.Stampa_Memo(DSStampaMemo)
+            StampaNote.ShowDialog()
+        End Using
     End Sub
     Private Function ToDateTime(ByVal dataYyyyMmDd As String) As DateTime
         Dim provider = New Globalization.CultureInfo("it-IT", True)
