@@ -7,5 +7,6 @@ Public Class MessageBoxAutoClose
         Dim NewMessageboxAutoClose As New Frm_MessageBoxAutoClose
         NewMessageboxAutoClose.messageboxTesto(text, caption)
         NewMessageboxAutoClose.ShowDialog()
+        NewMessageboxAutoClose.Dispose()
     End Sub
 End Class
