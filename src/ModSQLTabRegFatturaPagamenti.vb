@@ -32,6 +32,7 @@ Module ModSQLTabRegFatturaPagamenti
             cl._sql_comando(sSQLFatturaInc, "")
         Catch ex As Exception
             MessageBox.Show($"Errore in SQL_DeleteInTabRegFatturaPagamenti_Dettaglio: {ex.Message}")
+            Throw
         End Try
     End Sub
 
@@ -57,6 +58,7 @@ Module ModSQLTabRegFatturaPagamenti
 
         Catch ex As Exception
             MessageBox.Show($"Errore in Sql_ModificaStatoPagamentoInPrimaNOtaContabile: {ex.Message}")
+            Throw
 
         End Try
     End Sub
