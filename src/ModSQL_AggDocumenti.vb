@@ -729,9 +729,9 @@ Module ModSQL_AggDocumenti
         Else
             If intIDTipoDoc = 15 Then
                 If intIDAnagrafica = 0 Then
-                    strCommentoAgg = Mod_FunzioniSQL.Apici("Reg." & strDescrBreveDoc & " N° " & strNumerazione & " effettuato il " & _DataDoc)
+                    strCommentoAgg = "Reg." & strDescrBreveDoc & " N° " & strNumerazione & " effettuato il " & _DataDoc
                 Else
-                    strCommentoAgg = Mod_FunzioniSQL.Apici("Reg." & strDescrBreveDoc & " N° " & strNumerazione & " (" & Trim(strRagSocNominativo) & ") " & " effettuato il " & _DataDoc)
+                    strCommentoAgg = "Reg." & strDescrBreveDoc & " N° " & strNumerazione & " (" & Trim(strRagSocNominativo) & ") " & " effettuato il " & _DataDoc
                 End If
 
 
@@ -1000,6 +1000,7 @@ Module ModSQL_AggDocumenti
                 ModSQL_ARTICOLI.ReimpStatoSincrPrestaShop(intIdArticolo)
 
             Loop
+            dr.Close()
         End If
     End Sub
 
@@ -1018,6 +1019,7 @@ Module ModSQL_AggDocumenti
 
             AggiornaQTAImpegnataPerEliminazioneDoc(intIdArticolo, intIDDOc)
         Loop
+        dr.Close()
 
     End Sub
     Public Sub AggiornaQTAImpegnataPerEliminazioneDoc(intIDArticolo As Integer, intIDDOc As Integer)
@@ -1093,7 +1095,11 @@ Module ModSQL_AggDocumenti
         cl._sql_comando("DELETE FROM TabDocInclusiFatturePA WHERE IDDocumento = '" & intIDDoc & "'")
 
         '***** AGG DATI DOC INCLUSO ********************************************************************'
-        RipristinaRiferimentiINDocINclusoDopoEliminazione(intIDDocIncluso, intIDTipoDocIncluso, intIDDoc, intIDTipoDoc)
+        For nzy = 0 To dsOrdAgg.Tables(0).Rows.Count - 1
+            intIDDocIncluso = dsOrdAgg.Tables(0).Rows(nzy).Item("IDDocIncluso")
+            intIDTipoDocIncluso = dsOrdAgg.Tables(0).Rows(nzy).Item("IDTipoDocIncluso")
+            RipristinaRiferimentiINDocINclusoDopoEliminazione(intIDDocIncluso, intIDTipoDocIncluso, intIDDoc, intIDTipoDoc)
+        Next
 
         '***** AGG GIACENZA COSTO MEDIO E ULTIMO FORNITORE ARTICOLO'
         SQL_AggiornaGiacenzaECostoMedio()
@@ -1410,7 +1416,7 @@ Module ModSQL_AggDocumenti
     End Function
 
     Public Function SQL_RicavaIDDOcDaNumerazione(strNumerazione As String) As Integer
-        Dim strQuery As String = "SELECT IDDocumento FROM TabDocumenti WHERE Numerazione = '" & Trim(strNumerazione) & "'"
+        Dim strQuery As String = "SELECT IDDocumento FROM TabDocumenti WHERE Numerazione = '" & QuotaTestoSQL(Trim(strNumerazione)) & "'"
 
         Return cl._sqlScalar_int(strQuery)
 
