@@ -31,8 +31,9 @@ Module ModSQL_ElencoProvvigioni
     End Function
 
     Public Sub SQL_EliminaIn_ElencoProvvigioni(strCondizWhere As String)
-        Dim cn As New SqlConnection(DB_connessione.GetConnectionString)
-        cn.Open()
+        Using cn As New SqlConnection(DB_connessione.GetConnectionString)
+            cn.Open()
+        End Using
 
         Dim strSQL As String = "DELETE FROM ElencoProvvigioni " & strCondizWhere
         Try
