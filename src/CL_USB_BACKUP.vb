@@ -631,13 +631,10 @@ Public Class CL_USB_BACKUP
             'calcola prezzo medio
             strSql = "SELECT SUM(ImportoTotale) / SUM(Caricato) AS przAcqMedio FROM MovimentazioneArticoli " _
                      & " WHERE (IDMovArticoli > '0') " _
-                     & " GROUP BY IDMagazzino, IDArticolo, IDAzienda, TipoMovimento " _
-                     & " HAVING (TipoMovimento = 'CARICO') " & strQuery.ToString.Substring(0)
+                     & " AND (TipoMovimento = 'CARICO') " & strQuery.ToString.Substring(0)
 
-            ' The query groups by warehouse, article, company and movement type, keeps CARICO
-            ' groups, and appends the optional filters to HAVING. ExecuteScalar reads only the
-            ' first group's value, so without filters the result is one group's average, not an
-            ' overall one.
+            ' The query keeps CARICO rows and appends the optional filters to WHERE, so without a
+            ' warehouse filter the result is the average over all warehouses.
             Using myConnection As New SqlConnection(USB_ConnStringDb)
                 Dim myCommand As New SqlCommand(strSql, myConnection)
                 Try

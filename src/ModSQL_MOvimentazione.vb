@@ -149,6 +149,8 @@ Module ModSQL_MOvimentazione
 
         Catch ex As Exception
             MessageBox.Show("Errore nella sub : SQL_EliminaMovimenti(" & vbCrLf & ex.Message)
+        Finally
+            connection.Close()
         End Try
 
 
@@ -323,8 +325,7 @@ Module ModSQL_MOvimentazione
 
         strSQL = "SELECT SUM(ImportoTotale) / NULLIF(SUM(Caricato), 0) AS przAcqMedio " &
                  "FROM MovimentazioneArticoli " &
-                 "GROUP BY IDMagazzino, IDArticolo, IDAzienda, TipoMovimento " &
-                 "HAVING IDAzienda = " & VariabiliGlobali.intIDAziendaCorrente & " " &
+                 "WHERE IDAzienda = " & VariabiliGlobali.intIDAziendaCorrente & " " &
                  "AND TipoMovimento = 'CARICO' " & sb.ToString
 
         Try
@@ -528,9 +529,9 @@ Module ModSQL_MOvimentazione
         Try
             Dim intIDArticoloTemp As Integer = Convert.ToInt32(strIDArticolo)
 
-            sSQL = "SELECT SUM(QtaDaConsegnare) AS Qtà " &
+            sSQL = "SELECT ISNULL(SUM(QtaDaConsegnare), 0) AS Qtà " &
                     " FROM TabDocumenti_Dettaglio " &
-                    " GROUP BY IDTipoDocumento, IDTipoDocumento, IDMagazzino, IDarticolo   HAVING (IDArticolo = " & intIDArticoloTemp & ")" &
+                    " WHERE (IDArticolo = " & intIDArticoloTemp & ")" &
                     " AND (IDTipoDocumento = '" & intIDTipoDocumento & "') " & sb.ToString.Substring(0)
 
             QtaImpegnata = Convert.ToSingle(cl._sqlScalar_dec(sSQL))

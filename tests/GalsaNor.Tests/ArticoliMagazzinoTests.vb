@@ -385,6 +385,27 @@ Public Class ArticoliMagazzinoTests
         End Using
     End Sub
 
+    ' Rule: with no warehouse chosen (as Form_Articoli passes 0), the average purchase price and the committed
+    ' quantity count every warehouse: loads of 10 for 20 and 10 for 40 give 60 / 20 = 3; orders of 2 and 3 give 5.
+    <Fact>
+    Public Sub PrezzoMedioEQtaImpegnataSuTuttiIMagazzini()
+        Dim idArt = 990771
+        For Each m In {(1, 20, 2), (2, 40, 3)}
+            cl._sql_comando("INSERT INTO MovimentazioneArticoli (IDAzienda, IDArticolo, IDMagazzino, TipoMovimento, Caricato, Scaricato, ImportoTotale) " &
+                            "VALUES (" & intIDAziendaCorrente & ", " & idArt & ", " & m.Item1 & ", 'CARICO', 10, 0, " & m.Item2 & ")")
+            cl._sql_comando("INSERT INTO TabDocumenti_Dettaglio (IDArticolo, IDTipoDocumento, IDMagazzino, QtaDaConsegnare) " &
+                            "VALUES (" & idArt & ", 5, " & m.Item1 & ", " & m.Item3 & ")")
+        Next
+        Try
+            Assert.Equal(3D, SQL_RicavaPrzMedioAcquisto(idArt.ToString(), "0"))
+            Assert.Equal(5D, SQL_RicavaQtàimpegnata_ordinata(idArt.ToString(), "0", 5))
+        Finally
+            ' The rows, of no document, would be listed by other jobs' detail grids.
+            cl._sql_comando("DELETE FROM TabDocumenti_Dettaglio WHERE IDArticolo = " & idArt)
+            cl._sql_comando("DELETE FROM MovimentazioneArticoli WHERE IDArticolo = " & idArt)
+        End Try
+    End Sub
+
     ' Rule: Form_SituazioniScorte "Andamento scorte" over a date range (opzDate, btnCercaPerDate) shows one row per
     ' article and supplier, with the loads and unloads of the period summed, whatever the days they fall on.
     <Fact>
