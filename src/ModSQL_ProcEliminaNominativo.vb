@@ -57,6 +57,7 @@ Module ModSQL_ProcEliminaNominativo
         Catch ex As Exception
             MessageBox.Show("Errore in  SQL_EliminaPromemoriaContiAssoc" & vbCrLf & ex.Message)
         End Try
+        cn.Close()
 
     End Sub
 
