@@ -27,6 +27,7 @@ Module ModSQL_ProcEliminazArticolo
 
         'cancella record articolo
         SQL_DeleteArticolo(intIDArt)
+        If cl._ScalarIntParam("SELECT COUNT(*) FROM ARTICOLI WHERE IDArticolo = @IDArticolo", New Dictionary(Of String, Object) From {{"@IDArticolo", intIDArt}}) > 0 Then Exit Sub
 
 
         'cancellato articolo quindi se ci sono elementi in lista varianti devo cancellarli
