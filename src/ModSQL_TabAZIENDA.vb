@@ -30,14 +30,14 @@ Module ModSQL_TabAZIENDA
     End Function
 
     ''' <summary>
-    ''' There is no Try here, so a database error reaches the caller. The query has no WHERE clause,
-    ''' so the flag is not read for the current company alone but from TAB_PARAMETRI as a whole
+    ''' There is no Try here, so a database error reaches the caller. The query filters on
+    ''' intIDAziendaCorrente, so the flag is read from the current company's TAB_PARAMETRI row
     ''' through cl.sqlScalar_bit.
     ''' </summary>
     Public Function SQL_VerifIcaMultiaziendaPerAziendaCorrente() As Boolean
         'serve a far verificare se da Avanzate è stata inserita l'attivazione della funzione DI MULTI AZIENDA CORRENTE
 
-        Return cl.sqlScalar_bit("SELECT AttivaMultiAzienda FROM TAB_PARAMETRI")
+        Return cl.sqlScalar_bit("SELECT AttivaMultiAzienda FROM TAB_PARAMETRI WHERE IDAzienda = '" & intIDAziendaCorrente & "'")
 
     End Function
 
