@@ -62,6 +62,7 @@ Module ModSQL_TabArticoli_Prod
         Catch ex As Exception
             MessageBox.Show("Errore in: SQL_AggiornaPrezzoInARTICOLI_PROD " & vbCrLf & ex.Message)
         End Try
+        cnn.Close()
     End Sub
 
 
