@@ -171,6 +171,14 @@ Module ModSQL_TabDocumentoDettaglio
 
         If Not _idRiga = 0 Then param.Add("@IDRiga", _idRiga)
 
+        Try
+            cl._ExecuteNonQueryParam(strSql, param, "")
+        Catch ex As Exception
+            Call LogErrore(ex)
+            MessageBox.Show("Errore in: SQL_RegistraDettagliDoc " & vbCrLf & ex.Message)
+            Throw
+        End Try
+
         If intIDTipologiaArt <> 5 And intIDTipoDoc <> 16 Then
             If bitCarica Then
                 SQL_AggiornaUltimoFornitoreInTabArticoli(intIDArticolo, ValintIDFornRif, ValstrFornRif)
@@ -185,13 +193,6 @@ Module ModSQL_TabDocumentoDettaglio
                 cl.UpdateQuery("UPDATE TabDocumenti_Dettaglio SET [InVisione] = 'False', [OperazioneArtInVisione] = '" & strOperazInVisione & "' WHERE SerialeLotto ='" & strSerialeLottoSql & "' AND InVisione = 'True' AND IDTipoDocumento = '1'", Nothing)
             End If
         End If
-
-        Try
-            cl._ExecuteNonQueryParam(strSql, param, "")
-        Catch ex As Exception
-            Call LogErrore(ex)
-            MessageBox.Show("Errore in: SQL_RegistraDettagliDoc " & vbCrLf & ex.Message)
-        End Try
 
     End Sub
 
