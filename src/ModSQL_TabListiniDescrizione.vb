@@ -228,8 +228,10 @@ Module ModSQL_TabListiniDescrizione
         Dim intIDCodIva As Integer = SQL_IDCodIvaArt(intIDArt, 0)
         Dim ValPrzAcquisto As Decimal = SQL_RicavaPrzAcq(intIDArt)
         Dim ValAliqIva As Decimal = SQL_RicavaAliqIva(intIDCodIva)
-        Dim intCont As Integer = SQL_ContaRecord_TabListiniDescrizione("AND abilitato = 'True'")
-        For intContRic = 1 To intCont
+        Dim dsListini As DataSet = SQL_DSTabListiniDescrizione(" AND IDAzienda = '" & IntIDaziendaCorrente & "' AND abilitato = 'True'")
+        If dsListini Is Nothing OrElse dsListini.Tables.Count = 0 Then Exit Sub
+        For Each rowListino As DataRow In dsListini.Tables(0).Rows
+            Dim intContRic As Integer = CInt(rowListino("IDListino"))
             Dim bitAggAutomDaPrzBase As Boolean = VerificaAggAutomDaPrzbase(intContRic)
             Dim ValPrzBase As Decimal = CalcoloIVA(ValPrzAcquisto, intIDCodIva)
             Dim bitArrotondaPrezzo As Boolean = False
