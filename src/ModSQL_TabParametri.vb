@@ -230,14 +230,15 @@ Module ModSQL_TabParametri
     End Function
 
     ''' <summary>
-    ''' Reads IDNumPredefVB. Nothing is appended to the builder, so the query ends at FROM
-    ''' TAB_PARAMETRI with no company filter. Which row's value comes back depends on the table
-    ''' contents and on cl._sqlScalar_int, not on intIDAziendaCorrente.
+    ''' Reads IDNumPredefVB for the company in intIDAziendaCorrente, with the same WHERE clause and
+    ''' the same 0-on-error result as the other readers.
     ''' </summary>
     Public Function SQL_intNumerazPredefVB() As Integer
         Dim mVal = 0
-        ' Stays empty, so sb2.ToString.Substring(0) contributes an empty string to the query.
+        ' Holds the company filter that sb2.ToString.Substring(0) adds to the query.
         Dim sb2 As New StringBuilder
+        '------------------------------------
+        sb2.Append("WHERE IDAzienda = '" & intIDAziendaCorrente & "'")
         '------------------------------------
         Sql = "SELECT IDNumPredefVB FROM TAB_PARAMETRI " & sb2.ToString.Substring(0)
         Try
