@@ -480,6 +480,8 @@ Module ModSQL_TabPrimaNotaContabile
                     params.Add("@Entrate", valImportoRataSaldato)
                 ElseIf strAccreditoIn = "Fuori Cassa\Storno Fattura" Then
                     params.Add("@Entrate", valImportoRataSaldato)
+                Else
+                    params.Add("@Entrate", valImportoRataSaldato)
                 End If
                 params.Add("@Uscite", 0)
 
@@ -489,6 +491,8 @@ Module ModSQL_TabPrimaNotaContabile
                 ElseIf strAccreditoIn = "Banca" Then
                     params.Add("@Uscite", valImportoRataSaldato)
                 ElseIf strAccreditoIn = "Fuori Cassa\Storno Fattura" Then
+                    params.Add("@Uscite", valImportoRataSaldato)
+                Else
                     params.Add("@Uscite", valImportoRataSaldato)
                 End If
                 params.Add("@Entrate", 0)
@@ -587,6 +591,8 @@ Module ModSQL_TabPrimaNotaContabile
                     params.Add("@Entrate", valImportoRataSaldato)
                 ElseIf strAccreditoIn = "Fuori Cassa\Storno Fattura" Then
                     params.Add("@Entrate", valImportoRataSaldato)
+                Else
+                    params.Add("@Entrate", valImportoRataSaldato)
                 End If
                 params.Add("@Uscite", 0)
 
@@ -596,6 +602,8 @@ Module ModSQL_TabPrimaNotaContabile
                 ElseIf strAccreditoIn = "Banca" Then
                     params.Add("@Uscite", valImportoRataSaldato)
                 ElseIf strAccreditoIn = "Fuori Cassa\Storno Fattura" Then
+                    params.Add("@Uscite", valImportoRataSaldato)
+                Else
                     params.Add("@Uscite", valImportoRataSaldato)
                 End If
                 params.Add("@Entrate", 0)
@@ -648,6 +656,7 @@ Module ModSQL_TabPrimaNotaContabile
         Dim isEntrata As Boolean
         Dim ImportoDocumento As Decimal
         Dim AccreditoIn As String = ""
+        Dim Acconto As Boolean = False
 
         Dim intNumeroregistro As Integer = 0
 
@@ -671,12 +680,13 @@ Module ModSQL_TabPrimaNotaContabile
         ' CommandBehavior.CloseConnection makes myReader.Close() below also close the connection
         ' opened for this command.
         Dim myReader As SqlDataReader = comm.ExecuteReader(CommandBehavior.CloseConnection)
+        Try
         ' If several rows match, each pass overwrites the variables, so the last row's values are
         ' used. If none match, the variables keep their initial values, and DataPagamento stays
         ' Nothing.
         While myReader.Read()
 
-            Dim Acconto As Boolean = CBool(myReader("Acconto"))
+            Acconto = CBool(myReader("Acconto"))
             ImportoRata = CDec(myReader("ImportoRata"))
             DataFatturaAcquisto = myReader("DataFattura").ToString()
             ' The bank id is kept as text here and converted back with CInt when the entry is
@@ -705,7 +715,9 @@ Module ModSQL_TabPrimaNotaContabile
             NumeroDocumento = myReader("NumeroDocumento").ToString
 
         End While
-        myReader.Close()
+        Finally
+            myReader.Close()
+        End Try
 
         ' The payment's Entrata flag sets both the movement direction passed to the insert and the
         ' prefix of the description: "Incasso - " for income, "Pagamento - " for expenses.
@@ -717,7 +729,7 @@ Module ModSQL_TabPrimaNotaContabile
             OperazionePagam = "Pagamento - "
         End If
 
-        If strOperazione.ToLower().Contains("Acconto".ToLower()) Then
+        If Acconto OrElse strOperazione.ToLower().Contains("Acconto".ToLower()) Then
             strOperazione = "Acconto " & OperazionePagam & NomeDocument & " N° " & NumeroDocumento & " del " & DataFatturaAcquisto
         Else
             ' For example, an income payment on document type 2 with CodDocumento "FIMM" and

@@ -181,6 +181,28 @@ Public Class DocumentiTests
         Next
     End Sub
 
+    ' Job: a down payment (Acconto) paid, as frmImpostaPagato writes it (InsPrimaNota), is described "Acconto Incasso - ...";
+    ' its state changed with no AccreditoIn (Sql_ModificaStatoPagamentoInPrimaNOtaContabile) updates the entry, income and expense.
+    <Fact>
+    Public Sub AccontoInPrimaNotaEStatoSenzaAccreditoIn()
+        Using r As New RispostaModali
+            cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, TipoContatto) VALUES ('TDOC Acconto', 1)")
+            Dim idAnag = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA", Nothing)
+            Dim idDoc = RegistraTestata(2, "FIMM", idAnag, "TDOC Acconto", 9431, 500D, 0D)
+            Dim idPag = SQL_RegistraPagamenti(0, "Contanti", New Date(2026, 3, 10), 200D, True, True, False, 2, "Fattura", idDoc, "TDOC",
+                                              New Date(2026, 3, 10), 500D, idAnag, "TDOC Acconto", "", New Date(2026, 3, 10), 0D, 200D, 390, False,
+                                              0, 0, "", "", 1, True, "", "Contanti", Nothing, False, False)
+            InsPrimaNota(idPag, 0, 200D, idDoc, New Date(2026, 3, 10))
+            Dim filtro = " FROM TabPrimaNotaContabile WHERE IDDocumento = " & idDoc & " AND IDPagamento = " & idPag
+            Assert.StartsWith("Acconto Incasso - ", cl.sqlScalar_str("SELECT Operazione" & filtro))
+            Assert.True(Sql_ModificaStatoPagamentoInPrimaNOtaContabile("", New Date(2026, 3, 12), 150D, "Entrata", idDoc, idPag))
+            Assert.Equal(150D, cl._sqlScalar_dec("SELECT Entrate" & filtro))
+            Assert.True(Sql_ModificaStatoPagamentoInPrimaNOtaContabile("", New Date(2026, 3, 12), 120D, "Uscita", idDoc, idPag))
+            Assert.Equal(120D, cl._sqlScalar_dec("SELECT Uscite" & filtro))
+            Assert.Empty(r.Testi)
+        End Using
+    End Sub
+
     ' Job: the ledger (FrmGestPartite) of two customers, each with a 1000 invoice before the period: one has a cash-book entry in
     ' the period with both an incoming 500 and an outgoing 100, the other a refund of 100 paid out before the period. The entry
     ' is listed and counted (1000 + 100 - 500), and the refund raises the opening balance as its Dare does in the report (1100).
