@@ -41,7 +41,7 @@ Module ModSQl_VerificaEliminazione
             ' The error is shown with the method's name so the user can tell which check failed.
             ' The function still returns a Boolean, so the exception never reaches the caller.
             MessageBox.Show($"Errore in SQL_verEsistIDCategInARTICOLI_POS_VB: {ex.Message}")
-            _return = _esiste
+            _return = True
             Return _return
         End Try
 
@@ -72,7 +72,7 @@ Module ModSQl_VerificaEliminazione
             Return _return
         Catch ex As Exception
             MessageBox.Show($"Errore in SQL_verEsistIDCategInARTICOLI: {ex.Message}")
-            _return = _esiste
+            _return = True
             Return _return
         End Try
 
@@ -101,7 +101,7 @@ Module ModSQl_VerificaEliminazione
             Return _return
         Catch ex As Exception
             MessageBox.Show($"Errore in SQL_verEsistIDCategInARTICOLI_CLIENTE: {ex.Message}")
-            _return = _esiste
+            _return = True
             Return _return
         End Try
 
@@ -339,12 +339,13 @@ Module ModSQl_VerificaEliminazione
                 ' ShowDialog blocks until the form closes. Its DialogResult then decides the
                 ' outcome: OK proceeds, Cancel keeps the article, Ignore proceeds and raises
                 ' bitEliminaTutti.
-                Fr.ShowDialog()
-                If Fr.DialogResult = DialogResult.OK Then
+                Dim esito As DialogResult = Fr.ShowDialog()
+                Fr.Dispose()
+                If esito = DialogResult.OK Then
                     Return True
-                ElseIf Fr.DialogResult = DialogResult.Cancel Then
+                ElseIf esito = DialogResult.Cancel Then
                     Return False
-                ElseIf Fr.DialogResult = DialogResult.Ignore Then
+                ElseIf esito = DialogResult.Ignore Then
                     ' The return value for Ignore is the same as for OK. Raising the module-wide
                     ' flag is the only extra effect of this choice.
                     bitEliminaTutti = True
@@ -385,7 +386,7 @@ Module ModSQl_VerificaEliminazione
             Return _return
         Catch ex As Exception
             MessageBox.Show($"Errore in SQL_verEsistIDArtInMovimenti: {ex.Message}")
-            _return = _esiste
+            _return = True
             Return _return
         End Try
     End Function
@@ -414,7 +415,7 @@ Module ModSQl_VerificaEliminazione
             Return _return
         Catch ex As Exception
             MessageBox.Show($"Errore in SQL_verEsistIDArtInARTICOLI_POS_VB: {ex.Message}")
-            _return = _esiste
+            _return = True
             Return _return
         End Try
     End Function
@@ -443,7 +444,7 @@ Module ModSQl_VerificaEliminazione
             Return _return
         Catch ex As Exception
             MessageBox.Show($"Errore in SQL_verEsistIDArtInARTICOLI_AGENTE: {ex.Message}")
-            _return = _esiste
+            _return = True
             Return _return
         End Try
     End Function
@@ -471,7 +472,7 @@ Module ModSQl_VerificaEliminazione
             Return _return
         Catch ex As Exception
             MessageBox.Show($"Errore in SQL_verEsistIDArtInARTICOLI_CLIENTE: {ex.Message}")
-            _return = _esiste
+            _return = True
             Return _return
         End Try
     End Function
@@ -819,7 +820,7 @@ Module ModSQl_VerificaEliminazione
             Return _return
         Catch ex As Exception
             MessageBox.Show($"Errore in SQL_verEsistIDInTabella: {ex.Message}")
-            _return = _esiste
+            _return = True
             Return _return
         End Try
     End Function
@@ -1104,7 +1105,7 @@ Module ModSQl_VerificaEliminazione
             ' The message names this method, so an error from any archive shows the same text,
             ' without the archive name.
             MessageBox.Show($"Errore in SQL_verEsistIDInTabellaInArchivi: {ex.Message}")
-            _return = _esiste
+            _return = True
             Return _return
         End Try
     End Function
