@@ -135,8 +135,8 @@ Module ModSql_PrimaNota
                 FiltroSql.Append(strSql1 & " AND (DATEPART(month, TabDocumenti.DataDocumento) = '" & intMese & "')" _
                     & " AND (DATEPART(YEAR, TabDocumenti.DataDocumento) = '" & intAnno & "')")
             Case "PerAnno"
-                SQLFiltroAnno.Append(" AND (DATEPART(YEAR, TabPrimaNotaContabile.Data) = '" & intAnno & "')")
-                FiltroSql.Append(strSql1 & " AND (DATEPART(YEAR, TabDocumenti.DataDocumento) = '" & intAnno & "')")
+                SQLFiltroAnno.Append(" AND (DATEPART(YEAR, TabPrimaNotaContabile.Data) = '" & If(intAnnoDoc = 0, intAnno, intAnnoDoc) & "')")
+                FiltroSql.Append(strSql1 & " AND (DATEPART(YEAR, TabDocumenti.DataDocumento) = '" & If(intAnnoDoc = 0, intAnno, intAnnoDoc) & "')")
             Case "PerDate"
                 SQLFiltroAnno.Append(" AND (TabPrimaNotaContabile.Data >= '" & FormattaDataISO(Data_Inizio) & "')" _
                     & " AND (TabPrimaNotaContabile.Data <= '" & FormattaDataISO(Data_fine) & "')")
