@@ -42,12 +42,13 @@ Module Mod_AggiornamentiTabella
     ''' </summary>
     Public Sub CreaColonnaInDB(NomeTabella As String, nomeCOlonna As String, TipoDati As String)
         Try
-            Dim conn As New SqlConnection(GetConnectionString)
-            conn.Open()
-            Dim str As String = "ALTER TABLE " & NomeTabella & " ADD " & nomeCOlonna & " " & TipoDati
-            Dim comm As New SqlCommand(str, conn)
-            comm.ExecuteReader()
-            conn.Close()
+            Using conn As New SqlConnection(GetConnectionString)
+                conn.Open()
+                Dim str As String = "ALTER TABLE " & NomeTabella & " ADD " & nomeCOlonna & " " & TipoDati
+                Dim comm As New SqlCommand(str, conn)
+                comm.ExecuteReader()
+                conn.Close()
+            End Using
 
         Catch ex As Exception
 
@@ -60,24 +61,26 @@ Module Mod_AggiornamentiTabella
     ''' </summary>
     Public Sub EliminaTabella(NomeTabella As String)
         Try
-            Dim conn As New SqlConnection(GetConnectionString)
-            conn.Open()
-            Dim str As String = "DROP TABLE " & NomeTabella
-            Dim comm As New SqlCommand(str, conn)
-            comm.ExecuteReader()
-            conn.Close()
+            Using conn As New SqlConnection(GetConnectionString)
+                conn.Open()
+                Dim str As String = "DROP TABLE " & NomeTabella
+                Dim comm As New SqlCommand(str, conn)
+                comm.ExecuteReader()
+                conn.Close()
+            End Using
         Catch ex As Exception
 
         End Try
     End Sub
     Public Sub EliminaColonnaInDB(NomeTabella As String, nomeCOlonna As String)
         Try
-            Dim conn As New SqlConnection(GetConnectionString)
-            conn.Open()
-            Dim str As String = "ALTER TABLE " & NomeTabella & " DROP COLUMN  " & nomeCOlonna
-            Dim comm As New SqlCommand(str, conn)
-            comm.ExecuteReader()
-            conn.Close()
+            Using conn As New SqlConnection(GetConnectionString)
+                conn.Open()
+                Dim str As String = "ALTER TABLE " & NomeTabella & " DROP COLUMN  " & nomeCOlonna
+                Dim comm As New SqlCommand(str, conn)
+                comm.ExecuteReader()
+                conn.Close()
+            End Using
 
 
         Catch ex As Exception
@@ -94,22 +97,24 @@ Module Mod_AggiornamentiTabella
     ''' Unlike the ALTER and DROP helpers, there is no Try, so a failed rename reaches the caller.
     ''' </summary>
     Public Sub RenameTable(OldTableName As String, NewTableName As String)
-        Dim conn As New SqlConnection(GetConnectionString)
-        conn.Open()
-        Dim str As String = "EXEC sp_rename '" & Replace(OldTableName, "'", "''") & "', '" & Replace(NewTableName, "'", "''") & "'; "    'Rinomina Tabella
-        Dim comm As New SqlCommand(str, conn)
-        comm.ExecuteReader()
-        conn.Close()
+        Using conn As New SqlConnection(GetConnectionString)
+            conn.Open()
+            Dim str As String = "EXEC sp_rename '" & Replace(OldTableName, "'", "''") & "', '" & Replace(NewTableName, "'", "''") & "'; "    'Rinomina Tabella
+            Dim comm As New SqlCommand(str, conn)
+            comm.ExecuteReader()
+            conn.Close()
+        End Using
     End Sub
     Public Sub RenameColumn(TableName As String, OldColumn As String, NewColumn As String)
-        Dim conn As New SqlConnection(GetConnectionString)
-        conn.Open()
-        ' sp_rename needs the column as 'Table.Column' plus the 'COLUMN' object type; quotes in
-        ' each part are doubled.
-        Dim str As String = "EXEC sp_rename '" & Replace(TableName, "'", "''") & "." & Replace(OldColumn, "'", "''") & "', '" & Replace(NewColumn, "'", "''") & "', 'COLUMN'; "    'Rinomina Colonna
-        Dim comm As New SqlCommand(str, conn)
-        comm.ExecuteReader()
-        conn.Close()
+        Using conn As New SqlConnection(GetConnectionString)
+            conn.Open()
+            ' sp_rename needs the column as 'Table.Column' plus the 'COLUMN' object type; quotes in
+            ' each part are doubled.
+            Dim str As String = "EXEC sp_rename '" & Replace(TableName, "'", "''") & "." & Replace(OldColumn, "'", "''") & "', '" & Replace(NewColumn, "'", "''") & "', 'COLUMN'; "    'Rinomina Colonna
+            Dim comm As New SqlCommand(str, conn)
+            comm.ExecuteReader()
+            conn.Close()
+        End Using
     End Sub
 
     ''' <summary>
@@ -118,12 +123,13 @@ Module Mod_AggiornamentiTabella
     ''' </summary>
     Public Sub AumentaDimETipoColonna(NomeTabella As String, nomeCOlonna As String, TipoDati As String)
         Try
-            Dim conn As New SqlConnection(GetConnectionString)
-            conn.Open()
-            Dim str As String = "ALTER TABLE " & NomeTabella & " ALTER COLUMN " & nomeCOlonna & " " & TipoDati
-            Dim comm As New SqlCommand(str, conn)
-            comm.ExecuteReader()
-            conn.Close()
+            Using conn As New SqlConnection(GetConnectionString)
+                conn.Open()
+                Dim str As String = "ALTER TABLE " & NomeTabella & " ALTER COLUMN " & nomeCOlonna & " " & TipoDati
+                Dim comm As New SqlCommand(str, conn)
+                comm.ExecuteReader()
+                conn.Close()
+            End Using
         Catch ex As Exception
 
         End Try
@@ -134,15 +140,13 @@ Module Mod_AggiornamentiTabella
         ' This must run first, because without the NumVersione column the SELECT below would fail.
         verificaEsistColNumVersione()
         Dim strVersione As String = Trim(cl.sqlScalar_str_stringaConnCorrente("SELECT NumVersione FROM TAB_PARAMETRI", strConnessione))
-        strVersione = strVersione.Replace(".", "")
-        Dim numVer As Integer
-        If Len2(strVersione) = 0 Then
-            numVer = 0
-        Else
-            numVer = Convert.ToInt32(strVersione)
+        Dim verDB As Version = Nothing
+        If Len2(strVersione) = 0 OrElse Not Version.TryParse(strVersione, verDB) Then
+            verDB = New Version(0, 0)
         End If
 
-        If Convert.ToInt32(Application.ProductVersion.Replace(".", "")) > numVer Then
+        Dim verApp As New Version(Application.ProductVersion)
+        If verApp > verDB Then
             AvviaAggiornamentoTabelle = True
         Else
             AvviaAggiornamentoTabelle = False

@@ -206,6 +206,19 @@ Public Class AvvioPannelloTests
         Assert.InRange(Convert.ToInt32(versione.Replace(".", "")), 3020, 9999)
     End Sub
 
+    ' Job: the update check on an archive last updated by an older version with a two-digit part (2.9.10.0): it is
+    ' older than the program's version (3.0.2.0), so the update is due.
+    <Fact>
+    Public Sub ControlloAggiornamentiDaUnaVersioneConUnaParteADueCifre()
+        Dim prima = cl.sqlScalar_str("SELECT NumVersione FROM TAB_PARAMETRI")
+        Try
+            Esegui("UPDATE TAB_PARAMETRI SET NumVersione = '2.9.10.0'")
+            Assert.True(AvviaAggiornamentoTabelle(DB_connessione.GetConnectionString()))
+        Finally
+            Esegui("UPDATE TAB_PARAMETRI SET NumVersione = " & If(String.IsNullOrEmpty(prima), "NULL", "'" & prima & "'"))
+        End Try
+    End Sub
+
     ' Job: the archive update on a new archive, as the panel's first start runs it (FormAggiornamenti from version 0,
     ' NumVersione empty): every step runs with no error box, the version is written, so the check finds the archive
     ' current at the next start; the place tables are loaded and the payment code MP23 is listed once.
