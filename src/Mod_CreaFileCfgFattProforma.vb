@@ -110,7 +110,7 @@ Module Mod_CreaFileCfgFattProforma
     End Sub
 
     ''' <summary>
-    ''' Searches every block under the root for a child named visColPrzAcq; when none has that name
+    ''' Searches every block under the root for a child named vis_prezzoAcquisto; when none has that name
     ''' the result stays at the Boolean default False, and when several do the last one read wins.
     ''' </summary>
     Public Function _MostraColPrzAcqInFattProforma() As Boolean
@@ -125,7 +125,7 @@ Module Mod_CreaFileCfgFattProforma
             NodoPrincipale = elemX
             For Each SubelemX In NodoPrincipale.ChildNodes
                 elemX = SubelemX
-                If elemX.Name = "visColPrzAcq" Then
+                If elemX.Name = "vis_prezzoAcquisto" Then
                     ' The text is converted implicitly to Boolean; text that cannot be read as a
                     ' Boolean throws InvalidCastException.
                     visColPrzAcq = elemX.InnerText       'valore riportato sul .xml
