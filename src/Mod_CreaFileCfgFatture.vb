@@ -108,7 +108,7 @@ Module Mod_CreaFileCfgFatture
         writer.WriteString(bitAttivaListinoPredefInFatt)
         writer.WriteEndElement()
 
-        writer.WriteStartElement("_IDListinoPredefInFatt")
+        writer.WriteStartElement("IDListinoPredefInFatt")
         ' The ID 1 is written as the text "1".
         writer.WriteString(IDListinoPredefInFatt)
         writer.WriteEndElement()

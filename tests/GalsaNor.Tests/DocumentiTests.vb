@@ -522,4 +522,18 @@ Public Class DocumentiTests
             cl._sql_comando("DELETE FROM TabDocInclusiFatturePA WHERE IDDocIncluso = 990299", "")
         End Try
     End Sub
+
+    ' Job: the invoices' default price list chosen in the settings (Form_Impostazioni) is kept
+    ' when the invoice settings file was just made with its defaults.
+    <Fact>
+    Public Sub ListinoPredefinitoFattureSalvatoSuFileNuovo()
+        IO.File.Delete(pathCartellaConfig() & "\configFattureV.xml")
+        Mod_CreaFileCfgFatture.VerificaEsistenzaFileConfigFatture()
+        Try
+            Mod_CreaFileCfgFatture._Agg_IDListinoPredefInFatt(3)
+            Assert.Equal(3, Mod_CreaFileCfgFatture._IDListinoPredefInFatt())
+        Finally
+            Mod_CreaFileCfgFatture._Agg_IDListinoPredefInFatt(1)
+        End Try
+    End Sub
 End Class
