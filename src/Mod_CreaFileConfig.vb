@@ -356,7 +356,9 @@ SostituzioneFallback:
     ''' Carica ConfigGenerale.xml da un percorso specifico in una sola passata.
     ''' </summary>
     Public Sub CaricaConfigGeneraleSicuro(ByRef documento As Xml.XmlDocument, ByVal percorso As String)
-        Dim cartella As String = Path.GetFileName(Path.GetDirectoryName(percorso))
+        Dim cartellaPercorso As String = Path.GetDirectoryName(Path.GetFullPath(percorso))
+        Dim cartella As String = Path.GetFileName(cartellaPercorso)
+        If Not String.Equals(PercorsoConfigGenerale(cartella), Path.GetFullPath(percorso), StringComparison.OrdinalIgnoreCase) Then cartella = cartellaPercorso
         CaricaConfigGeneraleSicuroCore(documento, percorso, cartella)
     End Sub
 
@@ -767,7 +769,7 @@ SostituzioneFallback:
         writer.WriteEndElement() ' Chiude l'elemento
 
         writer.WriteStartElement("PathFileNotaArticoli") ' Crea l'elemento 
-        writer.WriteString(pathEcr) ' Scrive il valore nell'elemento
+        writer.WriteString(strPathArtdaOrdinare) ' Scrive il valore nell'elemento
         writer.WriteEndElement() ' Chiude l'elemento
 
         writer.WriteStartElement("PathFileFattPA") ' Crea l'elemento 
