@@ -99,7 +99,7 @@ Module Mod_CreaFileConfigStampe
         writer.WriteEndElement()
 
         writer.WriteStartElement("StampaCodiceAgenteInDoc")
-        writer.WriteString(bitStamparatePagInFattura)
+        writer.WriteString(bitStampaCodiceAgenteInFattura)
         writer.WriteEndElement()
 
         writer.WriteStartElement("StampaDDTMod4")
