@@ -348,7 +348,7 @@ Module Mod_GestBarcodeEVarianti
         i = LunghezzaBarcodeFIn - 1
         If LunghezzaBarcodeIniz <> LunghezzaBarcodeFIn Then
             Dim cnt As Integer = 0
-            Do While cnt - 1 <> i - LunghezzaBarcodeIniz
+            Do While cnt - 1 < i - LunghezzaBarcodeIniz
                 CampoCompleto = "0" & CampoCompleto
                 cnt = cnt + 1
             Loop

@@ -660,4 +660,13 @@ Public Class ArticoliMagazzinoTests
         Assert.Equal("Articolo reimportato", Trim(riga("Descrizione")))
         Assert.Equal(24.4D, CDec(riga("PrezzoFornitoreIvato")))
     End Sub
+
+    ' Job: an article's new barcode from the barcode counter (AutoGeneraBarcode), CODE128 B, once the counter has
+    ' nine digits: the year and the counter, the counter not padded.
+    <Fact>
+    Public Sub BarcodeCode128DaContatoreDiNoveCifre()
+        Dim t = Task.Run(Function() Mod_GestBarcodeEVarianti.GeneraBarcode_PerArticoli(123456789, "CODE128 B"))
+        Assert.True(t.Wait(10000))
+        Assert.Equal(VariabiliGlobali.DataNow.Year & "123456789", t.Result)
+    End Sub
 End Class
