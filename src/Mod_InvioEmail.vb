@@ -53,7 +53,7 @@ Module Mod_InvioEmail
                     "SELECT `Valore` FROM `TabParametri` WHERE `Tipo` = 'Email_Demo'")
             End Select
 
-            Dim mailMsg As New MailMessage
+            Using mailMsg As New MailMessage
             mailMsg.From = New MailAddress(mittente)
             mailMsg.To.Add(destinatario)
             mailMsg.Subject = strOggetto
@@ -73,7 +73,10 @@ Module Mod_InvioEmail
                 .Credentials = New NetworkCredential(usernameSmtp, passwordSmtp)
             }
 
-            Await Smtpclient.SendMailAsync(mailMsg)
+            Using Smtpclient
+                Await Smtpclient.SendMailAsync(mailMsg)
+            End Using
+            End Using
 
         Catch ex As Exception
             LogErrore(ex)
@@ -153,7 +156,11 @@ Module Mod_InvioEmail
                      .EnableSsl = ssl
                  }
 
-            Await Smtpclient.SendMailAsync(mailMsg)
+            Using mailMsg
+            Using Smtpclient
+                Await Smtpclient.SendMailAsync(mailMsg)
+            End Using
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(String.Format("Errore durante l'invio: {0}", ex.Message), "Info", MessageBoxButtons.OK, MessageBoxIcon.Error)
