@@ -483,7 +483,12 @@ Public Class DlgCodiciIva
             Exit Sub
         End If
 
-        InserisciModificaRiga()
+        ' A failed duplicate check is shown and nothing is saved.
+        Try
+            InserisciModificaRiga()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
     Private Sub btnDel_Click(sender As Object, e As EventArgs) Handles btnDel.Click

@@ -52,13 +52,14 @@ Module Mod_TabCodiciIva
     Sub SQL_Elimina_InTabellaCodiciIva(ByVal intID As Integer)
 
         Dim strSQL As String
-        Dim sqlConn As New SqlConnection(DB_connessione.GetConnectionString)
+        Using sqlConn As New SqlConnection(DB_connessione.GetConnectionString)
 
         sqlConn.Open()
         strSQL = "DELETE FROM TabellaCodiciIva " & " WHERE IDCodiceIva = '" & intID & "'"
         Dim sqlCmd As New SqlCommand(strSQL, sqlConn)
         sqlCmd.ExecuteNonQuery()
         sqlConn.Close()
+        End Using
 
     End Sub
 
@@ -96,8 +97,8 @@ Module Mod_TabCodiciIva
             Dim sqlCmd As New SqlCommand(strSQLQuery, sqlConn)
             sqlCmd.Parameters.AddWithValue("@CodiceIva", strTrim_CodIva)
             Dim intResult As Integer
-            ' If opening the connection or running the query throws, the exception is caught and
-            ' the function ends with the default False.
+            ' If opening the connection or running the query throws, the exception is passed on
+            ' to the caller.
             Try
                 sqlConn.Open()
                 intResult = Convert.ToInt32(sqlCmd.ExecuteScalar())
@@ -110,6 +111,7 @@ Module Mod_TabCodiciIva
                     Return True
                 End If
             Catch ex As Exception
+                Throw
             End Try
         End Using
 
@@ -127,10 +129,11 @@ Module Mod_TabCodiciIva
         Dim intResult As Integer = 0
         Dim intIDAliq As Integer
 
-        strSQLQuery = "SELECT COUNT(*) FROM TabellaCodiciIva WHERE AliquotaIva = '" & valAliqIva & "'"
+        strSQLQuery = "SELECT COUNT(*) FROM TabellaCodiciIva WHERE AliquotaIva = @AliquotaIva"
 
         Using sqlConn As New SqlConnection(DB_connessione.GetConnectionString)
             Dim sqlCmd As New SqlCommand(strSQLQuery, sqlConn)
+            sqlCmd.Parameters.AddWithValue("@AliquotaIva", valAliqIva)
             Try
                 sqlConn.Open()
                 intResult = Convert.ToInt32(sqlCmd.ExecuteScalar())
@@ -149,6 +152,7 @@ Module Mod_TabCodiciIva
                 Return intIDAliq
 
             Catch ex As Exception
+                Throw
             End Try
         End Using
 
@@ -165,11 +169,12 @@ Module Mod_TabCodiciIva
         Dim strSQLQuery As String
         Dim intIDAliq As Integer
 
-        strSQLQuery = "SELECT IDCodiceIva FROM TabellaCodiciIva WHERE AliquotaIva = '" & valAliqIva & "'"
+        strSQLQuery = "SELECT IDCodiceIva FROM TabellaCodiciIva WHERE AliquotaIva = @AliquotaIva"
 
 
         Using sqlConn As New SqlConnection(DB_connessione.GetConnectionString)
             Dim sqlCmd As New SqlCommand(strSQLQuery, sqlConn)
+            sqlCmd.Parameters.AddWithValue("@AliquotaIva", valAliqIva)
             Try
                 sqlConn.Open()
                 ' The first ExecuteScalar only tests for an empty result (Nothing); the second

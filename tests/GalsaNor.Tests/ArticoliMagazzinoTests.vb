@@ -669,4 +669,14 @@ Public Class ArticoliMagazzinoTests
         Assert.True(t.Wait(10000))
         Assert.Equal(VariabiliGlobali.DataNow.Year & "123456789", t.Result)
     End Sub
+
+    ' Job: the article import finds the VAT code of a rate with decimals, read from the sheet, under
+    ' the Italian culture the program runs in (Mod_TabCodiciIva as ImportaArticoli calls it).
+    <Fact>
+    Public Sub ImportazioneTrovaAliquotaConDecimali()
+        cl._ExecuteNonQueryParam("INSERT INTO TabellaCodiciIva (CodiceIva, AliquotaIva, Descrizione) VALUES (@c, @a, @d)",
+            New Dictionary(Of String, Object) From {{"@c", "T55"}, {"@a", 5.5D}, {"@d", "Iva 5,5 prove importazione"}}, "")
+        Dim idIva = cl._sqlScalar_int("SELECT MAX(IDCodiceIva) FROM TabellaCodiciIva WHERE CodiceIva = 'T55'", Nothing)
+        Assert.Equal(idIva, Mod_TabCodiciIva.SQL_RicavaIDDaAliqIva_InImportArticoli(5.5D))
+    End Sub
 End Class
