@@ -397,13 +397,13 @@ Partial Module ModuloFunzioniStampe
             strTotIVA = dsTestata.Tables(0).Rows(i)("TotaleIVA")
             strTotIvato = dsTestata.Tables(0).Rows(i)("TotaleIvato")
 
-            strCausaleTrasporto = dsTestata.Tables(0).Rows(i)("CausaleTrasporto")
-            strModTrasporto = dsTestata.Tables(0).Rows(i)("SpedizioneMezzo")
-            strVettoreTrasporto = dsTestata.Tables(0).Rows(i)("Vettore")
-            strPortoTrasporto = dsTestata.Tables(0).Rows(i)("Porto")
-            strAspettoTrasporto = dsTestata.Tables(0).Rows(i)("ColliAspetto")
-            strPesoLordoTrasp = Trim(dsTestata.Tables(0).Rows(i)("Peso"))
-            strColliNumTrasp = Trim(dsTestata.Tables(0).Rows(i)("ColliNum"))
+            strCausaleTrasporto = Convert.ToString(dsTestata.Tables(0).Rows(i)("CausaleTrasporto"))
+            strModTrasporto = Convert.ToString(dsTestata.Tables(0).Rows(i)("SpedizioneMezzo"))
+            strVettoreTrasporto = Convert.ToString(dsTestata.Tables(0).Rows(i)("Vettore"))
+            strPortoTrasporto = Convert.ToString(dsTestata.Tables(0).Rows(i)("Porto"))
+            strAspettoTrasporto = Convert.ToString(dsTestata.Tables(0).Rows(i)("ColliAspetto"))
+            strPesoLordoTrasp = Trim(Convert.ToString(dsTestata.Tables(0).Rows(i)("Peso")))
+            strColliNumTrasp = Trim(Convert.ToString(dsTestata.Tables(0).Rows(i)("ColliNum")))
 
             ' Transport date and time are taken only when present. Otherwise the variables keep
             ' any value from an earlier header row.
