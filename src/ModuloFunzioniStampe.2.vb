@@ -362,9 +362,9 @@ Partial Module ModuloFunzioniStampe
                 If Mod_CreaFileConfig._VisStatoCheckBox("FattAccEN", "") Then strPartita = strPartita.Replace("P.Iva: ", "VAT number: ")
             End If
 
-            ' Nazione is assigned with no DBNull test, so the row must hold a value here; the
-            ' country is printed as stored, after the province.
-            strPaese = dta.Tables(0).Rows(i).Item("Nazione")
+            ' A null Nazione becomes Nothing; otherwise the country is printed as stored, after
+            ' the province.
+            If dta.Tables(0).Rows(i).Item("Nazione") Is DBNull.Value Then strPaese = Nothing Else strPaese = dta.Tables(0).Rows(i).Item("Nazione")
 
             ' The agent code is printed only when _StampaCodiceAgenteInFattura is on and
             ' opzReportFattAccPA is off; an IDAgente of 0 or null counts as no agent.
@@ -525,9 +525,8 @@ Partial Module ModuloFunzioniStampe
                 strPro_D2 = "(" & Trim(dta.Tables(0).Rows(i).Item("Provincia_D2")) & ")"
             End If
 
-            ' Nazione_D2 is assigned with no DBNull test, so the document row must hold a value in
-            ' that column.
-            strPaese_D2 = dta.Tables(0).Rows(i).Item("Nazione_D2")
+            ' A null Nazione_D2 becomes Nothing, like the other columns.
+            If dta.Tables(0).Rows(i).Item("Nazione_D2") Is DBNull.Value Then strPaese_D2 = Nothing Else strPaese_D2 = dta.Tables(0).Rows(i).Item("Nazione_D2")
 
         Next
 
