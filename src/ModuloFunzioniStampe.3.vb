@@ -649,8 +649,8 @@ Partial Module ModuloFunzioniStampe
 
             'Create decimal values and calc IvaSpesa.
 
-            Dim d1 As Decimal = Convert.ToDecimal(strPrezzoSpesa)
-            Dim d2 As Decimal = Convert.ToDecimal(strAliqIvaSpesa)
+            Dim d1 As Decimal = If(strPrezzoSpesa = "", 0D, Convert.ToDecimal(strPrezzoSpesa))
+            Dim d2 As Decimal = If(strAliqIvaSpesa = "", 0D, Convert.ToDecimal(strAliqIvaSpesa))
             Dim IvaSpesaCalc As Decimal
 
             '------------ METODO RAPIDO -------------------------

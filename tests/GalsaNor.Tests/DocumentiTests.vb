@@ -536,4 +536,21 @@ Public Class DocumentiTests
             Mod_CreaFileCfgFatture._Agg_IDListinoPredefInFatt(1)
         End Try
     End Sub
+
+    ' Job: an invoice whose header has no expense price, expense VAT rate or transport data (null
+    ' columns) is still printed (the report parameters of Parametri_StampaFattura and of the
+    ' invoice with transport sheet).
+    <Fact>
+    Public Sub FatturaSenzaSpesaETrasportoStampata()
+        Using r As New RispostaModali
+            ' The company named, as its registration leaves it.
+            cl._sql_comando("UPDATE AZIENDA SET Denominazione = 'TDOC Azienda' WHERE Denominazione IS NULL", "")
+            Dim id = RegistraTestata(2, "", 0, "TDOC Cliente senza spesa", 9131, 100D, 22D)
+            RegistraRiga(id, 2, "TDOC-S", 22D, 1, 1, 100D)
+            cl._sql_comando("UPDATE TabDocumenti SET PrezzoSpesa = NULL, AliqIVASpesa = NULL, CausaleTrasporto = NULL, SpedizioneMezzo = NULL, " &
+                            "Vettore = NULL, Porto = NULL, ColliAspetto = NULL, Peso = NULL, ColliNum = NULL WHERE IDDocumento = " & id, "")
+            Assert.NotNull(Parametri_StampaFattura(id, "FACC", False, 0, Nothing, False))
+            Assert.NotNull(Parametri_StampaFACC_SkTrasporto(id, "FACC", False, 0))
+        End Using
+    End Sub
 End Class
