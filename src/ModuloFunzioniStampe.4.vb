@@ -447,9 +447,9 @@ Partial Module ModuloFunzioniStampe
             Dim dPrz As Decimal
             ' The expense VAT is price times rate over 100, with both parsed from their trimmed
             ' text in the current culture. A price of 50 at 22 gives 11.
-            dPrz = Convert.ToDecimal(strPrezzoSpesa)
+            If strPrezzoSpesa = "" Then dPrz = 0 Else dPrz = Convert.ToDecimal(strPrezzoSpesa)
             Dim div As Decimal
-            div = Convert.ToDecimal(strAliqIVASpesa)
+            If strAliqIVASpesa = "" Then div = 0 Else div = Convert.ToDecimal(strAliqIVASpesa)
             strImpostaSpesa = dPrz * div / 100
 
             ' The Decimal tax is passed where the report parameter expects text, so it is
