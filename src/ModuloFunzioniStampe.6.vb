@@ -221,7 +221,7 @@ Partial Module ModuloFunzioniStampe
         MRep.Add(New ReportParameter("par_SommaImposta", strSommaImposta))
         MRep.Add(New ReportParameter("par_iva", strIva))
         MRep.Add(New ReportParameter("par_DescrizioneIVA", strDescrizioneIVA))
-        MRep.Add(New ReportParameter("par_Scadenze", strScadenze))
+        MRep.Add(New ReportParameter("par_Scadenze", strScadenze & strScadenze2))
 
         ' CStr on a Boolean gives "True" or "False", which the report reads to choose
         ' VAT-inclusive prices.
