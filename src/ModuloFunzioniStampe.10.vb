@@ -319,18 +319,19 @@ Partial Module ModuloFunzioniStampe
             Else
                 strNumDDT = dtsDocumenti.Tables(0).Rows(CountDue)("Numerazione")
             End If
-            ' These totals and transport fields are read without a DBNull check, so they must be
-            ' filled in the document row or the assignment raises an exception.
+            ' These totals are read without a DBNull check, so they must be filled in the document
+            ' row or the assignment raises an exception. The transport fields go through
+            ' Convert.ToString, which turns DBNull into "".
             valTotImponibile = dtsDocumenti.Tables(0).Rows(CountDue)("TotaleImponibile")
             valTotImposta = dtsDocumenti.Tables(0).Rows(CountDue)("TotaleIVA")
             ValTotaleIvatoPerIva = dtsDocumenti.Tables(0).Rows(CountDue)("TotaleIvato")
-            strCausaleTrasporto = dtsDocumenti.Tables(0).Rows(CountDue)("CausaleTrasporto")
-            strSpedizioneMezzo = dtsDocumenti.Tables(0).Rows(CountDue)("SpedizioneMezzo")
-            strVettore = dtsDocumenti.Tables(0).Rows(CountDue)("Vettore")
-            strPorto = dtsDocumenti.Tables(0).Rows(CountDue)("Porto")
-            strColliAspetto = dtsDocumenti.Tables(0).Rows(CountDue)("ColliAspetto")
-            strPeso = Trim(dtsDocumenti.Tables(0).Rows(CountDue)("Peso"))
-            strColliNum = Trim(dtsDocumenti.Tables(0).Rows(CountDue)("ColliNum"))
+            strCausaleTrasporto = Convert.ToString(dtsDocumenti.Tables(0).Rows(CountDue)("CausaleTrasporto"))
+            strSpedizioneMezzo = Convert.ToString(dtsDocumenti.Tables(0).Rows(CountDue)("SpedizioneMezzo"))
+            strVettore = Convert.ToString(dtsDocumenti.Tables(0).Rows(CountDue)("Vettore"))
+            strPorto = Convert.ToString(dtsDocumenti.Tables(0).Rows(CountDue)("Porto"))
+            strColliAspetto = Convert.ToString(dtsDocumenti.Tables(0).Rows(CountDue)("ColliAspetto"))
+            strPeso = Trim(Convert.ToString(dtsDocumenti.Tables(0).Rows(CountDue)("Peso")))
+            strColliNum = Trim(Convert.ToString(dtsDocumenti.Tables(0).Rows(CountDue)("ColliNum")))
             ' Transport date and time are optional and print as blank when missing.
             If dtsDocumenti.Tables(0).Rows(CountDue)("DataTrasporto") Is DBNull.Value Then
                 dataTrasp = ""

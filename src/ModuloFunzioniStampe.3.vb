@@ -570,13 +570,13 @@ Partial Module ModuloFunzioniStampe
 
             ' The transport fields are read for every invoice type but sent to the report only for
             ' FACC.
-            strCausaleTraspoto = dsDocumenti.Tables(0).Rows(x)("CausaleTrasporto")
-            strSpedizioneMezzo = dsDocumenti.Tables(0).Rows(x)("SpedizioneMezzo")
-            strVettore = dsDocumenti.Tables(0).Rows(x)("Vettore")
-            strPorto = dsDocumenti.Tables(0).Rows(x)("Porto")
-            strColliAspetto = dsDocumenti.Tables(0).Rows(x)("ColliAspetto")
-            strPeso = Trim(dsDocumenti.Tables(0).Rows(x)("Peso"))
-            strColliNum = Trim(dsDocumenti.Tables(0).Rows(x)("ColliNum"))
+            strCausaleTraspoto = Convert.ToString(dsDocumenti.Tables(0).Rows(x)("CausaleTrasporto"))
+            strSpedizioneMezzo = Convert.ToString(dsDocumenti.Tables(0).Rows(x)("SpedizioneMezzo"))
+            strVettore = Convert.ToString(dsDocumenti.Tables(0).Rows(x)("Vettore"))
+            strPorto = Convert.ToString(dsDocumenti.Tables(0).Rows(x)("Porto"))
+            strColliAspetto = Convert.ToString(dsDocumenti.Tables(0).Rows(x)("ColliAspetto"))
+            strPeso = Trim(Convert.ToString(dsDocumenti.Tables(0).Rows(x)("Peso")))
+            strColliNum = Trim(Convert.ToString(dsDocumenti.Tables(0).Rows(x)("ColliNum")))
 
             If dsDocumenti.Tables(0).Rows(x)("DataTrasporto") Is DBNull.Value Then
                 strDataTrasporto = ""

@@ -406,19 +406,20 @@ Partial Module ModuloFunzioniStampe
                 strDataDoc = dsTabDocumento.Tables(0).Rows(i).Item("DataDocumento")
             End If
 
-            ' These header values are read without a DBNull check.
+            ' The number and totals are read without a DBNull check; the transport columns go
+            ' through Convert.ToString, which turns DBNull into "".
             strNumDocumento = dsTabDocumento.Tables(0).Rows(i).Item("Numerazione")
             strTotImponibileDoc = dsTabDocumento.Tables(0).Rows(i).Item("TotaleImponibile")
             strIVADoc = dsTabDocumento.Tables(0).Rows(i).Item("TotaleIVA")
             strTotaleIvato = dsTabDocumento.Tables(0).Rows(i).Item("TotaleIvato")
 
-            strCausaleTrasporto = dsTabDocumento.Tables(0).Rows(i).Item("CausaleTrasporto")
-            strSpedizioneMezzo = dsTabDocumento.Tables(0).Rows(i).Item("SpedizioneMezzo")
-            strVettore = dsTabDocumento.Tables(0).Rows(i).Item("Vettore")
-            strPorto = dsTabDocumento.Tables(0).Rows(i).Item("Porto")
-            strColliAspetto = dsTabDocumento.Tables(0).Rows(i).Item("ColliAspetto")
-            strPeso = Trim(dsTabDocumento.Tables(0).Rows(i).Item("Peso"))
-            strColliNum = Trim(dsTabDocumento.Tables(0).Rows(i).Item("ColliNum"))
+            strCausaleTrasporto = Convert.ToString(dsTabDocumento.Tables(0).Rows(i).Item("CausaleTrasporto"))
+            strSpedizioneMezzo = Convert.ToString(dsTabDocumento.Tables(0).Rows(i).Item("SpedizioneMezzo"))
+            strVettore = Convert.ToString(dsTabDocumento.Tables(0).Rows(i).Item("Vettore"))
+            strPorto = Convert.ToString(dsTabDocumento.Tables(0).Rows(i).Item("Porto"))
+            strColliAspetto = Convert.ToString(dsTabDocumento.Tables(0).Rows(i).Item("ColliAspetto"))
+            strPeso = Trim(Convert.ToString(dsTabDocumento.Tables(0).Rows(i).Item("Peso")))
+            strColliNum = Trim(Convert.ToString(dsTabDocumento.Tables(0).Rows(i).Item("ColliNum")))
 
             If dsTabDocumento.Tables(0).Rows(i).Item("DataTrasporto") Is System.DBNull.Value Then
                 strDataTrasporto = ""

@@ -381,19 +381,20 @@ Partial Module ModuloFunzioniStampe
 
             End If
 
-            ' These columns are read with no DBNull check. Assigning a DBNull to a String raises
-            ' an InvalidCastException, so they must be filled in the header record.
+            ' The number and totals are read with no DBNull check. Assigning a DBNull to a String
+            ' raises an InvalidCastException, so they must be filled in the header record. The
+            ' transport columns go through Convert.ToString, which turns DBNull into "".
             strNumDocumento = dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("Numerazione")
             strTotImponibile = dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("TotaleImponibile")
             strTotIVA = dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("TotaleIVA")
             strTotIvato = dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("TotaleIvato")
-            strCausaleTrasporto = dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("CausaleTrasporto")
-            strSpedizioneMezzo = dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("SpedizioneMezzo")
-            strVettore = dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("Vettore")
-            strPorto = dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("Porto")
-            strColliAspetto = dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("ColliAspetto")
-            sngPesoTotale = Trim(dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("Peso"))
-            intNumColli = Trim(dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("ColliNum"))
+            strCausaleTrasporto = Convert.ToString(dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("CausaleTrasporto"))
+            strSpedizioneMezzo = Convert.ToString(dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("SpedizioneMezzo"))
+            strVettore = Convert.ToString(dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("Vettore"))
+            strPorto = Convert.ToString(dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("Porto"))
+            strColliAspetto = Convert.ToString(dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("ColliAspetto"))
+            sngPesoTotale = Trim(Convert.ToString(dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("Peso")))
+            intNumColli = Trim(Convert.ToString(dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("ColliNum")))
 
             ' A missing transport date or time leaves the variable at its previous value.
             If dsDatiRep_1.Tables.Item(0).Rows.Item(intRiga).Item("DataTrasporto") Is System.DBNull.Value Then
