@@ -253,7 +253,7 @@ Partial Module ModuloFunzioniStampe
         parameters.Add(New ReportParameter("par_SommaImposta", strSommaImposta))
         parameters.Add(New ReportParameter("par_iva", strAliquotaIva))
         parameters.Add(New ReportParameter("par_DescrizioneIVA", strDescrizioneIva))
-        parameters.Add(New ReportParameter("par_Scadenze", strScadenzeRigheSopra))
+        parameters.Add(New ReportParameter("par_Scadenze", strScadenzeRigheSopra + strScadenzeRigheSotto))
 
         ' ReportParameter takes text values, so the Boolean is passed as its string form "True" or
         ' "False".
