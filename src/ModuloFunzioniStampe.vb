@@ -14,6 +14,7 @@ Partial Module ModuloFunzioniStampe
     Public Function RecuperaDatiAzienda(ByVal intIDAzienda As Integer, ByVal intIDDocFattura As Integer) As String
         ' When the "BraraRen" report type is active, a separate layout builds the whole header and
         ' none of the code below runs.
+        strIBAN_Azienda = vbNullString
         If _StampaTipoReport("BraraRen") = True Then
             RecuperaDatiAzienda = RecuperaDatiAzienda_BraraRen(intIDAzienda, intIDDocFattura)
             Exit Function
@@ -30,8 +31,11 @@ Partial Module ModuloFunzioniStampe
         ' The connection is opened only for the Fill and closed straight after. The rows are then
         ' read from the disconnected DataSet.
         myConnection.Open()
-        myAdapter.Fill(myDataset, "AZIENDA")
-        myConnection.Close()
+        Try
+            myAdapter.Fill(myDataset, "AZIENDA")
+        Finally
+            myConnection.Close()
+        End Try
 
         Dim DesIndirizzo, desCAP, desCitta, desProvincia, DesTelefono1, DesTelefono2, DesFax, DesIndirizzoSO, _
             DesCAPSO, DesCittaSO, DesProvinciaSO, DesIndirizzoSedeOperativa2, DesCAPSedeOperativa2, DesCittaSedeOperativa2, DesProvinciaSedeOperativa2, DesEmail, DesCCIAA, _
@@ -117,6 +121,7 @@ Partial Module ModuloFunzioniStampe
                 For i1 As Integer = 0 To myDatasetBanca.Tables(0).Rows.Count - 1
                     If myDatasetBanca.Tables(0).Rows(i1).Item("IBAN") Is DBNull.Value OrElse myDatasetBanca.Tables(0).Rows(i1).Item("IBAN") = "" Then
                         DesIBAN = vbNullString
+                        strIBAN_Azienda = vbNullString
                     Else
                         DesIBAN = "IBAN: " & Trim(myDatasetBanca.Tables(0).Rows(i1).Item("IBAN"))
                         ' strIBAN_Azienda is module-level, so it keeps its value after this
