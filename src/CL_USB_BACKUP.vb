@@ -265,10 +265,10 @@ Public Class CL_USB_BACKUP
         Dim imponibileIva As Decimal
 
         If strTipoMovimento = "CARICO" Then
-            ' The price is converted to Single before multiplying, so the product is computed in
-            ' Single precision and then widened to Decimal. For example, 2.50 × 4 loaded gives 10.
+            ' The quantity is converted to Decimal before multiplying, so the product keeps the
+            ' price's cents. For example, 2.50 × 4 loaded gives 10.
             ' The value later bound to @ImportoTotIvato is CalcoloIVA applied to this product.
-            totImporto = System.Convert.ToSingle(przUnitario) * CSng(qtaCarico)
+            totImporto = przUnitario * CDec(qtaCarico)
             imponibileIva = CalcoloIVA(totImporto, intIDCodIva)
             ' A quantity adjustment leaves the article's last supplier unchanged. Every other load
             ' passes article ID, counterpart ID and name to
@@ -279,7 +279,7 @@ Public Class CL_USB_BACKUP
         ElseIf strTipoMovimento = "SCARICO" Then
             ' An unload multiplies by qtaScarico and ignores qtaCarico. For example, 3.00 × 2
             ' unloaded gives 6. It does not touch the supplier data.
-            totImporto = System.Convert.ToSingle(przUnitario) * qtaScarico
+            totImporto = przUnitario * CDec(qtaScarico)
             imponibileIva = CalcoloIVA(totImporto, intIDCodIva)
         End If
 

@@ -627,7 +627,7 @@ Module ModSQL_MOvimentazione
             Dim ImpTotComp As Decimal = 0      'solo x i compresi
             Dim ImpTotImp As Decimal = 0
             If String.Compare(strTipoMovimento, "CARICO", True) = 0 Then
-                ImpTotComp = przUnitario * qtaCarico
+                ImpTotComp = przUnitario * CDec(qtaCarico)
                 ImpTotImp = CalcoloIVA(ImpTotComp, intIDCodIva)
 
                 If SafeText(strCausale).Trim <> "Rettifica quantità" Then
@@ -635,7 +635,7 @@ Module ModSQL_MOvimentazione
                 End If
 
             ElseIf String.Compare(strTipoMovimento, "SCARICO", True) = 0 Then
-                ImpTotComp = przUnitario * qtaScarico
+                ImpTotComp = przUnitario * CDec(qtaScarico)
                 ImpTotImp = CalcoloIVA(ImpTotComp, intIDCodIva)
             End If
 

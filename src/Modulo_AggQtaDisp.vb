@@ -36,7 +36,7 @@ Module Modulo_AggQtaDisp
             ' For a load the total uses only the loaded quantity, for example 12.50 × 4 = 50.00;
             ' sconto1 to sconto3 and the eco contribution are stored in their own columns and do
             ' not change this figure.
-            ImportoTot = przUnitario * qtaCarico
+            ImportoTot = przUnitario * CDec(qtaCarico)
             ' The value stored as ImportoTotIvato comes from CalcoloIVA applied to the whole line
             ' total with the movement's VAT code, not from multiplying PrzUnitarioIvato by the
             ' quantity.
@@ -50,7 +50,7 @@ Module Modulo_AggQtaDisp
         ElseIf strTipoMovimento = "SCARICO" Then
             ' An unload prices the unloaded quantity the same way, e.g. 12.50 × 2 = 25.00, and
             ' never touches the article's supplier data.
-            ImportoTot = przUnitario * qtaScarico
+            ImportoTot = przUnitario * CDec(qtaScarico)
             ImportoTotIva = Modulo_IvaPredefinita.CalcoloIVA(ImportoTot, intIDCodIva)
         End If
 

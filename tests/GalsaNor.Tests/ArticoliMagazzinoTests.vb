@@ -216,6 +216,26 @@ Public Class ArticoliMagazzinoTests
         Assert.Equal(attesi.ToArray(), costi)
     End Sub
 
+    ' Job: a manual load of a price in the hundred thousands with cents (123.456,78 with VAT): the
+    ' movement's total is its unit cost times the quantity, cents kept.
+    <Fact>
+    Public Sub CaricoTotaleMovimentoConCentesimi()
+        Dim id = RegistraArticolo("ART-T31", "Macchinario", "", 1, 0)
+        Dim frm As New Carico
+        Using r As New RispostaModali With {.Salta = GetType(DlgColori)}
+            frm.PopolaComboBox() : frm.PulisciCampi() : frm.VIsualizzaArticolo(id, 0, 1)
+            frm.Show()
+            frm.cmbMagazzino.SelectedValue = IDMagTest
+            frm.txtPrezzoUIvato.Text = "123.456,78"
+            GetType(Carico).GetMethod("txtPrezzoUIvato_LostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.txtPrezzoUIvato, EventArgs.Empty})
+            frm.txtQtà.Text = "3"
+            frm.btnCarica.PerformClick()
+            frm.Close()
+        End Using
+        Dim riga = cl._DataSet("SELECT PrezzoUnitario, ImportoTotale FROM MovimentazioneArticoli WHERE IDArticolo = " & id, "M").Tables(0).Rows(0)
+        Assert.Equal(Math.Round(CDec(riga("PrezzoUnitario")) * 3D, 4), Math.Round(CDec(riga("ImportoTotale")), 4))
+    End Sub
+
     ' Job: the article's effective cost and fixed commission (Form_Articoli), on leaving the field: a value pasted with a
     ' dot (12.2) is 12,2, and one grouped in thousands as the form writes it (1.220,00) stays 1220.
     <Fact>
