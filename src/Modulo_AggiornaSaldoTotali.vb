@@ -14,14 +14,14 @@ Module Modulo_AggiornaSaldoTotali
                              "GROUP BY TipoDocumento, IDDocumento, Saldato " &
                              "HAVING (Saldato = 'True') AND (IDDocumento = '" & intIDDOc & "')"
 
-        ' If the query throws, the error is shown and the function returns 0, so callers treat the
-        ' document as having nothing paid.
+        ' If the query throws, the error is shown and then passed on to the caller, so no total is
+        ' written from a failed lookup.
         Try
             valR = cl._sqlScalar_dec(_sql)
             SQL_SommaImportoSaldato = valR
         Catch ex As System.Exception
             MessageBox.Show($"Errore in SQL_SommaImportoSaldato: {ex.Message}")
-            SQL_SommaImportoSaldato = valR
+            Throw
         End Try
 
     End Function
@@ -115,9 +115,14 @@ Module Modulo_AggiornaSaldoTotali
     Public Sub SQL_AggiornaTotaleSaldatoNeiDoc(ByVal intIDTipoDoc As Integer, ByVal intIDDoc As Integer, ByVal ImportoDoc As Decimal)
 
         Dim valPagato As Boolean
-        ' Because SQL_SommaImportoSaldato returns 0 on error, a failed lookup writes the full
-        ' ImportoDoc as residual and Pagato False.
-        Dim valTotaleSaldato As Decimal = SQL_SommaImportoSaldato(intIDDoc)
+        ' SQL_SommaImportoSaldato shows and passes on its errors, so a failed lookup stops here
+        ' before anything is written.
+        Dim valTotaleSaldato As Decimal
+        Try
+            valTotaleSaldato = SQL_SommaImportoSaldato(intIDDoc)
+        Catch ex As System.Exception
+            Exit Sub
+        End Try
         Dim valTotaleSaldoresiduo As Decimal = ImportoDoc - valTotaleSaldato
 
         If valTotaleSaldoresiduo <= 0 Then
@@ -156,7 +161,12 @@ Module Modulo_AggiornaSaldoTotali
     Public Sub SQL_AggiornaDataSaldoTotNeiDoc(ByVal intIDDoc As Integer, ByVal ImportoDoc As Decimal, ByVal _DataSaldoDoc As Date?)
 
         Dim valPagato As Boolean
-        Dim valTotaleSaldato As Decimal = SQL_SommaImportoSaldato(intIDDoc)
+        Dim valTotaleSaldato As Decimal
+        Try
+            valTotaleSaldato = SQL_SommaImportoSaldato(intIDDoc)
+        Catch ex As System.Exception
+            Exit Sub
+        End Try
         Dim valTotaleSaldoresiduo As Decimal = ImportoDoc - valTotaleSaldato
 
         If valTotaleSaldoresiduo <= 0 Then
