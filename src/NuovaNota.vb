@@ -114,10 +114,11 @@ Public Class NuovaNota
             End Using
 
         Catch ex As Exception
-            ' Errors are shown here and not rethrown, so the Try in OK_Button_Click does not see
+            ' Errors are shown here and then rethrown, so the Try in OK_Button_Click sees
             ' them.
             Dim errore As String = "Errore in InserisciNota:" & vbCrLf & ex.Message
             MessageBox.Show(errore, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Throw
         End Try
     End Sub
 
@@ -145,6 +146,7 @@ Public Class NuovaNota
         Catch ex As Exception
             Dim errore As String = "Errore in ModificaNota:" & vbCrLf & ex.Message
             MessageBox.Show(errore, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Throw
         End Try
 
     End Sub
