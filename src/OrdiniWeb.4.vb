@@ -20,8 +20,8 @@ Partial Public Class OrdiniWeb
             If _totOrdiniDaImportare = 0 Then
                 Exit Sub
             Else
-                ' Each iteration handles one order end to end: header, web flags, cloud update,
-                ' detail lines, then ReportProgress.
+                ' Each iteration handles one order end to end: header, web flags, detail lines,
+                ' cloud update, then ReportProgress.
                 For i = 0 To dtsOrdini.Tables(0).Rows.Count - 1
                     ' IDOrdine, CodCliente, DataOrdine, TotOrdine and Anno are read without
                     ' IsDBNull checks, so a null in any of them throws and stops the run; the
@@ -176,7 +176,7 @@ Partial Public Class OrdiniWeb
                         Dim bitDocCorrispSpese As Boolean = False
                         Dim strDistintaBase As String = ""
                         Dim curScontoMerce As Decimal = 0
-                        Dim intIDGruppoDiLavoro As Integer = Mod_FunzioniSQL.SQL_RecuperaIDCategoriaCliente(intIDCliente)
+                        Dim intIDGruppoDiLavoro As Integer
                         ' Trimmed cash-register identifier from Mod_CreaFileConfig, stored with
                         ' the document.
                         Dim strUtenteCassa As String = Trim(Mod_CreaFileConfig._IdentificativoCASSA)
@@ -203,6 +203,7 @@ Partial Public Class OrdiniWeb
                         ' quotes doubled in the query. If several rows share the code, the last
                         ' one wins, and the same values fill both the customer and the shipping
                         ' fields of the header.
+                        intIDCliente = 0
                         For j = 0 To dtsAnag.Tables(0).Rows.Count - 1
                             ' intIDCliente is not declared in this method. The value found here is
                             ' the one the header and every detail line of this order receive.
@@ -218,6 +219,7 @@ Partial Public Class OrdiniWeb
                             strPartitaIva = dtsAnag.Tables(0).Rows(j).Item("Piva")
                             strCodiceFiscale = dtsAnag.Tables(0).Rows(j).Item("CodiceFiscale")
                         Next j
+                        intIDGruppoDiLavoro = Mod_FunzioniSQL.SQL_RecuperaIDCategoriaCliente(intIDCliente)
                         Dim strProgressivo As String
                         Dim strAnno As String
                         Dim strNumerazione As String
@@ -242,10 +244,11 @@ Partial Public Class OrdiniWeb
                         '
                         If Mod_FunzioniSQL._VerificaNumerazioneEsistente(strNumerazione, 0, intRif, True, intAnnoSolare) = 1 Then
 
-                            ' When the check returns 1, a fresh number from SQL_NuovoNumeroDoc is
-                            ' joined directly to the year and then to the trimmed series, without
-                            ' the slash used above.
-                            strNumerazione = Convert.ToString(Mod_FunzioniSQL.SQL_NuovoNumeroDoc(intAnnoSolare, strSerieDoc, intRif)) & Convert.ToString(intAnnoSolare) & Trim(strSerieDoc)
+                            ' When the check returns 1, a fresh number from SQL_NuovoNumeroDoc
+                            ' replaces the progressive and is joined to the year with the slash
+                            ' used above.
+                            strProgressivo = Convert.ToString(Mod_FunzioniSQL.SQL_NuovoNumeroDoc(intAnnoSolare, strSerieDoc, intRif))
+                            strNumerazione = Trim(strProgressivo) & strAnno
 
                         End If
                         '
@@ -265,7 +268,7 @@ Partial Public Class OrdiniWeb
                                                                  strModPagamento, "", "", "",
                                                                  "", "", Trim(strCircoscrizione),
                                                                  Convert.ToSingle(curImponibileImballoTrasp), curTotImponibileVend, curTotIVA, curTotDocumento,
-                                                                 curTotImposta, strCodDestinazione, Trim(strNote), CDate(strDataConsegna), strTipoCondConsegna, intIDModPagamento,
+                                                                 curTotImposta, strCodDestinazione, Trim(strNote), Nothing, strTipoCondConsegna, intIDModPagamento,
                                                                  intIDUtenteConnesso, intNumSegnacolli, Trim(strAllaCortese), curImposteTrasporto, curImponibilePreCONAI,
                                                                  Trim(strTipodiRitenuta), curImponibileIntrastat, curImposteImpacchettamento,
                                                                  Convert.ToSingle(curAliquotaRitenuta), Convert.ToSingle(curImportoRitenuta), Convert.ToSingle(curImposteImballo),
@@ -291,11 +294,6 @@ Partial Public Class OrdiniWeb
                         ' The local document gets IDOrdineWeb and its flags before the cloud row
                         ' changes state.
                         cl._sql_comando(strAggDoc, "")
-
-                        ' From here the cloud order no longer matches the Importato = 'False'
-                        ' query and will not be fetched again, even though its detail lines are
-                        ' only written afterwards.
-                        cloud._sqlCommand("UPDATE Ordini SET Importato ='True' WHERE IDOrdine = '" & intIDOrdine & "'")
 
 
                         Dim intIDDocLocale As Integer = cl._sqlScalar_int("SELECT IDDocumento FROM TabDocumenti WHERE Numerazione ='" & strNumerazione & "' AND TipoDocumento = 5", Nothing)
@@ -396,12 +394,17 @@ Partial Public Class OrdiniWeb
                                                                                totimposta, totImponibile, IntIDArticolo, intIDCodIVA, intAnnoSolare, intCatMerc,
                                                                                Convert.ToSingle(curAliquotaAcq), curPrezzoFornitore, Convert.ToSingle(curAliquotaVendItem),
                                                                                bitModificaPrezzo, IntIDMagazzino, intIDConto, intNumCollaudo, lngIDCommessa, bitMovimMagazzino, bitContabilizzato,
-                                                                               strServizioItem, CDate(strContatoreSerie), intIDTipoArt, 0, intNumColli, intNumPezzi, strTempiConsegna, strDistintaBaseArt, intIDFornitore, strUltimoFornitore,
-                                                                               CDate(strTemporaneo), Convert.ToSingle(curImptAcq), Convert.ToSingle(UnMisLav), intImponibileSogg, False, 0, 0, 0, False, False,
+                                                                               strServizioItem, Nothing, intIDTipoArt, 0, intNumColli, intNumPezzi, strTempiConsegna, strDistintaBaseArt, intIDFornitore, strUltimoFornitore,
+                                                                               Nothing, Convert.ToSingle(curImptAcq), Convert.ToSingle(UnMisLav), intImponibileSogg, False, 0, 0, 0, False, False,
                                                                                curPrezzoNetto, Convert.ToSingle(curPrezzoTotale), Convert.ToSingle(curPrezzoPervenduto), intIDCliente, strSerieConto, strDescrMagazzino,
-                                                                               intIDModimp, intIDArticoloServ, CDate(strIDTrain), intIDSottocontoDett, 0, 0, 0, 0, 0, intIDPrev)
+                                                                               intIDModimp, intIDArticoloServ, Nothing, intIDSottocontoDett, 0, 0, 0, 0, 0, intIDPrev)
 
                         Next j
+
+                        ' From here the cloud order no longer matches the Importato = 'False'
+                        ' query and will not be fetched again; its detail lines are already
+                        ' written.
+                        cloud._sqlCommand("UPDATE Ordini SET Importato ='True' WHERE IDOrdine = '" & intIDOrdine & "'")
 
                     End If
                     ' ReportProgress receives the zero-based order index, not a percentage, so the
@@ -612,8 +615,8 @@ Partial Public Class OrdiniWeb
     End Sub
 
     ''' <summary>
-    ''' Starts the download of one attachment on the WebClient chosen by count, then records the
-    ''' file against the local document.
+    ''' Starts the download of one attachment on the WebClient chosen by count; the file is
+    ''' recorded against the local document when the download completes.
     ''' </summary>
     Sub _AllegatiWeb(ByVal strNumDoc As String, ByVal strCodCliente As String, ByVal nomefile As String, ByVal count As Integer, ByVal intIDOrdineLocale As Integer)
 
@@ -661,41 +664,57 @@ Partial Public Class OrdiniWeb
         ' code and number segments.
         Dim percorsoFileLocale As String = Path.Combine(strPathDir, nomefile)
         Dim percorsoFileWeb As String = _UrlWebApp + "public/AllegatiWeb/" + strCodiceCliente + "/" + strNumDocum
+        Dim datiAllegato As Object() = {intIDOrdineLocale, strPathDir, nomefile}
 
         ' ESEGUE IL DOWN DELL'ALLEGATO 
         Dim conta As Integer = count
 
-        ' count values 1 to 5 pick W1 to W5. Any other value starts no download but still reaches
-        ' the TabFileAllegati check below.
+        ' count values 1 to 5 pick W1 to W5. Any other value starts no download, so nothing is
+        ' recorded.
         Select Case conta
             Case 1
                 ' DownloadFileAsync returns at once, and the WebClient events arrive through the
                 ' context captured at the grid click, so the handlers can update controls
                 ' directly.
                 W1.Credentials = New NetworkCredential()
-                W1.DownloadFileAsync(New Uri(percorsoFileWeb + "/" + nomefile), percorsoFileLocale)
+                W1.DownloadFileAsync(New Uri(percorsoFileWeb + "/" + nomefile), percorsoFileLocale, datiAllegato)
             Case 2
                 W2.Credentials = New NetworkCredential()
-                W2.DownloadFileAsync(New Uri(percorsoFileWeb + "/" + nomefile), percorsoFileLocale)
+                W2.DownloadFileAsync(New Uri(percorsoFileWeb + "/" + nomefile), percorsoFileLocale, datiAllegato)
             Case 3
                 W3.Credentials = New NetworkCredential()
-                W3.DownloadFileAsync(New Uri(percorsoFileWeb + "/" + nomefile), percorsoFileLocale)
+                W3.DownloadFileAsync(New Uri(percorsoFileWeb + "/" + nomefile), percorsoFileLocale, datiAllegato)
             Case 4
                 W4.Credentials = New NetworkCredential()
-                W4.DownloadFileAsync(New Uri(percorsoFileWeb + "/" + nomefile), percorsoFileLocale)
+                W4.DownloadFileAsync(New Uri(percorsoFileWeb + "/" + nomefile), percorsoFileLocale, datiAllegato)
             Case 5
                 W5.Credentials = New NetworkCredential()
-                W5.DownloadFileAsync(New Uri(percorsoFileWeb + "/" + nomefile), percorsoFileLocale)
+                W5.DownloadFileAsync(New Uri(percorsoFileWeb + "/" + nomefile), percorsoFileLocale, datiAllegato)
         End Select
 
 
+    End Sub
+
+    ''' <summary>
+    ''' Records the attachment against the local document once its download has completed
+    ''' without errors.
+    ''' </summary>
+    Private Sub W_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles W1.DownloadFileCompleted, W2.DownloadFileCompleted, W3.DownloadFileCompleted, W4.DownloadFileCompleted, W5.DownloadFileCompleted
+
+        If e.Cancelled OrElse e.Error IsNot Nothing OrElse Not TypeOf e.UserState Is Object() Then
+            Exit Sub
+        End If
+        Dim datiAllegato As Object() = DirectCast(e.UserState, Object())
+        Dim intIDOrdineLocale As Integer = CInt(datiAllegato(0))
+        Dim strPathDir As String = CStr(datiAllegato(1))
+        Dim nomefile As String = CStr(datiAllegato(2))
         '
         ' Verifica la presenza del file allegato nella tabella TabFileAllegati
         ' Che come PK non può presentare file con lo stesso nome con riferimento
         ' allo stesso documento
         '
         Dim intToTFileInseriti As Integer = cl._sqlScalar_int("SELECT COUNT(*) FROM TabFileAllegati WHERE IDTabella ='" & intIDOrdineLocale & "' AND Nomefile ='" & nomefile & "'", Nothing)
-        ' The file is recorded as soon as its download has started, not when it completes. It is
+        ' The file is recorded once its download has completed. It is
         ' recorded only if TabFileAllegati has no row with the same IDTabella and Nomefile, so
         ' repeated clicks do not add duplicates.
         If intToTFileInseriti = 0 Then
@@ -718,10 +737,12 @@ Partial Public Class OrdiniWeb
         ' separate lines; sizes pass through FormattaDimensione, and the percentage is shown
         ' without decimals.
         lblStatus1.Text = String.Format("Bytes ricevuti: {0} {3}Dimensione file: {1} {3}Progresso: {2:N0}%", FormattaDimensione(e.BytesReceived), FormattaDimensione(e.TotalBytesToReceive), e.ProgressPercentage, Environment.NewLine)
-        ' Maximum is set before Value, so the received count stays within the bar's range once the
-        ' total is known.
-        prgAll1.Maximum = e.TotalBytesToReceive
-        prgAll1.Value = e.BytesReceived
+        ' When the total is known, Maximum is set before Value, so the received count stays within
+        ' the bar's range.
+        If e.TotalBytesToReceive >= 0 Then
+            prgAll1.Maximum = e.TotalBytesToReceive
+            prgAll1.Value = e.BytesReceived
+        End If
 
     End Sub
 
@@ -732,8 +753,10 @@ Partial Public Class OrdiniWeb
 
         prgAll2.Visible = True
         lblStatus2.Text = String.Format("Bytes ricevuti: {0} {3}Dimensione file: {1} {3}Progresso: {2:N0}%", FormattaDimensione(e.BytesReceived), FormattaDimensione(e.TotalBytesToReceive), e.ProgressPercentage, Environment.NewLine)
-        prgAll2.Maximum = e.TotalBytesToReceive
-        prgAll2.Value = e.BytesReceived
+        If e.TotalBytesToReceive >= 0 Then
+            prgAll2.Maximum = e.TotalBytesToReceive
+            prgAll2.Value = e.BytesReceived
+        End If
 
     End Sub
 
