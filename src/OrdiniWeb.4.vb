@@ -727,8 +727,8 @@ Partial Public Class OrdiniWeb
     End Sub
 
     ''' <summary>
-    ''' Updates slot 1 during its download: the bar is measured in bytes with the file size as
-    ''' Maximum, and lblStatus1 shows the progress as text.
+    ''' Updates slot 1 during its download: the bar is measured in percent, and lblStatus1 shows
+    ''' the progress as text.
     ''' </summary>
     Private Sub W1_DownloadProgressChanged(sender As Object, e As System.Net.DownloadProgressChangedEventArgs) Handles W1.DownloadProgressChanged
 
@@ -737,12 +737,10 @@ Partial Public Class OrdiniWeb
         ' separate lines; sizes pass through FormattaDimensione, and the percentage is shown
         ' without decimals.
         lblStatus1.Text = String.Format("Bytes ricevuti: {0} {3}Dimensione file: {1} {3}Progresso: {2:N0}%", FormattaDimensione(e.BytesReceived), FormattaDimensione(e.TotalBytesToReceive), e.ProgressPercentage, Environment.NewLine)
-        ' When the total is known, Maximum is set before Value, so the received count stays within
-        ' the bar's range.
-        If e.TotalBytesToReceive >= 0 Then
-            prgAll1.Maximum = e.TotalBytesToReceive
-            prgAll1.Value = e.BytesReceived
-        End If
+        ' The bar is scaled in percent, so an unknown size (-1) or one past 2 GB does not overflow
+        ' its range.
+        prgAll1.Maximum = 100
+        prgAll1.Value = e.ProgressPercentage
 
     End Sub
 
@@ -753,10 +751,8 @@ Partial Public Class OrdiniWeb
 
         prgAll2.Visible = True
         lblStatus2.Text = String.Format("Bytes ricevuti: {0} {3}Dimensione file: {1} {3}Progresso: {2:N0}%", FormattaDimensione(e.BytesReceived), FormattaDimensione(e.TotalBytesToReceive), e.ProgressPercentage, Environment.NewLine)
-        If e.TotalBytesToReceive >= 0 Then
-            prgAll2.Maximum = e.TotalBytesToReceive
-            prgAll2.Value = e.BytesReceived
-        End If
+        prgAll2.Maximum = 100
+        prgAll2.Value = e.ProgressPercentage
 
     End Sub
 

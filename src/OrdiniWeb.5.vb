@@ -1,3 +1,4 @@
+Imports System.Collections.Generic
 Imports System.ComponentModel
 Imports System.Data.SqlClient
 Imports System.IO
@@ -9,8 +10,8 @@ Partial Public Class OrdiniWeb
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Shows progress for the third download on its own bar and label. The bar is scaled in bytes
-    ''' rather than percent: Maximum is the file size and Value is the bytes received. For example,
+    ''' Shows progress for the third download on its own bar and label. The bar is scaled in
+    ''' percent, so a file of unknown or very large size does not overflow its range. For example,
     ''' 512 of 2048 bytes fills a quarter of the bar while the label reads 25%. In the format
     ''' string, {3} is a line break, so the label shows three lines.
     ''' </summary>
@@ -27,11 +28,11 @@ Partial Public Class OrdiniWeb
         ModuloFunzioniVarie2.FormattaDimensione(e.TotalBytesToReceive),
         e.ProgressPercentage,
         Environment.NewLine)
-        prgAll3.Maximum = e.TotalBytesToReceive
-        prgAll3.Value = e.BytesReceived
+        prgAll3.Maximum = 100
+        prgAll3.Value = e.ProgressPercentage
     End Sub
     ''' <summary>
-    ''' Same byte-scaled progress display as the other download handlers, bound to the fourth bar
+    ''' Same percent-scaled progress display as the other download handlers, bound to the fourth bar
     ''' and label.
     ''' </summary>
     Private Sub W4_DownloadProgressChanged(
@@ -47,11 +48,11 @@ Partial Public Class OrdiniWeb
         ModuloFunzioniVarie2.FormattaDimensione(e.TotalBytesToReceive),
         e.ProgressPercentage,
         Environment.NewLine)
-        prgAll4.Maximum = e.TotalBytesToReceive
-        prgAll4.Value = e.BytesReceived
+        prgAll4.Maximum = 100
+        prgAll4.Value = e.ProgressPercentage
     End Sub
     ''' <summary>
-    ''' Same byte-scaled progress display, bound to the fifth bar and label.
+    ''' Same percent-scaled progress display, bound to the fifth bar and label.
     ''' </summary>
     Private Sub W5_DownloadProgressChanged(
     ByVal sender As Object,
@@ -66,14 +67,13 @@ Partial Public Class OrdiniWeb
         ModuloFunzioniVarie2.FormattaDimensione(e.TotalBytesToReceive),
         e.ProgressPercentage,
         Environment.NewLine)
-        prgAll5.Maximum = e.TotalBytesToReceive
-        prgAll5.Value = e.BytesReceived
+        prgAll5.Maximum = 100
+        prgAll5.Value = e.ProgressPercentage
     End Sub
 
     ''' <summary>
-    ''' Progress for the download started by ImportaAllegatiWeb through W1. The bar maximum and
-    ''' value are the total and received byte counts, so the bar fills in proportion to bytes
-    ''' received.
+    ''' Progress for the download started by ImportaAllegatiWeb through W1. The bar is scaled in
+    ''' percent, so it fills in proportion to the reported progress percentage.
     ''' </summary>
     Private Sub W_DownloadProgressChanged(
     ByVal sender As Object,
@@ -88,8 +88,8 @@ Partial Public Class OrdiniWeb
         ModuloFunzioniVarie2.FormattaDimensione(e.TotalBytesToReceive),
         e.ProgressPercentage,
         Environment.NewLine)
-        prgAll1.Maximum = e.TotalBytesToReceive
-        prgAll1.Value = e.BytesReceived
+        prgAll1.Maximum = 100
+        prgAll1.Value = e.ProgressPercentage
     End Sub
 
     ''' <summary>
@@ -105,6 +105,15 @@ Partial Public Class OrdiniWeb
         If Not e.Error Is Nothing Then
             lblMsg.Text = "Si è verificato un errore: " & e.Error.Message
             Return
+        End If
+
+        Dim allegato = TryCast(e.UserState, Tuple(Of Integer, String, String))
+        If allegato IsNot Nothing AndAlso Not e.Cancelled Then
+            Try
+                Sql_RegistraFileAllegato(allegato.Item1, allegato.Item2, allegato.Item3)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
         End If
 
         lblStatus1.Text = "Completato!"
@@ -178,7 +187,7 @@ Partial Public Class OrdiniWeb
     ''' <summary>
     ''' Inserts one TabFileAllegati row that links an attachment to the TabDocumenti record
     ''' intIDDoc. The folder and the original file name are stored in separate columns. Any database
-    ''' exception reaches the caller; ImportaAllegatiWeb catches it and shows the message.
+    ''' exception reaches the caller; W1_DownloadFileCompleted catches it and shows the message.
     ''' </summary>
     Public Sub Sql_RegistraFileAllegato(intIDDoc As Integer, strPercorso As String, strNomeFileOrigine As String)
 
@@ -283,12 +292,9 @@ Partial Public Class OrdiniWeb
             End If
             ' Starts the download asynchronously. Progress and completion arrive through the W1
             ' event handlers above.
-            W1.DownloadFileAsync(New Uri(_urlfilewebdocu & "/" & nomefile), PathDest)
-
-            ' Runs as soon as the download has been started, without waiting for
-            ' DownloadFileCompleted, so the database row is written even if the transfer later
-            ' fails.
-            Sql_RegistraFileAllegato(intIDDoc, percorsoAllegati, nomefile)
+            ' The database row is written by W1_DownloadFileCompleted only after a successful
+            ' transfer.
+            W1.DownloadFileAsync(New Uri(_urlfilewebdocu & "/" & nomefile), PathDest, Tuple.Create(intIDDoc, percorsoAllegati, nomefile))
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -434,8 +440,8 @@ Partial Public Class OrdiniWeb
     End Sub
 
     ''' <summary>
-    ''' Copies the checkbox and the selected price list into fields before starting the worker,
-    ''' because DoWork runs on a background thread and reads only those fields.
+    ''' Copies the checkbox, the selected grid rows and the selected price list into fields before
+    ''' starting the worker, because DoWork runs on a background thread and reads only those fields.
     ''' </summary>
     Private Sub btnAvviaSincr_Click(sender As Object, e As EventArgs) Handles btnAvviaSincr.Click
 
@@ -456,11 +462,26 @@ Partial Public Class OrdiniWeb
         lblAvanzamntoExp.Text = ""
 
         If (Not thread_export.IsBusy()) Then
+            If _syncSelezionati Then _righeSelezionate = CopiaRigheSelezionate()
             thread_export.RunWorkerAsync()
         End If
 
 
     End Sub
+
+    Private _righeSelezionate As New List(Of Dictionary(Of String, Object))
+
+    Private Function CopiaRigheSelezionate() As List(Of Dictionary(Of String, Object))
+        Dim righe As New List(Of Dictionary(Of String, Object))
+        For Each riga As DataGridViewRow In dgArticolo.SelectedRows
+            Dim valori As New Dictionary(Of String, Object)
+            For Each nome As String In {"IDArticolo", "IDcategorie", "col_CodiceArticolo", "col_Descrizione", "UM", "col_Sc1Art", "QtàDisponibile", "colTempConsegnaOrdWeb", "col_AliqIva"}
+                valori(nome) = riga.Cells(nome).Value
+            Next
+            righe.Add(valori)
+        Next
+        Return righe
+    End Function
 
     ''' <summary>
     ''' Sends articles and their prices to the cloud endpoint. The articles come either from the
@@ -474,40 +495,44 @@ Partial Public Class OrdiniWeb
         Try
             _TotArticoloDaSincronizzare = 0
 
-            ' The selected-rows path reads the grid cells; the other path reloads the articles
-            ' from the database.
+            ' The selected-rows path reads the values copied from the selected grid rows; the
+            ' other path reloads the articles from the database.
             If _syncSelezionati Then
-                _TotArticoloDaSincronizzare = dgArticolo.SelectedRows.Count
+                _TotArticoloDaSincronizzare = _righeSelezionate.Count
                 Dim contatore As Integer = 0
 
-                For Each riga As DataGridViewRow In dgArticolo.SelectedRows
-                    Dim IDArt As Integer = CInt(riga.Cells("IDArticolo").Value)
-                    Dim IDCateg As Integer = CInt(riga.Cells("IDcategorie").Value)
-                    Dim CodiceArt As String = CStr(riga.Cells("col_CodiceArticolo").Value)
-                    Dim DescrArt As String = CStr(riga.Cells("col_Descrizione").Value)
-                    Dim UnitaMisura As String = CStr(riga.Cells("UM").Value)
+                For Each riga As Dictionary(Of String, Object) In _righeSelezionate
+                    If thread_export.CancellationPending Then
+                        e.Cancel = True
+                        Exit Sub
+                    End If
+                    Dim IDArt As Integer = CInt(riga("IDArticolo"))
+                    Dim IDCateg As Integer = CInt(riga("IDcategorie"))
+                    Dim CodiceArt As String = CStr(riga("col_CodiceArticolo"))
+                    Dim DescrArt As String = CStr(riga("col_Descrizione"))
+                    Dim UnitaMisura As String = CStr(riga("UM"))
                     Dim Prezzo As Decimal = 0
                     Dim PrezzoIvato As Decimal = 0
-                    Dim Sconto1 As Decimal = CDec(riga.Cells("col_Sc1Art").Value)
+                    Dim Sconto1 As Decimal = CDec(riga("col_Sc1Art"))
                     Dim strNote As String = ""
 
                     Dim QtaDisponibile As Decimal
                     ' A null available quantity is sent as 0.
-                    If IsDBNull(riga.Cells("QtàDisponibile").Value) Then
+                    If IsDBNull(riga("QtàDisponibile")) Then
                         QtaDisponibile = 0
                     Else
-                        QtaDisponibile = CDec(riga.Cells("QtàDisponibile").Value)
+                        QtaDisponibile = CDec(riga("QtàDisponibile"))
                     End If
 
                     Dim TempConsegna As String
                     ' A null delivery time is sent as an empty string.
-                    If IsDBNull(riga.Cells("colTempConsegnaOrdWeb").Value) Then
+                    If IsDBNull(riga("colTempConsegnaOrdWeb")) Then
                         TempConsegna = ""
                     Else
-                        TempConsegna = CStr(riga.Cells("colTempConsegnaOrdWeb").Value)
+                        TempConsegna = CStr(riga("colTempConsegnaOrdWeb"))
                     End If
 
-                    Dim AliqIva As Decimal = CDec(riga.Cells("col_AliqIva").Value)
+                    Dim AliqIva As Decimal = CDec(riga("col_AliqIva"))
                     Dim strAltro As String = ""
 
                     Dim sqlPrezzo As String = "SELECT Prezzo FROM TabListiniPrezzi WHERE IDListino = '" & _listinoSelezionato & "' AND IDArticolo = '" & IDArt & "'"
@@ -540,6 +565,10 @@ Partial Public Class OrdiniWeb
                 _TotArticoloDaSincronizzare = dsArticoli.Tables(0).Rows.Count
 
                 For i As Integer = 0 To dsArticoli.Tables(0).Rows.Count - 1
+                    If thread_export.CancellationPending Then
+                        e.Cancel = True
+                        Exit Sub
+                    End If
                     Dim IDArt As Integer = CInt(dsArticoli.Tables(0).Rows(i)("IDArticolo"))
                     Dim IDCateg As Integer = CInt(dsArticoli.Tables(0).Rows(i)("IDcategorie"))
                     Dim CodiceArt As String = dsArticoli.Tables(0).Rows(i)("CodiceArticolo").ToString()
@@ -590,6 +619,7 @@ Partial Public Class OrdiniWeb
                 Next
             End If
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -619,6 +649,8 @@ Partial Public Class OrdiniWeb
 
         If e.Cancelled Then
             MessageBox.Show("Operazione Cancellata", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        ElseIf e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
             lblCompletatoExp.Visible = True
             lblAvanzamntoExp.Visible = True
