@@ -94,6 +94,7 @@ Partial Public Class PannelloPrincipale
                 frmSit.Text = My.Application.Info.Title & " - Articoli in esaurimento"
 
                 frmSit.ShowDialog()
+                frmSit.Dispose()
 
             Case "btnInventario"
 
@@ -113,6 +114,7 @@ Partial Public Class PannelloPrincipale
                 Dim F As New FrmStatisticheArticoli
 
                 F.ShowDialog()
+                F.Dispose()
 
             Case "MnuElencoArticoli"
 
@@ -123,6 +125,7 @@ Partial Public Class PannelloPrincipale
                 ' ShowDialog runs.
                 Dim F As New StampaEtichettePOS With {.Owner = Me}
                 F.ShowDialog()
+                F.Dispose()
 
             Case "btnFattImmediata"
 
@@ -229,6 +232,7 @@ Partial Public Class PannelloPrincipale
             Case "MnuImportaFattXML"
                 Dim F As New ImportaXML With {.Owner = Me}
                 F.ShowDialog()
+                F.Dispose()
 
             Case "btnScadPagamenti"
 
@@ -249,6 +253,7 @@ Partial Public Class PannelloPrincipale
                 f.Text = My.Application.Info.Title & " - Gestione pagamenti con assegni"
 
                 f.ShowDialog()
+                f.Dispose()
 
             Case "btnEmissioneRIBA"
 
@@ -259,6 +264,7 @@ Partial Public Class PannelloPrincipale
                 F.Owner = Me
 
                 F.ShowDialog()
+                F.Dispose()
 
             Case "btnPrimaNotaContabile"
 
@@ -297,6 +303,7 @@ Partial Public Class PannelloPrincipale
                 F.Owner = Me
 
                 F.ShowDialog()
+                F.Dispose()
 
             Case "btnTotaliPerCentriCosto"
 
@@ -320,6 +327,7 @@ Partial Public Class PannelloPrincipale
                 F.WindowState = FormWindowState.Maximized
 
                 F.ShowDialog()
+                F.Dispose()
 
             Case "btnViaggiSpedizioni"
 
