@@ -446,7 +446,7 @@ Partial Public Class PannelloPrincipale
     ''' and checks the current location against other buttons. With no collision the new position is
     ''' saved, otherwise the button snaps back. If the button did not move, a left release opens the
     ''' folder. Saved "120,45" released at 120,45 opens it, while a release at 200,80 saves "200,80"
-    ''' and opens nothing. Any exception is swallowed, so failures end silently.
+    ''' and opens nothing. Any exception is reported to the user in a message box.
     ''' </summary>
     Private Sub OnButtonMouseUp_Cartella(sender As Object, e As MouseEventArgs)
 
@@ -532,7 +532,7 @@ Partial Public Class PannelloPrincipale
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
     ''' <summary>
