@@ -178,27 +178,27 @@ Partial Public Class PannelloPrincipale
             'Crediti
             sqlCrediti = " SELECT SUM(TabPagamenti.ImportoRata) AS Somma FROM TabPagamenti INNER JOIN  " &
                            " TabDocumenti ON TabPagamenti.IDDocumento = TabDocumenti.IDDocumento  WHERE (TabPagamenti.TipoDocumento = 2) AND " &
-                           "(TabPagamenti.DataScadenzaRata >= '" & FormattaDataISO(CDate("1/" & mese & "/" & Anno)) & "') AND " &
-                           "(TabPagamenti.DataScadenzaRata <= '" & FormattaDataISO(CDate(Giorno & "/" & mese & "/" & Anno)) & "') AND " &
+                           "(TabPagamenti.DataScadenzaRata >= '" & FormattaDataISO(New Date(Convert.ToInt32(Anno), i, 1)) & "') AND " &
+                           "(TabPagamenti.DataScadenzaRata <= '" & FormattaDataISO(New Date(Convert.ToInt32(Anno), i, Convert.ToInt32(Giorno))) & "') AND " &
                            "(TabPagamenti.Saldato = 0) Or " &
                            " (TabPagamenti.TipoDocumento = 8) AND " &
-                           "(TabPagamenti.DataScadenzaRata >= '" & FormattaDataISO(CDate("1/" & mese & "/" & Anno)) & "') AND " &
-                           "(TabPagamenti.DataScadenzaRata <= '" & FormattaDataISO(CDate(Giorno & "/" & mese & "/" & Anno)) & "') AND " &
+                           "(TabPagamenti.DataScadenzaRata >= '" & FormattaDataISO(New Date(Convert.ToInt32(Anno), i, 1)) & "') AND " &
+                           "(TabPagamenti.DataScadenzaRata <= '" & FormattaDataISO(New Date(Convert.ToInt32(Anno), i, Convert.ToInt32(Giorno))) & "') AND " &
                            "(TabPagamenti.Saldato = 0) Or " &
                            " (TabPagamenti.TipoDocumento = 9) " &
-                           " AND (TabPagamenti.DataScadenzaRata >= '" & FormattaDataISO(CDate("1/" & mese & "/" & Anno)) & "') AND " &
-                           "(TabPagamenti.DataScadenzaRata <= '" & FormattaDataISO(CDate(Giorno & "/" & mese & "/" & Anno)) & "') AND " &
+                           " AND (TabPagamenti.DataScadenzaRata >= '" & FormattaDataISO(New Date(Convert.ToInt32(Anno), i, 1)) & "') AND " &
+                           "(TabPagamenti.DataScadenzaRata <= '" & FormattaDataISO(New Date(Convert.ToInt32(Anno), i, Convert.ToInt32(Giorno))) & "') AND " &
                            "(TabPagamenti.Saldato = 0) Or " &
                            " (TabPagamenti.TipoDocumento = 13) AND " &
-                           "(TabPagamenti.DataScadenzaRata >= '" & FormattaDataISO(CDate("1/" & mese & "/" & Anno)) & "') AND " &
-                           "(TabPagamenti.DataScadenzaRata <= '" & FormattaDataISO(CDate(Giorno & "/" & mese & "/" & Anno)) & "') AND " &
+                           "(TabPagamenti.DataScadenzaRata >= '" & FormattaDataISO(New Date(Convert.ToInt32(Anno), i, 1)) & "') AND " &
+                           "(TabPagamenti.DataScadenzaRata <= '" & FormattaDataISO(New Date(Convert.ToInt32(Anno), i, Convert.ToInt32(Giorno))) & "') AND " &
                            "(TabPagamenti.Saldato = 0)"
 
             ' The WHERE has no parentheses around its groups, and SQL evaluates AND before OR. It
             ' therefore reads as four alternatives, one each for TipoDocumento 2, 8, 9 and 13,
             ' each limited to unpaid instalments (Saldato = 0) due within the month. For March
-            ' 2024 the bounds are built from "1/3/2024" and "31/3/2024". CDate reads these with
-            ' the current culture, so they mean 1 and 31 March only under a day-first culture.
+            ' 2024 the bounds are 1 and 31 March 2024, built from year, month and day numbers, so
+            ' they do not depend on the current culture.
             Crediti = cl._sqlScalar_dec(sqlCrediti)
             Chart1.Series("Crediti").Points.AddXY(DaGiorno, Crediti)
 
