@@ -41,7 +41,7 @@ Partial Public Class PannelloPrincipale
 
             ' This second block runs even when the first block passed; it shows its own wording
             ' for the same two cases.
-            If Me.cmbDaAnno.Text <> "" Then
+            If Me.cmbDaAnno.Text <> "" AndAlso Me.cmbAdAnno.Text <> "" Then
                 If Me.cmbDaAnno.Text > Me.cmbAdAnno.Text Then
                     MessageBox.Show("L'anno finale non può essere inferiore all'anno di partenza.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit Sub
@@ -267,8 +267,8 @@ Partial Public Class PannelloPrincipale
     ''' <summary>
     ''' The worker thread waits half a second, then hands the whole refresh back to the UI thread
     ''' through Invoke. All queries and grid binding therefore run on the UI thread, and the worker
-    ''' only delays the start. Any exception raised during the refresh is caught and dropped here,
-    ''' so the refresh stops at the failing step with no message.
+    ''' only delays the start. Any exception raised during the refresh is caught here and shown in
+    ''' a message, so the refresh stops at the failing step.
     ''' </summary>
     Public Sub WorkAndamento()
         Dim DelAndamento As New _Andamento(AddressOf _ThrAndamento)
@@ -280,6 +280,7 @@ Partial Public Class PannelloPrincipale
                 ' Use the current thread to invoke the dialog on the GUI thread.
                 Me.Invoke(DelAndamento)
             Catch ex As Exception
+                MessageBox.Show(ex.Message, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End Try
         End If
     End Sub
@@ -292,17 +293,18 @@ Partial Public Class PannelloPrincipale
 
         Me.Cursor = Cursors.WaitCursor
         Attendere.Show()
+        Try
+            PopolaGridTopArticoli()
+            PopolaGridTopClienti()
+            PopolaGridTopFornitori()
 
-        PopolaGridTopArticoli()
-        PopolaGridTopClienti()
-        PopolaGridTopFornitori()
+            PopolaGridDebiti()
+            PopolaGridCrediti()
+        Finally
+            Me.Cursor = Cursors.Default
 
-        PopolaGridDebiti()
-        PopolaGridCrediti()
-
-        Me.Cursor = Cursors.Default
-
-        Attendere.Close()
+            Attendere.Close()
+        End Try
         GC.Collect()
         GC.WaitForPendingFinalizers()
         GC.SuppressFinalize(Me)
@@ -579,7 +581,7 @@ Partial Public Class PannelloPrincipale
 
     ''' <summary>
     ''' Copies AnnoDocumento from each header in TabDocumenti onto its detail rows whose year value
-    ''' is shorter than four characters. PopolaGridTopArticoli filters detail rows by that column,
+    ''' is missing or shorter than four characters. PopolaGridTopArticoli filters detail rows by that column,
     ''' so detail years that are out of step with their header would drop those rows from a yearly
     ''' ranking.
     ''' </summary>
@@ -590,7 +592,7 @@ Partial Public Class PannelloPrincipale
         "SET [AnnoDocumento] = (SELECT AnnoDocumento  " & _
         "FROM  TabDocumenti " & _
          "Where IDDocumento = TabDocumenti_Dettaglio.IDDocumento)  " & _
-        "WHERE LEN(TabDocumenti_Dettaglio.AnnoDocumento) < 4 "
+        "WHERE TabDocumenti_Dettaglio.AnnoDocumento IS NULL OR LEN(TabDocumenti_Dettaglio.AnnoDocumento) < 4 "
 
 
         ' The statement is sent through cl._sql_comando with an empty second argument.
