@@ -128,8 +128,8 @@ Partial Public Class PannelloPrincipale
 
             Dim strgVersioneInstallata As String
             strgVersioneInstallata = Application.ProductVersion
-            Dim versioneComparabile As Single
-            versioneComparabile = CType(strgVersioneInstallata, Single)
+            Dim versioneComparabile As Version
+            versioneComparabile = New Version(strgVersioneInstallata)
             Dim dsTabellaVerAttivate As New DataSet
             dsTabellaVerAttivate = myServiceWeb.SoftwareAttivato_ds("SELECT * FROM `TabSoftware` WHERE `Nome` = 'EvraLix Azienda' ", "TabSoftware")
             For I As Integer = 0 To dsTabellaVerAttivate.Tables(0).Rows.Count - 1
@@ -141,8 +141,8 @@ Partial Public Class PannelloPrincipale
                 pathFileHtmlUpdate = Trim(dsTabellaVerAttivate.Tables(0).Rows(I)("pathFileHtmlUpdate")).ToString
             Next
 
-            Dim versioneComparata As Single
-            versioneComparata = CType(strgVersioneDisponibile, Single)
+            Dim versioneComparata As Version
+            versioneComparata = New Version(strgVersioneDisponibile)
             If versioneComparabile >= versioneComparata Then
 
                 If intDirittoAdAggiornamento = 1 Then
