@@ -283,8 +283,8 @@ Partial Public Class PannelloPrincipale
     Private Sub PannelloPrincipale_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Steps run in this order: backup timer, service update check, tab styling, version
         ' labels, licence cleanup, duplicate check, splash, database wait, connection test,
-        ' service check, then feature switches. An exception jumps to the empty Catch, and every
-        ' step after it is skipped.
+        ' service check, then feature switches. An exception jumps to the Catch, which shows its
+        ' message, and every step after it is skipped.
         Try
 
             ' Start the stopwatch
@@ -323,11 +323,10 @@ Partial Public Class PannelloPrincipale
                 If MessageBox.Show("Applicazione già aperta.", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information) = DialogResult.OK Then
                     ' alternativa a end, chiude gracefull
                     Dim p() As Process
-                    ' Kills the first process named GalsaNor, waits 300 ms so the process
-                    ' list updates, and repeats until GetProcessesByName returns none by that
-                    ' name.
+                    ' Kills this new copy of the program, so the instance already open keeps
+                    ' running; the loop does not go on past the Kill.
                     While True
-                        p = Process.GetProcessesByName("GalsaNor")
+                        p = {Process.GetCurrentProcess()}
                         If p.Length > 0 Then
                             p(0).Kill()
                             Threading.Thread.Sleep(300) 'NB il sistema necessita di un break per controllare l'unicità
@@ -369,6 +368,7 @@ Partial Public Class PannelloPrincipale
                 Call System.GC.Collect()
                 Call System.GC.WaitForPendingFinalizers()
                 Call Application.Exit()
+                Return
             End If
 
             ' The service check runs only after a connection string has passed the test above.
@@ -408,7 +408,7 @@ Partial Public Class PannelloPrincipale
                 lnkFatturaPro.Visible = True
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "PannelloPrincipale_Load", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 
