@@ -527,8 +527,8 @@ Partial Public Class PannelloPrincipale
                     ' below as already imported, so numbering follows source row order.
                     intCodContoPA2 += 1
                     CodPiano2 = Convert.ToString(intCodContoPA2)
-                ElseIf Tipologia = "Costo" OrElse Tipologia = "Ricavo" Then
-
+                Else
+                    ' Costo, Ricavo and any other type are filed as Economico, as the other copies file them.
                     SezBil = "Economico"
                     TipoConto = "EC"
                     CodPiano1 = Convert.ToString(intCodContoEC1)
