@@ -177,9 +177,9 @@ Partial Public Class InsArticoliManuale
         'Inserico il valore dell'aliquota al posto del descrizione su cmbCodiceIVA
         PercIVA = Convert.ToInt32(Me.cmbCodiceIVA.SelectedValue)
 
-        ' When txtPrzVen4Dec already holds a value, the gross price is computed from that stored
-        ' 4-decimal net. The figure just typed is only used when the stored net is empty.
-        If Len2(txtPrzVen4Dec.Text) = 0 Then
+        ' When txtPrzVen4Dec already holds a value that rounds to the typed price, the gross price
+        ' is computed from that stored 4-decimal net. Otherwise the figure just typed is used.
+        If Len2(txtPrzVen4Dec.Text) = 0 OrElse Math.Round(CDec(txtPrzVen4Dec.Text), CInt(SQL_intNumDecPrz), MidpointRounding.AwayFromZero) <> Prezzo Then
             txtPrzVenditaIVATO.Text = FormatNumber(CalcoloIVA(Prezzo, PercIVA), SQL_intNumDecPrz, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
         Else
             txtPrzVenditaIVATO.Text = FormatNumber(CalcoloIVA(CDec(txtPrzVen4Dec.Text), PercIVA), SQL_intNumDecPrz, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)

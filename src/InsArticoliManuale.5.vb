@@ -264,10 +264,10 @@ Partial Public Class InsArticoliManuale
 
         intIDIva = Convert.ToInt32(cmbCodiceIVA.SelectedValue)
 
-        ' An empty txtPrzAcq4Dec means the user typed here, so the gross price comes from the
-        ' typed net price. Otherwise the 4-decimal value is used, so passing through without
-        ' editing reuses it instead of the rounded display.
-        If Len2(txtPrzAcq4Dec.Text) = 0 Then
+        ' An empty txtPrzAcq4Dec, or one that does not round to the typed net price, means the user
+        ' typed here, so the gross price comes from the typed net price. Otherwise the 4-decimal
+        ' value is used, so passing through without editing reuses it instead of the rounded display.
+        If Len2(txtPrzAcq4Dec.Text) = 0 OrElse Math.Round(CDec(txtPrzAcq4Dec.Text), SQL_intNumDecPrz, MidpointRounding.AwayFromZero) <> PrzSenzaIVA Then
 
             'prezzo iva inclusa
             PrzIvaIncluso = CalcoloIVA(PrzSenzaIVA, intIDIva)
