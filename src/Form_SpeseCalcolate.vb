@@ -1491,13 +1491,13 @@ Public Class Form_SpeseCalcolate
 
     End Sub
     ''' <summary>
-    ''' Does nothing while a form named "dlgAnagrafica" is open. Otherwise it clears the shared id
+    ''' Does nothing while a form named "dlgPianoConti" is open. Otherwise it clears the shared id
     ''' and opens the account search, with any typed character as its starting text.
     ''' </summary>
     Sub ApriDLgRicerca(Optional strCarattere As String = Nothing)
 
 
-        If VerificaFormAperto("dlgAnagrafica") = True Then
+        If VerificaFormAperto("dlgPianoConti") = True Then
             Exit Sub
         End If
         intElementoSel = Nothing

@@ -544,10 +544,10 @@ Public Class Frm_InsScadPagManuale
     End Sub
 
     Sub ApriDLgRicerca(Optional strCarattere As String = Nothing)
-        ' Opens the account picker only when no form named "dlgAnagrafica" is open. It first
+        ' Opens the account picker only when no form named "dlgPianoConti" is open. It first
         ' clears the shared intElementoSel so that an earlier selection is not taken as this
         ' one's.
-        If VerificaFormAperto("dlgAnagrafica") = False Then
+        If VerificaFormAperto("dlgPianoConti") = False Then
             intElementoSel = 0 ' se apro la finestra allora pulisco il valore degli elementi selezionati
             VisualizzaFormDlgConti(strCarattere)
         End If
@@ -734,7 +734,7 @@ Public Class Frm_InsScadPagManuale
     End Sub
 
     Sub ApriDLgRicercaNominativi(Optional strCarattere As String = Nothing)
-        ' The same guard as the account picker: nothing opens while a form named "dlgAnagrafica"
+        ' This picker's own guard: nothing opens while a form named "dlgAnagrafica"
         ' is already open, and the shared selection is reset before opening.
         If VerificaFormAperto("dlgAnagrafica") = False Then
             intElementoSel = 0 ' se apro la finestra allora pulisco il valore degli elementi selezionati

@@ -523,9 +523,11 @@ Partial Public Class InsArticoliManuale
 
             cn.Open()
 
-            da.Fill(ds, "SOTTOCATEGORIE")
-
-            cn.Close()
+            Try
+                da.Fill(ds, "SOTTOCATEGORIE")
+            Finally
+                cn.Close()
+            End Try
 
             cmbSottoCat.DataSource = ds.Tables("SOTTOCATEGORIE")
             cmbSottoCat.DisplayMember = "SottoCategoria"
@@ -652,14 +654,14 @@ Partial Public Class InsArticoliManuale
         ApriDLgRicerca()
     End Sub
     ''' <summary>
-    ''' Opens the account search only when VerificaFormAperto reports no form named dlgAnagrafica.
+    ''' Opens the account search only when VerificaFormAperto reports no form named dlgPianoConti.
     ''' intElementoSel is reset first, and strCarattere seeds the search text.
     ''' </summary>
     Sub ApriDLgRicerca(Optional ByVal strCarattere As String = Nothing)
 
         Dim blnAperto As Boolean
 
-        blnAperto = VerificaFormAperto("dlgAnagrafica")
+        blnAperto = VerificaFormAperto("dlgPianoConti")
 
         If blnAperto = False Then
 
