@@ -217,9 +217,13 @@ Public Class NuovoMovimentoContabile
                 txtCercaPerCodConto.Text = VariabiliGlobali.cl.sqlScalar_str("SELECT CodConto FROM Tab_TipoConto where IDTipoConto ='" & intIDTipoCOnto & "'")
             End If
             ' Setting this text raises cmbAccreditoIn_SelectedIndexChanged when the selection
-            ' changes. For "Banca", that handler selects the company's default bank after the
-            ' stored bank was set above.
+            ' changes. For "Banca", that handler selects the company's default bank, so the
+            ' stored bank is selected again afterwards.
             cmbAccreditoIn.Text = ds.Tables(0).Rows(n)("AccreditoIn")
+            If cmbAccreditoIn.Text = "Banca" AndAlso ds.Tables(0).Rows(n)("IDBanca") IsNot DBNull.Value Then
+                txtIDBancaNs.Text = ds.Tables(0).Rows(n)("IDBanca")
+                cmbNsBanca.SelectedValue = ds.Tables(0).Rows(n)("IDBanca")
+            End If
 
             If ds.Tables(0).Rows(n)("IDAnagrafica") Is DBNull.Value Then
                 intIDanagrafica = 0
@@ -263,6 +267,7 @@ Public Class NuovoMovimentoContabile
             If intIVA <> 0 Then
                 opzSelezionaIVA.Checked = True
                 Call FiltraAliqIva(intIVA)
+                CalcolaScorporoIva()
             Else
                 ' Rate 0: the VAT controls are cleared and disabled directly. The checkbox itself
                 ' is left in whatever state it had.
@@ -558,11 +563,13 @@ Public Class NuovoMovimentoContabile
         Select Case cmbSelNominativo.Text
             Case "Fornitore"
                 strDESCROPER = "- (Fornitore: " & Trim(cmbRagSociale.Text) & ")"
+                If strDescrizOper.EndsWith(strDESCROPER) Then strDescrizOper = strDescrizOper.Remove(strDescrizOper.Length - strDESCROPER.Length)
                 txtDescOperazione.Text = strDescrizOper & strDESCROPER
                 intIDNominativo = Convert.ToInt32(txtIDNominativo.Text)
 
             Case "Cliente"
                 strDESCROPER = "- (Cliente: " & Trim(cmbRagSociale.Text) & ")"
+                If strDescrizOper.EndsWith(strDESCROPER) Then strDescrizOper = strDescrizOper.Remove(strDescrizOper.Length - strDESCROPER.Length)
                 txtDescOperazione.Text = strDescrizOper & strDESCROPER
                 intIDNominativo = Convert.ToInt32(txtIDNominativo.Text)
 
@@ -1253,7 +1260,7 @@ Public Class NuovoMovimentoContabile
     Private Sub cmbCodiceIVA_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cmbCodiceIVA.SelectionChangeCommitted
         Try
             If Len2(cmbCodiceIVA.Text) = 0 Then
-                cmbCodiceIVA.Text = True
+                cmbCodiceIVA.Text = Nothing
                 txtIDCodIva.Text = Nothing
             Else
                 Dim intCodiceIva As Integer = Convert.ToInt32(cmbCodiceIVA.SelectedValue)
