@@ -29,8 +29,7 @@ Public Class ModificaInRiga
     Private Const _IDTipoDoc_Gas_Fd_Ricambio As Integer = 108
     ''' <summary>
     ''' Index in the owner's dgDettagli of the row that the first Case of AggiornaInRIga overwrites.
-    ''' The caller sets it before confirming. The quote branch also passes it to
-    ''' ModificaMagazzinoInDg.
+    ''' The caller sets it before confirming. The quote branches write to the appended row instead.
     ''' </summary>
     Public numRigaDoc As Integer
     ''' <summary>
@@ -1010,8 +1009,6 @@ Public Class ModificaInRiga
                 CType(Owner, Form_Documenti).dgDettagli.Item(nCol_IDCodIva, numRigaDoc).Value = strIDCodIVA
                 CType(Owner, Form_Documenti).dgDettagli.Item(nCol_Anno, numRigaDoc).Value = intAnnoDocumento
                 CType(Owner, Form_Documenti).dgDettagli.Item(nCol_IDCategorie, numRigaDoc).Value = IDArticolo
-                CType(Owner, Form_Documenti).dgDettagli.Item(nCol_prezzoAcquisto, numRigaDoc).Value = prPzzAcq
-                CType(Owner, Form_Documenti).dgDettagli.Item(ncol_przAcquistoIvato, numRigaDoc).Value = prPzzAcqIvato
                 ' The withholding flag is copied from the owner's opzRitenutaAcconto option, so it
                 ' follows the document, not this line.
                 Dim calcRitAcc As Boolean = CType(Owner, Form_Documenti).opzRitenutaAcconto.Checked
@@ -1085,6 +1082,7 @@ Public Class ModificaInRiga
                     nCol_CalcRitAcconto = FnumCol(CType(Owner, VBTouch_Screen).dgDettagli, "CalcRitAcconto")
                     nCol_Magazzino = FnumCol(CType(Owner, VBTouch_Screen).dgDettagli, "Magazzino")
                     nCol_IDTipoConto = FnumCol(CType(Owner, VBTouch_Screen).dgDettagli, "IDTipoConto")
+                    ncol_TipoConto = FnumCol(CType(Owner, VBTouch_Screen).dgDettagli, "colTipoConto")
                     nCol_IDDocIncluso = FnumCol(CType(Owner, VBTouch_Screen).dgDettagli, "IDDocIncluso")
                     nCol_IDTipoDocIncluso = FnumCol(CType(Owner, VBTouch_Screen).dgDettagli, "IDTipoDocIncluso")
                     nCol_ScaricaMagazzino = FnumCol(CType(Owner, VBTouch_Screen).dgDettagli, "ScaricaMagazzino")
@@ -1134,7 +1132,7 @@ Public Class ModificaInRiga
                     CType(Owner, VBTouch_Screen).dgDettagli.Item(ncol_przAcquistoIvato, rigaInserita).Value = prPzzAcqIvato
                     CType(Owner, VBTouch_Screen).dgDettagli.Item(nCol_IDTipoConto, rigaInserita).Value = IDTipoConto
 
-                    CType(Owner, VBTouch_Screen).ModificaMagazzinoInDg(intIDMag, strMag, numRigaDoc)
+                    CType(Owner, VBTouch_Screen).ModificaMagazzinoInDg(intIDMag, strMag, rigaInserita)
                     ' For this owner the new row gets CalcoliInDettagli, then the document gets
                     ' CalcoloTotali; there is no formatting or commission call.
                     CType(Owner, VBTouch_Screen).CalcoliInDettagli(rigaInserita)
@@ -1252,7 +1250,7 @@ Public Class ModificaInRiga
                     ' In this branch formatting runs before the warehouse call, the row
                     ' calculation follows, and CalcolaProvvigioni is not called.
                     CType(Owner, Form_Documenti).FormattaCellaPrezziEImporti(rigaInserita)
-                    CType(Owner, Form_Documenti).ModificaMagazzinoInDg(intIDMag, strMag, numRigaDoc)
+                    CType(Owner, Form_Documenti).ModificaMagazzinoInDg(intIDMag, strMag, rigaInserita)
                     CType(Owner, Form_Documenti).CalcoliInDettagli(rigaInserita)
                     CType(Owner, Form_Documenti).dgDettagli.Refresh()
                 End If
