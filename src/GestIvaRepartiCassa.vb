@@ -326,7 +326,6 @@ Public Class GestIvaRepartiCassa
 
                 Comand.ExecuteNonQuery()
 
-                cn.Close()
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             Finally
@@ -366,9 +365,6 @@ Public Class GestIvaRepartiCassa
             Else
                 datoID = CType(command.ExecuteScalar, Integer)
             End If
-            connection.Close()
-        Catch ex As Exception
-            Throw
         Finally
             connection.Close()
         End Try
@@ -391,9 +387,6 @@ Public Class GestIvaRepartiCassa
             Else
                 datoID = CType(command.ExecuteScalar, Integer)
             End If
-            connection.Close()
-        Catch ex As Exception
-            Throw
         Finally
             connection.Close()
         End Try

@@ -749,10 +749,6 @@ Partial Public Class frmConfigVBTouch
                 NumReparto = cmd.ExecuteScalar
             End If
 
-            dbConn.Close()
-
-        Catch ex As Exception
-            Throw
         Finally
             dbConn.Close()
         End Try
@@ -783,10 +779,6 @@ Partial Public Class frmConfigVBTouch
                 iDCodiceIva = cmd.ExecuteScalar
             End If
 
-            dbConn.Close()
-
-        Catch ex As Exception
-            Throw
         Finally
             dbConn.Close()
         End Try
