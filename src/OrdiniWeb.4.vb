@@ -664,7 +664,7 @@ Partial Public Class OrdiniWeb
         ' code and number segments.
         Dim percorsoFileLocale As String = Path.Combine(strPathDir, nomefile)
         Dim percorsoFileWeb As String = _UrlWebApp + "public/AllegatiWeb/" + strCodiceCliente + "/" + strNumDocum
-        Dim datiAllegato As Object() = {intIDOrdineLocale, strPathDir, nomefile}
+        Dim datiAllegato = Tuple.Create(intIDOrdineLocale, strPathDir, nomefile)
 
         ' ESEGUE IL DOWN DELL'ALLEGATO 
         Dim conta As Integer = count
@@ -697,17 +697,17 @@ Partial Public Class OrdiniWeb
 
     ''' <summary>
     ''' Records the attachment against the local document once its download has completed
-    ''' without errors.
+    ''' without errors, for the order import's downloads and for ImportaAllegatiWeb's.
     ''' </summary>
     Private Sub W_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles W1.DownloadFileCompleted, W2.DownloadFileCompleted, W3.DownloadFileCompleted, W4.DownloadFileCompleted, W5.DownloadFileCompleted
 
-        If e.Cancelled OrElse e.Error IsNot Nothing OrElse Not TypeOf e.UserState Is Object() Then
+        Dim allegato = TryCast(e.UserState, Tuple(Of Integer, String, String))
+        If e.Cancelled OrElse e.Error IsNot Nothing OrElse allegato Is Nothing Then
             Exit Sub
         End If
-        Dim datiAllegato As Object() = DirectCast(e.UserState, Object())
-        Dim intIDOrdineLocale As Integer = CInt(datiAllegato(0))
-        Dim strPathDir As String = CStr(datiAllegato(1))
-        Dim nomefile As String = CStr(datiAllegato(2))
+        Dim intIDOrdineLocale As Integer = allegato.Item1
+        Dim strPathDir As String = allegato.Item2
+        Dim nomefile As String = allegato.Item3
         '
         ' Verifica la presenza del file allegato nella tabella TabFileAllegati
         ' Che come PK non può presentare file con lo stesso nome con riferimento

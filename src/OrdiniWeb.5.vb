@@ -107,15 +107,6 @@ Partial Public Class OrdiniWeb
             Return
         End If
 
-        Dim allegato = TryCast(e.UserState, Tuple(Of Integer, String, String))
-        If allegato IsNot Nothing AndAlso Not e.Cancelled Then
-            Try
-                Sql_RegistraFileAllegato(allegato.Item1, allegato.Item2, allegato.Item3)
-            Catch ex As Exception
-                MessageBox.Show(ex.Message)
-            End Try
-        End If
-
         lblStatus1.Text = "Completato!"
     End Sub
     ''' <summary>
@@ -187,7 +178,7 @@ Partial Public Class OrdiniWeb
     ''' <summary>
     ''' Inserts one TabFileAllegati row that links an attachment to the TabDocumenti record
     ''' intIDDoc. The folder and the original file name are stored in separate columns. Any database
-    ''' exception reaches the caller; W1_DownloadFileCompleted catches it and shows the message.
+    ''' exception reaches the caller, W_DownloadFileCompleted.
     ''' </summary>
     Public Sub Sql_RegistraFileAllegato(intIDDoc As Integer, strPercorso As String, strNomeFileOrigine As String)
 
@@ -292,7 +283,7 @@ Partial Public Class OrdiniWeb
             End If
             ' Starts the download asynchronously. Progress and completion arrive through the W1
             ' event handlers above.
-            ' The database row is written by W1_DownloadFileCompleted only after a successful
+            ' The database row is written by W_DownloadFileCompleted only after a successful
             ' transfer.
             W1.DownloadFileAsync(New Uri(_urlfilewebdocu & "/" & nomefile), PathDest, Tuple.Create(intIDDoc, percorsoAllegati, nomefile))
 
