@@ -141,7 +141,7 @@ Module Mod_AggiornamentiTabella
         verificaEsistColNumVersione()
         Dim strVersione As String = Trim(cl.sqlScalar_str_stringaConnCorrente("SELECT NumVersione FROM TAB_PARAMETRI", strConnessione))
         Dim verDB As Version = Nothing
-        If Len2(strVersione) = 0 OrElse Not Version.TryParse(strVersione, verDB) Then
+        If Not Version.TryParse(strVersione, verDB) Then
             verDB = New Version(0, 0)
         End If
 

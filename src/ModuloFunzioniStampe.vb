@@ -12,9 +12,9 @@ Partial Module ModuloFunzioniStampe
     ''' field adds nothing, because a Nothing string joins as "" in VB.
     ''' </summary>
     Public Function RecuperaDatiAzienda(ByVal intIDAzienda As Integer, ByVal intIDDocFattura As Integer) As String
+        strIBAN_Azienda = vbNullString
         ' When the "BraraRen" report type is active, a separate layout builds the whole header and
         ' none of the code below runs.
-        strIBAN_Azienda = vbNullString
         If _StampaTipoReport("BraraRen") = True Then
             RecuperaDatiAzienda = RecuperaDatiAzienda_BraraRen(intIDAzienda, intIDDocFattura)
             Exit Function

@@ -1,4 +1,3 @@
-Imports System.Collections.Generic
 Imports System.ComponentModel
 Imports System.Data.SqlClient
 Imports System.IO
