@@ -411,7 +411,7 @@ Partial Public Class PannelloPrincipale
     Sub _CompattaDatabase()
         Try
 
-            Dim conn As New SqlConnection(DB_connessione.GetConnectionString)
+            Using conn As New SqlConnection(DB_connessione.GetConnectionString)
             conn.Open()
 
             Dim SqlStr As String
@@ -426,6 +426,7 @@ Partial Public Class PannelloPrincipale
             ' connection on the next line ends the reader with it.
             SRmyCommand7.ExecuteReader()
             conn.Close()
+            End Using
 
             ' The success message is reached only if opening, executing and closing all succeed.
             ' Any exception skips it and shows the error text instead.
@@ -794,20 +795,19 @@ Partial Public Class PannelloPrincipale
             Exit Sub
         End If
 
-        Dim NumVersioneCorrente As Integer = Convert.ToInt32(Application.ProductVersion.Replace(".", ""))
-        Dim NumVersioneSuServer As Integer
+        Dim NumVersioneCorrente As New Version(Application.ProductVersion)
+        Dim NumVersioneSuServer As Version
         Dim strNumVersioneSuServer As String
         Dim dsNumVersione As New DataSet
         ' The SQL text is executed by the web service, not by the local SqlClient connection, and
         ' comes back as a DataSet. The loop keeps the last row's NumVersione. The code needs at
-        ' least one row here: with none, strNumVersioneSuServer is still Nothing when Replace is
-        ' called.
+        ' least one row here: with none, strNumVersioneSuServer is still Nothing when the Version
+        ' is built.
         dsNumVersione = myServiceWeb.SoftwareAttivato_ds("SELECT * FROM `TabSoftware` WHERE `Nome` = 'EvraLix Azienda' ", "TabSoftware")
         For riga11 As Integer = 0 To dsNumVersione.Tables(0).Rows.Count - 1
             strNumVersioneSuServer = Trim(dsNumVersione.Tables(0).Rows(riga11).Item("NumVersione")).ToString
         Next
-        strNumVersioneSuServer = strNumVersioneSuServer.Replace(".", "")
-        NumVersioneSuServer = Convert.ToInt32(strNumVersioneSuServer)
+        NumVersioneSuServer = New Version(strNumVersioneSuServer)
 
         ' The service's own version text is used only in the "no update needed" message.
         Dim strVersionInfo As String = myServiceWeb.InfoServizioWeb
