@@ -232,6 +232,9 @@ Partial Public Class PannelloPrincipale
                 End If
             End If
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            Attendere.Close()
+            MessageBox.Show("Impossibile avviare la sincronizzazione con Prestashop." & vbCrLf & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
         End Try
     End Sub
