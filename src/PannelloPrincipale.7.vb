@@ -133,7 +133,11 @@ Partial Public Class PannelloPrincipale
         End If
     End Sub
     Private Sub TimerOrdiniWeb_Tick(sender As Object, e As EventArgs) Handles TimerOrdiniWeb.Tick
-        _CheckOrdiniWeb()
+        Try
+            _CheckOrdiniWeb()
+        Catch ex As Exception
+            ' verifica ripetuta al prossimo intervallo del timer
+        End Try
     End Sub
     Private Sub MnuBackupArchivi_Click(sender As Object, e As EventArgs) Handles MnuBackupDb.Click
         Dim frm As New frmBackupERipristino
