@@ -116,7 +116,12 @@ Partial Public Class PannelloPrincipale
         If VerificaLunghezzaNulla.Len2(valore) = 0 Then
             nodeToDelete = xmlDoc.SelectSingleNode("//PulsantiPannello/ElencoPulsanti/" & nomeNodo & "")
         Else
-            nodeToDelete = xmlDoc.SelectSingleNode("//PulsantiPannello/ElencoPulsanti/" & nomeNodo & "[. = '" & valore & "']")
+            For Each nodo As XmlNode In xmlDoc.SelectNodes("//PulsantiPannello/ElencoPulsanti/" & nomeNodo)
+                If nodo.InnerText = valore Then
+                    nodeToDelete = nodo
+                    Exit For
+                End If
+            Next
         End If
         If nodeToDelete IsNot Nothing Then
             nodeToDelete.ParentNode.RemoveChild(nodeToDelete)
@@ -133,6 +138,7 @@ Partial Public Class PannelloPrincipale
             If btn.Name = strNomePulsante Then
 
                 panPreferiti.Controls.Remove(btn)
+                btn.Dispose()
                 Exit For
             End If
         Next
