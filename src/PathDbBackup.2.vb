@@ -14,13 +14,16 @@ Partial Public Class PathDbBackup
         Dim str_PercorsoFileDB As String = Mod_CreaFilePathBackup._PercorsoFileDbBackup()
         Dim Cn As New SqlConnection(str_PercorsoFileDB)  ' istanza la connessione passando la stringa di connessione 
         Cn.Open()
+        Try
 
         ' TRUNCATE removes every row in one statement, but SQL Server refuses it on a table that a
         ' foreign key references. That error rises to the Catch in btnBackupDati_Click.
         strsql = "TRUNCATE TABLE " & strNomoeTabella
         Dim Cmd As New SqlCommand(strsql, Cn)
         Cmd.ExecuteReader()
-        Cn.Close()
+        Finally
+            Cn.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -381,6 +384,7 @@ Partial Public Class PathDbBackup
         Dim cmd As SqlCommand
         Dim adapterInsert As New SqlDataAdapter
         CnInsert.Open()
+        Try
 
         ' Walks the first table of the returned DataSet. If it has no rows, no insert runs and the
         ' backup table is left empty after the truncate.
@@ -401,9 +405,11 @@ Partial Public Class PathDbBackup
             adapterInsert.InsertCommand.ExecuteNonQuery()
 
         Next
-        ' The connection closes only after the last row. If an insert throws, the rows inserted
-        ' before it stay in the backup table.
-        CnInsert.Close()
+        ' The connection closes after the last row or when an insert throws. If an insert throws,
+        ' the rows inserted before it stay in the backup table.
+        Finally
+            CnInsert.Close()
+        End Try
         dsTab_TipoConto = Nothing
     End Sub
 
