@@ -37,6 +37,7 @@ Partial Public Class PathDbBackup
         Dim adp As New SqlDataAdapter
 
         cn.Open()
+        Try
 
         ' For an empty table the body never runs, nothing is inserted and the progress bar stays
         ' where it was, but the connection is still opened and closed.
@@ -118,7 +119,9 @@ Partial Public Class PathDbBackup
             ProgressBarBackup.Value = IncrNumProgBar
 
         Next
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
 
         ' Drops the local reference to the loaded DataSet once all rows are written.
         DsAnagrafica = Nothing
@@ -141,6 +144,7 @@ Partial Public Class PathDbBackup
 
 
         cn.Open()
+        Try
 
         For k As Integer = 0 To DsTabPrimaNota.Tables(0).Rows.Count - 1
             Dim insert As String = "INSERT INTO TabPrimaNota ([IDPrimaNota], [CassaEntrate], [CassaUscite], [BancaEntrate], [BancaUscite], [Data], [Operazione], [IvaACredito], [IvaADebito], [Importo], [NumeroDocumento], [TipoDocumento], [DescrizionePagamento], [IDUtente], [NumeroRegistro], [NomeBanca], [Anno], [IDDocumento], [AccreditoIn], [IDModPagamento], [IDAzienda]) VALUES (@IDPrimaNota, @CassaEntrate, @CassaUscite, @BancaEntrate, @BancaUscite, @Data, @Operazione, @IvaACredito, @IvaADebito, @Importo, @NumeroDocumento, @TipoDocumento, @DescrizionePagamento, @IDUtente, @NumeroRegistro, @NomeBanca, @Anno, @IDDocumento, @AccreditoIn, @IDModPagamento, @IDAzienda)"
@@ -200,6 +204,8 @@ Partial Public Class PathDbBackup
                 m_SqlCmd.Parameters.AddWithValue("@IvaACredito", DsTabPrimaNota.Tables(0).Rows(k)("ImportoIva"))
                 m_SqlCmd.Parameters.AddWithValue("@IvaADebito", 0)
             End If
+            If Not m_SqlCmd.Parameters.Contains("@IvaADebito") Then m_SqlCmd.Parameters.AddWithValue("@IvaADebito", 0)
+            If Not m_SqlCmd.Parameters.Contains("@IvaACredito") Then m_SqlCmd.Parameters.AddWithValue("@IvaACredito", 0)
 
             ' AccreditoIn chooses cash or bank by exact match on Cassa or Banca, and Tipologia
             ' chooses income (Ricavo, Attività) or expense (Costo, Passività). For example,
@@ -229,6 +235,10 @@ Partial Public Class PathDbBackup
                 m_SqlCmd.Parameters.AddWithValue("@BancaEntrate", 0)
                 m_SqlCmd.Parameters.AddWithValue("@BancaUscite", 0)
             End If
+            If Not m_SqlCmd.Parameters.Contains("@CassaEntrate") Then m_SqlCmd.Parameters.AddWithValue("@CassaEntrate", 0)
+            If Not m_SqlCmd.Parameters.Contains("@CassaUscite") Then m_SqlCmd.Parameters.AddWithValue("@CassaUscite", 0)
+            If Not m_SqlCmd.Parameters.Contains("@BancaEntrate") Then m_SqlCmd.Parameters.AddWithValue("@BancaEntrate", 0)
+            If Not m_SqlCmd.Parameters.Contains("@BancaUscite") Then m_SqlCmd.Parameters.AddWithValue("@BancaUscite", 0)
 
             ' As in AggiornaAnagrafica, each row is its own INSERT on the shared open connection,
             ' with no transaction around the loop.
@@ -236,9 +246,10 @@ Partial Public Class PathDbBackup
             adp.InsertCommand.ExecuteNonQuery()
 
         Next
-
-        ' The connection is closed only after the last row, so it stays open for the whole loop.
-        cn.Close()
+        Finally
+            ' The connection is closed after the last row or when an insert fails, so it stays open for the whole loop.
+            cn.Close()
+        End Try
 
         ' Drops the local reference to the loaded DataSet once all rows are written.
         DsTabPrimaNota = Nothing
