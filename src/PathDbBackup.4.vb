@@ -38,6 +38,7 @@ Partial Public Class PathDbBackup
         ' One connection serves every insert in the loop. With zero source rows the body never
         ' runs, the connection is only opened and closed, and the progress bar stays where it was.
         cnc.Open()
+        Try
         For r As Integer = 0 To dsTab.Tables(0).Rows.Count - 1
 
 
@@ -131,6 +132,11 @@ Partial Public Class PathDbBackup
                         cmd.Parameters.AddWithValue("@CassaEntrate", 0)
                         cmd.Parameters.AddWithValue("@BancaEntrate", 0)
                         cmd.Parameters.AddWithValue("@BancaUscite", 0)
+                    Else
+                        cmd.Parameters.AddWithValue("@CassaEntrate", 0)
+                        cmd.Parameters.AddWithValue("@CassaUscite", 0)
+                        cmd.Parameters.AddWithValue("@BancaEntrate", 0)
+                        cmd.Parameters.AddWithValue("@BancaUscite", 0)
                     End If
 
 
@@ -158,6 +164,11 @@ Partial Public Class PathDbBackup
                             cmd.Parameters.AddWithValue("@CassaEntrate", 0)
                             cmd.Parameters.AddWithValue("@CassaUscite", 0)
 
+                        Else
+                            cmd.Parameters.AddWithValue("@BancaEntrate", 0)
+                            cmd.Parameters.AddWithValue("@BancaUscite", 0)
+                            cmd.Parameters.AddWithValue("@CassaEntrate", 0)
+                            cmd.Parameters.AddWithValue("@CassaUscite", 0)
                         End If
 
                     End If
@@ -186,7 +197,9 @@ Partial Public Class PathDbBackup
 
         Next
 
+        Finally
         cnc.Close()
+        End Try
 
         dsTab = Nothing
     End Sub
@@ -208,6 +221,7 @@ Partial Public Class PathDbBackup
         Dim BckAD As New SqlDataAdapter
 
         cnc.Open()
+        Try
         For r As Integer = 0 To dsTab.Tables(0).Rows.Count - 1
 
             Dim strSQL As String
@@ -278,7 +292,9 @@ Partial Public Class PathDbBackup
 
         Next
 
+        Finally
         cnc.Close()
+        End Try
 
         dsTab = Nothing
     End Sub
@@ -300,6 +316,7 @@ Partial Public Class PathDbBackup
         Dim BckAD As New SqlDataAdapter
 
         cnc.Open()
+        Try
         For r As Integer = 0 To dsTab.Tables(0).Rows.Count - 1
 
 
@@ -344,7 +361,9 @@ Partial Public Class PathDbBackup
 
         Next
 
+        Finally
         cnc.Close()
+        End Try
 
         ' Clearing the reference only lets the DataSet be garbage collected; it does not dispose
         ' it.
@@ -369,6 +388,7 @@ Partial Public Class PathDbBackup
 
 
         cnc.Open()
+        Try
         For r As Integer = 0 To dsTab.Tables(0).Rows.Count - 1
 
 
@@ -404,7 +424,9 @@ Partial Public Class PathDbBackup
 
         Next
 
+        Finally
         cnc.Close()
+        End Try
 
         dsTab = Nothing
     End Sub
@@ -428,6 +450,7 @@ Partial Public Class PathDbBackup
         Dim BckAD As New SqlDataAdapter
 
         cnc.Open()
+        Try
         For r As Integer = 0 To dsTab.Tables(0).Rows.Count - 1
 
             Dim strSQL As String
@@ -472,7 +495,9 @@ Partial Public Class PathDbBackup
 
         ' Closing returns the connection to the pool. The next table method opens a new one from
         ' the same connection string.
+        Finally
         cnc.Close()
+        End Try
 
         dsTab = Nothing
     End Sub
