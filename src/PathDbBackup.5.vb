@@ -31,6 +31,7 @@ Partial Public Class PathDbBackup
         ' InsertCommand, which is then executed directly.
         Dim SQLAdap As New SqlDataAdapter
         ConDox.Open()
+        Try
 
         Dim SQLstr As String
         ' An empty source gives a loop from 0 to -1 that runs zero times. The backup table is then
@@ -72,7 +73,9 @@ Partial Public Class PathDbBackup
 
         Next
 
-        ConDox.Close()
+        Finally
+            ConDox.Close()
+        End Try
         TabGen = Nothing
 
     End Sub
@@ -96,6 +99,7 @@ Partial Public Class PathDbBackup
         Dim SQLCom As SqlCommand
         Dim SQLAdap As New SqlDataAdapter
         ConDox.Open()
+        Try
 
         Dim SQLstr As String
         For i = 0 To TabGen.Tables(0).Rows.Count - 1
@@ -125,7 +129,9 @@ Partial Public Class PathDbBackup
 
         Next
 
-        ConDox.Close()
+        Finally
+            ConDox.Close()
+        End Try
         TabGen = Nothing
 
     End Sub
@@ -149,6 +155,7 @@ Partial Public Class PathDbBackup
         Dim SQLCom As SqlCommand
         Dim SQLAdap As New SqlDataAdapter
         ConDox.Open()
+        Try
 
         Dim SQLstr As String
         For i = 0 To TabRigo.Tables(0).Rows.Count - 1
@@ -176,14 +183,16 @@ Partial Public Class PathDbBackup
 
         Next
 
-        ConDox.Close()
+        Finally
+            ConDox.Close()
+        End Try
         TabRigo = Nothing
 
     End Sub
 
     ''' <summary>
     ''' Unlike the other three copies, wraps the row loop in Try so that a failing document is
-    ''' reported by its ID instead of propagating. The delete, the source read and opening the
+    ''' reported by its ID before the error propagates. The delete, the source read and opening the
     ''' connection sit outside the Try and still propagate.
     ''' </summary>
     Public Sub AggiornaTabDocumenti()
@@ -256,9 +265,9 @@ Partial Public Class PathDbBackup
                 SQLCom.Parameters.AddWithValue("@RagSociale_Nominativo", TabRigo.Tables(0).Rows(i).Item("RagSociale_Nominativo"))
                 ' Addresses longer than 50 by Len2 are cut to their first 50 characters; a
                 ' 62-character street keeps characters 0 through 49. The test uses Len2, while the
-                ' cut uses String.Substring. CStr on a DBNull address throws InvalidCastException,
-                ' which lands in the Catch and names this document.
-                If (Len2(CStr(TabRigo.Tables(0).Rows(i).Item("Indirizzo")))) > 50 Then
+                ' cut uses String.Substring. A DBNull address is measured as an empty string and
+                ' passed on as NULL.
+                If (Len2(TabRigo.Tables(0).Rows(i).Item("Indirizzo").ToString)) > 50 Then
                     SQLCom.Parameters.AddWithValue("@Indirizzo", TabRigo.Tables(0).Rows(i).Item("Indirizzo").ToString.Substring(0, 50))
 
                 Else
@@ -274,7 +283,7 @@ Partial Public Class PathDbBackup
                 SQLCom.Parameters.AddWithValue("@Denominazione_D2", TabRigo.Tables(0).Rows(i).Item("Denominazione_D2"))
                 ' Same 50-character cut for the second-destination address, and the same behaviour
                 ' when that address is DBNull.
-                If (Len2(CStr(TabRigo.Tables(0).Rows(i).Item("Indirizzo_D2")))) > 50 Then
+                If (Len2(TabRigo.Tables(0).Rows(i).Item("Indirizzo_D2").ToString)) > 50 Then
                     SQLCom.Parameters.AddWithValue("@Indirizzo_D2", TabRigo.Tables(0).Rows(i).Item("Indirizzo_D2").ToString.Substring(0, 50))
 
                 Else
@@ -400,9 +409,11 @@ Partial Public Class PathDbBackup
 
         Catch ex As Exception
             ' Shows only the IDDocumento of row i, the row whose parameters or insert failed. The
-            ' exception text is not displayed, and the rows after it are not copied. The method
-            ' then returns normally, so the caller carries on as if the copy had finished.
-            MessageBox.Show(CStr(TabRigo.Tables(0).Rows(i).Item("IDDocumento")))
+            ' exception text is shown with it, and the rows after it are not copied. The
+            ' connection is closed and the error is then passed on to the caller.
+            ConDox.Close()
+            MessageBox.Show(CStr(TabRigo.Tables(0).Rows(i).Item("IDDocumento")) & " - " & ex.Message)
+            Throw
         End Try
 
 
