@@ -35,11 +35,11 @@ Partial Public Class PathDbBackup
         Dim da As New SqlClient.SqlDataAdapter
         Dim sStr As String
         Dim rsTabella As Integer
-        ' The connection is opened once before the loop and closed only after it, with no
-        ' Try/Finally and no transaction around it. An exception on any row therefore leaves the
-        ' method with the connection still open, and the rows already inserted stay in the backup
-        ' table.
+        ' The connection is opened once before the loop and closed in a Finally after it, with no
+        ' transaction around it. An exception on any row still closes the connection, and the rows
+        ' already inserted stay in the backup table.
         CnOracle.Open()
+        Try
 
         ' For an empty source table Count - 1 is -1, so the body never runs. The method then only
         ' opens and closes the connection, leaving the backup table empty and the counter
@@ -132,7 +132,9 @@ Partial Public Class PathDbBackup
         Next
 
         ' Chiude connessione dati 
-        CnOracle.Close()
+        Finally
+            CnOracle.Close()
+        End Try
 
         ' Clearing the reference only lets the loaded DataSet be collected. It has no effect on
         ' the rows already written to the backup.
@@ -165,6 +167,7 @@ Partial Public Class PathDbBackup
         Dim sStr As String
         Dim rsTabella As Integer
         CnOracle.Open()
+        Try
 
         For rsTabella = 0 To dsArticoli_Cliente.Tables(0).Rows.Count - 1
 
@@ -203,7 +206,9 @@ Partial Public Class PathDbBackup
         Next
 
         ' Chiude connessione dati 
-        CnOracle.Close()
+        Finally
+            CnOracle.Close()
+        End Try
 
         dsArticoli_Cliente = Nothing
 
@@ -232,6 +237,7 @@ Partial Public Class PathDbBackup
         Dim sStr As String
         Dim rsTabella As Integer
         CnOracle.Open()
+        Try
 
         For rsTabella = 0 To dsTabListiniPrezzi.Tables(0).Rows.Count - 1
 
@@ -274,7 +280,9 @@ Partial Public Class PathDbBackup
         Next
 
         ' Chiude connessione dati 
-        CnOracle.Close()
+        Finally
+            CnOracle.Close()
+        End Try
         dsTabListiniPrezzi = Nothing
 
     End Sub
@@ -303,6 +311,7 @@ Partial Public Class PathDbBackup
         Dim sStr As String
         Dim rsTabella As Integer
         CnOracle.Open()
+        Try
 
         For rsTabella = 0 To dsMovimentazione.Tables(0).Rows.Count - 1
 
@@ -399,7 +408,9 @@ Partial Public Class PathDbBackup
         Next
 
         ' Chiude connessione dati 
-        CnOracle.Close()
+        Finally
+            CnOracle.Close()
+        End Try
 
         dsMovimentazione = Nothing
 
@@ -428,6 +439,7 @@ Partial Public Class PathDbBackup
         Dim sStr As String
         Dim rsTabella As Integer
         CnOracle.Open()
+        Try
 
         For rsTabella = 0 To dsCategoriaCliente.Tables(0).Rows.Count - 1
 
@@ -444,7 +456,7 @@ Partial Public Class PathDbBackup
             cmd.Parameters.AddWithValue("@CategoriaCliente", dsCategoriaCliente.Tables.Item(0).Rows(rsTabella)!CategoriaCliente)
 
 
-            ' As in the other methods, an exception here skips the Close below, and the categories
+            ' An exception here still closes the connection in the Finally below, and the categories
             ' already inserted stay in the table.
             da.InsertCommand = cmd
             da.InsertCommand.ExecuteNonQuery()
@@ -452,7 +464,9 @@ Partial Public Class PathDbBackup
         Next
 
         ' Chiude connessione dati 
-        CnOracle.Close()
+        Finally
+            CnOracle.Close()
+        End Try
 
         ' Only the local reference is cleared; the category rows written above remain in the
         ' backup.
