@@ -11,6 +11,7 @@ Public Class PopupForm
         path.CloseFigure()
 
         Me.Region = New Region(path)
+        path.Dispose()
     End Sub
 
     Public Sub SetTesto(ByVal testo As String)
