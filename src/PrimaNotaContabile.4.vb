@@ -556,7 +556,7 @@ Partial Public Class PrimaNotaContabile
             ' The period filter is appended after each OR branch. Because SQL binds AND tighter
             ' than OR, the query reads as (branch one AND period) OR (branch two AND period), and
             ' both branches keep the period.
-            sSQL = "SELECT SUM(ImportoRata) AS ImportoResiduo FROM  TabPagamenti  WHERE (AssegnoIncassato = 0) AND (Entrata = 1) AND (TipoPagamento = 'Assegno') " & strFiltro.ToString.Substring(0) & " OR (AssegnoIncassato = 0) AND (Uscita = 1) AND (TipoPagamento = 'Assegno circolare') " & strFiltro.ToString.Substring(0) & ""
+            sSQL = "SELECT SUM(ImportoRata) AS ImportoResiduo FROM  TabPagamenti  WHERE (AssegnoIncassato = 0) AND (Entrata = 1) AND (TipoPagamento = 'Assegno') " & strFiltro.ToString.Substring(0) & " OR (AssegnoIncassato = 0) AND (Entrata = 1) AND (TipoPagamento = 'Assegno circolare') " & strFiltro.ToString.Substring(0) & ""
             im3 = cl._sqlScalar_dec(sSQL)
 
             sSQL = "SELECT SUM(ImportoRata) AS ImportoResiduo FROM  TabPagamenti  WHERE  (AssegnoIncassato = 0) AND (Uscita = 1) AND (TipoPagamento = 'Assegno') " & strFiltro.ToString.Substring(0) & " OR (AssegnoIncassato = 0) AND (Uscita = 1) AND (TipoPagamento = 'Assegno circolare')" & strFiltro.ToString.Substring(0) & ""
