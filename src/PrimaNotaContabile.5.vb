@@ -150,6 +150,7 @@ Partial Public Class PrimaNotaContabile
                 Attendere.Close()
             End If
             Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -215,14 +216,14 @@ Partial Public Class PrimaNotaContabile
                 IDPrimaNotaContabile = DSProdFornitore.Tables(0).Rows(r).Item("IDPrimaNotaContabile")
                 CodFiscale = DSProdFornitore.Tables(0).Rows(r).Item("CodiceFiscale").ToString
                 descrOperazione = DSProdFornitore.Tables(0).Rows(r).Item("Operazione").ToString
-                DataOp = DSProdFornitore.Tables(0).Rows(r).Item("Data")
+                If DSProdFornitore.Tables(0).Rows(r).Item("Data") IsNot DBNull.Value Then DataOp = DSProdFornitore.Tables(0).Rows(r).Item("Data")
 
                 Importo = DSProdFornitore.Tables(0).Rows(r).Item("ImportoDoc")
 
                 DRNewEsporta = DTEsporta.NewRow
                 If DSProdFornitore.Tables(0).Rows(r).Item("Data") Is DBNull.Value Then
                     strData = Nothing
-                    DRNewEsporta.Item("Data") = ""
+                    DRNewEsporta.Item("Data") = DBNull.Value
                 Else
                     strData = DSProdFornitore.Tables(0).Rows(r).Item("Data")
                     DRNewEsporta.Item("Data") = CDate(strData).ToShortDateString()
@@ -272,8 +273,11 @@ Partial Public Class PrimaNotaContabile
 
         Dim ds As New DataSet
         conn.Open()
-        da.Fill(ds, "TabPrimaNotaContabile")
-        conn.Close()
+        Try
+            da.Fill(ds, "TabPrimaNotaContabile")
+        Finally
+            conn.Close()
+        End Try
 
         Return ds
     End Function
@@ -396,7 +400,9 @@ Partial Public Class PrimaNotaContabile
 
                 If intIDDoc = 0 Then
                     FiltraRecord()
-                    dgPrimaNota.CurrentCell = dgPrimaNota(3, iMemoRigaSel)
+                    If iMemoRigaSel < dgPrimaNota.RowCount Then
+                        dgPrimaNota.CurrentCell = dgPrimaNota(3, iMemoRigaSel)
+                    End If
                 Else
 
                     dgPrimaNota.CurrentCell = dgPrimaNota(3, iMemoRigaSel)
