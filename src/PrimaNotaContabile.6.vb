@@ -198,8 +198,8 @@ Partial Public Class PrimaNotaContabile
     End Sub
     ''' <summary>
     ''' Calls visElencoNominativiPerDoc, then reads intElementoSel immediately, so it relies on that
-    ''' call having stored the pick before returning. Any exception is discarded and leaves the
-    ''' fields as they were.
+    ''' call having stored the pick before returning. Any exception is reported in a message
+    ''' box.
     ''' </summary>
     Private Sub btnApriNominativi_Click(sender As Object, e As EventArgs) Handles btnApriNominativi.Click
         Try
@@ -224,7 +224,7 @@ Partial Public Class PrimaNotaContabile
                 FiltraRecord()      'Imposta il filtro record
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
@@ -419,8 +419,9 @@ Partial Public Class PrimaNotaContabile
     ''' <summary>
     ''' Sums entries and exits over the selected rows and shows balance = entries − exits. For
     ''' example, rows (100 in, 0 out) and (0 in, 30 out) give 100, 30 and 70. Each selected row
-    ''' needs numeric values in both cells, since they convert implicitly to Decimal. With zero or
-    ''' one selected row, the panel is hidden and every total is 0.
+    ''' needs numeric values in both cells, since they convert implicitly to Decimal; otherwise the
+    ''' panel is hidden and the error is shown. With zero or one selected row, the panel is hidden
+    ''' and every total is 0.
     ''' </summary>
     Sub visPanSelezionati()
         Dim imp_entr As Decimal
@@ -430,12 +431,18 @@ Partial Public Class PrimaNotaContabile
         Dim saldo_num As Decimal
         If dgPrimaNota.SelectedRows.Count > 1 Then
             PanInfoSelezionati.Visible = True
-            For Each row As DataGridViewRow In dgPrimaNota.SelectedRows
-                imp_entr = row.Cells("Col_Entrate").Value
-                imp_usci = row.Cells("Col_Uscite").Value
-                tot_entr = tot_entr + imp_entr
-                tot_usci = tot_usci + imp_usci
-            Next
+            Try
+                For Each row As DataGridViewRow In dgPrimaNota.SelectedRows
+                    imp_entr = row.Cells("Col_Entrate").Value
+                    imp_usci = row.Cells("Col_Uscite").Value
+                    tot_entr = tot_entr + imp_entr
+                    tot_usci = tot_usci + imp_usci
+                Next
+            Catch ex As Exception
+                PanInfoSelezionati.Visible = False
+                MessageBox.Show(ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End Try
             saldo_num = tot_entr - tot_usci
         Else
             PanInfoSelezionati.Visible = False
