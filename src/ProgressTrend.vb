@@ -120,10 +120,11 @@ Public Class ProgressTrend
                         dummySomma += 1
 
                         Invoke(up, dummySomma)
-                        Invoke(closeThread)
                     Next
 
                 Next
+
+                Invoke(closeThread)
 
             End If
         Catch ex As Exception
