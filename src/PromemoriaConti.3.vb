@@ -322,11 +322,12 @@ Partial Public Class PromemoriaConti
 
     'Elimina Conto 
     Private Sub btnElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnElimina.Click
+        If dgConti.CurrentRow IsNot Nothing Then numRiga = dgConti.CurrentRow.Index
         EliminaRigaCorrente()
     End Sub
 
     ''' <summary>
-    ''' The target row comes from numRiga, which RowEnter and CellClick set, not from CurrentRow. In
+    ''' The target row comes from numRiga, which RowEnter, CellClick and the delete button set. In
     ''' detail view one IDConto is deleted. In summary view every record of that contact's
     ''' IDAnagrafica is deleted, and the warning text says so.
     ''' </summary>
@@ -376,8 +377,8 @@ Partial Public Class PromemoriaConti
 
                 ' Reloading runs the same query again, so a deleted row or group disappears and
                 ' the totals are recomputed.
-                AggiornaDatagrid()
                 intIDConto = 0
+                AggiornaDatagrid()
                 CalcoloTotali()
             Case vbNo
 
@@ -395,9 +396,10 @@ Partial Public Class PromemoriaConti
             Exit Sub
         End If
 
+        If e.RowIndex < 0 Then Exit Sub
         Dim dgvCurrentCell As DataGridViewCell = dgConti.CurrentCell
-        numRiga = dgvCurrentCell.RowIndex
-        Dim intColumnIndex As Integer = dgvCurrentCell.ColumnIndex
+        numRiga = e.RowIndex
+        Dim intColumnIndex As Integer = e.ColumnIndex
         intIDConto = dgConti.Rows(numRiga).Cells("col_IDConto").Value
 
         If dgConti.Rows(numRiga).Cells("col_Elimina").ColumnIndex = intColumnIndex Then
@@ -465,6 +467,7 @@ Partial Public Class PromemoriaConti
         StampaPromemoria = New StampaPromemoriaConti
         StampaPromemoria.AnteprimaPromemoriaConti(ds)
         StampaPromemoria.ShowDialog()
+        StampaPromemoria.Dispose()
     End Sub
 
 
@@ -589,7 +592,7 @@ Partial Public Class PromemoriaConti
                     MessageBox.Show("Data Avviso Promemoria errata", "Errore di inserimento Data", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
                 Else
-                    AggiornaCampoConto("UPDATE TabPromemoriaConti SET [DataAvvisoPromemoria] = @Valore WHERE IDConto = @IDConto", strDatazPromem, intIDConto)
+                    AggiornaCampoConto("UPDATE TabPromemoriaConti SET [DataAvvisoPromemoria] = @Valore WHERE IDConto = @IDConto", Convert.ToDateTime(strDatazPromem).ToString("yyyy-MM-ddTHH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), intIDConto)
                 End If
             End If
         End If
@@ -645,6 +648,8 @@ Partial Public Class PromemoriaConti
         Dim colIndex_totSaldato As Integer = FnumCol(dgConti, "col_TotSaldato")
 
         '---------------------------------TOTAL ACQUISTATO e TOTALE SALDATO------------------------------
+        Dim tbEdit As TextBox = TryCast(e.Control, TextBox)
+        If tbEdit IsNot Nothing Then RemoveHandler tbEdit.KeyPress, AddressOf TextBox_KeyPress
         If intColIndex = colIndex_totAcquistato Or intColIndex = colIndex_totSaldato Then
             Dim AcquistiSaldo As TextBox = CType(e.Control, TextBox)
             AddHandler AcquistiSaldo.KeyPress, AddressOf TextBox_KeyPress
