@@ -62,8 +62,8 @@ Partial Public Class PromemoriaConti
 
     ''' <summary>
     ''' Attaches the numeric key filter to the editing TextBox, but only when the current cell is in
-    ''' col_TotAcquistato or col_TotSaldato, found by name through FnumCol; DirectCast throws if the
-    ''' editing control is not a TextBox.
+    ''' col_TotAcquistato or col_TotSaldato, found by name through FnumCol, or in col_ImportoCompenso;
+    ''' DirectCast throws if the editing control is not a TextBox.
     ''' </summary>
     Private Sub dgCompensi_EditingControlShowing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgCompensi.EditingControlShowing
         Dim colIndex As Integer
@@ -73,7 +73,7 @@ Partial Public Class PromemoriaConti
         Dim intColTanaImpNO As Integer
         intColTanaImpON = FnumCol(dgCompensi, "col_TotAcquistato")
         intColTanaImpNO = FnumCol(dgCompensi, "col_TotSaldato")
-        If colIndex = intColTanaImpON Or colIndex = intColTanaImpNO Then
+        If colIndex = intColTanaImpON Or colIndex = intColTanaImpNO Or colIndex = dgCompensi.Columns("col_ImportoCompenso").Index Then
             AddHandler DirectCast(e.Control, TextBox).KeyPress, AddressOf TextBox1_KeyPress
         End If
 
@@ -89,6 +89,7 @@ Partial Public Class PromemoriaConti
 
         ' Adds TextBox_KeyPress to the same TextBox, so that handler also receives later key
         ' presses.
+        RemoveHandler tb.KeyPress, AddressOf TextBox_KeyPress
         AddHandler tb.KeyPress, AddressOf TextBox_KeyPress
         'MEMORIZZA LO STATUS di ogni carattere premuto, compresi lettere, cifre, tab, delete, backspace ecc.
         Dim iKeyAscii As Short = Asc(e.KeyChar)
@@ -231,6 +232,7 @@ Partial Public Class PromemoriaConti
         End If
 
         ff.ShowDialog()
+        ff.Dispose()
 
     End Sub
 
@@ -275,6 +277,7 @@ Partial Public Class PromemoriaConti
                 AggiornaDatagrid()
             End If
         Catch exc As Exception
+            MsgBox(exc.Message)
 
         End Try
     End Sub
@@ -481,6 +484,7 @@ Partial Public Class PromemoriaConti
                 Call AggiornaDatagridCompensi()
             End If
         Catch exc As Exception
+            MsgBox(exc.Message)
 
         End Try
     End Sub
