@@ -44,6 +44,7 @@ Public Class provaStampaPOS
         Try
             rptStampaPOS.PrintDialog()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
