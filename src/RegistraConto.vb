@@ -61,10 +61,9 @@ Public Class RegistraConto
             ' _TipologiaConto must be one of the two entries just added.
             cmbTipologia.Text = _TipologiaConto
 
-            ' When _A already has content, it is rebuilt from the section and type. Patrimoniale
-            ' with Attività gives "PA" and with Passività gives "PP", while Economico always gives
-            ' "EC". An empty _A is passed on unchanged and loads every level B row.
-            If Len2(_A) Then
+            ' _A is rebuilt from the section and type. Patrimoniale with Attività gives "PA" and
+            ' with Passività gives "PP", while Economico always gives "EC".
+            If Len2(_SelezBilancio) Then
                 Select Case _SelezBilancio
                     Case "Patrimoniale"
                         If _TipologiaConto = "Attività" Then
@@ -442,8 +441,21 @@ Public Class RegistraConto
         ' txtID untouched.
         If intIDTipoConto <> 0 Or intIDTipoConto <> 0 Then 'modifica
             Dim Descrizione = Trim(txtDescrizione.Text)
+            _TipologiaConto = Trim(cmbTipologia.Text)
+            _RicavaA()
+            If Len2(cmbLivelloB.Text) Then _B = Convert.ToString(cmbLivelloB.SelectedValue)
+            If Len2(cmbLivelloC.Text) Then
+                _C = Convert.ToString(cmbLivelloC.SelectedValue)
+            Else
+                _C = ""
+            End If
+            If Len2(cmbLivelloD.Text) Then
+                _D = Convert.ToString(cmbLivelloD.SelectedValue)
+            Else
+                _D = ""
+            End If
             ' Only the columns named in SET change, and only on the row whose IDTipoConto matches.
-            Dim strSql As String = "UPDATE Tab_TipoConto SET [Descrizione] = @Descrizione ,[Tipologia] = @Tipologia ,[CodContropartita] = @CodContropartita ,[CodConto] = @CodConto ,[SezioneBilancio] = @SezioneBilancio ,[Visibile] = @Visibile  WHERE IDTipoConto = @IDTipoConto"
+            Dim strSql As String = "UPDATE Tab_TipoConto SET [Descrizione] = @Descrizione ,[Tipologia] = @Tipologia ,[CodContropartita] = @CodContropartita ,[CodConto] = @CodConto ,[CodConto1] = @CodConto1 ,[CodConto2] = @CodConto2 ,[A] = @A ,[B] = @B ,[C] = @C ,[D] = @D ,[SezioneBilancio] = @SezioneBilancio ,[Visibile] = @Visibile  WHERE IDTipoConto = @IDTipoConto"
             Using connection As New SqlConnection(DB_connessione.GetConnectionString())
                 Dim myCommand As New SqlCommand(strSql, connection)
                 myCommand.Parameters.Add("@IDTipoConto", SqlDbType.Int).Value = intIDTipoConto
