@@ -253,10 +253,15 @@ Public Class RettificaGiacenza
     End Sub
 
     ''' <summary>
-    ''' The two guards block service articles (type 5) and an empty quantity before any validation
-    ''' or database work in EseguiOperazione.
+    ''' The guards block a missing article, service articles (type 5) and an empty quantity before
+    ''' any validation or database work in EseguiOperazione.
     ''' </summary>
     Private Sub btnConferma_Click(sender As Object, e As EventArgs) Handles btnConferma.Click
+        If VerificaLunghezzaNulla.Len2(txtIDArticolo.Text) = 0 Then
+            MessageBox.Show("Registrare o caricare prima l'articolo!")
+            Exit Sub
+        End If
+
         If intIDTipologiaArt = 5 Then
             MessageBox.Show("Articolo / Servizio senza il supporto del magazzino " & vbNewLine & vbNewLine &
                                 "non può essere movimentato!",
