@@ -1,8 +1,7 @@
 Public Class RettificaMultipla
 
     ''' <summary>
-    ''' Starts at 0 and is set by EseguiOperazione to the type of the last article row it read, so
-    ''' the check in btnConferma_Click sees the value left by the previous run.
+    ''' Starts at 0 and is set by EseguiOperazione to the type of the last article row it read.
     ''' </summary>
     Dim intIDTipologiaArt As Integer
     Dim intIDArticolo As Integer
@@ -59,7 +58,12 @@ Public Class RettificaMultipla
     Private Sub btnConferma_Click(sender As Object, e As EventArgs) Handles btnConferma.Click
 
         ' Articles of type 5 are rejected here before anything is written.
-        If intIDTipologiaArt = 5 Then '5 = SERVIZI
+        Dim blnServizio As Boolean = False
+        For Each objIDSel As Object In CollectionArtSelect
+            Dim prmTip As New Dictionary(Of String, Object) From {{"@IDArticolo", CInt(objIDSel)}}
+            If cl._ScalarIntParam("SELECT COUNT(*) FROM ARTICOLI WHERE IDArticolo = @IDArticolo AND IDTipologiaArticolo = 5", prmTip) > 0 Then blnServizio = True
+        Next
+        If blnServizio Then '5 = SERVIZI
             MessageBox.Show("Articolo / Servizio senza il supporto del magazzino " & vbCrLf & vbCrLf &
                                 "non può essere movimentato!", "Operazione di rettifica Magazzino",
                             MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -77,8 +81,8 @@ Public Class RettificaMultipla
         If MessageBox.Show("Confermi l'operazione di rettifica per gli articoli selezionati?",
                         "Operazione di Rettifica",
                          MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
-        ' If an article throws, the loop stops, the cursor and the wait form are reset, and no
-        ' message is shown. Articles already handled keep their movements, and the collection is
+        ' If an article throws, the loop stops, the cursor and the wait form are reset, and the
+        ' error is shown. Articles already handled keep their movements, and the collection is
         ' not cleared.
         Try
 
@@ -103,6 +107,7 @@ Public Class RettificaMultipla
 
             Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show(ex.Message, "Operazione di rettifica Magazzino", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 

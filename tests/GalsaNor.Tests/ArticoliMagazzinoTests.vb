@@ -699,4 +699,26 @@ Public Class ArticoliMagazzinoTests
         Dim idIva = cl._sqlScalar_int("SELECT MAX(IDCodiceIva) FROM TabellaCodiciIva WHERE CodiceIva = 'T55'", Nothing)
         Assert.Equal(idIva, Mod_TabCodiciIva.SQL_RicavaIDDaAliqIva_InImportArticoli(5.5D))
     End Sub
+
+    ' Rule: the multi-article adjustment (RettificaMultipla as Frm_Inventario opens it) refuses a
+    ' selection holding a service (type 5, no warehouse) on its first confirmation: no movement is written.
+    <Fact>
+    Public Sub RettificaMultiplaNonMuoveIServizi()
+        Dim art = RegistraArticolo("RM-T01", "Rettifica multipla articolo", "", 1, 0)
+        Dim srv = RegistraArticolo("RM-T02", "Rettifica multipla servizio", "", 5, 0)
+        Dim sel As New Collection
+        sel.Add(art) : sel.Add(srv)
+        Dim frm As New RettificaMultipla
+        Using r As New RispostaModali
+            frm.PopolaCmbMagazzino()
+            frm.CollectionArtSelect = sel
+            frm.cmbMagazzino.SelectedValue = IDMagTest
+            frm.Show()
+            frm.txtNuovaQta.Text = "5"
+            frm.btnConferma.PerformClick()
+            frm.Close()
+        End Using
+        Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM MovimentazioneArticoli WHERE IDArticolo IN (" & art & ", " & srv & ")", Nothing))
+    End Sub
+
 End Class
