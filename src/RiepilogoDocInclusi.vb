@@ -25,6 +25,7 @@ Public Class RiepilogoDocInclusi
     ''' </summary>
     Private Sub dgListini_DoubleClick(sender As Object, e As EventArgs) Handles dgRiepilogoDoc.DoubleClick
 
+        If dgRiepilogoDoc.CurrentRow Is Nothing Then Return
         Dim RigaCorrente As Integer = dgRiepilogoDoc.CurrentRow.Index
         DescDocSelezionata = dgRiepilogoDoc.Item(0, RigaCorrente).Value
         ValIdDoc = dgRiepilogoDoc.Item(1, RigaCorrente).Value
@@ -113,7 +114,7 @@ Public Class RiepilogoDocInclusi
     ''' </summary>
     Public Function SQL_DsRiepilogoDoc(ByVal IDDocIncluso As Integer, ByVal intiDTipoDoc As Integer)
         Try
-            Dim ConnessioneAlSQL As New SqlConnection(DB_connessione.GetConnectionString)
+            Using ConnessioneAlSQL As New SqlConnection(DB_connessione.GetConnectionString)
 
 
             ' GROUP BY collapses repeated detail lines into one row per including document. HAVING
@@ -142,7 +143,9 @@ Public Class RiepilogoDocInclusi
 
 
             Return Dataset
+            End Using
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Function
