@@ -154,7 +154,10 @@ Partial Public Class Scarica
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show("Errore durante la selezione del tipo conto." & vbCrLf & ex.Message,
+                            "Scarico manuale magazzino",
+                            MessageBoxButtons.OK,
+                            MessageBoxIcon.Error)
         End Try
     End Sub
 
