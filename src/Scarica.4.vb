@@ -41,24 +41,24 @@ Partial Public Class Scarica
         End If
 
         ' With no contact selected, the unload is refused unless clUSB reports the backup drive
-        ' gone. On that path the quantity box is never read, so decQtà is still 0 when it reaches
-        ' the conversion below.
+        ' gone. On every path that continues, the quantity box is required and read before the
+        ' conversion below.
         If Len2(txtIDNominativo.Text) = 0 Or Trim(txtIDNominativo.Text) = "0" Then
             If Not clUSB.USB_Drive_Backup_IsGone() Then
                 MessageBox.Show("Selezionare un Cliente/Fornitore presente in Archivio!", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 txtNominativo.Focus()
                 Exit Sub
             End If
-        Else
-            If Len2(txtQtà.Text) = 0 Then
-                MessageBox.Show("Inserire la Qtà da scaricare!", "Scarico manuale magazzino", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
-                txtQtà.Focus()
-                Exit Sub
-            End If
-            ' The quantity is required and parsed only when a contact is chosen. The key filter on
-            ' txtQtà limits the text to digits and a single comma.
-            decQtà = Convert.ToSingle(txtQtà.Text)
         End If
+
+        If Len2(txtQtà.Text) = 0 Then
+            MessageBox.Show("Inserire la Qtà da scaricare!", "Scarico manuale magazzino", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            txtQtà.Focus()
+            Exit Sub
+        End If
+        ' The quantity is required and parsed whether or not a contact is chosen. The key filter on
+        ' txtQtà limits the text to digits and a single comma.
+        decQtà = Convert.ToSingle(txtQtà.Text)
 
         intIDArticolo = Convert.ToInt32(txtIDArticolo.Text)
         ' The item ID and the typed quantity both go through the conversion. The result is later
@@ -324,8 +324,8 @@ Partial Public Class Scarica
         ' The movement goes to one of two stores. If the USB backup service is active, the backup
         ' drive is gone and the item's colBACK flag is set, both the movement and the stock update
         ' go to clUSB. Every other case writes to the main store through the module-level
-        ' routines. The clUSB call passes the contact as the supplier pair, while the main-store
-        ' calls pass intIDFornitore and strFornitore.
+        ' routines. The clUSB call and the main-store calls all pass intIDFornitore and
+        ' strFornitore as the supplier pair.
         If clUSB.USB_Serv_Backup_Active Then
             If clUSB.USB_Drive_Backup_IsGone() Then
                 If cl.sqlScalar_bit("SELECT colBACK FROM ARTICOLI where IDArticolo ='" & intIDArticolo & "'") Then
@@ -335,7 +335,7 @@ Partial Public Class Scarica
                                                             intIDUtente, intIDCodiceIva, decAliqIva, intIDTipoConto, "SCARICO", strLotto, datScadenza,
                                                             intIDTipologiaArt, 0, 0, 0, 0, Nothing, Nothing, 0, strMagazzino, intTipoContatto,
                                                             strTipologiaConto, intIDRifMovimento, intIDTaglia, intIDColore, strTaglia, strColore,
-                                                            intIDNominativo, strNominativo, datProduzione, False, strNote, intIDMovCollegato)
+                                                            intIDFornitore, strFornitore, datProduzione, False, strNote, intIDMovCollegato)
                     ' Stock for the item is recomputed in the same store that just received the
                     ' movement, so movement and stock stay in step.
                     clUSB.SQL_AggiornaGiacenzaPerIDArticolo(intIDArticolo)
