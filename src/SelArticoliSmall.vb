@@ -398,7 +398,7 @@ Public Class SelArticoliSmall
                 End If
             End If
                 If Trim(txtCodArticolo.Text) <> String.Empty Then
-                    If Len2(txtDescrizione.Text) = 0 And Len2(txtCercaXBarcode.Text) = 0 And txtIDCategoria.Text = "0" Then
+                    If sStringsqlFiltro.Length = 0 Then
                         sStringsqlFiltro.Append("WHERE ARTICOLI.CodiceArticolo LIKE @CodiceArticolo")
                     Else
                         sStringsqlFiltro.Append(" AND ARTICOLI.CodiceArticolo LIKE @CodiceArticolo")
@@ -406,7 +406,7 @@ Public Class SelArticoliSmall
                     parametri.Add(New SqlParameter("@CodiceArticolo", Trim(txtCodArticolo.Text) & "%"))
                 End If
                 If Trim(txtCercaXBarcode.Text) <> String.Empty Then
-                    If Len2(txtDescrizione.Text) = 0 And Len2(txtCodArticolo.Text) = 0 And txtIDCategoria.Text = "0" Then
+                    If sStringsqlFiltro.Length = 0 Then
                         sStringsqlFiltro.Append("WHERE ARTICOLI.Barcode = @Barcode")
                     Else
                         sStringsqlFiltro.Append(" AND ARTICOLI.Barcode = @Barcode")
@@ -421,7 +421,7 @@ Public Class SelArticoliSmall
                 End If
             End If
             If Len2(cmbFornitore.Text) <> 0 And txtIDFornitore.Text <> "0" Then
-                If Len2(txtDescrizione.Text) = 0 And Len2(txtCodArticolo.Text) = 0 And Len2(txtCercaXBarcode.Text) = 0 Then
+                If sStringsqlFiltro.Length = 0 Then
                     sStringsqlFiltro.Append("WHERE ARTICOLI.IDAnagraficaFornitore = '" & Trim(txtIDFornitore.Text) & "'")
                 Else
                     sStringsqlFiltro.Append(" AND ARTICOLI.IDAnagraficaFornitore = '" & Trim(txtIDFornitore.Text) & "'")
@@ -435,20 +435,21 @@ Public Class SelArticoliSmall
              & "ARTICOLI.CostoMedio, ARTICOLI.CodiceArtSostituito, ARTICOLI.IDTipologiaArticolo FROM  ARTICOLI LEFT OUTER JOIN " _
              & "ANAGRAFICA ON ARTICOLI.IDAnagraficaFornitore = ANAGRAFICA.IDAnagrafica LEFT OUTER JOIN CATEGORIE ON ARTICOLI.IDcategorie = CATEGORIE.IDcategorie " & sStringsqlFiltro.ToString.Substring(0) & " ORDER BY ARTICOLI.Descrizione"
 
-            Dim SqlConnection1 As New SqlConnection(GetConnectionString())
-            Dim dataAdapt As New SqlDataAdapter(sqlStr, SqlConnection1)
-            dataAdapt.SelectCommand.Parameters.AddRange(parametri.ToArray())
-            Dim dsArticoli As New DataSet()
+            Using SqlConnection1 As New SqlConnection(GetConnectionString())
+                Dim dataAdapt As New SqlDataAdapter(sqlStr, SqlConnection1)
+                dataAdapt.SelectCommand.Parameters.AddRange(parametri.ToArray())
+                Dim dsArticoli As New DataSet()
 
-            SqlConnection1.Open()
-            dataAdapt.Fill(dsArticoli, "ARTICOLI")
-            SqlConnection1.Close()
-            dgArticolo.AutoGenerateColumns = False
-            dgArticolo.DataSource = dsArticoli
-            dgArticolo.DataMember = "ARTICOLI"
+                SqlConnection1.Open()
+                dataAdapt.Fill(dsArticoli, "ARTICOLI")
+                SqlConnection1.Close()
+                dgArticolo.AutoGenerateColumns = False
+                dgArticolo.DataSource = dsArticoli
+                dgArticolo.DataMember = "ARTICOLI"
+            End Using
 
         Catch ex As Exception
-
+            MessageBox.Show("Errore in: Sub FiltraRecord" & vbCrLf & ex.Message)
         End Try
 
     End Sub

@@ -721,4 +721,29 @@ Public Class ArticoliMagazzinoTests
         Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM MovimentazioneArticoli WHERE IDArticolo IN (" & art & ", " & srv & ")", Nothing))
     End Sub
 
+    ' Job: the compact article picker (as visElencoArticoli_Small opens it on a category) narrows the
+    ' category's articles by a code typed, and by a supplier chosen with the category.
+    <Fact>
+    Public Sub SelezioneArticoliSmallCategoriaConCodiceOFornitore()
+        Using r As New RispostaModali, c As New DlgCategoriaArticoli
+            c.Show() : c.btnNuovo.PerformClick() : c.txtDescrizione.Text = "Minuteria T51" : c.btnInsert.PerformClick()
+        End Using
+        Dim categoria = cl._sqlScalar_int("SELECT MAX(IDcategorie) FROM CATEGORIE WHERE categoria = 'Minuteria T51'", Nothing)
+        Dim scheda = AnagraficheTests.RegistraNominativo(2, "SMA-F51", "Fornitore T51", "")
+        scheda.Close()
+        RegistraArticolo("SMA-T51", "Vite small", "", 1, 0, categoria, CInt(scheda.txtIDAnagrafica.Text))
+        RegistraArticolo("SMA-T52", "Dado small", "", 1, 0, categoria)
+        RegistraArticolo("SMA-T53", "Rondella small", "", 1, 0)
+        Using r As New RispostaModali, sel As New SelArticoliSmall With {.Owner = New Form}
+            Dim codici = Function() DirectCast(sel.dgArticolo.DataSource, DataSet).Tables("ARTICOLI").Rows.Cast(Of DataRow)().Select(Function(x) Trim(x("CodiceArticolo"))).ToArray()
+            sel.DocAttivo(1, Nothing, Nothing, categoria) : sel.Show()
+            Assert.Equal({"SMA-T52", "SMA-T51"}, codici())
+            sel.txtCodArticolo.Text = "SMA-T51"
+            Assert.Equal({"SMA-T51"}, codici())
+            sel.txtCodArticolo.Text = ""
+            sel.cmbFornitore.Text = "Fornitore T51"
+            Assert.Equal({"SMA-T51"}, codici())
+            Assert.Empty(r.Testi)
+        End Using
+    End Sub
 End Class
