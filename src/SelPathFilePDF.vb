@@ -70,6 +70,8 @@ Public Class SelPathFilePDF
     ''' strCartellDoc, so from then on it is the exact folder the StampaPDF* methods write into.
     ''' </summary>
     Dim strPercorsoDefaultPdf As String
+    ' Base folder from _PathFilePDF or the folder browser, without the document subfolder.
+    Dim strPercorsoBasePdf As String
     ''' <summary>
     ''' Subfolder with a leading backslash, for example "\Fatture", appended to the base folder.
     ''' Types 3, 9, 10, 11 and 13 never set it, so their PDFs go directly into the base folder.
@@ -183,6 +185,7 @@ Public Class SelPathFilePDF
         ' StampaPDF* method sets it again.
         Percorso_Nome_PDF = Nothing
         strPercorsoDefaultPdf = Trim(_PathFilePDF())
+        strPercorsoBasePdf = strPercorsoDefaultPdf
         If Len2(strPercorsoDefaultPdf) <> 0 Then
             txtPercorsoPDF.Text = strPercorsoDefaultPdf & strCartellDoc
         End If
@@ -228,11 +231,11 @@ Public Class SelPathFilePDF
                 ' Creates the document subfolder when missing; both branches then make
                 ' strPercorsoDefaultPdf the full target folder. The StampaPDF* methods build file
                 ' names from this field, so the order matters.
-                If Not Directory.Exists(strPercorsoDefaultPdf & strCartellDoc) Then
-                    Directory.CreateDirectory(strPercorsoDefaultPdf & strCartellDoc)
-                    strPercorsoDefaultPdf = strPercorsoDefaultPdf & strCartellDoc
+                If Not Directory.Exists(strPercorsoBasePdf & strCartellDoc) Then
+                    Directory.CreateDirectory(strPercorsoBasePdf & strCartellDoc)
+                    strPercorsoDefaultPdf = strPercorsoBasePdf & strCartellDoc
                 Else
-                    strPercorsoDefaultPdf = strPercorsoDefaultPdf & strCartellDoc
+                    strPercorsoDefaultPdf = strPercorsoBasePdf & strCartellDoc
                 End If
 
             End If
@@ -405,11 +408,11 @@ Public Class SelPathFilePDF
             Else
                 ' Same folder preparation as in ConfermaInvio; it must run before any StampaPDF*
                 ' call, which write into strPercorsoDefaultPdf.
-                If Not Directory.Exists(strPercorsoDefaultPdf & strCartellDoc) Then
-                    Directory.CreateDirectory(strPercorsoDefaultPdf & strCartellDoc)
-                    strPercorsoDefaultPdf = strPercorsoDefaultPdf & strCartellDoc
+                If Not Directory.Exists(strPercorsoBasePdf & strCartellDoc) Then
+                    Directory.CreateDirectory(strPercorsoBasePdf & strCartellDoc)
+                    strPercorsoDefaultPdf = strPercorsoBasePdf & strCartellDoc
                 Else
-                    strPercorsoDefaultPdf = strPercorsoDefaultPdf & strCartellDoc
+                    strPercorsoDefaultPdf = strPercorsoBasePdf & strCartellDoc
                 End If
 
             End If
@@ -521,9 +524,10 @@ Public Class SelPathFilePDF
                     Next
 
                     FINESTRAInviaEmail.ShowDialog()
-                Else
-                    ' Repeated for every customer when e-mail is off. The count shown is the whole
-                    ' selection, and the folder is opened once per customer.
+                    FINESTRAInviaEmail.Dispose()
+                ElseIf intContaStampaMulti = _DSElencoDocInvioMultiplo.Tables("TabClienti").Rows.Count Then
+                    ' Shown once, after the last customer, when e-mail is off. The count shown is
+                    ' the whole selection, and the folder is opened once.
                     MessageBox.Show("N° " & CollectionDocSelect.Count & " Documenti Pdf Creati in " & vbCrLf & strPercorsoDefaultPdf)
 
                     If Not Directory.Exists(strPercorsoDefaultPdf) Then
@@ -688,6 +692,7 @@ Public Class SelPathFilePDF
             ' the FACC parameters. It also adds the customer's total outstanding balance.
             If strTipoDDT = "D.D.T. Partite Aperte" Then
                 StrNomeReport = "FattAccompPA.rdlc"
+                StrDescrizDoc = "DocDiTrasporto N "
                 TipoPagamento = Parametri_StampaFattura(intIDDoc, "FACC", bitStampaPrzIvati, intDataProdLottoUgualeDataDoc, modello, opzStampaPagamentiAggiornati.Checked)
 
                 ' Looks up the document's customer so the outstanding balance can be summed per
@@ -740,6 +745,7 @@ Public Class SelPathFilePDF
 
             If strTipoDDT = "D.D.T. Partite Aperte" Then
                 StrNomeReport = "FattAccompPA.rdlc"
+                StrDescrizDoc = "DocDiTrasporto N "
                 TipoPagamento = Parametri_StampaFattura(intIDDoc, "FACC", bitStampaPrzIvati, intDataProdLottoUgualeDataDoc, modello, opzStampaPagamentiAggiornati.Checked)
 
                 Dim IDCliente As Integer = cl._sqlScalar_int("SELECT IDAnagrafica FROM TabDocumenti WHERE IDDocumento ='" & intIDDoc & "'", Nothing)
@@ -1846,8 +1852,12 @@ Public Class SelPathFilePDF
 
     Private Sub linkPath_Predef_Pdf_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles linkPath_Predef_Pdf.LinkClicked
         ' Saves the text box content as the default path. The box holds the base folder plus the
-        ' document subfolder.
-        Call _AggiornaPath_PDF(Trim(Me.txtPercorsoPDF.Text))
+        ' document subfolder, so the subfolder is removed before saving.
+        Dim strPathBase As String = Trim(Me.txtPercorsoPDF.Text)
+        If Not String.IsNullOrEmpty(strCartellDoc) AndAlso strPathBase.EndsWith(strCartellDoc, StringComparison.OrdinalIgnoreCase) Then
+            strPathBase = strPathBase.Substring(0, strPathBase.Length - strCartellDoc.Length)
+        End If
+        Call _AggiornaPath_PDF(strPathBase)
     End Sub
 
 
@@ -1860,6 +1870,7 @@ Public Class SelPathFilePDF
         opendlg.Description = "Imposta il percorso dei file PDF in: "
         If opendlg.ShowDialog() = DialogResult.OK Then
             strPercorsoDefaultPdf = opendlg.SelectedPath
+            strPercorsoBasePdf = strPercorsoDefaultPdf
             txtPercorsoPDF.Text = strPercorsoDefaultPdf & strCartellDoc
 
 
