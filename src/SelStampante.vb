@@ -124,7 +124,8 @@ Public Class SelStampante
                 ' The fixed default is set first, then the choice saved by
                 ' cmbTipoDiReport_SelectionChangeCommitted is applied over it.
                 cmbTipoDiReport.Text = "DDT Classico senza Prezzi"
-                cmbTipoDiReport.Text = _VisStatoCampoTesto("cmbTipoDiReport", Me.Name)
+                Dim strTipoReportMemo As String = _VisStatoCampoTesto("cmbTipoDiReport", Me.Name)
+                If Len2(strTipoReportMemo) Then cmbTipoDiReport.Text = strTipoReportMemo
 
             Case 2
                 ' The double-copy option appears only when the stored setting opzReportFattAccPA
@@ -227,6 +228,7 @@ Public Class SelStampante
     Private Sub PrintPage(sender As Object, ev As System.Drawing.Printing.PrintPageEventArgs)
         Dim pageImage As New Metafile(m_streams(m_currentPageIndex))
         ev.Graphics.DrawImage(pageImage, ev.PageBounds)
+        pageImage.Dispose()
         m_currentPageIndex += 1
         ev.HasMorePages = (m_currentPageIndex < m_streams.Count)
     End Sub
@@ -394,6 +396,10 @@ Public Class SelStampante
     Public Sub Run(intIDDoc As Integer)
         Dim ReportDataSource1 As New Microsoft.Reporting.WinForms.ReportDataSource
         '
+        If rptFattura IsNot Nothing Then
+            Me.Controls.Remove(rptFattura)
+            rptFattura.Dispose()
+        End If
         rptFattura = New ReportViewer
         rptFattura.DocumentMapWidth = 15
         '
