@@ -21,7 +21,7 @@ Public Class SelezionTipoBtnPan
 
     ' Group nodes carry Tag "0", while function nodes have no Tag, which CStr turns into "", so
     ' only function nodes pass.
-    If CStr(TreeViewElencoPulsanti.SelectedNode.Tag) <> "0" Then
+    If TreeViewElencoPulsanti.SelectedNode IsNot Nothing AndAlso CStr(TreeViewElencoPulsanti.SelectedNode.Tag) <> "0" Then
 
       ' Trim is needed because several node names end in a space.
       Dim strNomeBtn As String = Trim(TreeViewElencoPulsanti.SelectedNode.Name)
