@@ -56,6 +56,10 @@ Public Class SelezionaUtenti
 
     End Sub
     Private Sub dgUtenti_DoubleClick(sender As Object, e As EventArgs) Handles dgUtenti.DoubleClick
+        Dim pt As Point = dgUtenti.PointToClient(Control.MousePosition)
+        Dim hit As DataGridView.HitTestInfo = dgUtenti.HitTest(pt.X, pt.Y)
+        If hit.Type <> DataGridViewHitTestType.Cell OrElse hit.RowIndex < 0 Then Exit Sub
+        intIDUtente = dgUtenti.Item(0, hit.RowIndex).Value
         VariabiliGlobali.intElementoSel = intIDUtente
         DialogResult = windows.forms.DialogResult.OK
         close()
