@@ -30,7 +30,7 @@ Public Class SettingFidelityCard
         txtImportoPremio.Text = FormatNumber(ImportoDaRiscattare, ModSQL_TabParametri.SQL_intNumDecPrz)
 
         Dim NumPuntiPerPremio As Integer = VariabiliGlobali.cl._sqlScalar_int("SELECT NumPuntiPerPremio FROM TAB_PARAMETRI", Nothing)
-        txtPuntiPerPremio.Text = FormatNumber(NumPuntiPerPremio, 0)
+        txtPuntiPerPremio.Text = FormatNumber(NumPuntiPerPremio, 0, GroupDigits:=TriState.False)
 
 
     End Sub
