@@ -240,9 +240,8 @@ Partial Public Class SituazionePagamenti
                 Cursor = Cursors.WaitCursor
                 Attendere.Show()
 
-                ' This list differs from the one behind btnApriDoc. Type 14 is not handled, and
-                ' types 9 and 11 are matched but open nothing, although the grid is still
-                ' refiltered.
+                ' This list matches the one behind btnApriDoc. Type 9 is matched but opens
+                ' nothing, although the grid is still refiltered.
                 Select Case xTipodocumento
                     Case 2
                         ApriDocumentoDiVendita(Me, xIDFattura, xTipodocumento, strCodiceFatt)
@@ -256,8 +255,11 @@ Partial Public Class SituazionePagamenti
                         ApriDocumentoDiVendita(Me, xIDFattura, xTipodocumento, Nothing)
                     Case 13
                         ApriRegNotaAccFornitore(Me, xIDFattura)
+                    Case 14
+                        ApriDocumentoDiVendita(Me, xIDFattura, xTipodocumento, Nothing)
                     Case 9
                     Case 11
+                        ApriDDTDaFornitore(Me, xIDFattura)
                 End Select
 
                 Cursor = Cursors.Default
