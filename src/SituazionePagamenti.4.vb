@@ -210,6 +210,7 @@ Partial Public Class SituazionePagamenti
             ' refreshed here.
             .ShowDialog()
         End With
+        frmPag.Dispose()
 
     End Sub
 
@@ -219,6 +220,7 @@ Partial Public Class SituazionePagamenti
         ' Setting Owner lets the dialog reach this form while it is shown modally.
         fSal.Owner = Me
         fSal.ShowDialog()
+        fSal.Dispose()
 
     End Sub
 End Class
