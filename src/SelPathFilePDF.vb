@@ -809,7 +809,7 @@ Public Class SelPathFilePDF
                 End If
             Case "DDT_Classico4NCol.rdlc"
                 If _StampaTipoReport("BraraRen") = True Then
-                    StrNomeReport = "dpDDT_Classico4.rdlc"
+                    StrNomeReport = "dpDDT_Classico4NCol.rdlc"
                 End If
             Case "DDT_ConPrezzi4.rdlc"
                 If _StampaTipoReport("BraraRen") = True Then

@@ -782,7 +782,7 @@ Public Class SelStampante
                 End If
             Case "DDT_Classico4NCol.rdlc"
                 If _StampaTipoReport("BraraRen") Then
-                    NomeFIleReport = "dpDDT_Classico4.rdlc"
+                    NomeFIleReport = "dpDDT_Classico4NCol.rdlc"
                 End If
             Case "DDT_ConPrezzi4.rdlc"
                 If _StampaTipoReport("BraraRen") Then

@@ -539,7 +539,7 @@ Public Class StampaDoc
                 End If
             Case "DDT_Classico4NCol.rdlc"
                 If _StampaTipoReport("BraraRen") Then
-                    reportToPrint = "dpDDT_Classico4.rdlc"
+                    reportToPrint = "dpDDT_Classico4NCol.rdlc"
                 End If
             Case "DDT_ConPrezzi4.rdlc"
                 If _StampaTipoReport("BraraRen") Then
