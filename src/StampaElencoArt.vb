@@ -61,6 +61,7 @@ Public Class StampaElencoArt
                 Attendere.Close()
             End If
             Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             If VerificaFormAperto("Attendere") = True Then
                 Attendere.Close()
