@@ -417,12 +417,12 @@ Partial Public Class StampaEtichettePOS
             Me.rptEtichtte.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
             Me.rptEtichtte.Dock = DockStyle.Fill
             Me.rptEtichtte.Name = "rptEtichtte"
-            ' Any exception raised while refreshing is caught and ignored, so the form stays open
-            ' and nothing reports the failure.
+            ' Any exception raised while refreshing is caught and shown in a message, so the form
+            ' stays open.
             Try
                 Me.rptEtichtte.RefreshReport()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
         Else
@@ -436,11 +436,11 @@ Partial Public Class StampaEtichettePOS
             Me.rptEtichtte.Name = "rptEtichtte"
             Try
                 ' SetParameters sits inside the Try, so a parameter the report does not declare is
-                ' swallowed together with any rendering error.
+                ' caught and shown together with any rendering error.
                 Me.rptEtichtte.LocalReport.SetParameters(Params)
                 Me.rptEtichtte.RefreshReport()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
 
