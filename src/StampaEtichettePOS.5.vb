@@ -63,8 +63,8 @@ Partial Public Class StampaEtichettePOS
             Descr = dgArtPerEtichetta.Item("col_Descrizione", i2).Value
             Barc = dgArtPerEtichetta.Item("col_barcode", i2).Value
 
-            Prz = dgArtPerEtichetta.Item("col_prezzo", i2).Value
-            PrzAc = dgArtPerEtichetta.Item("colPrezzoAcquisto", i2).Value
+            If Not IsDBNull(dgArtPerEtichetta.Item("col_prezzo", i2).Value) Then Prz = dgArtPerEtichetta.Item("col_prezzo", i2).Value Else Prz = 0
+            If Not IsDBNull(dgArtPerEtichetta.Item("colPrezzoAcquisto", i2).Value) Then PrzAc = dgArtPerEtichetta.Item("colPrezzoAcquisto", i2).Value Else PrzAc = 0
 
 
             NumEt = dgArtPerEtichetta.Item("col_NEtichette", i2).Value
@@ -81,7 +81,7 @@ Partial Public Class StampaEtichettePOS
 
             ' PER TUTTI I PRODOTTI CON PREZZO A ZERO O NULLO SEGNO CMQ LA STAMPA DELL'ETICHETTA.
 
-            If IsDBNull(dgArtPerEtichetta.Item("col_prezzo", i2).Value) Or Len2(dgArtPerEtichetta.Item("col_prezzo", i2).Value) = 0 Or dgArtPerEtichetta.Item("col_prezzo", i2).Value = 0 Then
+            If IsDBNull(dgArtPerEtichetta.Item("col_prezzo", i2).Value) OrElse Len2(dgArtPerEtichetta.Item("col_prezzo", i2).Value) = 0 OrElse dgArtPerEtichetta.Item("col_prezzo", i2).Value = 0 Then
 
                 ' A price that is DBNull, empty or zero is replaced by the currency sign alone, so
                 ' the article still gets its labels.
@@ -94,7 +94,7 @@ Partial Public Class StampaEtichettePOS
 
             End If
 
-            If IsDBNull(dgArtPerEtichetta.Item("colPrezzoAcquisto", i2).Value) Or Len2(dgArtPerEtichetta.Item("colPrezzoAcquisto", i2).Value) = 0 Or dgArtPerEtichetta.Item("colPrezzoAcquisto", i2).Value = 0 Then
+            If IsDBNull(dgArtPerEtichetta.Item("colPrezzoAcquisto", i2).Value) OrElse Len2(dgArtPerEtichetta.Item("colPrezzoAcquisto", i2).Value) = 0 OrElse dgArtPerEtichetta.Item("colPrezzoAcquisto", i2).Value = 0 Then
 
                 ' The purchase price is tested on its own, so one price can show the bare sign
                 ' while the other is formatted.
@@ -215,6 +215,7 @@ Partial Public Class StampaEtichettePOS
 
 
                 Dr("Barcode") = Barc
+                Dr("CodiceArticolo") = dgArtPerEtichetta.Item("col_CodArt", i2).Value
 
                 DT.Rows.Add(Dr)
 
