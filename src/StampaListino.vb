@@ -114,8 +114,10 @@ Public Class StampaListino
         Dim Connessione As SqlConnection = New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
         Dim DatiReport As SqlDataAdapter = New SqlDataAdapter(TabListini, Connessione)
         Dim DSet As DataSet = New DataSet()
-        Connessione.Open()
-        DatiReport.Fill(DSet, "ARTICOLI")
+        Using Connessione
+            Connessione.Open()
+            DatiReport.Fill(DSet, "ARTICOLI")
+        End Using
         ' The designer registered this BindingSource as the report's "DataSet1" source, so
         ' pointing it at the new table is what feeds the report fresh rows.
         DTable_ListinoPrezziBindingSource.DataSource = DSet
