@@ -9,7 +9,7 @@ Public Class StampaMovimenti
 
     Function ExtractDecimalValues(Text As String) As List(Of Decimal)
         Dim dCollection As New List(Of Decimal)
-        Dim regex As New System.Text.RegularExpressions.Regex("[\d]+[{\.,\,}]?[\d]+")
+        Dim regex As New System.Text.RegularExpressions.Regex("\d+([.,]\d+)?")
 
         Dim DecValueString As String = String.Empty
         Dim strCollection As MatchCollection = regex.Matches(Text)
@@ -82,6 +82,7 @@ Public Class StampaMovimenti
         Catch ex As Exception
             If VerificaFormAperto("Attendere") Then Attendere.Close()
             Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
