@@ -66,8 +66,6 @@ Public Class StampaPagamenti
         TabPagamentiBindingSource.DataSource = selStampaRiepilogo
         TabPagamentiBindingSource.DataMember = "TabPagamenti"
 
-        rptPagamenti.LocalReport.SetParameters(listRptParameter)
-
         '------------------------------------------------------
         '----- STAMPA IN FORMATO ORIZZONTALE (LANDSCAPE) ------
         '------------------------------------------------------
@@ -78,6 +76,8 @@ Public Class StampaPagamenti
         ' The resource name is the assembly name plus the file; e.g. assembly GalsaNor with
         ' StampaAssegni.rdlc gives GalsaNor.StampaAssegni.rdlc.
         rptPagamenti.LocalReport.ReportEmbeddedResource = applicationname & "." & rptName
+
+        rptPagamenti.LocalReport.SetParameters(listRptParameter)
 
         '----- AGGIORNA IL REPORT E VISUALIZZA -----
         rptPagamenti.RefreshReport()
