@@ -60,7 +60,7 @@ Public Class StampaProvvigioni
 
     ''' <summary>
     ''' Adds a second viewer showing ArticoliPerAgente.rdlc, fed from the same rows, with only the
-    ''' period as a parameter. On error the cursor and wait form are restored but no message is
+    ''' period as a parameter. On error the cursor and wait form are restored and the message is
     ''' shown.
     ''' </summary>
     Public Sub FiltraStampaArtVendutiPerAgente()
@@ -111,6 +111,7 @@ Public Class StampaProvvigioni
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             My.Forms.Attendere.Close()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -156,10 +157,6 @@ Public Class StampaProvvigioni
             MyReportParameters.Add(New ReportParameter("par_ValTotDaLiquidare", CStr(valTotDaLiquidare)))
             MyReportParameters.Add(New ReportParameter("par_ValTotLiquidate", CStr(ValTotLiquidate)))
 
-            ' Parameters are applied to whichever report definition is loaded at this point,
-            ' before ReportEmbeddedResource is reassigned below.
-            rptElencoProvv.LocalReport.SetParameters(MyReportParameters)
-
             'assegniamo la sorgente dati al report
             ElencoProvvigioniBindingSource.DataSource = DSElencoProvv
             ElencoProvvigioniBindingSource.DataMember = "ElencoProvvigioni"
@@ -179,12 +176,14 @@ Public Class StampaProvvigioni
             rptElencoProvv.ZoomPercent = 75
 
             rptElencoProvv.LocalReport.ReportEmbeddedResource = My.Application.Info.AssemblyName & "." & myStampaReport
+            ' Parameters are applied to the report definition just assigned above.
+            rptElencoProvv.LocalReport.SetParameters(MyReportParameters)
             rptElencoProvv.RefreshReport()
             Me.Cursor = Cursors.Default
             My.Forms.Attendere.Close()
 
         Catch ex As Exception
-            ' Unlike the articles report, an error here is also shown to the user after the cursor
+            ' As with the articles report, an error here is also shown to the user after the cursor
             ' and wait form are restored.
             Me.Cursor = Cursors.Default
             My.Forms.Attendere.Close()
