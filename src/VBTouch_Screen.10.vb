@@ -22,7 +22,7 @@ Partial Public Class VBTouch_Screen
             Dim oRow As DataGridViewRow = Me.dgRatePagamenti.Rows(numRiga)
 
             ' The dialog is owned by this screen and gets the row index as text in txtNumRiga.
-            Dim f As New Form_Pagamento
+            Using f As New Form_Pagamento
             f.Owner = Me
 
             ' Payment types are loaded first and the combo text is then cleared, so the dialog
@@ -124,6 +124,7 @@ Partial Public Class VBTouch_Screen
             f.btnConfermaPagato.Text = "Modifica"
             f.BackColor = System.Drawing.Color.LightYellow
             f.ShowDialog()
+            End Using
             ' Runs after ShowDialog returns, whichever way the dialog was closed, so the totals
             ' reflect any change it made to the grid.
             Me.RicalcolaSaldoPagamenti()
