@@ -291,7 +291,7 @@ Partial Public Class VBTouch_Screen
             End If
 
             ' A missing production date becomes Nothing rather than an empty string. It is later
-            ' passed through CDate to both writes.
+            ' passed through ToNullableDate, so both writes get no date.
             Dim DataProdLotto As String
             If Not IsDBNull(dgDettagli(nCol_DataProdLotto, intPos).Value) Then
                 DataProdLotto = CStr(dgDettagli(nCol_DataProdLotto, intPos).Value)
@@ -307,9 +307,8 @@ Partial Public Class VBTouch_Screen
                 lng_IDFornRif = 0
             End If
 
-            ' The supplier name is assigned straight from the cell value, with no DBNull check,
-            ' and relies on implicit conversion to String.
-            Dim str_NomeFornRif As String = dgDettagli(ncol_NomeFornRif, intPos).Value
+            ' The supplier name is taken from the cell value; a DBNull cell gives an empty string.
+            Dim str_NomeFornRif As String = If(IsDBNull(dgDettagli(ncol_NomeFornRif, intPos).Value), "", CStr(dgDettagli(ncol_NomeFornRif, intPos).Value))
 
             Dim lng_CodProd As Integer
             If Len2(dgDettagli("colCodProduzione", intPos).Value) <> 0 Then
@@ -366,8 +365,8 @@ Partial Public Class VBTouch_Screen
             Dim nOrdinamento As Decimal = 0
             Dim intFlag As Integer = 0
 
-            ' Assigning Nothing to an Integer gives 0. The two strings stay Nothing and are passed
-            ' unchanged to the detail write.
+            ' Assigning Nothing to an Integer gives 0. The two strings stay Nothing; the number is
+            ' passed unchanged to the detail write and the date reaches it as no date.
             Dim nIDFattura As Integer = Nothing
             Dim nNumeroDocumento As String = Nothing
             Dim strDataDocumento As String = Nothing
@@ -430,8 +429,8 @@ Partial Public Class VBTouch_Screen
                 strMovimento = "CARICO"
 
                 IDRiga = 0 '=== messo a zero per non far agganciare da Aggiorna Movimenti questo carico in magazzino inserito al movimento di ritorno
-                ' strDesc is declared outside the loop, so this return-specific text stays set
-                ' after this row. The sale branch does not rebuild it.
+                ' strDesc is declared outside the loop; this return-specific text is restored to
+                ' the document text after this row's movement insert.
                 strDesc = strDescrizioneDoc & " (RESO) " & " N° " & Trim(txtNumDoc.Text) & Trim(txtNumerazAnno.Text) & Trim(cmbNr2.Text) & " del " & DataDoc.Text
             Else
                 b_resoDocumento = False
@@ -460,13 +459,14 @@ Partial Public Class VBTouch_Screen
                     Dim strMagDaAgg As String = dgDettagli(nCol_Magazzino, intPos).Value
                     Causale = SQL_RicavaTipologiaConto(lngIDTipoConto)
                     If gestQtaDisp Then
-                        CLBackupUSB.SQL_InserisciMovimentiInMagazzino(strDataDoc, numCatID, TipoArticolo, lngID_Articolo, strCodArt, strDesc2Art, idCliente, strNomeCliente, qtaCarico, qtaScarico, dblPrezzoAcquisto, strDesc, numAnno, CSng(snglPercRicarico), strListino, intIDDoc, intTipoDocumento, intUserID, lngIDMagazzino, strCodOpe, lngCodIvaID, strCodIva, lngIDTipoConto, strMovimento, strSeriale, CDate(dataScadLotto), lngIDTipologiaArt, CSng(dblSconto1), CSng(dblSconto2), CSng(dblSconto3), 0, Nothing, Nothing, 0, strMagDaAgg, idContatto, Causale, 0, strIdTaglia, strIdColore, strTaglia, strColore, lng_IDFornRif, str_NomeFornRif, CDate(DataProdLotto), False, "", intIDFormato)
+                        CLBackupUSB.SQL_InserisciMovimentiInMagazzino(strDataDoc, numCatID, TipoArticolo, lngID_Articolo, strCodArt, strDesc2Art, idCliente, strNomeCliente, qtaCarico, qtaScarico, dblPrezzoAcquisto, strDesc, numAnno, CSng(snglPercRicarico), strListino, intIDDoc, intTipoDocumento, intUserID, lngIDMagazzino, strCodOpe, lngCodIvaID, strCodIva, lngIDTipoConto, strMovimento, strSeriale, ToNullableDate(dataScadLotto), lngIDTipologiaArt, CSng(dblSconto1), CSng(dblSconto2), CSng(dblSconto3), 0, Nothing, Nothing, 0, strMagDaAgg, idContatto, Causale, 0, strIdTaglia, strIdColore, strTaglia, strColore, lng_IDFornRif, str_NomeFornRif, ToNullableDate(DataProdLotto), False, "", intIDFormato)
                         CLBackupUSB.SQL_AggiornaGiacenzaPerIDArticolo(lngID_Articolo)
                     Else
-                        Modulo_AggQtaDisp.SQL_InserisciMovimentiInMagazzino(strDataDoc, numCatID, TipoArticolo, lngID_Articolo, strCodArt, strDesc2Art, idCliente, strNomeCliente, qtaCarico, qtaScarico, dblPrezzoAcquisto, strDesc, numAnno, CSng(snglPercRicarico), strListino, intIDDoc, intTipoDocumento, intUserID, lngIDMagazzino, strCodOpe, lngCodIvaID, strCodIva, lngIDTipoConto, strMovimento, strSeriale, CDate(dataScadLotto), lngIDTipologiaArt, CSng(dblSconto1), CSng(dblSconto2), CSng(dblSconto3), 0, Nothing, Nothing, 0, strMagDaAgg, idContatto, Causale, 0, strIdTaglia, strIdColore, strTaglia, strColore, lng_IDFornRif, str_NomeFornRif, CDate(DataProdLotto), False, "", intIDFormato)
+                        Modulo_AggQtaDisp.SQL_InserisciMovimentiInMagazzino(strDataDoc, numCatID, TipoArticolo, lngID_Articolo, strCodArt, strDesc2Art, idCliente, strNomeCliente, qtaCarico, qtaScarico, dblPrezzoAcquisto, strDesc, numAnno, CSng(snglPercRicarico), strListino, intIDDoc, intTipoDocumento, intUserID, lngIDMagazzino, strCodOpe, lngCodIvaID, strCodIva, lngIDTipoConto, strMovimento, strSeriale, ToNullableDate(dataScadLotto), lngIDTipologiaArt, CSng(dblSconto1), CSng(dblSconto2), CSng(dblSconto3), 0, Nothing, Nothing, 0, strMagDaAgg, idContatto, Causale, 0, strIdTaglia, strIdColore, strTaglia, strColore, lng_IDFornRif, str_NomeFornRif, ToNullableDate(DataProdLotto), False, "", intIDFormato)
                     End If
                 End If
             End If
+            strDesc = strDescrizioneDoc & " N° " & Trim(txtNumDoc.Text) & Trim(txtNumerazAnno.Text) & Trim(cmbNr2.Text) & " del " & DataDoc.Text
 
 
             ' The revenue-based line total falls back to 0 when blank and is passed to the detail
@@ -512,7 +512,7 @@ Partial Public Class VBTouch_Screen
                                      nIDTipoDocIncluso,
                                      ScaricaDaMag, b_resoDocumento,
                                      strSeriale,
-                                     CDate(dataScadLotto),
+                                     ToNullableDate(dataScadLotto),
                                      lngIDTipologiaArt,
                                      intNumReparto,
                                      strIdTaglia,
@@ -521,7 +521,7 @@ Partial Public Class VBTouch_Screen
                                      strColore,
                                      lng_IDFornRif,
                                      str_NomeFornRif,
-                                         CDate(DataProdLotto),
+                                         ToNullableDate(DataProdLotto),
                                                    CSng(nRifNumericoRiga),
                                                    CSng(nOrdinamento),
                                                    intFlag,
@@ -535,7 +535,7 @@ Partial Public Class VBTouch_Screen
                                                    CSng(dblSconto4),
                                                    CSng(dblSconto5),
                                                    idCliente, strMarca, strSottoCat,
-                                                   nIDFattura, nNumeroDocumento, CDate(strDataDocumento),
+                                                   nIDFattura, nNumeroDocumento, ToNullableDate(strDataDocumento),
                                                    intIDBuono, lng_CodProd, 0, 0,
                                                    IDRiga, nPosRiga, intIDFormato)
 
@@ -554,7 +554,8 @@ Partial Public Class VBTouch_Screen
         'Procedi all'aggiornamento dei movimenti
         If CLBackupUSB.USB_Serv_Backup_Active = False Then
             ' Movements for the whole document are processed once, after all detail rows exist.
-            ' The description passed is the strDesc value left by the last row.
+            ' The description passed is the document's own text, which strDesc holds again after
+            ' every row.
             Call procedAggMovimenti(intIDDoc, idCliente, strNomeCliente, strDesc, strCodOpe, idContatto, strDataDoc)
             If _ServAttivoPrestaShop = 1 Then '=== modifica x ServClient
                 ' Runs after procedAggMovimenti, so stock is recalculated after this document's
