@@ -123,11 +123,12 @@ Partial Public Class VBTouch_Screen
 
         Dim IDTipoContatto As Integer
 
-        ' Initially built for sale rows. The return branch rebuilds it with " (RESO) ", and
-        ' procedAggMovimenti receives the value it holds when the loop ends.
+        ' Initially built for sale rows. The return branch rebuilds it with " (RESO) " for that
+        ' row's movements, and it is built again at the end of every row, so procedAggMovimenti
+        ' receives the document's own wording.
         Dim strDescrizioneTipoDoc As String
 
-        ' Looked up from intTipoConto in the return branch and passed to every movement call, the
+        ' Looked up from intTipoConto for every row and passed to every movement call, the
         ' SCARICO calls included.
         Dim strTipologiaConto As String
         Dim intIDCliente As Integer
@@ -430,8 +431,8 @@ Partial Public Class VBTouch_Screen
                                                            RigaIniziale).Value
             End If
 
-            ' Lot strings are later converted with CDate and passed to both the movement and the
-            ' detail record.
+            ' Lot strings are later converted with ToNullableDate (a missing one gives no date) and
+            ' passed to both the movement and the detail record.
             If Not IsDBNull(dgDettagli.Item(ncol_SerialeLotto,
                                              RigaIniziale).Value) Then
                 SerialeLotto = dgDettagli.Item(ncol_SerialeLotto,
@@ -445,7 +446,7 @@ Partial Public Class VBTouch_Screen
                 DataScadLotto = dgDettagli.Item(ncol_DataScadLotto,
                                                      RigaIniziale).Value
             Else
-                DataScadLotto = ""
+                DataScadLotto = Nothing
             End If
 
             If Not IsDBNull(dgDettagli.Item(nCol_DataProdLotto,
@@ -453,7 +454,7 @@ Partial Public Class VBTouch_Screen
                 DataProdLotto = dgDettagli.Item(nCol_DataProdLotto,
                                                      RigaIniziale).Value
             Else
-                ' Unlike the expiry string, a null production date becomes Nothing rather than "".
+                ' Like the expiry string, a null production date becomes Nothing rather than "".
                 DataProdLotto = Nothing
             End If
 
@@ -603,8 +604,8 @@ Partial Public Class VBTouch_Screen
                 Qscaric = 0
 
                 Call SQL_RicavaNomeMagazzino(intMagazzino)
-                ' Looked up only in this branch, and the same variable is passed to the SCARICO
-                ' calls further down.
+                ' Looked up here for returns and in the sale branch for sales, and the same
+                ' variable is passed to the SCARICO calls further down.
                 strTipologiaConto = SQL_RicavaTipologiaConto(intTipoConto)
                 ' Lot handling is switched on for the return's movement and its detail record;
                 ' sale rows pass False.
@@ -661,12 +662,12 @@ Partial Public Class VBTouch_Screen
                                                                   intTipoConto,
                                                                   "CARICO",
                                                                   SerialeLotto,
-                                                                  CDate(DataScadLotto),
+                                                                  ToNullableDate(DataScadLotto),
                                                                   IDtipologiaArticolo,
                                                                   CSng(dblSconto1),
                                                                   CSng(dblSconto2),
                                                                   CSng(dblSconto3),
-                                                                  0, Nothing, Nothing, 0, Magazzino, IDTipoContatto, strTipologiaConto, 0, IDTaglia, IDcolore, taglia, colore, ColIdFornRif, ColNomeFornRif, CDate(DataProdLotto), flagGestLotti, "", IDFormato)
+                                                                  0, Nothing, Nothing, 0, Magazzino, IDTipoContatto, strTipologiaConto, 0, IDTaglia, IDcolore, taglia, colore, ColIdFornRif, ColNomeFornRif, ToNullableDate(DataProdLotto), flagGestLotti, "", IDFormato)
 
                             Call cl.SQL_AggiornaGiacenzaPerIDArticolo(IDArticolo)
 
@@ -697,12 +698,12 @@ Partial Public Class VBTouch_Screen
                                                                   intTipoConto,
                                                                   "CARICO",
                                                                   SerialeLotto,
-                                                                  CDate(DataScadLotto),
+                                                                  ToNullableDate(DataScadLotto),
                                                                   IDtipologiaArticolo,
                                                                   CSng(dblSconto1),
                                                                   CSng(dblSconto2),
                                                                   CSng(dblSconto3),
-                                                                  0, Nothing, Nothing, 0, Magazzino, IDTipoContatto, strTipologiaConto, 0, IDTaglia, IDcolore, taglia, colore, ColIdFornRif, ColNomeFornRif, CDate(DataProdLotto), flagGestLotti, "", IDFormato)
+                                                                  0, Nothing, Nothing, 0, Magazzino, IDTipoContatto, strTipologiaConto, 0, IDTaglia, IDcolore, taglia, colore, ColIdFornRif, ColNomeFornRif, ToNullableDate(DataProdLotto), flagGestLotti, "", IDFormato)
                         End If
                     End If
                 Else
@@ -733,12 +734,12 @@ Partial Public Class VBTouch_Screen
                                                                   intTipoConto,
                                                                   "CARICO",
                                                                   SerialeLotto,
-                                                                  CDate(DataScadLotto),
+                                                                  ToNullableDate(DataScadLotto),
                                                                   IDtipologiaArticolo,
                                                                   CSng(dblSconto1),
                                                                   CSng(dblSconto2),
                                                                   CSng(dblSconto3),
-                                                                  0, Nothing, Nothing, 0, Magazzino, IDTipoContatto, strTipologiaConto, 0, IDTaglia, IDcolore, taglia, colore, ColIdFornRif, ColNomeFornRif, CDate(DataProdLotto), flagGestLotti, "", IDFormato)
+                                                                  0, Nothing, Nothing, 0, Magazzino, IDTipoContatto, strTipologiaConto, 0, IDTaglia, IDcolore, taglia, colore, ColIdFornRif, ColNomeFornRif, ToNullableDate(DataProdLotto), flagGestLotti, "", IDFormato)
                 End If
 
             Else
@@ -750,6 +751,7 @@ Partial Public Class VBTouch_Screen
                 flagGestLotti = False
                 Qcaric = 0
                 Qscaric = dblQuantità
+                strTipologiaConto = SQL_RicavaTipologiaConto(intTipoConto)
             End If
 
 
@@ -797,11 +799,11 @@ Partial Public Class VBTouch_Screen
                                                     ScaricaMagazzino,
                                                     resoMg,
                                                     SerialeLotto,
-                                                    CDate(DataScadLotto),
+                                                    ToNullableDate(DataScadLotto),
                                                     IDtipologiaArticolo,
                                                     NumRegpart,
                                                     IDTaglia, IDcolore, taglia,
-                                                    colore, ColIdFornRif, ColNomeFornRif, CDate(DataProdLotto), dblQtaCaricata, dblQtaCarCommessa, IDRiga, flagGestLotti, RiferimPadre,
+                                                    colore, ColIdFornRif, ColNomeFornRif, ToNullableDate(DataProdLotto), dblQtaCaricata, dblQtaCarCommessa, IDRiga, flagGestLotti, RiferimPadre,
                                                     0, 0,
                                                     False,
                                                     False,
@@ -811,7 +813,7 @@ Partial Public Class VBTouch_Screen
                                                     intIDCliente,
                                                     strMarca,
                                                     strSottoCategoria,
-                                                    IDColI, ColI, CDate(data_ord_forn), intIDBuono, intCodProduzione, 0, 0, intIDRiga, intNPos, IDFormato)
+                                                    IDColI, ColI, ToNullableDate(data_ord_forn), intIDBuono, intCodProduzione, 0, 0, intIDRiga, intNPos, IDFormato)
 
             '---------------------------------------------------------------------------------------
 
@@ -850,12 +852,12 @@ Partial Public Class VBTouch_Screen
                                                               intTipoConto,
                                                               "SCARICO",
                                                               SerialeLotto,
-                                                              CDate(DataScadLotto),
+                                                              ToNullableDate(DataScadLotto),
                                                               IDtipologiaArticolo,
                                                               CSng(dblSconto1),
                                                               CSng(dblSconto2),
                                                               CSng(dblSconto3),
-                                                              0, Nothing, Nothing, 0, Magazzino, IDTipoContatto, strTipologiaConto, 0, IDTaglia, IDcolore, taglia, colore, ColIdFornRif, ColNomeFornRif, CDate(DataProdLotto), False, "", IDFormato)
+                                                              0, Nothing, Nothing, 0, Magazzino, IDTipoContatto, strTipologiaConto, 0, IDTaglia, IDcolore, taglia, colore, ColIdFornRif, ColNomeFornRif, ToNullableDate(DataProdLotto), False, "", IDFormato)
 
                         Call cl.SQL_AggiornaGiacenzaPerIDArticolo(IDArticolo)
                     Else
@@ -884,17 +886,24 @@ Partial Public Class VBTouch_Screen
                                                               intTipoConto,
                                                               "SCARICO",
                                                               SerialeLotto,
-                                                              CDate(DataScadLotto),
+                                                              ToNullableDate(DataScadLotto),
                                                               IDtipologiaArticolo,
                                                               CSng(dblSconto1),
                                                               CSng(dblSconto2),
                                                               CSng(dblSconto3),
-                                                              0, Nothing, Nothing, 0, Magazzino, IDTipoContatto, strTipologiaConto, 0, IDTaglia, IDcolore, taglia, colore, ColIdFornRif, ColNomeFornRif, CDate(DataProdLotto), False, "", IDFormato)
+                                                              0, Nothing, Nothing, 0, Magazzino, IDTipoContatto, strTipologiaConto, 0, IDTaglia, IDcolore, taglia, colore, ColIdFornRif, ColNomeFornRif, ToNullableDate(DataProdLotto), False, "", IDFormato)
                     End If
                 End If
             End If
 
 
+
+            ' A return's wording stays on that row's movements only.
+            strDescrizioneTipoDoc = strDescrizioneDoc _
+                & " N° " & Trim(txtNumDoc.Text) _
+                & Trim(txtNumerazAnno.Text) _
+                & Trim(cmbNr2.Text) _
+                & " del " & DataDoc.Text
 
             ' Advanced before the online-shop step, which uses the IDArticolo of the row just
             ' saved, so the order does not matter.
