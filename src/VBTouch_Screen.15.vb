@@ -44,7 +44,8 @@ Partial Public Class VBTouch_Screen
         ' other types keep the number typed in txtNumDoc. Example: progressive 15, year suffix
         ' "/X" and series "B" give "15/XB"; with no series the result is "15/X".
         If intIDTipoDoc = 2 Then
-            strNumDoc = Trim(Convert.ToString(SQL_NuovoNumeroDoc(intAnnoDocumento, strNr2, intIDTipoDoc))) & strNumerazAnno & Trim(strNr2)
+            txtNumDoc.Text = Trim(Convert.ToString(SQL_NuovoNumeroDoc(intAnnoDocumento, strNr2, intIDTipoDoc)))
+            strNumDoc = Trim(txtNumDoc.Text) & strNumerazAnno & Trim(strNr2)
             strNote = "FACC"
         Else
             strNote = ""
@@ -369,13 +370,15 @@ Partial Public Class VBTouch_Screen
             Dim tmpDataSaldoDoc As DateTime
             ' Parsed with the current culture, keeping only the date. On a bad date the error is
             ' shown and the method returns. Header, details and payments are already written by
-            ' then, but the settlement update, print choice, archive refresh and switch to edit
-            ' mode are skipped, so Registra stays True.
+            ' then, so the form switches to edit mode, but the settlement update, print choice
+            ' and archive refresh are skipped.
             If DateTime.TryParse(rawDataSaldo, tmpDataSaldoDoc) Then
                 dataSaldoTotNeiDoc = tmpDataSaldoDoc.Date
             Else
 
                 MessageBox.Show("Data saldo documento non valida.", "Errore data", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Registra = False
+                btnRegistra.Text = "Modifica"
                 Return
             End If
         End If
@@ -782,7 +785,7 @@ Partial Public Class VBTouch_Screen
 
         ' The ID comes from txtIDFattura. A value of 0 means the screen holds no stored document,
         ' so the preview is refused.
-        Dim IDFatt As Integer = ToInt32(txtIDFattura.Text)
+        Dim IDFatt As Integer = If(Len2(txtIDFattura.Text) = 0, 0, ToInt32(txtIDFattura.Text))
 
         If IDFatt = 0 Then
             MessageBoxAutoClose.Show("Registrare prima il documento e richiamarlo tramite il tasto " & vbCrLf &
@@ -833,7 +836,7 @@ Partial Public Class VBTouch_Screen
                     ' receipt payment override.
                     Call RegistraNuovoDoc(intTipoDocumento, 0)
 
-                    Dim _Stampa_Documento_Simplfd As New StampaVB(IDFatt, CheckPrzIva)
+                    Dim _Stampa_Documento_Simplfd As New StampaVB(intIDFattura, CheckPrzIva)
 
                     _Stampa_Documento_Simplfd.Stampa_VB(0)
                     _Stampa_Documento_Simplfd.ShowDialog()
@@ -850,7 +853,7 @@ Partial Public Class VBTouch_Screen
                 ' step.
                 Call RegistraNuovoDoc(intTipoDocumento, 0)
 
-                Dim _Stampa_Documento_Simplfd As New StampaVB(IDFatt, CheckPrzIva)
+                Dim _Stampa_Documento_Simplfd As New StampaVB(intIDFattura, CheckPrzIva)
 
                 _Stampa_Documento_Simplfd.Stampa_VB(0)
                 _Stampa_Documento_Simplfd.ShowDialog()
