@@ -376,11 +376,12 @@ Partial Public Class VBTouch_Screen
         Dim strPortaCom As String
         strPortaCom = Trim(Mod_CreaFileConfig._PortaCOM_ECR())
         NomeFileErrore = "\SR_ERR.00" + strPortaCom
-        ' A Nothing or empty exchange path prompts the user and opens the folder dialog instead of
-        ' assigning the path used for the check.
+        ' A Nothing or empty exchange path prompts the user and opens the folder dialog, and the
+        ' chosen folder is the path used for the check.
         If Mod_CreaFileConfig._PathFileScambioECR() Is Nothing Or Len2(Mod_CreaFileConfig._PathFileScambioECR()) = 0 Then
             MessageBoxAutoClose.Show("impostare percorso salvataggio file scontrino", "Attenzione")
             SelPathFileERC.ShowDialog()
+            percorsoTrasf = Mod_CreaFileConfig._PathFileScambioECR()
         Else
             percorsoTrasf = Mod_CreaFileConfig._PathFileScambioECR()
         End If
@@ -408,6 +409,7 @@ Partial Public Class VBTouch_Screen
         If Mod_CreaFileConfig._PathFileScambioECR() Is Nothing Or Len2(Mod_CreaFileConfig._PathFileScambioECR()) = 0 Then
             MessageBoxAutoClose.Show("impostare percorso salvataggio file scontrino", "Attenzione")
             SelPathFileERC.ShowDialog()
+            percorsoTrasf = Mod_CreaFileConfig._PathFileScambioECR()
         Else
             percorsoTrasf = Mod_CreaFileConfig._PathFileScambioECR()
         End If
