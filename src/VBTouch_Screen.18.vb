@@ -19,6 +19,7 @@ Partial Public Class VBTouch_Screen
     ''' </summary>
     Public Function EseguiComandiECR(ByVal TipoStampa As String, ByVal strNominativo As String, Optional ByVal intIDModPagamento As Integer = 0) As Boolean
         Dim strPath As String = Nothing
+        Dim swStart As StreamWriter = Nothing, swDati As StreamWriter = Nothing
         Try
             ' With no activation code, the path selection form is shown and nothing is written.
             If _CodAttivazioneECR() Is Nothing Or Len2(_CodAttivazioneECR()) = 0 Then
@@ -60,6 +61,7 @@ Partial Public Class VBTouch_Screen
             If _PathFileScambioECR() Is Nothing Or Len2(_PathFileScambioECR()) = 0 Then
                 MessageBoxAutoClose.Show("impostare percorso salvataggio file scontrino", "Attenzione")
                 My.Forms.SelPathFileERC.ShowDialog()
+                Return False
             Else
                 strPath = _PathFileScambioECR()
                 ' Old port-suffixed files are deleted first because the renames at the end fail if
@@ -73,8 +75,8 @@ Partial Public Class VBTouch_Screen
 
                 ' Both files are written under .TXT names and renamed only after being closed, so
                 ' the port-suffixed names appear only when writing is finished.
-                Dim swStart As New StreamWriter(strPath & strFileStartTxt)
-                Dim swDati As New StreamWriter(strPath & strFileDatiTxt)
+                swStart = New StreamWriter(strPath & strFileStartTxt)
+                swDati = New StreamWriter(strPath & strFileDatiTxt)
                 Dim intIDCodIva As Integer
                 Dim strCodAttivazione As String = Trim(_CodAttivazioneECR())
                 swStart.WriteLine(strCodAttivazione)
@@ -293,6 +295,8 @@ Partial Public Class VBTouch_Screen
 
             Return True
         Catch ex As Exception
+            If swStart IsNot Nothing Then swStart.Dispose()
+            If swDati IsNot Nothing Then swDati.Dispose()
             MessageBox.Show("Errore durante la generazione dei file per il registratore di cassa." & vbCrLf &
                             "Verificare il percorso di scambio e la configurazione RTSWPOS1." & vbCrLf &
                             "Dettaglio errore: " & ex.Message,
@@ -316,6 +320,7 @@ Partial Public Class VBTouch_Screen
         For Each item In x
             If intI = 0 Then
                 parsed = item
+                result = item
             Else
                 result = parsed & item
             End If
@@ -341,7 +346,7 @@ Partial Public Class VBTouch_Screen
 
             If Row <> 0 Then
                 Row = Row - 1
-                dgDettagli(col, Row).Selected = True
+                dgDettagli.CurrentCell = dgDettagli(col, Row)
             End If
         End If
         ' Focus returns to the barcode box unless typing in the grid is enabled, so the next scan
@@ -366,7 +371,7 @@ Partial Public Class VBTouch_Screen
             Dim col As Integer = dgCella.ColumnIndex
             If Row <> intLastRowDG Then
                 Row = Row + 1
-                dgDettagli(col, Row).Selected = True
+                dgDettagli.CurrentCell = dgDettagli(col, Row)
             End If
         End If
         If chkAbilitaScritturaInDg.Checked = False Then
