@@ -578,9 +578,8 @@ Partial Public Class Form_DDTFornitori
                 If blnValsuCella Then
                     Dim var_InsQtà As Decimal
                     ' DBNull becomes 0, and 0 never overrides below, so only non-zero insert
-                    ' values count. A non-zero insert quantity replaces the summed quantity rather
-                    ' than adding to it: with 5 summed and an insert quantity of 12, the row shows
-                    ' 12.
+                    ' values count. A non-zero insert quantity replaces the arriving quantity as the
+                    ' amount added: a row of 3 and an insert quantity of 12 shows 15.
                     If dr_Art(Col_InsQtà) Is DBNull.Value Then var_InsQtà = Nothing Else var_InsQtà = dr_Art(Col_InsQtà)
 
 
@@ -604,7 +603,7 @@ Partial Public Class Form_DDTFornitori
 
                     '----------------------------------------------------------------------------------------------
 
-                    If var_InsQtà <> Nothing Then qtaDaVisualizzare = var_InsQtà
+                    If var_InsQtà <> Nothing Then qtaDaVisualizzare = qtaDaVisualizzare - qtaDaInserire + var_InsQtà
 
                     If var_InsPrzImp <> Nothing Then ValPrzImp = var_InsPrzImp
                     If var_InsPrzIvato <> Nothing Then ValPrzIvato = var_InsPrzIvato

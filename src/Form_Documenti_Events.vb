@@ -81,10 +81,10 @@ Partial Public Class Form_Documenti
                     Else
                         ValInsQta = dtr.Item(Col_InsQtà)
                     End If
-                    ' Example: the row summed to 5 and the article default is 1, so the row shows
-                    ' 1. The stored default replaces the quantity; it is not added to it.
+                    ' Example: a row of 4 and an article default of 1 gives 5. The stored default
+                    ' replaces the requested quantity as the amount added.
                     If ValInsQta <> 0 Then
-                        Quant = ValInsQta
+                        Quant = Quant - qtaDaInserire + ValInsQta
                     End If
 
                     Dim ValInsPrzImp As Decimal

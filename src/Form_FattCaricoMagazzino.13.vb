@@ -485,12 +485,11 @@ Partial Public Class Form_FattCaricoMagazzino
             readerArt = VariabiliGlobali.cl._command_for_SqlDataReader(strSQt, Nothing, Nothing, 0).ExecuteReader(CommandBehavior.CloseConnection)
 
             While readerArt.Read()
-                ' A non-zero configured quantity replaces the summed quantity instead of adding to
-                ' it. For example, a row of 2 plus 3 with a configured quantity of 6 ends at 6,
-                ' not 5.
+                ' A non-zero configured quantity replaces the added quantity. For example, a row
+                ' of 2 plus 3 with a configured quantity of 6 ends at 8, not 5.
                 If insValArtoDaAmazinArt = True Then
                     Dim _qtaCatalogo As Decimal = If(readerArt(Col_InsQtà) Is DBNull.Value, 0D, CDec(readerArt(Col_InsQtà)))
-                    If _qtaCatalogo <> 0 Then qta = Convert.ToSingle(_qtaCatalogo)
+                    If _qtaCatalogo <> 0 Then qta = qta - qtaDaInserire + Convert.ToSingle(_qtaCatalogo)
                     Dim _przImpCatalogo As Decimal = If(readerArt(Col_InsPrzImp) Is DBNull.Value, 0D, CDec(readerArt(Col_InsPrzImp)))
                     If _przImpCatalogo <> 0 Then intprezzoInserito = _przImpCatalogo
                     Dim _przIvatoCatalogo As Decimal = If(readerArt(Col_InsPrzIvato) Is DBNull.Value, 0D, CDec(readerArt(Col_InsPrzIvato)))

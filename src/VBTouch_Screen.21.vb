@@ -26,6 +26,11 @@ Partial Public Class VBTouch_Screen
         Dim bitrigaReso As Boolean
 
         'riga dell'articolo nel datagrid
+        If Me.dgDettagli.RowCount = 0 Then
+            InserisciArticoloInRiga(qtaDaInserire, intIDMag, intIDArt, bitPrzManualePulsanti, ValprzImponManPulsanti, Nothing, Nothing, 0, 0, Nothing, Nothing, ValintIDFornRif, ValstrFornRif, Nothing, 0)
+            selezionaDisplay()
+            Exit Sub
+        End If
         intRigaVerif = RilevaNumRigaArtIns(intIDArt, intIDMag)
 
         ' RilevaNumRigaArtIns returns 0 when nothing matches, so the values read here may belong
@@ -63,9 +68,9 @@ Partial Public Class VBTouch_Screen
                     ' below.
                     QtaInsOk = If(leggi.Item(Col_InsQtà) Is DBNull.Value, Nothing, leggi.Item(Col_InsQtà))
                     If QtaInsOk <> Nothing Then
-                        ' A configured quantity replaces the summed one. For example, a row of 2
-                        ' plus a scan of 1 gives 3, but a default of 1 sets the row back to 1.
-                        Qta = QtaInsOk
+                        ' A configured quantity replaces the scanned one as the amount added. For
+                        ' example, a row of 2 plus a default of 1 gives 3.
+                        Qta = Qta - qtaDaInserire + QtaInsOk
                     End If
 
                     Dim PrzImpInsOk As Decimal
@@ -416,7 +421,7 @@ Partial Public Class VBTouch_Screen
             Me.cmbNazione_D.Text = SQL_RicavaStatoDaCodISO("IT")
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -441,7 +446,7 @@ Partial Public Class VBTouch_Screen
             Me.cmbNazione_D.Text = SQL_RicavaStatoDaCodISO("IT")
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -636,6 +641,12 @@ Partial Public Class VBTouch_Screen
     ''' </summary>
     Private Sub dgDettagli_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles dgDettagli.EditingControlShowing
         Dim ColIndex As Integer = Me.dgDettagli.CurrentCell.ColumnIndex
+
+        Dim txtEdit As TextBox = TryCast(e.Control, TextBox)
+        If txtEdit IsNot Nothing Then
+            RemoveHandler txtEdit.KeyPress, AddressOf TextBox_KeyPress
+            RemoveHandler txtEdit.KeyPress, AddressOf TextBox_sconti_KeyPress
+        End If
 
         If ColIndex = nCol_Quantità Or ColIndex = nCol_PrzIvaEscl Or ColIndex = ncol_PrzIvaIncl Then
             ' The editing control is cast to TextBox, so these columns must use text-box cells.

@@ -22,8 +22,6 @@ Partial Public Class VBTouch_Screen
         If n = nCol_Quantità Or n = nCol_PrzIvaEscl Or n = ncol_PrzIvaIncl Or n = nCol_Sconto1 Or n = nCol_Sconto2 Or n = nCol_Sconto3 Or n = nCol_Sconto4 Or n = nCol_Sconto5 Then
             Dim txt As TextBox
             txt = DirectCast(sender, TextBox)
-            ' Aggiunge il gestore dell'evento KeyPress
-            AddHandler txt.KeyPress, AddressOf TextBox_sconti_KeyPress
             ' Verifica se il tasto premuto è un numero o un backspace
             Dim intAsc As Int16 = Asc(e.KeyChar)
             ' Codes below 48, where the digits start, survive only when they appear in this list,

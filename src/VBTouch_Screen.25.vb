@@ -251,7 +251,6 @@ Partial Public Class VBTouch_Screen
             colCorrente = nCol_Sconto4 Or colCorrente = nCol_Sconto5 Then
             Dim tb As System.Windows.Forms.TextBox
             tb = CType(sender, System.Windows.Forms.TextBox)
-            AddHandler tb.KeyPress, AddressOf TextBox_KeyPress
             Dim nk As Short
 
             nk = Asc(e.KeyChar)
