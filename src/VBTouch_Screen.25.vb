@@ -383,7 +383,7 @@ Partial Public Class VBTouch_Screen
 
         ' While the customer ID is still 0, the generic customer is set up so the document has a
         ' customer until a real one is chosen.
-        If txtIDCliente.Text = 0 Then
+        If Len2(txtIDCliente.Text) = 0 OrElse txtIDCliente.Text = 0 Then
             ImpostaXClienteGenerico()
         End If
 
@@ -653,6 +653,7 @@ Partial Public Class VBTouch_Screen
         dgDettagli.Rows(rowsel).Selected = True
         ' The Descrizione cell of the moved row is selected as well, so the focus follows the row
         ' to its new place.
+        dgDettagli.CurrentCell = dgDettagli(dgDettagli.Columns("Descrizione").Index, rowsel)
         dgDettagli(dgDettagli.Columns("Descrizione").Index, rowsel).Selected = True
         idRiga = idRiga - 1
         dgDettagli.Refresh()
@@ -678,6 +679,7 @@ Partial Public Class VBTouch_Screen
         dgDettagli.Rows.Insert(idRiga + 1, row)
         Dim rowsel As Integer = idRiga + 1
         dgDettagli.Rows(rowsel).Selected = True
+        dgDettagli.CurrentCell = dgDettagli(dgDettagli.Columns("Descrizione").Index, rowsel)
         dgDettagli(dgDettagli.Columns("Descrizione").Index, rowsel).Selected = True
         idRiga = idRiga + 1
         dgDettagli.Refresh()
