@@ -138,7 +138,9 @@ Partial Public Class VBTouch_Screen
     ''' configuration mode off (0 is False).
     ''' </summary>
     Public Sub ClearTextBox()
-        For Each ctr As Object In FlowLayoutPanelArt.Controls
+        Dim ctrArt(FlowLayoutPanelArt.Controls.Count - 1) As Control
+        FlowLayoutPanelArt.Controls.CopyTo(ctrArt, 0)
+        For Each ctr As Object In ctrArt
             If TypeOf ctr Is UserCtrButton Then
                 FlowLayoutPanelArt.Controls.Clear()
                 ctr.dispose()
@@ -433,6 +435,7 @@ Partial Public Class VBTouch_Screen
             frmInsCat.Owner = Me
             frmInsCat.intIDPulsante = intIDPulsante
             frmInsCat.ShowDialog()
+            frmInsCat.Dispose()
         End If
 
         txtBarcode.Focus()
@@ -607,7 +610,7 @@ Partial Public Class VBTouch_Screen
                 Exit Sub
             End If
 
-            Dim intIDFattura As Integer = Convert.ToInt32(txtIDFattura.Text)
+            Dim intIDFattura As Integer = If(Len2(txtIDFattura.Text) = 0, 0, Convert.ToInt32(txtIDFattura.Text))
             Dim intIDCliente As Integer
             ' An empty client box gives 0, so the update then targets IDAnagrafica 0.
             If Len2(txtIDCliente.Text) = 0 Then
