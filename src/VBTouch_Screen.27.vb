@@ -207,8 +207,7 @@ Partial Public Class VBTouch_Screen
                                        & " WHERE IDDocumento = '" & RowIDDocum & "'"
 
             ' The Using block disposes the connection even if ExecuteNonQuery throws. A failure is
-            ' only shown in a message, and the steps after the block still overwrite the screen
-            ' fields with the customer values.
+            ' shown in a message and the method ends without overwriting the screen fields.
             Using SC As New SqlConnection(DB_connessione.GetConnectionString())
                 Dim cmd As New SqlCommand(Stringa, SC)
 
@@ -233,6 +232,7 @@ Partial Public Class VBTouch_Screen
                     SC.Close()
                 Catch ex As Exception
                     MessageBoxAutoClose.Show(ex.Message, "Attenzione")
+                    Exit Sub
                 End Try
             End Using
 
@@ -678,6 +678,7 @@ Partial Public Class VBTouch_Screen
             End If
 
         End While
+        reader.Close()
 
         ' For document type 8, the document's customer is switched to the voucher's owner before
         ' the line is added.
@@ -790,11 +791,7 @@ Partial Public Class VBTouch_Screen
         CalcoliInDettagli(intRighedaInserire)
         SelezionaRigaInserita(intRighedaInserire)
 
-        ' When CollectionArtInDoc has items, the index is advanced by one. The locking and
-        ' formatting below then apply to row intRighedaInserire + 1.
-        If CollectionArtInDoc.Count > 0 Then
-            intRighedaInserire = (intRighedaInserire + 1)
-        End If
+        ' The locking and formatting below apply to the row just added.
 
         dgDettagli.Rows(intRighedaInserire).ReadOnly = True
         dgDettagli.Rows(intRighedaInserire).DefaultCellStyle.BackColor = Color.Orange
@@ -837,8 +834,8 @@ Partial Public Class VBTouch_Screen
                 Next
 
                 ' An emptied grid also clears the payment instalments. With no instalments the
-                ' method exits without recalculating totals. Example: if every row is removed, the
-                ' instalments are cleared, RowCount is 0, and CalcoloTotali is never called.
+                ' method only recalculates totals and exits. Example: if every row is removed, the
+                ' instalments are cleared, RowCount is 0, and only CalcoloTotali runs.
                 If dgDettagli.RowCount = 0 Then
                     dgRatePagamenti.Rows.Clear()
                 End If
@@ -851,6 +848,7 @@ Partial Public Class VBTouch_Screen
                         InserisciRateInCollection(False, False)
                     End If
                 Else
+                    CalcoloTotali()
                     Exit Sub
                 End If
 
