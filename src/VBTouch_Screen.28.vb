@@ -307,6 +307,7 @@ si_rip:
                 SelezionaBancaAssociataModalità(intElementoSel)
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
     ''' <summary>
