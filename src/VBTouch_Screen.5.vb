@@ -32,6 +32,7 @@ Partial Public Class VBTouch_Screen
         ' CommandBehavior.CloseConnection ties the connection's lifetime to the reader, so
         ' r2.Close after the loop also closes the connection.
         Dim r2 As SqlDataReader = cmd2.ExecuteReader(CommandBehavior.CloseConnection)
+        Try
         While r2.Read
             txtIDFattura.Text = intIDFattura
             ' OrElse matters here: for a DBNull value the comparison with 0 is never evaluated, so
@@ -283,9 +284,11 @@ Partial Public Class VBTouch_Screen
 
 
         End While
+        Finally
         ' Because of CloseConnection, closing the reader here also releases the connection opened
         ' for the query.
         r2.Close()
+        End Try
 
         Me.ResumeLayout()
 
