@@ -213,7 +213,7 @@ Partial Public Class VBTouch_Screen
     ''' removed here.
     ''' </summary>
     Private Sub btnEliminaPagamento_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminaPagamento.Click
-        If dgRatePagamenti.RowCount = 0 Then
+        If dgRatePagamenti.RowCount = 0 OrElse dgRatePagamenti.CurrentCell Is Nothing OrElse dgRatePagamenti.CurrentRow.IsNewRow Then
             Exit Sub
         End If
         Dim tutto = MessageBox.Show("Vuoi eliminare la riga selezionata?" & vbCrLf & "Attenzione: i pagamenti verranno rigenerati in base alla modalità selezionata.", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -423,6 +423,7 @@ Partial Public Class VBTouch_Screen
         ' TotImportoNonSaldato accumulates the rate amounts of rows whose dgSaldato is true, while
         ' iContaRate counts the rows whose dgSaldato is false.
         For i As Integer = dgRatePagamenti.Rows.Count - 1 To 0 Step -1
+            If dgRatePagamenti.Rows(i).IsNewRow Then Continue For
             If dgRatePagamenti.Item("dgSaldato", i).Value = False Then
                 iContaRate = iContaRate + 1
             Else
@@ -449,6 +450,7 @@ Partial Public Class VBTouch_Screen
             ' indices still to be visited. A remainder of zero or less removes every unsettled
             ' row.
             For i As Integer = dgRatePagamenti.Rows.Count - 1 To 0 Step -1
+                If dgRatePagamenti.Rows(i).IsNewRow Then Continue For
                 If dgRatePagamenti.Item("dgSaldato", i).Value = False Then
                     dgRatePagamenti.Rows.Remove(dgRatePagamenti.Rows.Item(i))
                 End If
@@ -525,7 +527,7 @@ Partial Public Class VBTouch_Screen
             End If
 
             Dim intIDmodPag As Integer = Mod_SqlDataHelper.DbInteger(selectedModalitaPagamento)
-            Dim formPag As Form_Pagamento = New Form_Pagamento()
+            Using formPag As Form_Pagamento = New Form_Pagamento()
             formPag.Owner = Me
 
             formPag.PopolaTipoPagamentoFattPA()
@@ -629,6 +631,7 @@ Partial Public Class VBTouch_Screen
             formPag.btnConfermaPagato.Text = "Inserisci"
             formPag.CalcolaRataInizialePerInserimento()
             formPag.ShowDialog()
+            End Using
             ' Totals are recalculated whatever the dialog's outcome.
             Call RicalcolaSaldoPagamenti()
 
