@@ -155,6 +155,9 @@ Public Class ZenvobexGalririaGenerator
             Throw New ApplicationException("XML FatturaPA non valido.")
         End If
 
+        ' From here on ns follows the body, so an unqualified body is read with unqualified names.
+        ns = body.Name.Namespace
+
         ' Only the first FatturaElettronicaBody is converted; a missing DatiGenerali or
         ' DatiGeneraliDocumento ends in a NullReferenceException.
         Dim datiGen = body.Element(ns + "DatiGenerali")
@@ -215,16 +218,17 @@ Public Class ZenvobexGalririaGenerator
             If Not String.IsNullOrWhiteSpace(dataStr) Then dataDDT = DateTime.Parse(dataStr)
         End If
 
-        ' The customer is looked up again from the root with ns, so the unqualified fallback in
-        ' Genera does not apply here.
+        ' The customer is looked up again from the root with ns, the body's namespace, so the
+        ' header is found only when it shares that namespace.
         Dim cessionario = doc.Root.Element(ns + "FatturaElettronicaHeader") _
                               .Element(ns + "CessionarioCommittente")
 
-        ' Only Denominazione is read, so a customer given by name and surname yields Nothing,
-        ' which ToLine cannot pad.
-        Dim ragioneSociale As String = cessionario.Element(ns + "DatiAnagrafici") _
-                                          .Element(ns + "Anagrafica") _
-                                          .Element(ns + "Denominazione")?.Value
+        ' Denominazione is read first; a customer given by name and surname uses Nome and Cognome.
+        Dim anagrafica = cessionario.Element(ns + "DatiAnagrafici") _
+                                    .Element(ns + "Anagrafica")
+        Dim ragioneSociale As String = If(anagrafica.Element(ns + "Denominazione")?.Value,
+                                          (anagrafica.Element(ns + "Nome")?.Value & " " &
+                                           anagrafica.Element(ns + "Cognome")?.Value).Trim())
 
         Dim indirizzo As String = cessionario.Element(ns + "Sede").Element(ns + "Indirizzo")?.Value
         ' Progressivo and DataPrezzo reuse the invoice number and the invoice date.
@@ -261,7 +265,7 @@ Public Class ZenvobexGalririaGenerator
             If qta = 0 Then Continue For
 
             Dim desc As String = riga.Element(ns + "Descrizione")?.Value
-            Dim um As String = riga.Element(ns + "UnitaMisura")?.Value
+            Dim um As String = If(riga.Element(ns + "UnitaMisura")?.Value, "")
             ' Unlike Quantita, these prices and the rate are required; a missing element passes
             ' Nothing to Decimal.Parse, which throws.
             Dim prezzoUnit As Decimal = Decimal.Parse(riga.Element(ns + "PrezzoUnitario")?.Value, CultureInfo.InvariantCulture)

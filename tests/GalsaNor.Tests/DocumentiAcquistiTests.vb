@@ -353,4 +353,29 @@ Public Class DocumentiAcquistiTests
         End Using
     End Sub
 
+    ' Job: the supplier file (ZENVOBEX) from an e-invoice whose customer is a person (Nome, Cognome, no
+    ' Denominazione) and whose row has no UnitaMisura: the file is written, the name in its header field
+    ' and two blanks for the unit, each record 128 characters.
+    <Fact>
+    Public Sub ZenvobexClientePersonaSenzaUnitaMisura()
+        Dim cartella = IO.Path.Combine(IO.Path.GetTempPath(), "td16-zenvobex")
+        IO.Directory.CreateDirectory(cartella)
+        Dim xmlFile = IO.Path.Combine(cartella, "fattura.xml")
+        Dim outputFile = IO.Path.Combine(cartella, "fattura_ZENVOBEX.txt")
+        If IO.File.Exists(outputFile) Then IO.File.Delete(outputFile)
+        IO.File.WriteAllText(xmlFile, "<?xml version=""1.0"" encoding=""UTF-8""?><p:FatturaElettronica versione=""FPR12"" xmlns:p=""http://ivaservizi.agenziaentrate.gov.it/docs/xsd/fatture/v1.2"">" &
+            "<FatturaElettronicaHeader><CessionarioCommittente><DatiAnagrafici><CodiceFiscale>RSSMRA80A01F205X</CodiceFiscale><Anagrafica><Nome>Mario</Nome><Cognome>Rossi</Cognome></Anagrafica></DatiAnagrafici>" &
+            "<Sede><Indirizzo>Via Roma 1</Indirizzo><CAP>20100</CAP><Comune>Milano</Comune><Nazione>IT</Nazione></Sede></CessionarioCommittente></FatturaElettronicaHeader>" &
+            "<FatturaElettronicaBody><DatiGenerali><DatiGeneraliDocumento><TipoDocumento>TD01</TipoDocumento><Data>2026-12-10</Data><Numero>123</Numero></DatiGeneraliDocumento></DatiGenerali><DatiBeniServizi>" &
+            "<DettaglioLinee><NumeroLinea>1</NumeroLinea><Descrizione>Vite</Descrizione><Quantita>2.00</Quantita><PrezzoUnitario>10.00</PrezzoUnitario><PrezzoTotale>20.00</PrezzoTotale><AliquotaIVA>22.00</AliquotaIVA></DettaglioLinee>" &
+            "</DatiBeniServizi></FatturaElettronicaBody></p:FatturaElettronica>")
+        Dim gen As New ZenvobexGalririaGenerator(IO.Path.Combine(cartella, "ZenvobexLog.txt"))
+        gen.Genera(xmlFile, outputFile, "42", "C1")
+        Dim righe = IO.File.ReadAllLines(outputFile)
+        Assert.Equal(2, righe.Length)
+        Assert.Equal("Mario Rossi".PadRight(30), righe(0).Substring(62, 30))
+        Assert.Equal("  ", righe(1).Substring(52, 2))
+        Assert.All(righe, Sub(riga) Assert.Equal(128, riga.Length))
+    End Sub
+
 End Class
