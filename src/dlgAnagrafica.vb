@@ -938,7 +938,7 @@ Public Class dlgAnagrafica
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
@@ -1071,6 +1071,7 @@ Public Class dlgAnagrafica
                 Me.dgElencoNominativi.Columns("Piva").Visible = False
 
         End Select
+        Call Filtra()
         Me.txtCercaXRagSociale.Focus()
     End Sub
 
