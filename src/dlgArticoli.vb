@@ -152,6 +152,7 @@ Public Class dlgArticoli
             DSElencoAnagrafica = DS
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub txtCercaXDescr_TextChanged(sender As Object, e As EventArgs) Handles txtCercaXDescr.TextChanged
@@ -248,6 +249,7 @@ Public Class dlgArticoli
 
         ElseIf e.KeyCode = Keys.Escape Then
             ChiudiForm()
+            Exit Sub
         End If
 
         Filtra()
