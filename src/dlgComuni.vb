@@ -83,7 +83,9 @@ Public Class dlgComuni
             DSElencoComuni = ds
 
         Catch ex As Exception
-
+            dgElenco.DataSource = Nothing
+            DSElencoComuni = Nothing
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
