@@ -13,6 +13,7 @@ Public Class dlgNewCategColore
 
     Public Registra As Boolean
     Private intID As Integer
+    Private blnInserito As Boolean
 
     Private Sub dlgNewCategColore_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Icon = IconaProgramma()
@@ -69,6 +70,7 @@ Public Class dlgNewCategColore
             ' The row is inserted before the combo reload so that the new name is in the list when
             ' it is selected below.
             SQL_InserisciInTabCategoriaColori(categoria)
+            If Not blnInserito Then Exit Sub
 
             'ricarico la combo 
             CType(Me.Owner, DlgColori).PopolaSceltaCategColori()
@@ -83,10 +85,11 @@ Public Class dlgNewCategColore
     End Sub
 
     ''' <summary>
-    ''' Errors are shown as a message and not rethrown, so btnSalva_Click still reloads the owner
-    ''' and closes.
+    ''' Errors are shown as a message and not rethrown; btnSalva_Click then stops without reloading
+    ''' the owner or closing.
     ''' </summary>
     Sub SQL_InserisciInTabCategoriaColori(ByVal txtDescrizione As String)
+        blnInserito = False
         Try
             Dim strCategoria As String = Trim(txtDescrizione)
             Dim qry As String = "INSERT INTO TabCategoriaColori ([CategoriaColore]) VALUES (@CategoriaColore) "
@@ -99,6 +102,7 @@ Public Class dlgNewCategColore
                     conn.Open()
                     Dim rowsAffected As Integer = command.ExecuteNonQuery()
                     Console.WriteLine("RowsAffected: {0}", rowsAffected)
+                    blnInserito = True
 
                     conn.Close()
                 Catch ex As Exception
