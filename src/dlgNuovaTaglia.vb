@@ -2,6 +2,8 @@ Imports System.Data.SqlClient
 
 Public Class dlgNuovaTaglia
 
+    Private InserimentoRiuscito As Boolean = False
+
     Private Sub txtDescrizioneTaglia_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDescrizioneTaglia.GotFocus
         YellowColor(txtDescrizioneTaglia)
     End Sub
@@ -47,6 +49,7 @@ Public Class dlgNuovaTaglia
     End Sub
 
     Sub SQL_InserisciInTabTaglie()
+        InserimentoRiuscito = False
         Try
             ' The trimmed text is what gets stored, so leading and trailing spaces never reach
             ' TabTaglie.
@@ -63,6 +66,7 @@ Public Class dlgNuovaTaglia
                 Try
                     conn.Open()
                     Dim rowsAffected As Integer = command.ExecuteNonQuery()
+                    InserimentoRiuscito = True
                     Console.WriteLine("RowsAffected: {0}", rowsAffected)
                     conn.Close()
                 Catch ex As Exception
@@ -98,6 +102,7 @@ Public Class dlgNuovaTaglia
         ' The size row has to exist before AbilitaCOloriPErTAglie reads MAX(IDTaglia), so these
         ' two calls must stay in this order.
         Call SQL_InserisciInTabTaglie()
+        If Not InserimentoRiuscito Then Exit Sub
         '
         Call AbilitaCOloriPErTAglie()
         '
