@@ -136,8 +136,8 @@ Public Class dlgPianoConti
 
         Dim CodCorr As String
 
-        ' Any exception from building or running the query is discarded, so the grid keeps the
-        ' rows of the previous successful call.
+        ' Any exception from building or running the query empties the grid and is shown to the
+        ' user, so no rows of an earlier call remain listed.
         Try
 
             sqlTesto = New System.Text.StringBuilder()
@@ -177,6 +177,9 @@ Public Class dlgPianoConti
             DSElencoConti = ds
 
         Catch ex As Exception
+            dgElenco.DataSource = Nothing
+            DSElencoConti = Nothing
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
