@@ -255,7 +255,12 @@ Public Class dlsNumFatture
 
         If res = vbYes Then
             Dim r As Integer = Me.dgGrid.CurrentRow.Index
-            SQL_Elimina_InTabNumerazioneSec(intIDNumerazioneSec)
+            Try
+                SQL_Elimina_InTabNumerazioneSec(intIDNumerazioneSec)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+                Exit Sub
+            End Try
             Me.dgGrid.CurrentCell = Me.dgGrid(1, r)
             Me.VisTutto()
             Me.txtDescrizione.Clear()
@@ -275,7 +280,7 @@ Public Class dlsNumFatture
     ''' Opens its own connection with no error handling, so a database error reaches the caller.
     ''' </summary>
     Public Sub SQL_Elimina_InTabNumerazioneSec(ByVal intID As Integer)
-        Dim Conn As New SqlConnection(GetConnectionString())
+        Using Conn As New SqlConnection(GetConnectionString())
         Conn.Open()
 
         Dim str As String = "DELETE FROM TabNumerazioneSec " & _
@@ -285,6 +290,7 @@ Public Class dlsNumFatture
         cm.ExecuteNonQuery()
 
         Conn.Close()
+        End Using
 
     End Sub
 
