@@ -190,7 +190,7 @@ Public Class frmAddCampi
         Dim vRiferimentoTesto As String = Trim(txtRiferimentoTesto.Text)
 
         ' An empty number box gives 0; the KeyPress handler below limits typed input to digits.
-        Dim vRiferimentoNumero As Integer : If VerificaLunghezzaNulla.Len2(txtRiferimentoNumero.Text) <> 0 Then vRiferimentoNumero = Convert.ToInt32(txtRiferimentoNumero.Text)
+        Dim vRiferimentoNumero As Integer : If VerificaLunghezzaNulla.Len2(txtRiferimentoNumero.Text) <> 0 AndAlso Not Integer.TryParse(txtRiferimentoNumero.Text, vRiferimentoNumero) Then MessageBoxAutoClose.Show("Campo RiferimentoNumero errato!", "Attenzione") : txtRiferimentoNumero.Focus() : Exit Sub
         Dim vDataRiferimento As Date = dteRiferimentoData.Value
 
         Dim vRiferimentoData As String
@@ -283,9 +283,9 @@ Public Class frmAddCampi
     ''' </summary>
     Private Sub dgElenco_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgElenco.CellContentClick
 
-        If dgElenco.Rows.Count <> 0 Then
-            Dim rowCorrente As Integer = Me.dgElenco.CurrentRow.Index
-            Dim colCorrente As Integer = Me.dgElenco.CurrentCell.ColumnIndex
+        If dgElenco.Rows.Count <> 0 AndAlso e.RowIndex >= 0 Then
+            Dim rowCorrente As Integer = e.RowIndex
+            Dim colCorrente As Integer = e.ColumnIndex
             Dim ID As Integer = dgElenco.Item("colID", rowCorrente).Value
 
             'Modifica
