@@ -3,6 +3,8 @@ Imports Bukimedia.PrestaSharp.Factories
 Imports System.Xml
 Imports System.IO
 Imports System.Xml.Linq
+Imports System.Text
+Imports System.Globalization
 
 
 ''' <summary>
@@ -43,13 +45,13 @@ Public Class frmAddCategoria
                 If Not visto > 0 Then
                     Dim factory = New CategoryFactory(baseUrl, account)
                     Dim secPr As New category
-                    ' The same text is used as both name and link rewrite for language ids 1 and
-                    ' 2.
+                    ' The text is used as the name, and its slug as the link rewrite, for language
+                    ' ids 1 and 2.
                     secPr.AddName(New AuxEntities.language With {.id = 1, .Value = value.ToString})
                     secPr.AddName(New AuxEntities.language With {.id = 2, .Value = value.ToString})
                     secPr.id_parent = _idCategOwner
-                    secPr.AddLinkRewrite(New AuxEntities.language With {.id = 1, .Value = value.ToString})
-                    secPr.AddLinkRewrite(New AuxEntities.language With {.id = 2, .Value = value.ToString})
+                    secPr.AddLinkRewrite(New AuxEntities.language With {.id = 1, .Value = CreaLinkRewrite(value)})
+                    secPr.AddLinkRewrite(New AuxEntities.language With {.id = 2, .Value = CreaLinkRewrite(value)})
                     secPr.active = 1
                     secPr.is_root_category = 0
                     secPr.id_shop_default = 1
@@ -62,6 +64,19 @@ Public Class frmAddCategoria
         Catch ex As Exception
             Return 0
         End Try
+    End Function
+
+    Private Shared Function CreaLinkRewrite(ByVal testo As String) As String
+        Dim sb As New StringBuilder()
+        For Each c As Char In testo.Trim.ToLowerInvariant.Normalize(NormalizationForm.FormD)
+            If CharUnicodeInfo.GetUnicodeCategory(c) = UnicodeCategory.NonSpacingMark Then Continue For
+            If (c >= "a"c AndAlso c <= "z"c) OrElse (c >= "0"c AndAlso c <= "9"c) Then
+                sb.Append(c)
+            ElseIf sb.Length > 0 AndAlso sb(sb.Length - 1) <> "-"c Then
+                sb.Append("-"c)
+            End If
+        Next
+        Return sb.ToString.TrimEnd("-"c)
     End Function
 
     ''' <summary>
@@ -104,11 +119,12 @@ Public Class frmAddCategoria
 
     ''' <summary>
     ''' Loads Parametri.xml from the current directory and reads the account element whose id child
-    ''' matches. If several match, the last one wins. If none match, baseUrl and account keep their
-    ''' previous values.
+    ''' matches. If several match, the last one wins. If none match, or the file is absent, baseUrl
+    ''' and account keep their previous values.
     ''' </summary>
     Public Sub ReadXml(ByVal id As String)
         ' Leggere il file .xml dei parametri
+        If Not File.Exists("Parametri.xml") Then Return
         Dim QueryRead = From phoneno In XElement.Load("Parametri.xml").Elements("account") Where phoneno.Element("id") = id
                         Select phoneno
         Console.WriteLine("Parametri connessione")

@@ -232,12 +232,13 @@ Public Class frmAttributi
 
     ''' <summary>
     ''' Loads Parametri.xml from the current working directory and keeps the account elements whose
-    ''' id child equals the argument. With several matches the last one wins; with none, baseUrl and
-    ''' account keep their earlier values.
+    ''' id child equals the argument. With several matches the last one wins; with none, or with no
+    ''' file, baseUrl and account keep their earlier values.
     ''' </summary>
     Public Sub ReadXml(ByVal id As String)
 
 
+        If Not System.IO.File.Exists("Parametri.xml") Then Return
         Dim myQuery = From phoneno In XElement.Load("Parametri.xml").Elements("account")
                       Where CStr(phoneno.Element("id")) = id
                       Select phoneno
