@@ -45,9 +45,10 @@ Public Class frmAggCateg
                 MessageBox.Show("Operazione terminata", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
-            ' Restores the cursor and wait window without showing any message.
+            ' Restores the cursor and wait window, then reports the error to the user.
             Me.Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show("Errore durante l'aggiornamento delle categorie: " & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
