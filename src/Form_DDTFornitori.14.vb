@@ -163,7 +163,7 @@ Partial Public Class Form_DDTFornitori
         ' Verifica errore nell'inserimento della data scadenza lotto sulla riga del dg.
         ' ---------------------------------------------------------------------------------------------------
 
-        If dgDettagli(nCol_IDTipologiaArt, numRiga).Value = 2 Then
+        If Not IsDBNull(dgDettagli(nCol_IDTipologiaArt, numRiga).Value) AndAlso dgDettagli(nCol_IDTipologiaArt, numRiga).Value = 2 Then
             If Not VerificaInserimentoData(dgDettagli(ncol_DataScadLotto, numRiga).Value) Then
                 ' On a bad date the user gets a message. The lot serial and expiry columns are
                 ' then made visible before the faulty cell is selected, so the selection lands on

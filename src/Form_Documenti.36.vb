@@ -47,7 +47,7 @@ Partial Public Class Form_Documenti
     ''' Walks every grid row. For articles whose GestQtaPerConfezione flag is set, it checks that
     ''' the package count is a whole number and paints the Quantità cell red when it is not and
     ''' white when it is. Returns True when at least one row was flagged. Rows with article 0 or a
-    ''' null package count are skipped, and an exception returns False.
+    ''' null package count are skipped, and an exception returns whether a row was flagged so far.
     ''' </summary>
     Public Function VerificaInserimentoCorrettoNColliDaQtaInserita() As Boolean
         Dim intIDarticolo As Integer
@@ -80,7 +80,7 @@ Partial Public Class Form_Documenti
             Loop
             VerificaInserimentoCorrettoNColliDaQtaInserita = bitTest
         Catch ex As Exception
-            bitTest = False
+            VerificaInserimentoCorrettoNColliDaQtaInserita = bitTest
         End Try
     End Function
 
@@ -89,7 +89,7 @@ Partial Public Class Form_Documenti
     ''' every row with a non-zero article is compared, both price cells of a row below the minimum
     ''' turn red, and the other rows are reset to white. Returns True if any row was below and shows
     ''' no message. A row whose check throws, such as one with a supplier price of zero, is skipped
-    ''' and keeps its colour; any other exception returns False.
+    ''' and keeps its colour; any other exception returns whether a row was below so far.
     ''' </summary>
     Public Function VerificaPercentualeRicaricoMinimoInDoc() As Boolean
         Dim decPercRicMin As Decimal = Mod_CreaFileConfig._VisStatoCampoTesto("txtPercRicaricoMinimo", "")
@@ -125,6 +125,7 @@ Partial Public Class Form_Documenti
             Loop
             VerificaPercentualeRicaricoMinimoInDoc = bitTest
         Catch ex As Exception
+            VerificaPercentualeRicaricoMinimoInDoc = bitTest
         End Try
     End Function
 

@@ -246,7 +246,7 @@ Partial Public Class Form_FattCaricoMagazzino
     ''' the expiry check, it neither reveals the columns nor selects the cell.
     ''' </summary>
     Public Function verificaInsDataProduzioneLottoSuRiga(ByVal numRiga As Integer) As Boolean
-        If dgDettagli.Item(nCol_IDTipologiaArt, numRiga).Value = 2 Then 'solo se prodotto
+        If Not IsDBNull(dgDettagli.Item(nCol_IDTipologiaArt, numRiga).Value) AndAlso dgDettagli.Item(nCol_IDTipologiaArt, numRiga).Value = 2 Then 'solo se prodotto
             If Not ver_InserimentoData.VerificaInserimentoData(dgDettagli.Item(nCol_DataProdLotto, numRiga).Value) Then
                 MessageBoxAutoClose.Show("Data Produzione Lotto errata", "Attenzione")
                 Return False
@@ -263,7 +263,7 @@ Partial Public Class Form_FattCaricoMagazzino
     ''' grid-wide check for type-2 rows. It reveals the lot columns and selects the bad date cell.
     ''' </summary>
     Public Function verificaInsDataScadenzaLottoSuRiga(ByVal numRiga As Integer) As Boolean
-        If dgDettagli.Item(nCol_IDTipologiaArt, numRiga).Value = 2 Then 'solo se prodotto
+        If Not IsDBNull(dgDettagli.Item(nCol_IDTipologiaArt, numRiga).Value) AndAlso dgDettagli.Item(nCol_IDTipologiaArt, numRiga).Value = 2 Then 'solo se prodotto
             If Not ver_InserimentoData.VerificaInserimentoData(dgDettagli.Item(ncol_DataScadLotto, numRiga).Value) Then
                 MessageBoxAutoClose.Show("Data Scadenza Lotto errata", "Attenzione")
                 dgDettagli.Columns("SerialeLotto").Visible = True

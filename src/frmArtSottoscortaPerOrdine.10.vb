@@ -130,7 +130,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
 
             Return bitApplicaControllo
         Catch ex As Exception
-            bitApplicaControllo = False
+            Return bitApplicaControllo
         End Try
     End Function
 
@@ -158,6 +158,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
                     decPrzLordo = dgDettagli.Item("PrzIvaEscl", intRow).Value
                     'check del prezzo alternativo
                     decPrzFornitore = cl._sqlScalar_dec("SELECT PrezzoFornitore FROM ARTICOLI WHERE IDArticolo = '" & intIDArticolo & "'")
+                    If decPrzFornitore <> 0 Then
                     ' Same formula as VerificaPercentualeRicaricoMinimoInCella. For example, 9
                     ' against a supplier price of 10 gives -10%, which is below any non-negative
                     ' minimum.
@@ -172,12 +173,14 @@ Partial Public Class frmArtSottoscortaPerOrdine
                         dgDettagli.Rows(intRow).Cells("PrzIvaEscl").Style.BackColor = Color.White
                         dgDettagli.Rows(intRow).Cells("PrzIvaIncl").Style.BackColor = Color.White
                     End If
+                    End If
                 End If
                 intRow += 1
             Loop
 
             Return bitApplicaControllo
         Catch ex As Exception
+            Return bitApplicaControllo
         End Try
     End Function
 
@@ -190,8 +193,8 @@ Partial Public Class frmArtSottoscortaPerOrdine
     Public Function verificaInsDataScadenzaLottoSuRiga(numRiga As Integer) As Boolean
         'funzione che verifica che sia inserita correttamente (sintassi) la data di scadenza di un prodotto a lotto
         'questa formattazione va fatta SOLO se siamo di fronte a un documento di vendita
-        If dgDettagli.Item("IDTipologiaArt", numRiga).Value = 2 Then
-            If Not IsDBNull(dgDettagli.Item("IDTipologiaArt", numRiga).Value) Then
+        If Not IsDBNull(dgDettagli.Item("IDTipologiaArt", numRiga).Value) Then
+            If dgDettagli.Item("IDTipologiaArt", numRiga).Value = 2 Then
                 'VERIFICA INSERITO CORRETTAMENTE (SINTASSI)
                 If VerificaInserimentoData(dgDettagli.Item("DataScadLotto", numRiga).Value) = False Then
                     MessageBox.Show("Data Scadenza Lotto errata", "Errore di inserimento Data", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -269,12 +272,13 @@ Partial Public Class frmArtSottoscortaPerOrdine
         Dim ParteIntera, ultimacifra As String
         ' Counts the characters before the comma. For "12,3456" this gives 2, so NumeroDecimale
         ' becomes 2 + 4 = 6, covering the integer part, the comma and three decimals.
-        For i As Integer = 0 To LunghezzaPrezzo
+        For i As Integer = 0 To LunghezzaPrezzo - 1
             If prezzostr(i) = "," Then
                 Exit For
             End If
             NumardecPre = NumardecPre + 1
         Next
+        If NumardecPre = LunghezzaPrezzo Then prezzostr = prezzostr & ","
         NumeroDecimale = NumardecPre + 4
         ParteIntera = Nothing
         ' Shorter strings such as "12,3" are padded with zeros to "12,300" so that the third

@@ -421,8 +421,8 @@ Partial Public Class VBTouch_Screen
     End Sub
     Public Function verificaInsDataScadenzaLottoSuRiga(ByVal numRiga As Integer) As Boolean
 
-        If Me.dgDettagli.Item(Me.ncol_IDTipologiaArt, numRiga).Value = 2 Then
-            If IsDBNull(Me.dgDettagli.Item(Me.ncol_IDTipologiaArt, numRiga).Value) = False Then
+        If IsDBNull(Me.dgDettagli.Item(Me.ncol_IDTipologiaArt, numRiga).Value) = False Then
+            If Me.dgDettagli.Item(Me.ncol_IDTipologiaArt, numRiga).Value = 2 Then
                 If ver_InserimentoData.VerificaInserimentoData(CType(Me.dgDettagli.Item(Me.ncol_DataScadLotto, numRiga).Value, String)) = False Then
                     MessageBoxAutoClose.Show("Data Scadenza Lotto errata", "Attenzione")
                     Me.dgDettagli.Columns("SerialeLotto").Visible = True

@@ -746,4 +746,14 @@ Public Class ArticoliMagazzinoTests
             Assert.Empty(r.Testi)
         End Using
     End Sub
+
+    ' Rule: the under-stock order's rounding (frmArtSottoscortaPerOrdine.arrotondamento) takes a whole price,
+    ' whose text has no decimal comma, and gives it back unchanged.
+    <Fact>
+    Public Sub ArrotondamentoDiUnPrezzoIntero()
+        Using frm As New frmArtSottoscortaPerOrdine
+            Dim prezzo As Decimal = 12D
+            Assert.Equal(12D, frm.arrotondamento(prezzo))
+        End Using
+    End Sub
 End Class
