@@ -309,10 +309,11 @@ Partial Public Class frmArtSottoscortaPerOrdine
                     strDataProduzLotto = Nothing
                 End If
 
-                ' With no Else branch, a DBNull NumColli leaves lngColli at the previous selected
-                ' row's value, or 0 for the first row.
+                ' A DBNull NumColli sets lngColli to 0 for the current row.
                 If IsDBNull(.Item("NumColli", CInt(rgRVCorr2)).Value) = False Then
                     lngColli = .Item("NumColli", CInt(rgRVCorr2)).Value
+                Else
+                    lngColli = 0
                 End If
 
                 If IsDBNull(.Item("colIDDicIntento", CInt(rgRVCorr2)).Value) = False Then
