@@ -4,7 +4,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
 
     ''' <summary>
     ''' Recomputes the stored totals of document intIDDoc from its detail lines and writes them back
-    ''' with a single UPDATE. Any exception ends the method silently, and since the UPDATE is the
+    ''' with a single UPDATE. Any exception ends the method with a message, and since the UPDATE is the
     ''' last step, a failure while reading lines leaves the stored totals as they were.
     ''' </summary>
     Public Sub CalcoloTotaliDoc(intIDDoc As Integer)
@@ -42,6 +42,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
             Dim dcmAliquotaIVa As Decimal
             Dim dcmImposta As Decimal
 
+            Try
             Do While ReadRecord.Read
                 ' A DBNull VAT code or account type is treated as 0; for the account type, this
                 ' excludes the line from the cost and sold sums below.
@@ -108,6 +109,9 @@ Partial Public Class frmArtSottoscortaPerOrdine
                 dcmTotVentutoDoc = dcmTotVentutoDoc + dcmDiarioObiettivoQta
                 '-----------------------------------------------------------------------
             Loop
+            Finally
+                ReadRecord.Close()
+            End Try
 
             dcmTotVenduto = dcmTotVenduto
             ' dcmTotScontoValore is sold minus cost. For example, sold 150 and cost 100 give 50,
@@ -162,10 +166,14 @@ Partial Public Class frmArtSottoscortaPerOrdine
             ' The command's connection is opened and closed explicitly around the single
             ' ExecuteNonQuery.
             CmdTotaliDoc.Connection.Open()
-            CmdTotaliDoc.ExecuteNonQuery()
-            CmdTotaliDoc.Connection.Close()
+            Try
+                CmdTotaliDoc.ExecuteNonQuery()
+            Finally
+                CmdTotaliDoc.Connection.Close()
+            End Try
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -321,7 +329,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
             Dim NewVal As Boolean
             ' A DBNull or False value becomes True and anything else becomes False. The value is
             ' set directly so that CalcoloTotali sees the new state in the same click.
-            If dgDettagli("Col_SelezionaInDg", intCurrentRowDg).Value Is DBNull.Value = True Or dgDettagli("Col_SelezionaInDg", intCurrentRowDg).Value = False Then
+            If dgDettagli("Col_SelezionaInDg", intCurrentRowDg).Value Is DBNull.Value = True OrElse dgDettagli("Col_SelezionaInDg", intCurrentRowDg).Value = False Then
                 NewVal = True
                 dgDettagli("Col_SelezionaInDg", intCurrentRowDg).Value = NewVal
             Else
@@ -531,7 +539,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
             End If
 
         Catch ex As Exception
-            ' Unlike the totals methods, this handler reports failures to the user instead of
+            ' Unlike CalcoloTotali, this handler reports failures to the user instead of
             ' ignoring them.
             MessageBox.Show(ex.Message)
         End Try
