@@ -11,8 +11,8 @@ Partial Public Class frmArtSottoscortaPerOrdine
     ''' Runs after a cell edit is committed. It first refreshes the row's VAT description and stores
     ''' the warehouse, price list and account type cells back as integers. It then branches on the
     ''' edited column. Each numeric column is normalised and written back, and quantity, price and
-    ''' discount edits also recalculate the row. An exception at any step ends the handler without a
-    ''' message, so the steps after it are not run.
+    ''' discount edits also recalculate the row. An exception at any step ends the handler after
+    ''' showing its message, so the steps after it are not run.
     ''' </summary>
     Private Sub dgDettagli_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles dgDettagli.CellEndEdit
         Try
@@ -328,7 +328,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
                 End If
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 
