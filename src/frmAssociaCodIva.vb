@@ -153,6 +153,7 @@ Public Class frmAssociaCodIva
 
         ' Gestione codici Iva: occorre verificare se sono presenti dei codici iva da aggiornare da importazione
         intRecIesimo = 0
+        esito = True
         ' Indexes run from 0 to RowCount - 1; for 3 rows that is 0, 1 and 2. AllowUserToAddRows is
         ' False, so no blank new-row line is included.
         Do While intRecIesimo <> dgGrid.RowCount
@@ -164,11 +165,13 @@ Public Class frmAssociaCodIva
                 strCodiceIva = ""
             End If
             ' Each call opens its own connection. A failing row shows its error and the loop goes
-            ' on, and the success message below still appears.
+            ' on, but then the success message is skipped and the form stays open.
             Call SQL_ModificaInTabellaCodiciIva(intIDCodiceIva, strCodiceIva)
 
             intRecIesimo += 1
         Loop
+
+        If Not esito Then Exit Sub
 
         MessageBox.Show("Aggiornamento eseguiti", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -201,14 +204,15 @@ Public Class frmAssociaCodIva
             ' Server converts it when comparing.
             cmd.Parameters.AddWithValue("@IDCodiceIva", CStr(intIDCOdIva))
 
-            ' Errors are shown to the user but not rethrown, so the caller cannot tell that this
-            ' row failed.
+            ' Errors are shown to the user but not rethrown; esito is set to False so the caller
+            ' can tell that this row failed.
             Try
                 sqlconn.Open()
                 cmd.ExecuteNonQuery()
                 sqlconn.Close()
 
             Catch ex As Exception
+                esito = False
                 MessageBox.Show(ex.Message)
             End Try
         End Using
