@@ -164,13 +164,13 @@ Public Class frmAttributi
         ' the SQL literal.
         Dim NomeAttributo As String = cl.sqlScalar_str("SELECT nomeGroupAttribSize FROM ARTICOLI WHERE IDArticolo = '" & Replace(_idArticolo, "'", "''") & "'")
         If String.IsNullOrEmpty(NomeAttributo) Then
-            cmbAttributoSelect.Text = ""
+            cmbAttributoSelect.SelectedIndex = -1
             txtIdAttributeGropuSize.Text = ""
         Else
             ' Selection goes by display text. For example, a stored "Taglia " is trimmed to
             ' "Taglia", that row is selected, and its id (say 3) goes to the box. A name no longer
             ' on the service selects no matching row.
-            cmbAttributoSelect.Text = NomeAttributo.Trim
+            cmbAttributoSelect.SelectedIndex = cmbAttributoSelect.FindStringExact(NomeAttributo.Trim)
             txtIdAttributeGropuSize.Text = Convert.ToString(cmbAttributoSelect.SelectedValue)
         End If
 
@@ -220,10 +220,10 @@ Public Class frmAttributi
         ' The saved colour name decides which row is preselected.
         Dim NomeAttributo As String = cl.sqlScalar_str("SELECT nomeGroupAttribColor FROM ARTICOLI WHERE IDArticolo = '" & Replace(_idArticolo, "'", "''") & "'")
         If String.IsNullOrEmpty(NomeAttributo) Then
-            cmbAttributoColor.Text = ""
+            cmbAttributoColor.SelectedIndex = -1
             txtIdAttributeGropuColor.Text = ""
         Else
-            cmbAttributoColor.Text = NomeAttributo.Trim
+            cmbAttributoColor.SelectedIndex = cmbAttributoColor.FindStringExact(NomeAttributo.Trim)
             txtIdAttributeGropuColor.Text = Convert.ToString(cmbAttributoColor.SelectedValue)
         End If
 
