@@ -169,6 +169,8 @@ Public Class frmBackupERipristino
                             strCartellaDestinazione = strDirectory & "\BackupArchivi"
                         End If
                     End If
+                Else
+                    Exit Sub
                 End If
                 If Not IO.Directory.Exists(strCartellaDestinazione) Then
                     System.IO.Directory.CreateDirectory(strCartellaDestinazione)
@@ -235,7 +237,7 @@ Public Class frmBackupERipristino
     End Sub
     Public Sub Backup_mode(strNomeArchivio As String, strConnStringDb As String, strPathBackup As String)
         Try
-            Dim Connection As SqlConnection = New SqlConnection(strConnStringDb)
+            Using Connection As SqlConnection = New SqlConnection(strConnStringDb)
             Connection.Open()
             Dim strFileBackup As String = strPathBackup & "\" & strNomeArchivio & Date.Now.ToString("ddMMyyyy_HHmmss") & ".bak"
             Dim strSQLBackup = "ALTER DATABASE [" & Replace(strNomeArchivio, "]", "]]") & "] SET SINGLE_USER WITH ROLLBACK IMMEDIATE; " &
@@ -251,14 +253,16 @@ Public Class frmBackupERipristino
 " STATS = 10," &
 " CHECKSUM ; " &
 " declare @backupSetId as int " &
-" select @backupSetId = position from msdb..backupset where database_name=N'BelbeRel' and backup_set_id=(select max(backup_set_id) from msdb..backupset where database_name=N'BelbeRel' ) " &
-" if @backupSetId is null begin raiserror(N'Verify failed. Backup information for database ''BelbeRel'' not found.', 16, 1) end " &
+" select @backupSetId = position from msdb..backupset where database_name=@NomeArchivio and backup_set_id=(select max(backup_set_id) from msdb..backupset where database_name=@NomeArchivio ) " &
+" if @backupSetId is null begin raiserror(N'Verify failed. Backup information for database not found.', 16, 1) end " &
 " RESTORE VERIFYONLY FROM  DISK ='" & Replace(strFileBackup, "'", "''") & "' WITH  FILE = @backupSetId,  NOUNLOAD,  NOREWIND " &
 " ALTER DATABASE [" & Replace(strNomeArchivio, "]", "]]") & "] SET MULTI_USER; "
             Dim command As SqlCommand = New SqlCommand(strSQLBackup, Connection)
+            command.Parameters.AddWithValue("@NomeArchivio", strNomeArchivio)
             command.ExecuteNonQuery()
             numBackupArchiviEseguiti += 1
             Connection.Close()
+            End Using
             Me.Cursor = Cursors.Default
             Me.Cursor = Cursors.WaitCursor
 
@@ -290,12 +294,12 @@ Public Class frmBackupERipristino
             Connection.Close()
             Return cnt
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
     Sub AttachDb(ByVal strNomeArchivio As String, ByVal strConn As String)
         If verificaDatabaseCollegato(strNomeArchivio, strConn) = 1 Then Exit Sub
-        Dim Connection As SqlConnection = New SqlConnection(strConn)
+        Using Connection As SqlConnection = New SqlConnection(strConn)
         Connection.Open()
         Dim strPath1 As String = My.Application.Info.DirectoryPath & "\Database\"
         GestSecurity(strPath1)
@@ -306,14 +310,16 @@ Public Class frmBackupERipristino
         Dim command As SqlCommand = New SqlCommand(strsql2, Connection)
         command.ExecuteReader()
         Connection.Close()
+        End Using
     End Sub
     Public Sub DetachDb(strNomeArchivio As String, strConn As String)
-        Dim Connection As SqlConnection = New SqlConnection(strConn)
+        Using Connection As SqlConnection = New SqlConnection(strConn)
         Connection.Open()
         Dim strsql2 As String = "USE [master]" & "EXEC master.dbo.sp_detach_db @dbname = N'" & Replace(strNomeArchivio, "'", "''") & "' "
         Dim command As SqlCommand = New SqlCommand(strsql2, Connection)
         command.ExecuteReader()
         Connection.Close()
+        End Using
     End Sub
     Sub GestSecurity(ByVal DirectoryName As String)
         Dim DirectoryInfo As DirectoryInfo = New DirectoryInfo(DirectoryName)
@@ -354,10 +360,9 @@ Public Class frmBackupERipristino
         Try
             Dim Connection As SqlConnection = New SqlConnection(strConnStringDb)
             Connection.Open()
-            Dim strSQLBackup As String = "USE [master] CREATE LOGIN [GarsaviaBackupSQL] WITH PASSWORD=N'<SQL_PASSWORD>' MUST_CHANGE, DEFAULT_DATABASE=[master], CHECK_EXPIRATION=ON, CHECK_POLICY=ON "
+            Dim strSQLBackup As String = "USE [master] CREATE LOGIN [GarsaviaBackupSQL] WITH PASSWORD=N'Aa!" & Guid.NewGuid().ToString("N") & "' MUST_CHANGE, DEFAULT_DATABASE=[master], CHECK_EXPIRATION=ON, CHECK_POLICY=ON "
             strSQLBackup = strSQLBackup & " EXEC master..sp_addsrvrolemember @loginame = N'GarsaviaBackupSQL', @rolename = N'bulkadmin'"
             strSQLBackup = strSQLBackup & " EXEC master..sp_addsrvrolemember @loginame = N'GarsaviaBackupSQL', @rolename = N'dbcreator'"
-            strSQLBackup = strSQLBackup & " EXEC master..sp_addsrvrolemember @loginame = N'GarsaviaBackupSQL', @rolename = N'sysadmin'"
             strSQLBackup = strSQLBackup & " GRANT AUTHENTICATE SERVER TO [GarsaviaBackupSQL] "
             strSQLBackup = strSQLBackup & " GRANT CONNECT SQL TO [GarsaviaBackupSQL]"
             strSQLBackup = strSQLBackup & " GRANT CREATE ANY DATABASE TO [GarsaviaBackupSQL] "

@@ -102,7 +102,7 @@ Public Class frmWaiting
             Return intconta
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Function
@@ -111,7 +111,7 @@ Public Class frmWaiting
 
         If verificaDatabaseCollegato(strNomeArchivio, strConn) = 1 Then Exit Sub
 
-        Dim conn As New SqlConnection(strConn)
+        Using conn As New SqlConnection(strConn)
         conn.Open()
 
         Dim sql As String
@@ -128,12 +128,13 @@ Public Class frmWaiting
         Dim cmd As SqlCommand = New SqlCommand(sql, conn)
         cmd.ExecuteReader()
         conn.Close()
+        End Using
 
     End Sub
 
     Public Sub DetachDb(ByVal strNomeArchivio As String, ByVal strConn As String)
 
-        Dim conn As New SqlConnection(strConn)
+        Using conn As New SqlConnection(strConn)
         conn.Open()
 
         Dim sql As String
@@ -144,6 +145,7 @@ Public Class frmWaiting
         cmd.Parameters.AddWithValue("@nomeDb", strNomeArchivio)
         cmd.ExecuteReader()
         conn.Close()
+        End Using
 
     End Sub
 
@@ -153,7 +155,7 @@ Public Class frmWaiting
 
             Dim strSql As String
 
-            Dim sqlConn As New SqlConnection(strConnStringDb)
+            Using sqlConn As New SqlConnection(strConnStringDb)
 
             sqlConn.Open()
             Dim strNomeDb As String = strNomeArchivio.Replace("]", "]]")
@@ -163,15 +165,17 @@ Public Class frmWaiting
             strSql = "ALTER DATABASE [" & strNomeDb &
                                                 "] SET SINGLE_USER WITH ROLLBACK IMMEDIATE;  BACKUP DATABASE [" & strNomeDb & "] TO DISK ='" & strPathSql & "\" & strNomeFile & " WITH  DESCRIPTION = N'Backup Manuale', NOFORMAT, INIT, " &
                                                 "NAME = N'ArchiviBELLARIA - Backup Completo',  SKIP, NOREWIND, NOUNLOAD,  STATS = 10, CHECKSUM ;  " &
-                                                "declare @backupSetId as int  select @backupSetId = position from msdb..backupset where database_name=N'BelbeRel' and backup_set_id=(select max(backup_set_id) from msdb..backupset where database_name=N'BelbeRel' )  " &
-                                                "if @backupSetId is null begin raiserror(N'Verify failed. Backup information for database ''BelbeRel'' not found.', 16, 1) end  " &
+                                                "declare @backupSetId as int  select @backupSetId = position from msdb..backupset where database_name=@nomeDb and backup_set_id=(select max(backup_set_id) from msdb..backupset where database_name=@nomeDb )  " &
+                                                "if @backupSetId is null begin raiserror(N'Verify failed. Backup information for database not found.', 16, 1) end  " &
                                                 "RESTORE VERIFYONLY FROM  DISK ='" & strPathSql & "\" & strNomeFile & " WITH  FILE = @backupSetId,  NOUNLOAD,  NOREWIND  " &
                             "ALTER DATABASE [" & strNomeDb & "] SET MULTI_USER; "
 
             Dim sqlCmd As New SqlCommand(strSql, sqlConn)
+            sqlCmd.Parameters.AddWithValue("@nomeDb", strNomeArchivio)
             sqlCmd.ExecuteNonQuery()
 
             sqlConn.Close()
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
