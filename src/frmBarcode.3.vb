@@ -178,7 +178,7 @@ Partial Public Class frmBarcode
         End If
 
         'ANTEPRIMA TESSERE FIDELITY CARD ******************************************************************
-        If StampaBarcodeOK(_strBArcodeSelezionato, _strDescrizione, _strTaglia, _strColore) = True Then
+        If _StampaEtichetteFidelityCard = True AndAlso StampaBarcodeOK(_strBArcodeSelezionato, _strDescrizione, _strTaglia, _strColore) = True Then
             txtQta.Text = 1
             CreaImmagineBarcode(0, _strBArcodeSelezionato)
         End If
@@ -217,8 +217,9 @@ Partial Public Class frmBarcode
                 If Not UltimoNumeroEAN = ValoreGeneratoEAN Then
                     ' almeno un errore  nel campo barcode trovato 
                     MessageBox.Show("Barcode EAN13 non corretto!", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    ' On a mismatch the method returns after the warning, and bmpTemp keeps
-                    ' whatever image it already held.
+                    ' On a mismatch bmpTemp is cleared and the method returns after the
+                    ' warning.
+                    bmpTemp = Nothing
                     Exit Sub
 
                 Else
@@ -514,14 +515,14 @@ Partial Public Class frmBarcode
             Dim strColore As String = ds.Tables(0).Rows(i).Item("Colore").ToString
 
             If Not ds.Tables(0).Rows(i).Item("IDTaglia") Is System.DBNull.Value Then
-                Dim strIDTaglia As String = ds.Tables(0).Rows(i).Item("IDTaglia")
+                IDTaglia = ds.Tables(0).Rows(i).Item("IDTaglia")
             Else
-                Dim strIDTaglia As String = Nothing
+                IDTaglia = Nothing
             End If
             If Not ds.Tables(0).Rows(i).Item("IDcolore") Is System.DBNull.Value Then
-                Dim strIDcolore As String = ds.Tables(0).Rows(i).Item("IDcolore")
+                IDColore = ds.Tables(0).Rows(i).Item("IDcolore")
             Else
-                Dim strIDcolore As String = Nothing
+                IDColore = Nothing
             End If
 
 
@@ -889,9 +890,9 @@ IgnoraAggiornamentoImmagineBarcode:
         End If
     End Sub
     Private Sub txtQta_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtQta.KeyPress
-        ' Only digits reach the quantity box; unlike the width and height boxes, no exception is
-        ' made for backspace.
-        If Not IsNumeric(e.KeyChar) Then
+        ' Only digits and backspace reach the quantity box, the same rule as for width and
+        ' height.
+        If Not IsNumeric(e.KeyChar) And Asc(e.KeyChar) <> 8 Then
             e.Handled = True
         End If
     End Sub
