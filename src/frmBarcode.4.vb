@@ -331,7 +331,7 @@ Partial Public Class frmBarcode
                 Dim imgHeight As Integer = bmpTemp.Height
 
                 'Zoom factor to display the image
-                Dim zoomFactor As Single
+                Dim zoomFactor As Single = 1.1
                 Try
                     ' The zoom comes from cmbPercIngrBarcode, or 1.1 when the box is empty. A
                     ' failed text conversion is caught and ignored. For example, zoom "2" on a
@@ -359,7 +359,10 @@ Partial Public Class frmBarcode
 
                 ' A new Bitmap is loaded only when the next name differs from the previous one, so
                 ' consecutive copies of the same code reuse the loaded image.
-                If nomiImgs(indiceImg) <> nomiImgs(indiceImg - 1) Then bmpTemp = New Bitmap(nomiImgs(indiceImg))
+                If nomiImgs(indiceImg) <> nomiImgs(indiceImg - 1) Then
+                    bmpTemp.Dispose()
+                    bmpTemp = New Bitmap(nomiImgs(indiceImg))
+                End If
 
                 ' The grid advances across columns, then down rows. With maxColonneDoc 3 and
                 ' maxRigheDoc 2, the sixth image fills the page: the counters reset to 1,1 and
@@ -729,6 +732,7 @@ Partial Public Class frmBarcode
 
             cmbElencoFont.Items.Add(fontFamily.Name)
         Next fontFamily
+        installedFontCollection.Dispose()
 
     End Sub
 
