@@ -225,10 +225,11 @@ Partial Public Class frmBarcode
             Attendere.Close()
 
         Catch ex As Exception
-            ' On any error the cursor is restored and the wait form closed; the exception is
-            ' discarded without a message.
+            ' On any error the cursor is restored and the wait form closed; the exception
+            ' message is then shown to the user.
             Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show(ex.Message, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End Try
     End Sub
