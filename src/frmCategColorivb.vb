@@ -186,14 +186,16 @@ Public Class frmCategColorivb
 
         ' This routine opens its own connection and removes the row by a parameterised ID,
         ' independently of the grid state.
-        Call conn.Open()
+        Try
+            Call conn.Open()
 
-        StrSQL = "DELETE FROM TabCategoriaColori  WHERE ID = @ID"
-        cmd = New SqlClient.SqlCommand(StrSQL, conn)
-        cmd.Parameters.AddWithValue("@ID", intID)
-        cmd.ExecuteNonQuery()
-
-        Call conn.Close()
+            StrSQL = "DELETE FROM TabCategoriaColori  WHERE ID = @ID"
+            cmd = New SqlClient.SqlCommand(StrSQL, conn)
+            cmd.Parameters.AddWithValue("@ID", intID)
+            cmd.ExecuteNonQuery()
+        Finally
+            Call conn.Close()
+        End Try
 
     End Sub
 
@@ -357,7 +359,7 @@ Public Class frmCategColorivb
             ' widens that to the whole row.
             For Each rowM In dgGrid.Rows
                 If dgGrid.Rows(myRig).Cells("col_ID").Value = UltimoID Then
-                    dgGrid(dgGrid.Columns("col_CategoriaColore").Index, myRig).Selected = True
+                    dgGrid.CurrentCell = dgGrid(dgGrid.Columns("col_CategoriaColore").Index, myRig)
                 End If
                 myRig += 1
             Next
@@ -481,7 +483,7 @@ Public Class frmCategColorivb
                 ' conversion. On an exception the message goes to the console and the function
                 ' returns its default 0.
                 If cmd.ExecuteScalar Is DBNull.Value Then
-                    SQL_UltimoIDCategoriaColore = CInt(MyID = 0)
+                    SQL_UltimoIDCategoriaColore = 0
                     Exit Function
                 End If
                 MyID = CInt(cmd.ExecuteScalar)
