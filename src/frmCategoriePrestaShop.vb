@@ -13,7 +13,8 @@ Imports Bukimedia.PrestaSharp.Factories
 ''' each fill first asks the service for the Italian language id, so names are shown in that
 ''' language. The grid is fetched again whenever the filter text changes, a category is deleted on
 ''' the shop, or one is added through frmAddCategoria. Conferma writes the main category into
-''' ARTICOLI and replaces the article's rows in TabPshopCategorie with the ticked grid rows.
+''' ARTICOLI and replaces the article's rows in TabPshopCategorie with the ticked grid rows; with a
+''' filter, only the rows of the listed categories are replaced.
 ''' </summary>
 Public Class frmCategoriePrestaShop
     ''' <summary>
@@ -265,17 +266,21 @@ Public Class frmCategoriePrestaShop
             'memorizza la categoria principale l'articolo
             cl._sql_comando("UPDATE ARTICOLI SET [IDCategoriaECommerce] = '" & idCategDefault & "' WHERE IDArticolo = '" & SqlText(_idArticolo) & "'", "")
             cl._sql_comando("UPDATE ARTICOLI SET [CategoriaEcommerce] = '" & SqlText(CategDefault) & "' WHERE IDArticolo = '" & SqlText(_idArticolo) & "'", "")
-            'elimina le categorie precedentemente selezionate
-            cl._sql_comando("DELETE FROM TabPshopCategorie WHERE IDArticolo = '" & SqlText(_idArticolo) & "'", "")
+            'elimina le categorie precedentemente selezionate (con un filtro, solo quelle elencate)
+            If txtFiltraPerCategoria.Text.Trim.Length = 0 Then cl._sql_comando("DELETE FROM TabPshopCategorie WHERE IDArticolo = '" & SqlText(_idArticolo) & "'", "")
             For Each row As DataGridViewRow In dgCategorie.Rows
-                If Convert.ToBoolean(row.Cells("colCategSelect").Value) Then
-                    Dim idCategoria As String
-                    Dim CategDescr As String
+                Dim idCategoria As String
+                Dim CategDescr As String
 
-                    idCategoria = Convert.ToString(row.Cells("id_category").Value)
-                    CategDescr = Convert.ToString(row.Cells("name").Value)
+                idCategoria = Convert.ToString(row.Cells("id_category").Value)
+                CategDescr = Convert.ToString(row.Cells("name").Value)
+                If txtFiltraPerCategoria.Text.Trim.Length <> 0 Then cl._sql_comando("DELETE FROM TabPshopCategorie WHERE IDArticolo = '" & SqlText(_idArticolo) & "' AND name = '" & SqlText(CategDescr) & "'", "")
+                If Convert.ToBoolean(row.Cells("colCategSelect").Value) Then
                     'inserimento su TABELLA tabPshopCategorie
-                    AddCategoria(Convert.ToInt32(_idArticolo), idCategoria, CategDescr)
+                    If AddCategoria(Convert.ToInt32(_idArticolo), idCategoria, CategDescr) = 0 Then
+                        MessageBox.Show("Errore durante il salvataggio della categoria " & CategDescr, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
 
                 End If
             Next
@@ -304,11 +309,12 @@ Public Class frmCategoriePrestaShop
         connString = GetConnectionString()
         Using conn As SqlConnection = New SqlConnection(connString)
 
-            Dim query As String = "INSERT INTO TabPshopCategorie (IDArticolo, id_category, name)VALUES (@IDArticolo, @id_category, @name)"
+            Dim query As String = "INSERT INTO TabPshopCategorie (IDArticolo, id_category, name)VALUES (@IDArticolo, @id_category, @name); SET @ID = SCOPE_IDENTITY()"
             Using comm As SqlCommand = New SqlCommand(query, conn)
                 comm.Parameters.AddWithValue("@IDArticolo", idArticolo)
                 comm.Parameters.AddWithValue("@id_category", idCategoria)
                 comm.Parameters.AddWithValue("@name", descrizione)
+                comm.Parameters.Add("@ID", System.Data.SqlDbType.Int).Direction = System.Data.ParameterDirection.Output
 
                 Try
                     conn.Open()
@@ -372,7 +378,7 @@ Public Class frmCategoriePrestaShop
 
         If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\SyncPrestashop\Parametri.xml") = True Then
 
-            Dim xmlDoc = XElement.Load("SyncPrestashop\Parametri.xml")
+            Dim xmlDoc = XElement.Load(My.Application.Info.DirectoryPath & "\SyncPrestashop\Parametri.xml")
 
             Dim AccountDetails = From Phoneno In xmlDoc.Elements("account")
                                  Where Phoneno.Element("id") = myAccout

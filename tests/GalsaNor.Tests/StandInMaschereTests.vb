@@ -128,4 +128,43 @@ Public Class StandInMaschereTests
             Assert.Empty(r.Testi)
         End Using
     End Sub
+    ' PrestaShop: an article linked to two categories, then confirmed again with the grid filtered to
+    ' one of them, keeps the link to the category the filter hides.
+    <Fact>
+    Public Sub CategoriePrestaShopFiltrateConservanoLeAltre()
+        Dim parametri = <accounts><account><id>1</id><descrizione>http://127.0.0.1/shop/api</descrizione><WSKey>CHIAVETEST</WSKey></account></accounts>
+        Dim files = {My.Application.Info.DirectoryPath & "/SyncPrestashop", Environment.CurrentDirectory}.Select(Function(c) IO.Path.Combine(c, "Parametri.xml")).ToList()
+        For Each file In files
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
+            parametri.Save(file)
+        Next
+        Dim suffisso = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim nomi = {"Alfa T51 " & suffisso, "Beta T51 " & suffisso}
+        Dim id = ArticoliMagazzinoTests.RegistraArticolo("PSC-T51", "Articolo shop T51", "", 1, 0)
+        Dim collegate = Function() cl._DataSet("SELECT name FROM TabPshopCategorie WHERE IDArticolo = '" & id & "' ORDER BY name", "TabPshopCategorie").Tables(0).Rows.Cast(Of DataRow)().Select(Function(x) CStr(x("name"))).ToArray()
+        Using r As New RispostaModali, proprietario As New Form
+            For Each nome In nomi
+                Using agg As New GalsaNor.frmAddCategoria With {._idCategOwner = 2, ._categOwner = "Home"}
+                    agg.Show()
+                    Trova(Of TextBox)(agg, "txtTestInsCategoria").Text = nome
+                    Trova(Of Button)(agg, "btnConferma").PerformClick()
+                End Using
+            Next
+            For Each filtro In {"", nomi(0)}
+                Using f As New GalsaNor.frmCategoriePrestaShop With {._idArticolo = CStr(id), .Owner = proprietario}
+                    f.Show()
+                    Trova(Of ComboBox)(f, "cmgCategDefault").Text = "Home"
+                    Trova(Of TextBox)(f, "txtFiltraPerCategoria").Text = filtro
+                    For Each riga In Trova(Of DataGridView)(f, "dgCategorie").Rows.Cast(Of DataGridViewRow)().Where(Function(x) nomi.Contains(CStr(x.Cells("name").Value)))
+                        riga.Cells("colCategSelect").Value = True
+                    Next
+                    Trova(Of Button)(f, "btnConferma").PerformClick()
+                End Using
+                Assert.Equal(nomi, collegate())
+            Next
+            Assert.Empty(r.Testi)
+        End Using
+        cl._sql_comando("DELETE FROM TabPshopCategorie WHERE IDArticolo = '" & id & "'", "")
+        files.ForEach(Sub(file) IO.File.Delete(file))
+    End Sub
 End Class
