@@ -220,16 +220,16 @@ Public Class frmCodFiscale
                 ' consonants, mostly the vowels; example ROSA has consonants RS, leftover OA,
                 ' result RSO.
                 Parte1CodiceFiscale = PulisciStringa(txtCognome.Text, FunCognome)
-                Parte1CodiceFiscale = FunCognome.Substring(0, 2).ToString & Parte1CodiceFiscale(0).ToString
+                Parte1CodiceFiscale = FunCognome.Substring(0, 2).ToString & (Parte1CodiceFiscale & "X")(0).ToString
             Case 1
                 Parte1CodiceFiscale = PulisciStringa(txtCognome.Text, FunCognome)
-                Parte1CodiceFiscale = FunCognome.Substring(0, 1).ToString & Parte1CodiceFiscale(0).ToString
+                Parte1CodiceFiscale = FunCognome.Substring(0, 1).ToString & (Parte1CodiceFiscale & "XX").Substring(0, 2).ToString
             ' A surname with no consonants falls back to its raw text, padded with X up to three
             ' letters.
             Case 0
                 Parte1CodiceFiscale = txtCognome.Text
                 Select Case Parte1CodiceFiscale.Length
-                    Case 3, Is > 4
+                    Case 3, Is > 3
                         Parte1CodiceFiscale = Parte1CodiceFiscale.Substring(0, 3).ToString
                     Case 2
                         Parte1CodiceFiscale = Parte1CodiceFiscale.Substring(0, 2).ToString & "X"
@@ -241,7 +241,7 @@ Public Class frmCodFiscale
         End Select
 
         'CONTROLLO NUMERO VOCALI NEL NOME
-        If FunNome.Length > 2 Then
+        If FunNome.Length > 0 Then
             For I = 0 To FunNome.Length - 1
                 For II = 0 To ArrayVocali.Length - 1
                     FunNome = FunNome.ToString.Replace(ArrayVocali(II).ToString, "")
@@ -277,15 +277,15 @@ Public Class frmCodFiscale
                 Dim refactor As Array = FunNome.ToArray
                 StringNome = PulisciStringa(UCase(txtNome.Text), FunNome)
                 If StringNome.Length > 0 Then
-                    Parte1CodiceFiscale = Parte1CodiceFiscale & refactor(0).ToString & StringNome(0).ToString & StringNome(1).ToString
+                    Parte1CodiceFiscale = Parte1CodiceFiscale & refactor(0).ToString & (StringNome & "X").Substring(0, 2).ToString
                 Else
-                    Parte1CodiceFiscale = Parte1CodiceFiscale & refactor(0).ToString & "X"
+                    Parte1CodiceFiscale = Parte1CodiceFiscale & refactor(0).ToString & "XX"
                 End If
 
             ' No consonants: the raw name text is used and padded with X as for the surname.
             Case 0
                 Select Case txtNome.TextLength
-                    Case 3, Is > 4
+                    Case 3, Is > 3
                         Parte1CodiceFiscale += txtNome.Text.Substring(0, 3).ToString
                     Case 2
                         Parte1CodiceFiscale += txtNome.Text.Substring(0, 2).ToString & "X"

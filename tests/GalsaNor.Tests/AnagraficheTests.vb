@@ -289,4 +289,21 @@ Public Class AnagraficheTests
         Assert.Equal("Bologna", cl.sqlScalar_str("SELECT ComuneNascita FROM ANAGRAFICA WHERE Codice = 'TIMP-1'"))
         Assert.Equal(5D, cl._sqlScalar_dec("SELECT Sconto FROM ANAGRAFICA WHERE Codice = 'TIMP-1'"))
     End Sub
+
+    ' Job: the tax code of short surnames and names (frmCodFiscale): consonants come first, then vowels, then X up to
+    ' three letters, for a two-consonant surname, a one-consonant surname and a two-letter name.
+    <Fact>
+    Public Sub CodiceFiscaleDiCognomiENomiBrevi()
+        Dim f As New frmCodFiscale
+        f.Show()
+        Try
+            For Each p In {New String() {"Fo", "Ed", "15/03/1980", "M", "ROM", "ROMA", "FOXDEX80C15H501P"},
+                           New String() {"Rea", "Mario", "15/03/1980", "M", "ROM", "ROMA", "REAMRA80C15H501N"},
+                           New String() {"Ng", "Mario", "15/03/1980", "M", "ROM", "ROMA", "NGXMRA80C15H501Z"}}
+                Assert.Equal(p(6), CodiceFiscale(f, p))
+            Next
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class
