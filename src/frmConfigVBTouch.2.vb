@@ -46,9 +46,8 @@ Partial Public Class frmConfigVBTouch
         Else
             cmbModRegCassa.Text = Mod_CreaFileConfig._LeggiModelloECR()
         End If
-        ' The port combo ends up holding whatever the stored COM port value is, whichever branch
-        ' ran above.
-        cmbPortaCom.Text = Mod_CreaFileConfig._PortaCOM_ECR()
+        ' A stored COM port replaces the default port; with none stored the default stays.
+        If VerificaLunghezzaNulla.Len2(Mod_CreaFileConfig._PortaCOM_ECR()) <> 0 Then cmbPortaCom.Text = Mod_CreaFileConfig._PortaCOM_ECR()
         ' The stored cash register ID is trimmed so padding in the configuration value does not
         ' reach the text box.
         txtIDCassa.Text = Trim(Mod_CreaFileConfig._IdentificativoCASSA())
@@ -285,7 +284,7 @@ Partial Public Class frmConfigVBTouch
 
         ' Only clicks on the enable column act. Clicks on the name column leave the value and the
         ' configuration unchanged.
-        If _colonna = dgElenco.Rows(_riga).Cells("col_Abilita").ColumnIndex Then
+        If e.RowIndex >= 0 AndAlso _colonna = dgElenco.Rows(_riga).Cells("col_Abilita").ColumnIndex Then
             Dim flag As Boolean, TitoloRiga As String
             ' The check is flipped by hand rather than left to the checkbox cell. Under late-bound
             ' comparison, a cell whose value is still Nothing compares equal to False, so the
