@@ -61,6 +61,8 @@ Public Class frmConfigWMS
             dread.Close()
         Catch ex As Exception
 
+        Finally
+            If con IsNot Nothing Then con.Dispose()
         End Try
     End Sub
 
@@ -71,15 +73,19 @@ Public Class frmConfigWMS
     ''' </summary>
     Public Sub connection()
         con = New SqlConnection("Data Source=" & Trim(cmbserver.Text) & ";Database=Master;integrated security=SSPI;")
-        con.Open()
-        cmbdatabase.Items.Clear()
-        cmd = New SqlCommand("select * from sysdatabases", con)
-        dread = cmd.ExecuteReader
-        While dread.Read()
-            ' Column 0 of sysdatabases is the database name.
-            cmbdatabase.Items.Add(dread.Item(0))
-        End While
-        dread.Close()
+        Try
+            con.Open()
+            cmbdatabase.Items.Clear()
+            cmd = New SqlCommand("select * from sysdatabases", con)
+            dread = cmd.ExecuteReader
+            While dread.Read()
+                ' Column 0 of sysdatabases is the database name.
+                cmbdatabase.Items.Add(dread.Item(0))
+            End While
+            dread.Close()
+        Finally
+            con.Dispose()
+        End Try
     End Sub
 
     ''' <summary>
