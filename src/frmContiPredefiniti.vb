@@ -73,6 +73,7 @@ Public Class frmContiPredefiniti
             NewStato.txtDescrizione.Text = dgElenco.Item("DescrizioneConto", Numrecord).Value
             NewStato.lblOperazioneAssociata.Text = dgElenco.Item("OperazioneAssociata", Numrecord).Value
             NewStato.ShowDialog()
+            NewStato.Dispose()
         End If
     End Sub
 
@@ -81,7 +82,7 @@ Public Class frmContiPredefiniti
             Dim RowIndex As Integer = dgElenco.CurrentRow.Index
             Dim currCol = dgElenco.CurrentCell.ColumnIndex
             ' The editor opens only when the clicked cell is in the colModifica column.
-            If dgElenco.Rows(RowIndex).Cells("colModifica").ColumnIndex = currCol Then
+            If e.RowIndex >= 0 AndAlso dgElenco.Rows(RowIndex).Cells("colModifica").ColumnIndex = currCol Then
                 Call ModificaInRiga(RowIndex)
             End If
         End If
