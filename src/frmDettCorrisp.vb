@@ -204,7 +204,11 @@ Public Class frmDettCorrisp
         ' Both boxes only accept a comma as decimal separator, because their KeyPress handlers
         ' turn '.' into ','. Convert.ToDecimal then parses with the current culture.
         If Len2(txtImporto.Text) <> 0 Then impCorrisp = Convert.ToDecimal(txtImporto.Text)
-        If Len2(txtPercProvv.Text) <> 0 Then percProvv = Convert.ToDecimal(txtPercProvv.Text)
+        If Len2(txtPercProvv.Text) <> 0 AndAlso Not Decimal.TryParse(txtPercProvv.Text, percProvv) Then
+            MessageBox.Show("Provvigione inserita non valida", "Provvigione Agente non valida", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            txtPercProvv.Focus()
+            Exit Sub
+        End If
         If Len2(txtIDAgente.Text) <> 0 Then intIDAgente = Convert.ToInt32(txtIDAgente.Text)
 
         If impCorrisp = 0 Then
@@ -221,6 +225,7 @@ Public Class frmDettCorrisp
             ' The returned id of the new ledger row is saved on the commission row. The grid's
             ' delete handler removes the commission through that same id.
             Dim id As Integer = INSERISCI_MOVIMENTI()
+            If id = 0 Then Exit Sub
             If intIDAgente <> 0 Then
                 Dim strNumFattDocPagam As String = "Corrispettivi del " & dataOperazione.Value.ToString("dd/MM/yyyy")
                 Dim ProvvDaPagare As Boolean = False
@@ -492,9 +497,9 @@ Public Class frmDettCorrisp
             If .KeyChar = "." Then AscVal = 44
 
             If txtImporto.TextLength = 0 And AscVal = 44 Then AscVal = 0
-            ' A leading comma is already refused above, so an existing comma is always at index 1
-            ' or more. For example, in "12,5" a new ',' finds index 2 and is dropped.
-            If AscVal = 44 And txtImporto.Text.IndexOf(",") > 0 Then AscVal = 0
+            ' A new comma is dropped whenever the text already holds one, at any index, including
+            ' 0. For example, in "12,5" a new ',' finds index 2 and is dropped.
+            If AscVal = 44 And txtImporto.Text.IndexOf(",") >= 0 Then AscVal = 0
             .KeyChar = Chr(AscVal)
         End With
     End Sub
@@ -778,7 +783,7 @@ Public Class frmDettCorrisp
             If .KeyChar = "." Then AscVal = 44
 
             If txtPercProvv.TextLength = 0 And AscVal = 44 Then AscVal = 0
-            If AscVal = 44 And txtPercProvv.Text.IndexOf(",") > 0 Then AscVal = 0
+            If AscVal = 44 And txtPercProvv.Text.IndexOf(",") >= 0 Then AscVal = 0
             .KeyChar = Chr(AscVal)
         End With
     End Sub
