@@ -29,6 +29,7 @@ Public Class frmDettProduzione
             dgMovimenti.DataMember = "MovimentazioneArticoli"
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
