@@ -66,10 +66,14 @@ Public Class frmDownloadAgg
       W.Credentials = New NetworkCredential(strUsername, strPass)
 
       'Controllo se la cartella esiste
-      If Not Directory.Exists(percorso) Then
-         Directory.CreateDirectory(percorso)
+      Dim cartella As String = percorso
+      If String.Equals(Path.GetFileName(percorso), nomefile, StringComparison.OrdinalIgnoreCase) Then
+         cartella = Path.GetDirectoryName(percorso)
       End If
-      percorso = Path.Combine(percorso, nomefile)
+      If Not Directory.Exists(cartella) Then
+         Directory.CreateDirectory(cartella)
+      End If
+      percorso = Path.Combine(cartella, nomefile)
       W.DownloadFileAsync(New Uri(URL & "\" & nomefile), percorso)
       btnCancel.Enabled = True
       btnDownload.Enabled = False
@@ -84,8 +88,8 @@ Public Class frmDownloadAgg
 
    Private Sub W_DownloadProgressChanged(sender As Object, e As DownloadProgressChangedEventArgs) Handles W.DownloadProgressChanged
       lblStatus.Text = String.Format("Bytes ricevuti: {0} {3}Dimensione file: {1} {3}Progresso: {2:N0}%", FormattaDimensione(e.BytesReceived), FormattaDimensione(e.TotalBytesToReceive), e.ProgressPercentage, Environment.NewLine)
-      ProgressBar1.Maximum = CInt(e.TotalBytesToReceive)
-      ProgressBar1.Value = CInt(e.BytesReceived)
+      ProgressBar1.Maximum = 100
+      ProgressBar1.Value = Math.Min(Math.Max(e.ProgressPercentage, 0), 100)
    End Sub
 
    Private Sub W_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles W.DownloadFileCompleted
@@ -130,7 +134,7 @@ Public Class frmDownloadAgg
       percorso = My.Application.Info.DirectoryPath & "\" & "UpdatePShop.exe.txt"
       Dim nomefile As String = "UpdatePShop.exe.txt"
       ' il file viene salvato nel percorso di installazione del programma
-      Dim localName As String = nomefile
+      Dim localName As String = percorso
 
       If Not File.Exists(localName) Then
          Dim url1 As New Uri(URL)
