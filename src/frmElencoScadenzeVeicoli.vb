@@ -63,9 +63,9 @@ Public Class frmElencoScadenzeVeicoli
         Dim intN_GiorniAllaScad As Integer
         ' An empty box is treated as 0 days and the 0 is written back, so the label and the box
         ' agree.
-        If VerificaLunghezzaNulla.Len2(txtInsGiorniAllaScad.Text) Then
-            intN_GiorniAllaScad = txtInsGiorniAllaScad.Text
+        If VerificaLunghezzaNulla.Len2(txtInsGiorniAllaScad.Text) AndAlso Integer.TryParse(txtInsGiorniAllaScad.Text, intN_GiorniAllaScad) Then
         Else
+            ' Text that is not a valid Integer is also treated as 0.
             intN_GiorniAllaScad = 0
             txtInsGiorniAllaScad.Text = intN_GiorniAllaScad
         End If
@@ -177,14 +177,16 @@ Public Class frmElencoScadenzeVeicoli
 
         strSQL = "DELETE FROM ElencoScadenzeVeicoli " &
                  " WHERE IDScadenzaVeicolo = @IDScadenzaVeicolo"
-        Dim cn As New SqlConnection(DB_connessione.GetConnectionString)
-        cn.Open()
-        Dim myCmd As New SqlCommand(strSQL, cn)
-        myCmd.Parameters.AddWithValue("@IDScadenzaVeicolo", intIDScadSelez)
-        intRetValLEFT_Fornit = myCmd.ExecuteNonQuery
+        Using cn As New SqlConnection(DB_connessione.GetConnectionString)
+            cn.Open()
+            Using myCmd As New SqlCommand(strSQL, cn)
+                myCmd.Parameters.AddWithValue("@IDScadenzaVeicolo", intIDScadSelez)
+                intRetValLEFT_Fornit = myCmd.ExecuteNonQuery
+            End Using
 
-        'Verifica x vedere se è stato eliminato il record
-        cn.Close()
+            'Verifica x vedere se è stato eliminato il record
+            cn.Close()
+        End Using
 
         ' The grid reloads only when a row was actually removed, so deleting N rows runs N
         ' reloads.
