@@ -11,8 +11,8 @@ Public Class frmElencoVeicoli
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Set by the caller; when False and the owner is frmNuovaSpedizione, the pick goes to
-    ''' _VeicoloSelezionato, otherwise to _VeicoloSelezionatoRimorchio.
+    ''' Set by the caller; when the owner is frmNuovaSpedizione, the pick goes to
+    ''' _VeicoloSelezionato if False, otherwise to _VeicoloSelezionatoRimorchio.
     ''' </summary>
     Public IsTrailer As Boolean
 
@@ -98,11 +98,13 @@ Public Class frmElencoVeicoli
                     ' The vehicle row goes first, then its deadlines in a separate command;
                     ' FiltraDati then reloads both grid and count.
                     Dim sqlce As String = "DELETE FROM TabVeicoli  WHERE IDVeicolo = '" & intIDVeicolo & "'"
-                    Dim cn As New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
-                    cn.Open()
-                    Dim cmd As New SqlClient.SqlCommand(sqlce, cn)
-                    cmd.ExecuteNonQuery()
-                    cn.Close()
+                    Using cn As New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
+                        cn.Open()
+                        Using cmd As New SqlClient.SqlCommand(sqlce, cn)
+                            cmd.ExecuteNonQuery()
+                        End Using
+                        cn.Close()
+                    End Using
                     '-----------------------------------------------------------------------------------------------------------
                     cl._sql_comando("DELETE FROM ElencoScadenzeVeicoli WHERE IDVeicolo = '" & intIDVeicolo & "'", "")
                     Me.FiltraDati()
@@ -153,12 +155,12 @@ Public Class frmElencoVeicoli
         If dgElencoVeicoli.Rows.Count <> 0 Then
             Dim curRow As Integer = dgElencoVeicoli.CurrentRow.Index
             Dim _Id As Integer = dgElencoVeicoli.Item("col_IDVeicolo", curRow).Value
-            ' Both branches cast the owner to frmNuovaSpedizione, so that form must have set
-            ' itself as Owner; this form closes after handing over the ID.
-            If Me.Owner.Name = "frmNuovaSpedizione" And IsTrailer = False Then
+            ' Both branches require the owner to be frmNuovaSpedizione; this form closes after
+            ' handing over the ID.
+            If TypeOf Me.Owner Is frmNuovaSpedizione AndAlso IsTrailer = False Then
                 Dim mdiCL As frmNuovaSpedizione = DirectCast(Me.Owner, frmNuovaSpedizione)
                 mdiCL._VeicoloSelezionato(_Id)
-            Else
+            ElseIf TypeOf Me.Owner Is frmNuovaSpedizione Then
                 Dim mdiCL As frmNuovaSpedizione = DirectCast(Me.Owner, frmNuovaSpedizione)
                 mdiCL._VeicoloSelezionatoRimorchio(_Id)
             End If
