@@ -287,12 +287,13 @@ ELIMINA_BARCODE:
             End If
 
         Catch ex As Exception
+            MessageBox.Show("Errore durante l'operazione sul codice a barre: " & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
     ''' <summary>
     ''' Deletes one BARCODE_VARIANTI row on its own connection, using a parameterised ID. Errors are
-    ''' shown and swallowed, so the caller always goes on to clear the ARTICOLI barcode.
+    ''' shown and rethrown, so the caller clears the ARTICOLI barcode only after a successful delete.
     ''' </summary>
     Private Sub EliminaRecordByID(id As Integer)
         Dim strsql = "DELETE FROM BARCODE_VARIANTI WHERE ID = @ID"
@@ -307,6 +308,7 @@ ELIMINA_BARCODE:
             End Using
         Catch ex As Exception
             MessageBox.Show("Errore durante l'eliminazione: " & ex.Message)
+            Throw
         End Try
     End Sub
 
