@@ -6,8 +6,8 @@ Imports System.Text
 ''' Backs the voucher management window, where a filter panel drives two grids: the voucher list and
 ''' the documents that used each voucher. Every filter change (barcode text, customer picked through
 ''' dlgAnagrafica or the customer list) reloads whichever grid is visible, and the voucher list is
-''' always reloaded when its page is shown again. The documents grid is loaded once, the first time
-''' its page is shown, and after that only by the refresh button or a filter change.
+''' always reloaded when its page is shown again. The documents grid is loaded when its page is shown
+''' after the voucher list was reloaded or a load failed, and otherwise by the refresh button or a filter change.
 ''' FIltraElencoBuoni keeps the loaded DataSet in _dsPerStampa, so the list print and the barcode
 ''' labels always work on the rows currently displayed. Residual balances are recomputed per
 ''' voucher, written to TabRegBuonoAcquisti.TotaleResiduoIvato and copied into the grid cell.
@@ -73,7 +73,7 @@ Public Class frmGestioneBuoni
     ''' Recomputes the residual for every row of the TabRegBuonoAcquisti table in the given DataSet.
     ''' Each result is saved to the database, then the matching grid row (found by IDBuono) is
     ''' updated. IDBuono and IDCodiceIva must be non-null, because Convert.ToInt32 throws on DBNull.
-    ''' There is no Try here, so an error stops the loop and the updates already executed stay
+    ''' There is no Catch here, so an error stops the loop and the updates already executed stay
     ''' saved.
     ''' </summary>
     Public Sub CalcolaSaldoResiduoBuono(_ds As DataSet)
@@ -103,8 +103,11 @@ Public Class frmGestioneBuoni
             cmd.Parameters.AddWithValue("@TotaleResiduoIvato", decTotale)
             cmd.Parameters.AddWithValue("@IDBuono", intBuono)
             cmd.Connection.Open()
-            cmd.ExecuteNonQuery()
-            cmd.Connection.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                cmd.Connection.Close()
+            End Try
 
             ' Aggiornare il saldo del residuo nella griglia dgElencoBuoni
             For Each row As DataGridViewRow In dgElencoBuoni.Rows
@@ -121,7 +124,7 @@ Public Class frmGestioneBuoni
 
     ''' <summary>
     ''' Does the same recomputation as CalcolaSaldoResiduoBuono, but walks the grid rows by index
-    ''' instead of a DataSet. Any exception ends the loop silently: rows before the failing one are
+    ''' instead of a DataSet. Any exception ends the loop and is reported: rows before the failing one are
     ''' already saved, and the rows after it are left unchanged.
     ''' </summary>
     Public Sub Calcola_SaldoResiduoBuono()
@@ -152,15 +155,18 @@ Public Class frmGestioneBuoni
                 cmd.Parameters.AddWithValue("@TotaleResiduoIvato", decTotale)
                 cmd.Parameters.AddWithValue("@IDBuono", intBuono)
                 cmd.Connection.Open()
-                cmd.ExecuteNonQuery()
-                cmd.Connection.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    cmd.Connection.Close()
+                End Try
 
                 dgElencoBuoni("colTotaleResiduoIvato", y).Value = decTotale
 
                 y += 1
             End While
 
-            ' There is no Finally, so the cursor reset and the wait-window close are repeated in
+            ' The outer Try has no Finally, so the cursor reset and the wait-window close are repeated in
             ' the Catch.
             Me.Cursor = Cursors.Default
             Attendere.Close()
@@ -168,6 +174,7 @@ Public Class frmGestioneBuoni
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show("Errore durante il calcolo del residuo: " & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -200,8 +207,11 @@ Public Class frmGestioneBuoni
             cmd.Parameters.AddWithValue("@TotaleResiduoIvato", decTotale)
             cmd.Parameters.AddWithValue("@IDBuono", intBuono)
             cmd.Connection.Open()
-            cmd.ExecuteNonQuery()
-            cmd.Connection.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                cmd.Connection.Close()
+            End Try
             dgElencoBuoni("colTotaleResiduoIvato", contaRigheDaIns).Value = decTotale
 
 
@@ -211,6 +221,7 @@ Public Class frmGestioneBuoni
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show("Errore durante il calcolo del residuo: " & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -231,7 +242,7 @@ Public Class frmGestioneBuoni
 
         TabElencoBuoni.SelectedTab = TabPageDocumentiCorrelati
         ' Moves the underline bar under "Documenti Correlati". Selecting this page triggers the
-        ' one-time documents load in TabElencoBuoni_SelectedIndexChanged.
+        ' documents load in TabElencoBuoni_SelectedIndexChanged.
         PanelBTnPanel.Location = New Point(PanelDocumentiCorrelati.Location.X, PanelBTnPanel.Location.Y)
 
     End Sub
@@ -622,6 +633,7 @@ Public Class frmGestioneBuoni
 
         ' Assumes the editing control is a TextBox; DirectCast throws for any other editor. Hooks
         ' the key filter so grid cells cannot be typed into.
+        RemoveHandler DirectCast(e.Control, TextBox).KeyPress, AddressOf TextBox_KeyPress
         AddHandler DirectCast(e.Control, TextBox).KeyPress, AddressOf TextBox_KeyPress
 
     End Sub
@@ -648,8 +660,8 @@ Public Class frmGestioneBuoni
     End Sub
 
     ''' <summary>
-    ''' Set after the first documents load so that later page switches do not query again. Filter
-    ''' changes and the refresh button reload explicitly.
+    ''' Set after a successful documents load and cleared whenever the voucher list reloads, so page
+    ''' switches query again only then. Filter changes and the refresh button reload explicitly.
     ''' </summary>
     Dim datiCaricati As Boolean = False
 
@@ -658,7 +670,6 @@ Public Class frmGestioneBuoni
         If TabElencoBuoni.SelectedTab Is TabPageDocumentiCorrelati Then
             If Not datiCaricati Then
                 Await FIltraElencoDocumentiBuoniAsync()
-                datiCaricati = True
             End If
 
             ' The refresh button only makes sense on the documents page, because the voucher list
@@ -688,6 +699,8 @@ Public Class frmGestioneBuoni
 
             Me.Cursor = Cursors.WaitCursor
             Attendere.Show()
+
+            datiCaricati = False
 
             Dim whereClauseBuilder As New System.Text.StringBuilder
 
@@ -790,7 +803,7 @@ Public Class frmGestioneBuoni
                 whereClauseBuilder.ToString.Substring(0) & " " &
                 " ORDER BY TabDocumenti.DataDocumento DESC"
 
-            Dim cn As New SqlConnection(GetConnectionString())
+            Using cn As New SqlConnection(GetConnectionString())
             Dim sqlDaStampe = New SqlDataAdapter(strSQL, cn)
             Dim dsDocumentiVenita = New DataSet
 
@@ -814,6 +827,8 @@ Public Class frmGestioneBuoni
             dgElencoDocumentiBuoni.AutoGenerateColumns = False
             dgElencoDocumentiBuoni.DataSource = dsDocumentiVenita
             dgElencoDocumentiBuoni.DataMember = "TabRegBuonoAcquisti"
+            datiCaricati = True
+            End Using
 
         Catch ex As Exception
             MessageBox.Show("Errore durante il caricamento dei documenti: " & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -902,7 +917,8 @@ Public Class frmGestioneBuoni
 
             End If
 
-        Catch
+        Catch ex As Exception
+            MessageBox.Show("Errore durante la selezione del cliente: " & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub

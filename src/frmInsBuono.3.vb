@@ -728,13 +728,14 @@ Partial Public Class frmInsBuono
         Dim sql = "SELECT * FROM  TabRegBuonoAcquisti " & _
                     "WHERE IDAnagrafica ='" & inIdAnagrafica & "'" & _
                     "ORDER BY Data DESC"
-        Dim CN As New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
-        Dim da As New SqlClient.SqlDataAdapter(sql, CN)
         Dim ds As New DataSet
+        Using CN As New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
+        Dim da As New SqlClient.SqlDataAdapter(sql, CN)
 
         CN.Open()
         da.Fill(ds, "TabRegBuonoAcquisti")
         CN.Close()
+        End Using
 
         ' With automatic columns turned off, each designer column must be bound to a column name
         ' from TabRegBuonoAcquisti, or it stays empty.
