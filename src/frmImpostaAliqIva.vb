@@ -22,8 +22,8 @@ Public Class frmImpostaAliqIva
 
         intElementoSel = 0
         visCodiciIva(Me)
-        PopolaAliIVa()
         valoreCodiceIVA = cmbCodiceIVA.Text
+        PopolaAliIVa()
 
         If intElementoSel = 0 Or intElementoSel = 0 Then
             If Len2(cmbCodiceIVA.Text) = 0 Then
