@@ -1444,7 +1444,8 @@ Public Class FrmEsportaDocXDatev
     ''' <summary>
     ''' Returns the trimmed Codice of the first TabRifCodici row matching the WHERE text, or "" when
     ''' none matches; the query runs a second time to read the value. If opening or querying fails,
-    ''' the error is swallowed and Nothing is returned, which concatenates as empty text in the CSV.
+    ''' the connection is closed, the error is swallowed and Nothing is returned, which concatenates
+    ''' as empty text in the CSV.
     ''' The WHERE text is inserted as given, so values inside it must already be quoted.
     ''' </summary>
     Public Function RecuperaCodiciRIferimento(ByVal Where As String) As String
@@ -1464,6 +1465,8 @@ Public Class FrmEsportaDocXDatev
             strValue = Str
         Catch ex As Exception
 
+        Finally
+            cnRif.Close()
         End Try
 
         Return strValue
@@ -1532,7 +1535,7 @@ Public Class FrmEsportaDocXDatev
     ''' </summary>
     Public Sub AggiornaTabParametri()
 
-        Dim cnAlt As New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
+        Using cnAlt As New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
         cnAlt.Open()
         Dim ComandoSQL As String = "IF NOT EXISTS " &
                                  "(SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = '" & "TAB_PARAMETRI" & "' AND COLUMN_NAME = '" & "CodCausale" & "') " &
@@ -1547,6 +1550,7 @@ Public Class FrmEsportaDocXDatev
         Dim Cmd As New SqlClient.SqlCommand(ComandoSQL, cnAlt)
         Cmd.ExecuteReader()
         cnAlt.Close()
+        End Using
     End Sub
 
     ''' <summary>

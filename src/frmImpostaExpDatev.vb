@@ -30,16 +30,16 @@ Public Class frmImpostaExpDatev
         txtCodRegIVA.Text = cl.sqlScalar_str("SELECT CodRegIva FROM TAB_PARAMETRI")
         txtCodRegIvaCessCompens.Text = cl.sqlScalar_str("SELECT CodRegIvaCessCompens FROM TAB_PARAMETRI")
 
-        ' Each code is a row of TabRifCodici keyed by Oggetto. The read filters only on Oggetto,
-        ' while AggiornaCodiciCausaliDatev also requires Riferimento = 'DATEV'. The key
+        ' Each code is a row of TabRifCodici keyed by Oggetto. The read filters on
+        ' Riferimento = 'DATEV' and Oggetto, as AggiornaCodiciCausaliDatev does. The key
         ' CodCausaleRegFattCaricoMag is saved but never loaded, because it mirrors the
         ' supplier-invoice code.
-        txtCodCausalefatt.Text = RecuperaCodiciRIferimento("WHERE Oggetto = 'CodCausaleFA'")
-        txtCodCausaleNC.Text = RecuperaCodiciRIferimento("WHERE Oggetto = 'CodCausaleNC'")
-        txtCodCausalefattSosp.Text = RecuperaCodiciRIferimento("WHERE Oggetto = 'CodCausaleFA_IvaSosp'")
-        txtCodCausaleNCSosp.Text = RecuperaCodiciRIferimento("WHERE Oggetto = 'CodCausaleNC_IvaSosp'")
-        txtCodCausalefRegFatt.Text = RecuperaCodiciRIferimento("WHERE Oggetto = 'CodCausaleRegFattForn'")
-        txtCodCausaleregNC.Text = RecuperaCodiciRIferimento("WHERE Oggetto = 'CodCausaleRegNCForn'")
+        txtCodCausalefatt.Text = RecuperaCodiciRIferimento("WHERE Riferimento = 'DATEV' AND Oggetto = 'CodCausaleFA'")
+        txtCodCausaleNC.Text = RecuperaCodiciRIferimento("WHERE Riferimento = 'DATEV' AND Oggetto = 'CodCausaleNC'")
+        txtCodCausalefattSosp.Text = RecuperaCodiciRIferimento("WHERE Riferimento = 'DATEV' AND Oggetto = 'CodCausaleFA_IvaSosp'")
+        txtCodCausaleNCSosp.Text = RecuperaCodiciRIferimento("WHERE Riferimento = 'DATEV' AND Oggetto = 'CodCausaleNC_IvaSosp'")
+        txtCodCausalefRegFatt.Text = RecuperaCodiciRIferimento("WHERE Riferimento = 'DATEV' AND Oggetto = 'CodCausaleRegFattForn'")
+        txtCodCausaleregNC.Text = RecuperaCodiciRIferimento("WHERE Riferimento = 'DATEV' AND Oggetto = 'CodCausaleRegNCForn'")
 
         ' The deferred-VAT flag lives on the AZIENDA row of the current company, not in
         ' TAB_PARAMETRI. That is why it is saved separately in btnSalvaCodCausali_Click.
@@ -92,8 +92,8 @@ Public Class frmImpostaExpDatev
             cmd2.Parameters.AddWithValue("@CodRegIva", strRegIva)
             cmd2.Parameters.AddWithValue("@CodRegIvaCessCompens", strRegIvaCessCompens)
 
-            ' A failing open or update is only shown in a message box and not rethrown, so
-            ' execution still reaches the confirmation message after the Using block.
+            ' A failing open or update is shown in a message box and the method then returns
+            ' without reaching the confirmation message after the Using block.
             Try
                 conn.Open()
                 Dim rowsAffected As Integer = cmd2.ExecuteNonQuery()
@@ -102,6 +102,7 @@ Public Class frmImpostaExpDatev
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                Exit Sub
             End Try
         End Using
 
@@ -115,7 +116,7 @@ Public Class frmImpostaExpDatev
     ''' </summary>
     Sub AggiornaTabParametri()
 
-        Dim cn As New SqlConnection(GetConnectionString)
+        Using cn As New SqlConnection(GetConnectionString)
         cn.Open()
 
         Dim strSQL As String
@@ -129,6 +130,7 @@ Public Class frmImpostaExpDatev
         Dim cmd3 As New SqlCommand(strSQL, cn)
         cmd3.ExecuteReader()
         cn.Close()
+        End Using
     End Sub
 
 
@@ -391,7 +393,7 @@ Public Class frmImpostaExpDatev
     ''' <summary>
     ''' Returns the trimmed Codice of the first row matching the given clause. The argument is
     ''' appended after a space and must therefore start with WHERE. If opening or querying fails,
-    ''' the empty Catch leaves the result as Nothing, and the assigned text box ends up empty.
+    ''' the connection is closed and the exception is passed on to the caller.
     ''' </summary>
     Function RecuperaCodiciRIferimento(Where As String) As String
         Dim app
@@ -420,7 +422,9 @@ Public Class frmImpostaExpDatev
 
             RecuperaCodiciRIferimento = app
         Catch ex As Exception
-
+            Throw
+        Finally
+            cn.Close()
         End Try
 #Enable Warning BC42016 ' Conversione implicita da "Object" a "String".
     End Function
