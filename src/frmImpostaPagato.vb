@@ -33,6 +33,10 @@ Public Class frmImpostaPagato
     ''' loop it holds the last processed ID.
     ''' </summary>
     Public _intIDpag As Integer
+    ''' <summary>
+    ''' Outcome of the last Modificapagamento call; _ConfermaPagato sets it to True before starting.
+    ''' </summary>
+    Private bitModificaRiuscita As Boolean = True
 
 
     ''' <summary>
@@ -272,6 +276,7 @@ Public Class frmImpostaPagato
                     If dtDataVersAssegno Is Nothing Then
                         MessageBox.Show("La data di versamento dell'assegno non è valida.", "Errore di inserimento data", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         txtDataVersAssegno.Focus()
+                        bitModificaRiuscita = False
                         Exit Sub
                     End If
                 End If
@@ -285,6 +290,7 @@ Public Class frmImpostaPagato
             ' intAnnoDocumento to that date's year.
             If bitStatoPagamento = True AndAlso dataPagamento Is Nothing Then
                 MessageBox.Show("La data di pagamento non è valida.", "Modifica pagamento", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                bitModificaRiuscita = False
                 Exit Sub
             ElseIf dataPagamento IsNot Nothing Then
                 intAnnoDocumento = dataPagamento.Value.Year
@@ -382,6 +388,7 @@ Public Class frmImpostaPagato
             End If
         Catch ex As Exception
             MessageBox.Show("Errore durante l'aggiornamento del pagamento e del saldo documento." & vbCrLf & ex.Message, "Modifica pagamento", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            bitModificaRiuscita = False
         End Try
     End Sub
 
@@ -574,6 +581,7 @@ Public Class frmImpostaPagato
 
             ' Provisional year; it is overwritten once the real payment date is known.
             intAnnoDocumento = dataOperazione.Year
+            bitModificaRiuscita = True
 
             ' The combo values are the defaults; the multi-selection branches below may replace
             ' them.
@@ -647,12 +655,14 @@ Public Class frmImpostaPagato
                                 ImportoSaldato = @ImportoSaldato, ImportoResiduo = @ImportoResiduo 
                                 WHERE IDPagamento = @IDPagamento AND IDDocumento = @IDDocumento", New Dictionary(Of String, Object) From {{"@Saldato", bitImpostaStatoPag}, {"@DataPagamento", Mod_SqlDataHelper.DbDateValue(dtDataPagamento)}, {"@AccreditoIn", strAccreditoIn}, {"@ImportoSaldato", decRataSaldata}, {"@ImportoResiduo", 0}, {"@TipoPagamento", strTipoPagamento}, {"@IDDocumento", intIDDoc}, {"@IDPagamento", intIDPag}})
 
-                        ' Marks the document settled with this installment's amount, a residual of
-                        ' 0 and the payment date as its saldo date.
-                        VariabiliGlobali.cl.UpdateQuery("UPDATE TabDocumenti 
-                                SET TotaleSaldato = @TotaleSaldato, TotaleSaldoResiduo = @TotaleSaldoResiduo, Pagato = @Pagato,
-                                        DataSaldoDoc = @DataSaldoDoc
-                                WHERE IDDocumento = @IDDocumento", New Dictionary(Of String, Object) From {{"@TotaleSaldato", decRataSaldata}, {"@TotaleSaldoResiduo", 0}, {"@Pagato", bitImpostaStatoPag}, {"@DataSaldoDoc", Mod_SqlDataHelper.DbDateValue(dtDataPagamento)}, {"@IDDocumento", intIDDoc}})
+                        ' Recomputes the document totals as Modificapagamento does, and sets the
+                        ' payment date as its saldo date only when the document ends up paid.
+                        Dim dsDocPag As DataSet = ModSQL_TabPagamenti.SQL_DSTabPagamenti("AND IDPagamento = " & intIDPag, Nothing)
+                        Dim decImportoDocumento As Decimal = Mod_SqlDataHelper.DbDecimal(dsDocPag.Tables(0).Rows(0).Item("ImportoDocumento"))
+                        Modulo_AggiornaSaldoTotali.SQL_AggiornaTotaleSaldatoNeiDoc(Mod_SqlDataHelper.DbInteger(dsDocPag.Tables(0).Rows(0).Item("TipoDocumento")), intIDDoc, decImportoDocumento)
+                        If VariabiliGlobali.cl.sqlScalar_bit("SELECT Pagato FROM TabDocumenti WHERE IDDocumento = " & intIDDoc) = True Then
+                            Modulo_AggiornaSaldoTotali.SQL_AggiornaDataSaldoTotNeiDoc(intIDDoc, decImportoDocumento, dtDataPagamento.Value)
+                        End If
 
                         ' The journal entry is linked to the new detail row and carries the
                         ' residual amount, not the full installment.
@@ -682,6 +692,8 @@ Public Class frmImpostaPagato
                     End If
                 End If
             End If
+
+            If Not bitModificaRiuscita Then Return False
 
             Return True
         Catch ex As Exception

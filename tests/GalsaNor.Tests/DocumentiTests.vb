@@ -553,4 +553,40 @@ Public Class DocumentiTests
             Assert.NotNull(Parametri_StampaFACC_SkTrasporto(id, "FACC", False, 0))
         End Using
     End Sub
+
+    ' Job: the rest of a partly paid installment settled in frmImpostaPagato (as Form_RiepilogoSaldo opens it for one row)
+    ' on an invoice whose second installment is still open: the invoice counts the settled installment only and stays unpaid.
+    <Fact>
+    Public Sub SaldoRataConAccontoLasciaApertaLaFattura()
+        Using r As New RispostaModali
+            cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, TipoContatto) VALUES ('TDOC Due Rate', 1)")
+            Dim idAnag = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA", Nothing)
+            Dim idDoc = RegistraTestata(2, "FIMM", idAnag, "TDOC Due Rate", 9432, 1000D, 0D)
+            Dim idPag = SQL_RegistraPagamenti(0, "Contanti", New Date(2026, 4, 10), 600D, False, True, False, 2, "Fattura", idDoc, "TDOC",
+                                              New Date(2026, 3, 10), 1000D, idAnag, "TDOC Due Rate", "Cassa", Nothing, 200D, 400D, 390, False,
+                                              0, 0, "", "", 1, False, "", "Contanti", Nothing, False, False)
+            SQL_RegistraPagamenti(0, "Contanti", New Date(2026, 5, 10), 400D, False, True, False, 2, "Fattura", idDoc, "TDOC",
+                                  New Date(2026, 3, 10), 1000D, idAnag, "TDOC Due Rate", "Cassa", Nothing, 400D, 0D, 390, False,
+                                  0, 0, "", "", 1, False, "", "Contanti", Nothing, False, False)
+            Ins_TabPagamentiDettagliPerSaldo(idPag, New Date(2026, 4, 1), "Acconto / Contanti", 400D, idDoc)
+            Dim selezione As New Collection
+            selezione.Add(idPag)
+            Dim f As New frmImpostaPagato
+            f.PopolaTipoPagamentoFattPA()
+            f.cmbTipoPagamento.Text = Nothing
+            f._intIDpag = idPag
+            f.CollectionPagSelect = selezione
+            f.ImpostaPerSingoloPagamento()
+            f.Show()
+            f.opzRataSaldata.Checked = True
+            f.cmbAccreditoIn.Text = "Cassa"
+            If f.cmbTipoPagamento.Text = "" Then f.cmbTipoPagamento.SelectedIndex = 0
+            f.btnConfermaPagato.PerformClick()
+            Assert.Empty(r.Testi)
+            Dim doc = cl._DataSet("SELECT * FROM TabDocumenti WHERE IDDocumento = " & idDoc, "TabDocumenti").Tables(0).Rows(0)
+            Assert.Equal(600D, CDec(doc("TotaleSaldato")))
+            Assert.Equal(400D, CDec(doc("TotaleSaldoResiduo")))
+            Assert.False(CBool(doc("Pagato")))
+        End Using
+    End Sub
 End Class
