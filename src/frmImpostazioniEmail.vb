@@ -246,7 +246,7 @@ Public Class frmImpostazioniEmail
                 cmd.ExecuteNonQuery()
 
                 ' Acquisizione ID Account appena inserito
-                Dim strSql As String = "SELECT MAX(IDServerPosta) AS UltimoID FROM TabServerEmail "
+                Dim strSql As String = "SELECT @@IDENTITY AS UltimoID"
                 Dim cmd2 As New SqlClient.SqlCommand(strSql, conn)
                 Dim Ultimoid = cmd2.ExecuteScalar()
                 Me.intIDServerPosta = Ultimoid
@@ -380,7 +380,7 @@ Public Class frmImpostazioniEmail
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show("Errore: " & ex.Message, "attenzione", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
     End Sub
@@ -578,6 +578,8 @@ Public Class frmImpostazioniEmail
             MsgBox("Errore invio mail: " & ex.Message, MsgBoxStyle.Exclamation, "attenzione")
         Finally
             StatoInvio.Close()
+            MailRilevata.Dispose()
+            SmtpEmail.Dispose()
         End Try
 
 
