@@ -135,8 +135,13 @@ Public Class frmInsBtnArt
 
         ' A stored name whose file is gone blanks the picture instead of throwing.
         If File.Exists(strPathFileImmagine) Then
-            Dim bmp As Bitmap = New Bitmap(strPathFileImmagine)
+            Dim bmp As Bitmap
+            Using src As New Bitmap(strPathFileImmagine)
+                bmp = New Bitmap(src)
+            End Using
+            Dim oldImg As Image = ctrImgArticolo.Image
             ctrImgArticolo.Image = bmp
+            If oldImg IsNot Nothing Then oldImg.Dispose()
         Else
             ctrImgArticolo.Image = Nothing
         End If
@@ -208,6 +213,7 @@ Public Class frmInsBtnArt
                 Me.lblMsgProdottoAssociato.Visible = True
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -324,6 +330,7 @@ Public Class frmInsBtnArt
                         valPrzListino10 = val
                 End Select
             End While
+            dr.Close()
 
 
             ' An article may sit on only one button. Any existing row for it stops the insert and
@@ -337,6 +344,9 @@ Public Class frmInsBtnArt
                 Inserisci_ARTICOLI_POS_VB(intIDcateg, intIDartSelez, bitCategPos, bitArticoloPos, strDescrArticolo, intIDPulsante, _
                     valPrzListino1, valPrzListino2, valPrzListino3, valPrzListino4, valPrzListino5, valPrzListino6, _
                     valPrzListino7, valPrzListino8, valPrzListino9, valPrzListino10)
+                If cl._sqlScalar_int("SELECT COUNT (*) FROM ARTICOLI_POS_VB  WHERE IDArticolo = '" & intIDartSelez & "'", Nothing) = 0 Then
+                    Exit Sub
+                End If
 
             Else
                 MessageBox.Show("Prodotto già associato a un altro tasto!", "Errore associazione prodotto", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -346,7 +356,7 @@ Public Class frmInsBtnArt
         End If
 
         ' Reached after the rename or after the insert call. The insert shows its own errors in a
-        ' message box and returns normally, so this line runs in both cases.
+        ' message box and returns normally; a row still missing afterwards leaves the window open.
         _VBancoTastoScelta = btnAssegnaTasto.Tag
         Me.Close()
 
