@@ -53,7 +53,8 @@ Partial Public Class frmInsBuono
 
             Exit Sub
 
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -173,17 +174,17 @@ Partial Public Class frmInsBuono
 
     ''' <summary>
     ''' Prepares the form for a customer not yet in the registry. The combo text survives the
-    ''' pulisci call because pulisci doesn't touch the combo, and the fields are unlocked last.
+    ''' pulisci call because pulisci doesn't touch the combo, and the fields are unlocked before focus is set.
     ''' </summary>
     Sub NuovoNominativo()
 
-        txtCognome.Focus()
         cmbTipologiaSoggetto.Text = "Persona Fisica"
         txtIDAnagrafica.Text = Nothing
         _intIDAnagrafica = Nothing
         pulisci()
         FiltraTipologiaNominativo()
         AttivaScritturaTextBox()
+        txtCognome.Focus()
 
     End Sub
 
