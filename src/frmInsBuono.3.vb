@@ -117,13 +117,13 @@ Partial Public Class frmInsBuono
             Next
 
             ' Picking a municipality from the list always sets the country to the description
-            ' stored for ISO code IT. Any exception in this handler is swallowed, and the fields
-            ' keep whatever they held when it occurred.
+            ' stored for ISO code IT. Any exception in this handler is reported to the user.
             Dim strIT As String = Trim(SQL_DescrizioneInTab_CodiciISOStati("WHERE CodISO = 'IT'"))
             Me.txtNazione.Text = strIT
 
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "ATTENZIONE", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
 
         End Try
@@ -155,6 +155,7 @@ Partial Public Class frmInsBuono
             Me.txtNazione.Text = strNazione
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "ATTENZIONE", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -274,8 +275,7 @@ Partial Public Class frmInsBuono
         '****************************'VERIFICA CODICE FISCALE**********************************
         Dim intCheck As Integer
         ' Comparing a string with Nothing in VB treats Nothing as an empty string. The check
-        ' therefore runs whenever the box is not empty. If it is empty, the link keeps its
-        ' previous visibility.
+        ' therefore runs whenever the box is not empty. If it is empty, the link is hidden.
         If VerificaLunghezzaNulla.Len2(Trim(Me.txtCFCL.Text)) <> 0 Or Me.txtCFCL.Text <> Nothing Then
 
             Dim strCheckCodFisc As String
@@ -295,6 +295,10 @@ Partial Public Class frmInsBuono
 
 
             End If
+
+        Else
+
+            lnk_visAnagrConUgualeCF_piva.Visible = False
 
         End If
 
@@ -325,6 +329,8 @@ Partial Public Class frmInsBuono
                 lnk_visAnagrConUgualeCF_piva1.Visible = False
 
             End If
+        Else
+            lnk_visAnagrConUgualeCF_piva1.Visible = False
         End If
     End Sub
 
