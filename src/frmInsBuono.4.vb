@@ -614,6 +614,7 @@ Partial Public Class frmInsBuono
     ''' </summary>
     Private Sub dgDettagli_EditingContgdfrolShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles dgElencoBuoniCliente.EditingControlShowing
         Dim CurrentTextBox As TextBox = CType(e.Control, TextBox)
+        RemoveHandler CurrentTextBox.KeyPress, AddressOf TextBox_KeyPress
         AddHandler CurrentTextBox.KeyPress, AddressOf TextBox_KeyPress
     End Sub
 
