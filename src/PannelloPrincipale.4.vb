@@ -206,7 +206,9 @@ Partial Public Class PannelloPrincipale
 
                 GC.Collect()
                 GC.WaitForPendingFinalizers()
+                MessageBox.Show(ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Application.Exit()
+                Return ""
             End Try
         End Using
 
@@ -231,7 +233,7 @@ Partial Public Class PannelloPrincipale
 
             Catch ex As Exception
                 connessione.Close()
-                Return 0
+                Throw
             End Try
 
         End Using
@@ -239,7 +241,7 @@ Partial Public Class PannelloPrincipale
     End Function
     Public Sub AggiornaPAthENomeDbInTabAzienda(strNomeArchivioPrincipale As String, intIDAziendaCorr As Integer, strConnBelbeRel As String)
 
-        Dim conn As New SqlConnection(strConnBelbeRel)
+        Using conn As New SqlConnection(strConnBelbeRel)
         conn.Open()
 
         Dim strSQL As String = "UPDATE AZIENDA   SET [PathDB] =  @PathDB," _
@@ -249,8 +251,9 @@ Partial Public Class PannelloPrincipale
         Dim cmd As New SqlCommand(strSQL, conn)
         cmd.Parameters.AddWithValue("@PathDB", If(strConnBelbeRel, ""))
         cmd.Parameters.AddWithValue("@NomeArchivio", If(strNomeArchivioPrincipale, ""))
-        cmd.ExecuteReader()
+        cmd.ExecuteNonQuery()
         conn.Close()
+        End Using
 
     End Sub
 
@@ -442,6 +445,7 @@ Partial Public Class PannelloPrincipale
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show(ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
