@@ -198,7 +198,7 @@ Public Class PathStrConnessione
 
 
             ' scrittura dati nella tabella Azienda
-            Dim conn As New SqlClient.SqlConnection(GetConnectionString())
+            Using conn As New SqlClient.SqlConnection(GetConnectionString())
             conn.Open()
 
             ' The subquery picks the first company. If AZIENDA is empty, MIN returns NULL, no row
@@ -212,6 +212,7 @@ Public Class PathStrConnessione
             da.Parameters.AddWithValue("@NomeArchivio", nomeFileDatabase)
             Dim dr As SqlDataReader = da.ExecuteReader
             conn.Close()
+            End Using
         Catch ex As Exception
 
         End Try
@@ -483,10 +484,10 @@ Public Class PathStrConnessione
     End Function
 
     Private Sub btnConfermaConnLibera_Click(sender As Object, e As EventArgs) Handles btnConfermaConnLibera.Click
-        ' Any string shorter than 100 characters is rejected, so a 60-character string gets the
-        ' "Stringa non valida" message. Unlike Applica stringa, this button only copies the string
+        ' An empty string gets the "Stringa non valida" message. Unlike Applica stringa, this
+        ' button only copies the string
         ' into the display box and saves nothing.
-        If Len2(txtStringaLibera.Text) = 0 Or Len2(txtStringaLibera.Text) < 100 Then
+        If Len2(txtStringaLibera.Text) = 0 Then
             MessageBox.Show("Stringa non valida!", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
             txtStringaLibera.Focus()
             Return
