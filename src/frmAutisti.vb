@@ -15,8 +15,8 @@ Public Class frmAutisti
     Dim VoceSelezionata As Boolean
     ''' <summary>
     ''' Decides what the Salva button does: True means InserisciModificaRiga inserts a new driver,
-    ''' False means it updates the current one. Nuovo, Load and FiltraRecord set it to True;
-    ''' RowEnter sets it to False.
+    ''' False means it updates the current one. Nuovo and Load set it to True, and FiltraRecord
+    ''' does so when the grid has no current row; RowEnter sets it to False.
     ''' </summary>
     Dim Registra As Boolean
     Dim CampiOK As Boolean
@@ -125,8 +125,8 @@ Public Class frmAutisti
         dgGrid.AutoGenerateColumns = False
         dgGrid.DataSource = dt
 
-        ' After rebinding, the form is put back into insert mode.
-        Registra = True
+        ' After rebinding, the form goes back to insert mode only when no row is current.
+        If dgGrid.CurrentRow Is Nothing Then Registra = True
 
     End Sub
 
@@ -239,7 +239,12 @@ Public Class frmAutisti
         cnt = dgGrid.Rows.Count
         ' Column 1 is used instead of column 0 because colIDAutista is hidden, and a hidden cell
         ' cannot become the current cell.
-        dgGrid.CurrentCell = dgGrid.Item(1, cnt - 1)
+        For i As Integer = 0 To cnt - 1
+            If Convert.ToString(dgGrid.Item("colIDAutista", i).Value) = Convert.ToString(UltimoID) Then
+                dgGrid.CurrentCell = dgGrid.Item(1, i)
+                Exit For
+            End If
+        Next
 
     End Sub
 
