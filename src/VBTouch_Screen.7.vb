@@ -638,12 +638,12 @@ MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Y
 
         Else
 
-            intNumRigaSelezionata = dgDettagli.CurrentCell.RowIndex
-            dgDettagli.Item(nCol_Descrizione, intNumRigaSelezionata).Selected = True
-            dgDettagli.CurrentRow.Selected = True
             If dgDettagli.CurrentCell Is Nothing Then
                 MessageBoxAutoClose.Show("Riga non selezionata", "Attenzione")
             Else
+                intNumRigaSelezionata = dgDettagli.CurrentCell.RowIndex
+                dgDettagli.Item(nCol_Descrizione, intNumRigaSelezionata).Selected = True
+                dgDettagli.CurrentRow.Selected = True
 
                 If dgDettagli.CurrentRow.Selected = False Then
                     MessageBoxAutoClose.Show("Riga non selezionata", "Attenzione")

@@ -189,4 +189,25 @@ Public Class VenditaBancoTests
         End Using
     End Sub
 
+    ' Job: "Elimina riga" on the till with rows but no current cell removes nothing (the row is not selected).
+    <Fact>
+    Public Sub EliminaRigaSenzaCellaCorrente()
+        Using r As New RispostaModali
+            Dim articolo = PreparaArticolo("TVB-E1")
+            Dim f As New VBTouch_Screen
+            Try
+                f.ValorizzaNumCol()
+                f.Inizializza(8)
+                f.NuovoDocumento()
+                f.Show()
+                f.VerificaTipologiaArt(articolo, 1, 1, False, 0D)
+                Assert.Equal(1, f.dgDettagli.RowCount)
+                f.dgDettagli.CurrentCell = Nothing
+                f.EliminaRiga()
+                Assert.Equal(1, f.dgDettagli.RowCount)
+            Finally
+                f.Dispose()
+            End Try
+        End Using
+    End Sub
 End Class
