@@ -269,7 +269,9 @@ Partial Public Class VBTouch_Screen
         intAnnoDocumento = Convert.ToInt32(DataDoc.Value.Year)
         Dim StrPrefNumDoc As String
         StrPrefNumDoc = If(VF2.Len2(cmbNr2.Text) = 0, "", Trim(cmbNr2.Text))
-        txtNumDoc.Text = SQL_NuovoNumeroDoc(intAnnoDocumento, StrPrefNumDoc, intTipoDocumento)
+        If Registra = True Then
+            txtNumDoc.Text = SQL_NuovoNumeroDoc(intAnnoDocumento, StrPrefNumDoc, intTipoDocumento)
+        End If
         ' The label shows the DataDoc year with a leading slash, next to the number.
         txtNumerazAnno.Text = "/" & Convert.ToString(intAnnoDocumento)
 

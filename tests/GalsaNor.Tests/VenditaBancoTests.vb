@@ -210,4 +210,34 @@ Public Class VenditaBancoTests
             End Try
         End Using
     End Sub
+
+    ' Job: a registered sale recalled on the till (SQLVIsualizzaDocumento, as "Ultima vendita" does) keeps its own number
+    ' when the user leaves the date field (DataDoc.Validated); only a new sale draws a fresh number there.
+    <Fact>
+    Public Sub VenditaRichiamataTieneIlNumero()
+        Using r As New RispostaModali
+            Dim articolo = PreparaArticolo("TVB-N1")
+            Dim f As New VBTouch_Screen
+            Try
+                f.ValorizzaNumCol()
+                f.Inizializza(8)
+                f.NuovoDocumento()
+                f.Show()
+                f.VerificaTipologiaArt(articolo, 1, 1, False, 0D)
+                f.cmbPagamento.SelectedValue = 9701
+                f.Registra_ModificaDocumento(0)
+                Dim id = CInt(f.txtIDFattura.Text)
+                Assert.True(id > 0, String.Join(" | ", r.Testi))
+                Dim numero = cl.sqlScalar_str("SELECT NumeroDocumento FROM TabDocumenti WHERE IDDocumento = " & id).Trim()
+
+                f.NuovoDocumento()
+                f.SQLVIsualizzaDocumento(id)
+                Assert.Equal(numero, f.txtNumDoc.Text.Trim())
+                GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.DataDoc, {EventArgs.Empty})
+                Assert.Equal(numero, f.txtNumDoc.Text.Trim())
+            Finally
+                f.Dispose()
+            End Try
+        End Using
+    End Sub
 End Class
