@@ -63,7 +63,9 @@ Partial Public Class frmConfigVBTouch
         End If
 
         Dim NumPulsanti As Integer
-        NumPulsanti = Me.txtNumPulsanti.Text
+        If Not Integer.TryParse(Me.txtNumPulsanti.Text, NumPulsanti) Then
+            Exit Sub
+        End If
         If Mod_CreaFileConfig._NumPulsantiInVB() = NumPulsanti Then
             Exit Sub
         End If
@@ -74,7 +76,7 @@ Partial Public Class frmConfigVBTouch
     ''' <summary>
     ''' Opens the payment-method picker for slot 1, copies the chosen ID and a label of at most 17
     ''' characters into the slot, then saves it. Slots 2 to 4 repeat this with their own controls.
-    ''' Any exception is swallowed, so a failure leaves the slot as it was or only partly updated.
+    ''' Any exception is shown in a message box; a failure leaves the slot as it was or only partly updated.
     ''' </summary>
     Private Sub btnModPagPredef1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModPagPredef1.Click
 
@@ -134,6 +136,7 @@ Partial Public Class frmConfigVBTouch
             ' them.
             Upd_Pulsante1()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -189,6 +192,7 @@ Partial Public Class frmConfigVBTouch
 
             Upd_Pulsante2()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -242,6 +246,7 @@ Partial Public Class frmConfigVBTouch
 
             Upd_Pulsante3()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -296,6 +301,7 @@ Partial Public Class frmConfigVBTouch
 
             Upd_Pulsante4()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
