@@ -17,7 +17,7 @@ Partial Public Class Carico
         If Len2(txtQtà.Text) = 0 Then
             num = 0
         Else
-            num = Convert.ToDecimal(txtQtà.Text)
+            If Not Decimal.TryParse(txtQtà.Text, num) Then num = 0
         End If
 
         txtQtà.Text = String.Format("{0:N}", num)
@@ -110,13 +110,13 @@ Partial Public Class Carico
     Private Sub btnMagazzino_Click(sender As System.Object, e As System.EventArgs) Handles btnMagazzino.Click
         intElementoSel = 0
         visTabMagazzini()
-
+        Dim intIDMagPrec As Integer = intIDMagazzino
         PopolaCmbMagazzino()
 
         ' A nonzero selection is applied and intElementoSel is reset to 0 so later lookups do not
-        ' reuse it. A zero selection is passed through as is.
+        ' reuse it. With no selection the previous warehouse is put back.
         If intElementoSel = 0 Or intElementoSel = Nothing Then
-            cmbMagazzino.SelectedValue = intElementoSel
+            cmbMagazzino.SelectedValue = intIDMagPrec
         Else
             cmbMagazzino.SelectedValue = intElementoSel
             intElementoSel = 0
@@ -229,9 +229,9 @@ Partial Public Class Carico
 
     Sub PopolaCmbMagazzino()
         Dim ds As DataSet = SQL_DSTabMagazzini(Nothing)
-        cmbMagazzino.DataSource = ds.Tables("TabMagazzini")
         cmbMagazzino.DisplayMember = "Magazzino"
         cmbMagazzino.ValueMember = "IDMagazzino"
+        cmbMagazzino.DataSource = ds.Tables("TabMagazzini")
     End Sub
 
     Sub PopolaTipoConto()
@@ -311,11 +311,14 @@ Partial Public Class Carico
     Public Sub SelezionaArticolo(ds As DataSet)
         Dim intCodiceIVA, intcfDett, intIDMagazzinoAssociato As Integer
 
-        ' The default warehouse comes from TAB_PARAMETRI, and warehouse 1 is used when that
-        ' setting is 0.
+        ' Unless the user is bound to a warehouse, the default warehouse comes from TAB_PARAMETRI,
+        ' and warehouse 1 is used when that setting is 0.
+        Dim blnMagUtente As Boolean = MagazzinoAssociatoUtente() <> 0
         Dim codArtPred As Integer = cl._sqlScalar_int("SELECT IDMagazzinoPredef FROM TAB_PARAMETRI", Nothing)
 
-        If codArtPred <> 0 Then
+        If blnMagUtente Then
+            ' the user's warehouse stays selected
+        ElseIf codArtPred <> 0 Then
             cmbMagazzino.SelectedValue = codArtPred
         Else
             cmbMagazzino.SelectedValue = 1
@@ -406,8 +409,9 @@ Partial Public Class Carico
             popolaColori(intIDTaglia)
         End If
 
-        ' An associated warehouse on the item overrides the default chosen above.
-        If intIDMagazzinoAssociato <> 0 Then
+        ' An associated warehouse on the item overrides the default chosen above, unless the user
+        ' is bound to a warehouse.
+        If intIDMagazzinoAssociato <> 0 AndAlso Not blnMagUtente Then
             intIDMagazzino = intIDMagazzinoAssociato
         Else
             intIDMagazzino = cmbMagazzino.SelectedValue

@@ -148,8 +148,8 @@ Partial Public Class Scarica
         Dim strFiltri As String
         strFiltri = "AND IDArticolo = '" & intIDArt & "' "
 
-        ' SelezionaArticolo assigns the warehouse selection again, so the choice made above is
-        ' replaced by the default or by the article's own warehouse.
+        ' SelezionaArticolo assigns the warehouse selection again, so unless the user is bound to a
+        ' warehouse the choice made above is replaced by the default or by the article's own warehouse.
         SelezionaArticolo(SQL_DSArticoli(strFiltri, intIDArt))
     End Sub
 
@@ -172,8 +172,7 @@ Partial Public Class Scarica
     ''' <summary>
     ''' Rewrites the quantity with the "N" format of the current culture, which gives two decimals
     ''' and group separators. For example, 1500 becomes 1.500,00 in an Italian culture. Empty input
-    ''' becomes 0. Text that Convert.ToDecimal cannot parse raises an exception, because no Try
-    ''' surrounds it.
+    ''' becomes 0. Text that cannot be parsed as a number also becomes 0.
     ''' </summary>
     Private Sub txtQtà_LostFocus(sender As Object, e As EventArgs) Handles txtQtà.LostFocus
         WhiteColor(txtQtà)
@@ -182,7 +181,12 @@ Partial Public Class Scarica
         If Len2(txtQtà.Text) = 0 Then
             ContScad = 0
         Else
-            ContScad = Convert.ToDecimal(txtQtà.Text)
+            Dim decQtà As Decimal
+            If Decimal.TryParse(txtQtà.Text, decQtà) Then
+                ContScad = decQtà
+            Else
+                ContScad = 0
+            End If
         End If
         txtQtà.Text = String.Format("{0:N}", ContScad)
     End Sub
@@ -277,9 +281,10 @@ Partial Public Class Scarica
     Private Sub btnMagazzino_Click(sender As Object, e As EventArgs) Handles btnMagazzino.Click
         intElementoSel = 0
         visTabMagazzini()
+        Dim intIDMagPrec As Integer = intIDMagazzino
         Call PopolaCmbMagazzino()
         If intElementoSel = 0 Or intElementoSel = Nothing Then
-            cmbMagazzino.SelectedValue = intElementoSel
+            cmbMagazzino.SelectedValue = intIDMagPrec
         Else
             cmbMagazzino.SelectedValue = intElementoSel
             intElementoSel = 0
@@ -369,9 +374,9 @@ Partial Public Class Scarica
 
         Dim ds As DataSet = SQL_DSTabMagazzini(Nothing)
 
-        cmbMagazzino.DataSource = ds.Tables("TabMagazzini")
         cmbMagazzino.DisplayMember = "Magazzino"
         cmbMagazzino.ValueMember = "IDMagazzino"
+        cmbMagazzino.DataSource = ds.Tables("TabMagazzini")
 
     End Sub
 
@@ -447,8 +452,8 @@ Partial Public Class Scarica
                     If SQL_VerEsistenzaCodArtCheIniziaPer(Trim(txtCodArticolo.Text)) = True Then
                         visElencoArticoli_Small(Me, 0, Trim(txtCodArticolo.Text), Nothing, 0)
                         Dim Filtri As String
-                        Filtri = "AND IDArticolo = '" & intIDArticolo & "' "
                         intIDArticolo = intElementoSel
+                        Filtri = "AND IDArticolo = '" & intIDArticolo & "' "
                         txtIDArticolo.Text = intIDArticolo
                         SelezionaArticolo(SQL_DSArticoli(Filtri, intIDArticolo))
                     End If
@@ -467,10 +472,13 @@ Partial Public Class Scarica
     ''' intIDTipologiaArt.
     ''' </summary>
     Public Sub SelezionaArticolo(ds As DataSet)
-        ' Any warehouse selected before the call is replaced here by the default warehouse, or by
-        ' ID 1 when the default is 0.
+        ' Unless the user is bound to a warehouse, any warehouse selected before the call is
+        ' replaced here by the default warehouse, or by ID 1 when the default is 0.
+        Dim blnMagUtente As Boolean = MagazzinoAssociatoUtente() <> 0
         Dim intIDMagPredef As Integer = cl._sqlScalar_int("SELECT IDMagazzinoPredef FROM TAB_PARAMETRI", Nothing)
-        If intIDMagPredef <> Nothing Then
+        If blnMagUtente Then
+            ' the user's warehouse stays selected
+        ElseIf intIDMagPredef <> Nothing Then
             cmbMagazzino.SelectedValue = intIDMagPredef
         Else
             cmbMagazzino.SelectedValue = 1
@@ -551,10 +559,10 @@ Partial Public Class Scarica
             popolaColori(intIDTaglia)
         End If
 
-        ' The article's associated warehouse wins. Without one, the combo's current selection (the
-        ' default set above) is kept. Assigning SelectedValue can also raise SelectedIndexChanged,
-        ' which refreshes the stock figures too.
-        If intIDMagArticolo <> Nothing Then
+        ' The article's associated warehouse wins unless the user is bound to a warehouse. Otherwise
+        ' the combo's current selection is kept. Assigning SelectedValue can also raise
+        ' SelectedIndexChanged, which refreshes the stock figures too.
+        If intIDMagArticolo <> Nothing AndAlso Not blnMagUtente Then
             intIDMagazzino = intIDMagArticolo
         Else
             intIDMagazzino = cmbMagazzino.SelectedValue
