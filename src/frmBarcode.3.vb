@@ -126,7 +126,7 @@ Partial Public Class frmBarcode
 
             ' Builds a filter on the trimmed barcode; for example, combo text "8001234567890 "
             ' gives Barcode = '8001234567890'.
-            filtro = "Barcode = '" & Trim(cmbBarcode.Text) & "'"
+            filtro = "Barcode = '" & Trim(cmbBarcode.Text).Replace("'", "''") & "'"
             Dim dv As New DataView
             ' The filter is set on the table's shared DefaultView and left in place after the
             ' loop, so other users of that view see the same narrowed rows.

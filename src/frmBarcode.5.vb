@@ -9,8 +9,9 @@ Partial Public Class frmBarcode
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Copies the selected paper name onto the document's default page settings and marks the paper
-    ''' kind as Custom. It then reads the four saved margins, passes each through CP and stores it.
+    ''' Applies the printer's paper size whose name is the one selected in the combo; with no such
+    ''' size the paper stays as it was. It then reads the four saved margins, passes each through CP
+    ''' and stores it.
     ''' Any exception is swallowed silently, so the settings applied before the failing step stay in
     ''' place. Call this before printing so the margins are in effect.
     ''' </summary>
@@ -26,12 +27,16 @@ Partial Public Class frmBarcode
             intMisuraCarta = comboPaperSize.SelectedValue
 
             ps.PaperName = comboPaperSize.Text
-            ' The paper is identified by its name from the combo with a custom kind, not by one of
-            ' the standard PaperKind sizes.
+            ' The paper is identified by its name from the combo and taken from the printer's own
+            ' sizes, so it keeps its width and height.
             ps.RawKind = PaperKind.Custom
 
-            prnBarcodeDaStampare.DefaultPageSettings.PaperSize.PaperName = ps.PaperName
-            prnBarcodeDaStampare.DefaultPageSettings.PaperSize.RawKind = ps.RawKind
+            For Each psStampante As PaperSize In prnBarcodeDaStampare.PrinterSettings.PaperSizes
+                If psStampante.PaperName = ps.PaperName Then
+                    prnBarcodeDaStampare.DefaultPageSettings.PaperSize = psStampante
+                    Exit For
+                End If
+            Next
 
             Dim singleTopMargin As Single
             Dim singleBottomMargin As Single
@@ -130,6 +135,7 @@ Partial Public Class frmBarcode
 
         frmSelStampante.Owner = Me
         frmSelStampante.ShowDialog()
+        frmSelStampante.Dispose()
 
     End Sub
 
@@ -178,7 +184,7 @@ Partial Public Class frmBarcode
             Dim intIDListino As Integer = Convert.ToInt32(cmbListino.SelectedValue)
             Dim strFiltro As String
 
-            strFiltro = "Barcode = '" & Trim(strBarcodeCorrente) & "'"
+            strFiltro = "Barcode = '" & Trim(strBarcodeCorrente).Replace("'", "''") & "'"
 
             Dim d As New DataView
             d = _DSEtichette.Tables("Table1").DefaultView
@@ -690,6 +696,7 @@ Partial Public Class frmBarcode
                 frmElencoEtic.Owner = Me
                 frmElencoEtic.DSEtichetteDaStampare = _DSEtichette
                 frmElencoEtic.ShowDialog()
+                frmElencoEtic.Dispose()
 
             Else
 
@@ -760,6 +767,7 @@ Partial Public Class frmBarcode
         frmElencoEtic.Owner = Me
         frmElencoEtic.DSEtichetteDaStampare = _DSEtichette
         frmElencoEtic.ShowDialog()
+        frmElencoEtic.Dispose()
 
 
         AggiornaTextBarcodeCorrente()

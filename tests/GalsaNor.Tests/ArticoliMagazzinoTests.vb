@@ -756,4 +756,24 @@ Public Class ArticoliMagazzinoTests
             Assert.Equal(12D, frm.arrotondamento(prezzo))
         End Using
     End Sub
+
+    ' Job: barcode labels (frmBarcode as visCreaBarcodeArticoli opens it from the article form) for an article whose variant
+    ' barcode holds an apostrophe, a Code 128 character: the label preview and the barcode chosen in the combo filter the
+    ' label rows on that barcode.
+    <Fact>
+    Public Sub EtichettaConApostrofoNelBarcode()
+        Dim id = RegistraArticolo("ART-T11", "Etichetta apostrofo", "", 1, 0)
+        Sql_InserisciInTabBARCODE_VARIANTI_StockArticoli(id, "L'ART-T11", 1)
+        Using f As New frmBarcode, r As New RispostaModali
+            f.InizializzaParametriStampa()
+            f.InizializzaBarcode(New Form, id, "Etichetta apostrofo", "L'ART-T11")
+            f.Show()
+            Assert.Equal("L'ART-T11", f.cmbBarcode.Text)
+            ' The barcode chosen in the combo (its SelectionChangeCommitted).
+            GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.cmbBarcode, {EventArgs.Empty})
+            Assert.Equal(CStr(id), f.txtIDArticolo.Text)
+            Assert.True(f.chkStampa.Checked)
+            f.Close()
+        End Using
+    End Sub
 End Class

@@ -284,4 +284,23 @@ Public Class DifferenzeMonoTests
                                           "WHERE T.TipoDocumento = 4 AND T.IDAnagrafica = " & forn & " AND D.CodiceArticolo = 'TMD-SOTTO'", Nothing))
     End Sub
 
+    ' Job: barcode labels (frmBarcode): the paper chosen in the paper list is the page the labels are laid out on, as the
+    ' sheet size boxes show it. Mono's (and Windows') printer paper sizes are not custom, so naming one threw and the choice
+    ' was never applied.
+    <Fact>
+    Public Sub EtichetteSulFormatoCartaScelto()
+        Using f As New frmBarcode, r As New RispostaModali
+            f.InizializzaParametriStampa()
+            f.ElencoFormatoCartaSupportato()
+            Dim larghezza = f.txtWidth.Text
+            Dim carta = New Drawing.Printing.PrinterSettings().PaperSizes.Cast(Of Drawing.Printing.PaperSize)().
+                First(Function(p) CStr(CSng(p.Width) * 0.254) <> larghezza AndAlso p.Width > 0)
+            f.comboPaperSize.Text = carta.PaperName
+            f.ImpostaPagina()
+            f.VIsDimensioneFoglioEMArgini_InTextBox()
+            Assert.Equal(CStr(CSng(carta.Width) * 0.254), f.txtWidth.Text)
+            Assert.Equal(CStr(CSng(carta.Height) * 0.254), f.txtHeight.Text)
+        End Using
+    End Sub
+
 End Class
