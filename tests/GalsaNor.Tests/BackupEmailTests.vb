@@ -69,12 +69,7 @@ Public Class BackupEmailTests
         GalsaNor.cl._sql_comando("INSERT INTO TabModelliEmail (ModelloEmail, Oggetto, TestoEmail, PathPredefinitoAllegato) VALUES ('T48 Secondo', 'Oggetto secondo', 'Testo secondo', '')", "")
         Using r As New RispostaModali, f As New GalsaNor.FrmModelliEmail
             ' Answers Yes to the delete's confirmation; the name prompt is closed, as a cancel.
-            r.Risposta = Function(w)
-                             Dim si = w.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse {"YES", "SÌ", "SI"}.Contains(b.Text.Replace("&", "").ToUpperInvariant()))
-                             If si Is Nothing Then Return False
-                             si.PerformClick()
-                             Return True
-                         End Function
+            r.Risposta = AddressOf RispostaModali.PremiSi
             f.Show()
             Dim riga = Function(nome As String) f.dgElenco.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells("ModelloEmail").Value) = nome)
             f.dgElenco.CurrentCell = riga("T48 Primo").Cells(1)
@@ -87,7 +82,7 @@ Public Class BackupEmailTests
             Dim idCorrente = CInt(f.dgElenco.CurrentRow.Cells("ID").Value)
             Dim oggetto = GalsaNor.cl.sqlScalar_str("SELECT Oggetto FROM TabModelliEmail WHERE ID = " & idCorrente)
             f.SalvaMOdello()
-            Assert.Equal(0, GalsaNor.cl._sqlScalar_int("SELECT COUNT(*) FROM TabModelliEmail WHERE ModelloEmail = 'T48 Secondo'", Nothing))
+            Assert.Equal(0, Conta("SELECT COUNT(*) FROM TabModelliEmail WHERE ModelloEmail = @v", "T48 Secondo"))
             Assert.NotEqual("", oggetto)
             Assert.Equal(oggetto, GalsaNor.cl.sqlScalar_str("SELECT Oggetto FROM TabModelliEmail WHERE ID = " & idCorrente))
         End Using

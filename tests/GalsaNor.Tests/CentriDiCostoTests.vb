@@ -115,7 +115,7 @@ Public Class CentriDiCostoTests
     ' centre code (NULL) chosen after it leaves no centre chosen, so the next rows do not carry the first one's.
     <Fact>
     Public Sub FatturaFornitoreCentroPoiFornitoreSenzaCentro()
-        Dim cc = CentriDiProva(True)
+        CentriDiProva(True)
         Try
             Using r As New RispostaModali, f As New Form_RegFatture With {.Owner = New Form}
                 f.TipoDoc(3) : f.PopolaComboBox() : f.PulisciCampi() : f.NuovoDocumento() : f.Show()
@@ -131,7 +131,7 @@ Public Class CentriDiCostoTests
     ' centre code (NULL) chosen after it leaves no centre chosen, so the next rows do not carry the first one's.
     <Fact>
     Public Sub FatturaClienteCentroPoiClienteSenzaCentro()
-        Dim cc = CentriDiProva(True)
+        CentriDiProva(True)
         Try
             Using r As New RispostaModali, d As New Form_Documenti With {.Owner = New Form}
                 d.SelezionaTipoDoc(2, "FIMM") : d.NuovoDocumento() : d.Show()
@@ -147,7 +147,7 @@ Public Class CentriDiCostoTests
     ' with no centre code (NULL) chosen after it leaves no centre chosen.
     <Fact>
     Public Sub FatturaCaricoCentroPoiFornitoreSenzaCentro()
-        Dim cc = CentriDiProva(True)
+        CentriDiProva(True)
         Try
             Using r As New RispostaModali, f As New Form_FattCaricoMagazzino With {.Owner = New Form, .Registra = True, .intTipoDocumento = 10}
                 f.SelezionaTipoDoc() : f.PulisciCampi() : f.NuovoDocumento() : f.Show()

@@ -213,16 +213,9 @@ Public Class DocumentiTests
             cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, TipoContatto) VALUES ('" & c.Item1 & "', 1)")
             conti.Add(cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA", Nothing))
             Dim idDoc = RegistraTestata(2, "FIMM", conti.Last(), c.Item1, c.Item2, 1000D, 0D)
-            Dim cmd = cl._command_for_SqlCommand("INSERT INTO TabPrimaNotaContabile (Data, Entrate, Uscite, IDDocumento, IDAnagrafica, Operazione, Note) " &
-                                                 "VALUES (@Data, @Entrate, @Uscite, @IDDocumento, @IDAnagrafica, 'Pagamento', 'TDOC')")
-            cmd.Parameters.AddWithValue("@Data", c.Item3)
-            cmd.Parameters.AddWithValue("@Entrate", c.Item4)
-            cmd.Parameters.AddWithValue("@Uscite", c.Item5)
-            cmd.Parameters.AddWithValue("@IDDocumento", idDoc)
-            cmd.Parameters.AddWithValue("@IDAnagrafica", conti.Last())
-            cmd.Connection.Open()
-            cmd.ExecuteNonQuery()
-            cmd.Connection.Close()
+            cl._ExecuteNonQueryParam("INSERT INTO TabPrimaNotaContabile (Data, Entrate, Uscite, IDDocumento, IDAnagrafica, Operazione, Note) " &
+                                     "VALUES (@Data, @Entrate, @Uscite, @IDDocumento, @IDAnagrafica, 'Pagamento', 'TDOC')",
+                New Dictionary(Of String, Object) From {{"@Data", c.Item3}, {"@Entrate", c.Item4}, {"@Uscite", c.Item5}, {"@IDDocumento", idDoc}, {"@IDAnagrafica", conti.Last()}}, "")
         Next
         Dim f As New FrmGestPartite
         Using r As New RispostaModali

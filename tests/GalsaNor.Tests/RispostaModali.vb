@@ -28,6 +28,14 @@ Public Class RispostaModali
         Next
     End Sub
 
+    ' An answer for Risposta: presses a box's Yes button ("Confermi ...?"); a window without one is left to the tick.
+    Public Shared Function PremiSi(f As Form) As Boolean
+        Dim si = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse {"YES", "SÌ", "SI"}.Contains(b.Text.Replace("&", "").ToUpperInvariant()))
+        If si Is Nothing Then Return False
+        si.PerformClick()
+        Return True
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Orologio.Dispose()
     End Sub

@@ -105,12 +105,7 @@ Public Class TabelleBaseTests
     Public Sub NotaDocumentoModificataEdEliminata()
         Using r As New RispostaModali
             ' Answers Yes to the confirmation of the change and to that of the delete.
-            r.Risposta = Function(f)
-                             Dim si = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse {"YES", "SÌ", "SI"}.Contains(b.Text.Replace("&", "").ToUpperInvariant()))
-                             If si Is Nothing Then Return False
-                             si.PerformClick()
-                             Return True
-                         End Function
+            r.Risposta = AddressOf RispostaModali.PremiSi
             Dim d As New DlgNoteDocumenti : d.Show()
             Dim ids = SalvaInElenco(d, "TabNoteDocumento", "NoteDoc", "IDNoteDoc", "Nota doc uno", "Nota doc due")
             d.dgGrid.CurrentCell = d.dgGrid.Rows.Cast(Of DataGridViewRow)().First(Function(x) CInt(x.Cells(0).Value) = ids(0)).Cells(1)
@@ -441,12 +436,7 @@ Public Class TabelleBaseTests
         Next
         Try
             Using r As New RispostaModali
-                r.Risposta = Function(f)
-                                 Dim si = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse {"YES", "SÌ", "SI"}.Contains(b.Text.Replace("&", "").ToUpperInvariant()))
-                                 If si Is Nothing Then Return False
-                                 si.PerformClick()
-                                 Return True
-                             End Function
+                r.Risposta = AddressOf RispostaModali.PremiSi
                 Dim sc As New Form_SpeseCalcolate : sc.Show()
                 Application.DoEvents()
                 Dim evidenziata = CInt(sc.dgSpese.CurrentRow.Cells(0).Value)
