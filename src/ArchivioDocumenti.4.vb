@@ -581,11 +581,7 @@ Partial Public Class ArchivioDocumenti
                 Dim strDataDoc As Nullable(Of DateTime) = New DateTime(intAnnoCorr, intMeseCorr, giornoCorr)
 
                 Dim intAnnoDoc As Integer
-                If Len2(cmbAnno1.Text) Then
-                    Integer.TryParse(cmbAnno1.Text, intAnnoDoc)
-                Else
-                    intAnnoDoc = 0
-                End If
+                Integer.TryParse(cmbAnno1.Text, intAnnoDoc)
 
 
                 Dim intOrdinaPerCorrente As Integer = Convert.ToInt32(cmbOrdinaPer.SelectedIndex)
@@ -646,14 +642,6 @@ Partial Public Class ArchivioDocumenti
                     strNumDoc = Trim(txtNumDoc.Text)
                 Else
                     strNumDoc = Nothing
-                End If
-
-                ' The year is read again with the same rule as above. Empty or non-numeric
-                ' text gives 0.
-                If Len2(cmbAnno1.Text) Then
-                    Integer.TryParse(cmbAnno1.Text, intAnnoDoc)
-                Else
-                    intAnnoDoc = 0
                 End If
 
                 Dim numDocRicevuto As String

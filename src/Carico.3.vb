@@ -13,12 +13,8 @@ Partial Public Class Carico
     Private Sub txtQtà_LostFocus(sender As Object, e As EventArgs) Handles txtQtà.LostFocus
         WhiteColor(txtQtà)
         Dim num As Decimal
-
-        If Len2(txtQtà.Text) = 0 Then
-            num = 0
-        Else
-            If Not Decimal.TryParse(txtQtà.Text, num) Then num = 0
-        End If
+        ' TryParse gives 0 for empty text and for text that is not a number.
+        Decimal.TryParse(txtQtà.Text, num)
 
         txtQtà.Text = String.Format("{0:N}", num)
     End Sub

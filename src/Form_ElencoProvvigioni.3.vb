@@ -55,11 +55,7 @@ Partial Public Class Form_ElencoProvvigioni
 
         ' An empty year box gives 0, and "PerAnno" then asks for DATEPART(YEAR) = '0', which no
         ' document date matches. Non-numeric text gives 0 as well.
-        If VerificaLunghezzaNulla.Len2(cmbAnno1.Text) <> 0 Then
-            Integer.TryParse(cmbAnno1.Text, intAnnoDoc)
-        Else
-            intAnnoDoc = 0
-        End If
+        Integer.TryParse(cmbAnno1.Text, intAnnoDoc)
 
         ' The tests run in order, so if more than one option were checked the last one would win.
         ' With none checked, optPeriodo stays Nothing, no Case matches and no date condition is
@@ -211,11 +207,7 @@ Partial Public Class Form_ElencoProvvigioni
         strDataCorrente = Convert.ToString(strDataPeriodo)
         strDataCorrente = Convert.ToDateTime(strDataCorrente)
 
-        If VerificaLunghezzaNulla.Len2(cmbAnno1.Text) <> 0 Then
-            Integer.TryParse(cmbAnno1.Text, intAnnoDoc)
-        Else
-            intAnnoDoc = 0
-        End If
+        Integer.TryParse(cmbAnno1.Text, intAnnoDoc)
 
         If opzMeseCorrente.Checked = True Then
             optPeriodo = "MeseCorr"
@@ -395,9 +387,7 @@ Partial Public Class Form_ElencoProvvigioni
         Dim strPeriodo As String
         Dim intAnnoDoc As Integer
 
-        If VerificaLunghezzaNulla.Len2(cmbAnno1.Text) <> 0 Then
-            Integer.TryParse(cmbAnno1.Text, intAnnoDoc)
-        End If
+        Integer.TryParse(cmbAnno1.Text, intAnnoDoc)
         If opzMeseCorrente.Checked = True Then
             strPeriodo = "Periodo riferimento: Mese Corrente"
         End If

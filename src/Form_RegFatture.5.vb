@@ -268,20 +268,8 @@ Partial Public Class Form_RegFatture
 
         PuntoComeVirgolaDecimale(Me.txtImporto)
         Dim dblImporto As Decimal
-
-        If Len2(Me.txtImporto.Text) = 0 Then
-            dblImporto = 0
-        Else
-            If Me.txtImporto.Text = "," Then
-                dblImporto = 0
-            ElseIf Me.txtImporto.Text = "-" Then
-                dblImporto = 0
-            Else
-                ' Text that is not numeric becomes 0.
-                If Not Decimal.TryParse(Me.txtImporto.Text, dblImporto) Then dblImporto = 0
-            End If
-
-        End If
+        ' TryParse gives 0 for empty text, a lone "," or "-", and any text that is not numeric.
+        Decimal.TryParse(Me.txtImporto.Text, dblImporto)
         Me.txtImporto.Text = FormatNumber(dblImporto, SQL_intNumDecPrz())
 
     End Sub

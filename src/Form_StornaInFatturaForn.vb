@@ -107,11 +107,7 @@ Public Class Form_StornaInFatturaForn
 
         ' An empty year box gives 0; cmbAnno1_TextChanged refills the box with the current year
         ' when it is cleared.
-        If Len2(cmbAnno1.Text) <> 0 Then
-            Integer.TryParse(cmbAnno1.Text, intAnno1)
-        Else
-            intAnno1 = 0
-        End If
+        Integer.TryParse(cmbAnno1.Text, intAnno1)
 
         Dim Testo As StringBuilder = New StringBuilder()
 

@@ -370,11 +370,7 @@ Public Class FrmGeneraFattura
         End If
 
 
-        If Len2(cmbAnno1.Text) <> 0 Then
-            If Not Integer.TryParse(cmbAnno1.Text, intAnno) Then intAnno = 0
-        Else
-            intAnno = 0
-        End If
+        Integer.TryParse(cmbAnno1.Text, intAnno)
 
 
         If opzVisDocGenerati.Checked = True Then

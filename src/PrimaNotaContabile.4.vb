@@ -295,11 +295,7 @@ Partial Public Class PrimaNotaContabile
 
         ' A blank year combo gives 0, so the year option with no year selected filters
         ' DATEPART(YEAR) = '0'. Non-numeric text gives 0 as well.
-        If Len2(cmbAnno1.Text) Then
-            Integer.TryParse(cmbAnno1.Text, intAnno)
-        Else
-            intAnno = 0
-        End If
+        Integer.TryParse(cmbAnno1.Text, intAnno)
 
 
         Dim filtro As New System.Text.StringBuilder
@@ -529,11 +525,7 @@ Partial Public Class PrimaNotaContabile
 
             txtDTPINIZIO = Convert.ToDateTime(Convert.ToString(anno) & "/" & Convert.ToString(mese) & "/" & Convert.ToString(giorno))
 
-            If Len2(cmbAnno1.Text) Then
-                Integer.TryParse(cmbAnno1.Text, intAnno)
-            Else
-                intAnno = 0
-            End If
+            Integer.TryParse(cmbAnno1.Text, intAnno)
 
             If opzGiornoCorr.Checked = True Then
                 strFiltro.Append(" AND DATEPART(DAY, TabPagamenti.DataPagamento) = '" & Convert.ToString(giorno) & "' AND DATEPART(month, TabPagamenti.DataPagamento) = '" & Convert.ToString(mese) & "' AND DATEPART(YEAR, TabPagamenti.DataPagamento) = '" & Convert.ToString(anno) & "'")

@@ -148,11 +148,7 @@ Partial Public Class PromemoriaConti
             Dim intAnnoFiltro As Integer
 
             'ANNO FILTRO
-            If Len2(cmbAnno1.Text) Then
-                Integer.TryParse(cmbAnno1.Text, intAnnoFiltro)
-            Else
-                intAnnoFiltro = 0
-            End If
+            Integer.TryParse(cmbAnno1.Text, intAnnoFiltro)
 
             ' These are separate Ifs, so the last checked option in this order sets strDataCorr.
             ' Checking opzAdOggi, or checking none, leaves it Nothing, which matches no Case below

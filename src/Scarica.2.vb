@@ -177,17 +177,8 @@ Partial Public Class Scarica
     Private Sub txtQtà_LostFocus(sender As Object, e As EventArgs) Handles txtQtà.LostFocus
         WhiteColor(txtQtà)
         Dim ContScad As Decimal
-
-        If Len2(txtQtà.Text) = 0 Then
-            ContScad = 0
-        Else
-            Dim decQtà As Decimal
-            If Decimal.TryParse(txtQtà.Text, decQtà) Then
-                ContScad = decQtà
-            Else
-                ContScad = 0
-            End If
-        End If
+        ' TryParse gives 0 for empty text and for text that is not a number.
+        Decimal.TryParse(txtQtà.Text, ContScad)
         txtQtà.Text = String.Format("{0:N}", ContScad)
     End Sub
 

@@ -58,10 +58,6 @@ Partial Public Class frmConfigVBTouch
     ''' </summary>
     Private Sub txtNumPulsanti_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNumPulsanti.Validated
 
-        If Len2(Me.txtNumPulsanti.Text) = 0 Then
-            Exit Sub
-        End If
-
         Dim NumPulsanti As Integer
         If Not Integer.TryParse(Me.txtNumPulsanti.Text, NumPulsanti) Then
             Exit Sub

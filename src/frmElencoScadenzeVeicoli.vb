@@ -63,10 +63,8 @@ Public Class frmElencoScadenzeVeicoli
         Dim intN_GiorniAllaScad As Integer
         ' An empty box is treated as 0 days and the 0 is written back, so the label and the box
         ' agree.
-        If VerificaLunghezzaNulla.Len2(txtInsGiorniAllaScad.Text) AndAlso Integer.TryParse(txtInsGiorniAllaScad.Text, intN_GiorniAllaScad) Then
-        Else
+        If Not Integer.TryParse(txtInsGiorniAllaScad.Text, intN_GiorniAllaScad) Then
             ' Text that is not a valid Integer is also treated as 0.
-            intN_GiorniAllaScad = 0
             txtInsGiorniAllaScad.Text = intN_GiorniAllaScad
         End If
 

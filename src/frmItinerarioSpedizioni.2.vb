@@ -289,11 +289,7 @@ Partial Public Class frmItinerarioSpedizioni
         Convert.ToDateTime(Convert.ToString(AnnoAttuale & "/" & MeseAttuale & "/" & GiornoAttuale))
 
         ' A blank year gives AnnoScelto 0, which the year clause would then compare against.
-        If Len2(cmbAnno1.Text) <> 0 Then
-            Integer.TryParse(cmbAnno1.Text, AnnoScelto)
-        Else
-            AnnoScelto = 0
-        End If
+        Integer.TryParse(cmbAnno1.Text, AnnoScelto)
 
         ' The period options are radio buttons, so at most one date clause is added; opzAdOggi
         ' adds no date condition, so with it checked trips of every date are listed.

@@ -414,11 +414,7 @@ Public Class frmTotaliPerCentriCosto
         Dim intAnno As Integer
 
         ' An empty year becomes 0. The "Per Anno" clause then compares against year 0.
-        If Len2(cmbAnno1.Text) <> 0 Then
-            Integer.TryParse(cmbAnno1.Text, intAnno)
-        Else
-            intAnno = Nothing
-        End If
+        Integer.TryParse(cmbAnno1.Text, intAnno)
 
         Dim strIDCentroDiCosto As String
 
@@ -594,11 +590,7 @@ Public Class frmTotaliPerCentriCosto
 
         Dim intAnno As Integer
 
-        If Len2(cmbAnno1.Text) <> 0 Then
-            Integer.TryParse(cmbAnno1.Text, intAnno)
-        Else
-            intAnno = Nothing
-        End If
+        Integer.TryParse(cmbAnno1.Text, intAnno)
 
         Dim strIDCentroDiCosto As String
 
