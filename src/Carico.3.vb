@@ -310,14 +310,9 @@ Partial Public Class Carico
         ' Unless the user is bound to a warehouse, the default warehouse comes from TAB_PARAMETRI,
         ' and warehouse 1 is used when that setting is 0.
         Dim blnMagUtente As Boolean = MagazzinoAssociatoUtente() <> 0
-        Dim codArtPred As Integer = cl._sqlScalar_int("SELECT IDMagazzinoPredef FROM TAB_PARAMETRI", Nothing)
-
-        If blnMagUtente Then
-            ' the user's warehouse stays selected
-        ElseIf codArtPred <> 0 Then
-            cmbMagazzino.SelectedValue = codArtPred
-        Else
-            cmbMagazzino.SelectedValue = 1
+        If Not blnMagUtente Then
+            Dim codArtPred As Integer = cl._sqlScalar_int("SELECT IDMagazzinoPredef FROM TAB_PARAMETRI", Nothing)
+            cmbMagazzino.SelectedValue = If(codArtPred <> 0, codArtPred, 1)
         End If
 
         For i As Integer = 0 To ds.Tables(0).Rows.Count - 1

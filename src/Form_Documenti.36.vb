@@ -78,10 +78,9 @@ Partial Public Class Form_Documenti
                 End If
                 k = k + 1
             Loop
-            VerificaInserimentoCorrettoNColliDaQtaInserita = bitTest
         Catch ex As Exception
-            VerificaInserimentoCorrettoNColliDaQtaInserita = bitTest
         End Try
+        Return bitTest
     End Function
 
     ''' <summary>
@@ -123,10 +122,9 @@ Partial Public Class Form_Documenti
                 End If
                 k = k + 1
             Loop
-            VerificaPercentualeRicaricoMinimoInDoc = bitTest
         Catch ex As Exception
-            VerificaPercentualeRicaricoMinimoInDoc = bitTest
         End Try
+        Return bitTest
     End Function
 
     ''' <summary>

@@ -1461,7 +1461,6 @@ Public Class FrmEsportaDocXDatev
             Else
                 Str = Trim(cmdRif.ExecuteScalar.ToString())
             End If
-            cnRif.Close()
             strValue = Str
         Catch ex As Exception
 

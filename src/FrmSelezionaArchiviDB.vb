@@ -429,11 +429,8 @@ Public Class FrmSelezionaArchiviDB
                 ' When a row is found, the query is executed a second time to read the value.
                 intIdAziendaDaNomeArchivio = cSQL2.ExecuteScalar
             End If
-
+        Finally
             cn.Close()
-        Catch ex As Exception
-            cn.Close()
-            Throw
         End Try
         Return intIdAziendaDaNomeArchivio
     End Function

@@ -99,20 +99,16 @@ Module Mod_TabCodiciIva
             Dim intResult As Integer
             ' If opening the connection or running the query throws, the exception is passed on
             ' to the caller.
-            Try
-                sqlConn.Open()
-                intResult = Convert.ToInt32(sqlCmd.ExecuteScalar())
-                sqlConn.Close()
+            sqlConn.Open()
+            intResult = Convert.ToInt32(sqlCmd.ExecuteScalar())
+            sqlConn.Close()
 
-                ' Any count above zero, e.g. 2 when the code is already repeated, gives True.
-                If intResult = 0 Then
-                    Return False
-                Else
-                    Return True
-                End If
-            Catch ex As Exception
-                Throw
-            End Try
+            ' Any count above zero, e.g. 2 when the code is already repeated, gives True.
+            If intResult = 0 Then
+                Return False
+            Else
+                Return True
+            End If
         End Using
 
     End Function
@@ -134,26 +130,22 @@ Module Mod_TabCodiciIva
         Using sqlConn As New SqlConnection(DB_connessione.GetConnectionString)
             Dim sqlCmd As New SqlCommand(strSQLQuery, sqlConn)
             sqlCmd.Parameters.AddWithValue("@AliquotaIva", valAliqIva)
-            Try
-                sqlConn.Open()
-                intResult = Convert.ToInt32(sqlCmd.ExecuteScalar())
-                sqlConn.Close()
+            sqlConn.Open()
+            intResult = Convert.ToInt32(sqlCmd.ExecuteScalar())
+            sqlConn.Close()
 
-                ' Example: a rate held by one code returns that code's ID; the same rate held by
-                ' two codes, or by none, returns 0, so 0 means no single match.
-                If intResult = 1 Then
-                    intIDAliq = SQL_RicavaIDCodIvaDaAliqIva(valAliqIva)
-                ElseIf intResult > 1 Then
-                    intIDAliq = 0
-                ElseIf intResult = 0 Then
-                    intIDAliq = 0
-                End If
+            ' Example: a rate held by one code returns that code's ID; the same rate held by
+            ' two codes, or by none, returns 0, so 0 means no single match.
+            If intResult = 1 Then
+                intIDAliq = SQL_RicavaIDCodIvaDaAliqIva(valAliqIva)
+            ElseIf intResult > 1 Then
+                intIDAliq = 0
+            ElseIf intResult = 0 Then
+                intIDAliq = 0
+            End If
 
-                Return intIDAliq
+            Return intIDAliq
 
-            Catch ex As Exception
-                Throw
-            End Try
         End Using
 
     End Function

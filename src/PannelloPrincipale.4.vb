@@ -219,22 +219,16 @@ Partial Public Class PannelloPrincipale
 
             Dim cmd As New SqlCommand(sql, connessione)
 
-            Try
-                connessione.Open()
-                If cmd.ExecuteScalar = Nothing Then
-                    sqlScalar_int = 0
-                Else
-                    sqlScalar_int = cmd.ExecuteScalar
-                End If
+            connessione.Open()
+            If cmd.ExecuteScalar = Nothing Then
+                sqlScalar_int = 0
+            Else
+                sqlScalar_int = cmd.ExecuteScalar
+            End If
 
-                connessione.Close()
+            connessione.Close()
 
-                Return sqlScalar_int
-
-            Catch ex As Exception
-                connessione.Close()
-                Throw
-            End Try
+            Return sqlScalar_int
 
         End Using
 

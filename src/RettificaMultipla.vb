@@ -61,7 +61,7 @@ Public Class RettificaMultipla
         Dim blnServizio As Boolean = False
         For Each objIDSel As Object In CollectionArtSelect
             Dim prmTip As New Dictionary(Of String, Object) From {{"@IDArticolo", CInt(objIDSel)}}
-            If cl._ScalarIntParam("SELECT COUNT(*) FROM ARTICOLI WHERE IDArticolo = @IDArticolo AND IDTipologiaArticolo = 5", prmTip) > 0 Then blnServizio = True
+            If cl._ScalarIntParam("SELECT COUNT(*) FROM ARTICOLI WHERE IDArticolo = @IDArticolo AND IDTipologiaArticolo = 5", prmTip) > 0 Then blnServizio = True : Exit For
         Next
         If blnServizio Then '5 = SERVIZI
             MessageBox.Show("Articolo / Servizio senza il supporto del magazzino " & vbCrLf & vbCrLf &

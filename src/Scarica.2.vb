@@ -466,13 +466,9 @@ Partial Public Class Scarica
         ' Unless the user is bound to a warehouse, any warehouse selected before the call is
         ' replaced here by the default warehouse, or by ID 1 when the default is 0.
         Dim blnMagUtente As Boolean = MagazzinoAssociatoUtente() <> 0
-        Dim intIDMagPredef As Integer = cl._sqlScalar_int("SELECT IDMagazzinoPredef FROM TAB_PARAMETRI", Nothing)
-        If blnMagUtente Then
-            ' the user's warehouse stays selected
-        ElseIf intIDMagPredef <> Nothing Then
-            cmbMagazzino.SelectedValue = intIDMagPredef
-        Else
-            cmbMagazzino.SelectedValue = 1
+        If Not blnMagUtente Then
+            Dim intIDMagPredef As Integer = cl._sqlScalar_int("SELECT IDMagazzinoPredef FROM TAB_PARAMETRI", Nothing)
+            cmbMagazzino.SelectedValue = If(intIDMagPredef <> 0, intIDMagPredef, 1)
         End If
         Dim intIDIvaArticolo As Integer
         Dim intIDContoArticolo As Integer

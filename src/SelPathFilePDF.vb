@@ -231,12 +231,8 @@ Public Class SelPathFilePDF
                 ' Creates the document subfolder when missing; both branches then make
                 ' strPercorsoDefaultPdf the full target folder. The StampaPDF* methods build file
                 ' names from this field, so the order matters.
-                If Not Directory.Exists(strPercorsoBasePdf & strCartellDoc) Then
-                    Directory.CreateDirectory(strPercorsoBasePdf & strCartellDoc)
-                    strPercorsoDefaultPdf = strPercorsoBasePdf & strCartellDoc
-                Else
-                    strPercorsoDefaultPdf = strPercorsoBasePdf & strCartellDoc
-                End If
+                Directory.CreateDirectory(strPercorsoBasePdf & strCartellDoc)
+                strPercorsoDefaultPdf = strPercorsoBasePdf & strCartellDoc
 
             End If
             ' With no selected IDs the method returns after the folder has been created, without a
@@ -408,12 +404,8 @@ Public Class SelPathFilePDF
             Else
                 ' Same folder preparation as in ConfermaInvio; it must run before any StampaPDF*
                 ' call, which write into strPercorsoDefaultPdf.
-                If Not Directory.Exists(strPercorsoBasePdf & strCartellDoc) Then
-                    Directory.CreateDirectory(strPercorsoBasePdf & strCartellDoc)
-                    strPercorsoDefaultPdf = strPercorsoBasePdf & strCartellDoc
-                Else
-                    strPercorsoDefaultPdf = strPercorsoBasePdf & strCartellDoc
-                End If
+                Directory.CreateDirectory(strPercorsoBasePdf & strCartellDoc)
+                strPercorsoDefaultPdf = strPercorsoBasePdf & strCartellDoc
 
             End If
             Dim intContaDestinatari As Integer = 0

@@ -55,15 +55,6 @@ Public Class SelezionaUtenti
         End If
 
     End Sub
-    Private Sub dgUtenti_DoubleClick(sender As Object, e As EventArgs) Handles dgUtenti.DoubleClick
-        Dim pt As Point = dgUtenti.PointToClient(Control.MousePosition)
-        Dim hit As DataGridView.HitTestInfo = dgUtenti.HitTest(pt.X, pt.Y)
-        If hit.Type <> DataGridViewHitTestType.Cell OrElse hit.RowIndex < 0 Then Exit Sub
-        intIDUtente = dgUtenti.Item(0, hit.RowIndex).Value
-        VariabiliGlobali.intElementoSel = intIDUtente
-        DialogResult = windows.forms.DialogResult.OK
-        close()
-    End Sub
     Private Sub dgUtenti_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgUtenti.CellDoubleClick
         If dgUtenti.rowcount = 0 Then exit sub
         numriga = dgUtenti.CurrentRow.Index

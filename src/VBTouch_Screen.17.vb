@@ -381,10 +381,8 @@ Partial Public Class VBTouch_Screen
         If Mod_CreaFileConfig._PathFileScambioECR() Is Nothing Or Len2(Mod_CreaFileConfig._PathFileScambioECR()) = 0 Then
             MessageBoxAutoClose.Show("impostare percorso salvataggio file scontrino", "Attenzione")
             SelPathFileERC.ShowDialog()
-            percorsoTrasf = Mod_CreaFileConfig._PathFileScambioECR()
-        Else
-            percorsoTrasf = Mod_CreaFileConfig._PathFileScambioECR()
         End If
+        percorsoTrasf = Mod_CreaFileConfig._PathFileScambioECR()
 
         If File.Exists(percorsoTrasf + NomeFileErrore) Then
             VerifEsistenzaFileErrore = True
@@ -409,10 +407,8 @@ Partial Public Class VBTouch_Screen
         If Mod_CreaFileConfig._PathFileScambioECR() Is Nothing Or Len2(Mod_CreaFileConfig._PathFileScambioECR()) = 0 Then
             MessageBoxAutoClose.Show("impostare percorso salvataggio file scontrino", "Attenzione")
             SelPathFileERC.ShowDialog()
-            percorsoTrasf = Mod_CreaFileConfig._PathFileScambioECR()
-        Else
-            percorsoTrasf = Mod_CreaFileConfig._PathFileScambioECR()
         End If
+        percorsoTrasf = Mod_CreaFileConfig._PathFileScambioECR()
 
         If File.Exists(percorsoTrasf + NomeFileFINESCO) Then
             esito = True

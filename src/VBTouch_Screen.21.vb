@@ -652,8 +652,6 @@ Partial Public Class VBTouch_Screen
             ' The editing control is cast to TextBox, so these columns must use text-box cells.
             Dim txt As TextBox = e.Control
             'gestione permessi modifica qtà
-            RemoveHandler txt.KeyPress, AddressOf TextBox_KeyPress
-            RemoveHandler txt.KeyPress, AddressOf TextBox_sconti_KeyPress
             AddHandler txt.KeyPress, AddressOf TextBox_KeyPress
 
             ' The side text box is cleared each time a quantity or price cell starts editing.
@@ -661,8 +659,6 @@ Partial Public Class VBTouch_Screen
 
         ElseIf ColIndex = nCol_Sconto1 Or ColIndex = nCol_Sconto2 Or ColIndex = nCol_Sconto3 Or ColIndex = nCol_Sconto4 Or ColIndex = nCol_Sconto5 Then
             Dim txtSconti As TextBox = e.Control
-            RemoveHandler txtSconti.KeyPress, AddressOf TextBox_KeyPress
-            RemoveHandler txtSconti.KeyPress, AddressOf TextBox_sconti_KeyPress
             AddHandler txtSconti.KeyPress, AddressOf TextBox_sconti_KeyPress
         End If
 

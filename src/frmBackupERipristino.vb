@@ -280,22 +280,18 @@ Public Class frmBackupERipristino
         Connection.Close()
     End Sub
     Function verificaDatabaseCollegato(ByVal strNomeArchivio As String, ByVal strConn As String) As Integer
-        Try
-            Dim Connection As SqlConnection = New SqlConnection(strConn)
-            Connection.Open()
-            Dim cnt As Integer
-            Dim dbcon2 As SqlCommand = Connection.CreateCommand()
-            dbcon2.CommandText = "USE master select COUNT(*) from sysdatabases where name = '" & Replace(strNomeArchivio, "'", "''") & "'"
-            If dbcon2.ExecuteScalar() Is DBNull.Value Then
-                cnt = 0
-            Else
-                cnt = Convert.ToInt32(dbcon2.ExecuteScalar())
-            End If
-            Connection.Close()
-            Return cnt
-        Catch ex As Exception
-            Throw
-        End Try
+        Dim Connection As SqlConnection = New SqlConnection(strConn)
+        Connection.Open()
+        Dim cnt As Integer
+        Dim dbcon2 As SqlCommand = Connection.CreateCommand()
+        dbcon2.CommandText = "USE master select COUNT(*) from sysdatabases where name = '" & Replace(strNomeArchivio, "'", "''") & "'"
+        If dbcon2.ExecuteScalar() Is DBNull.Value Then
+            cnt = 0
+        Else
+            cnt = Convert.ToInt32(dbcon2.ExecuteScalar())
+        End If
+        Connection.Close()
+        Return cnt
     End Function
     Sub AttachDb(ByVal strNomeArchivio As String, ByVal strConn As String)
         If verificaDatabaseCollegato(strNomeArchivio, strConn) = 1 Then Exit Sub

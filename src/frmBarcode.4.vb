@@ -338,8 +338,6 @@ Partial Public Class frmBarcode
                     ' 200×80 bitmap draws it 400×160 page units.
                     If Len2(cmbPercIngrBarcode.Text) <> 0 Then
                         zoomFactor = cmbPercIngrBarcode.Text
-                    Else
-                        zoomFactor = 1.1
                     End If
 
 

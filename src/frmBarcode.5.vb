@@ -21,18 +21,14 @@ Partial Public Class frmBarcode
             'Definisce il formato ed imposta e orientamento della Pagina
             Dim pdCorrente As New PrintDocument
 
-            Dim ps As New PaperSize
             Dim intMisuraCarta As Integer
 
             intMisuraCarta = comboPaperSize.SelectedValue
 
-            ps.PaperName = comboPaperSize.Text
             ' The paper is identified by its name from the combo and taken from the printer's own
             ' sizes, so it keeps its width and height.
-            ps.RawKind = PaperKind.Custom
-
             For Each psStampante As PaperSize In prnBarcodeDaStampare.PrinterSettings.PaperSizes
-                If psStampante.PaperName = ps.PaperName Then
+                If psStampante.PaperName = comboPaperSize.Text Then
                     prnBarcodeDaStampare.DefaultPageSettings.PaperSize = psStampante
                     Exit For
                 End If

@@ -47,7 +47,8 @@ Partial Public Class frmConfigVBTouch
             cmbModRegCassa.Text = Mod_CreaFileConfig._LeggiModelloECR()
         End If
         ' A stored COM port replaces the default port; with none stored the default stays.
-        If VerificaLunghezzaNulla.Len2(Mod_CreaFileConfig._PortaCOM_ECR()) <> 0 Then cmbPortaCom.Text = Mod_CreaFileConfig._PortaCOM_ECR()
+        Dim strPortaCom As String = Mod_CreaFileConfig._PortaCOM_ECR()
+        If VerificaLunghezzaNulla.Len2(strPortaCom) <> 0 Then cmbPortaCom.Text = strPortaCom
         ' The stored cash register ID is trimmed so padding in the configuration value does not
         ' reach the text box.
         txtIDCassa.Text = Trim(Mod_CreaFileConfig._IdentificativoCASSA())

@@ -98,16 +98,7 @@ Public Class frmGestioneBuoni
 
             ' Each voucher uses its own command, and the connection is opened and closed around
             ' that single update, so there is one round trip per row.
-            Dim cmd As SqlCommand = cl._command_for_SqlCommand(strUpd)
-
-            cmd.Parameters.AddWithValue("@TotaleResiduoIvato", decTotale)
-            cmd.Parameters.AddWithValue("@IDBuono", intBuono)
-            cmd.Connection.Open()
-            Try
-                cmd.ExecuteNonQuery()
-            Finally
-                cmd.Connection.Close()
-            End Try
+            cl.UpdateQuery(strUpd, New Dictionary(Of String, Object) From {{"@TotaleResiduoIvato", decTotale}, {"@IDBuono", intBuono}})
 
             ' Aggiornare il saldo del residuo nella griglia dgElencoBuoni
             For Each row As DataGridViewRow In dgElencoBuoni.Rows
@@ -151,15 +142,7 @@ Public Class frmGestioneBuoni
                 If decTotale < 0 Then decTotale = 0
 
                 Dim strUpd As String = "UPDATE TabRegBuonoAcquisti SET[TotaleResiduoIvato] = @TotaleResiduoIvato  WHERE IDBuono = @IDBuono"
-                Dim cmd As SqlCommand = cl._command_for_SqlCommand(strUpd)
-                cmd.Parameters.AddWithValue("@TotaleResiduoIvato", decTotale)
-                cmd.Parameters.AddWithValue("@IDBuono", intBuono)
-                cmd.Connection.Open()
-                Try
-                    cmd.ExecuteNonQuery()
-                Finally
-                    cmd.Connection.Close()
-                End Try
+                cl.UpdateQuery(strUpd, New Dictionary(Of String, Object) From {{"@TotaleResiduoIvato", decTotale}, {"@IDBuono", intBuono}})
 
                 dgElencoBuoni("colTotaleResiduoIvato", y).Value = decTotale
 
@@ -203,15 +186,7 @@ Public Class frmGestioneBuoni
             If decTotale < 0 Then decTotale = 0
 
             Dim strUpd As String = "UPDATE TabRegBuonoAcquisti SET[TotaleResiduoIvato] = @TotaleResiduoIvato  WHERE IDBuono = @IDBuono"
-            Dim cmd As SqlCommand = cl._command_for_SqlCommand(strUpd)
-            cmd.Parameters.AddWithValue("@TotaleResiduoIvato", decTotale)
-            cmd.Parameters.AddWithValue("@IDBuono", intBuono)
-            cmd.Connection.Open()
-            Try
-                cmd.ExecuteNonQuery()
-            Finally
-                cmd.Connection.Close()
-            End Try
+            cl.UpdateQuery(strUpd, New Dictionary(Of String, Object) From {{"@TotaleResiduoIvato", decTotale}, {"@IDBuono", intBuono}})
             dgElencoBuoni("colTotaleResiduoIvato", contaRigheDaIns).Value = decTotale
 
 

@@ -416,13 +416,10 @@ Public Class frmImpostaExpDatev
             Else
                 g = Trim(cmd.ExecuteScalar.ToString)
             End If
-            cn.Close()
 
             app = g
 
             RecuperaCodiciRIferimento = app
-        Catch ex As Exception
-            Throw
         Finally
             cn.Close()
         End Try

@@ -693,9 +693,7 @@ Public Class frmImpostaPagato
                 End If
             End If
 
-            If Not bitModificaRiuscita Then Return False
-
-            Return True
+            Return bitModificaRiuscita
         Catch ex As Exception
             MessageBox.Show("Errore durante l'aggiornamento del pagamento ID " & intIDPag & "." & vbCrLf & ex.Message, "Conferma pagamento", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False

@@ -80,30 +80,25 @@ Public Class frmWaiting
 
     Public Function verificaDatabaseCollegato(ByVal strNomeArchivio As String, ByVal strConn As String) As Integer
 
-        Try
-            Dim conn As New SqlConnection(strConn)
+        Dim conn As New SqlConnection(strConn)
 
-            conn.Open()
+        conn.Open()
 
-            Dim command As SqlCommand
+        Dim command As SqlCommand
 
-            Dim intconta As Integer
-            command = conn.CreateCommand
-            command.CommandText = "USE master select COUNT(*) from sysdatabases where name = @name"
-            command.Parameters.AddWithValue("@name", strNomeArchivio)
-            If command.ExecuteScalar() Is System.DBNull.Value Then
-                intconta = 0
-            Else
-                intconta = CInt(command.ExecuteScalar())
-            End If
+        Dim intconta As Integer
+        command = conn.CreateCommand
+        command.CommandText = "USE master select COUNT(*) from sysdatabases where name = @name"
+        command.Parameters.AddWithValue("@name", strNomeArchivio)
+        If command.ExecuteScalar() Is System.DBNull.Value Then
+            intconta = 0
+        Else
+            intconta = CInt(command.ExecuteScalar())
+        End If
 
 
-            conn.Close()
-            Return intconta
-
-        Catch ex As Exception
-            Throw
-        End Try
+        conn.Close()
+        Return intconta
 
     End Function
 
