@@ -360,10 +360,6 @@ Partial Public Class Form_RegFatture
             NrSerDoc2 = Trim(cmbNr2.Text)
         End If
 
-        ' Built here from the current number text, and built again after
-        ' VerificaEsistNumDoc so that a renumbering there is reflected.
-        Dim NrDoc2 As String = Trim(txtNumDoc.Text) & Trim(NrSerDoc2)
-
         Dim NumeroDocFornitore As String = Trim(txtNumFatt.Text)
 
         ' Converted without an empty check, so an empty box throws. A zero or negative balance
@@ -389,7 +385,8 @@ Partial Public Class Form_RegFatture
         ' case, possibly after renumbering.
         If VerificaEsistNumDoc() = False Then
 
-            NrDoc2 = Trim(txtNumDoc.Text) & Trim(NrSerDoc2)
+            ' Built after VerificaEsistNumDoc, so that a renumbering there is reflected.
+            Dim NrDoc2 As String = Trim(txtNumDoc.Text) & Trim(NrSerDoc2)
 
             DescrDocumento = NomeDocumento & " N° " & Trim(txtNumFatt.Text) & " (" & Trim(txtNomInModifica.Text) & ")  del " & dteDataFattura.Text & " - Reg. Doc. N. " & txtNumDoc.Text & _
                              " effettuato il " & dteDataRegDoc.Text

@@ -507,11 +507,7 @@ Partial Public Class Form_RegNCreditoForn
       Dim bitAcconto As Boolean = CBool(dgRatePagamenti.Item("dgAcconto", i).Value)
       Dim StrNotePagamento As String
       ' A missing note is saved as an empty string.
-      If dgRatePagamenti.Item("dgNote", i).Value IsNot Nothing AndAlso Not IsDBNull(dgRatePagamenti.Item("dgNote", i).Value) Then
-        StrNotePagamento = CStr(dgRatePagamenti.Item("dgNote", i).Value)
-      Else
-        StrNotePagamento = ""
-      End If
+      StrNotePagamento = SafeText(dgRatePagamenti.Item("dgNote", i).Value)
       Dim strRifAcconto As String
       ' The trailing space separates "Acconto" from the document description. Nothing adds no text
       ' when joined.

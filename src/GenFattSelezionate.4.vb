@@ -461,12 +461,12 @@ Partial Public Class GenFattSelezionate
     ''' </summary>
     Private Sub txtNumProgressivoFIle_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNumProgressivoFIle.Validated
         Dim _numDigitato As Integer
-        If Len2(txtNumProgressivoFIle.Text) = 0 OrElse Not Integer.TryParse(txtNumProgressivoFIle.Text, _numDigitato) Then
+        If Not Integer.TryParse(txtNumProgressivoFIle.Text, _numDigitato) Then
             txtNumProgressivoFIle.Text = intIDnumProgressivo
         Else
             'verifica che non sia gia stato utilizzato
             Dim _anno As Integer = DataNow.Year
-            Dim intNumeroDoc As Integer = cl._sqlScalar_int("SELECT COUNT(NumProgressivo) FROM TabElencoFatturePA WHERE NumProgressivo ='" & Convert.ToInt32(txtNumProgressivoFIle.Text) & "' AND Anno ='" & _anno & "'", Nothing)
+            Dim intNumeroDoc As Integer = cl._sqlScalar_int("SELECT COUNT(NumProgressivo) FROM TabElencoFatturePA WHERE NumProgressivo ='" & _numDigitato & "' AND Anno ='" & _anno & "'", Nothing)
             If intNumeroDoc > 0 Then
                 txtNumProgressivoFIle.Text = intIDnumProgressivo
             End If

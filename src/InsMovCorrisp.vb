@@ -483,7 +483,7 @@ Public Class InsMovCorrisp
         If txtEdit IsNot Nothing Then RemoveHandler txtEdit.KeyPress, AddressOf TextBox_KeyPress
         If intIndColCorr = intIDImportoRiga Then
             'aggiungo l'evento di validazione che permette d'intercettare i caratteri inseriti
-            AddHandler CType(e.Control, TextBox).KeyPress, AddressOf TextBox_KeyPress
+            AddHandler txtEdit.KeyPress, AddressOf TextBox_KeyPress
         End If
     End Sub
 

@@ -469,32 +469,16 @@ Module ModSQL_TabPrimaNotaContabile
             {"@IDPagamento", intIDPagamento}
         }
 
-        ' The three AccreditoIn values all set the same column for a given direction, and the
+        ' Whatever AccreditoIn holds, the amount goes in the direction's column, and the
         ' opposite column is reset to 0. This switches a payment from income to expense cleanly
         ' when the direction changes.
         Select Case TipoMov_Entrata_Uscita
             Case "Entrata"
-                If strAccreditoIn = "Cassa" Then
-                    params.Add("@Entrate", valImportoRataSaldato)
-                ElseIf strAccreditoIn = "Banca" Then
-                    params.Add("@Entrate", valImportoRataSaldato)
-                ElseIf strAccreditoIn = "Fuori Cassa\Storno Fattura" Then
-                    params.Add("@Entrate", valImportoRataSaldato)
-                Else
-                    params.Add("@Entrate", valImportoRataSaldato)
-                End If
+                params.Add("@Entrate", valImportoRataSaldato)
                 params.Add("@Uscite", 0)
 
             Case "Uscita"
-                If strAccreditoIn = "Cassa" Then
-                    params.Add("@Uscite", valImportoRataSaldato)
-                ElseIf strAccreditoIn = "Banca" Then
-                    params.Add("@Uscite", valImportoRataSaldato)
-                ElseIf strAccreditoIn = "Fuori Cassa\Storno Fattura" Then
-                    params.Add("@Uscite", valImportoRataSaldato)
-                Else
-                    params.Add("@Uscite", valImportoRataSaldato)
-                End If
+                params.Add("@Uscite", valImportoRataSaldato)
                 params.Add("@Entrate", 0)
 
             Case Else
@@ -585,27 +569,11 @@ Module ModSQL_TabPrimaNotaContabile
         ' clears the old expense amount.
         Select Case TipoMov_Entrata_Uscita
             Case "Entrata"
-                If strAccreditoIn = "Cassa" Then
-                    params.Add("@Entrate", valImportoRataSaldato)
-                ElseIf strAccreditoIn = "Banca" Then
-                    params.Add("@Entrate", valImportoRataSaldato)
-                ElseIf strAccreditoIn = "Fuori Cassa\Storno Fattura" Then
-                    params.Add("@Entrate", valImportoRataSaldato)
-                Else
-                    params.Add("@Entrate", valImportoRataSaldato)
-                End If
+                params.Add("@Entrate", valImportoRataSaldato)
                 params.Add("@Uscite", 0)
 
             Case "Uscita"
-                If strAccreditoIn = "Cassa" Then
-                    params.Add("@Uscite", valImportoRataSaldato)
-                ElseIf strAccreditoIn = "Banca" Then
-                    params.Add("@Uscite", valImportoRataSaldato)
-                ElseIf strAccreditoIn = "Fuori Cassa\Storno Fattura" Then
-                    params.Add("@Uscite", valImportoRataSaldato)
-                Else
-                    params.Add("@Uscite", valImportoRataSaldato)
-                End If
+                params.Add("@Uscite", valImportoRataSaldato)
                 params.Add("@Entrate", 0)
 
             Case Else
@@ -729,7 +697,7 @@ Module ModSQL_TabPrimaNotaContabile
             OperazionePagam = "Pagamento - "
         End If
 
-        If Acconto OrElse strOperazione.ToLower().Contains("Acconto".ToLower()) Then
+        If Acconto Then
             strOperazione = "Acconto " & OperazionePagam & NomeDocument & " N° " & NumeroDocumento & " del " & DataFatturaAcquisto
         Else
             ' For example, an income payment on document type 2 with CodDocumento "FIMM" and

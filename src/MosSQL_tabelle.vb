@@ -744,12 +744,7 @@ Module MosSQL_tabelle
 
     Public Function SQL_DSTabPromemoriaConti(ByVal strCondizWhere As String, ByVal strOrdinaPer As String) As DataSet
 
-        Dim sb As New System.Text.StringBuilder()
-        If strCondizWhere <> Nothing Then
-            sb.Append(strCondizWhere)
-        End If
-
-        Dim strQuery As String = "SELECT * FROM TabPromemoriaConti " & sb.ToString.Substring(0) & " " & strOrdinaPer
+        Dim strQuery As String = "SELECT * FROM TabPromemoriaConti " & strCondizWhere & " " & strOrdinaPer
 
         Try
 

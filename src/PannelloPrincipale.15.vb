@@ -39,18 +39,6 @@ Partial Public Class PannelloPrincipale
                 End If
             End If
 
-            ' This second block runs even when the first block passed; it shows its own wording
-            ' for the same two cases.
-            If Me.cmbDaAnno.Text <> "" AndAlso Me.cmbAdAnno.Text <> "" Then
-                If Me.cmbDaAnno.Text > Me.cmbAdAnno.Text Then
-                    MessageBox.Show("L'anno finale non può essere inferiore all'anno di partenza.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    Exit Sub
-                ElseIf Me.cmbDaAnno.Text = Me.cmbAdAnno.Text Then
-                    MessageBox.Show("Scegliere un anno diverso dall'altro.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    Exit Sub
-                End If
-            End If
-
             ' The chart is drawn only when both ends of the range are filled, so a half-filled
             ' range exits silently here after passing the checks above.
             If Me.cmbDaAnno.Text = "" Or Me.cmbAdAnno.Text = "" Then Exit Sub

@@ -322,18 +322,9 @@ Partial Public Class PannelloPrincipale
                 ' this session; the loop below runs only after the user presses OK.
                 If MessageBox.Show("Applicazione già aperta.", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information) = DialogResult.OK Then
                     ' alternativa a end, chiude gracefull
-                    Dim p() As Process
                     ' Kills this new copy of the program, so the instance already open keeps
-                    ' running; the loop does not go on past the Kill.
-                    While True
-                        p = {Process.GetCurrentProcess()}
-                        If p.Length > 0 Then
-                            p(0).Kill()
-                            Threading.Thread.Sleep(300) 'NB il sistema necessita di un break per controllare l'unicità
-                        Else
-                            Exit While
-                        End If
-                    End While
+                    ' running.
+                    Process.GetCurrentProcess().Kill()
                 End If
             End If
 

@@ -193,7 +193,6 @@ Partial Public Class PrimaNotaContabile
             Dim IDPrimaNotaContabile As Integer
             Dim CodFiscale As String
             Dim descrOperazione As String
-            Dim DataOp As Date
             Dim Importo As Decimal
             Dim strData As String
             Dim strSQL As String
@@ -216,7 +215,6 @@ Partial Public Class PrimaNotaContabile
                 IDPrimaNotaContabile = DSProdFornitore.Tables(0).Rows(r).Item("IDPrimaNotaContabile")
                 CodFiscale = DSProdFornitore.Tables(0).Rows(r).Item("CodiceFiscale").ToString
                 descrOperazione = DSProdFornitore.Tables(0).Rows(r).Item("Operazione").ToString
-                If DSProdFornitore.Tables(0).Rows(r).Item("Data") IsNot DBNull.Value Then DataOp = DSProdFornitore.Tables(0).Rows(r).Item("Data")
 
                 Importo = DSProdFornitore.Tables(0).Rows(r).Item("ImportoDoc")
 

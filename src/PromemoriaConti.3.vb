@@ -393,7 +393,6 @@ Partial Public Class PromemoriaConti
         End If
 
         If e.RowIndex < 0 Then Exit Sub
-        Dim dgvCurrentCell As DataGridViewCell = dgConti.CurrentCell
         numRiga = e.RowIndex
         Dim intColumnIndex As Integer = e.ColumnIndex
         intIDConto = dgConti.Rows(numRiga).Cells("col_IDConto").Value
