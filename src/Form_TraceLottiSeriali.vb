@@ -533,7 +533,6 @@ Public Class Form_TraceLottiSeriali
         Try
             myConn.Open()
             descrizione = myComm.ExecuteScalar
-            myConn.Close()
 
         Catch ex As Exception
 

@@ -1024,42 +1024,6 @@ Public Class FrmAggiornaListini
     End Sub
 
     ''' <summary>
-    ''' With rounding off, BackgroundPrzVB starts directly. With rounding on, BackgroundArrotonda
-    ''' runs and then starts BackgroundPrzVB itself.
-    ''' </summary>
-    Private Sub BcgPrzBaseNoFornitore_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BcgPrzBaseNoFornitore.RunWorkerCompleted
-        ' e.Cancelled is True only when DoWork set e.Cancel, which happens only if cancellation
-        ' was pending before the loop.
-        If e.Cancelled Then
-            MessageBox.Show("Operazione Cancellata", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-        ElseIf e.Error IsNot Nothing Then
-            MessageBox.Show(e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        Else
-
-            If chkArrotonda.Checked = False Then
-
-                lblCompletato.Visible = True
-
-                If Not BackgroundPrzVB.IsBusy = True Then
-
-                    ' Start the asynchronous operation.
-                    BackgroundPrzVB.RunWorkerAsync()
-                End If
-
-            Else
-
-                If BackgroundArrotonda.IsBusy <> True Then
-
-                    ' Start the asynchronous operation.
-                    BackgroundArrotonda.RunWorkerAsync()
-                End If
-
-            End If
-        End If
-
-    End Sub
-
-    ''' <summary>
     ''' This is the set-based pass, used when the base is the supplier price. It first clears
     ''' seleziona on every TabListiniPrezzi row. For each article it then inserts any missing target
     ''' row and sets seleziona = 1 on the article's rows. A single UPDATE then reprices the marked
@@ -1323,7 +1287,9 @@ Public Class FrmAggiornaListini
     ''' runs first and starts BackgroundPrzVB when it finishes, so the counter prices always follow
     ''' the final list prices.
     ''' </summary>
-    Private Sub BckPrzBaseFornitore_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BckPrzBaseFornitore.RunWorkerCompleted
+    Private Sub BckPrzBaseFornitore_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BckPrzBaseFornitore.RunWorkerCompleted, BcgPrzBaseNoFornitore.RunWorkerCompleted
+        ' e.Cancelled is True only when DoWork set e.Cancel, which happens only if cancellation
+        ' was pending before the loop.
         If e.Cancelled Then
             MessageBox.Show("Operazione Cancellata", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         ElseIf e.Error IsNot Nothing Then
@@ -1436,7 +1402,6 @@ Public Class FrmAggiornaListini
 
                     CmdOldNonAr.Connection.Open()
                     CmdOldNonAr.ExecuteNonQuery()
-                    CmdOldNonAr.Connection.Close()
 
                 Catch ex As Exception
                     ' A failure shows its message, and the loop continues with the next article;

@@ -118,11 +118,10 @@ Public Class FrmEspPrimaNotaPagamenti
             If _bitEsportaPerSelezione Then
 
                 dt = objDataSet.Tables("Table1")
-                If Not ExpCsv(dt, nomeFile, True) Then Exit Sub
             Else
                 dt = objDataSet.Tables("TabPrimaNotaContabile")
-                If Not ExpCsv(dt, nomeFile, True) Then Exit Sub
             End If
+            If Not ExpCsv(dt, nomeFile, True) Then Exit Sub
 
 
             MessageBox.Show("Esportazione Dati completata!", Application.ProductName, MessageBoxButtons.OK)
@@ -188,58 +187,50 @@ Public Class FrmEspPrimaNotaPagamenti
 
         ExpCsv = False
 
-        Dim objWriter As System.IO.StreamWriter = Nothing
-
         Try
             ' FACOLTATIVO, è possibile lavorare direttamente sullo stream di scrittura
             Dim dato As String
             ' The False argument opens the file for overwrite, so an existing file at that path is
             ' replaced.
-            objWriter = New System.IO.StreamWriter(CsvPathAndFileName, False)
+            Using objWriter As New System.IO.StreamWriter(CsvPathAndFileName, False)
 
-            dato = "" 'variabile temporanea 
+                dato = "" 'variabile temporanea 
 
-            ' La prima linea del file CSV è composta dai nomi delle colonne
-            Dim intNumColonne As Integer = dt.Columns.Count 'contenitore numero colonne del datatable
+                ' La prima linea del file CSV è composta dai nomi delle colonne
+                Dim intNumColonne As Integer = dt.Columns.Count 'contenitore numero colonne del datatable
 
-            If ColumnsHeader Then 'se devono essere incluse anche le intestazioni
-                For intidx As Integer = 0 To intNumColonne - 1
-                    dato &= dt.Columns(intidx).ColumnName & ";"
+                If ColumnsHeader Then 'se devono essere incluse anche le intestazioni
+                    For intidx As Integer = 0 To intNumColonne - 1
+                        dato &= dt.Columns(intidx).ColumnName & ";"
+                    Next
+                    ' TrimEnd removes every trailing semicolon, not just the last. With columns Data
+                    ' and Operazione the header becomes "Data;Operazione".
+                    dato = dato.TrimEnd(";"c)
+
+                    objWriter.WriteLine(dato)
+                End If
+
+
+                ' si aggiungono i dati a partire dalla seconda linea
+                For Each dr As DataRow In dt.Rows 'stampa ogni singola cella del datatable a prescindere se sia di tipo stringa o numerica e relativi apici
+                    dato = ""
+                    For intColNum As Integer = 0 To intNumColonne - 1
+                        ' Values are written with ToString and quoted when they contain a separator,
+                        ' a quote or a line break. A DBNull becomes an empty field, and only the last
+                        ' separator is removed, so empty trailing cells keep their fields.
+                        dato &= CampoCsv(dr(intColNum).ToString) & ";"
+                    Next
+                    If dato.Length > 0 Then dato = dato.Remove(dato.Length - 1)
+
+                    objWriter.WriteLine(dato) 'scrittura della linea nello streaming di scrittura
                 Next
-                ' TrimEnd removes every trailing semicolon, not just the last. With columns Data
-                ' and Operazione the header becomes "Data;Operazione".
-                dato = dato.TrimEnd(";"c)
 
-                objWriter.WriteLine(dato)
-            End If
-
-
-            ' si aggiungono i dati a partire dalla seconda linea
-            For Each dr As DataRow In dt.Rows 'stampa ogni singola cella del datatable a prescindere se sia di tipo stringa o numerica e relativi apici
-                dato = ""
-                For intColNum As Integer = 0 To intNumColonne - 1
-                    ' Values are written with ToString and quoted when they contain a separator,
-                    ' a quote or a line break. A DBNull becomes an empty field, and only the last
-                    ' separator is removed, so empty trailing cells keep their fields.
-                    dato &= CampoCsv(dr(intColNum).ToString) & ";"
-                Next
-                If dato.Length > 0 Then dato = dato.Remove(dato.Length - 1)
-
-                objWriter.WriteLine(dato) 'scrittura della linea nello streaming di scrittura
-            Next
-
-            objWriter.Close() '--> chiude lo stream
+            End Using
 
             ExpCsv = True
 
         Catch ex As Exception
             ExpCsv = False
-            If objWriter IsNot Nothing Then
-                Try
-                    objWriter.Close()
-                Catch
-                End Try
-            End If
             MsgBox(ex.Message)
         End Try
 

@@ -432,8 +432,6 @@ Public Class FrmGestPartite
                         Me.Thread_Elaborazione.CancelAsync()
                     End If
                 End If
-                If Me.ThreadMovimenti.IsBusy = True Then Me.ThreadMovimenti.CancelAsync()
-                If Me.ThreadReport.IsBusy = True Then Me.ThreadReport.CancelAsync()
                 lblAvanzamento.Visible = False
                 ProgressBar1.Visible = False
                 Me.Close()

@@ -652,9 +652,9 @@ Partial Public Class FrmStatisticheArticoli
                     strOrdinamento = Nothing
                 End If
             Case "Fornitore di riferimento"
-                strOrdinamento = If(bitRaggruppaDati, " ORDER BY MAX(MovimentazioneArticoli.NomeFornitoreRiferimento)", " ORDER BY MovimentazioneArticoli.NomeFornitoreRiferimento")
+                strOrdinamento = " ORDER BY MAX(MovimentazioneArticoli.NomeFornitoreRiferimento)"
             Case "Rag.Sociale"
-                strOrdinamento = If(bitRaggruppaDati, " ORDER BY MAX(MovimentazioneArticoli.RagSociale_DescNominativo)", " ORDER BY MovimentazioneArticoli.RagSociale_DescNominativo")
+                strOrdinamento = " ORDER BY MAX(MovimentazioneArticoli.RagSociale_DescNominativo)"
 
         End Select
 

@@ -93,16 +93,17 @@ Partial Public Class FrmStatisticheArticoli
                 ' loading 10 (type 2) and 4 (type 12) give a goods-in total of 6 and an
                 ' account 1 total of 6. The code comparison is case-sensitive, so "InVisione"
                 ' must match exactly, and other codes fall into no account slot.
+                Dim decSegno As Decimal = If(intIDTipoDoc = 12, -1D, 1D)
                 If strCodiceConto = "SOST" Then
-                    DblTotQtaEntrataConto1 = (DblTotQtaEntrataConto1 + If(intIDTipoDoc = 12, -1D, 1D) * DSSTatistiche.Tables(0).Rows(i)("Caricato"))
+                    DblTotQtaEntrataConto1 = (DblTotQtaEntrataConto1 + decSegno * DSSTatistiche.Tables(0).Rows(i)("Caricato"))
                 ElseIf strCodiceConto = "RESIV" Then
-                    DblTotQtaEntrataConto2 = (DblTotQtaEntrataConto2 + If(intIDTipoDoc = 12, -1D, 1D) * DSSTatistiche.Tables(0).Rows(i)("Caricato"))
+                    DblTotQtaEntrataConto2 = (DblTotQtaEntrataConto2 + decSegno * DSSTatistiche.Tables(0).Rows(i)("Caricato"))
                 ElseIf strCodiceConto = "COMG" Then
-                    DblTotQtaEntrataConto3 = (DblTotQtaEntrataConto3 + If(intIDTipoDoc = 12, -1D, 1D) * DSSTatistiche.Tables(0).Rows(i)("Caricato"))
+                    DblTotQtaEntrataConto3 = (DblTotQtaEntrataConto3 + decSegno * DSSTatistiche.Tables(0).Rows(i)("Caricato"))
                 ElseIf strCodiceConto = "USOINT" Then
-                    DblTotQtaEntrataConto4 = (DblTotQtaEntrataConto4 + If(intIDTipoDoc = 12, -1D, 1D) * DSSTatistiche.Tables(0).Rows(i)("Caricato"))
+                    DblTotQtaEntrataConto4 = (DblTotQtaEntrataConto4 + decSegno * DSSTatistiche.Tables(0).Rows(i)("Caricato"))
                 ElseIf strCodiceConto = "InVisione" Then
-                    DblTotQtaEntrataConto5 = (DblTotQtaEntrataConto5 + If(intIDTipoDoc = 12, -1D, 1D) * DSSTatistiche.Tables(0).Rows(i)("Caricato"))
+                    DblTotQtaEntrataConto5 = (DblTotQtaEntrataConto5 + decSegno * DSSTatistiche.Tables(0).Rows(i)("Caricato"))
                 End If
 
             ElseIf strTipoMovimento = "SCARICO" Then
