@@ -454,15 +454,8 @@ Partial Public Class Carico
         WhiteColor(txtPrezzoUIvato)
         PuntoComeVirgolaDecimale(txtPrezzoUIvato)
 
-        ' An empty box and a lone comma both count as 0, and any other text that does not parse
-        ' counts as 0 too.
-        If Len2(txtPrezzoUIvato.Text) = 0 Then
-            dbPrz = 0
-        ElseIf txtPrezzoUIvato.Text = "," Then
-            dbPrz = 0
-        Else
-            If Not Decimal.TryParse(txtPrezzoUIvato.Text, dbPrz) Then dbPrz = 0
-        End If
+        ' An empty box, a lone comma and any other text that does not parse count as 0.
+        Decimal.TryParse(txtPrezzoUIvato.Text, dbPrz)
 
         ' The VAT code used to strip the tax comes from the form combo, not from the article's
         ' stored code.

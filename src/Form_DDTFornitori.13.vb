@@ -658,13 +658,9 @@ Partial Public Class Form_DDTFornitori
         WhiteColor(CType(sender, TextBox))
 
         Dim decImportoSpese As Decimal
-        If VerificaLunghezzaNulla.Len2(txtImportoSpese.Text) = 0 Then
-            decImportoSpese = 0
-        Else
-            ' The text is parsed with the current culture. An empty box, or text that does not
-            ' parse, is treated as 0 and formatted as zero.
-            If Not Decimal.TryParse(txtImportoSpese.Text, decImportoSpese) Then decImportoSpese = 0
-        End If
+        ' The text is parsed with the current culture. An empty box, or text that does not
+        ' parse, is treated as 0 and formatted as zero.
+        Decimal.TryParse(txtImportoSpese.Text, decImportoSpese)
         txtImportoSpese.Text = FormatNumber(decImportoSpese, ModSQL_TabParametri.SQL_intNumDecTotDoc)
 
     End Sub
@@ -679,11 +675,7 @@ Partial Public Class Form_DDTFornitori
     ''' </summary>
     Private Sub txtAliqIvaSpesa_LostFocus(sender As Object, e As System.EventArgs) Handles txtAliqIvaSpesa.LostFocus
         Dim decAliqIvaSpesa As Decimal
-        If VerificaLunghezzaNulla.Len2(txtAliqIvaSpesa.Text) = 0 Then
-            decAliqIvaSpesa = 0
-        Else
-            If Not Decimal.TryParse(txtAliqIvaSpesa.Text, decAliqIvaSpesa) Then decAliqIvaSpesa = 0
-        End If
+        Decimal.TryParse(txtAliqIvaSpesa.Text, decAliqIvaSpesa)
         txtAliqIvaSpesa.Text = FormatNumber(decAliqIvaSpesa, ModSQL_TabParametri.SQL_intNumDecTotDoc)
 
         WhiteColor(CType(sender, TextBox))

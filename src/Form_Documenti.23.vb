@@ -428,11 +428,7 @@ Partial Public Class Form_Documenti
 
         WhiteColor(txtImportoSpese)
 
-        If VerificaLunghezzaNulla.Len2(txtImportoSpese.Text) = 0 Then
-            doubValore = 0
-        Else
-            If Not Decimal.TryParse(txtImportoSpese.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, doubValore) Then doubValore = 0
-        End If
+        Decimal.TryParse(txtImportoSpese.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, doubValore)
 
         txtImportoSpese.Text = FormatNumber(doubValore, ModSQL_TabParametri.SQL_intNumDecTotDoc(), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
 
@@ -450,11 +446,7 @@ Partial Public Class Form_Documenti
 
         Dim doubValore As Decimal
 
-        If VerificaLunghezzaNulla.Len2(txtAliqIvaSpesa.Text) = 0 Then
-            doubValore = 0
-        Else
-            If Not Decimal.TryParse(txtAliqIvaSpesa.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, doubValore) Then doubValore = 0
-        End If
+        Decimal.TryParse(txtAliqIvaSpesa.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, doubValore)
 
         txtAliqIvaSpesa.Text = FormatNumber(doubValore, ModSQL_TabParametri.SQL_intNumDecTotDoc(), TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
         WhiteColor(txtAliqIvaSpesa)

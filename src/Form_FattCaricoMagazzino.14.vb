@@ -638,12 +638,8 @@ Partial Public Class Form_FattCaricoMagazzino
     Private Sub txtImportoSpese_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtImportoSpese.LostFocus
         WhiteColor(Me.txtImportoSpese)
         Dim dcTotImpValuta As Decimal
-        ' Len2 is compared with Nothing, i.e. 0, so an empty field becomes 0 before formatting.
-        If Len2(txtImportoSpese.Text) = Nothing Then
-            dcTotImpValuta = 0
-        Else
-            If Not Decimal.TryParse(txtImportoSpese.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, dcTotImpValuta) Then dcTotImpValuta = 0
-        End If
+        ' TryParse gives 0 for an empty field and for text that is not a number.
+        Decimal.TryParse(txtImportoSpese.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, dcTotImpValuta)
         ' The amount is shown again with SQL_intNumDecTotDoc digits after the decimal separator;
         ' e.g. "12,5" with two digits becomes "12,50" under a comma-decimal culture.
         Me.txtImportoSpese.Text = FormatNumber(dcTotImpValuta, SQL_intNumDecTotDoc)
@@ -654,11 +650,7 @@ Partial Public Class Form_FattCaricoMagazzino
     End Sub
     Private Sub txtAliqIvaSpesa_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAliqIvaSpesa.LostFocus
         Dim dcTotImpValuta As Decimal
-        If Len2(txtAliqIvaSpesa.Text) = Nothing Then
-            dcTotImpValuta = 0
-        Else
-            If Not Decimal.TryParse(txtAliqIvaSpesa.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, dcTotImpValuta) Then dcTotImpValuta = 0
-        End If
+        Decimal.TryParse(txtAliqIvaSpesa.Text, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, dcTotImpValuta)
         ' The VAT rate is formatted with the same number of decimals as the document totals, and
         ' the highlight is reset only after formatting.
         Me.txtAliqIvaSpesa.Text = FormatNumber(dcTotImpValuta, SQL_intNumDecTotDoc)
