@@ -898,22 +898,23 @@ Partial Public Class GenFattSelezionate
                     StrDescr = SafeXmlDescrizioneFattura(StrDescr, strSeparatore)
 
                     'Inizio Fix Bug 25.11.24
-                    If contadini31 <> intUltimaRiga Then
+                    ' The buffered descriptive rows, joined with the separator; each branch below uses them.
+                    Dim StrConcatenataDescrizione As String = ""
 
-                        Dim StrConcatenataDescrizione As String = ""
+                    For Each SingolaRiga In arrListaDescrizioniLineeFattura
+                        Dim SingolaRigaDescrizione As String = SafeXmlDescrizioneFattura(SingolaRiga, strSeparatore)
 
-                        For Each SingolaRiga In arrListaDescrizioniLineeFattura
-                            Dim SingolaRigaDescrizione As String = SafeXmlDescrizioneFattura(SingolaRiga, strSeparatore)
-
-                            If VerificaLunghezzaNulla.Len2(SingolaRigaDescrizione) <> 0 Then
-                                If VerificaLunghezzaNulla.Len2(StrConcatenataDescrizione) = 0 Then
-                                    StrConcatenataDescrizione = SingolaRigaDescrizione
-                                Else
-                                    StrConcatenataDescrizione = StrConcatenataDescrizione & strSeparatore & SingolaRigaDescrizione
-                                End If
-
+                        If VerificaLunghezzaNulla.Len2(SingolaRigaDescrizione) <> 0 Then
+                            If VerificaLunghezzaNulla.Len2(StrConcatenataDescrizione) = 0 Then
+                                StrConcatenataDescrizione = SingolaRigaDescrizione
+                            Else
+                                StrConcatenataDescrizione = StrConcatenataDescrizione & strSeparatore & SingolaRigaDescrizione
                             End If
-                        Next
+
+                        End If
+                    Next
+
+                    If contadini31 <> intUltimaRiga Then
 
                         'Intercetto Linea Descrittiva 30.3.2020 (aggiunta l'IDTipologiaArticolo = 99)
                         If VerificaLunghezzaNulla.Len2(StrConcatenataDescrizione) = 0 Then
@@ -927,36 +928,21 @@ Partial Public Class GenFattSelezionate
                         DettLine.Descrizione = strDescrizioneLinea
                     ElseIf contadini31 = intUltimaRiga And intNumRigheFattura = 1 Then
 
-                        Dim StrConcatenataDescrizioneLinRif As String = ""
-
-                        For Each SingolaRiga In arrListaDescrizioniLineeFattura
-                            Dim SingolaRigaDescrizione As String = SafeXmlDescrizioneFattura(SingolaRiga, strSeparatore)
-
-                            If VerificaLunghezzaNulla.Len2(SingolaRigaDescrizione) <> 0 Then
-                                If VerificaLunghezzaNulla.Len2(StrConcatenataDescrizioneLinRif) = 0 Then
-                                    StrConcatenataDescrizioneLinRif = SingolaRigaDescrizione
-                                Else
-                                    StrConcatenataDescrizioneLinRif = StrConcatenataDescrizioneLinRif & strSeparatore & SingolaRigaDescrizione
-                                End If
-
-                            End If
-                        Next
-
                         'Intercetto Linea Descrittiva 30.3.2020 (aggiunta l'IDTipologiaArticolo = 99)
-                        If VerificaLunghezzaNulla.Len2(StrConcatenataDescrizioneLinRif) = 0 AndAlso VerificaLunghezzaNulla.Len2(strContaDescLotti) = 0 Then
+                        If VerificaLunghezzaNulla.Len2(StrConcatenataDescrizione) = 0 AndAlso VerificaLunghezzaNulla.Len2(strContaDescLotti) = 0 Then
                             strDescrizioneLinea = SafeXmlDescrizioneFattura(StrDescr, strSeparatore)
-                        ElseIf VerificaLunghezzaNulla.Len2(StrConcatenataDescrizioneLinRif) = 0 AndAlso VerificaLunghezzaNulla.Len2(strContaDescLotti) <> 0 Then
+                        ElseIf VerificaLunghezzaNulla.Len2(StrConcatenataDescrizione) = 0 AndAlso VerificaLunghezzaNulla.Len2(strContaDescLotti) <> 0 Then
                             strDescrizioneLinea = SafeXmlDescrizioneFattura(StrDescr & strSeparatore & strContaDescLotti, strSeparatore)
                             arrListaDescrizioniLotti.Clear()
                             strContaDescLotti = Nothing
-                        ElseIf VerificaLunghezzaNulla.Len2(StrConcatenataDescrizioneLinRif) <> 0 AndAlso VerificaLunghezzaNulla.Len2(strContaDescLotti) = 0 Then
-                            strDescrizioneLinea = SafeXmlDescrizioneFattura(StrConcatenataDescrizioneLinRif & strSeparatore & StrDescr, strSeparatore)
+                        ElseIf VerificaLunghezzaNulla.Len2(StrConcatenataDescrizione) <> 0 AndAlso VerificaLunghezzaNulla.Len2(strContaDescLotti) = 0 Then
+                            strDescrizioneLinea = SafeXmlDescrizioneFattura(StrConcatenataDescrizione & strSeparatore & StrDescr, strSeparatore)
                             arrListaDescrizioniLineeFattura.Clear()
-                            StrConcatenataDescrizioneLinRif = Nothing
+                            StrConcatenataDescrizione = Nothing
                         Else
-                            strDescrizioneLinea = SafeXmlDescrizioneFattura(StrConcatenataDescrizioneLinRif & strSeparatore & StrDescr & strSeparatore & strContaDescLotti, strSeparatore)
+                            strDescrizioneLinea = SafeXmlDescrizioneFattura(StrConcatenataDescrizione & strSeparatore & StrDescr & strSeparatore & strContaDescLotti, strSeparatore)
                             arrListaDescrizioniLineeFattura.Clear()
-                            StrConcatenataDescrizioneLinRif = Nothing
+                            StrConcatenataDescrizione = Nothing
                             arrListaDescrizioniLotti.Clear()
                             strContaDescLotti = Nothing
                         End If
@@ -967,11 +953,7 @@ Partial Public Class GenFattSelezionate
                         ' when intUltimaRiga stayed 0) puts the buffered descriptive rows before the
                         ' description, appends strContaDescLotti after it and resets both, so each
                         ' text is used once.
-                        Dim StrDescrPrecedenti As String = ""
-                        For Each SingolaRiga In arrListaDescrizioniLineeFattura
-                            Dim SingolaRigaDescrizione As String = SafeXmlDescrizioneFattura(SingolaRiga, strSeparatore)
-                            If VerificaLunghezzaNulla.Len2(SingolaRigaDescrizione) <> 0 Then StrDescrPrecedenti = StrDescrPrecedenti & SingolaRigaDescrizione & strSeparatore
-                        Next
+                        Dim StrDescrPrecedenti As String = If(VerificaLunghezzaNulla.Len2(StrConcatenataDescrizione) = 0, "", StrConcatenataDescrizione & strSeparatore)
                         strDescrizioneLinea = SafeXmlDescrizioneFattura(StrDescrPrecedenti & StrDescr & strSeparatore & strContaDescLotti, strSeparatore)
                         DettLine.Descrizione = strDescrizioneLinea
                         arrListaDescrizioniLineeFattura.Clear()
