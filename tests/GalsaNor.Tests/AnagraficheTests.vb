@@ -279,8 +279,7 @@ Public Class AnagraficheTests
             f.cmbCondizUpdate.Text = "Codice"
             For giro = 1 To 2
                 f.btnImportaDati.PerformClick()
-                Dim fine = Now.AddSeconds(30)
-                Do : Application.DoEvents() : Loop Until r.Testi.Count = giro OrElse Now > fine
+                StatisticheTests.Attendi(Function() r.Testi.Count = giro)
                 If giro = 1 Then cl._sql_comando("UPDATE ANAGRAFICA SET Sconto = 5 WHERE Codice = 'TIMP-1'")
             Next
             Assert.Equal(2, r.Testi.Count)

@@ -205,7 +205,7 @@ Public Class ArticoliMagazzinoTests
                 frm.Show()
                 frm.cmbMagazzino.SelectedValue = IDMagTest
                 frm.txtPrezzoUIvato.Text = prezzo
-                GetType(Carico).GetMethod("txtPrezzoUIvato_LostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.txtPrezzoUIvato, EventArgs.Empty})
+                PagamentiCassaTabelleTests.Esegui(frm, "txtPrezzoUIvato_LostFocus", EventArgs.Empty)
                 attesi.Add(Math.Round(scorporoIVA(If(prezzo = "12.2", 12.2D, 1220D), CInt(frm.cmbCodiceIVA.SelectedValue)), 4))
                 frm.txtQtà.Text = "1"
                 frm.btnCarica.PerformClick()
@@ -227,7 +227,7 @@ Public Class ArticoliMagazzinoTests
             frm.Show()
             frm.cmbMagazzino.SelectedValue = IDMagTest
             frm.txtPrezzoUIvato.Text = "123.456,78"
-            GetType(Carico).GetMethod("txtPrezzoUIvato_LostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.txtPrezzoUIvato, EventArgs.Empty})
+            PagamentiCassaTabelleTests.Esegui(frm, "txtPrezzoUIvato_LostFocus", EventArgs.Empty)
             frm.txtQtà.Text = "3"
             frm.btnCarica.PerformClick()
             frm.Close()
