@@ -561,14 +561,8 @@ Public Class NuovoMovimentoContabile
         Dim importoimponibile As Decimal
         Dim intIDAgente As Integer
         Select Case cmbSelNominativo.Text
-            Case "Fornitore"
-                strDESCROPER = "- (Fornitore: " & Trim(cmbRagSociale.Text) & ")"
-                If strDescrizOper.EndsWith(strDESCROPER) Then strDescrizOper = strDescrizOper.Remove(strDescrizOper.Length - strDESCROPER.Length)
-                txtDescOperazione.Text = strDescrizOper & strDESCROPER
-                intIDNominativo = Convert.ToInt32(txtIDNominativo.Text)
-
-            Case "Cliente"
-                strDESCROPER = "- (Cliente: " & Trim(cmbRagSociale.Text) & ")"
+            Case "Fornitore", "Cliente"
+                strDESCROPER = "- (" & cmbSelNominativo.Text & ": " & Trim(cmbRagSociale.Text) & ")"
                 If strDescrizOper.EndsWith(strDESCROPER) Then strDescrizOper = strDescrizOper.Remove(strDescrizOper.Length - strDESCROPER.Length)
                 txtDescOperazione.Text = strDescrizOper & strDESCROPER
                 intIDNominativo = Convert.ToInt32(txtIDNominativo.Text)
