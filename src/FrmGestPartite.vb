@@ -673,17 +673,10 @@ Public Class FrmGestPartite
                 cmdFatt.Parameters.AddWithValue("@SALDOINIZIALE", curTotaleDocFatt - curTotaleDocNotaCred)
                 cmdFatt.Parameters.AddWithValue("@ANNORIFERIMENTO", intANNORIFERIMENTO)
 
-                Try
-                    ' Each command opens and closes its own connection. A failure shows its
-                    ' message and the loop moves on to the next account, so that account's row
-                    ' keeps whatever an earlier pass wrote.
-                    cmdFatt.Connection.Open()
-                    cmdFatt.ExecuteNonQuery()
-                Catch ex As Exception
-                    MessageBox.Show(ex.Message)
-                Finally
-                    cmdFatt.Connection.Close()
-                End Try
+                ' Each command opens and closes its own connection. A failure shows its
+                ' message and the loop moves on to the next account, so that account's row
+                ' keeps whatever an earlier pass wrote.
+                EseguiComando(cmdFatt)
                 ' The counter continues through all the passes of this stage, so the bar moves
                 ' forward without restarting.
                 CountSaldoIni += 1
@@ -731,14 +724,7 @@ Public Class FrmGestPartite
                 cmdNotaCred.Parameters.AddWithValue("@SALDOINIZIALE", curTotaleMovA - curTotaleNotaCred)
                 cmdNotaCred.Parameters.AddWithValue("@ANNORIFERIMENTO", intANNORIFERIMENTO)
 
-                Try
-                    cmdNotaCred.Connection.Open()
-                    cmdNotaCred.ExecuteNonQuery()
-                Catch ex As Exception
-                    MessageBox.Show(ex.Message)
-                Finally
-                    cmdNotaCred.Connection.Close()
-                End Try
+                EseguiComando(cmdNotaCred)
                 CountSaldoIni += 1
                 Thread_Elaborazione.ReportProgress(CountSaldoIni)
             End While
@@ -797,14 +783,7 @@ Public Class FrmGestPartite
                     cmdFatt.Parameters.AddWithValue("@SALDOINIZIALE", sSalIni)
                     cmdFatt.Parameters.AddWithValue("@ANNORIFERIMENTO", intANNORIFERIMENTO)
 
-                    Try
-                        cmdFatt.Connection.Open()
-                        cmdFatt.ExecuteNonQuery()
-                    Catch ex As Exception
-                        MessageBox.Show(ex.Message)
-                    Finally
-                        cmdFatt.Connection.Close()
-                    End Try
+                    EseguiComando(cmdFatt)
                 Else
                     ' A negative net is subtracted from TOTALEMOVA, which raises it. Example: with 1000 /
                     ' 200 and a net of -100, TOTALEMOVA becomes 1100 and SALDOINIZIALE 1100 - 200 =
@@ -835,14 +814,7 @@ Public Class FrmGestPartite
                     cmdFatt.Parameters.AddWithValue("@SALDOINIZIALE", sSalIni)
                     cmdFatt.Parameters.AddWithValue("@ANNORIFERIMENTO", intANNORIFERIMENTO)
 
-                    Try
-                        cmdFatt.Connection.Open()
-                        cmdFatt.ExecuteNonQuery()
-                    Catch ex As Exception
-                        MessageBox.Show(ex.Message)
-                    Finally
-                        cmdFatt.Connection.Close()
-                    End Try
+                    EseguiComando(cmdFatt)
                 End If
 
 
@@ -897,14 +869,7 @@ Public Class FrmGestPartite
                 cmdFatt.Parameters.AddWithValue("@SALDOINIZIALE", curTotaleDocFatt - curTotaleDocNotaCred)
                 cmdFatt.Parameters.AddWithValue("@ANNORIFERIMENTO", intANNORIFERIMENTO)
 
-                Try
-                    cmdFatt.Connection.Open()
-                    cmdFatt.ExecuteNonQuery()
-                Catch ex As Exception
-                    MessageBox.Show(ex.Message)
-                Finally
-                    cmdFatt.Connection.Close()
-                End Try
+                EseguiComando(cmdFatt)
                 CountSaldoIniForn += 1
                 Thread_Elaborazione.ReportProgress(CountSaldoIniForn)
             End While
@@ -960,14 +925,7 @@ Public Class FrmGestPartite
                     cmdFatt.Parameters.AddWithValue("@SALDOINIZIALE", sSalIni)
                     cmdFatt.Parameters.AddWithValue("@ANNORIFERIMENTO", intANNORIFERIMENTO)
 
-                    Try
-                        cmdFatt.Connection.Open()
-                        cmdFatt.ExecuteNonQuery()
-                    Catch ex As Exception
-                        MessageBox.Show(ex.Message)
-                    Finally
-                        cmdFatt.Connection.Close()
-                    End Try
+                    EseguiComando(cmdFatt)
                 Else
                     sTotDare = curTotaleDocDare
                     sTotAvere = SAldoIniDB - curTotaleDocAvere
@@ -995,14 +953,7 @@ Public Class FrmGestPartite
                     cmdFatt.Parameters.AddWithValue("@SALDOINIZIALE", sSalIni)
                     cmdFatt.Parameters.AddWithValue("@ANNORIFERIMENTO", intANNORIFERIMENTO)
 
-                    Try
-                        cmdFatt.Connection.Open()
-                        cmdFatt.ExecuteNonQuery()
-                    Catch ex As Exception
-                        MessageBox.Show(ex.Message)
-                    Finally
-                        cmdFatt.Connection.Close()
-                    End Try
+                    EseguiComando(cmdFatt)
                 End If
 
                 CountSaldoIniForn += 1
@@ -1122,6 +1073,21 @@ Public Class FrmGestPartite
         If Me.ThreadMovimenti.IsBusy = True Then Me.ThreadMovimenti.CancelAsync()
         If Me.ThreadReport.IsBusy = True Then Me.ThreadReport.CancelAsync()
 
+    End Sub
+
+    ''' <summary>
+    ''' Runs one of the ledger's commands on its own connection, opened for it and closed
+    ''' again whatever happens; a failure shows its message and the caller goes on.
+    ''' </summary>
+    Private Sub EseguiComando(cmd As SqlCommand)
+        Try
+            cmd.Connection.Open()
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            cmd.Connection.Close()
+        End Try
     End Sub
 
     '---------------------------------PRIMA NOTA CONTABILE----------------------------------------
@@ -1246,14 +1212,7 @@ Public Class FrmGestPartite
                     ' from MOVIMENTID and MOVIMENTIA, not taken from these columns.
                     cmdMovim.Parameters.AddWithValue("@SALDOFINALE", 0)
 
-                    Try
-                        cmdMovim.Connection.Open()
-                        cmdMovim.ExecuteNonQuery()
-                    Catch ex As Exception
-                        MessageBox.Show(ex.Message)
-                    Finally
-                        cmdMovim.Connection.Close()
-                    End Try
+                    EseguiComando(cmdMovim)
                 End If
 
                 CountMovim += 1
@@ -1301,14 +1260,7 @@ Public Class FrmGestPartite
                     cmdMovim.Parameters.AddWithValue("@DESCRIZIONE", strDescrizione)
 
 
-                    Try
-                        cmdMovim.Connection.Open()
-                        cmdMovim.ExecuteNonQuery()
-                    Catch ex As Exception
-                        MessageBox.Show(ex.Message)
-                    Finally
-                        cmdMovim.Connection.Close()
-                    End Try
+                    EseguiComando(cmdMovim)
                 End If
 
                 CountMovim += 1
@@ -1354,14 +1306,7 @@ Public Class FrmGestPartite
                     cmdMovim.Parameters.AddWithValue("@DESCRIZIONE", strDescrizione)
 
 
-                    Try
-                        cmdMovim.Connection.Open()
-                        cmdMovim.ExecuteNonQuery()
-                    Catch ex As Exception
-                        MessageBox.Show(ex.Message)
-                    Finally
-                        cmdMovim.Connection.Close()
-                    End Try
+                    EseguiComando(cmdMovim)
                 End If
 
                 CountMovim += 1
@@ -1412,14 +1357,7 @@ Public Class FrmGestPartite
                     cmdMovim.Parameters.AddWithValue("@MOVIMENTIA", curEntrate)
                     cmdMovim.Parameters.AddWithValue("@DESCRIZIONE", strOpe_Note)
 
-                    Try
-                        cmdMovim.Connection.Open()
-                        cmdMovim.ExecuteNonQuery()
-                    Catch ex As Exception
-                        MessageBox.Show(ex.Message)
-                    Finally
-                        cmdMovim.Connection.Close()
-                    End Try
+                    EseguiComando(cmdMovim)
                 End If
 
                 CountMovim += 1
@@ -1446,14 +1384,7 @@ Public Class FrmGestPartite
                 cmdMovim.Parameters.AddWithValue("@MOVIMENTID", 0)
                 cmdMovim.Parameters.AddWithValue("@DESCRIZIONE", "APERTURA CONTI")
 
-                Try
-                    cmdMovim.Connection.Open()
-                    cmdMovim.ExecuteNonQuery()
-                Catch ex As Exception
-                    MessageBox.Show(ex.Message)
-                Finally
-                    cmdMovim.Connection.Close()
-                End Try
+                EseguiComando(cmdMovim)
 
                 CountMovim += 1
                 ThreadMovimenti.ReportProgress(CountMovim)
@@ -1537,14 +1468,7 @@ Public Class FrmGestPartite
                     cmdMovim.Parameters.AddWithValue("@TOTMOVIMENTID", 0)
                     cmdMovim.Parameters.AddWithValue("@SALDOFINALE", 0)
 
-                    Try
-                        cmdMovim.Connection.Open()
-                        cmdMovim.ExecuteNonQuery()
-                    Catch ex As Exception
-                        MessageBox.Show(ex.Message)
-                    Finally
-                        cmdMovim.Connection.Close()
-                    End Try
+                    EseguiComando(cmdMovim)
                 End If
                 CountMovim += 1
                 ThreadMovimenti.ReportProgress(CountMovim)
@@ -1598,14 +1522,7 @@ Public Class FrmGestPartite
 
                     cmdMovim.Parameters.AddWithValue("@DESCRIZIONE", strDescrizione)
 
-                    Try
-                        cmdMovim.Connection.Open()
-                        cmdMovim.ExecuteNonQuery()
-                    Catch ex As Exception
-                        MessageBox.Show(ex.Message)
-                    Finally
-                        cmdMovim.Connection.Close()
-                    End Try
+                    EseguiComando(cmdMovim)
                 End If
                 CountMovim += 1
                 ThreadMovimenti.ReportProgress(CountMovim)
@@ -1654,14 +1571,7 @@ Public Class FrmGestPartite
 
                     cmdMovim.Parameters.AddWithValue("@DESCRIZIONE", strOpe_Note)
 
-                    Try
-                        cmdMovim.Connection.Open()
-                        cmdMovim.ExecuteNonQuery()
-                    Catch ex As Exception
-                        MessageBox.Show(ex.Message)
-                    Finally
-                        cmdMovim.Connection.Close()
-                    End Try
+                    EseguiComando(cmdMovim)
                 End If
 
                 CountMovim += 1
@@ -1686,14 +1596,7 @@ Public Class FrmGestPartite
                 cmdMovim.Parameters.AddWithValue("@MOVIMENTID", 0)
                 cmdMovim.Parameters.AddWithValue("@DESCRIZIONE", "APERTURA CONTI")
 
-                Try
-                    cmdMovim.Connection.Open()
-                    cmdMovim.ExecuteNonQuery()
-                Catch ex As Exception
-                    MessageBox.Show(ex.Message)
-                Finally
-                    cmdMovim.Connection.Close()
-                End Try
+                EseguiComando(cmdMovim)
 
                 CountMovim += 1
                 ThreadMovimenti.ReportProgress(CountMovim)
