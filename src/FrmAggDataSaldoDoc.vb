@@ -18,10 +18,6 @@ Public Class FrmAggDataSaldoDoc
     ''' </summary>
     Private strAggData As String
     ''' <summary>
-    ''' True only when the last UPDATE in SQL_ModificaDataSaldoTotNelDoc completed.
-    ''' </summary>
-    Private blnAggiornato As Boolean
-    ''' <summary>
     ''' numRigaDg and intID are used only for a frmVeicoli owner and must be set before Conferma.
     ''' </summary>
     Public numRigaDg As Integer
@@ -58,10 +54,10 @@ Public Class FrmAggDataSaldoDoc
     End Sub
 
     ''' <summary>
-    ''' Any exception is shown in a message box and leaves blnAggiornato False, so Conferma does not
-    ''' update the caller when the UPDATE failed.
+    ''' Returns True when the UPDATE completed. Any exception is shown in a message box and gives
+    ''' False, so Conferma does not update the caller when the UPDATE failed.
     ''' </summary>
-    Public Sub SQL_ModificaDataSaldoTotNelDoc()
+    Public Function SQL_ModificaDataSaldoTotNelDoc() As Boolean
         Dim cmd As SqlCommand
         Dim strSQL As String
 
@@ -79,15 +75,15 @@ Public Class FrmAggDataSaldoDoc
             Try
                 cn.Open()
                 cmd.ExecuteNonQuery()
-                blnAggiornato = True
                 cn.Close()
+                Return True
             Catch ex As Exception
-                blnAggiornato = False
                 MessageBox.Show(ex.Message())
+                Return False
             End Try
         End Using
 
-    End Sub
+    End Function
 
 
     Private Sub btnConferma_Click(sender As Object, e As EventArgs) Handles btnConferma.Click
@@ -101,9 +97,7 @@ Public Class FrmAggDataSaldoDoc
         ' never NULL.
         strAggData = strDataSaldo
 
-        blnAggiornato = False
-        SQL_ModificaDataSaldoTotNelDoc()
-        If Not blnAggiornato Then Exit Sub
+        If Not SQL_ModificaDataSaldoTotNelDoc() Then Exit Sub
 
         ' A Form_GestionePagamenti caller gets only the database update, with no text box
         ' refreshed.
