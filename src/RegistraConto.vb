@@ -63,18 +63,7 @@ Public Class RegistraConto
 
             ' _A is rebuilt from the section and type. Patrimoniale with Attività gives "PA" and
             ' with Passività gives "PP", while Economico always gives "EC".
-            If Len2(_SelezBilancio) Then
-                Select Case _SelezBilancio
-                    Case "Patrimoniale"
-                        If _TipologiaConto = "Attività" Then
-                            _A = "PA"
-                        ElseIf _TipologiaConto = "Passività" Then
-                            _A = "PP"
-                        End If
-                    Case "Economico"
-                        _A = "EC"
-                End Select
-            End If
+            _RicavaA()
             ' Binding the level B list raises SelectedIndexChanged, whose handler already cascades
             ' to C and D. The steps below then settle each level explicitly, from the given ID or
             ' from the first row.
@@ -348,22 +337,7 @@ Public Class RegistraConto
     Public Sub SQL_InserisciInTab_TipoConto()
 
         Try
-            ' _RicavaA refreshes _SelezBilancio and _A from the radio buttons and _TipologiaConto.
-            ' Its return value is not needed because it sets _A directly.
-            _RicavaA()
-            ' Level B keeps its earlier value when its list shows nothing, while empty C and D
-            ' lists store an empty string.
-            If Len2(cmbLivelloB.Text) Then _B = Convert.ToString(cmbLivelloB.SelectedValue)
-            If Len2(cmbLivelloC.Text) Then
-                _C = Convert.ToString(cmbLivelloC.SelectedValue)
-            Else
-                _C = ""
-            End If
-            If Len2(cmbLivelloD.Text) Then
-                _D = Convert.ToString(cmbLivelloD.SelectedValue)
-            Else
-                _D = ""
-            End If
+            LeggiLivelli()
             ' Construct the SQL INSERT statement
             Dim strSql As String = "INSERT INTO Tab_TipoConto ([CodConto], [CodConto1], [CodConto2], [Descrizione],[SezioneBilancio], [Tipologia], [A], [B], [C], [D],[Visibile],[CodContropartita]) VALUES (@CodConto, @CodConto1, @CodConto2, @Descrizione,@SezioneBilancio, @Tipologia, @A, @B, @C, @D, @Visibile, @CodContropartita) "
 
@@ -442,18 +416,7 @@ Public Class RegistraConto
         If intIDTipoConto <> 0 Or intIDTipoConto <> 0 Then 'modifica
             Dim Descrizione = Trim(txtDescrizione.Text)
             _TipologiaConto = Trim(cmbTipologia.Text)
-            _RicavaA()
-            If Len2(cmbLivelloB.Text) Then _B = Convert.ToString(cmbLivelloB.SelectedValue)
-            If Len2(cmbLivelloC.Text) Then
-                _C = Convert.ToString(cmbLivelloC.SelectedValue)
-            Else
-                _C = ""
-            End If
-            If Len2(cmbLivelloD.Text) Then
-                _D = Convert.ToString(cmbLivelloD.SelectedValue)
-            Else
-                _D = ""
-            End If
+            LeggiLivelli()
             ' Only the columns named in SET change, and only on the row whose IDTipoConto matches.
             Dim strSql As String = "UPDATE Tab_TipoConto SET [Descrizione] = @Descrizione ,[Tipologia] = @Tipologia ,[CodContropartita] = @CodContropartita ,[CodConto] = @CodConto ,[CodConto1] = @CodConto1 ,[CodConto2] = @CodConto2 ,[A] = @A ,[B] = @B ,[C] = @C ,[D] = @D ,[SezioneBilancio] = @SezioneBilancio ,[Visibile] = @Visibile  WHERE IDTipoConto = @IDTipoConto"
             Using connection As New SqlConnection(DB_connessione.GetConnectionString())
@@ -593,6 +556,26 @@ Public Class RegistraConto
         VariabiliGlobali.WhiteColor(txtCodConto2)
     End Sub
     '------------------------
+    ''' <summary>
+    ''' _RicavaA refreshes _SelezBilancio and _A from the radio buttons and _TipologiaConto. Level B
+    ''' keeps its earlier value when its list shows nothing, while empty C and D lists store an
+    ''' empty string.
+    ''' </summary>
+    Private Sub LeggiLivelli()
+        _RicavaA()
+        If Len2(cmbLivelloB.Text) Then _B = Convert.ToString(cmbLivelloB.SelectedValue)
+        If Len2(cmbLivelloC.Text) Then
+            _C = Convert.ToString(cmbLivelloC.SelectedValue)
+        Else
+            _C = ""
+        End If
+        If Len2(cmbLivelloD.Text) Then
+            _D = Convert.ToString(cmbLivelloD.SelectedValue)
+        Else
+            _D = ""
+        End If
+    End Sub
+
     Private Function _RicavaA() As String
         ' If neither radio button is checked, _SelezBilancio keeps its earlier value. Patrimoniale
         ' with a type other than Attività or Passività leaves _A unchanged, so the result can come
