@@ -217,62 +217,13 @@ Partial Public Class SituazionePagamenti
 
     Private Sub dgPagamenti_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgPagamenti.CellDoubleClick
         Try
-            ' Only a double-click on the document-description column opens anything. Clicks on
-            ' other columns just zero the two locals.
+            ' Only a double-click on the document-description column opens anything, as the open
+            ' button does for the current row.
             If dgPagamenti.RowCount = 0 Then Exit Sub
 
             Dim xcell As DataGridViewCell = dgPagamenti.CurrentCell
-            Dim xcolumn As Integer = xcell.ColumnIndex
-            Dim xRow As Integer = xcell.RowIndex
-            Dim xvalue As String = xcell.Value
-
-            Dim xIDFattura As Integer
-            Dim xTipodocumento As Integer
-
-            If xcolumn = dgPagamenti.Rows(xRow).Cells("ncol_DescrizioneDoc").ColumnIndex Then
-                xIDFattura = dgPagamenti.Item("ncol_IDDocumento", xRow).Value
-                xTipodocumento = dgPagamenti.Item("ncol_TipoDocumento", xRow).Value
-                intIDCliente = dgPagamenti.Item("ncol_IDAnagrafica", xRow).Value
-
-                Dim strCodiceFatt As String = SQL_RicavaTipoFatt(xIDFattura)
-                Dim rigaCorrente As Integer = dgPagamenti.CurrentRow.Index
-
-                Cursor = Cursors.WaitCursor
-                Attendere.Show()
-
-                ' This list matches the one behind btnApriDoc. Type 9 is matched but opens
-                ' nothing, although the grid is still refiltered.
-                Select Case xTipodocumento
-                    Case 2
-                        ApriDocumentoDiVendita(Me, xIDFattura, xTipodocumento, strCodiceFatt)
-                    Case 8
-                        ApriVenditaBanco(Me, xIDFattura)
-                    Case 3
-                        ApriFatturaFornitore(Me, xIDFattura, xTipodocumento)
-                    Case 10
-                        ApriRegFattCarico(Me, xIDFattura, xTipodocumento)
-                    Case 12
-                        ApriDocumentoDiVendita(Me, xIDFattura, xTipodocumento, Nothing)
-                    Case 13
-                        ApriRegNotaAccFornitore(Me, xIDFattura)
-                    Case 14
-                        ApriDocumentoDiVendita(Me, xIDFattura, xTipodocumento, Nothing)
-                    Case 9
-                    Case 11
-                        ApriDDTDaFornitore(Me, xIDFattura)
-                End Select
-
-                Cursor = Cursors.Default
-                Attendere.Close()
-
-                Filtra()
-
-                'torna sulla riga selezionata inizialmente
-                dgPagamenti.Rows(0).Selected = False
-                dgPagamenti.Rows(rigaCorrente).Selected = True
-            Else
-                xIDFattura = 0
-                xTipodocumento = 0
+            If xcell.ColumnIndex = dgPagamenti.Rows(xcell.RowIndex).Cells("ncol_DescrizioneDoc").ColumnIndex Then
+                btnApriDoc_Click(btnApriDoc, EventArgs.Empty)
             End If
         Catch ex As Exception
             ' On any failure the wait cursor and the Attendere form are cleared so the screen does
