@@ -46,7 +46,7 @@ Public Class frmInsCateg
                 txtAggiornaPulsCateg.Text = Trim(strDescrBtnCateg)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
 
