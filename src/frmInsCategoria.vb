@@ -51,6 +51,10 @@ Public Class frmInsCategoria
             Dim nome As String = Trim(cmbCat.Text)
             Dim id As String = Trim(txtIDCategLocale.Text)
 
+            bitFiltra = False
+            PopolaNomeCategoria()
+            bitFiltra = True
+
             If intElementoSel = 0 Or intElementoSel = 0 Then
 
                 If Len2(nome) = 0 Then
@@ -62,13 +66,13 @@ Public Class frmInsCategoria
                 End If
             Else
                 cmbCat.Text = cl.sqlScalar_str("SELECT categoria FROM CATEGORIE WHERE IDcategorie='" & intElementoSel & "'")
+                txtIDCategLocale.Text = intElementoSel.ToString()
 
             End If
 
-            PopolaNomeCategoria()
-
         Catch ex As Exception
-
+            bitFiltra = True
+            MessageBox.Show(ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
