@@ -138,8 +138,8 @@ Public Class frmLiquida
 
     End Sub
     ''' <summary>
-    ''' Returns how many rows with this ID are marked paid; if any exception occurs the function
-    ''' ends without a Return and yields 0, which LiquidaProvv reads as not paid.
+    ''' Returns how many rows with this ID are marked paid; if any exception occurs it is passed
+    ''' on to the caller, so a failed check is never read as not paid.
     ''' </summary>
     Public Function SQL_verProvvigioneLiquidata(intElencoProvv As Integer) As Integer
         Dim sql As String
@@ -152,7 +152,7 @@ Public Class frmLiquida
                 Return Convert.ToInt32(cmd.ExecuteScalar())
 
             Catch ex As Exception
-
+                Throw
             End Try
         End Using
     End Function
@@ -178,13 +178,14 @@ Public Class frmLiquida
             sql = "SELECT * FROM ElencoProvvigioni WHERE IDElencoProvv = '" & intElencoProvv & "'"
 
             ''Apre connessione e query
-            Dim cn As New SqlConnection(GetConnectionString)
-            Dim sqlCMD As New SqlDataAdapter(sql, cn)
             Dim ds As New DataSet
-            cn.Open()
-            sqlCMD.Fill(ds, "ElencoProvvigioni")
+            Using cn As New SqlConnection(GetConnectionString)
+                Dim sqlCMD As New SqlDataAdapter(sql, cn)
+                cn.Open()
+                sqlCMD.Fill(ds, "ElencoProvvigioni")
 
-            cn.Close()
+                cn.Close()
+            End Using
 
 
             ' When several rows share the ID, the values of the last row are the ones kept.
@@ -195,7 +196,7 @@ Public Class frmLiquida
                     strProvvLiquidata = Convert.ToBoolean(ds.Tables(0).Rows(t)("ProvvLiquidata"))
                 End If
                 If ds.Tables(0).Rows(t)("DataLiquidazione") Is DBNull.Value Then
-                    ' A null date becomes Date.MinValue before it is shown in the picker.
+                    ' A null date becomes Date.MinValue, and the picker then keeps its current date.
                     dteDataLiquidazione = Date.MinValue
                 Else
                     dteDataLiquidazione = Convert.ToDateTime(ds.Tables(0).Rows(t)("DataLiquidazione"))
@@ -203,7 +204,9 @@ Public Class frmLiquida
             Next
 
             opzLiquidata.Checked = strProvvLiquidata
-            dteDataPagamento.Text = Convert.ToDateTime(dteDataLiquidazione)
+            If dteDataLiquidazione <> Date.MinValue Then
+                dteDataPagamento.Text = Convert.ToDateTime(dteDataLiquidazione)
+            End If
 
             lblMsg.Text = "La Provvigione risulta liquidata nella data visualizzata"
             ' Only the caption changes; the same click handler saves the edited values.

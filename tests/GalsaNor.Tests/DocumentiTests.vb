@@ -582,4 +582,14 @@ Public Class DocumentiTests
             Assert.False(CBool(doc("Pagato")))
         End Using
     End Sub
+
+    ' Job: a commission saved as paid with no payment date opens in the payment dialog (frmLiquida) as paid.
+    <Fact>
+    Public Sub ProvvigioneLiquidataSenzaDataSiApre()
+        SQL_Ins_Provvigioni(0, 0, 0, "TDOC Agente", "TDOC Cliente", 2, "TDOC 9105", New Date(2026, 3, 10), 12.2D, 2.2D, 10D, 1D, True, Nothing, "", 0D, "")
+        Using f As New frmLiquida
+            f.LiquidaProvv(cl._sqlScalar_int("SELECT MAX(IDElencoProvv) FROM ElencoProvvigioni", Nothing))
+            Assert.True(f.opzLiquidata.Checked)
+        End Using
+    End Sub
 End Class
