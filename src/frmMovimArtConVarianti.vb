@@ -288,16 +288,18 @@ Public Class frmMovimArtConVarianti
                     ' its size text against the column names.
                     Dim Rig As Integer = FnumRiga(Me.dgTaglieEColori, str_Colore)
                     Dim Col As Integer = FnumCol(Me.dgTaglieEColori, str_Taglia)
-                    Me.dgTaglieEColori.Item(Col, Rig).Value = Values_Giacenza
-                    Me.dgTaglieEColori.Item(Col, Rig).Style.BackColor = Color.LightYellow
+                    If Rig < Me.dgTaglieEColori.RowCount AndAlso CType(Me.dgTaglieEColori.Item(0, Rig).Value, String) = str_Colore Then
+                        Me.dgTaglieEColori.Item(Col, Rig).Value = Values_Giacenza
+                        Me.dgTaglieEColori.Item(Col, Rig).Style.BackColor = Color.LightYellow
+                    End If
                     'Valori Carico ed valori Scarico sono solo di Riferimento
-                    Dim valoreTTLCarico As Single = CType(dstaglie.Tables(0).Rows(R).Item("Carico"), Single)
-                    Dim valoreTTLScarico As Single = CType(dstaglie.Tables(0).Rows(R).Item("Scarico"), Single)
+                    Dim valoreTTLCarico As Single = If(IsDBNull(dstaglie.Tables(0).Rows(R).Item("Carico")), 0, CType(dstaglie.Tables(0).Rows(R).Item("Carico"), Single))
+                    Dim valoreTTLScarico As Single = If(IsDBNull(dstaglie.Tables(0).Rows(R).Item("Scarico")), 0, CType(dstaglie.Tables(0).Rows(R).Item("Scarico"), Single))
                     ValoreTotCarico += valoreTTLCarico
                     ValoreTotScarico += valoreTTLScarico
                     ' The total is the sum of the Giacenza values for every colour and size row
                     ' returned. For example, cells holding 3, 5 and 2 give 10 in lblTotQtàInMag.
-                    ValoreGiacenza = ValoreGiacenza + dstaglie.Tables(0).Rows(R).Item("Giacenza")
+                    ValoreGiacenza = ValoreGiacenza + Values_Giacenza
                 Next
                 ' SQL_intNumDecQta sets the number of decimals used for every quantity label on
                 ' this form.
@@ -309,10 +311,12 @@ Public Class frmMovimArtConVarianti
             Dim dsColoriMov = SQL_DSMovColori(intIDArt, Nothing, intIDTaglia, RicavaIDMagazzinoTagliaEColori)
             For R = 0 To dsColoriMov.Tables(0).Rows.Count - 1
                 Dim str_Colore As String = dsColoriMov.Tables(0).Rows(R).Item("Colore").ToString
-                Dim Val_Giacenza As Single = CType(dsColoriMov.Tables(0).Rows(R).Item("Giacenza"), Single)
+                Dim Val_Giacenza As Single = If(IsDBNull(dsColoriMov.Tables(0).Rows(R).Item("Giacenza")), 0, CType(dsColoriMov.Tables(0).Rows(R).Item("Giacenza"), Single))
                 Dim Rig As Integer = FnumRiga(Me.dgTaglieEColori, str_Colore)
                 Dim Col As Integer = FnumCol(Me.dgTaglieEColori, "Giacenza")
-                dgTaglieEColori.Item(Col, Rig).Value = Val_Giacenza
+                If Rig < Me.dgTaglieEColori.RowCount AndAlso CType(Me.dgTaglieEColori.Item(0, Rig).Value, String) = str_Colore Then
+                    dgTaglieEColori.Item(Col, Rig).Value = Val_Giacenza
+                End If
             Next
         End If
     End Sub
@@ -367,9 +371,11 @@ Public Class frmMovimArtConVarianti
         End If
         If valori_Qta = 0 Then
             MessageBox.Show("Inserire un valore maggiore di zero", "Valore non valido", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        ElseIf _TagliaSelezionata Is Nothing Then
+            MessageBox.Show("Selezionare una taglia e un colore", "Selezione mancante", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            ' Sends whatever cell CellEnter last recorded. After a rebuild with no cell entered,
-            ' the colour is Nothing and the id is 0.
+            ' Sends the cell CellEnter last recorded. After a rebuild with no cell entered,
+            ' nothing is sent.
             EseguiMOvimento(valori_Qta, _intIDColoreSelezionato, _ColoreSelezionato, _TagliaSelezionata)
             txtQta.Text = Nothing
             lblArtok.Visible = True
@@ -468,6 +474,7 @@ Public Class frmMovimArtConVarianti
     ''' </summary>
     Private Sub dgTaglieEColori_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles dgTaglieEColori.EditingControlShowing
         ' se il controllo in edit è una casella di testo, imposta l'evento KeyPress
+        RemoveHandler CType(e.Control, TextBox).KeyPress, AddressOf TextBox_KeyPress
         AddHandler CType(e.Control, TextBox).KeyPress, AddressOf TextBox_KeyPress
     End Sub
     ''' <summary>

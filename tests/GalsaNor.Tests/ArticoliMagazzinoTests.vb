@@ -776,4 +776,22 @@ Public Class ArticoliMagazzinoTests
             f.Close()
         End Using
     End Sub
+
+    ' Rule: a quantity confirmed in a DDT's size-and-colour grid (frmMovimArtConVarianti) before a size cell
+    ' is chosen is refused with a message and adds no row without size and colour.
+    <Fact>
+    Public Sub VariantiQuantitaSenzaTagliaEColoreRifiutata()
+        strCartellaArchivio = "Configurazione"
+        cl._sql_comando("INSERT INTO TabTaglie (DescrizioneTaglia, Taglia1, Taglia2, Visibile) VALUES ('ART S-M T26', 'S', 'M', 1)")
+        Dim schema = cl._sqlScalar_int("SELECT MAX(IDTaglia) FROM TabTaglie WHERE DescrizioneTaglia = 'ART S-M T26'", Nothing)
+        Dim id = RegistraArticolo("ART-T26", "Felpa varianti", "", 4, 0)
+        cl._sql_comando("UPDATE ARTICOLI SET IDTaglia = " & schema & " WHERE IDArticolo = " & id)
+        Using ddt As New Form_Documenti With {.Owner = New Form}, r As New RispostaModali, frm As New frmMovimArtConVarianti With {.Owner = ddt}
+            ddt.SelezionaTipoDoc(1, Nothing) : ddt.NuovoDocumento() : ddt.Show()
+            frm.InizializzaForm(ddt, "Felpa varianti", schema, id, IDMagTest, 0, "Scarico", 1) : frm.Show()
+            frm.txtQta.Text = "2"
+            frm.AggiungiAlDoc()
+            Assert.Equal({"Selezione mancante: OK"}, r.Testi)
+        End Using
+    End Sub
 End Class
