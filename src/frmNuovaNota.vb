@@ -112,26 +112,26 @@ Public Class frmNuovaNota
     End Sub
 
     ''' <summary>
-    ''' Parses each amount as Single in the current culture and writes it back with "{0:N}". With
-    ''' Italian settings "1234,5" becomes 1234.5 and is shown as "1.234,50". CSng throws on text it
+    ''' Parses each amount as Decimal in the current culture and writes it back with "{0:N}". With
+    ''' Italian settings "1234,5" becomes 1234.5 and is shown as "1.234,50". CDec throws on text it
     ''' cannot parse, and the exception is not caught here.
     ''' </summary>
     Public Sub FormattaCampi()
         'formatta il totale
-        Dim totDaSaldare As Single
-        Dim totSaldato As Single
+        Dim totDaSaldare As Decimal
+        Dim totSaldato As Decimal
         If Len2(txtTotDaSaldare.Text) = Nothing Then
-            ' Assigning Nothing to a Single gives 0, so an empty box is shown as "0,00" after
+            ' Assigning Nothing to a Decimal gives 0, so an empty box is shown as "0,00" after
             ' formatting.
             totDaSaldare = Nothing
         Else
-            totDaSaldare = CSng(txtTotDaSaldare.Text)
+            totDaSaldare = CDec(txtTotDaSaldare.Text)
         End If
 
         If Len2(txtTotSaldato.Text) = Nothing Then
             totSaldato = Nothing
         Else
-            totSaldato = CSng(txtTotSaldato.Text)
+            totSaldato = CDec(txtTotSaldato.Text)
         End If
 
         txtTotDaSaldare.Text = String.Format("{0:N}", totDaSaldare)
@@ -191,7 +191,7 @@ Public Class frmNuovaNota
         If Len2(txtTotDaSaldare.Text) = Nothing Then
             totDaSaldare = Nothing
         Else
-            ' Unlike FormattaCampi, the save parses the amounts as Decimal. The text is already in
+            ' Like FormattaCampi, the save parses the amounts as Decimal. The text is already in
             ' "{0:N}" form after losing focus, and CDec accepts those group separators.
             totDaSaldare = CDec(txtTotDaSaldare.Text)
         End If
@@ -240,7 +240,7 @@ Public Class frmNuovaNota
                 txtCercaXNominativo.Text = Trim(strRagSociale)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub

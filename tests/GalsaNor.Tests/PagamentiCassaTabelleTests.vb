@@ -269,9 +269,26 @@ Public Class PagamentiCassaTabelleTests
         scelta.Dispose()
         Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM TabPromemoriaConti WHERE IDAnagrafica = " & id & " AND TipoContatto = 1", Nothing))
         Dim riga = p.dgConti.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells("col_Nominativo").Value) = "TPC Promemoria Srl")
-        ' The residue to the cent (the amount is sent as a Single into a money column).
+        ' The residue to the cent (the amount is sent as a Decimal into a money column).
         Assert.Equal(190.4D, CDec(riga.Cells("colTotResiduo").Value))
         p.Close()
+    End Sub
+
+    ' Job: a reminder of over a million with cents, formatted as the amount box does on leaving it, is saved to the cent.
+    <Fact>
+    Public Sub PromemoriaMilioniAlCentesimo()
+        Dim id = NuovoCliente("TPC-N2", "TPC Nota Milioni Srl")
+        Dim p As New PromemoriaConti With {.intIDTipoContatto = 1}
+        p.Show()
+        Using r As New RispostaModali, n As New frmNuovaNota With {.Owner = p, .intIDANagrafica = id}
+            n.Show()
+            n.txtDescrizione.Text = "TPC milioni"
+            n.txtTotDaSaldare.Text = "1234567,89"
+            n.FormattaCampi()
+            n.btnRegistraNota.PerformClick()
+        End Using
+        p.Close()
+        Assert.Equal(1234567.89D, cl._sqlScalar_dec("SELECT TotAcquistato FROM TabPromemoriaConti WHERE IDAnagrafica = " & id))
     End Sub
 
     ' Job: a second company archive. InsnuovoArchivio.CreaNuovoDB makes it beside the current archive's data file,
