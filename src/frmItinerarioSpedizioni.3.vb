@@ -376,7 +376,7 @@ Partial Public Class frmItinerarioSpedizioni
                                   Vettore As String, IDRimorchio As Integer, TargaRimorchio As String, TipoRimorchio As String, CompensoAutista As Decimal, AccontoAutista As Decimal, bitSaldatoAutista As Boolean)
         dgViaggiSpedizioni.Item("col_numeroViaggio", numRiga).Value = numeroViaggio
         dgViaggiSpedizioni.Item("col_DataPartenza", numRiga).Value = DataPartenza
-        dgViaggiSpedizioni.Item("col_DataArrivo", numRiga).Value = DataArrivo
+        dgViaggiSpedizioni.Item("col_DataArrivo", numRiga).Value = If(DataArrivo Is Nothing, CObj(DBNull.Value), DataArrivo)
         dgViaggiSpedizioni.Item("col_LuogoPartenza", numRiga).Value = LuogoPartenza
         dgViaggiSpedizioni.Item("col_Destinazione", numRiga).Value = Destinazione
         dgViaggiSpedizioni.Item("col_TariffaApplicata", numRiga).Value = TariffaApplicata

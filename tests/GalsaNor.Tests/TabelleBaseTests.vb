@@ -450,4 +450,22 @@ Public Class TabelleBaseTests
             cl._sql_comando("DELETE FROM SpeseCalcolate WHERE Descrizione LIKE 'TSC %'", "")
         End Try
     End Sub
+
+    ' Job: a trip saved in frmNuovaSpedizione from the itinerary (frmItinerarioSpedizioni) with no arrival date yet, then
+    ' changed and saved again: the itinerary's row shows the change.
+    <Fact>
+    Public Sub ViaggioSenzaArrivoModificato()
+        strCartellaArchivio = "Configurazione"
+        Using r As New RispostaModali, itin As New frmItinerarioSpedizioni With {.Owner = New Form}, f As New frmNuovaSpedizione With {.Owner = itin, .Registra = True}
+            itin.Show() : f.Show()
+            f.txtNumViaggio.Text = "901" : f.txtLuogoPartenza.Text = "TSP Milano" : f.txtDataPartenza.Text = Date.Today.ToString("dd/MM/yyyy")
+            f.btnSalva.PerformClick()
+            Dim id = CInt(f.txtId.Text)
+            Assert.Equal("TSP Milano", cl.sqlScalar_str("SELECT LuogoPartenza FROM TabViaggiSpedizioni WHERE Id = " & id))
+            f._numRiga = itin.dgViaggiSpedizioni.Rows.Cast(Of DataGridViewRow)().First(Function(x) CInt(x.Cells("col_Id").Value) = id).Index
+            f.txtDestinazione.Text = "TSP Roma"
+            f.btnSalva.PerformClick()
+            Assert.Equal("TSP Roma", CStr(itin.dgViaggiSpedizioni("col_Destinazione", f._numRiga).Value))
+        End Using
+    End Sub
 End Class
