@@ -85,8 +85,11 @@ Public Class frmPDFCont
             ElseIf FormChiamante = "PrimaNotaIVA" Then
                 StampaPDF_PN_Iva()
             End If
+            rptPrimaNota.Dispose()
 
-            MessageBox.Show("Documento Pdf Creato in " & vbCrLf & strPercorsoDefaultPdf)
+            If Percorso_Nome_PDF IsNot Nothing Then
+                MessageBox.Show("Documento Pdf Creato in " & vbCrLf & strPercorsoDefaultPdf)
+            End If
             Me.DisposeMe()
             Me.Close()
 
@@ -172,6 +175,7 @@ Public Class frmPDFCont
                 Attendere.Close()
             End If
             Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -242,6 +246,7 @@ Public Class frmPDFCont
                 Attendere.Close()
             End If
             Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     ''' <summary>
