@@ -93,7 +93,6 @@ Public Class frmProcessListini
                     ' is still counted.
                     cmd.Connection.Open()
                     cmd.ExecuteNonQuery()
-                    cmd.Connection.Close()
 
                     Dim strPrezzoIvato As String = Convert.ToString(PrezzoIvato)
 
@@ -101,12 +100,14 @@ Public Class frmProcessListini
 
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                Finally
+                    cmd.Connection.Close()
                 End Try
 
                 ' Counter holds the number of rows processed, not a percentage. ProgressChanged
                 ' uses it directly as the bar value.
                 Counter += 1
-                BackgroundWorker1.ReportProgress(Counter)
+                BackgroundWorker1.ReportProgress(Counter, DTListini.Rows.Count)
 
             End If
 
@@ -122,10 +123,11 @@ Public Class frmProcessListini
             lblAvanzamento.Visible = True
             ProgressBar1.Visible = True
 
-            ' Maximum is re-read from the table's row count at each report.
-            ProgressBar1.Maximum = DTListini.Rows.Count
+            ' Maximum is taken from the row count passed along with each report.
+            Dim intTotale As Integer = CInt(e.UserState)
+            ProgressBar1.Maximum = intTotale
             ProgressBar1.Value = e.ProgressPercentage
-            lblAvanzamento.Text = "Stato aggiornamento: " & e.ProgressPercentage & " / " & DTListini.Rows.Count
+            lblAvanzamento.Text = "Stato aggiornamento: " & e.ProgressPercentage & " / " & intTotale
 
         Catch ex As Exception
         End Try
@@ -135,10 +137,15 @@ Public Class frmProcessListini
 
         ' Controlla se l'operazione e' stata cancellata dall'utente 
         ' premendo il pulsante annulla.
-        If e.Cancelled Then
+        If e.Error IsNot Nothing Then
 
-            ' On cancellation the form stays open. Because ControlBox is False, the success branch
-            ' is the only path in this code that closes the form.
+            MessageBox.Show(e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+
+        ElseIf e.Cancelled Then
+
+            ' On cancellation the form stays open. Because ControlBox is False, the success and
+            ' error branches are the only paths in this code that close the form.
             MessageBox.Show("Operazione Cancellata", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
         Else
