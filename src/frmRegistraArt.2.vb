@@ -459,9 +459,9 @@ Partial Public Class frmRegistraArt
             Dim xmlnod As XmlNodeList
             xmldoc3.Load(_sNOmeFIle)
 
-            ' The discounts are found by XPath on NumeroLinea from the document root, so the
-            ' search covers every line in the file with that number, across bodies.
-            xmlnod = xmldoc3.DocumentElement.SelectNodes("FatturaElettronicaBody/DatiBeniServizi/DettaglioLinee[NumeroLinea='" & strNumeroLinea & "']/ScontoMaggiorazione")
+            ' The discounts are read from this line's own node, so only its own
+            ' ScontoMaggiorazione entries are found.
+            xmlnod = nodo.SelectNodes("ScontoMaggiorazione")
 
             For Each nodo3 As XmlNode In xmlnod
                 ' A ScontoMaggiorazione without Percentuale throws on InnerText. The empty Catch

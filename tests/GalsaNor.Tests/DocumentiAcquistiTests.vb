@@ -120,6 +120,32 @@ Public Class DocumentiAcquistiTests
         End Using
     End Sub
 
+    ' Job: a supplier e-invoice with two bodies, each with its line 1, opened in frmRegistraArt: only the line
+    ' that carries a 10% discount shows it.
+    <Fact>
+    Public Sub FatturaFornitoreDueCorpiScontoDellaSuaRiga()
+        Using r As New RispostaModali
+            Dim corpo = Function(sconto As String) "<FatturaElettronicaBody><DatiGenerali><DatiGeneraliDocumento><TipoDocumento>TD01</TipoDocumento><Data>2026-12-10</Data><Numero>TD52-F" & sconto.Length & "</Numero></DatiGeneraliDocumento></DatiGenerali>" &
+                "<DatiBeniServizi><DettaglioLinee><NumeroLinea>1</NumeroLinea><Descrizione>TD52 Riga</Descrizione><Quantita>1.00</Quantita><PrezzoUnitario>10.00</PrezzoUnitario>" & sconto &
+                "<PrezzoTotale>10.00</PrezzoTotale><AliquotaIVA>22.00</AliquotaIVA></DettaglioLinee></DatiBeniServizi></FatturaElettronicaBody>"
+            Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "IT02345678903_TD52.xml")
+            IO.File.WriteAllText(file, "<?xml version=""1.0"" encoding=""UTF-8""?><p:FatturaElettronica versione=""FPR12"" xmlns:p=""http://ivaservizi.agenziaentrate.gov.it/docs/xsd/fatture/v1.2"">" &
+                "<FatturaElettronicaHeader><CedentePrestatore><DatiAnagrafici><IdFiscaleIVA><IdPaese>IT</IdPaese><IdCodice>02345678903</IdCodice></IdFiscaleIVA><Anagrafica><Denominazione>TD16 Fornitore</Denominazione></Anagrafica></DatiAnagrafici></CedentePrestatore></FatturaElettronicaHeader>" &
+                corpo("<ScontoMaggiorazione><Tipo>SC</Tipo><Percentuale>10.00</Percentuale></ScontoMaggiorazione>") & corpo("") & "</p:FatturaElettronica>")
+            Dim elenco As New ImportaXML
+            Dim f As New frmRegistraArt With {.Owner = elenco, ._sNOmeFIle = file}
+            Try
+                f.Show()
+                Assert.Equal(2, f.dgArticoli.Rows.Count)
+                Assert.Equal(10D, CDec(f.dgArticoli.Rows(0).Cells("colSconto1").Value))
+                Assert.Null(f.dgArticoli.Rows(1).Cells("colSconto1").Value)
+            Finally
+                f.Dispose()
+                elenco.Dispose()
+            End Try
+        End Using
+    End Sub
+
     ' Job: the purchase invoice with stock load as the panel opens it (NuovoRegFattCarico): the supplier by its
     ' button (its payment, Contanti), two articles by the picker, an expense added and then cancelled; the
     ' instalments follow each new total, and the one saved equals the amount due of the two rows.
