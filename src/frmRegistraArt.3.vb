@@ -213,7 +213,7 @@ Partial Public Class frmRegistraArt
                 frmAnag.btnSalvaEInserisci.Visible = True
 
                 '**********************************
-                If VerificaLunghezzaNulla.Len2(eRagSociale) = 0 Then
+                If VerificaLunghezzaNulla.Len2(eCognome) <> 0 Then
                     frmAnag.cmbTipologiaSoggetto.Text = "Persona Fisica"
                     frmAnag.FiltraTipologiaNominativo()
                     frmAnag.txtCognome.Text = eCognome
