@@ -160,15 +160,15 @@ Partial Public Class frmRegistraArt
                 decPrzIvatoDaArrotondare = Decimal.Round(decPrzIvatoDaArrotondare, 1, MidpointRounding.AwayFromZero)
 
                 ' Calcolo prezzo imponibile dal prezzo ivato che sto per inserire nel database
-                ' 1 - Recupero idcodiceiva nell'anagrafica Articoli corrispondente all'articolo che sto attualmente aggiornando
+                ' 1 - Uso l'idcodiceiva del listino (o dell'articolo se il listino non lo ha) con cui è stato calcolato il prezzo ivato
                 ' 2 - non posso fare lo scorporo del valore prezzoivato nel database che al momento sara ancora vecchio, quindi lo ottengo in funzione del prezzo ivato appena arrotondato
                 '     Applico quindi la funzione che mi restituisce il prezzo da inserire nel database come prezzo netto a seconda dell'aliquota contenuta in idcodiceiva
                 Dim decPrezzoNonIvato As Decimal
                 ' Runs whenever the parameter flag is set: the stored PrezzoIvato was read back
                 ' and rounded to one decimal away from zero (148.23 becomes 148.2, 148.25 becomes
-                ' 148.3). The net price is then re-derived using the VAT code from ARTICOLI, not
-                ' the list-level code used above.
-                Dim intIDCodIva As Integer = cl._sqlScalar_int("select IDCodiceIva from ARTICOLI WHERE IDArticolo ='" & intIDArticolo & "'", Nothing)
+                ' 148.3). The net price is then re-derived using the same VAT code that was used
+                ' above to build the gross price.
+                Dim intIDCodIva As Integer = intIDIvaDaUsare
 
                 ' The net price comes from the rounded gross price rather than from the stored
                 ' net, so the two saved prices stay consistent with each other.
@@ -190,6 +190,8 @@ Partial Public Class frmRegistraArt
                 Catch ex As Exception
                     ' A failure shows the message and the loop carries on with the next list.
                     MessageBox.Show(ex.Message)
+                Finally
+                    cmd.Connection.Close()
                 End Try
 #End Region
 
@@ -261,6 +263,7 @@ Partial Public Class frmRegistraArt
         ' Opens its own connection for this one statement and closes it after execution.
         Dim connessione As SqlConnection = New SqlConnection(DB_connessione.GetConnectionString)
         connessione.Open()
+        Try
         Dim strCampoCaricoScarico As New StringBuilder
         Dim strCampoTabella As String ' Memorizza il nome della colonna BIT che serve per selezionare solo gli articoli caricati/scaricati
         ' Types 10 and 15 copy only lines flagged Carica, while types 14 and 21 copy only lines
@@ -312,8 +315,10 @@ Partial Public Class frmRegistraArt
         cmdInsert.Parameters.AddWithValue("@DataFattFornitore", If(strDataFattFornitore, String.Empty))
         cmdInsert.Parameters.AddWithValue("@NumFattFornitore", If(strNumFattFornitore, String.Empty))
         ' The INSERT runs when the command executes; no rows are read back.
-        cmdInsert.ExecuteReader()
-        connessione.Close()
+        cmdInsert.ExecuteNonQuery()
+        Finally
+            connessione.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Applies the five discounts in cascade, each on the price already discounted, then multiplies
