@@ -181,9 +181,9 @@ Partial Public Class frmRegistraArt
         ' becomes 14.0.
         curPrecIvato = Math.Round(curPrecIvato, 1, MidpointRounding.AwayFromZero)
         Dim curPrezzoNetto As Decimal
-        ' The net price is recovered from the rounded gross by scorporoIVA using the VAT code
-        ' stored on the article in ARTICOLI, not lngIDCodIvaEff.
-        Dim lngIDCodIva_ As Integer = cl._sqlScalar_int("select IDCodiceIva from ARTICOLI WHERE IDArticolo ='" & intIDArticolo & "'", Nothing)
+        ' The net price is recovered from the rounded gross by scorporoIVA using the effective VAT
+        ' code lngIDCodIvaEff stored on the row.
+        Dim lngIDCodIva_ As Integer = lngIDCodIvaEff
         curPrezzoNetto = scorporoIVA(curPrecIvato, lngIDCodIva_)
 
         ' Unlike the insert, the prices here travel as command parameters; the WHERE clause
@@ -198,9 +198,10 @@ Partial Public Class frmRegistraArt
         Try
           objcmdInsertLinea_.Connection.Open()
           objcmdInsertLinea_.ExecuteNonQuery()
-          objcmdInsertLinea_.Connection.Close()
         Catch ex As Exception
           MessageBox.Show(ex.Message)
+        Finally
+          objcmdInsertLinea_.Connection.Close()
         End Try
       End If
 

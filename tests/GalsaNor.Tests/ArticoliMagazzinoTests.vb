@@ -306,6 +306,36 @@ Public Class ArticoliMagazzinoTests
         Next
     End Sub
 
+    ' The e-invoice import's lists of a new article (frmRegistraArt.InserisciListini) and of a known one
+    ' (AggiornaListini), with rounding on and list 1 on its own VAT code (10%), the article on 22%: the net
+    ' price is the rounded gross price less that list's VAT.
+    <Fact>
+    Public Sub RegistraFatturaArrotondaIlListinoConLaSuaIva()
+        ParametriAzienda()
+        Dim id = RegistraArticolo("ART-REG52", "Articolo fattura Iva 10", "", 1, 0)
+        If cl._sqlScalar_int("SELECT COUNT(*) FROM TabellaCodiciIva WHERE AliquotaIva = 10", Nothing) = 0 Then
+            cl._sql_comando("INSERT INTO TabellaCodiciIva (CodiceIva, AliquotaIva, Descrizione) VALUES ('i10', 10, 'Aliquota 10%')", "")
+        End If
+        Dim iva10 = cl._sqlScalar_int("SELECT MIN(IDCodiceIva) FROM TabellaCodiciIva WHERE AliquotaIva = 10", Nothing)
+        Dim iva22 = cl._sqlScalar_int("SELECT MIN(IDCodiceIva) FROM TabellaCodiciIva WHERE AliquotaIva = 22", Nothing)
+        cl._sql_comando("UPDATE ARTICOLI SET IDCodiceIva = " & iva22 & " WHERE IDArticolo = " & id)
+        Dim arrotonda = cl.sqlScalar_bit("SELECT bitArrotondaListiniVendita FROM TAB_PARAMETRI")
+        cl._sql_comando("UPDATE TabListiniDescrizione SET IDCodIvaAssociata = " & iva10 & " WHERE IDListino = 1")
+        cl._sql_comando("UPDATE TAB_PARAMETRI SET bitArrotondaListiniVendita = 1")
+        Dim netto = Function() cl._sqlScalar_dec("SELECT Prezzo FROM TabListiniPrezzi WHERE IDListino = 1 AND IDArticolo = " & id)
+        Try
+            Using f As New frmRegistraArt
+                f.InserisciListini(id, iva22, 10D, 0D, 0D, 0D, 0D, 0D, 0D, 0D, 0D, 0D, 0D)
+                Assert.Equal(10D, netto())
+                f.AggiornaListini(id, iva22, 20D, 0D, 0D, 0D, 0D, 0D, 0D, 0D, 0D, 0D, 0D)
+                Assert.Equal(20D, netto())
+            End Using
+        Finally
+            cl._sql_comando("UPDATE TabListiniDescrizione SET IDCodIvaAssociata = 0 WHERE IDListino = 1")
+            cl._sql_comando("UPDATE TAB_PARAMETRI SET bitArrotondaListiniVendita = " & If(arrotonda, 1, 0))
+        End Try
+    End Sub
+
     ' The code a label image holds, read back by a barcode reader.
     Private Shared Function LeggiBarcode(file As String) As String
         Using bmp As New Drawing.Bitmap(file)
