@@ -501,9 +501,9 @@ Public Class frmRiscattaPunti
                     Dim colInd_IDtipoDocIncluso As Integer = FnumCol(CType(Owner, VBTouch_Screen).dgDettagli, "IDTipoDocIncluso")
                     Dim colInd_ScaricaMagazzino As Integer = FnumCol(CType(Owner, VBTouch_Screen).dgDettagli, "ScaricaMagazzino")
                     Dim colInd_IDReparto As Integer = FnumCol(CType(Owner, VBTouch_Screen).dgDettagli, "NumReparto")
-                    Dim colInd_TipoContoStr As Integer
-                    Dim colInd_SerialeLotto As Integer
-                    Dim colInd_DataScadLotto As Integer
+                    Dim colInd_TipoContoStr As Integer = FnumCol(CType(Owner, VBTouch_Screen).dgDettagli, "colTipoConto")
+                    Dim colInd_SerialeLotto As Integer = FnumCol(CType(Owner, VBTouch_Screen).dgDettagli, "SerialeLotto")
+                    Dim colInd_DataScadLotto As Integer = FnumCol(CType(Owner, VBTouch_Screen).dgDettagli, "DataScadLotto")
                     Dim intNumReparto As Integer
                     ' Unlike the Form_Documenti branches, only txtNumDoc forms the number here.
                     Dim StrNumDoc As String = Trim(CType(Owner, VBTouch_Screen).txtNumDoc.Text)
