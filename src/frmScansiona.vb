@@ -74,11 +74,11 @@ Public Class frmScansiona
             Attendere.Close()
 
         Catch ex As Exception
-            ' Any failure during source selection or acquisition disposes the TWAIN component
-            ' before the cursor and wait form are restored.
-            _twain32.Dispose()
+            ' Any failure during source selection or acquisition restores the cursor and wait
+            ' form and is then reported.
             Me.Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show(ex.Message, ex.[GetType]().Name, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -90,7 +90,7 @@ Public Class frmScansiona
         Try
             _twain32.Acquire()
         Catch ex As Exception
-            _twain32.Dispose()
+            MessageBox.Show(ex.Message, ex.[GetType]().Name, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -132,7 +132,7 @@ Public Class frmScansiona
 
                 Catch ex As Exception
                     MessageBox.Show("Immagine non acquisita", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    _twain32.Dispose()
+                    Exit Sub
                 End Try
 
                 ' The owner's Name string selects the concrete form type to cast to; each of these
@@ -181,7 +181,7 @@ Public Class frmScansiona
 
                 Catch ex As Exception
                     MessageBox.Show("Immagine non acquisita", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    _twain32.Dispose()
+                    Exit Sub
                 End Try
 
                 If Owner.Name = "FrmFileAllegati" Then
@@ -269,13 +269,11 @@ Public Class frmScansiona
     End Function
 
     ''' <summary>
-    ''' On a transfer error the message is shown, the source's capabilities are reset, and the TWAIN
-    ''' component is disposed.
+    ''' On a transfer error the message is shown and the source's capabilities are reset.
     ''' </summary>
     Private Sub _twain32_AcquireError(sender As Object, e As Twain32.AcquireErrorEventArgs) Handles _twain32.AcquireError
         MessageBox.Show("Errore Acquisizione: " & vbCrLf & e.Exception.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         _twain32.ResetAllCap()
-        _twain32.Dispose()
 
     End Sub
 

@@ -117,7 +117,7 @@ Public Class StandInMaschereTests
         files.ForEach(Sub(file) IO.File.Delete(file))
     End Sub
 
-    ' TWAIN: with no scanner attached the scan button ends quietly and no image is taken.
+    ' TWAIN: with no scanner attached the scan button reports the error and no image is taken.
     <Fact>
     Public Sub ScansioneSenzaSorgenteNonAcquisisce()
         Using r As New RispostaModali, f As New GalsaNor.frmScansiona
@@ -125,7 +125,7 @@ Public Class StandInMaschereTests
             f.btnScannerizza.PerformClick()
             Assert.Null(f.PictureBox1.Image)
             Assert.Equal(Cursors.Default, f.Cursor)
-            Assert.Empty(r.Testi)
+            Assert.Single(r.Testi)
         End Using
     End Sub
     ' PrestaShop: an article linked to two categories, then confirmed again with the grid filtered to
