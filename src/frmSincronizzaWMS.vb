@@ -171,6 +171,11 @@ Public Class frmSincronizzaWMS
     End Sub
 
     Private Sub Thread_AnagrReferenze_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles Thread_AnagrReferenze.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            lblInvioRicezDati_AnagrReferenze.Text = "Sincronizzazione Tabella non completata: " & e.Error.Message
+            MessageBox.Show(e.Error.Message)
+            Exit Sub
+        End If
         'Aggiorna le label e le Progress Bar a lavoro concluso
         lblTotRecAnagrReferenze.Text = "N°Record:" & contaRec_AnagrafRefer
 
@@ -299,6 +304,11 @@ Public Class frmSincronizzaWMS
     End Sub
 
     Private Sub Thread_AnagrProprietari_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles Thread_AnagrProprietari.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            lblInvioRicezDati_AnagrProprietario.Text = "Sincronizzazione Tabella non completata: " & e.Error.Message
+            MessageBox.Show(e.Error.Message)
+            Exit Sub
+        End If
         'Aggiorna le label e le Progress Bar a lavoro concluso
         lblTotRecAnagrProprietari.Text = "N°Record:" & contaRec_AnagrafProprietari
 
