@@ -150,8 +150,8 @@ Public Class frmSituazionePatrimonio
     ''' <summary>
     ''' Every total is reset to zero, then filled in dependency order: the four asset sources before
     ''' their sum, both debts before the current situation, and the stock value before the final net
-    ''' worth. On any exception, the Catch restores the default cursor and closes Attendere, and no
-    ''' message is shown.
+    ''' worth. On any exception, the Catch restores the default cursor, closes Attendere and shows
+    ''' the error message.
     ''' </summary>
     Sub CalcoliTotaliInRiga()
         _valTotPatrimonioReale = 0
@@ -188,6 +188,7 @@ Public Class frmSituazionePatrimonio
         Catch ex As Exception
             Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show("Errore nel calcolo dei totali: " & ex.Message, "Situazione Patrimoniale", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
