@@ -226,9 +226,12 @@ Public Class frmStoricoPrzApplicati
         cmd.SelectCommand.Parameters.AddWithValue("@IDAnagrafica", intIDCLiente)
         cmd.SelectCommand.Parameters.AddWithValue("@IDArticolo", intIDArt)
         Dim ds As New DataSet()
-        conn.Open()
-        cmd.Fill(ds, "TabDocumenti")
-        conn.Close()
+        Try
+            conn.Open()
+            cmd.Fill(ds, "TabDocumenti")
+        Finally
+            conn.Close()
+        End Try
         dgStorico.AutoGenerateColumns = False
         dgStorico.DataSource = ds
         ' DataMember must match the table name passed to Fill.
