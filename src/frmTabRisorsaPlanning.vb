@@ -305,8 +305,8 @@ Public Class frmTabRisorsaPlanning
         '-----------------------------------------------------------------
         '------------------------RICORDO LA RIGA ALLA QUALE ORDINARE IL CURSORE DOPO LA MODIFICA
         Dim rigaOld As Integer
-        ' The index, not the ID, is remembered; after PopolaDatagrid rebinds the grid, the row at
-        ' this same position is made current again.
+        ' The index is remembered; after PopolaDatagrid rebinds the grid, the row holding the same
+        ' ID is looked up and made current again, falling back to this same position.
         rigaOld = dgGrid.CurrentRow.Index
         '------------------------------------------------------------------
 
@@ -353,16 +353,23 @@ Public Class frmTabRisorsaPlanning
                 connection.Close()
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                Exit Sub
             End Try
         End Using
 
+        Dim intIDModificato As Integer = intID
         Call PopolaDatagrid()
+
+        For Each r As DataGridViewRow In dgGrid.Rows
+            If Convert.ToInt32(r.Cells("ID").Value) = intIDModificato Then rigaOld = r.Index
+        Next
 
         If strTipologia = "Risorse Impiegate / Nominativi" Then
             dgGrid.CurrentCell = dgGrid.Item("colNominativoRisorsa", rigaOld)
         Else
             dgGrid.CurrentCell = dgGrid.Item("colAttivitàLuogo", rigaOld)
         End If
+        intID = intIDModificato
 
         ' Restores txtID, which lnkAssociaColoreInPLan_Click needs to be non-empty.
         txtID.Text = intID

@@ -216,6 +216,28 @@ Public Class DifferenzeMonoTests
         Assert.Equal(prima + 1, cl._sqlScalar_int(conta, Nothing))
     End Sub
 
+    ' Job: a resource renamed in its list (frmTabRisorsaPlanning) so that it sorts elsewhere: its own planning rows take the
+    ' new name, the resource now at its old place keeps its own.
+    <Fact>
+    Public Sub RisorsaRinominataSoloNelSuoPlanning()
+        Dim ids = {"TMR Anna", "TMR Bruno"}.Select(
+            Function(n)
+                RisorsaPlanning(n, "")
+                Dim id = cl._sqlScalar_int("SELECT MAX(ID) FROM TabRisorsePlanning", Nothing)
+                cl._sql_comando("INSERT INTO TabPlanning (Data, OraInizio, IDRisorsa, IDAttivitàEvento, NomeRisorsa) VALUES ('" & Date.Today.ToString("yyyyMMdd") & "', '10:00', " & id & ", 0, '" & n & "')")
+                Return id
+            End Function).ToArray()
+        Using r As New RispostaModali, f As New frmTabRisorsaPlanning With {.strTipologia = "Risorse Impiegate / Nominativi"}
+            f.Show()
+            Application.DoEvents()
+            f.dgGrid.CurrentCell = f.dgGrid("colNominativoRisorsa", f.dgGrid.Rows.Cast(Of DataGridViewRow)().First(Function(x) CInt(x.Cells("ID").Value) = ids(0)).Index)
+            f.txtRisorsa_Attività.Text = "TMR Zeta"
+            f.MOdificaRisorsa()
+            Assert.Empty(r.Testi)
+        End Using
+        Assert.Equal({"TMR Zeta", "TMR Bruno"}, ids.Select(Function(id) cl.sqlScalar_str("SELECT NomeRisorsa FROM TabPlanning WHERE IDRisorsa = " & id)))
+    End Sub
+
     ' A resource row as the resource list's Salva writes it (every text field filled, blank when not typed).
     Private Shared Sub RisorsaPlanning(nome As String, colore As String)
         cl._sql_comando("INSERT INTO TabRisorsePlanning (Tipologia, AttivitàLuogo, NominativoRisorsa, Indirizzo, Città, Cap, Provincia, Telefono, Email, Note, ColoreAssociatoRisorsa) " &
