@@ -155,9 +155,11 @@ Public Class frmTaglieColori
                 intNumRiga = FnumRiga(dgTaglieEColori, strColore)
                 intNumCol = FnumCol(dgTaglieEColori, strTaglie)
 
-                dgTaglieEColori.Item(intNumCol, intNumRiga).Value = giacenza
+                If intNumRiga >= 0 Then
+                    dgTaglieEColori.Item(intNumCol, intNumRiga).Value = giacenza
 
-                dgTaglieEColori.Item(intNumCol, intNumRiga).Style.BackColor = Color.LightYellow
+                    dgTaglieEColori.Item(intNumCol, intNumRiga).Style.BackColor = Color.LightYellow
+                End If
 
                 carico = CSng(GruppoTaglie.Tables(0).Rows(i)("Carico"))
                 scarico = CSng(GruppoTaglie.Tables(0).Rows(i)("Scarico"))
@@ -166,7 +168,7 @@ Public Class frmTaglieColori
                 ' Scarico 3 and 1 give 14 bought and 4 sold.
                 TotAcq += carico
                 TotVen += scarico
-                TotinMag += GruppoTaglie.Tables(0).Rows(i)("Giacenza")
+                TotinMag += giacenza
 
             Next
             ' FormatNumber with 0 decimals rounds, so a total of 2.6 shows as 3.
@@ -185,7 +187,7 @@ Public Class frmTaglieColori
                 intNumRiga = FnumRiga(dgTaglieEColori, strColore)
                 intNumCol = FnumCol(dgTaglieEColori, "Giacenza")
 
-                dgTaglieEColori.Item(intNumCol, intNumRiga).Value = Ingiacenza
+                If intNumRiga >= 0 Then dgTaglieEColori.Item(intNumCol, intNumRiga).Value = Ingiacenza
 
             Next
 
@@ -194,8 +196,7 @@ Public Class frmTaglieColori
 
     ''' <summary>
     ''' Returns the index of the first row whose column 0 text equals valoreCella. If no row
-    ''' matches, or an exception is raised and swallowed, the function returns the default 0, which
-    ''' is the first row.
+    ''' matches, or an exception is raised and swallowed, the function returns -1.
     ''' </summary>
     Function FnumRiga(ByVal dg As DataGridView, ByVal valoreCella As String) As Integer
         Dim x As Integer
@@ -210,6 +211,7 @@ Public Class frmTaglieColori
             Loop
         Catch ex As Exception
         End Try
+        Return -1
     End Function
 
     ''' <summary>
@@ -242,10 +244,10 @@ Public Class frmTaglieColori
     End Sub
 
     ''' <summary>
-    ''' Only stores the new warehouse ID; the grid and totals stay as they are until the fill runs
-    ''' again.
+    ''' Stores the new warehouse ID and rebuilds the grid and totals for it.
     ''' </summary>
     Private Sub cmbMagazzino_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cmbMagazzino.SelectionChangeCommitted
         intIDMagazzino = CInt(cmbMagazzino.SelectedValue)
+        PopolaDgTaglieEColori()
     End Sub
 End Class
