@@ -324,7 +324,7 @@ Partial Class frmTipoDoc
         '
         'PictureBox2
         '
-        Me.PictureBox2.Image = Global.GalsaNor.My.Resources.Resources.w10_white_docEntrata_32px
+        Me.PictureBox2.Image = Global.GalsaNor.My.Resources.Resources.w10_white_docUscita_32px
         Me.PictureBox2.Location = New System.Drawing.Point(119, 404)
         Me.PictureBox2.Name = "PictureBox2"
         Me.PictureBox2.Size = New System.Drawing.Size(35, 35)
@@ -363,7 +363,7 @@ Partial Class frmTipoDoc
         '
         'PictureBox3
         '
-        Me.PictureBox3.Image = Global.GalsaNor.My.Resources.Resources.w10_white_docUscita_32px
+        Me.PictureBox3.Image = Global.GalsaNor.My.Resources.Resources.w10_white_docEntrata_32px
         Me.PictureBox3.Location = New System.Drawing.Point(120, 404)
         Me.PictureBox3.Name = "PictureBox3"
         Me.PictureBox3.Size = New System.Drawing.Size(35, 35)
