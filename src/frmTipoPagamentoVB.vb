@@ -58,23 +58,25 @@ Public Class frmTipoPagamentoVB
     End If
 
     ' Existing instalments would be replaced, so the user is asked first; the owner's payment
-    ' combo takes the new method before the answer is checked.
+    ' combo takes the new method only after the user agrees.
     If CType(Me.Owner, VBTouch_Screen).dgRatePagamenti.RowCount <> 0 Then
       ris = MessageBox.Show("Verranno cancellati tutti i pagamenti inseriti inseriti " & vbCrLf & "Vuoi proseguire?",
                                     "Attenzione", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
       'cmbPagamento 
-      CType(Me.Owner, VBTouch_Screen).cmbPagamento.SelectedValue = inIDModPag
       ' Any answer but Yes keeps the existing instalments and leaves the window open.
       If ris <> DialogResult.Yes Then
         Exit Sub
       End If
+      CType(Me.Owner, VBTouch_Screen).cmbPagamento.SelectedValue = inIDModPag
 
       'Inserisce le rate nella griglia
       CType(Me.Owner, VBTouch_Screen).InserisciRateInCollection(False, False)
       Me.Close()
 
     Else
+      'cmbPagamento
+      CType(Me.Owner, VBTouch_Screen).cmbPagamento.SelectedValue = inIDModPag
       'Inserisce le rate nella griglia
       CType(Me.Owner, VBTouch_Screen).InserisciRateInCollection(False, False)
       ' With no earlier instalments, the payment balance is recalculated right after the new
