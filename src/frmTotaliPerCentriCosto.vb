@@ -181,6 +181,7 @@ Public Class frmTotaliPerCentriCosto
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             Attendere.Close()
+            MessageBox.Show(ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 
