@@ -47,6 +47,7 @@ Public Class frmUpdateAssocConti
         fmConto.FormChiamante = Me
         fmConto.Text = My.Application.Info.Title & " - Contabilità - Tipologia Conto"
         fmConto.ShowDialog()
+        fmConto.Dispose()
 
         ' DlgTipoConto leaves its choice in intElementoSel; zero keeps the current account and
         ' fields unchanged.
