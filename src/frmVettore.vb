@@ -383,6 +383,7 @@ Public Class frmVettore
                             strCellulare, strFax, strEmail, strSitoWeb, strNote, strTargaVeicolo)
         txtID.Text = intIDVettore
         VisTutto()
+        Registra = False
 
     End Sub
 
