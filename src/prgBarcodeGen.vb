@@ -109,6 +109,8 @@ Public Class prgBarcodeGen
             If e.Cancelled = True Then
                 ' When cancelled, the form stays open; only the success path closes it.
                 MessageBox.Show("Operazione Cancellata", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ElseIf e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else
 
                 lblCompletatoVB.Visible = True
