@@ -68,8 +68,12 @@ Public Class scontrinisospesi
         cmdDB.SelectCommand.Parameters.AddWithValue("@IDCassa", If(_IdentificativoCASSA(), ""))
         Dim DSArticoliMisure As New DataSet
         strConn.Open()
-        cmdDB.Fill(DSArticoliMisure, "TabDocumenti")
-        strConn.Close()
+        Try
+            cmdDB.Fill(DSArticoliMisure, "TabDocumenti")
+        Finally
+            strConn.Close()
+            strConn.Dispose()
+        End Try
 
         Return DSArticoliMisure
     End Function
