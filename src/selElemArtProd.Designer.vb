@@ -367,7 +367,7 @@ Partial Class selElemArtProd
         '
         Me.lblNumArt.BackColor = System.Drawing.Color.White
         Me.lblNumArt.Font = New System.Drawing.Font("Segoe UI", 8.25!)
-        Me.lblNumArt.ForeColor = System.Drawing.Color.White
+        Me.lblNumArt.ForeColor = System.Drawing.Color.Black
         Me.lblNumArt.Location = New System.Drawing.Point(9, 24)
         Me.lblNumArt.Name = "lblNumArt"
         Me.lblNumArt.Size = New System.Drawing.Size(68, 19)
