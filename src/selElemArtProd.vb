@@ -249,7 +249,7 @@ Public Class selElemArtProd
 
         Dim str As New System.Text.StringBuilder
 
-        Dim cn As New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
+        Using cn As New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
         cn.Open()
 
         If strIntIDArticolo <> Nothing Then
@@ -263,7 +263,7 @@ Public Class selElemArtProd
         Dim cmd As New SqlClient.SqlCommand(strsql, cn)
         Call cmd.ExecuteNonQuery()
 
-        cn.Close()
+        End Using
 
 
     End Sub
@@ -393,9 +393,12 @@ Public Class selElemArtProd
                 strFornitore = drTmp2.Tables(0).Rows(xa2)("UltimoFornitore")
             End If
 
-            ' The quantity text is converted implicitly to Single using the current culture, e.g.
+            ' The quantity text is parsed as Single using the current culture, e.g.
             ' "2,5" under an Italian culture becomes 2.5.
-            valQtàRichiesta = txtPezzi.Text
+            If Not Single.TryParse(txtPezzi.Text, valQtàRichiesta) Then
+                MessageBox.Show("Quantità non valida.", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
 
 
             Call InsArticoliProd(intIdArtProd, strCodiceArticolo, strDescrizioneArt, valQtàRichiesta, prezzoFornProd, IDCodIVA_ART_Prod, intIDContoAcquisti, intIDContoVendita, prezzoFornProdIvato, valQtaDisp, intIDCategoriaProd, intIDTipologiaArticolo, strFornitore)
@@ -692,12 +695,12 @@ Public Class selElemArtProd
             ' source.
             Dim adpArticoli As SqlClient.SqlDataAdapter
             Dim dsArticolo As DataSet
-            Dim cn As New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
+            Using cn As New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
             adpArticoli = New SqlClient.SqlDataAdapter(strh, cn)
             dsArticolo = New DataSet
             cn.Open()
             adpArticoli.Fill(dsArticolo, "ARTICOLI")
-            cn.Close()
+            End Using
 
             ' With column generation off, only the designer columns are shown, matched to query
             ' fields by DataPropertyName; fields without a column, such as the supplier ID, stay
