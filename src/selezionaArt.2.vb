@@ -135,6 +135,7 @@ Partial Public Class selezionaArt
         End If
 
         If e.KeyCode = Keys.Enter Then
+            If dgArticolo.CurrentRow Is Nothing Then Exit Sub
             numriga = dgArticolo.CurrentRow.Index
             intIDArticolo = dgArticolo.Item("IDArticolo", numriga).Value
 
@@ -184,7 +185,13 @@ Partial Public Class selezionaArt
                 ' An empty quantity box gives quantity 0. Otherwise the text is converted with the
                 ' current culture; for example "3" gives 3.0. The warehouse ID comes from
                 ' cmbMagazzino.SelectedValue.
-                If Len2(txtQtaDaCar.Text) = 0 Then QtàArticolo = 0 Else QtàArticolo = Convert.ToSingle(txtQtaDaCar.Text)
+                If Len2(txtQtaDaCar.Text) = 0 Then
+                    QtàArticolo = 0
+                ElseIf Not Single.TryParse(txtQtaDaCar.Text, QtàArticolo) Then
+                    MessageBox.Show("Quantità non valida.", "Selezione articoli", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    txtQtaDaCar.Focus()
+                    Exit Sub
+                End If
 
                 Dim intIDMag As Integer = Convert.ToInt32(cmbMagazzino.SelectedValue)
                 AggiungiInDoc(intIDMag, QtàArticolo, intIDArticolo)
@@ -222,10 +229,9 @@ Partial Public Class selezionaArt
                     dgArticolo.Rows(RowIndex).Cells("_seleziona").Value = False
                     intIDArt = dgArticolo.Item("IDArticolo", RowIndex).Value
                     strIDArt = Convert.ToString(intIDArt)
-                    ' The collection is keyed by the article ID as a string. Removing a key that
-                    ' is not present throws, and the empty Catch below hides that. In that case
-                    ' the colour and the table update are skipped.
-                    CollectionArtInDoc.Remove(strIDArt)
+                    ' The collection is keyed by the article ID as a string. A key that is not
+                    ' present is not removed, and the colour and the table update still run.
+                    If CollectionArtInDoc.Contains(strIDArt) Then CollectionArtInDoc.Remove(strIDArt)
                     dgArticolo.Rows(RowIndex).DefaultCellStyle.BackColor = Color.White
                     cl._sql_comando("UPDATE ARTICOLI SET " & Col_seleziona & " = 'False' WHERE IDArticolo = '" & intIDArt & "'", "")
                 Else
@@ -233,10 +239,10 @@ Partial Public Class selezionaArt
 
                     intIDArt = dgArticolo.Item("IDArticolo", RowIndex).Value
                     strIDArt = Convert.ToString(intIDArt)
-                    ' The integer ID is stored as the item and its string form as the key. If the
-                    ' same key is added twice, Add throws. The cell is already True by then, but
-                    ' the row colour and the table write do not happen.
-                    CollectionArtInDoc.Add(intIDArt, strIDArt)
+                    ' The integer ID is stored as the item and its string form as the key. A key
+                    ' that is already present is not added again, and the row colour and the
+                    ' table write still happen.
+                    If Not CollectionArtInDoc.Contains(strIDArt) Then CollectionArtInDoc.Add(intIDArt, strIDArt)
                     dgArticolo.Rows(RowIndex).DefaultCellStyle.BackColor = Color.Yellow
                     cl._sql_comando("UPDATE ARTICOLI SET " & Col_seleziona & " = 'True' WHERE IDArticolo = '" & intIDArt & "'", "")
                 End If

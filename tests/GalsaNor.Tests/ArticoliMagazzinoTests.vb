@@ -824,4 +824,16 @@ Public Class ArticoliMagazzinoTests
             Assert.Equal({"Selezione mancante: OK"}, r.Testi)
         End Using
     End Sub
+
+    ' Rule: Enter in the picker's list when the search finds nothing does nothing.
+    <Fact>
+    Public Sub SelezioneArticoliInvioSuElencoVuoto()
+        strCartellaArchivio = "Configurazione"
+        Using ddt As New Form_Documenti, r As New RispostaModali, sel As New selezionaArt With {.Owner = ddt}
+            ddt.SelezionaTipoDoc(1, Nothing)
+            sel.DocAttivo(1, False, 1, "SEL-NESSUNO", Nothing) : sel.Show()
+            PagamentiCassaTabelleTests.Esegui(sel, "dgArticolo_KeyDown", New KeyEventArgs(Keys.Enter))
+            Assert.Empty(r.Testi)
+        End Using
+    End Sub
 End Class
