@@ -296,6 +296,9 @@ Partial Public Class selezionaArt
     Private Sub dgArticolo_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgArticolo.EditingControlShowing
         Dim Col As Integer = dgArticolo.CurrentCell.ColumnIndex
 
+        Dim tbEditor As TextBox = TryCast(e.Control, TextBox)
+        If tbEditor IsNot Nothing Then RemoveHandler tbEditor.KeyPress, AddressOf TextBox_KeyPress
+
         If Col = dgArticolo.Rows(numriga).Cells("_Qtà").ColumnIndex Or Col = dgArticolo.Rows(numriga).Cells("_PrzImp").ColumnIndex Or Col = dgArticolo.Rows(numriga).Cells("_PrzIvato").ColumnIndex Or Col = dgArticolo.Rows(numriga).Cells("_Sc1").ColumnIndex Or Col = dgArticolo.Rows(numriga).Cells("_Sc2").ColumnIndex Or Col = dgArticolo.Rows(numriga).Cells("_Sc3").ColumnIndex Then
 
             Dim tb As TextBox = CType(e.Control, TextBox)
@@ -617,6 +620,12 @@ Partial Public Class selezionaArt
                 ' its column lookups.
                 numriga = dgArticolo.CurrentRow.Index
                 intIDArticolo = dgArticolo("IDArticolo", numriga).Value
+
+                Dim sngQtaVerifica As Single
+                If Len2(txtQtaDaCar.Text) <> 0 AndAlso Not Single.TryParse(txtQtaDaCar.Text, sngQtaVerifica) Then
+                    MessageBox.Show("Quantità non valida!", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Exit Sub
+                End If
 
                 'inserisce la nuova voce in Collection
                 InserimentoInCollection()

@@ -535,6 +535,25 @@ Public Class ArticoliMagazzinoTests
         End Using
     End Sub
 
+    ' Rule: a quantity that is not a number, typed in the picker (as visArtInSelArt opens it from a DDT) and
+    ' confirmed with OK, is refused with a message and leaves no article marked for the document.
+    <Fact>
+    Public Sub SelezioneArticoliQuantitaNonNumericaRifiutata()
+        strCartellaArchivio = "Configurazione"
+        Dim id = RegistraArticolo("QNN-T25", "Vite quantità", "", 1, 0)
+        cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato) VALUES (1, " & id & ", 2, 2.44)")
+        Using ddt As New Form_Documenti With {.Owner = New Form}, r As New RispostaModali, sel As New selezionaArt With {.Owner = ddt}
+            ddt.SelezionaTipoDoc(1, Nothing) : ddt.NuovoDocumento() : ddt.Show()
+            CollectionArtInDoc.Clear()
+            sel.DocAttivo(1, False, 1, "QNN-T25", Nothing) : sel.Show()
+            sel.cmbMagazzino.SelectedValue = IDMagTest
+            sel.txtQtaDaCar.Text = "due"
+            sel.OK_Button.PerformClick()
+            Assert.Equal({"Attenzione: OK"}, r.Testi)
+            Assert.Equal(0, CollectionArtInDoc.Count)
+        End Using
+    End Sub
+
     ' Rule: the picker lists by a category and by a supplier chosen by name (filled where DocAttivo
     ' starts it), and nothing for a category with no articles.
     <Fact>
