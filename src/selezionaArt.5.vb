@@ -38,7 +38,7 @@ Partial Public Class selezionaArt
         ' Sums QtaDaConsegnare over detail rows of document type 4 for the current article. ISNULL
         ' turns "no matching rows" into 0 rather than NULL.
         Dim strQtàOrdinata As String = " ISNULL((SELECT SUM(QtaDaConsegnare) AS Qtà FROM TabDocumenti_Dettaglio GROUP BY IDTipoDocumento,  " & _
-                               " IDTipoDocumento, IDMagazzino, IDarticolo HAVING (ARTICOLI.IDArticolo = IDarticolo) AND (IDTipoDocumento = '4')), 0) "
+                               " IDTipoDocumento, IDarticolo HAVING (ARTICOLI.IDArticolo = IDarticolo) AND (IDTipoDocumento = '4')), 0) "
 
         cl._sql_comando("UPDATE ARTICOLI SET [QtàOrdinata] =  " & strQtàOrdinata, "")
 
