@@ -99,7 +99,11 @@ Public Class serialeXarticolo
         If intID_TipologiaArt = 2 Then
             strLottoSeriale = dgElencoSerialiLotti.Item(1, intRowSel).Value
             singGiacenzaLottoSeriale = dgElencoSerialiLotti.Item(2, intRowSel).Value
-            strDataScadenza = dgElencoSerialiLotti.Item(3, intRowSel).Value
+            If dgElencoSerialiLotti.Item(3, intRowSel).Value Is System.DBNull.Value Then
+                strDataScadenza = Nothing
+            Else
+                strDataScadenza = dgElencoSerialiLotti.Item(3, intRowSel).Value
+            End If
         ElseIf intID_TipologiaArt = 3 Then
             strLottoSeriale = dgElencoSerialiLotti.Item(1, intRowSel).Value
             singGiacenzaLottoSeriale = dgElencoSerialiLotti.Item(2, intRowSel).Value
