@@ -49,6 +49,7 @@ Partial Public Class frmItinerarioSpedizioni
         myForm.Owner = Me
         myForm.Registra = True
         myForm.ShowDialog()
+        myForm.Dispose()
     End Sub
 
     Private Sub btnVisualizza_Click(sender As Object, e As EventArgs) Handles btnVisualizza.Click
@@ -67,6 +68,7 @@ Partial Public Class frmItinerarioSpedizioni
         myForm._numRiga = numRiga
         myForm.Registra = False
         myForm.ShowDialog()
+        myForm.Dispose()
         myForm = Nothing
     End Sub
 
@@ -89,11 +91,15 @@ Partial Public Class frmItinerarioSpedizioni
             Dim strSql As String = "DELETE FROM TabViaggiSpedizioni " &
                               " WHERE Id = @Id"
             oCnx = New SqlClient.SqlConnection(GetConnectionString())
-            oCnx.Open()
-            Dim cmdSql As SqlCommand = New SqlCommand(strSql, oCnx)
-            cmdSql.Parameters.AddWithValue("@Id", id)
-            esito = cmdSql.ExecuteNonQuery()
-            oCnx.Close()
+            Try
+                oCnx.Open()
+                Dim cmdSql As SqlCommand = New SqlCommand(strSql, oCnx)
+                cmdSql.Parameters.AddWithValue("@Id", id)
+                esito = cmdSql.ExecuteNonQuery()
+                oCnx.Close()
+            Finally
+                oCnx.Dispose()
+            End Try
             If esito = 0 Then
             Else
                 If Owner.Name = "frmItinerarioSpedizioni" Then
@@ -112,12 +118,12 @@ Partial Public Class frmItinerarioSpedizioni
             Dim numRiga, numCella As Integer, id As Integer
             numRiga = dgViaggiSpedizioni.CurrentRow.Index
             numCella = dgViaggiSpedizioni.CurrentCell.ColumnIndex
-            If dgViaggiSpedizioni.Rows(numRiga).Cells("colVisualizza").ColumnIndex = numCella Then VisSpedizione()
+            If dgViaggiSpedizioni.Rows(numRiga).Cells("colVisualizza").ColumnIndex = numCella Then VisSpedizione() : Exit Sub
             id = dgViaggiSpedizioni.Item("col_Id", numRiga).Value
             If dgViaggiSpedizioni.Rows(numRiga).Cells("colDelete").ColumnIndex = numCella Then EliminaRegistrazione()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
