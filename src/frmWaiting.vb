@@ -31,16 +31,17 @@ Public Class frmWaiting
                 strConn = "Server =.\SQLEXPRESS;" & "Integrated Security=True; " & "Database=" & "Master" & ";integrated security=SSPI; "
                 chiudiProcessoSqlServer(Mod_CreaFileConfig._connectStringBelbeRel())
                 AttachDb(strNomeArchivio, strConn)
-                Backup_mode(strNomeArchivio, strConn, strPathBackup)
-                DetachDb(strNomeArchivio, strConn)
+                Try
+                    Backup_mode(strNomeArchivio, strConn, strPathBackup)
+                Finally
+                    DetachDb(strNomeArchivio, strConn)
+                End Try
             Else
                 Backup_mode(strNomeArchivio, strConn, strPathBackup)
             End If
 
         Catch ex As Exception
-            lblMsg.Text = "Errore. Backup non riuscito!"
-            lblMsg.ForeColor = Color.DarkRed
-            ControlBox = True
+            Throw
         End Try
 
     End Sub
@@ -59,6 +60,12 @@ Public Class frmWaiting
     End Sub
 
     Private Sub ThreadBackup_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles ThreadBackup.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            lblMsg.Text = "Errore. Backup non riuscito!"
+            lblMsg.ForeColor = Color.DarkRed
+            ControlBox = True
+            Exit Sub
+        End If
         ProgressBar1.Value = 1000
         lblMsg.Text = "Backup completato"
         lblMsg.ForeColor = Color.Green
@@ -80,7 +87,7 @@ Public Class frmWaiting
 
     Public Function verificaDatabaseCollegato(ByVal strNomeArchivio As String, ByVal strConn As String) As Integer
 
-        Dim conn As New SqlConnection(strConn)
+        Using conn As New SqlConnection(strConn)
 
         conn.Open()
 
@@ -99,6 +106,7 @@ Public Class frmWaiting
 
         conn.Close()
         Return intconta
+        End Using
 
     End Function
 
@@ -167,13 +175,20 @@ Public Class frmWaiting
 
             Dim sqlCmd As New SqlCommand(strSql, sqlConn)
             sqlCmd.Parameters.AddWithValue("@nomeDb", strNomeArchivio)
-            sqlCmd.ExecuteNonQuery()
+            Try
+                sqlCmd.ExecuteNonQuery()
+            Catch
+                Dim sqlCmdMulti As New SqlCommand("ALTER DATABASE [" & strNomeDb & "] SET MULTI_USER; ", sqlConn)
+                sqlCmdMulti.ExecuteNonQuery()
+                Throw
+            End Try
 
             sqlConn.Close()
             End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Throw
         End Try
 
     End Sub

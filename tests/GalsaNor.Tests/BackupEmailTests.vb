@@ -39,6 +39,25 @@ Public Class BackupEmailTests
         IO.Directory.Delete(cartella, True)
     End Sub
 
+    ' The daily backup (frmWaiting) to a folder that doesn't exist: the error is shown and the form says the backup failed.
+    <Fact>
+    Public Sub BackupGiornalieroNonRiuscito()
+        Using conn As New SqlConnection(GalsaNor.GetConnectionString())
+            conn.Open()
+            Call New SqlCommand("IF DB_ID('BelbeRel') IS NULL CREATE DATABASE BelbeRel", conn).ExecuteNonQuery()
+        End Using
+        Using r As New RispostaModali, f As New GalsaNor.frmWaiting With {.strNomeArchivio = "BelbeRel", .strPathBackup = IO.Path.Combine(IO.Path.GetTempPath(), "manca-" & Guid.NewGuid().ToString("N"))}
+            f.Show()
+            Dim attesa = f.lblMsg.Text
+            Dim fine = Date.Now.AddSeconds(20)
+            While f.lblMsg.Text = attesa AndAlso Date.Now < fine
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+            Assert.Equal("Errore. Backup non riuscito!", f.lblMsg.Text)
+        End Using
+    End Sub
+
     ' E-mail settings: a new account saved from frmImpostazioniEmail is stored and listed by its owner FrmAccountPosta; a change is saved over it.
     <Fact>
     Public Sub ImpostazioniEmailSalvate()
