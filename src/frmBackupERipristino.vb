@@ -259,7 +259,13 @@ Public Class frmBackupERipristino
 " ALTER DATABASE [" & Replace(strNomeArchivio, "]", "]]") & "] SET MULTI_USER; "
             Dim command As SqlCommand = New SqlCommand(strSQLBackup, Connection)
             command.Parameters.AddWithValue("@NomeArchivio", strNomeArchivio)
-            command.ExecuteNonQuery()
+            Try
+                command.ExecuteNonQuery()
+            Catch
+                Dim commandMulti As SqlCommand = New SqlCommand("ALTER DATABASE [" & Replace(strNomeArchivio, "]", "]]") & "] SET MULTI_USER; ", Connection)
+                commandMulti.ExecuteNonQuery()
+                Throw
+            End Try
             numBackupArchiviEseguiti += 1
             Connection.Close()
             End Using
