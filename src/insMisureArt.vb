@@ -341,35 +341,35 @@ Public Class insMisureArt
         End If
 
         Dim valSc1 As Decimal
-        If Len2(txtSconto1.Text) = 0 Then
+        If Len2(txtSconto1.Text) = 0 Or txtSconto1.Text = "," Then
             valSc1 = 0
         Else
             valSc1 = Convert.ToDecimal(txtSconto1.Text)
         End If
 
         Dim valSc2 As Decimal
-        If Len2(txtSconto2.Text) = 0 Then
+        If Len2(txtSconto2.Text) = 0 Or txtSconto2.Text = "," Then
             valSc2 = 0
         Else
             valSc2 = Convert.ToDecimal(txtSconto2.Text)
         End If
 
         Dim valSc3 As Decimal
-        If Len2(txtSconto3.Text) = 0 Then
+        If Len2(txtSconto3.Text) = 0 Or txtSconto3.Text = "," Then
             valSc3 = 0
         Else
             valSc3 = Convert.ToDecimal(txtSconto3.Text)
         End If
 
         Dim valSc4 As Decimal
-        If Len2(txtSconto4.Text) = 0 Then
+        If Len2(txtSconto4.Text) = 0 Or txtSconto4.Text = "," Then
             valSc4 = 0
         Else
             valSc4 = Convert.ToDecimal(txtSconto4.Text)
         End If
 
         Dim valSc5 As Decimal
-        If Len2(txtSconto5.Text) = 0 Then
+        If Len2(txtSconto5.Text) = 0 Or txtSconto5.Text = "," Then
             valSc5 = 0
         Else
             valSc5 = Convert.ToDecimal(txtSconto5.Text)

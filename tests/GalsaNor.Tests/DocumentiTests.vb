@@ -592,4 +592,15 @@ Public Class DocumentiTests
             Assert.True(f.opzLiquidata.Checked)
         End Using
     End Sub
+
+    ' Job: the measures window of a document line (insMisureArt): a comma typed first in a discount box leaves the
+    ' discounted price at the list price.
+    <Fact>
+    Public Sub MisureArticoloVirgolaNelloSconto()
+        Using f As New insMisureArt With {.valPrzListinoUnit = 10D}
+            f.Show()
+            f.txtSconto1.Text = ","
+            Assert.Equal(FormatNumber(10D, SQL_intNumDecPrz), f.txtPrzUniScontato.Text)
+        End Using
+    End Sub
 End Class
