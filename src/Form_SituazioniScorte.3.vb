@@ -348,7 +348,7 @@ Partial Public Class Form_SituazioniScorte
         ICM_DettaglioNonConsegnato = " ISNULL((SELECT SUM(QtaDaConsegnare) AS Qtà" _
                               & " FROM TabDocumenti_Dettaglio" _
                               & " GROUP BY IDTipoDocumento,  " _
-                              & " IDTipoDocumento, IDMagazzino, IDarticolo" _
+                              & " IDTipoDocumento, IDarticolo" _
                               & " HAVING (A.IDArticolo = IDarticolo) AND (IDTipoDocumento = '4')), 0) AS QtàOrdinata, "
 
         ' Calcolo DataUltimoScarico
