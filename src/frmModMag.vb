@@ -319,9 +319,9 @@ Public Class frmModMag
         txtImporto.Text = FormatNumber(decImporto, SQL_intNumDecPrz)
 
 
-        ' The hidden price is rebuilt from the rounded gross amount by removing the VAT, kept at 4
-        ' decimals. That is the value btnUpdate_Click will save.
-        txtPrzAcq4Dec.Text = FormatNumber(scorporoIVA(txtImportoIvato.Text, intIVA), 4)
+        ' When the net amount was retyped, the hidden price takes it at 4 decimals; otherwise the
+        ' stored price is kept. That is the value btnUpdate_Click will save.
+        If Len2(txtPrzAcq4Dec.Text) = 0 Then txtPrzAcq4Dec.Text = FormatNumber(decImporto, 4)
     End Sub
 
     ''' <summary>
@@ -453,7 +453,7 @@ Public Class frmModMag
  " WHERE IDMovArticoli = @IDMovArticoli"
 
 
-        ' A database error is only shown in a message box. Execution then continues to the grid
+        ' A database error is shown in a message box and the dialog stays open, skipping the grid
         ' update and the confirmation below.
         Using conn As New SqlConnection(GetConnectionString)
             Dim command As New SqlCommand(Query, conn)
@@ -480,6 +480,7 @@ Public Class frmModMag
                 conn.Close()
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                Exit Sub
             End Try
         End Using
 

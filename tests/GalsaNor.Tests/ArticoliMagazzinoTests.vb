@@ -855,4 +855,23 @@ Public Class ArticoliMagazzinoTests
             Assert.Empty(r.Testi)
         End Using
     End Sub
+
+    ' Job: a movement's net unit price retyped in its edit dialog (frmModMag, as FrmModifLottoSeriale opens it)
+    ' with a 22% VAT code is the unit price saved, not one worked back from the rounded gross.
+    <Fact>
+    Public Sub ModificaMovimentoSalvaIlPrezzoDigitato()
+        ParametriAzienda()
+        Dim id = RegistraArticolo("ART-T60", "Movimento modificato", "", 1, 0)
+        Carica(id, "2")
+        Dim idMov = cl._sqlScalar_int("SELECT MAX(IDMovArticoli) FROM MovimentazioneArticoli WHERE IDArticolo = " & id, Nothing)
+        Using r As New RispostaModali, f As New frmModMag With {.Owner = New Form, .intIDMovArticoli = idMov}
+            f.Show()
+            f.cmbCodiceIVA.SelectedValue = cl._sqlScalar_int("SELECT MIN(IDCodiceIva) FROM TabellaCodiciIva WHERE AliquotaIva = 22", Nothing)
+            PagamentiCassaTabelleTests.Esegui(f, "txtImporto_KeyPress", New KeyPressEventArgs("1"c))
+            f.txtImporto.Text = "1,01"
+            PagamentiCassaTabelleTests.Esegui(f, "txtImporto_LostFocus", EventArgs.Empty)
+            f.btnUpdate.PerformClick()
+        End Using
+        Assert.Equal(1.01D, Math.Round(cl._sqlScalar_dec("SELECT PrezzoUnitario FROM MovimentazioneArticoli WHERE IDMovArticoli = " & idMov), 4))
+    End Sub
 End Class
