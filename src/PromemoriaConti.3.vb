@@ -68,7 +68,7 @@ Partial Public Class PromemoriaConti
     ''' id, so the stored Nominativo and TipoContatto follow the registry entry rather than the
     ''' option buttons. A new row starts with MostraOltrelaScadenza set to True.
     ''' </summary>
-    Sub Inserisci(ByVal dteData As DateTime, ByVal dteDataAvvisoPromemoria As DateTime, ByVal strDesc As String, ByVal ValTotDaSaldare As Single, ByVal ValTotSaldato As Single, intIDAnagrafica As Integer)
+    Sub Inserisci(ByVal dteData As DateTime, ByVal dteDataAvvisoPromemoria As DateTime, ByVal strDesc As String, ByVal ValTotDaSaldare As Decimal, ByVal ValTotSaldato As Decimal, intIDAnagrafica As Integer)
         Dim SqlIns As String
         SqlIns = "INSERT INTO TabPromemoriaConti ([Data],[Descrizione],[TotAcquistato],[TotSaldato],[IDAnagrafica],[Nominativo],[TipoContatto],[DataAvvisoPromemoria],[MostraOltrelaScadenza]) VALUES (@Data,@Descrizione,@TotAcquistato,@TotSaldato,@IDAnagrafica,@Nominativo,@TipoContatto,@DataAvvisoPromemoria,@MostraOltrelaScadenza) "
 
