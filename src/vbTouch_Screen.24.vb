@@ -154,8 +154,11 @@ Partial Public Class VBTouch_Screen
 
         Sql_ric_RIc_RIgo_Art = New SqlClient.SqlCommand(Sql_ric_Movimentazione, sql_Connessione)
         Dim dr As SqlClient.SqlDataReader
-        dr = Sql_ric_RIc_RIgo_Art.ExecuteReader
-        sql_Connessione.Close()
+        Try
+            dr = Sql_ric_RIc_RIgo_Art.ExecuteReader
+        Finally
+            sql_Connessione.Close()
+        End Try
 
     End Sub
     Public Sub AggiungiRigaADataset()
@@ -203,14 +206,16 @@ Partial Public Class VBTouch_Screen
 
         If dgRatePagamenti.RowCount <> False Then
             Result = MessageBox.Show("Verranno cancellati tutti i pagamenti inseriti inseriti " & vbCrLf & "Vuoi proseguire?", "Attenzione", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-            Me.cmbPagamento.SelectedValue = inIDModPag
 
             If Result = Windows.Forms.DialogResult.Yes Then
+                Me.cmbPagamento.SelectedValue = inIDModPag
                 InserisciRateInCollection(False, False)
+                RicalcolaSaldoPagamenti()
             Else
                 Exit Sub
             End If
         Else
+            Me.cmbPagamento.SelectedValue = inIDModPag
             InserisciRateInCollection(False, False)
             RicalcolaSaldoPagamenti()
         End If
@@ -224,7 +229,8 @@ Partial Public Class VBTouch_Screen
             Call InserisciPagamentorapido(Me.btnPagRapido1.Tag)
             Me.txtBarcode.Focus()
         Catch ex As Exception
-
+            MessageBox.Show("Errore durante l'inserimento del pagamento rapido." & vbCrLf & ex.Message,
+                            "Pagamento rapido", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -236,7 +242,8 @@ Partial Public Class VBTouch_Screen
             Call InserisciPagamentorapido(Me.btnPagRapido2.Tag)
             Me.txtBarcode.Focus()
         Catch ex As Exception
-
+            MessageBox.Show("Errore durante l'inserimento del pagamento rapido." & vbCrLf & ex.Message,
+                            "Pagamento rapido", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -247,7 +254,8 @@ Partial Public Class VBTouch_Screen
             Call InserisciPagamentorapido(Me.btnPagRapido3.Tag)
             Me.txtBarcode.Focus()
         Catch ex As Exception
-
+            MessageBox.Show("Errore durante l'inserimento del pagamento rapido." & vbCrLf & ex.Message,
+                            "Pagamento rapido", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -258,7 +266,8 @@ Partial Public Class VBTouch_Screen
             Call InserisciPagamentorapido(Me.btnPagRapido4.Tag)
             Me.txtBarcode.Focus()
         Catch ex As Exception
-
+            MessageBox.Show("Errore durante l'inserimento del pagamento rapido." & vbCrLf & ex.Message,
+                            "Pagamento rapido", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

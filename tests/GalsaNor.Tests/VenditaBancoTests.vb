@@ -240,4 +240,30 @@ Public Class VenditaBancoTests
             End Try
         End Using
     End Sub
+
+    ' Job: a quick-payment button on the till pays with its own mode: with no instalments yet the combo takes it and the
+    ' instalment is made in it; over existing instalments, the warning not confirmed, mode and instalments stay.
+    <Fact>
+    Public Sub PagamentoRapidoUsaLaSuaModalita()
+        Using r As New RispostaModali
+            Dim articolo = PreparaArticolo("TVB-P1")
+            Dim f As New VBTouch_Screen
+            Try
+                f.ValorizzaNumCol()
+                f.Inizializza(8)
+                f.NuovoDocumento()
+                f.Show()
+                f.VerificaTipologiaArt(articolo, 1, 1, False, 0D)
+                f.cmbPagamento.SelectedValue = 11
+                f.dgRatePagamenti.Rows.Clear()
+                Dim modi = Function() f.dgRatePagamenti.Rows.Cast(Of DataGridViewRow)().Where(Function(x) Not x.IsNewRow).Select(Function(x) CInt(x.Cells("dgIDModPagamento").Value)).ToArray()
+                f.InserisciPagamentorapido(9701)
+                Assert.Equal({9701, 9701}, {CInt(f.cmbPagamento.SelectedValue)}.Concat(modi()).ToArray())
+                f.InserisciPagamentorapido(11)
+                Assert.Equal({9701, 9701}, {CInt(f.cmbPagamento.SelectedValue)}.Concat(modi()).ToArray())
+            Finally
+                f.Dispose()
+            End Try
+        End Using
+    End Sub
 End Class
