@@ -147,13 +147,8 @@ Public Class frmLiquida
 
         Using cn As SqlClient.SqlConnection = New SqlClient.SqlConnection(GetConnectionString)
             Dim cmd As SqlClient.SqlCommand = New SqlClient.SqlCommand(sql, cn)
-            Try
-                cn.Open()
-                Return Convert.ToInt32(cmd.ExecuteScalar())
-
-            Catch ex As Exception
-                Throw
-            End Try
+            cn.Open()
+            Return Convert.ToInt32(cmd.ExecuteScalar())
         End Using
     End Function
     ''' <summary>

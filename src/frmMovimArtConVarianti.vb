@@ -288,7 +288,7 @@ Public Class frmMovimArtConVarianti
                     ' its size text against the column names.
                     Dim Rig As Integer = FnumRiga(Me.dgTaglieEColori, str_Colore)
                     Dim Col As Integer = FnumCol(Me.dgTaglieEColori, str_Taglia)
-                    If Rig < Me.dgTaglieEColori.RowCount AndAlso CType(Me.dgTaglieEColori.Item(0, Rig).Value, String) = str_Colore Then
+                    If Rig >= 0 Then
                         Me.dgTaglieEColori.Item(Col, Rig).Value = Values_Giacenza
                         Me.dgTaglieEColori.Item(Col, Rig).Style.BackColor = Color.LightYellow
                     End If
@@ -314,7 +314,7 @@ Public Class frmMovimArtConVarianti
                 Dim Val_Giacenza As Single = If(IsDBNull(dsColoriMov.Tables(0).Rows(R).Item("Giacenza")), 0, CType(dsColoriMov.Tables(0).Rows(R).Item("Giacenza"), Single))
                 Dim Rig As Integer = FnumRiga(Me.dgTaglieEColori, str_Colore)
                 Dim Col As Integer = FnumCol(Me.dgTaglieEColori, "Giacenza")
-                If Rig < Me.dgTaglieEColori.RowCount AndAlso CType(Me.dgTaglieEColori.Item(0, Rig).Value, String) = str_Colore Then
+                If Rig >= 0 Then
                     dgTaglieEColori.Item(Col, Rig).Value = Val_Giacenza
                 End If
             Next
@@ -331,10 +331,10 @@ Public Class frmMovimArtConVarianti
     End Function
     ''' <summary>
     ''' Scans the rows from top to bottom and returns the first row whose column 0 text equals
-    ''' valoreCella exactly. With no match, or on any exception, the function's default result 0 is
-    ''' returned.
+    ''' valoreCella exactly. With no match, or on any exception, -1 is returned.
     ''' </summary>
     Public Function FnumRiga(ByVal dg As DataGridView, ByVal valoreCella As String) As Integer
+        FnumRiga = -1
         Try
             Dim rig As Integer
             Do Until rig = dg.RowCount

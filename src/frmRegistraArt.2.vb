@@ -455,9 +455,7 @@ Partial Public Class frmRegistraArt
 
             Dim arrSconto As New ArrayList
 
-            Dim xmldoc3 As New XmlDocument()
             Dim xmlnod As XmlNodeList
-            xmldoc3.Load(_sNOmeFIle)
 
             ' The discounts are read from this line's own node, so only its own
             ' ScontoMaggiorazione entries are found.

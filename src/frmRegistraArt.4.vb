@@ -168,11 +168,10 @@ Partial Public Class frmRegistraArt
                 ' and rounded to one decimal away from zero (148.23 becomes 148.2, 148.25 becomes
                 ' 148.3). The net price is then re-derived using the same VAT code that was used
                 ' above to build the gross price.
-                Dim intIDCodIva As Integer = intIDIvaDaUsare
 
                 ' The net price comes from the rounded gross price rather than from the stored
                 ' net, so the two saved prices stay consistent with each other.
-                decPrezzoNonIvato = Modulo_IvaPredefinita.scorporoIVA(decPrzIvatoDaArrotondare, intIDCodIva)
+                decPrezzoNonIvato = Modulo_IvaPredefinita.scorporoIVA(decPrzIvatoDaArrotondare, intIDIvaDaUsare)
                 ' Ora salvo entrambi sul database
 #Region "parametrizzo la queri in SQLX per i campi DECIMAL con il . "
                 ' Here the prices are passed as typed decimal parameters, so no comma-to-dot

@@ -183,8 +183,7 @@ Partial Public Class frmRegistraArt
         Dim curPrezzoNetto As Decimal
         ' The net price is recovered from the rounded gross by scorporoIVA using the effective VAT
         ' code lngIDCodIvaEff stored on the row.
-        Dim lngIDCodIva_ As Integer = lngIDCodIvaEff
-        curPrezzoNetto = scorporoIVA(curPrecIvato, lngIDCodIva_)
+        curPrezzoNetto = scorporoIVA(curPrecIvato, lngIDCodIvaEff)
 
         ' Unlike the insert, the prices here travel as command parameters; the WHERE clause
         ' targets the one row for this list and article.

@@ -63,11 +63,11 @@ Public Class frmTipoPagamentoVB
       ris = MessageBox.Show("Verranno cancellati tutti i pagamenti inseriti inseriti " & vbCrLf & "Vuoi proseguire?",
                                     "Attenzione", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
-      'cmbPagamento 
       ' Any answer but Yes keeps the existing instalments and leaves the window open.
       If ris <> DialogResult.Yes Then
         Exit Sub
       End If
+      'cmbPagamento 
       CType(Me.Owner, VBTouch_Screen).cmbPagamento.SelectedValue = inIDModPag
 
       'Inserisce le rate nella griglia

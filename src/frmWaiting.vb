@@ -23,26 +23,21 @@ Public Class frmWaiting
     End Sub
 
     Private Sub ThreadBackup_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles ThreadBackup.DoWork
-        Try
-            Dim strConn As String = Mod_CreaFileConfig._connectStringBelbeRel().Replace("BelbeRel", strNomeArchivio)
+        Dim strConn As String = Mod_CreaFileConfig._connectStringBelbeRel().Replace("BelbeRel", strNomeArchivio)
 
-            ThreadBackup.ReportProgress(500)
-            If DB_connessione.GetConnectionString().Contains("Data Source=.\") = True Then
-                strConn = "Server =.\SQLEXPRESS;" & "Integrated Security=True; " & "Database=" & "Master" & ";integrated security=SSPI; "
-                chiudiProcessoSqlServer(Mod_CreaFileConfig._connectStringBelbeRel())
-                AttachDb(strNomeArchivio, strConn)
-                Try
-                    Backup_mode(strNomeArchivio, strConn, strPathBackup)
-                Finally
-                    DetachDb(strNomeArchivio, strConn)
-                End Try
-            Else
+        ThreadBackup.ReportProgress(500)
+        If DB_connessione.GetConnectionString().Contains("Data Source=.\") = True Then
+            strConn = "Server =.\SQLEXPRESS;" & "Integrated Security=True; " & "Database=" & "Master" & ";integrated security=SSPI; "
+            chiudiProcessoSqlServer(Mod_CreaFileConfig._connectStringBelbeRel())
+            AttachDb(strNomeArchivio, strConn)
+            Try
                 Backup_mode(strNomeArchivio, strConn, strPathBackup)
-            End If
-
-        Catch ex As Exception
-            Throw
-        End Try
+            Finally
+                DetachDb(strNomeArchivio, strConn)
+            End Try
+        Else
+            Backup_mode(strNomeArchivio, strConn, strPathBackup)
+        End If
 
     End Sub
 

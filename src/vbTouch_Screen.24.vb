@@ -207,63 +207,22 @@ Partial Public Class VBTouch_Screen
         If dgRatePagamenti.RowCount <> False Then
             Result = MessageBox.Show("Verranno cancellati tutti i pagamenti inseriti inseriti " & vbCrLf & "Vuoi proseguire?", "Attenzione", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
-            If Result = Windows.Forms.DialogResult.Yes Then
-                Me.cmbPagamento.SelectedValue = inIDModPag
-                InserisciRateInCollection(False, False)
-                RicalcolaSaldoPagamenti()
-            Else
+            If Result <> Windows.Forms.DialogResult.Yes Then
                 Exit Sub
             End If
-        Else
-            Me.cmbPagamento.SelectedValue = inIDModPag
-            InserisciRateInCollection(False, False)
-            RicalcolaSaldoPagamenti()
         End If
 
-    End Sub
-
-    Private Sub btnPagRapido1_Click(sender As Object, e As EventArgs) Handles btnPagRapido1.Click
-        Me.txtBarcode.Focus()
-        Try
-            If Me.btnPagRapido1.Tag = 0 Then Exit Sub
-            Call InserisciPagamentorapido(Me.btnPagRapido1.Tag)
-            Me.txtBarcode.Focus()
-        Catch ex As Exception
-            MessageBox.Show("Errore durante l'inserimento del pagamento rapido." & vbCrLf & ex.Message,
-                            "Pagamento rapido", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
+        Me.cmbPagamento.SelectedValue = inIDModPag
+        InserisciRateInCollection(False, False)
+        RicalcolaSaldoPagamenti()
 
     End Sub
 
-    Private Sub btnPagRapido2_Click(sender As Object, e As EventArgs) Handles btnPagRapido2.Click
+    Private Sub btnPagRapido_Click(sender As Object, e As EventArgs) Handles btnPagRapido1.Click, btnPagRapido2.Click, btnPagRapido3.Click, btnPagRapido4.Click
         Me.txtBarcode.Focus()
         Try
-            If Me.btnPagRapido2.Tag = 0 Then Exit Sub
-            Call InserisciPagamentorapido(Me.btnPagRapido2.Tag)
-            Me.txtBarcode.Focus()
-        Catch ex As Exception
-            MessageBox.Show("Errore durante l'inserimento del pagamento rapido." & vbCrLf & ex.Message,
-                            "Pagamento rapido", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-    End Sub
-
-    Private Sub btnPagRapido3_Click(sender As Object, e As EventArgs) Handles btnPagRapido3.Click
-        Me.txtBarcode.Focus()
-        Try
-            If Me.btnPagRapido3.Tag = 0 Then Exit Sub
-            Call InserisciPagamentorapido(Me.btnPagRapido3.Tag)
-            Me.txtBarcode.Focus()
-        Catch ex As Exception
-            MessageBox.Show("Errore durante l'inserimento del pagamento rapido." & vbCrLf & ex.Message,
-                            "Pagamento rapido", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-    End Sub
-
-    Private Sub btnPagRapido4_Click(sender As Object, e As EventArgs) Handles btnPagRapido4.Click
-        Me.txtBarcode.Focus()
-        Try
-            If Me.btnPagRapido4.Tag = 0 Then Exit Sub
-            Call InserisciPagamentorapido(Me.btnPagRapido4.Tag)
+            If CType(sender, Button).Tag = 0 Then Exit Sub
+            Call InserisciPagamentorapido(CType(sender, Button).Tag)
             Me.txtBarcode.Focus()
         Catch ex As Exception
             MessageBox.Show("Errore durante l'inserimento del pagamento rapido." & vbCrLf & ex.Message,
