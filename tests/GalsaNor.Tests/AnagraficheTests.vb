@@ -27,7 +27,7 @@ Public Class AnagraficheTests
         Return elenco.dgElencoNominativi.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("col_DescrizioneNominativo").Value)).ToList()
     End Function
 
-    ' Issue 6: a customer and a supplier saved, and read back by the contact list, each under its own contact type.
+    ' A customer and a supplier saved, and read back by the contact list, each under its own contact type.
     <Fact>
     Public Sub ClienteEFornitoreSalvatiEElencati()
         Dim cliente = RegistraNominativo(1, "TANAG-C1", "Anagtest Cliente Srl", "01234567897")
@@ -88,7 +88,7 @@ Public Class AnagraficheTests
         End Try
     End Sub
 
-    ' Issue 36: a customer made in the record form gets list 1's prices in an invoice, one given list 2 in the
+    ' A customer made in the record form gets list 1's prices in an invoice, one given list 2 in the
     ' contact list gets list 2's; one with no list (as the copy into another archive leaves it) saved again gets list 1.
     <Fact>
     Public Sub ListinoDelClienteNellaFattura()

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Windows.Forms
 
-' The main panel's own start (issue 9), begun behind the startup's licence step, on the base archive BelbeRel
+' The main panel's own start, begun behind the startup's licence step, on the base archive BelbeRel
 ' as the program's first start makes it (its one company, parameters and administrator): PannelloPrincipale.AvviaPannello
 ' runs the company choice as the user answers it, the archive's update, then the login (SQL_VerificaLoginAttivo ->
 ' DisabilitaPerSmart reads the unactivated RegLicenza.lic that the fixture has the program write, as a first start

@@ -1,7 +1,7 @@
 Imports GalsaNor
 Imports System.Windows.Forms
 
-' Documents, purchases and articles where their parts meet (issue 16): the document archive, instalments,
+' Documents, purchases and articles where their parts meet: the document archive, instalments,
 ' purchase documents and stock, e-invoice numbers, list prices in a row and the e-invoice import, through
 ' the forms as the main panel opens them. Codes/names start with "TD16".
 <Collection("Archivio")>

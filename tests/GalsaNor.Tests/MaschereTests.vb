@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 
 <Collection("Archivio")>
 Public Class MaschereTests
-    ' Issue 7: every form of the build is made under Mono/Xvfb without a missing resource set.
+    ' Every form of the build is made under Mono/Xvfb without a missing resource set.
     <Fact>
     Public Sub OgniMascheraSiCreaSenzaRisorseMancanti()
         Dim tipi = GetType(GalsaNor.StampaContatti).Assembly.GetTypes().Where(

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Windows.Forms
 
-' Issue 4: a form of the program using each stand-in opens and does its job under Mono/Xvfb.
+' A form of the program using each stand-in opens and does its job under Mono/Xvfb.
 <Collection("Archivio")>
 Public Class StandInMaschereTests
 

@@ -55,7 +55,7 @@ Public Class UtentiTests
         End Try
     End Sub
 
-    ' Issue 36: a user's note is saved, edited and shown again when the user is looked up.
+    ' A user's note is saved, edited and shown again when the user is looked up.
     <Fact>
     Public Sub NotaUtenteSalvataEModificata()
         strCartellaArchivio = "Configurazione"
