@@ -558,7 +558,7 @@ Partial Public Class Carico
     ''' cleared before it is shown.
     ''' </summary>
     Public Sub ApriDLgRicerca(strCarattere As String)
-        If Not Module1.VerificaFormAperto("dlgAnagrafica") Then
+        If Not ModuloFormAperti.VerificaFormAperto("dlgAnagrafica") Then
             intElementoSel = 0
             VisualizzaFormDlgAnagrafica(strCarattere)
         End If
@@ -649,10 +649,10 @@ Partial Public Class Carico
     Private Sub Carico_Move(sender As Object, e As EventArgs) Handles Me.Move
         ' Each move closes at most one dialog. If both are open, dlgAnagrafica closes first and
         ' dlgArticoli closes on the next move.
-        If Module1.VerificaFormAperto("dlgAnagrafica") Then
+        If ModuloFormAperti.VerificaFormAperto("dlgAnagrafica") Then
             'Richiude la form di ricerca Anagrafica
             ModuloFunzioniVarie2.ChiusuraForm_PerNome("dlgAnagrafica")
-        ElseIf Module1.VerificaFormAperto("dlgArticoli") Then
+        ElseIf ModuloFormAperti.VerificaFormAperto("dlgArticoli") Then
             'Richiude la form di ricerca Articoli
             ModuloFunzioniVarie2.ChiusuraForm_PerNome("dlgArticoli")
         End If

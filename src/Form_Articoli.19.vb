@@ -566,7 +566,7 @@ Partial Public Class Form_Articoli
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim newEditor As New Form2()
+        Dim newEditor As New FormProvaArrotondamento()
 
         newEditor.ShowDialog()
 

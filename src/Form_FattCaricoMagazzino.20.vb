@@ -464,7 +464,7 @@ Partial Public Class Form_FattCaricoMagazzino
     Public Sub ApriDLgRicercaArticolo(Optional ByVal strCarattere As String = Nothing)
         ' Only one article search can be open at a time. Further keystrokes are ignored while it
         ' is open, and the previous selection index is reset before a new one opens.
-        If Module1.VerificaFormAperto("dlgArticoli") = False Then
+        If ModuloFormAperti.VerificaFormAperto("dlgArticoli") = False Then
             intElementoSel = 0
             VisualizzaFormDlgArticoli(strCarattere)
         End If
@@ -597,9 +597,9 @@ Partial Public Class Form_FattCaricoMagazzino
     ''' precedence.
     ''' </summary>
     Private Sub Form_FattCaricoMagazzino_Move(sender As Object, e As EventArgs) Handles Me.Move
-        If Module1.VerificaFormAperto("dlgArticoli") Then
+        If ModuloFormAperti.VerificaFormAperto("dlgArticoli") Then
             ChiusuraForm_PerNome("dlgArticoli")
-        ElseIf Module1.VerificaFormAperto("dlgAnagrafica") Then
+        ElseIf ModuloFormAperti.VerificaFormAperto("dlgAnagrafica") Then
             ChiusuraForm_PerNome("dlgAnagrafica")
         End If
 
@@ -641,7 +641,7 @@ Partial Public Class Form_FattCaricoMagazzino
 
     Public Sub ApriDLgRicerca(Optional ByVal strCarattere As String = Nothing)
         ' Allows a single supplier search and resets the selection index before showing it.
-        If Module1.VerificaFormAperto("dlgAnagrafica") = False Then
+        If ModuloFormAperti.VerificaFormAperto("dlgAnagrafica") = False Then
             intElementoSel = 0
             VisualizzaFormDlgAnagrafica(strCarattere)
         End If

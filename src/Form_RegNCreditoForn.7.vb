@@ -1,5 +1,5 @@
 Imports System.Data.SqlClient
-Imports GalsaNor.Module1
+Imports GalsaNor.ModuloFormAperti
 Imports GalsaNor.Mod_FunzioniSQL
 Imports System.Security.Cryptography
 Imports Zen.Barcode

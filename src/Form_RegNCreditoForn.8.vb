@@ -383,7 +383,7 @@ Il documento verrà salvato conservando le scadenze esistenti.", My.Application.
             ' The owner is refreshed only when ArchivioDocumenti is open, and the cast assumes
             ' that form is the owner. Any error in this refresh is caught and ignored, so the save
             ' still counts as complete.
-            If Module1.VerificaFormAperto("ArchivioDocumenti") = True Then
+            If ModuloFormAperti.VerificaFormAperto("ArchivioDocumenti") = True Then
                 CType(Me.Owner, ArchivioDocumenti).AggiornaRigaModificata()
             End If
         Catch ex As Exception

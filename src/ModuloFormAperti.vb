@@ -1,7 +1,7 @@
 ''' <summary>
-''' VerificaFormAperto, called as Module1.VerificaFormAperto or unqualified: whether a form is open.
+''' VerificaFormAperto, called as ModuloFormAperti.VerificaFormAperto or unqualified: whether a form is open.
 ''' </summary>
-Module Module1
+Module ModuloFormAperti
 
     ''' <summary>True when a form with this Name is open.</summary>
     Public Function VerificaFormAperto(ByVal strNomeForm As String) As Boolean

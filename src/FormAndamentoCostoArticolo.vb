@@ -2,18 +2,18 @@ Imports System.Windows.Forms.DataVisualization
 Imports System.Windows.Forms.DataVisualization.Charting
 ''' <summary>
 ''' Loading the window draws the purchase-price history of one fixed article as a line chart. Load
-''' calls prova, which binds the designer's only series to a grouped query of price and date. It
+''' calls CaricaGraficoCosto, which binds the designer's only series to a grouped query of price and date. It
 ''' then pins both axes to bounds from separate scalar queries that use the same article and Carica
 ''' filter. Those filters must stay in step with the data query, or points fall outside the plotted
 ''' range.
 ''' </summary>
-Public Class Form1
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+Public Class FormAndamentoCostoArticolo
+    Private Sub FormAndamentoCostoArticolo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The chart is filled once, at load; nothing here refreshes it later.
-        prova()
+        CaricaGraficoCosto()
     End Sub
 
-    Public Sub prova()
+    Public Sub CaricaGraficoCosto()
         Dim sel_Max As String
         Dim sel_Min As String
         Dim sl_Max_date As String

@@ -2,8 +2,8 @@
 ''' Loads the prices of price list 1 from TabListiniPrezzi and lists each one in the list box beside
 ''' its value rounded down to two decimals.
 ''' </summary>
-Public Class Form2
-    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+Public Class FormProvaArrotondamento
+    Private Sub FormProvaArrotondamento_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim valoriTest() As Decimal = {60.001D, 12.999D, 3.876D, 0.001D, 4.005D, 1.234D, 8.888D, 99.999D, 5.555D, 2.019D, 0.999D, 49.95D, 19.999D, 11.11D, 7.777D, 100.001D, -0.001D, -3.456D, -10.999D, -99.001D}
         Dim query As String = "SELECT * FROM TabListiniPrezzi WHERE IDListino = 1"
         Using reader = VariabiliGlobali.cl._command_for_SqlDataReader(query, Nothing, Nothing, 0).ExecuteReader(System.Data.CommandBehavior.CloseConnection)

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class Form1
+Partial Class FormAndamentoCostoArticolo
     Inherits System.Windows.Forms.Form
 
     'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
@@ -226,7 +226,7 @@ Partial Class Form1
         Me.btnInsDocRifFattPA.TabIndex = 933
         Me.btnInsDocRifFattPA.UseVisualStyleBackColor = False
         '
-        'Form1
+        'FormAndamentoCostoArticolo
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -248,7 +248,7 @@ Partial Class Form1
         Me.Controls.Add(Me.Label102)
         Me.Controls.Add(Me.Label103)
         Me.Controls.Add(Me.txtCUP_DocRiferimento)
-        Me.Name = "Form1"
+        Me.Name = "FormAndamentoCostoArticolo"
         Me.Text = "Form1"
         CType(Me.ChartAndamentoCostoArt, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

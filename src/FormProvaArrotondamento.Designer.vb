@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class Form2
+Partial Class FormProvaArrotondamento
     Inherits System.Windows.Forms.Form
 
     'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
@@ -37,13 +37,13 @@ Partial Class Form2
         Me.ListBox1.Size = New System.Drawing.Size(610, 580)
         Me.ListBox1.TabIndex = 0
         '
-        'Form2
+        'FormProvaArrotondamento
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(844, 635)
         Me.Controls.Add(Me.ListBox1)
-        Me.Name = "Form2"
+        Me.Name = "FormProvaArrotondamento"
         Me.Text = "Form2"
         Me.ResumeLayout(False)
 
