@@ -195,7 +195,7 @@ Public Class ClDatiDocumento
     Property NOmeFIleXML() As String
         Get
 
-            Dim valProgressivo As String = CStr("00000.##")
+            Dim valProgressivo As String = "00000.##"
             Dim Progr As Integer = NumProgressivoFileXML
             ' Reloads the company data so that strCodiceNazCedente and strPivaCedente are filled
             ' before they are joined. Without this call both are Nothing, and the concatenation

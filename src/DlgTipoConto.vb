@@ -859,7 +859,7 @@ Public Class DlgTipoConto
         Dim strIDAssociato As String
         '*** VERIFICA VUOTO 
         If Len2(txtIDB.Text) <> 0 Then
-            strIDAssociato = CStr(txtIDB.Text)
+            strIDAssociato = txtIDB.Text
         Else
             strIDAssociato = "0"
         End If
@@ -897,7 +897,7 @@ Public Class DlgTipoConto
         Dim strIDAssociato As String
         '*** VERIFICA VUOTO 
         If Len2(txtIDC.Text) <> 0 Then
-            strIDAssociato = CStr(txtIDC.Text)
+            strIDAssociato = txtIDC.Text
         Else
             strIDAssociato = "0"
         End If

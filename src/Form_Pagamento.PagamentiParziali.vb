@@ -715,7 +715,7 @@ Partial Public Class Form_Pagamento
 
 
                 If valResiduo = 0 Then
-                    Dim strDataSaldo As String = CStr(dteDataPagamento.Text)
+                    Dim strDataSaldo As String = dteDataPagamento.Text
                     _ObjRataSaldata(strDataSaldo)
                     MessageBox.Show("La rata è stata saldata interamente, per cambiare lo stato è necessario eliminare gli importi saldati.", "Operazione non consentita", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If

@@ -380,7 +380,7 @@ Partial Public Class Form_RegFatture
         ' is passed.
         If txtDataSaldoDoc.Text = "  /  /" Then strDataSaldoDoc = Nothing Else strDataSaldoDoc = Trim(txtDataSaldoDoc.Text)
 
-        FrmAggDataSaldoDoc.Inizializza(DirectCast(Me, Form_RegFatture), intIDFatt, strDataSaldoDoc)          ' VARIABILE DI INIZIALIZZAZIONE PER FORM AGG DATA SALDO DOC
+        FrmAggDataSaldoDoc.Inizializza(Me, intIDFatt, strDataSaldoDoc)          ' VARIABILE DI INIZIALIZZAZIONE PER FORM AGG DATA SALDO DOC
 
         FrmAggDataSaldoDoc.ShowDialog()
 

@@ -449,7 +449,7 @@ Public Class frmInviaEmail
                 End If
             Next
 
-            Dim intContaMessaggi As Integer = CInt(0)
+            Dim intContaMessaggi As Integer = 0
             ' nbrtxt is hidden and starts at "1", so the loop normally sends once. A non-numeric
             ' value makes CInt throw into the generic catch.
             Dim inttotalemessaggi As Integer = CInt(nbrtxt.Text)
@@ -464,7 +464,7 @@ Public Class frmInviaEmail
             ' Negative counts become 1. A count of zero is left as is; the loop then ends after
             ' one send and no completion message is shown.
             If inttotalemessaggi < 0 Then
-                inttotalemessaggi = CInt(1)
+                inttotalemessaggi = 1
             End If
 
             Do
@@ -724,7 +724,7 @@ Public Class frmInviaEmail
                 End If
             Next
 
-            Dim IntContaMessaggi As Integer = CInt(0)
+            Dim IntContaMessaggi As Integer = 0
             Dim intTotaleMessaggi As Integer = CInt(nbrtxt.Text)
             StatoInvio.Show()
             StatoInvio.Visible = True
@@ -733,7 +733,7 @@ Public Class frmInviaEmail
             StatoMessaggi.Label2.Text = "1"
 
             If intTotaleMessaggi < 0 Then
-                intTotaleMessaggi = CInt(1)
+                intTotaleMessaggi = 1
             End If
 
             Do

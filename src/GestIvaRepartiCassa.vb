@@ -99,7 +99,7 @@ Public Class GestIvaRepartiCassa
                 ' MAX over an empty table returns one NULL, which arrives as DBNull.Value, so the
                 ' first department gets number 1.
                 If command.ExecuteScalar() Is System.DBNull.Value Then
-                    lastMax = CType(1, Integer)
+                    lastMax = 1
                 Else
                     ' Otherwise the query is run again to read the maximum. With numbers 2, 5 and
                     ' 7 present the result is 7 + 1 = 8, and gaps left by deletions are never

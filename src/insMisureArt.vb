@@ -242,7 +242,7 @@ Public Class insMisureArt
 
         If chkRiportaDimensInDescrArt.Checked Then
             '#######################################################################################
-            CType(Owner, Form_Documenti).dgDettagli.Item("Descrizione", numRiga).Value = strDescrArt & vbNewLine & "misure: L = " & CType(txtMIsuraL.Text, String) & " H = " & CType(txtMIsuraH.Text, String) & vbNewLine & stringRiportoL_H & misura & descrizioneFinaleDaStampare
+            CType(Owner, Form_Documenti).dgDettagli.Item("Descrizione", numRiga).Value = strDescrArt & vbNewLine & "misure: L = " & txtMIsuraL.Text & " H = " & txtMIsuraH.Text & vbNewLine & stringRiportoL_H & misura & descrizioneFinaleDaStampare
             '#######################################################################################
         End If
 
