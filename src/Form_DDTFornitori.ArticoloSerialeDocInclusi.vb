@@ -481,7 +481,7 @@ Partial Public Class Form_DDTFornitori
     Public Function VerificaInserimentoFornitore() As Boolean
         ' Type code 16 asks for a customer instead of a supplier and does not require a note
         ' number.
-        If intTipoDocumento = 16 Then
+        If intTipoDocumento = TDocumento.DDT_VENDITA Then
             If VerificaLunghezzaNulla.Len2(txtIDFornitore.Text) = 0 Or txtIDFornitore.Text = "0" Then
                 MessageBoxAutoClose.Show("Selezionare un Cliente dall'Archivio!", "Attenzione")
                 Return False

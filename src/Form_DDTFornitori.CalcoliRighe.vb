@@ -13,7 +13,7 @@ Partial Public Class Form_DDTFornitori
             ' means no new counterpart came back; a nonzero value is taken as its ID.
             intElementoSel = 0
 
-            If intTipoDocumento = 16 Then               ' DDT cliente
+            If intTipoDocumento = TDocumento.DDT_VENDITA Then               ' DDT cliente
                 ApriRegRapidaNOminativo(Me, intTipoDocumento, 1, True, 0)
             Else
                 ApriRegRapidaNOminativo(Me, intTipoDocumento, 2, True, 0)       ' DDT fornitore

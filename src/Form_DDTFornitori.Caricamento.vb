@@ -95,11 +95,11 @@ Partial Public Class Form_DDTFornitori
 
         ' Supplier delivery note: column visibility comes from the _MostraColInFattAcq settings,
         ' looked up by vis_* key.
-        If intIDTipoDoc = 11 Then 'DDT Fornitore
+        If intIDTipoDoc = TDocumento.DDT_ACQUISTO Then 'DDT Fornitore
 
             ' Whether prices are entered VAT-inclusive starts from the setting for document type
             ' 11.
-            opzInsPrzIvato.Checked = _MostraPrezziIvatiInDoc(11)
+            opzInsPrzIvato.Checked = _MostraPrezziIvatiInDoc(TDocumento.DDT_ACQUISTO)
 
             bitMostraGiacenza = _MostraColInFattAcq("vis_Giacenza")
             dgDettagli.Columns("CodArticolo").Visible = _MostraColInFattAcq("vis_CodArticolo")
@@ -165,7 +165,7 @@ Partial Public Class Form_DDTFornitori
                 lnk_ApriCartellaPredef.Visible = True
             End If
 
-        ElseIf intIDTipoDoc = 16 Then 'DDT CLIENTE PER LAVORO
+        ElseIf intIDTipoDoc = TDocumento.DDT_VENDITA Then 'DDT CLIENTE PER LAVORO
 
 
             btnArticoliCLiente.Visible = True
@@ -180,43 +180,43 @@ Partial Public Class Form_DDTFornitori
             ' that makes it visible.
             PopolaCmbListino()
 
-            opzInsPrzIvato.Checked = _MostraPrezziIvatiInDoc(16)
-            bitMostraGiacenza = _MostraColonna("vis_Giacenza", 16)
-            dgDettagli.Columns("CodArticolo").Visible = _MostraColonna("vis_CodArticolo", 16)
-            dgDettagli.Columns("categoria").Visible = _MostraColonna("vis_categoria", 16)
-            dgDettagli.Columns("AliquotaIVA").Visible = _MostraColonna("vis_AliquotaIVA", 16)
+            opzInsPrzIvato.Checked = _MostraPrezziIvatiInDoc(TDocumento.DDT_VENDITA)
+            bitMostraGiacenza = _MostraColonna("vis_Giacenza", TDocumento.DDT_VENDITA)
+            dgDettagli.Columns("CodArticolo").Visible = _MostraColonna("vis_CodArticolo", TDocumento.DDT_VENDITA)
+            dgDettagli.Columns("categoria").Visible = _MostraColonna("vis_categoria", TDocumento.DDT_VENDITA)
+            dgDettagli.Columns("AliquotaIVA").Visible = _MostraColonna("vis_AliquotaIVA", TDocumento.DDT_VENDITA)
 
-            dgDettagli.Columns("Sconto1").Visible = _MostraColonna("vis_Sconto1", 16)
-            dgDettagli.Columns("Sconto2").Visible = _MostraColonna("vis_Sconto2", 16)
-            dgDettagli.Columns("Sconto3").Visible = _MostraColonna("vis_Sconto3", 16)
-            dgDettagli.Columns("Sconto4").Visible = _MostraColonna("vis_Sconto4", 16)
-            dgDettagli.Columns("Sconto5").Visible = _MostraColonna("vis_Sconto5", 16)
+            dgDettagli.Columns("Sconto1").Visible = _MostraColonna("vis_Sconto1", TDocumento.DDT_VENDITA)
+            dgDettagli.Columns("Sconto2").Visible = _MostraColonna("vis_Sconto2", TDocumento.DDT_VENDITA)
+            dgDettagli.Columns("Sconto3").Visible = _MostraColonna("vis_Sconto3", TDocumento.DDT_VENDITA)
+            dgDettagli.Columns("Sconto4").Visible = _MostraColonna("vis_Sconto4", TDocumento.DDT_VENDITA)
+            dgDettagli.Columns("Sconto5").Visible = _MostraColonna("vis_Sconto5", TDocumento.DDT_VENDITA)
 
             If VariabiliGlobali.cl.sqlScalar_bit("SELECT CentriDiCosto FROM TAB_PARAMETRI") = True Then
-                dgDettagli.Columns("CentroDiCosto").Visible = _MostraColonna("vis_CentroDiCosto", 16)
+                dgDettagli.Columns("CentroDiCosto").Visible = _MostraColonna("vis_CentroDiCosto", TDocumento.DDT_VENDITA)
             Else
                 dgDettagli.Columns("CentroDiCosto").Visible = False
             End If
 
-            dgDettagli.Columns("TotaleImponibile").Visible = _MostraColonna("vis_TotaleImponibile", 16)
-            dgDettagli.Columns("TotaleImposta").Visible = _MostraColonna("vis_TotaleImposta", 16)
-            dgDettagli.Columns("Magazzino").Visible = _MostraColonna("vis_Magazzino", 16)
+            dgDettagli.Columns("TotaleImponibile").Visible = _MostraColonna("vis_TotaleImponibile", TDocumento.DDT_VENDITA)
+            dgDettagli.Columns("TotaleImposta").Visible = _MostraColonna("vis_TotaleImposta", TDocumento.DDT_VENDITA)
+            dgDettagli.Columns("Magazzino").Visible = _MostraColonna("vis_Magazzino", TDocumento.DDT_VENDITA)
 
             If VariabiliGlobali.ModuloTaglieEColori = 1 Then
-                dgDettagli.Columns("Colore").Visible = _MostraColonna("vis_TagliaColore", 16)
-                dgDettagli.Columns("Taglia").Visible = _MostraColonna("vis_TagliaColore", 16)
+                dgDettagli.Columns("Colore").Visible = _MostraColonna("vis_TagliaColore", TDocumento.DDT_VENDITA)
+                dgDettagli.Columns("Taglia").Visible = _MostraColonna("vis_TagliaColore", TDocumento.DDT_VENDITA)
             Else
                 dgDettagli.Columns("Colore").Visible = False
                 dgDettagli.Columns("Taglia").Visible = False
             End If
-            dgDettagli.Columns("MovimentaMag").Visible = _MostraColonna("vis_ScaricaMagazzino", 16)
+            dgDettagli.Columns("MovimentaMag").Visible = _MostraColonna("vis_ScaricaMagazzino", TDocumento.DDT_VENDITA)
             dgDettagli.Columns("Giacenza").Visible = bitMostraGiacenza
 
             If _GestLottiSeriali() = True Then
-                dgDettagli.Columns("SerialeLotto").Visible = _MostraColonna("vis_SerialeLotto", 16)
-                dgDettagli.Columns("DataScadLotto").Visible = _MostraColonna("vis_DataScadLotto", 16)
+                dgDettagli.Columns("SerialeLotto").Visible = _MostraColonna("vis_SerialeLotto", TDocumento.DDT_VENDITA)
+                dgDettagli.Columns("DataScadLotto").Visible = _MostraColonna("vis_DataScadLotto", TDocumento.DDT_VENDITA)
 
-                dgDettagli.Columns("DataProdLotto").Visible = _MostraColonna("vis_DataProdLotto", 16)
+                dgDettagli.Columns("DataProdLotto").Visible = _MostraColonna("vis_DataProdLotto", TDocumento.DDT_VENDITA)
 
             Else
                 dgDettagli.Columns("SerialeLotto").Visible = False
@@ -303,10 +303,10 @@ Partial Public Class Form_DDTFornitori
         ' the combo is filled only when they are shown.
         If VariabiliGlobali.cl.sqlScalar_bit("SELECT CentriDiCosto FROM TAB_PARAMETRI WHERE IDAzienda ='" & intIDAziendaCorrente & "'") = True Then
 
-            If intIDTipoDoc = 11 Then
+            If intIDTipoDoc = TDocumento.DDT_ACQUISTO Then
                 dgDettagli.Columns("CentroDiCosto").Visible = _MostraColInFattAcq("vis_CentroDiCosto")
-            ElseIf intIDTipoDoc = 16 Then
-                dgDettagli.Columns("CentroDiCosto").Visible = _MostraColonna("vis_CentroDiCosto", 16)
+            ElseIf intIDTipoDoc = TDocumento.DDT_VENDITA Then
+                dgDettagli.Columns("CentroDiCosto").Visible = _MostraColonna("vis_CentroDiCosto", TDocumento.DDT_VENDITA)
             Else
                 dgDettagli.Columns("CentroDiCosto").Visible = True
             End If

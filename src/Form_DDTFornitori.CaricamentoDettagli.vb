@@ -657,7 +657,7 @@ Partial Public Class Form_DDTFornitori
 
             ' The price list is set only for document type 16; a NULL Listino selects price list
             ' 1.
-            If intTipoDocumento = 16 Then
+            If intTipoDocumento = TDocumento.DDT_VENDITA Then
 
                 If Mydataset.Tables(0).Rows(Myrow)("Listino") Is DBNull.Value Then
 

@@ -75,7 +75,7 @@ Partial Public Class Form_DDTFornitori
             Dim intRisposta = MessageBox.Show("Attenzione documento non salvato " & vbCrLf & "Vuoi salvare il documento?", My.Application.Info.Title, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
             If intRisposta = DialogResult.Yes Then
                 ' Document type 16 skips both supplier DDT number checks.
-                If Not intTipoDocumento = 16 Then
+                If Not intTipoDocumento = TDocumento.DDT_VENDITA Then
                     ' An empty DDT number cancels the close and moves the focus to that field, so
                     ' the user can type it in.
                     If VerificaLunghezzaNulla.Len2(txtNumDDT.Text) = 0 Then

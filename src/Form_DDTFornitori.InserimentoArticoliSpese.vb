@@ -209,7 +209,7 @@ Partial Public Class Form_DDTFornitori
 
             Dim intListino As Integer
 
-            If intTipoDocumento = 16 Then
+            If intTipoDocumento = TDocumento.DDT_VENDITA Then
                 intListino = Convert.ToInt32(cmbListino.SelectedValue)
             Else
                 intListino = 0
@@ -738,7 +738,7 @@ Partial Public Class Form_DDTFornitori
 
                                             Dim QtaLotti As Integer = 0
 
-                                            If intTipoDocumento = 16 Then
+                                            If intTipoDocumento = TDocumento.DDT_VENDITA Then
                                                 If cl._sqlScalar_int("SELECT COUNT(*) AS Conta FROM MovimentazioneArticoli WHERE " &
                                                                      "Reso = 1 AND " &
                                                                      "SerialeLotto = '" & Mod_FunzioniSQL.Apici(strSerialeLotto) & "'", Nothing) = 0 Then
@@ -751,7 +751,7 @@ Partial Public Class Form_DDTFornitori
                                                     Exit Sub
                                                 End If
 
-                                            ElseIf intTipoDocumento = 11 Then
+                                            ElseIf intTipoDocumento = TDocumento.DDT_ACQUISTO Then
                                                 QtaLotti = ContaNumLottiSeriali(strSerialeLotto, 3, 0, dataScadenza.Value, intIDBollaAcq)
                                             End If
 

@@ -100,7 +100,7 @@ Partial Public Class Form_DDTFornitori
         ' Type 16 is treated as an order. The supplier document number, the supplier document
         ' date, the transport start and the date text are all cleared, so the nullable dates go to
         ' SQL_ModificaDoc as Nothing and the description ends with an empty "del" part.
-        If intTipoDocumento = 16 Then 'ordine
+        If intTipoDocumento = TDocumento.DDT_VENDITA Then 'ordine
             varDataDDT = ""
             dtDataDDT = Nothing
             dtInizioTrasporto = Nothing

@@ -211,7 +211,7 @@ Partial Public Class Form_DDTFornitori
         ' Type 16 is labelled with strNomeDocumento and the registration date. Other types are
         ' labelled with the DDT number, suffix and DDT date. This text becomes the Causale of
         ' every movement.
-        If intTipoDocumento = 16 Then
+        If intTipoDocumento = TDocumento.DDT_VENDITA Then
             strNomDocumento = strNomeDocumento & " N° " & Trim(txtNumDoc.Text) & " del " & dteDataRegDoc.Text
         Else
             strNomDocumento = "Reg. D.D.T da Fornitore N° " & Trim(txtNumDDT.Text) & Trim(cmbNr2.Text) & " del " & dteDataDDT.Text
@@ -450,7 +450,7 @@ Partial Public Class Form_DDTFornitori
 
             ' Types 11 and 16 differ only in intSpeditoAlCliente. Both load the full row quantity
             ' and take intGestioneDati from the row's load check.
-            If intTipoDocumento = 11 Then
+            If intTipoDocumento = TDocumento.DDT_ACQUISTO Then
 
                 intGestioneDati = intcheckQTA
                 intImportaIVAreverse = False
@@ -462,7 +462,7 @@ Partial Public Class Form_DDTFornitori
                 stubPriceAndQuantityUnchanged = 0
 
 
-            ElseIf intTipoDocumento = 16 Then
+            ElseIf intTipoDocumento = TDocumento.DDT_VENDITA Then
 
                 intGestioneDati = intcheckQTA
                 intImportaIVAreverse = False
@@ -540,7 +540,7 @@ Partial Public Class Form_DDTFornitori
 
             ' Purchase prices change only with the option checked, and never for type 16.
             If opzAggPrzForn.Checked = True Then
-                If intTipoDocumento <> 16 Then
+                If intTipoDocumento <> TDocumento.DDT_VENDITA Then
                     Dim strCercaDataUscita As String
                     ' Finds the latest supplier invoice date among documents that loaded this
                     ' article.
@@ -671,7 +671,7 @@ Partial Public Class Form_DDTFornitori
             ' Type 16 leaves out the supplier DDT date and number. Both fragments are added or
             ' dropped together, and so are their parameters further down, so the column list and
             ' the SELECT list stay aligned.
-            If intTipoDocumento <> 16 Then
+            If intTipoDocumento <> TDocumento.DDT_VENDITA Then
                 coalesceDataDDTFornitore = "[DataFattFornitore],[NumFattFornitore],"
                 coalesceNumDDTFornitore = "@DataDDTFornitore, @NumDDTFornitore,"
             End If
@@ -819,7 +819,7 @@ Partial Public Class Form_DDTFornitori
                     dbcMov.Parameters.Add("@TipoMovimento", SqlDbType.NVarChar).Value = strTipoMovimento
                     dbcMov.Parameters.Add("@IDDocumento", SqlDbType.Int).Value = intIDDOc
                     dbcMov.Parameters.Add("@Movimenta", SqlDbType.Bit).Value = bitMovimenta
-                    If intTipoDocumento <> 16 Then
+                    If intTipoDocumento <> TDocumento.DDT_VENDITA Then
                         ' These two parameters exist only when the matching columns were added to
                         ' the SQL above.
                         dbcMov.Parameters.Add("@DataDDTFornitore", SqlDbType.DateTime).Value = dteDataDDT.Value.Date

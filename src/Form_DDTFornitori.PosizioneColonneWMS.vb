@@ -352,7 +352,7 @@ Partial Public Class Form_DDTFornitori
             Dim strNumDocAcquisto As String = Trim(Me.txtNumDDT.Text)
             Dim frm As frmMovimWMS
             ' Only document type 11 opens the dialog.
-            If strIDTipoDocumento = 11 Then
+            If strIDTipoDocumento = TDocumento.DDT_ACQUISTO Then
                 frm = New frmMovimWMS
                 frm.Owner = Me
                 frm.IDDOC = strIDBolla

@@ -508,7 +508,7 @@ Partial Public Class Form_DDTFornitori
     End Sub
     Private Sub txtNumDDT_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNumDDT.TextChanged
         If bitAvviaFiltro = False Then Exit Sub
-        If intTipoDocumento = 16 Then Exit Sub
+        If intTipoDocumento = TDocumento.DDT_VENDITA Then Exit Sub
 
         If SQL_VerifEsistNUmerazDDTFornitore(False) = True Then
             Me.lblNumDDT.Text = "N° D.D.T. Esistente!"
@@ -517,7 +517,7 @@ Partial Public Class Form_DDTFornitori
         End If
     End Sub
     Private Sub dteDataDDT_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dteDataDDT.ValueChanged
-        If intTipoDocumento = 16 Then Exit Sub
+        If intTipoDocumento = TDocumento.DDT_VENDITA Then Exit Sub
 
         If SQL_VerifEsistNUmerazDDTFornitore(False) = True Then
             Me.lblNumDDT.Text = "N° D.D.T. Esistente!"

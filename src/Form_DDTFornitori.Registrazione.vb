@@ -25,7 +25,7 @@ Partial Public Class Form_DDTFornitori
         ' column names and the values are spliced into matching positions of the column list and
         ' the SELECT list, so the two builders must keep the same order. For type 16 both builders
         ' stay empty, and the @NumFattFornitore placeholder never appears in the SQL.
-        If intTipoDocumento <> 16 Then
+        If intTipoDocumento <> TDocumento.DDT_VENDITA Then
             strNumeroDoc = Trim(txtNumDDT.Text)
             strDataDoc = dteDataDDT.Value.Date
             ' The note date goes into the SQL as an ISO literal, while the note number travels as
@@ -184,7 +184,7 @@ Partial Public Class Form_DDTFornitori
 
         ' The duplicate check is skipped for type 16. Passing True shows the warning, and a True
         ' result means the number is already used, so the save stops.
-        If Not intTipoDocumento = 16 Then
+        If Not intTipoDocumento = TDocumento.DDT_VENDITA Then
             If SQL_VerifEsistNUmerazDDTFornitore(True) Then
                 Exit Sub
             End If
@@ -355,7 +355,7 @@ Esci:
         ' Except for type 16, the note number and date come from the form, and the transport start
         ' keeps its time of day because Value is used rather than Value.Date. Type 16 clears all
         ' four values.
-        If intTipoDocumento <> 16 Then
+        If intTipoDocumento <> TDocumento.DDT_VENDITA Then
 
             strNumeroDdt = Trim(txtNumDDT.Text)
             DataDDTt = dteDataDDT.Value.Date

@@ -30,7 +30,7 @@ Partial Public Class Form_DDTFornitori
         For X As Integer = 0 To objDsDup2.Tables(0).Rows.Count - 1 Step 1
             intTipoDoc = objDsDup2.Tables(0).Rows(X)("TipoDocumento")
             Select Case intTipoDoc
-                Case 1, 2, 11
+                Case 1, 2, TDocumento.DDT_ACQUISTO
                     ' A null transport time clears the box. A null transport date, by contrast,
                     ' leaves the date picker showing whatever it already held.
                     If objDsDup2.Tables(0).Rows(X)("OraTrasporto") Is DBNull.Value Then
