@@ -13,7 +13,7 @@ Partial Public Class Form_FattCaricoMagazzino
             ' intElementoSel is reset to 0 before the registration form opens, so any nonzero
             ' value read after the call was set during it and is taken as the supplier id.
             intElementoSel = 0
-            If intTipoDocumento = 21 Then 'regime IVA nOrmale
+            If intTipoDocumento = Enumeratore.DDT_Carico Then 'regime IVA nOrmale
                 Call AperturaForm.ApriRegRapidaNOminativo(Me, intTipoDocumento, 1, True, 0)
             Else
                 Call AperturaForm.ApriRegRapidaNOminativo(Me, intTipoDocumento, 2, True, 0)

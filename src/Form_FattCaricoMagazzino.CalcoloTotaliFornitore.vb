@@ -383,7 +383,7 @@ Partial Public Class Form_FattCaricoMagazzino
 
             'Apro la Form di visualizzazione dei fornitori
             '=================================================================================
-            If intTipoDocumento = 21 Then
+            If intTipoDocumento = Enumeratore.DDT_Carico Then
                 ' Document type 21 opens the list with mode 1, and every other type with mode 2.
                 visElencoNominativiPerDoc(Me, Me.intTipoDocumento, 1)
             Else
@@ -679,7 +679,7 @@ Partial Public Class Form_FattCaricoMagazzino
         ' A supplier is required for every document type. An empty ID or "0" shows a message, and
         ' only the wording differs for type 21.
         If Len2(txtIDFornitore.Text) = 0 Or txtIDFornitore.Text = "0" Then
-            If intTipoDocumento = 21 Then
+            If intTipoDocumento = Enumeratore.DDT_Carico Then
                 MessageBoxAutoClose.Show("Selezionare un Nominativo dall'Archivio!", "Attenzione")
             Else
                 MessageBoxAutoClose.Show("Selezionare un Fornitore dall'Archivio!", "Attenzione")
@@ -693,7 +693,7 @@ Partial Public Class Form_FattCaricoMagazzino
         If Len2(txtNumFatt.Text) = 0 Or txtNumFatt.Text = vbNullString Then
             ' Types 15 and 21 may be saved without a supplier invoice number. All other types stop
             ' here, and focus moves to the number box.
-            If intTipoDocumento = 15 Or intTipoDocumento = 21 Then
+            If intTipoDocumento = Enumeratore.NotaCredito_F Or intTipoDocumento = Enumeratore.DDT_Carico Then
                 'l'utente potrebbe voler inserire il numero Doc in un secondo momento
             Else
                 MessageBoxAutoClose.Show("Inserire il numero della Fattura da registrare!", "Attenzione")

@@ -619,7 +619,7 @@ Partial Public Class Form_FattCaricoMagazzino
                     ' Document type 21 opens the size/colour screen in "Scarico" mode; every other
                     ' type opens it in "Carico" mode. If a size type or its sizes are still
                     ' missing, nothing is added and no further message is shown.
-                    If intTipoDocumento = 21 Then
+                    If intTipoDocumento = Enumeratore.DDT_Carico Then
                         visMOvimArtTAglieEColori(Me, strDescr, intIDTaglia, intIDArt, intIDMagazzino, dblQtaDisponib, "Scarico", intTipoDocumento)
                         Exit Sub
                     Else

@@ -163,7 +163,7 @@ Partial Public Class Form_FattCaricoMagazzino
                             ' For document type 21 the same variable is overwritten with the sales
                             ' account, with IDContoVend as the fallback. Either way it feeds the
                             ' Tipo di Conto cell and nCol_IDTipoConto.
-                            If intTipoDocumento = 21 Then
+                            If intTipoDocumento = Enumeratore.DDT_Carico Then
                                 If objInt(readCatalogo("IDContoVendita")) = 0 Then
                                     valintContoAcq = VariabiliGlobali.cl._sqlScalar_int("SELECT IDContoVend FROM TAB_PARAMETRI", Nothing)
                                 Else

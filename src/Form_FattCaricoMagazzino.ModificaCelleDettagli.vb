@@ -30,9 +30,9 @@ Partial Public Class Form_FattCaricoMagazzino
                     dgDettagli.Columns("PrzUnitScontatoIvato").Visible = False
                 End If
 
-            ElseIf intTipoDocumento = 15 Then
+            ElseIf intTipoDocumento = Enumeratore.NotaCredito_F Then
 
-                If _MostraColonna("vis_PrzUnitScontato", 15) = True Then
+                If _MostraColonna("vis_PrzUnitScontato", Enumeratore.NotaCredito_F) = True Then
                     dgDettagli.Columns("PrzUnitScontatoIvato").Visible = True
                 Else
                     dgDettagli.Columns("PrzUnitScontatoIvato").Visible = False
@@ -76,9 +76,9 @@ Partial Public Class Form_FattCaricoMagazzino
                     dgDettagli.Columns("PrzUnitScontato").Visible = False
                 End If
 
-            ElseIf intTipoDocumento = 15 Then
+            ElseIf intTipoDocumento = Enumeratore.NotaCredito_F Then
 
-                If _MostraColonna("vis_PrzUnitScontato", 15) = True Then
+                If _MostraColonna("vis_PrzUnitScontato", Enumeratore.NotaCredito_F) = True Then
                     dgDettagli.Columns("PrzUnitScontato").Visible = True
                 Else
                     dgDettagli.Columns("PrzUnitScontato").Visible = False

@@ -20,7 +20,7 @@ Partial Public Class Form_FattCaricoMagazzino
         ' written on the document.
         Try
             Select Case intTipoDocumento
-                Case 21
+                Case Enumeratore.DDT_Carico
                     ' DDT fornitore
                     Return True
 

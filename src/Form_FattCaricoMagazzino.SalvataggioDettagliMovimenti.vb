@@ -113,7 +113,7 @@ Partial Public Class Form_FattCaricoMagazzino
         'inizializzo DocIncluso a 0
         DocIncluso = 0
         'scrivo la causale del documento
-        If intTipoDocumento = 15 Or intTipoDocumento = 21 Then
+        If intTipoDocumento = Enumeratore.NotaCredito_F Or intTipoDocumento = Enumeratore.DDT_Carico Then
             ' For types 15 and 21 the description uses txtNumDoc, e.g. "<strNomeDocumento> N° 12
             ' del <date>". It becomes the movement causale.
             NomeDocumento = strNomeDocumento & " N° " & txtNumDoc.Text & " del " & dteDataFattura.Text
@@ -379,11 +379,11 @@ Partial Public Class Form_FattCaricoMagazzino
             'inserisco la registrazione di valori nella tabella dei dettagli
             'inserisco i dati nella tabella
 
-            If intTipoDocumento = 10 Or intTipoDocumento = 15 Then
+            If intTipoDocumento = 10 Or intTipoDocumento = Enumeratore.NotaCredito_F Then
                 ' Only types 10, 15 and 21 set the two flags.
                 CaricaMag = flCaricaMagazzino
                 ScaricoProduzioneEstera = False
-            ElseIf intTipoDocumento = 21 Then
+            ElseIf intTipoDocumento = Enumeratore.DDT_Carico Then
                 CaricaMag = False
                 ScaricoProduzioneEstera = flCaricaMagazzino
             End If
@@ -411,7 +411,7 @@ Partial Public Class Form_FattCaricoMagazzino
             ' ImportoTotVariante.
             sconto6 = 0
 
-            If intTipoDocumento = 21 Then
+            If intTipoDocumento = Enumeratore.DDT_Carico Then
                 If VerificaLunghezzaNulla.Len2(CStr(dgDettagli.Item("IdFornRiferimento", righagrid).Value)) <> 0 Then
                     ' For type 21 the supplier comes from each row's reference-supplier columns,
                     ' so rows may name different suppliers.
@@ -469,12 +469,12 @@ Partial Public Class Form_FattCaricoMagazzino
                     tipoMovimento = "CARICO"
                     QtaGiacCaricoScarico = intQuantità
                     QtaTanto = 0.0
-                ElseIf intTipoDocumento = 15 Then '''''''''entrata merce
+                ElseIf intTipoDocumento = Enumeratore.NotaCredito_F Then '''''''''entrata merce
                     tipoMovimento = "CARICO"
                     QtaGiacCaricoScarico = intQuantità
                     QtaTanto = 0.0
 
-                ElseIf intTipoDocumento = 21 Then
+                ElseIf intTipoDocumento = Enumeratore.DDT_Carico Then
 
                     ' Type 21 reverses this. The unloaded amount goes through
                     ' CalcolaQuantitaScaricoMagazzinoConConversioneUM, so articles with a unit
@@ -618,9 +618,9 @@ Partial Public Class Form_FattCaricoMagazzino
             ' Sets the direction once more for the bulk insert, since the loop only sets it when
             ' the backup service is on. Other types keep its last value.
             tipoMovimento = "CARICO"
-        ElseIf intTipoDocumento = 15 Then
+        ElseIf intTipoDocumento = Enumeratore.NotaCredito_F Then
             tipoMovimento = "CARICO"
-        ElseIf intTipoDocumento = 21 Then
+        ElseIf intTipoDocumento = Enumeratore.DDT_Carico Then
             tipoMovimento = "SCARICO"
 
         End If
@@ -687,11 +687,11 @@ Partial Public Class Form_FattCaricoMagazzino
             End If
 
             Dim strCampoDaMovimentare As String = ""
-            If intTipoDocumento = 10 OrElse intTipoDocumento = 15 Then
+            If intTipoDocumento = 10 OrElse intTipoDocumento = Enumeratore.NotaCredito_F Then
                 ' Types 10 and 15 filter on the load column, and types 14 and 21 on the unload
                 ' column.
                 strCampoDaMovimentare = "D.Carica"
-            ElseIf intTipoDocumento = 14 OrElse intTipoDocumento = 21 Then
+            ElseIf intTipoDocumento = 14 OrElse intTipoDocumento = Enumeratore.DDT_Carico Then
                 strCampoDaMovimentare = "D.Scarica"
             Else
                 ' Any other type throws. The Catch below shows it, and no movement is inserted.
@@ -737,8 +737,8 @@ Partial Public Class Form_FattCaricoMagazzino
                   "D.IDArticolo, " &
                   "D.CodiceArticolo, " &
                   "D.Descrizione, " &
-                  If(intTipoDocumento = 21, "ISNULL(D.IdFornitoreRiferimento, 0), ", "@IDAnagrafica, ") &
-                  If(intTipoDocumento = 21, "ISNULL(D.NomeFornitoreRiferimento, ''), ", "@RagSocCL, ") &
+                  If(intTipoDocumento = Enumeratore.DDT_Carico, "ISNULL(D.IdFornitoreRiferimento, 0), ", "@IDAnagrafica, ") &
+                  If(intTipoDocumento = Enumeratore.DDT_Carico, "ISNULL(D.NomeFornitoreRiferimento, ''), ", "@RagSocCL, ") &
                   strCaricato & ", " &
                   strScaricato & ", " &
                   "D.PrezzoAcquisto, " &

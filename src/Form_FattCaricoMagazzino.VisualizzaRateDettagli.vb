@@ -295,7 +295,7 @@ Partial Public Class Form_FattCaricoMagazzino
                         ' the stock flag comes from the Scarica column, and for any other type
                         ' from Carica. AndAlso skips the conversion when the column is null, so a
                         ' null flag gives False.
-                        If intTipoDocumento = 21 Then
+                        If intTipoDocumento = Enumeratore.DDT_Carico Then
                             bolEseguiCaricoArticolo = sqlDtR("Scarica") IsNot DBNull.Value AndAlso Convert.ToBoolean(sqlDtR("Scarica"))
                         Else
                             bolEseguiCaricoArticolo = sqlDtR("Carica") IsNot DBNull.Value AndAlso Convert.ToBoolean(sqlDtR("Carica"))

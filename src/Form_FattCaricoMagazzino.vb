@@ -284,7 +284,7 @@ Partial Public Class Form_FattCaricoMagazzino
 
             End If
 
-        ElseIf intTipoDocumento = 15 Or intTipoDocumento = 21 Then    'ORDINI A FORNITORE  oact ------------
+        ElseIf intTipoDocumento = Enumeratore.NotaCredito_F Or intTipoDocumento = Enumeratore.DDT_Carico Then    'ORDINI A FORNITORE  oact ------------
 
             '****** visualizzazione colonne e opzioni *******oact 
             'oact  - LE COLONNE VISIBILI NEL CICLO ATTIVO VENGONO INIZIALIZZATE IN FORM DDTRIEPILOGO     *************
@@ -311,7 +311,7 @@ Partial Public Class Form_FattCaricoMagazzino
             opzAggPrzForn.Checked = False
 
             'MOSTRO LE COLONNE RICHIESTE
-            opzInsPrzIvato.Checked = _MostraPrezziIvatiInDoc(15)
+            opzInsPrzIvato.Checked = _MostraPrezziIvatiInDoc(Enumeratore.NotaCredito_F)
 
             ' Types 15 and 21 both read the settings stored under "15", so type 21 shares type
             ' 15's column layout.
@@ -363,7 +363,7 @@ Partial Public Class Form_FattCaricoMagazzino
 
             ' Type 21 keeps the type 15 layout and only relabels the party fields from supplier to
             ' a generic name.
-            If intTipoDocumento = 21 Then
+            If intTipoDocumento = Enumeratore.DDT_Carico Then
                 LabelNominativo.Text = "Nominativo"
                 lblNumFattForn.Text = "N° Fatt. "
                 lbl_IIntestazioneSKIndirizzi.Text = "Dati Nominativo"
@@ -428,7 +428,7 @@ Partial Public Class Form_FattCaricoMagazzino
         If cl.sqlScalar_bit("SELECT CentriDiCosto FROM TAB_PARAMETRI WHERE IDAzienda ='" & intIDAziendaCorrente & "'") Then
             If intTipoDocumento = 10 Then
                 dgDettagli.Columns("CentroDiCosto").Visible = _MostraColInFattAcq("vis_CentroDiCosto")
-            ElseIf intTipoDocumento = 15 Or intTipoDocumento = 21 Then
+            ElseIf intTipoDocumento = Enumeratore.NotaCredito_F Or intTipoDocumento = Enumeratore.DDT_Carico Then
                 dgDettagli.Columns("CentroDiCosto").Visible = _MostraColonna("vis_CentroDiCosto", "15")
             Else
                 dgDettagli.Columns("CentroDiCosto").Visible = True
