@@ -94,7 +94,7 @@ Partial Public Class ElencoDocDaIncludere
         ' For every containing type except a customer order the contact is fixed in advance,
         ' either as passed by the caller or as taken from the owning document.
         If intIDTipoDoc_Contenitore <> enumTipiDoc.Ordine_Cliente Then
-            If intIDTipoDoc_Elenco = 1 Then
+            If intIDTipoDoc_Elenco = enumTipiDoc.BollaDiConsegna Then
                 ' The associated contact is read only when the owner is named Form_Documenti; with
                 ' any other owner intIDAnagraficaAssociata keeps the value it already had.
                 If Me.Owner.Name = "Form_Documenti" Then

@@ -23,7 +23,7 @@ Partial Public Class ElencoDocDaIncludere
 
 
             ' Rows of other document types keep the grid's default colours.
-            If intIDTipoDocElencoDaIncludere = 4 Or intIDTipoDocElencoDaIncludere = 5 Then
+            If intIDTipoDocElencoDaIncludere = 4 Or intIDTipoDocElencoDaIncludere = enumTipiDoc.Ordine_Cliente Then
                 ' A zero quantity to deliver marks the whole row, not just this cell.
                 If ValoreCella = 0 Then
                     dgDettegli.Rows(intriga).DefaultCellStyle.BackColor = Color.OrangeRed

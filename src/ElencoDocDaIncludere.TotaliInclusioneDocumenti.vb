@@ -351,7 +351,7 @@ Partial Public Class ElencoDocDaIncludere
         ' order, its reference, a "Rif." header line and its detail lines.
         For Each IDDoc In CollectionDocSelezionati
             'Verifico se il documento non è già stato convertito in un'altro documento
-            If intIDTipoDocElencoDaIncludere = 5 Then
+            If intIDTipoDocElencoDaIncludere = enumTipiDoc.Ordine_Cliente Then
                 ' When the listed type is 5, a document that already generated another one is
                 ' refused only if SQL_SommaQtaDaConsegnare also returns 0. For any other listed
                 ' type, one generated document is enough to refuse it. VB's And does not
@@ -403,7 +403,7 @@ Partial Public Class ElencoDocDaIncludere
                 ' When the row's own type is 5 and Len2 finds RifOrdine non-empty, the order
                 ' reference is appended on a new line to the description, which then also feeds
                 ' the "Rif." header line.
-                If IdTIpoDoc = 5 Then
+                If IdTIpoDoc = enumTipiDoc.Ordine_Cliente Then
                     If Len2(DS.Tables(0).Rows(i)("RifOrdine")) <> 0 Then
                         Descrizione = Descrizione & vbCrLf & " Con riferimento Ordine: " & DS.Tables(0).Rows(i)("RifOrdine").ToString
                     End If
@@ -424,7 +424,7 @@ Partial Public Class ElencoDocDaIncludere
                     ' other type takes DSTabDocumenti_Dettaglio, both with True as the second
                     ' argument.
                     Select Case intIDTipoDocElencoDaIncludere
-                        Case 5
+                        Case enumTipiDoc.Ordine_Cliente
                             Dim DS_OC As DataSet = Mod_FunzioniSQL.DS_DettagliOrdiniNonEvasi(IDDoc, True)
                             CType(Owner, Form_Documenti).SQL_InsDettagliDocIncluso(DS_OC, IDDoc, IdTIpoDoc, intestazione, False)
 
