@@ -18,7 +18,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
         ' enabled.
         If intIDTipoDoc_Fattura_Vbanco = 8 Then
             TipoDocFatt_o_VBanco = "Vendita a Banco"
-        ElseIf intIDTipoDoc_Fattura_Vbanco = 4 Then
+        ElseIf intIDTipoDoc_Fattura_Vbanco = TipoDoc.Ordine_A_FORNITORE Then
             ' With 4 the header reads "Genera Ordine da  per i seguenti articoli sottoscorta.",
             ' with nothing between "da" and "per".
             TipoDocFatt_o_VBanco = ""

@@ -17,7 +17,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
         Dim i As Integer
 
         If opzOrdineCliente.Checked = True Then '******************************************* Se la produzione ordine è sul cliente
-            intTipoDocumento = 5
+            intTipoDocumento = TipoDoc.Ordine_A_CLIENTE
             strNomeDocumento = ModSQL_AggDocumenti.DSFiltraDescrDocumento(intTipoDocumento)
 
             Dim n_Pos As Integer
@@ -67,7 +67,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
                 ' Otherwise the id is wrapped in a one-item Collection and handed to the printer
                 ' chooser.
                 If opzMostraAnteprimaOrdine.Checked = True Then
-                    If intTipoDocumento = 5 Then
+                    If intTipoDocumento = TipoDoc.Ordine_A_CLIENTE Then
                         Dim NewSchedaDoc As New StampaDoc
 
                         NewSchedaDoc.StampaDocumento(intIDDocumentoOrdine, "", mostraPrezzoIVA, visualControllo, intTipoDocumento, Nothing, True, 0)
@@ -76,7 +76,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
                     End If
 
                 Else
-                    If intTipoDocumento = 5 Then
+                    If intTipoDocumento = TipoDoc.Ordine_A_CLIENTE Then
                         Dim documenti As Object = New Collection From {intIDDocumentoOrdine}
                         AperturaForm.ApriSceltaStampante(Me, intTipoDocumento, documenti, visualControllo)
                     End If
@@ -99,7 +99,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
         Else ' ************* Se la produzione ordine è sui fornitori inserisco solo secondo raggruppamento per fornitori
             ' From here on both Registra routines read intTipoDocumento as 4, which selects the
             ' numbering series and the saved document type.
-            intTipoDocumento = 4
+            intTipoDocumento = TipoDoc.Ordine_A_FORNITORE
             strNomeDocumento = ModSQL_AggDocumenti.DSFiltraDescrDocumento(intTipoDocumento)
 
             ' Collects the distinct supplier ids of the ticked rows in first-seen order, each
@@ -387,7 +387,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
             End If
 
             Dim strDescrizioneDoc As String
-            If intIDtipoDoc = 5 Then
+            If intIDtipoDoc = TipoDoc.Ordine_A_CLIENTE Then
                 strDescrizioneDoc = strNomeDocumento & " N° " & strNumeroDocumento & " (" & Trim(DirectCast(Owner, Form_Documenti).txtNomInModifica.Text) & ")  - del " & strDataDoc
             Else
                 strDescrizioneDoc = strNomeDocumento & " N° " & strNumeroDocumento & " (" & strRagSoc & ")  - del " & strDataDoc
@@ -412,7 +412,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
             ' Suspended VAT, cash VAT and the cost centre come from the owner only when
             ' intIDtipoDoc is 5. Otherwise they are always False, False and 0. An empty
             ' cost-centre text gives 0; otherwise the combo's SelectedValue is used.
-            If intIDtipoDoc = 5 Then
+            If intIDtipoDoc = TipoDoc.Ordine_A_CLIENTE Then
                 blnIvaSospesa = DirectCast(Owner, Form_Documenti).opzIvaSospesa.Checked
                 blnIvaPerCassa = DirectCast(Owner, Form_Documenti).opzIvaPerCassa.Checked
                 If VerificaLunghezzaNulla.Len2(DirectCast(Owner, Form_Documenti).cmbCentriDiCosto.Text) = 0 Then
@@ -585,7 +585,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
             End If
 
             Dim strDescrizioneDoc As String
-            If intIDtipoDoc = 5 Then
+            If intIDtipoDoc = TipoDoc.Ordine_A_CLIENTE Then
                 strDescrizioneDoc = strNomeDocumento & " N° " & strNumeroDocumento & " (" & Trim(DirectCast(Owner, VBTouch_Screen).txtCliente.Text) & ")  - del " & strDataDoc
             Else
                 strDescrizioneDoc = strNomeDocumento & " N° " & strNumeroDocumento & " (" & strRagSoc & ")  - del " & strDataDoc
@@ -607,7 +607,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
             Dim intIDCentroCosto As Integer
             ' Only suspended VAT is taken from the owner, and only for intIDtipoDoc 5. Cash VAT
             ' and the cost centre are always False and 0 here.
-            If intIDtipoDoc = 5 Then
+            If intIDtipoDoc = TipoDoc.Ordine_A_CLIENTE Then
                 blnIvaSospesa = DirectCast(Owner, VBTouch_Screen).opzIvaSospesa.Checked
                 blnIvaPerCassa = False
                 intIDCentroCosto = 0

@@ -41,7 +41,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
                 ' The option is tested per item, but it cannot change inside the loop, so every
                 ' row takes the same branch and the column settings are simply reapplied.
                 If Me.opzOrdineFornitore.Checked = False Then
-                    intTipoDocumento = 5
+                    intTipoDocumento = TipoDoc.Ordine_A_CLIENTE
                     ' These two columns are hidden on this path and not touched on the order path,
                     ' so they keep whatever visibility the designer gave them.
                     col_quantitàMinima.Visible = False
@@ -114,7 +114,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
                 Else
                     ' Order path: the quantity column becomes visible, is retitled and is moved to
                     ' display position 5.
-                    intTipoDocumento = 4
+                    intTipoDocumento = TipoDoc.Ordine_A_FORNITORE
                     Me.Quantità.Visible = True
                     Me.Quantità.HeaderText = "Qtà da Ordinare"
                     bitAvviSpostamentoColonne = False
@@ -352,7 +352,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
 
             ' Remaining quantity is ordered minus already delivered, worked in Single. For
             ' example, 10 ordered and 3 delivered gives 7 to deliver.
-            If intTipoDocumento = 4 Or intTipoDocumento = 5 Then
+            If intTipoDocumento = TipoDoc.Ordine_A_FORNITORE Or intTipoDocumento = TipoDoc.Ordine_A_CLIENTE Then
                 Dim QtGiaprelevataMachineSele As Single = dgDettagli("QtaConsegnata", numRiga).Value
                 Dim qtaResiduaSele As Single
                 qtaResiduaSele = CSng(Qtsingolo) - QtGiaprelevataMachineSele
