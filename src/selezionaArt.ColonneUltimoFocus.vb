@@ -16,7 +16,7 @@ Partial Public Class selezionaArt
         ' Name.
         strNomeDatagrid = "dgArticolo"
         ' Or evaluates every comparison, which is harmless here because none has side effects.
-        If intTipoDocAttivo = 10 Or intTipoDocAttivo = 11 Or intTipoDocAttivo = 14 Then
+        If intTipoDocAttivo = TipoDocumento.CaricoMagazzino Or intTipoDocAttivo = TipoDocumento.DDTFornitore Or intTipoDocAttivo = TipoDocumento.BuonoConsegna Then
             strNomeColonnaPrezzoListino = "PrezzoListino"
             strNomeColonnaPrezzoListinoIvato = "PrezzoListinoIvato"
         End If

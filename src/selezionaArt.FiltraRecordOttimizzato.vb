@@ -418,7 +418,7 @@ End Function
 ''' </summary>
 Private Function DocumentoAcquisto_SelezionaArt_20260707() As Boolean
     Select Case intTipoDocAttivo
-        Case 4, 10, 11, 14
+        Case TipoDocumento.Standard, TipoDocumento.CaricoMagazzino, TipoDocumento.DDTFornitore, TipoDocumento.BuonoConsegna
             Return True
         Case Else
             Return False

@@ -21,34 +21,34 @@ Partial Public Class selezionaArt
             Cursor = Cursors.WaitCursor
             Attendere.Show()
 
-            If intTipoDocAttivo = 1 Then
+            If intTipoDocAttivo = TipoDocumento.DDT Then
                 CType(Owner, Form_Documenti).AggiornaDataGrid(QtàArticolo, intIDMag, intIDArticolo)
 
-            ElseIf intTipoDocAttivo = 2 Or intTipoDocAttivo = 7 Or intTipoDocAttivo = 9 Then
+            ElseIf intTipoDocAttivo = TipoDocumento.Fattura Or intTipoDocAttivo = TipoDocumento.Comodato Or intTipoDocAttivo = TipoDocumento.FatturaSemplice Then
                 CType(Owner, Form_Documenti).AggiornaDataGrid(QtàArticolo, intIDMag, intIDArticolo)
 
-            ElseIf intTipoDocAttivo = 12 Then
+            ElseIf intTipoDocAttivo = TipoDocumento.NotaCredito Then
                 CType(Owner, Form_Documenti).AggiornaDataGrid(QtàArticolo, intIDMag, intIDArticolo)
 
-            ElseIf intTipoDocAttivo = 5 Then
+            ElseIf intTipoDocAttivo = TipoDocumento.Ordine Then
                 CType(Owner, Form_Documenti).AggiornaDataGrid(QtàArticolo, intIDMag, intIDArticolo)
 
-            ElseIf intTipoDocAttivo = 6 Then
+            ElseIf intTipoDocAttivo = TipoDocumento.Preventivo Then
                 CType(Owner, Form_Documenti).AggiornaDataGrid(QtàArticolo, intIDMag, intIDArticolo)
 
-            ElseIf intTipoDocAttivo = 14 Then
+            ElseIf intTipoDocAttivo = TipoDocumento.BuonoConsegna Then
                 CType(Owner, Form_Documenti).AggiornaDataGrid(QtàArticolo, intIDMag, intIDArticolo)
 
-            ElseIf intTipoDocAttivo = 11 Or intTipoDocAttivo = 16 Then
+            ElseIf intTipoDocAttivo = TipoDocumento.DDTFornitore Or intTipoDocAttivo = TipoDocumento.Lavoro Then
                 CType(Owner, Form_DDTFornitori).AggiornaDataGrid(QtàArticolo, intIDMag, intIDArticolo)
 
-            ElseIf intTipoDocAttivo = 10 Then
+            ElseIf intTipoDocAttivo = TipoDocumento.CaricoMagazzino Then
                 CType(Owner, Form_FattCaricoMagazzino).AggiornaDataGrid(QtàArticolo, intIDMag, intIDArticolo)
 
             ElseIf intTipoDocAttivo = 15 Or intTipoDocAttivo = 21 Then
                 CType(Owner, Form_FattCaricoMagazzino).AggiornaDataGrid(QtàArticolo, intIDMag, intIDArticolo)
 
-            ElseIf intTipoDocAttivo = 4 Then
+            ElseIf intTipoDocAttivo = TipoDocumento.Standard Then
                 CType(Owner, Form_Documenti).AggiornaDataGrid(QtàArticolo, intIDMag, intIDArticolo)
 
             ElseIf intTipoDocAttivo = 8 Then
