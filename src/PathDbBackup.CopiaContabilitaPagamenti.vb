@@ -93,7 +93,7 @@ Partial Public Class PathDbBackup
             Dim DocumentoTipo2 As String = CStr(dsTab.Tables(0).Rows(r).Item("Tipologia"))
             Dim DocCasBan As String = dsTab.Tables(0).Rows(r).Item("AccreditoIn").ToString
 
-            If DocumentoTipo1 = 0 Then
+            If DocumentoTipo1 = TipoDocume.DocInterno Then
                 If DocumentoTipo2 = "Ricavo" Or DocumentoTipo2 = "Attività" Then
                 Else
                     If DocumentoTipo2 = "Costo" Or DocumentoTipo2 = "Passività" Then
@@ -102,7 +102,7 @@ Partial Public Class PathDbBackup
             Else
 
 
-                If DocumentoTipo1 = 2 Or DocumentoTipo1 = 8 Then
+                If DocumentoTipo1 = TipoDocume.Fattura Or DocumentoTipo1 = 8 Then
 
                 Else
 
