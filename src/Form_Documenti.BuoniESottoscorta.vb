@@ -540,7 +540,7 @@ AggiungiBuono:   '--------------------------------------------
 
         ' Type 4 (purchase invoice) books the row on the purchase account from TAB_PARAMETRI;
         ' every other type uses the sales account.
-        If intTipoDocumento = 4 Then ' Fattura d'acquisto
+        If intTipoDocumento = eTipoDoc.OrdineAlFornitore Then ' Fattura d'acquisto
             IDTipoConto = cl._sqlScalar_int("SELECT IDContoAcq FROM TAB_PARAMETRI", Nothing)
         Else
             IDTipoConto = cl._sqlScalar_int("SELECT IDContoVend FROM TAB_PARAMETRI", Nothing)
@@ -577,7 +577,7 @@ AggiungiBuono:   '--------------------------------------------
 
         ' For document type 8 the customer data is reloaded from the voucher's owner, so the
         ' document customer becomes the voucher holder.
-        If intTipoDocumento = 8 Then FiltraDatiCliente(intIDClienteBuono)
+        If intTipoDocumento = eTipoDoc.VenditaDiretta Then FiltraDatiCliente(intIDClienteBuono)
 
         ' Only a negative remaining value goes on, so the voucher row always carries a negative
         ' unit price; zero or above is reported as exhausted.

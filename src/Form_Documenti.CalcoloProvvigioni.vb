@@ -109,7 +109,7 @@ Partial Public Class Form_Documenti
                                             ' The whole-document commission comes from one call on
                                             ' the total imponibile, not from summing rows.
                                             Dim ProvvAgenteTotDoc As Decimal = CalcTotProvvigione(ImportoImp, PercProvv)
-                                            If (intTipoDocumento = 12) Then ProvvAgenteTotDoc = ProvvAgenteTotDoc * -1
+                                            If (intTipoDocumento = eTipoDoc.notediAccredito) Then ProvvAgenteTotDoc = ProvvAgenteTotDoc * -1
                                             Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(ProvvAgenteTotDoc, SQL_intNumDecTotDoc)
                                             ' This loop only sets row percentages. The total has
                                             ' already been worked out above, so row values changed
@@ -145,7 +145,7 @@ Partial Public Class Form_Documenti
                                             End If
                                             Dim PercProvv As Decimal = rsCatProvv.Tables(0).Rows(I)("PercProvvigDaApplicare")
                                             Dim ProvvAgenteTotDoc As Decimal = CalcTotProvvigione(ImportoImp, PercProvv)
-                                            If (intTipoDocumento = 12) Then ProvvAgenteTotDoc = ProvvAgenteTotDoc * -1
+                                            If (intTipoDocumento = eTipoDoc.notediAccredito) Then ProvvAgenteTotDoc = ProvvAgenteTotDoc * -1
                                             Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(ProvvAgenteTotDoc, SQL_intNumDecTotDoc)
                                             ' Updates the rows the same way as the no-condition
                                             ' branch; the total above is already fixed.
@@ -193,7 +193,7 @@ Partial Public Class Form_Documenti
                                             Loop
                                             ' When intTipoDocumento is 12 the sum is negated
                                             ' before display, so 35.00 becomes -35.00.
-                                            If (intTipoDocumento = 12) Then ValTotProvv = ValTotProvv * -1
+                                            If (intTipoDocumento = eTipoDoc.notediAccredito) Then ValTotProvv = ValTotProvv * -1
                                             Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(ValTotProvv, SQL_intNumDecTotDoc)
                                         Case "Se Importo Tot. Imponibile Documento è Maggiore / Uguale a"
                                             valRigaSconto = 0
@@ -221,7 +221,7 @@ Partial Public Class Form_Documenti
                                                 End If
                                                 E_RowRigaImporto += 1
                                             Loop
-                                            If (intTipoDocumento = 12) Then TotProvvigione = TotProvvigione * -1
+                                            If (intTipoDocumento = eTipoDoc.notediAccredito) Then TotProvvigione = TotProvvigione * -1
                                             Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(TotProvvigione, SQL_intNumDecTotDoc)
                                         Case "Se Sconto Riga Documento è Maggiore / Uguale a"
                                             ' Threshold for Sconto1, compared on each row.
@@ -248,7 +248,7 @@ Partial Public Class Form_Documenti
                                                 End If
                                                 E_RowRigaSconto += 1
                                             Loop
-                                            If (intTipoDocumento = 12) Then TotProvvigioneSconto = TotProvvigioneSconto * -1
+                                            If (intTipoDocumento = eTipoDoc.notediAccredito) Then TotProvvigioneSconto = TotProvvigioneSconto * -1
                                             Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(TotProvvigioneSconto, SQL_intNumDecTotDoc)
 
                                         Case "Se Categoria Merce è uguale a"
@@ -276,7 +276,7 @@ Partial Public Class Form_Documenti
                                                 End If
                                                 E_RowRigaCateg += 1
                                             Loop
-                                            If (intTipoDocumento = 12) Then TotProvvigioneMerci = TotProvvigioneMerci * -1
+                                            If (intTipoDocumento = eTipoDoc.notediAccredito) Then TotProvvigioneMerci = TotProvvigioneMerci * -1
                                             Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(TotProvvigioneMerci, SQL_intNumDecTotDoc)
                                     End Select
                             End Select
@@ -306,7 +306,7 @@ Partial Public Class Form_Documenti
                                     Loop
                                     ' For intTipoDocumento 12 the fixed total is shown negated, in the
                                     ' same way as the percentage sums.
-                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(If(intTipoDocumento = 12, -TotProvvFissaDaAggiungere, TotProvvFissaDaAggiungere), SQL_intNumDecTotDoc)
+                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(If(intTipoDocumento = eTipoDoc.notediAccredito, -TotProvvFissaDaAggiungere, TotProvvFissaDaAggiungere), SQL_intNumDecTotDoc)
                                 Case "Se Importo Tot. Imponibile Documento è Maggiore / Uguale a"
 
                                     valRigaSconto = 0
@@ -335,7 +335,7 @@ Partial Public Class Form_Documenti
                                             E_RowFisso += 1
                                         Loop
                                     End If
-                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(If(intTipoDocumento = 12, -TotProvvFissaDaAggiungere, TotProvvFissaDaAggiungere), SQL_intNumDecTotDoc)
+                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(If(intTipoDocumento = eTipoDoc.notediAccredito, -TotProvvFissaDaAggiungere, TotProvvFissaDaAggiungere), SQL_intNumDecTotDoc)
 
                                 Case "Se Sconto Riga Documento è Maggiore / Uguale a"
 
@@ -358,7 +358,7 @@ Partial Public Class Form_Documenti
                                         End If
                                         E_RowFisso += 1
                                     Loop
-                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(If(intTipoDocumento = 12, -TotProvvFissaDaAggiungere, TotProvvFissaDaAggiungere), SQL_intNumDecTotDoc)
+                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(If(intTipoDocumento = eTipoDoc.notediAccredito, -TotProvvFissaDaAggiungere, TotProvvFissaDaAggiungere), SQL_intNumDecTotDoc)
                                 Case "Se Categoria Merce è uguale a"
                                     valRigaSconto = 0
                                     ' Only rows whose category equals IDCategoriaArt are looked up
@@ -378,7 +378,7 @@ Partial Public Class Form_Documenti
                                         End If
                                         E_RowFisso += 1
                                     Loop
-                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(If(intTipoDocumento = 12, -TotProvvFissaDaAggiungere, TotProvvFissaDaAggiungere), SQL_intNumDecTotDoc)
+                                    Me.txtCalcTotProvvPerCategorie.Text = FormatNumber(If(intTipoDocumento = eTipoDoc.notediAccredito, -TotProvvFissaDaAggiungere, TotProvvFissaDaAggiungere), SQL_intNumDecTotDoc)
                             End Select
                     End Select
                 Next I
@@ -398,7 +398,7 @@ Partial Public Class Form_Documenti
                 ' The commission is worked out once on the document's total imponibile, not by
                 ' summing rows.
                 Dim ProvvAgenteTotDoc As Decimal = CalcTotProvvigione(Me.txtTotImponibile.Text, ProvvFissaAgenteTot)
-                If (intTipoDocumento = 12) Then ProvvAgenteTotDoc = ProvvAgenteTotDoc * -1
+                If (intTipoDocumento = eTipoDoc.notediAccredito) Then ProvvAgenteTotDoc = ProvvAgenteTotDoc * -1
                 ' The result goes into txtCalcTotProvvSuInteroDoc, which is kept separate from the
                 ' category total.
                 Me.txtCalcTotProvvSuInteroDoc.Text = FormatNumber(ProvvAgenteTotDoc, SQL_intNumDecTotDoc)
@@ -458,7 +458,7 @@ Partial Public Class Form_Documenti
                     E_RowArticolo += 1
                 Loop
 
-                If (intTipoDocumento = 12) Then val = val * -1
+                If (intTipoDocumento = eTipoDoc.notediAccredito) Then val = val * -1
                 ' The per-article sum goes into its own text box, separate from the other two
                 ' totals.
                 Me.txtCalcTotProvvFissaAdOgniArt.Text = FormatNumber(val, SQL_intNumDecTotDoc)

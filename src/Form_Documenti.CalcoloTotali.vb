@@ -36,7 +36,7 @@ Partial Public Class Form_Documenti
             ' A document of type 1 with invoice type "VISIONE" that is being registered ticks
             ' Col_InVisione on every row whose article id is neither 0 nor 99. Rows with those two
             ' ids, and all rows in other documents, are left as they are.
-            If Registra And intTipoDocumento = 1 And strTipoFatt = "VISIONE" Then
+            If Registra And intTipoDocumento = eTipoDoc.Ddt And strTipoFatt = "VISIONE" Then
                 If idArticolo <> 0 And idArticolo <> 99 Then
                     dgDettagli("Col_InVisione", numRiga).Value = True
                 End If
@@ -168,7 +168,7 @@ Partial Public Class Form_Documenti
 
             'Calcolo quantita da consegnare se vengo dal pulsante 'aggiorna consegne'
 
-            If intTipoDocumento = 4 Or intTipoDocumento = 5 Then
+            If intTipoDocumento = eTipoDoc.OrdineAlFornitore Or intTipoDocumento = eTipoDoc.OrdiniCliente Then
                 ' Only document types 4 and 5 get a remaining quantity, worked out as ordered
                 ' minus delivered. Example: 10 ordered with 4 delivered leaves 6. More delivered
                 ' than ordered gives a negative value.

@@ -229,15 +229,15 @@ Partial Public Class Form_Documenti
 
         Select Case intTipoDocumento
 
-            Case 1, 2, 14
+            Case eTipoDoc.Ddt, eTipoDoc.Fatture, eTipoDoc.DocumentoDiTrasportoFornitore
                 Select Case intTipoDocumento
-                    Case 1
+                    Case eTipoDoc.Ddt
                         Scrivi_AggiornaInSkTrasporto()
-                    Case 2
+                    Case eTipoDoc.Fatture
                         If strTipoFatt = "FACC" Then
                             Scrivi_AggiornaInSkTrasporto()
                         End If
-                    Case 14
+                    Case eTipoDoc.DocumentoDiTrasportoFornitore
                         Scrivi_AggiornaInSkTrasporto()
 
                 End Select

@@ -311,7 +311,7 @@ Partial Public Class Form_Documenti
 
                 Select Case intTipoDocumento
 
-                Case 1, 2, 7, 8, 12, 14
+                Case eTipoDoc.Ddt, eTipoDoc.Fatture, eTipoDoc.FatturaProforma, eTipoDoc.VenditaDiretta, eTipoDoc.notediAccredito, eTipoDoc.DocumentoDiTrasportoFornitore
                     bolScarica = DbBoolean(dtr.Item("Scarica"))
 
                 End Select

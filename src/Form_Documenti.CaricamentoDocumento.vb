@@ -73,7 +73,7 @@ Partial Public Class Form_Documenti
             ' This choice depends only on intTipoDocumento. The DocEmesso block that follows sets
             ' both print options visible in every branch and rewrites chkFattEmessa, so only the
             ' visibility of lblFatturaEmessa and BtnFatturaEmessa is really decided here.
-            If intTipoDocumento = 2 Or intTipoDocumento = 12 Or intTipoDocumento = 9 Or intTipoDocumento = 7 Or intTipoDocumento = 8 Then
+            If intTipoDocumento = eTipoDoc.Fatture Or intTipoDocumento = eTipoDoc.notediAccredito Or intTipoDocumento = eTipoDoc.RicevuteFiscale Or intTipoDocumento = eTipoDoc.FatturaProforma Or intTipoDocumento = eTipoDoc.VenditaDiretta Then
                 ' Le fatture o note di accredito saldate possono essere modificate se non sono partite chiuse
 
                 opzStampaPagamentiAggiornati.Visible = True
@@ -120,7 +120,7 @@ Partial Public Class Form_Documenti
             If dtrTabelle("IDAnagrafica") Is DBNull.Value OrElse dtrTabelle("IDAnagrafica") = 0 Then
                 intIDCliente = 0
                 txtNomInModifica.Text = Nothing
-                If intTipoDocumento = 8 Then
+                If intTipoDocumento = eTipoDoc.VenditaDiretta Then
                     ' Carica anagrafica del cliente Generico x default per Vendita al BArCode
                     Call ImpostaXClienteGenerico()
                 Else
@@ -146,7 +146,7 @@ Partial Public Class Form_Documenti
 
             '             Carica i listini
             '20-08-2013
-            If intTipoDocumento = 2 Then
+            If intTipoDocumento = eTipoDoc.Fatture Then
                 ' For type 2, a company setting can impose a default price list that overrides the
                 ' customer's list. Otherwise, and for other types, the customer's list is used,
                 ' falling back to list 1 when ListinoCliente returns 0 or there is no customer.
@@ -165,7 +165,7 @@ Partial Public Class Form_Documenti
                         cmbListino.SelectedValue = 1
                     End If
                 End If
-            ElseIf intTipoDocumento = 8 Then
+            ElseIf intTipoDocumento = eTipoDoc.VenditaDiretta Then
                 If intIDCliente <> 0 Then
                     If ListinoCliente(intIDCliente) = 0 Then
                         cmbListino.SelectedValue = 1
@@ -242,7 +242,7 @@ Partial Public Class Form_Documenti
             End If
 
             '19-06-2018 IvaSospesa da import/export
-            If intTipoDocumento = 2 Or intTipoDocumento = 12 Then
+            If intTipoDocumento = eTipoDoc.Fatture Or intTipoDocumento = eTipoDoc.notediAccredito Then
                 opzIvaSospesa.Visible = True
                 If dtrTabelle("IvaSospesa") Is DBNull.Value Then
                     opzIvaSospesa.Checked = False
@@ -477,7 +477,7 @@ Partial Public Class Form_Documenti
             Select Case intTipoDocumento
                 ' Transport data is loaded only for types 1, 2 and 14. For other types the
                 ' transport controls keep their current contents.
-                Case 1, 2, 14
+                Case eTipoDoc.Ddt, eTipoDoc.Fatture, eTipoDoc.DocumentoDiTrasportoFornitore
 
                     If dtrTabelle("OraTrasporto") Is DBNull.Value Then
                         txtOraTrasporto.Text = Nothing

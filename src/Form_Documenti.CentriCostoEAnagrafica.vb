@@ -73,7 +73,7 @@ Partial Public Class Form_Documenti
         Dim intAnag As Integer = txtIDAnagrafica.Text
         ' Documents of type 14 or 4 belong to suppliers and open the supplier editor. All other
         ' types open the customer editor, with the same ID in both cases.
-        If intTipoDocumento = 14 Or intTipoDocumento = 4 Then
+        If intTipoDocumento = eTipoDoc.DocumentoDiTrasportoFornitore Or intTipoDocumento = eTipoDoc.OrdineAlFornitore Then
             AperturaForm.ModificaFornitoreInDocumento(Me, intAnag)
         Else
             AperturaForm.ModificaClienteInDocumento(Me, intAnag)
@@ -170,7 +170,7 @@ Partial Public Class Form_Documenti
             strPEC = ds.Tables(0).Rows(nn)("PEC").ToString
             ' Suspended VAT is read only for types 2 and 12, and DBNull counts as False. For every
             ' other type both sides are False, so this field can never report a change.
-            If intTipoDocumento = 2 Or intTipoDocumento = 12 Then
+            If intTipoDocumento = eTipoDoc.Fatture Or intTipoDocumento = eTipoDoc.notediAccredito Then
                 If ds.Tables(0).Rows(nn)("IvaSospesa") Is DBNull.Value Then
                     BoolIvaSospesa = False
                 Else
@@ -205,7 +205,7 @@ Partial Public Class Form_Documenti
             strPIVA_Doc = dss.Tables(0).Rows(nn)("Piva").ToString
             strCodFisc_Doc = dss.Tables(0).Rows(nn)("CodiceFiscale").ToString
 
-            If intTipoDocumento = 2 Or intTipoDocumento = 12 Then
+            If intTipoDocumento = eTipoDoc.Fatture Or intTipoDocumento = eTipoDoc.notediAccredito Then
                 If dss.Tables(0).Rows(nn)("IvaSospesa") Is DBNull.Value Then
                     BoolIvaSospesa_Doc = False
                 Else
@@ -286,7 +286,7 @@ Partial Public Class Form_Documenti
             strNazione = ds.Tables(0).Rows(nn)("Nazione").ToString
             strPIVA = ds.Tables(0).Rows(nn)("Piva").ToString
             strCodFisc = ds.Tables(0).Rows(nn)("CodiceFiscale").ToString
-            If intTipoDocumento = 2 Or intTipoDocumento = 12 Then
+            If intTipoDocumento = eTipoDoc.Fatture Or intTipoDocumento = eTipoDoc.notediAccredito Then
                 If ds.Tables(0).Rows(nn)("IvaSospesa") Is DBNull.Value Then
                     BoolIvaSospesa = False
                 Else

@@ -95,7 +95,7 @@ Partial Public Class Form_Documenti
                 ' The suspended-VAT option applies only to document types 2 and 12. For those
                 ' types a non-null IvaSospesa shows the box and checks it from the column. The
                 ' split-payment label then follows the box's state.
-                If intTipoDocumento = 2 Or intTipoDocumento = 12 Then
+                If intTipoDocumento = eTipoDoc.Fatture Or intTipoDocumento = eTipoDoc.notediAccredito Then
                     If dsAnagrafica.Tables(0).Rows(y)("IvaSospesa") Is DBNull.Value Then
                         opzIvaSospesa.Visible = False
                         opzIvaSospesa.Checked = False
@@ -571,7 +571,7 @@ Partial Public Class Form_Documenti
 
             ' Type 14 opens the selector with price list 0 and customer 0, so no customer or list
             ' data is passed.
-            If intTipoDocumento = 14 Then
+            If intTipoDocumento = eTipoDoc.DocumentoDiTrasportoFornitore Then
                 AperturaForm.visArtInSelArt(Me, intTipoDocumento, opzInsPrzIvato.Checked, 0, Nothing, Nothing, 0)
             Else
                 Dim intIDAnag As Integer

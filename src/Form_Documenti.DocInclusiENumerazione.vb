@@ -197,7 +197,7 @@ Partial Public Class Form_Documenti
 
                 strIDFornitoreDiRiferimento = SafeStr(ds.Tables(0).Rows(intScorrimento)("IdFornitoreRiferimento"))
 
-                If intIDTipoDocIncluso = 4 OrElse intIDTipoDocIncluso = 5 Then
+                If intIDTipoDocIncluso = eTipoDoc.OrdineAlFornitore OrElse intIDTipoDocIncluso = eTipoDoc.OrdiniCliente Then
 
                     AggiornaDettagliQtaInDocInclusi(
                     intIDDocIncluso,
@@ -240,7 +240,7 @@ Partial Public Class Form_Documenti
                     )
 
                         ' Qui eventuale solo ordini che chiudono
-                        If intIDTipoDocInclusoGrid = 4 OrElse intIDTipoDocInclusoGrid = 5 Then
+                        If intIDTipoDocInclusoGrid = eTipoDoc.OrdineAlFornitore OrElse intIDTipoDocInclusoGrid = eTipoDoc.OrdiniCliente Then
 
                             If ModuloFunzioniVarie2.SQL_SommaQtaDaConsegnare(intIDDocInclusoGrid) <= 0 Then
                                 Using cn As New SqlConnection(DB_connessione.GetConnectionString())

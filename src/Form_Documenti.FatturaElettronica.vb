@@ -172,7 +172,7 @@ Partial Public Class Form_Documenti
                 ' For every document type except 4, when the minimum-markup option is ticked, the
                 ' net price cell turns red if VerificaPercentualeRicaricoMinimoInCella returns
                 ' True for the row, and white otherwise.
-                If intTipoDocumento <> 4 Then
+                If intTipoDocumento <> eTipoDoc.OrdineAlFornitore Then
                     If _VisStatoCheckBox("opzPercRicaricoMinimo", "") = True Then
                         Dim bolCriterioPercMinimoSupSuPrzCCAcq As Boolean = VerificaPercentualeRicaricoMinimoInCella(intNRow)
                         If bolCriterioPercMinimoSupSuPrzCCAcq = True Then
@@ -212,7 +212,7 @@ Partial Public Class Form_Documenti
 
                 ' This is the same minimum-markup check as the net price branch, but it colours
                 ' the VAT-inclusive price cell instead.
-                If intTipoDocumento <> 4 Then
+                If intTipoDocumento <> eTipoDoc.OrdineAlFornitore Then
                     If _VisStatoCheckBox("opzPercRicaricoMinimo", "") = True Then
                         Dim bolCriterioPercMinimoSupSuPrzCCAcq As Boolean = VerificaPercentualeRicaricoMinimoInCella(intNRow)
                         If bolCriterioPercMinimoSupSuPrzCCAcq = True Then
@@ -411,7 +411,7 @@ Partial Public Class Form_Documenti
         ' VAT-inclusive price entry is on, and the "don't show again" box for this form is
         ' unticked. In that case the result is whatever _SalvaDocConPrzIvati holds after the
         ' confirmation dialog closes.
-        If intTipoDocumento = 2 Or intTipoDocumento = 12 Then 'SE DOCUMENTO DI TIPO FATTURA O FATTURA PROFORMA
+        If intTipoDocumento = eTipoDoc.Fatture Or intTipoDocumento = eTipoDoc.notediAccredito Then 'SE DOCUMENTO DI TIPO FATTURA O FATTURA PROFORMA
             If opzInsPrzIvato.Checked = True Then ' se l'opzione di inserimento prezzi ivati è attiva
                 If _VisStatoCheckBox("chkNonVisMsgDocPrzIvati", Me.Name) = False Then ' se il messaggio non è stato disattivato allora lo mostro
 
@@ -696,13 +696,13 @@ Partial Public Class Form_Documenti
 
         'ricavo 'codifica tipo documento fattura PA
 
-        If intTipoDocumento = 2 Then
+        If intTipoDocumento = eTipoDoc.Fatture Then
             If strTipoFatt = "FIMM" Or strTipoFatt = "FACC" Then
                 GetCodificaFattPA("TD01")
             ElseIf strTipoFatt = "FNDA" Then
                 GetCodificaFattPA("TD05")
             End If
-        ElseIf intTipoDocumento = 12 Then
+        ElseIf intTipoDocumento = eTipoDoc.notediAccredito Then
             GetCodificaFattPA("TD04")
         End If
 
@@ -720,10 +720,10 @@ Partial Public Class Form_Documenti
         ' This runs only for types 2 and 12. For type 2 it also requires strTipoFatt to be FIMM,
         ' FACC or FNDA, the same invoice kinds that InizializzaSchedaFatturazioneElettronica maps
         ' to a document code.
-        If intTipoDocumento <> 2 And intTipoDocumento <> 12 Then Return
+        If intTipoDocumento <> eTipoDoc.Fatture And intTipoDocumento <> eTipoDoc.notediAccredito Then Return
 
         'solo se fattura va avanti
-        If intTipoDocumento = 2 Then
+        If intTipoDocumento = eTipoDoc.Fatture Then
             If strTipoFatt <> "FIMM" And strTipoFatt <> "FACC" And strTipoFatt <> "FNDA" Then Return
         End If
 

@@ -20,9 +20,9 @@ Partial Public Class Form_Documenti
     ''' </summary>
     Public Sub LeggiDatiInTabElencoFatturePA(intIDDocumento As Integer)
 
-        If intTipoDocumento <> 2 And intTipoDocumento <> 12 Then Exit Sub
+        If intTipoDocumento <> eTipoDoc.Fatture And intTipoDocumento <> eTipoDoc.notediAccredito Then Exit Sub
 
-        If intTipoDocumento = 2 Then
+        If intTipoDocumento = eTipoDoc.Fatture Then
             If strTipoFatt <> "FIMM" And strTipoFatt <> "FACC" And strTipoFatt <> "FNDA" Then Exit Sub
         End If
 
@@ -56,7 +56,7 @@ Partial Public Class Form_Documenti
 
                 ' With no stored code, the code is derived from the document: type 2 with FIMM or
                 ' FACC gives TD01, FNDA gives TD05, and type 12 gives TD04.
-                If intTipoDocumento = 2 Then
+                If intTipoDocumento = eTipoDoc.Fatture Then
                     If strTipoFatt = "FIMM" Or strTipoFatt = "FACC" Then
                         txtCodificaTipoDoc_FattPA.Text = "TD01"
                         txtDescrizioneDoc_FattPA.Text = "fattura"
@@ -65,7 +65,7 @@ Partial Public Class Form_Documenti
                         txtDescrizioneDoc_FattPA.Text = "nota di debito"
                     End If
 
-                ElseIf intTipoDocumento = 12 Then
+                ElseIf intTipoDocumento = eTipoDoc.notediAccredito Then
                     txtCodificaTipoDoc_FattPA.Text = "TD04"
                     txtDescrizioneDoc_FattPA.Text = "nota di credito"
                 End If
@@ -198,7 +198,7 @@ Partial Public Class Form_Documenti
 
         Dim Collx As New Collection
 
-        If intTipoDocumento <> 2 And intTipoDocumento <> 8 Then Return Collx
+        If intTipoDocumento <> eTipoDoc.Fatture And intTipoDocumento <> eTipoDoc.VenditaDiretta Then Return Collx
 
         If dgDettagli.RowCount = 0 Then Return Collx
 
@@ -472,7 +472,7 @@ Partial Public Class Form_Documenti
             numDDTAcquisto = ""
 
 
-            If idTIPODOC = 1 Then
+            If idTIPODOC = eTipoDoc.Ddt Then
                 ' Document ID, type, owner and both transport document numbers are passed as
                 ' properties before the form is shown modally.
                 Dim FormWMS As New frmMovimWMS With {

@@ -54,7 +54,7 @@ Partial Public Class Form_Documenti
             Select Case intTipoDocumento
                 ' Only these document types get instalments; for any other value the grid is left
                 ' exactly as it was.
-                Case 2, 7, 8, 9, 12
+                Case eTipoDoc.Fatture, eTipoDoc.FatturaProforma, eTipoDoc.VenditaDiretta, eTipoDoc.RicevuteFiscale, eTipoDoc.notediAccredito
                 Case Else
                     Exit Sub
             End Select
@@ -433,10 +433,10 @@ Partial Public Class Form_Documenti
             Select Case intTipoDocumento
                 ' Same type list that InserisciRateInCollection accepts; all of these but 12 are
                 ' incoming, 12 is outgoing, and any other type defaults to incoming.
-                Case 2, 7, 8, 9
+                Case eTipoDoc.Fatture, eTipoDoc.FatturaProforma, eTipoDoc.VenditaDiretta, eTipoDoc.RicevuteFiscale
                     opzEntrata = True
                     opzUscita = False
-                Case 12
+                Case eTipoDoc.notediAccredito
                     opzEntrata = False
                     opzUscita = True
                 Case Else

@@ -232,7 +232,7 @@ Partial Public Class Form_Documenti
 
             ' Any included type other than 4 or 5, including 1, takes the Quantità column.
             Dim decQta As Decimal
-            If intIDTipoDocIncluso = 4 Or intIDTipoDocIncluso = 5 Then
+            If intIDTipoDocIncluso = eTipoDoc.OrdineAlFornitore Or intIDTipoDocIncluso = eTipoDoc.OrdiniCliente Then
                 ' se il documento incluso è un ORDINE, figura la qta da consegnare in dettaglio
                 decQta = DSDettagli.Tables(0).Rows(i).Item("QtaDaConsegnare")
             Else
@@ -397,11 +397,11 @@ Partial Public Class Form_Documenti
             intIDDocOrigineOrdine = 0
             intIDDocOrigineDDT = 0
             If bitDuplicazioneDoc = False Then
-                If intIDTipoDocIncluso = 5 Then ' verifica se doc incluso è un ORDINE
+                If intIDTipoDocIncluso = eTipoDoc.OrdiniCliente Then ' verifica se doc incluso è un ORDINE
 
                     intIDDocOrigineOrdine = intIDDocIncluso
                     intIDDocOrigineDDT = 0
-                ElseIf intIDTipoDocIncluso = 1 Then ' verifica se doc incluso è un DDT
+                ElseIf intIDTipoDocIncluso = eTipoDoc.Ddt Then ' verifica se doc incluso è un DDT
 
                     ' Including a DDT keeps the order link stored on its row, so the chain reaches
                     ' back to the order. For example, including DDT 120 whose row came from order
@@ -619,7 +619,7 @@ Partial Public Class Form_Documenti
         ' and strTipoFatt is not "FNDA", GetCodificaFattPA is called once with "TD24".
         ' RicalcolaSaldoPagamenti and DestinazioneDocInclusi run in any case, even when the table
         ' was empty; DestinazioneDocInclusi receives the included document's ID.
-        If intIDTipoDocIncluso = 1 And intTipoDocumento = 2 Then
+        If intIDTipoDocIncluso = eTipoDoc.Ddt And intTipoDocumento = eTipoDoc.Fatture Then
             'FATTURA 04/02/2019
             If Not strTipoFatt = "FNDA" Then
                 GetCodificaFattPA("TD24")

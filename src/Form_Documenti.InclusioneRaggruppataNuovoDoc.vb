@@ -98,7 +98,7 @@ Partial Public Class Form_Documenti
             ' Orders (type 4 supplier order, type 5 customer order) carry the quantity still to be
             ' delivered, so only that remainder is copied. Every other source type copies the full
             ' Quantità.
-            If intIDTipoDocIncluso = 4 Or intIDTipoDocIncluso = 5 Then
+            If intIDTipoDocIncluso = eTipoDoc.OrdineAlFornitore Or intIDTipoDocIncluso = eTipoDoc.OrdiniCliente Then
                 dblQuantità = DSDettagli.Tables(0).Rows(CurRow).Item("QtaDaConsegnare")
             Else
                 dblQuantità = DSDettagli.Tables(0).Rows(CurRow).Item("Quantità")
@@ -236,10 +236,10 @@ Partial Public Class Form_Documenti
             ' intIDOrdine and intIDDDT are declared outside the loop and assigned only for types 5
             ' and 1, so for any other included type both stay 0 on every row. For a DDT, each row
             ' takes its order link from its own IDOrigineOrdine value.
-            If intIDTipoDocIncluso = 5 Then
+            If intIDTipoDocIncluso = eTipoDoc.OrdiniCliente Then
                 intIDOrdine = intIDDocIncluso
                 intIDDDT = 0
-            ElseIf intIDTipoDocIncluso = 1 Then
+            ElseIf intIDTipoDocIncluso = eTipoDoc.Ddt Then
                 intIDDDT = intIDDocIncluso
                 If DSDettagli.Tables(0).Rows(CurRow).Item("IDOrigineOrdine") Is System.DBNull.Value Then
                     intIDOrdine = 0
@@ -437,7 +437,7 @@ Partial Public Class Form_Documenti
 
         ' The e-invoice document code is set to "TD24" only when DDT rows are included into an
         ' invoice (type 2) whose kind is not "FNDA". It runs once, after all rows are added.
-        If intIDTipoDocIncluso = 1 And intTipoDocumento = 2 Then
+        If intIDTipoDocIncluso = eTipoDoc.Ddt And intTipoDocumento = eTipoDoc.Fatture Then
             If strTipoFatt <> "FNDA" Then
                 GetCodificaFattPA("TD24")
             End If
@@ -578,7 +578,7 @@ Partial Public Class Form_Documenti
     ''' text must be non-empty and not "0"; otherwise a message is shown and False is returned.
     ''' </summary>
     Function VerificaInserimentoNominativo() As Boolean
-        If intTipoDocumento <> 8 Then
+        If intTipoDocumento <> eTipoDoc.VenditaDiretta Then
             If VerificaLunghezzaNulla.Len2(txtIDAnagrafica.Text) = 0 Or (txtIDAnagrafica.Text = "0") Then
                 MessageBoxAutoClose.Show("Selezionare un Nominativo dall'Archivio!", "attenzione")
                 Return False
@@ -674,12 +674,12 @@ Partial Public Class Form_Documenti
         ' The stored original date is cleared so the new document carries none.
         _DataDocumentoOriginale = Nothing
         Select Case intTipoDocumento
-            Case 1 'DDT
+            Case eTipoDoc.Ddt 'DDT
                 PulisciSkTrasporto()
                 Me.opzStampaSchedaTrasporto.Checked = False
                 AbilitaDisabilitaSkrasporti()
                 panStatoDoc.Visible = False
-            Case 2 'fatture
+            Case eTipoDoc.Fatture 'fatture
 
                 ' Among invoices, only the "FACC" kind also clears the transport sheet and resets
                 ' its controls, as a DDT does.
@@ -701,17 +701,17 @@ Partial Public Class Form_Documenti
 
                 InizializzaSchedaFatturazioneElettronica()
 
-            Case 12
+            Case eTipoDoc.notediAccredito
 
                 InizializzaSchedaFatturazioneElettronica()
 
-            Case 4 'Ordine a fonitore
+            Case eTipoDoc.OrdineAlFornitore 'Ordine a fonitore
                 panStatoDoc.Visible = False
-            Case 5 'Ordine Cliente
+            Case eTipoDoc.OrdiniCliente 'Ordine Cliente
                 panStatoDoc.Visible = False
-            Case 6 'Offerta
+            Case eTipoDoc.Preventivi 'Offerta
                 panStatoDoc.Visible = False
-            Case 8 'scontrino
+            Case eTipoDoc.VenditaDiretta 'scontrino
                 Me.txtNomInModifica.Visible = True
 
         End Select
@@ -744,7 +744,7 @@ Partial Public Class Form_Documenti
 
         ' Receipts start with the generic customer and put focus on the barcode field; other types
         ' put focus on the customer name.
-        If intTipoDocumento = 8 Then
+        If intTipoDocumento = eTipoDoc.VenditaDiretta Then
             Me.ImpostaXClienteGenerico()
             txtBarcode.Focus()
         Else

@@ -172,7 +172,7 @@ Partial Public Class Form_Documenti
                         ' Only for document type 4 a non-zero QtàRiordino replaces the requested
                         ' quantity, for example a request for 1 with a reorder quantity of 12
                         ' inserts 12. A null or 0 value keeps the request.
-                        If Me.intTipoDocumento = 4 Then ' ordine fornitore.....
+                        If Me.intTipoDocumento = eTipoDoc.OrdineAlFornitore Then ' ordine fornitore.....
 
                             Dim M4QtaRiordino As Single = If(myReader("QtàRiordino") Is DBNull.Value, 0, CSng(myReader("QtàRiordino")))
 
@@ -229,7 +229,7 @@ Partial Public Class Form_Documenti
 
                         ' VALORIZZO IL CONTO
                         ' ========================
-                        If intTipoDocumento = 4 Then
+                        If intTipoDocumento = eTipoDoc.OrdineAlFornitore Then
                             ' carico il conto acquisto
                             If myReader("IDContoAcquisti") Is DBNull.Value Then
                                 ' For document type 4 the purchase account comes from the article;
@@ -620,7 +620,7 @@ Partial Public Class Form_Documenti
                             fm.valPrzListinoIvato = prz_vndita_uni_IVA_incl_Lis
                             fm.grpPrzListino.Text = "Prezzo listino: " & mlist
 
-                            If intTipoDocumento = 2 Then
+                            If intTipoDocumento = eTipoDoc.Fatture Then
                                 fm.chkRiportaDimensInDescrArt.Checked = False
                             End If
 

@@ -475,51 +475,51 @@ Partial Public Class Form_Documenti
             dgDettagli.Columns(nCol_PrzIvaEscl).Visible = False
             ' imposto visibile colonne per prezzi unit scontati ivati
             Select Case intTipoDocumento
-                Case 1 ' DDT
+                Case eTipoDoc.Ddt ' DDT
                     If _MostraColInDDT("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = False
                     End If
-                Case 2 ' Fatture
+                Case eTipoDoc.Fatture ' Fatture
                     If _MostraColInFattureV("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = False
                     End If
-                Case 7 ' FATTURE PROFORMA
+                Case eTipoDoc.FatturaProforma ' FATTURE PROFORMA
                     If _MostraColInFattProforma("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = False
                     End If
-                Case 4 ' ORDINI
+                Case eTipoDoc.OrdineAlFornitore ' ORDINI
                     If _MostraColInOrdineAcq("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = False
                     End If
 
-                Case 5 ' ORDINI VENDITA
+                Case eTipoDoc.OrdiniCliente ' ORDINI VENDITA
                     If _MostraColInOrdineV("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = False
                     End If
-                Case 6 ' PREVENTIVI
+                Case eTipoDoc.Preventivi ' PREVENTIVI
                     If _MostraColInPrev("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = False
                     End If
 
-                Case 8 ' Vendita al banco
+                Case eTipoDoc.VenditaDiretta ' Vendita al banco
                     If _MostraColInVBanco("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = False
                     End If
-                Case 9 ' SCONTRINO
+                Case eTipoDoc.RicevuteFiscale ' SCONTRINO
                     ' Receipts use the generic _MostraColonna lookup with document type "9"
                     ' instead of a type-specific helper.
                     If _MostraColonna("vis_PrzUnitScontato", "9") = True Then
@@ -527,13 +527,13 @@ Partial Public Class Form_Documenti
                     Else
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = False
                     End If
-                Case 12 ' Note Accredito
+                Case eTipoDoc.notediAccredito ' Note Accredito
                     If _MostraColInFattureNC("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = False
                     End If
-                Case 14 ' RESI DDT FORNITORE
+                Case eTipoDoc.DocumentoDiTrasportoFornitore ' RESI DDT FORNITORE
                     If _MostraColInDDTResoAFornitore("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScontIvato).Visible = True
                     Else
@@ -571,61 +571,61 @@ Partial Public Class Form_Documenti
             dgDettagli.Columns(nCol_PrzIvaEscl).Visible = True
             ' imposto visibile colonne per prezzi unit scontati senza iva
             Select Case intTipoDocumento
-                Case 1 ' DDT
+                Case eTipoDoc.Ddt ' DDT
                     If _MostraColInDDT("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScont).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScont).Visible = False
                     End If
-                Case 2 ' Fatture
+                Case eTipoDoc.Fatture ' Fatture
                     If _MostraColInFattureV("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScont).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScont).Visible = False
                     End If
-                Case 7 ' FATTURE PROFORMA
+                Case eTipoDoc.FatturaProforma ' FATTURE PROFORMA
                     If _MostraColInFattProforma("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScont).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScont).Visible = False
                     End If
-                Case 4 ' ORDINI
+                Case eTipoDoc.OrdineAlFornitore ' ORDINI
                     If _MostraColInOrdineAcq("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScont).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScont).Visible = False
                     End If
-                Case 5 ' ORDINI VENDITA
+                Case eTipoDoc.OrdiniCliente ' ORDINI VENDITA
                     If _MostraColInOrdineV("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScont).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScont).Visible = False
                     End If
-                Case 6 ' PREVENTIVI
+                Case eTipoDoc.Preventivi ' PREVENTIVI
                     If _MostraColInPrev("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScont).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScont).Visible = False
                     End If
-                Case 8 ' Vendita al banco
+                Case eTipoDoc.VenditaDiretta ' Vendita al banco
                     If _MostraColInVBanco("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScont).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScont).Visible = False
                     End If
-                Case 9 ' SCONTRINO
+                Case eTipoDoc.RicevuteFiscale ' SCONTRINO
                     If _MostraColonna("vis_PrzUnitScontato", "9") = True Then
                         dgDettagli.Columns(strColPrzUnitScont).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScont).Visible = False
                     End If
-                Case 12 ' Note Accredito
+                Case eTipoDoc.notediAccredito ' Note Accredito
                     If _MostraColInFattureNC("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScont).Visible = True
                     Else
                         dgDettagli.Columns(strColPrzUnitScont).Visible = False
                     End If
-                Case 14 ' RESI DDT FORNITORE
+                Case eTipoDoc.DocumentoDiTrasportoFornitore ' RESI DDT FORNITORE
                     If _MostraColInDDTResoAFornitore("vis_PrzUnitScontato") = True Then
                         dgDettagli.Columns(strColPrzUnitScont).Visible = True
                     Else

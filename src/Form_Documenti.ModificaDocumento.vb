@@ -57,7 +57,7 @@ Partial Public Class Form_Documenti
             ' Documents of type 12 are filtered on the Carica column of the detail rows, every
             ' other type on Scarica. The column name is concatenated into the WHERE clause, so it
             ' must stay one of these fixed literals.
-            If intTipoDocumento = 12 Then
+            If intTipoDocumento = eTipoDoc.notediAccredito Then
                 strCampoMovimento = "D.Carica"
             Else
                 strCampoMovimento = "D.Scarica"
@@ -231,7 +231,7 @@ Partial Public Class Form_Documenti
                 ' Only for document types 1 and 2, and only when the date changed, the user may
                 ' align the transport start date. The control is read later, so the choice takes
                 ' effect in this same save.
-                If intTipoDocumento = 1 OrElse intTipoDocumento = 2 Then
+                If intTipoDocumento = eTipoDoc.Ddt OrElse intTipoDocumento = eTipoDoc.Fatture Then
                     If MessageBox.Show("È stata modificata la data del documento." & vbCrLf &
                            "Si desidera aggiornare anche la data di trasporto?", "Modifica data documento",
                            MessageBoxButtons.YesNo,
@@ -451,7 +451,7 @@ Partial Public Class Form_Documenti
             End If
 
             ' For type 12 the revenue figures are discarded and saved as 0.
-            If intTipoDocumento = 12 Then 'Modifica del 14/06/2017
+            If intTipoDocumento = eTipoDoc.notediAccredito Then 'Modifica del 14/06/2017
                 TotalePrevRicavo = Nothing
                 TotaleVenduto = Nothing
                 TotalePercRicavo = Nothing
@@ -607,7 +607,7 @@ Partial Public Class Form_Documenti
             ' date read at the start.
             Select Case intTipoDocumento
 
-                Case 2, 8, 9, 12
+                Case eTipoDoc.Fatture, eTipoDoc.VenditaDiretta, eTipoDoc.RicevuteFiscale, eTipoDoc.notediAccredito
                     SQL_EliminaPagamento("AND IDDocumento = " & intIDDoc & " AND TipoDocumento = " & intTipoDocumento & "")
                     ModSQL_AggDocumenti.SQL_EliminaInPrimaNotaContabile(intIDDoc, intTipoDocumento)
                     ScriviNeiPagamenti(intIDDoc, strDescrizioneDocumento)

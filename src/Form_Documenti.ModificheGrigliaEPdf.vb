@@ -101,17 +101,17 @@ Partial Public Class Form_Documenti
         ' fourth argument. Types 3, 10, 11 and 13, and any value not listed, call nothing, so no
         ' PDF is produced for them.
         Select Case intTipoDocumento
-            Case 1, 14 : AperturaForm.visRegDocPDF(Me, intTipoDocumento, intID, "", "", "", tmpStampaPrzIvato, myColletion, int_opz_datalotto, bitInviaEmailDopoPdf, False)
-            Case 2 : AperturaForm.visRegDocPDF(Me, intTipoDocumento, intID, strTipoFatt, "", "", tmpStampaPrzIvato, myColletion, int_opz_datalotto, bitInviaEmailDopoPdf, False)
-            Case 7 : AperturaForm.visRegDocPDF(Me, intTipoDocumento, intID, "", "", "", tmpStampaPrzIvato, myColletion, int_opz_datalotto, bitInviaEmailDopoPdf, False)
-            Case 9 : AperturaForm.visRegDocPDF(Me, intTipoDocumento, intID, "", "", "", tmpStampaPrzIvato, myColletion, int_opz_datalotto, bitInviaEmailDopoPdf, False)
-            Case 4 : AperturaForm.visRegDocPDF(Me, intTipoDocumento, intID, "", "", "", tmpStampaPrzIvato, myColletion, int_opz_datalotto, bitInviaEmailDopoPdf, False)
-            Case 5 : AperturaForm.visRegDocPDF(Me, intTipoDocumento, intID, "", "", "", tmpStampaPrzIvato, myColletion, int_opz_datalotto, bitInviaEmailDopoPdf, False)
-            Case 6  ''' REGISTRAZIONI CARICO/SCARICO MAGAZZINO
+            Case eTipoDoc.Ddt, eTipoDoc.DocumentoDiTrasportoFornitore : AperturaForm.visRegDocPDF(Me, intTipoDocumento, intID, "", "", "", tmpStampaPrzIvato, myColletion, int_opz_datalotto, bitInviaEmailDopoPdf, False)
+            Case eTipoDoc.Fatture : AperturaForm.visRegDocPDF(Me, intTipoDocumento, intID, strTipoFatt, "", "", tmpStampaPrzIvato, myColletion, int_opz_datalotto, bitInviaEmailDopoPdf, False)
+            Case eTipoDoc.FatturaProforma : AperturaForm.visRegDocPDF(Me, intTipoDocumento, intID, "", "", "", tmpStampaPrzIvato, myColletion, int_opz_datalotto, bitInviaEmailDopoPdf, False)
+            Case eTipoDoc.RicevuteFiscale : AperturaForm.visRegDocPDF(Me, intTipoDocumento, intID, "", "", "", tmpStampaPrzIvato, myColletion, int_opz_datalotto, bitInviaEmailDopoPdf, False)
+            Case eTipoDoc.OrdineAlFornitore : AperturaForm.visRegDocPDF(Me, intTipoDocumento, intID, "", "", "", tmpStampaPrzIvato, myColletion, int_opz_datalotto, bitInviaEmailDopoPdf, False)
+            Case eTipoDoc.OrdiniCliente : AperturaForm.visRegDocPDF(Me, intTipoDocumento, intID, "", "", "", tmpStampaPrzIvato, myColletion, int_opz_datalotto, bitInviaEmailDopoPdf, False)
+            Case eTipoDoc.Preventivi  ''' REGISTRAZIONI CARICO/SCARICO MAGAZZINO
                 AperturaForm.visRegDocPDF(Me, intTipoDocumento, intID, "", "", "", tmpStampaPrzIvato, myColletion, int_opz_datalotto, bitInviaEmailDopoPdf, False)
-            Case 12  ''' REGISTRAZIONI CARICO/SCARICO MAGAZZINO
+            Case eTipoDoc.notediAccredito  ''' REGISTRAZIONI CARICO/SCARICO MAGAZZINO
                 AperturaForm.visRegDocPDF(Me, intTipoDocumento, intID, "", "", "", tmpStampaPrzIvato, myColletion, int_opz_datalotto, bitInviaEmailDopoPdf, False)
-            Case 8  ''' fatture b
+            Case eTipoDoc.VenditaDiretta  ''' fatture b
                 AperturaForm.visRegDocPDF(Me, intTipoDocumento, intID, "", "", "", tmpStampaPrzIvato, myColletion, int_opz_datalotto, bitInviaEmailDopoPdf, False)
             Case 3, 10, 11, 13
         End Select

@@ -18,7 +18,7 @@ Partial Public Class Form_Documenti
         txtIDAnagrafica.Text = 0
         txtNomInModifica.Text = Nothing
 
-        If intTipoDocumento = 2 Then
+        If intTipoDocumento = eTipoDoc.Fatture Then
             'se sto facendo una fattura a un CLIENTE
             If _AttivaListinoPrefefInFattura() = True Then
                 Dim idListinoPred As Integer = _IDListinoPredefInFatt()
@@ -26,7 +26,7 @@ Partial Public Class Form_Documenti
             Else
                 cmbListino.SelectedValue = 1 'listino al dettaglio
             End If
-        ElseIf intTipoDocumento = 8 Then
+        ElseIf intTipoDocumento = eTipoDoc.VenditaDiretta Then
             'se sto facendo un documento di vendita banco
             If intIDCliente <> 0 Then
                 cmbListino.SelectedValue = 1 'listino al dettaglio
@@ -422,7 +422,7 @@ Partial Public Class Form_Documenti
 
                             CountLotti = ContaNumLottiSeriali(serialeLotto, 3, 0, CStr(objdataScadenzaLetto.Value), intIDDocumento)
 
-                            If intTipoDocumento = 2 Then
+                            If intTipoDocumento = eTipoDoc.Fatture Then
                                 'se sto facendo una fattura NON SERVE CONTROLLARE SE LO STESSO SERIALE ESISTEVA GIA IN UN DOC>ENTRÀ IN COUNT
 
                                 CountLotti = 1

@@ -520,11 +520,11 @@ Partial Public Class Form_Documenti
             ' ScaricaMagazz True gives CaricaMagazz True and AskTipoDocumento False. For type 14,
             ' VetturaLibera is True and AskTipoDocumento takes the flag. Every other type behaves
             ' like 14 but with VetturaLibera False.
-            If intTipoDocumento = 12 Then 'carico
+            If intTipoDocumento = eTipoDoc.notediAccredito Then 'carico
                 VetturaLibera = False
                 CaricaMagazz = ScaricaMagazz
                 AskTipoDocumento = False
-            ElseIf intTipoDocumento = 14 Then
+            ElseIf intTipoDocumento = eTipoDoc.DocumentoDiTrasportoFornitore Then
                 VetturaLibera = True
                 CaricaMagazz = False
                 AskTipoDocumento = ScaricaMagazz
@@ -605,7 +605,7 @@ Partial Public Class Form_Documenti
                 ' Only type 12 loads stock, using the row quantity as it is. Every other type
                 ' unloads, and its quantity goes through the unit-of-measure conversion, so for
                 ' example 2 boxes can become a different number of base units.
-                If intTipoDocumento = 12 Then
+                If intTipoDocumento = eTipoDoc.notediAccredito Then
 
                     strscarCarico = "CARICO"
 
@@ -689,7 +689,7 @@ Partial Public Class Form_Documenti
                 End If
             End If
 
-            If intTipoDocumento = 5 Then
+            If intTipoDocumento = eTipoDoc.OrdiniCliente Then
 
                 If IDArticolo <> 0 Then
                     intIDArticoloTemp.Add(IDArticolo)
@@ -707,7 +707,7 @@ Partial Public Class Form_Documenti
 
         ' One movement type for the whole document, using the same rule as in the loop: only type
         ' 12 counts as a load.
-        If intTipoDocumento = 12 Then 'carico
+        If intTipoDocumento = eTipoDoc.notediAccredito Then 'carico
             strTipomovim = "CARICO"
         Else
             strTipomovim = "SCARICO"
@@ -741,7 +741,7 @@ Partial Public Class Form_Documenti
         ' levels.
         SQL_AggiornaaZeroArticoliConQtaNegativa()
 
-        If intTipoDocumento = 5 Then
+        If intTipoDocumento = eTipoDoc.OrdiniCliente Then
 
             ' Committed quantities are recomputed only for type 5 documents and only for the
             ' articles collected in the loop.

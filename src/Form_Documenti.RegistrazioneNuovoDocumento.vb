@@ -240,7 +240,7 @@ Partial Public Class Form_Documenti
             End If
             ' For type 12, revenue, sold total and margin are always saved as 0, while cost is
             ' kept.
-            If intTipoDocumento = 12 Then
+            If intTipoDocumento = eTipoDoc.notediAccredito Then
                 dblTotRicavo = 0
                 dblTotVenduto = 0
                 dblTotPercRIcavo = 0
@@ -402,7 +402,7 @@ Partial Public Class Form_Documenti
             ' types go straight to commissions.
             Select Case intTipoDocumento
 
-                Case 2, 8, 9, 12 'pagamenti 2 = fatture
+                Case eTipoDoc.Fatture, eTipoDoc.VenditaDiretta, eTipoDoc.RicevuteFiscale, eTipoDoc.notediAccredito 'pagamenti 2 = fatture
                     ScriviNeiPagamenti(intIDDocumento, strDescrizioneDocumento)
                     ' Runs after the payments are written, using the net amount and the date read
                     ' at the start.

@@ -433,7 +433,7 @@ Partial Public Class Form_Documenti
 
         ' Document type code 4 skips the markup check. For other types the check runs only when
         ' the opzPercRicaricoMinimo option is ticked.
-        If intTipoDocumento <> 4 Then
+        If intTipoDocumento <> eTipoDoc.OrdineAlFornitore Then
             If _VisStatoCheckBox("opzPercRicaricoMinimo", "") Then
                 If VerificaPercentualeRicaricoMinimoInDoc() Then
                     ' A True result from VerificaPercentualeRicaricoMinimoInDoc brings up the
@@ -592,10 +592,10 @@ Partial Public Class Form_Documenti
             'Spostato qua sennò non concedeva piu inserimenti di OR o PR senza vettorie
             InserisciOk = 0
             ' verifico che la tipologia del documento sia diversa da vendita
-            If intTipoDocumento <> 1 _
-            And intTipoDocumento <> 2 _
-            And intTipoDocumento <> 5 _
-            And intTipoDocumento <> 8 Then
+            If intTipoDocumento <> eTipoDoc.Ddt _
+            And intTipoDocumento <> eTipoDoc.Fatture _
+            And intTipoDocumento <> eTipoDoc.OrdiniCliente _
+            And intTipoDocumento <> eTipoDoc.VenditaDiretta Then
                 InserisciOk = 1
                 Return True
             End If

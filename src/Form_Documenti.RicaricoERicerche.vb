@@ -166,7 +166,7 @@ Partial Public Class Form_Documenti
     ''' code VISIONE and hides it for any other cause. A cause ID of 0 leaves the column as it was.
     ''' </summary>
     Private Sub cmbCausale_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cmbCausale.SelectionChangeCommitted
-        If intTipoDocumento = 1 Then
+        If intTipoDocumento = eTipoDoc.Ddt Then
             Dim intIDCausale As Integer
             intIDCausale = cmbCausale.SelectedValue
             If intIDCausale = 0 Then
@@ -346,7 +346,7 @@ Partial Public Class Form_Documenti
     ''' its default payments.
     ''' </summary>
     Private Sub lblRegNuovo_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lblRegNuovo.LinkClicked
-        If intTipoDocumento = 14 Or intTipoDocumento = 4 Then
+        If intTipoDocumento = eTipoDoc.DocumentoDiTrasportoFornitore Or intTipoDocumento = eTipoDoc.OrdineAlFornitore Then
             AperturaForm.ApriRegRapidaNOminativo(Me, intTipoDocumento, 2, True, 0)  '--parametri passati (intTipoDoc,intTipoClienteFornitore,bitAperturaNuovo) 
         Else
             AperturaForm.ApriRegRapidaNOminativo(Me, intTipoDocumento, 1, True, 0)  '--parametri passati (intTipoDoc,intTipoClienteFornitore,bitAperturaNuovo) 
@@ -577,7 +577,7 @@ Partial Public Class Form_Documenti
             txtPrezzo.Text = FormatNumber(decPrz, SQL_intNumDecPrz)
             txtPrezzoIvato.Text = FormatNumber(decPrzIvato, SQL_intNumDecPrz)
             '--aggiorno quantità ordine con quella di riordino
-            If intTipoDocumento = 4 Then
+            If intTipoDocumento = eTipoDoc.OrdineAlFornitore Then
                 Dim intQtaRiordino As Integer = cl._sqlScalar_int("SELECT QtàRiordino FROM ARTICOLI WHERE IDArticolo = " & intIDArt & " ", Nothing)
                 ' A reorder quantity of zero keeps whatever quantity is already in txtQta.
                 If intQtaRiordino = 0 Then

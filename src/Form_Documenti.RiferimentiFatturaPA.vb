@@ -82,11 +82,11 @@ Partial Public Class Form_Documenti
 
         Select Case strTipoDoc
             Case Is = "Ordine di acquisto"
-                intIDTipoDoc = 5
+                intIDTipoDoc = eTipoDoc.OrdiniCliente
             Case Is = "Doc. di trasporto"
-                intIDTipoDoc = 1
+                intIDTipoDoc = eTipoDoc.Ddt
             Case Is = "Fattura collegata"
-                intIDTipoDoc = 2
+                intIDTipoDoc = eTipoDoc.Fatture
             ' Any other text, such as the "Contratto" entry that
             ' AbilitaDIsabilitaCaselleRIferimento still enables, maps to 0, and
             ' InsIn_dgDocInclusiFattPA then adds no row and gives no message.
@@ -122,7 +122,7 @@ Partial Public Class Form_Documenti
                                          ByVal PosizRigaInDettDoc As String,
                                          ByVal CodCommessa As String, ByVal codiceCup As String, ByVal codiceCig As String)
 
-        If intIDTipoDocIncluso <> 5 And intIDTipoDocIncluso <> 1 And intIDTipoDocIncluso <> 2 Then Exit Sub
+        If intIDTipoDocIncluso <> eTipoDoc.OrdiniCliente And intIDTipoDocIncluso <> eTipoDoc.Ddt And intIDTipoDocIncluso <> eTipoDoc.Fatture Then Exit Sub
         ' The row count is read before Rows.Add, so it is the index of the row that Add creates,
         ' and every cell below is written through that index.
         Dim index As Integer = dgDocInclusiFattPA.RowCount
@@ -145,7 +145,7 @@ Partial Public Class Form_Documenti
         dgDocInclusiFattPA.Item("PA_CodiceCIG", index).Value = codiceCig
 
         'Note per doc trasporto
-        If intIDTipoDocIncluso = 1 Then
+        If intIDTipoDocIncluso = eTipoDoc.Ddt Then
             ' For transport documents the item position, job code, CUP and CIG cells are greyed
             ' out and made read-only. This matches the input fields that
             ' AbilitaDIsabilitaCaselleRIferimento disables for "Doc. di trasporto".
@@ -347,11 +347,11 @@ Partial Public Class Form_Documenti
                 ' Only types 5, 1 and 2 get a label. InsIn_dgDocInclusiFattPA rejects every other
                 ' type, so such documents add no row.
                 Select Case intIDTipoDoc
-                    Case Is = 5
+                    Case Is = eTipoDoc.OrdiniCliente
                         strTipoDoc = "Ordine di acquisto"
-                    Case Is = 1
+                    Case Is = eTipoDoc.Ddt
                         strTipoDoc = "Doc. di trasporto"
-                    Case Is = 2
+                    Case Is = eTipoDoc.Fatture
                         strTipoDoc = "Fattura collegata"
                 End Select
 
@@ -370,11 +370,11 @@ Partial Public Class Form_Documenti
         intIDTipoDoc = cl._sqlScalar_int("SELECT TipoDocumento FROM TabDocumenti WHERE IDDocumento = " & intIDDocIncluso & "", Nothing)
         dataRifDoc = cl.sqlScalar_date("SELECT DataDocumento FROM TabDocumenti WHERE IDDocumento = " & intIDDocIncluso & "")
         Select Case intIDTipoDoc
-            Case Is = 5
+            Case Is = eTipoDoc.OrdiniCliente
                 strTipoDoc = "Ordine di acquisto"
-            Case Is = 1
+            Case Is = eTipoDoc.Ddt
                 strTipoDoc = "Doc. di trasporto"
-            Case Is = 2
+            Case Is = eTipoDoc.Fatture
                 strTipoDoc = "Fattura collegata"
         End Select
         InsIn_dgDocInclusiFattPA(0, intIDDocIncluso, intIDTipoDoc, strTipoDoc, strNumDoc, dataRifDoc, PosizRigaInDett, CodCommessa, CodiceCup, CodiceCig)
@@ -492,8 +492,8 @@ Partial Public Class Form_Documenti
     ''' always passed empty.
     ''' </summary>
     Private Sub RegistraInTabElencoFatturePA()
-        If intTipoDocumento <> 2 And intTipoDocumento <> 12 Then Exit Sub
-        If intTipoDocumento = 2 Then
+        If intTipoDocumento <> eTipoDoc.Fatture And intTipoDocumento <> eTipoDoc.notediAccredito Then Exit Sub
+        If intTipoDocumento = eTipoDoc.Fatture Then
             If strTipoFatt <> "FIMM" And strTipoFatt <> "FACC" And strTipoFatt <> "FNDA" Then Exit Sub
         End If
 

@@ -99,7 +99,7 @@ Partial Public Class Form_Documenti
             ' Document types 1, 4, 5, 6, 7 and 14 skip the whole instalment check and always go
             ' on.
             Select Case intTipoDocumento
-                Case 1, 4, 5, 6, 7, 14
+                Case eTipoDoc.Ddt, eTipoDoc.OrdineAlFornitore, eTipoDoc.OrdiniCliente, eTipoDoc.Preventivi, eTipoDoc.FatturaProforma, eTipoDoc.DocumentoDiTrasportoFornitore
                     Return True
             End Select
 
@@ -617,7 +617,7 @@ Partial Public Class Form_Documenti
 
         'GESTIONE CELLE DATASCADLOTTO E SERIALE ENTRO DETTAGLIO
 
-        If (intTipoDocumento = 4 Or intTipoDocumento = 5 Or intTipoDocumento = 6 Or intTipoDocumento = 7) Then
+        If (intTipoDocumento = eTipoDoc.OrdineAlFornitore Or intTipoDocumento = eTipoDoc.OrdiniCliente Or intTipoDocumento = eTipoDoc.Preventivi Or intTipoDocumento = eTipoDoc.FatturaProforma) Then
 
             verificaInsDataScadenzaLotto = True
 
@@ -637,7 +637,7 @@ Partial Public Class Form_Documenti
                         ' cell, and the comparison is case-sensitive.
                         If dgDettagli.Item(ncol_SerialeLotto, int).Value.ToString = "Lotto mancante" Then
 
-                            If (intTipoDocumento = 4 Or intTipoDocumento = 5 Or intTipoDocumento = 6 Or intTipoDocumento = 7) Then
+                            If (intTipoDocumento = eTipoDoc.OrdineAlFornitore Or intTipoDocumento = eTipoDoc.OrdiniCliente Or intTipoDocumento = eTipoDoc.Preventivi Or intTipoDocumento = eTipoDoc.FatturaProforma) Then
 
                                 verificaInsDataScadenzaLotto = True
                                 Exit Function
@@ -659,7 +659,7 @@ Partial Public Class Form_Documenti
 
                         ElseIf dgDettagli.Item(ncol_SerialeLotto, int).Value.ToString = "Seriale mancante" Then
 
-                            If (intTipoDocumento = 4 Or intTipoDocumento = 5 Or intTipoDocumento = 6 Or intTipoDocumento = 7) Then
+                            If (intTipoDocumento = eTipoDoc.OrdineAlFornitore Or intTipoDocumento = eTipoDoc.OrdiniCliente Or intTipoDocumento = eTipoDoc.Preventivi Or intTipoDocumento = eTipoDoc.FatturaProforma) Then
 
                                 verificaInsDataScadenzaLotto = True
                                 Exit Function

@@ -87,14 +87,14 @@ Partial Public Class Form_Documenti
                 ' and paid 100, plus an entry instalment of 400 with 400 residual, give paid 100
                 ' and instalment total 500. The due value set here is replaced right after the
                 ' Select by net minus paid, so on a net of 500 due becomes 400.
-                Case 2, 7, 8, 9
+                Case eTipoDoc.Fatture, eTipoDoc.FatturaProforma, eTipoDoc.VenditaDiretta, eTipoDoc.RicevuteFiscale
                     dblSaldatoNetto = dblVersatoDettSaldato - dblAddebitatoDettSaldato
                     dblDaSaldare = dblVersatoDettResiduo - dblAddebitatoDettResiduo
                     dblTotRate = dblVersatoDettLordo - dblAddebitatoDettLordo
 
                     Exit Select
 
-                Case 12
+                Case eTipoDoc.notediAccredito
 
                     ' Code 12 takes debits minus entries instead. With the same rows flagged as
                     ' debits, paid is again 100 and instalment total 500, while rows flagged as
@@ -175,7 +175,7 @@ Partial Public Class Form_Documenti
                 ' before.
                 Select Case intTipoDocumento
 
-                    Case 1, 2, 7, 8, 9, 12
+                    Case eTipoDoc.Ddt, eTipoDoc.Fatture, eTipoDoc.FatturaProforma, eTipoDoc.VenditaDiretta, eTipoDoc.RicevuteFiscale, eTipoDoc.notediAccredito
                         ' A zero or negative due amount counts as settled, so an overpayment also
                         ' counts (net 500, paid 520, due -20).
                         If dblDaSaldare <= 0D Then

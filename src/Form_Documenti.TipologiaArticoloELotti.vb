@@ -200,7 +200,7 @@ Partial Public Class Form_Documenti
         If intIDTipologiaArt = 2 Then 'serialenumerico
             'formvisualeserialenumerico
 
-            If intTipoDocumento = 1 Or intTipoDocumento = 2 Or intTipoDocumento = 12 Or intTipoDocumento = 9 Or intTipoDocumento = 5 Or intTipoDocumento = 14 Or intTipoDocumento = 8 Then
+            If intTipoDocumento = eTipoDoc.Ddt Or intTipoDocumento = eTipoDoc.Fatture Or intTipoDocumento = eTipoDoc.notediAccredito Or intTipoDocumento = eTipoDoc.RicevuteFiscale Or intTipoDocumento = eTipoDoc.OrdiniCliente Or intTipoDocumento = eTipoDoc.DocumentoDiTrasportoFornitore Or intTipoDocumento = eTipoDoc.VenditaDiretta Then
                 ' When the grouped lot query finds nothing, the user can open stock loading. Both
                 ' answers leave without adding a line, so after loading the article has to be
                 ' requested again.
@@ -274,7 +274,7 @@ Partial Public Class Form_Documenti
 
             ' Type 3 always opens the manual lot picker for the listed document types. There is no
             ' automatic soonest-expiring path for this type.
-            If intTipoDocumento = 1 Or intTipoDocumento = 2 Or intTipoDocumento = 12 Or intTipoDocumento = 9 Or intTipoDocumento = 5 Or intTipoDocumento = 14 Or intTipoDocumento = 8 Then
+            If intTipoDocumento = eTipoDoc.Ddt Or intTipoDocumento = eTipoDoc.Fatture Or intTipoDocumento = eTipoDoc.notediAccredito Or intTipoDocumento = eTipoDoc.RicevuteFiscale Or intTipoDocumento = eTipoDoc.OrdiniCliente Or intTipoDocumento = eTipoDoc.DocumentoDiTrasportoFornitore Or intTipoDocumento = eTipoDoc.VenditaDiretta Then
                 visCaricaSerialiLotto(Me, intIDArt, intIDTipologiaArt, intTipoDocumento, intIDMagazzino, QtaInsArticolo, intIDDocumento)
             Else
 

@@ -128,7 +128,7 @@ Partial Public Class Form_Documenti
 
         ' A type 1 document coded "VISIONE" gets its transport reason forced to the VISIONE
         ' causale and locked, a yellow header (255, 255, 128) and the in-view column.
-        If intTipoDocumento = 1 And strTipoFatt = "VISIONE" Then
+        If intTipoDocumento = eTipoDoc.Ddt And strTipoFatt = "VISIONE" Then
             intTipoFatt = cl._sqlScalar_int("SELECT IDCausale FROM TabCausaleTrasporto WHERE CodTrasporto = 'VISIONE'")
             cmbCausale.SelectedValue = intTipoFatt
             panIntestazione.BackColor = Color.FromArgb(255, 255, 128)
@@ -172,7 +172,7 @@ Partial Public Class Form_Documenti
             ' The electronic invoice button is enabled only for types 2, 8 and 12, and only when
             ' the module setting equals 1 and the basic licence is not in use; every other case
             ' disables it.
-            Case 2, 8, 12
+            Case eTipoDoc.Fatture, eTipoDoc.VenditaDiretta, eTipoDoc.notediAccredito
                 If ModuloFatturaElettronica = 1 And ModuloAttivaLicenza.DisabilitaPerSmart = False Then
                     btnCReaFatturaPA.Enabled = True
                 Else
@@ -320,7 +320,7 @@ Partial Public Class Form_Documenti
         ' electronic invoice set, which takes 12 but not 1.
         Try
             Select Case intTipoDocumento
-                Case 1, 2, 8
+                Case eTipoDoc.Ddt, eTipoDoc.Fatture, eTipoDoc.VenditaDiretta
                     Return True
                 Case Else
                     Return False
