@@ -741,7 +741,7 @@ Partial Public Class Frm_Inventario
 
         ' Pages hold 100 records. For example, 250 records give Ceiling(2.5) = 3 pages, and a
         ' current page of 5 is then clamped to 3.
-        pageRows = Math.Ceiling(totaleRecord / 100)
+        pageRows = Math.Ceiling(totaleRecord / INVENTARIO_RIGHE_PER_PAGINA)
         Dim paginaCorrente As Integer = RicavaPaginaCorrente()
         If paginaCorrente > pageRows Then
             paginaCorrente = pageRows
