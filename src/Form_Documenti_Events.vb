@@ -388,7 +388,7 @@ Partial Public Class Form_Documenti
         ' intTipoDocumento picks the layout. The same codes are used as the type to include by the
         ' Mnu Includi handlers at the end.
         Select Case intTipoDocumento
-            Case 1, 14 'ddt
+            Case eTipoDoc.Ddt, eTipoDoc.DocumentoDiTrasportoFornitore 'ddt
                 ' The DDT layout menu opens at the button's X and at the panel's Y plus the button
                 ' height, in form coordinates, so it drops just under the button.
                 Dim apri_bottone As Integer = btnAnteprimaStampa.Location.X
@@ -397,7 +397,7 @@ Partial Public Class Form_Documenti
                 apri_bottone_y = apri_bottone_y + altezza_bottone
                 ContextMenuAnteprimaDDT.Show(Me, apri_bottone, apri_bottone_y)
 
-            Case 2 'fatture
+            Case eTipoDoc.Fatture 'fatture
                 ' FNDA invoices use their own preview method. Both invoice routes pass strTipoFatt
                 ' on to StampaDoc.
                 If strTipoFatt = "FNDA" Then
@@ -406,21 +406,21 @@ Partial Public Class Form_Documenti
                     AnteprimaStampaFattura(intIDDoc)
                 End If
 
-            Case 7 'Fattura proforma
+            Case eTipoDoc.FatturaProforma 'Fattura proforma
                 AnteprimaStampaFatturaProforma(intIDDoc)
 
-            Case 4 'Ordine al Fornitore
+            Case eTipoDoc.OrdineAlFornitore 'Ordine al Fornitore
                 AnteprimaStampaOrdineAlFornitore(intIDDoc)
 
-            Case 5 'ordine
+            Case eTipoDoc.OrdiniCliente 'ordine
                 AnteprimaStampaOrdine(intIDDoc)
 
-            Case 6 'preventivo
+            Case eTipoDoc.Preventivi 'preventivo
                 ' The quote preview takes a code as its second argument; Nothing is passed from
                 ' here.
                 AnteprimaStampaPreventivo(intIDDoc, Nothing)
 
-            Case 8 'Stampa Vettoriale
+            Case eTipoDoc.VenditaDiretta 'Stampa Vettoriale
                 Dim IncludiPrzIva As Boolean = opzInsPrzIvato.Checked
                 ' StampaVB needs at least one detail row. An empty grid shows a warning and
                 ' nothing opens.
@@ -435,7 +435,7 @@ Partial Public Class Form_Documenti
                 F_SVet.Stampa_VB(0)
                 F_SVet.ShowDialog()
 
-            Case 12 'Nota di credito
+            Case eTipoDoc.notediAccredito 'Nota di credito
                 AnteprimaStampaNotaDiCredito(intIDDoc)
 
         End Select
@@ -694,7 +694,7 @@ Partial Public Class Form_Documenti
             Exit Sub
         End If
         ''apro la form per scegliere quale documento mettere in relazione sulle note di credito!
-        AperturaForm.ApriElencoDocDaIncludere(Me, txtIDAnagrafica.Text, intTipoDocumento, 2)
+        AperturaForm.ApriElencoDocDaIncludere(Me, txtIDAnagrafica.Text, intTipoDocumento, eTipoDoc.Fatture)
     End Sub
 
     ''' <summary>
@@ -820,13 +820,13 @@ Partial Public Class Form_Documenti
         If dgDocInclusi.Rows.Count = 0 Then
             ' When the last included document is gone, the electronic-invoice document-type code
             ' is reset by invoice sub-type or credit note. Other document types keep their code.
-            If intTipoDocumento = 2 Then
+            If intTipoDocumento = eTipoDoc.Fatture Then
                 If strTipoFatt = "FIMM" Or strTipoFatt = "FACC" Then
                     GetCodificaFattPA("TD01")
                 ElseIf strTipoFatt = "FNDA" Then
                     GetCodificaFattPA("TD05")
                 End If
-            ElseIf intTipoDocumento = 12 Then
+            ElseIf intTipoDocumento = eTipoDoc.notediAccredito Then
                 GetCodificaFattPA("TD04")
             End If
         End If
@@ -838,31 +838,31 @@ Partial Public Class Form_Documenti
     Private Sub MnuIncludiFattura_Click(sender As Object, e As EventArgs) Handles MnuIncludiFattura.Click
         ''prima di aprire la form per includere un documento, necessito che sia stato inserito il cliente!
         If VerificaInserimentoNominativo() = True Then
-            AperturaForm.ApriElencoDocDaIncludere(Me, txtIDAnagrafica.Text, intTipoDocumento, 2)
+            AperturaForm.ApriElencoDocDaIncludere(Me, txtIDAnagrafica.Text, intTipoDocumento, eTipoDoc.Fatture)
         End If
     End Sub
     Private Sub MnuIncludiFatturaProforma_Click(sender As Object, e As EventArgs) Handles MnuIncludiFatturaProforma.Click
         ''prima di aprire la form per includere un documento, necessito che sia stato inserito il cliente!
         If VerificaInserimentoNominativo() = True Then
-            AperturaForm.ApriElencoDocDaIncludere(Me, txtIDAnagrafica.Text, intTipoDocumento, 7)
+            AperturaForm.ApriElencoDocDaIncludere(Me, txtIDAnagrafica.Text, intTipoDocumento, eTipoDoc.FatturaProforma)
         End If
     End Sub
     Private Sub MnuIncludiPrev_Click(sender As Object, e As EventArgs) Handles MnuIncludiPrev.Click
         ''prima di aprire la form per includere un documento, necessito che sia stato inserito il cliente!
         If VerificaInserimentoNominativo() = True Then
-            AperturaForm.ApriElencoDocDaIncludere(Me, txtIDAnagrafica.Text, intTipoDocumento, 6)
+            AperturaForm.ApriElencoDocDaIncludere(Me, txtIDAnagrafica.Text, intTipoDocumento, eTipoDoc.Preventivi)
         End If
     End Sub
     Private Sub MnuIncludiOrdine_Click(sender As Object, e As EventArgs) Handles MnuIncludiOrdine.Click
         ''prima di aprire la form per includere un documento, necessito che sia stato inserito il cliente!
         If VerificaInserimentoNominativo() = True Then
-            AperturaForm.ApriElencoDocDaIncludere(Me, txtIDAnagrafica.Text, intTipoDocumento, 5)
+            AperturaForm.ApriElencoDocDaIncludere(Me, txtIDAnagrafica.Text, intTipoDocumento, eTipoDoc.OrdiniCliente)
         End If
     End Sub
     Private Sub MnuIncludiDDT_Click(sender As Object, e As EventArgs) Handles MnuIncludiDDT.Click
         ''prima di aprire la form per includere un documento, necessito che sia stato inserito il cliente!
         If VerificaInserimentoNominativo() = True Then
-            AperturaForm.ApriElencoDocDaIncludere(Me, txtIDAnagrafica.Text, intTipoDocumento, 1)
+            AperturaForm.ApriElencoDocDaIncludere(Me, txtIDAnagrafica.Text, intTipoDocumento, eTipoDoc.Ddt)
         End If
     End Sub
 End Class
