@@ -16,7 +16,7 @@ Partial Public Class Form_Documenti
 
 
     Private Sub OrdiniAlFornitoreToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuIncludiOrdineAlFornitore.Click
-        AperturaForm.ApriElencoDocDaIncludere(Me, txtIDAnagrafica.Text, intTipoDocumento, 4)
+        AperturaForm.ApriElencoDocDaIncludere(Me, txtIDAnagrafica.Text, intTipoDocumento, eTipoDoc.OrdineAlFornitore)
     End Sub
 
     Public Sub FiltraDocInclusi(ByVal intIDDoc As Integer, intTipoDoc As Integer)

@@ -239,7 +239,7 @@ Partial Public Class Form_Documenti
                 valQtàMinima = cl._sqlScalar_dbl("SELECT QtàMinima FROM ARTICOLI WHERE IDArticolo = " & idArt & "")
 
                 'Qtà impegnata +Qtàordinata
-                valQtàImpegnata = SQL_RicavaQtàimpegnata_ordinata(CStr(idArt), CStr(idMagArt), 4)
+                valQtàImpegnata = SQL_RicavaQtàimpegnata_ordinata(CStr(idArt), CStr(idMagArt), eTipoDoc.OrdineAlFornitore)
 
                 'caso in cui Qta gia presente in presenti è superiore a 0 e che qta minore= 0 non lo faccio entrare in collezione
                 If CDec(valQtàMinima) <> 0 Then

@@ -44,7 +44,7 @@ Partial Public Class Form_Documenti
         opzMovimentaMagazzino.Checked = False
 
         'Prezzoi dettaglio
-        opzInsPrzIvato.Checked = _MostraPrezziIvatiInDoc(9)
+        opzInsPrzIvato.Checked = _MostraPrezziIvatiInDoc(eTipoDoc.RicevuteFiscale)
 
         ' Called only after opzInsPrzIvato has received its saved default, so the checkbox state
         ' is already final when it runs; every Impostazioni_ method keeps this order.

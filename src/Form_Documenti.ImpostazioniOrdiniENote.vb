@@ -365,7 +365,7 @@ Partial Public Class Form_Documenti
         btnArticoliCLiente.Visible = False
         ' The VAT-included option comes from _MostraPrezziIvatiInDoc with argument 14, and is set
         ' before SelezionaIvatoNonIvato runs further down.
-        opzInsPrzIvato.Checked = Mod_CreaFileConfig._MostraPrezziIvatiInDoc(14)
+        opzInsPrzIvato.Checked = Mod_CreaFileConfig._MostraPrezziIvatiInDoc(eTipoDoc.DocumentoDiTrasportoFornitore)
         ' The shipping tab is appended at the end of the tab strip, after any pages already
         ' present.
         TabControl1.TabPages.Add(TabPageSpedizioni)
