@@ -123,7 +123,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
                         ' Example: IDContoAcquisti NULL or 0 gives TAB_PARAMETRI.IDContoAcq, while
                         ' 37 gives 37. Other types use IDContoVendita with IDContoVend as the
                         ' fallback.
-                        If intTipoDocumento = 4 Then '''ordini di acquisto il conto è su acquisti
+                        If intTipoDocumento = TipoDoc.Ordine_A_FORNITORE Then '''ordini di acquisto il conto è su acquisti
                             If READER("IDContoAcquisti") Is DBNull.Value OrElse Convert.ToInt32((READER("IDContoAcquisti"))) = 0 Then
                                 intIDContoVenditaPredefinito = cl._sqlScalar_int("SELECT IDContoAcq FROM TAB_PARAMETRI")
                             Else
@@ -159,7 +159,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
                         valPercRic = SQL_ricavaPercRic(intIDArt, intIdListinoSelez)
 
                         ''Se siamo in fase di carico o in ordine di acquisto o in ordine fornitore prendo l'ultimo prezzo di acquisto.
-                        If intTipoDocumento = 4 OrElse intTipoDocumento = 14 Then
+                        If intTipoDocumento = TipoDoc.Ordine_A_FORNITORE OrElse intTipoDocumento = 14 Then
                             ' For types 4 and 14 the article's own VAT code replaces the
                             ' price-list one, unless the customer's VAT is forced.
                             If intSelezionaIVA_Cliente = False Then
