@@ -715,7 +715,7 @@ Partial Public Class Form_FattCaricoMagazzino
     ''' </summary>
     Private Sub txtNumFatt_TextChanged(sender As Object, e As EventArgs) Handles txtNumFatt.TextChanged
         If bitAvviaFiltro = True Then
-            If intTipoDocumento <> Enumeratore.NotaCredito_F Then
+            If intTipoDocumento <> Enumeratore.CaricoNonFiscale Then
                 Dim trovata As Boolean
                 trovata = SQL_VerifEsistFatturaFornitore(False)
                 If trovata = True Then
@@ -737,7 +737,7 @@ Partial Public Class Form_FattCaricoMagazzino
     ''' Runs the same check when the date changes, but without the bitAvviaFiltro guard.
     ''' </summary>
     Private Sub dteDataFattura_ValueChanged(sender As Object, e As EventArgs) Handles dteDataFattura.ValueChanged
-        If intTipoDocumento <> Enumeratore.NotaCredito_F Then
+        If intTipoDocumento <> Enumeratore.CaricoNonFiscale Then
             Dim trovata As Boolean
             trovata = SQL_VerifEsistFatturaFornitore(False)
             If trovata = True Then

@@ -693,7 +693,7 @@ Partial Public Class Form_FattCaricoMagazzino
         If Len2(txtNumFatt.Text) = 0 Or txtNumFatt.Text = vbNullString Then
             ' Types 15 and 21 may be saved without a supplier invoice number. All other types stop
             ' here, and focus moves to the number box.
-            If intTipoDocumento = Enumeratore.NotaCredito_F Or intTipoDocumento = Enumeratore.DDT_Carico Then
+            If intTipoDocumento = Enumeratore.CaricoNonFiscale Or intTipoDocumento = Enumeratore.DDT_Carico Then
                 'l'utente potrebbe voler inserire il numero Doc in un secondo momento
             Else
                 MessageBoxAutoClose.Show("Inserire il numero della Fattura da registrare!", "Attenzione")

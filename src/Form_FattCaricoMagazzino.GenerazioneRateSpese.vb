@@ -681,7 +681,7 @@ Partial Public Class Form_FattCaricoMagazzino
             Dim dataDocumentoRiferimentoTesto = If(dataDocumentoRiferimento.HasValue, dataDocumentoRiferimento.Value.ToString("dd/MM/yyyy"), "")
             Dim numeroDocumentoRiferimento = ""
 
-            If intTipoDocumento = Enumeratore.NotaCredito_F OrElse intTipoDocumento = Enumeratore.DDT_Carico Then
+            If intTipoDocumento = Enumeratore.CaricoNonFiscale OrElse intTipoDocumento = Enumeratore.DDT_Carico Then
                 numeroDocumentoRiferimento = SafeText(txtNumDoc.Text).Trim()
             Else
                 numeroDocumentoRiferimento = SafeText(txtNumFatt.Text).Trim()

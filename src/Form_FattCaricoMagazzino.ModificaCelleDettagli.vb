@@ -30,9 +30,9 @@ Partial Public Class Form_FattCaricoMagazzino
                     dgDettagli.Columns("PrzUnitScontatoIvato").Visible = False
                 End If
 
-            ElseIf intTipoDocumento = Enumeratore.NotaCredito_F Then
+            ElseIf intTipoDocumento = Enumeratore.CaricoNonFiscale Then
 
-                If _MostraColonna("vis_PrzUnitScontato", Enumeratore.NotaCredito_F) = True Then
+                If _MostraColonna("vis_PrzUnitScontato", Enumeratore.CaricoNonFiscale) = True Then
                     dgDettagli.Columns("PrzUnitScontatoIvato").Visible = True
                 Else
                     dgDettagli.Columns("PrzUnitScontatoIvato").Visible = False
@@ -76,9 +76,9 @@ Partial Public Class Form_FattCaricoMagazzino
                     dgDettagli.Columns("PrzUnitScontato").Visible = False
                 End If
 
-            ElseIf intTipoDocumento = Enumeratore.NotaCredito_F Then
+            ElseIf intTipoDocumento = Enumeratore.CaricoNonFiscale Then
 
-                If _MostraColonna("vis_PrzUnitScontato", Enumeratore.NotaCredito_F) = True Then
+                If _MostraColonna("vis_PrzUnitScontato", Enumeratore.CaricoNonFiscale) = True Then
                     dgDettagli.Columns("PrzUnitScontato").Visible = True
                 Else
                     dgDettagli.Columns("PrzUnitScontato").Visible = False

@@ -12,7 +12,7 @@ Partial Public Class Form_FattCaricoMagazzino
 
     ' Tipi documento (IDTipoDocumento) trattati da questa scheda: 15 e 21 (DDT fornitore).
     Private Enum Enumeratore
-        NotaCredito_F = 15
+        CaricoNonFiscale = 15
         DDT_Carico = 21
     End Enum
 
@@ -114,7 +114,7 @@ Partial Public Class Form_FattCaricoMagazzino
             ' For invoice types the current saldo date is read before any write; if it cannot be
             ' read the save stops, and the value is later handed to
             ' SQL_AggiornaDataSaldoTotNeiDoc.
-            If intTipoDocumento <> Enumeratore.NotaCredito_F AndAlso intTipoDocumento <> Enumeratore.DDT_Carico AndAlso Not TryLeggiDataSaldoDocumento(datDataSaldoOriginale) Then Exit Sub
+            If intTipoDocumento <> Enumeratore.CaricoNonFiscale AndAlso intTipoDocumento <> Enumeratore.DDT_Carico AndAlso Not TryLeggiDataSaldoDocumento(datDataSaldoOriginale) Then Exit Sub
 
             Dim SiglaDoc = If(Len2(cmbNr2.Text) = 0, Nothing, Trim(cmbNr2.Text))
             Dim strNumCompletoDOc As String = Trim(txtNumDoc.Text) & Trim(SiglaDoc)
@@ -123,9 +123,9 @@ Partial Public Class Form_FattCaricoMagazzino
             Dim NumFatturaFornitore = Trim(txtNumFatt.Text)
             Dim datDataDocumentoFornit As Date = dteDataFattura.Value.Date
 
-            ' For delivery notes and credit notes the supplier number is replaced by the
+            ' For DDT_Carico and CaricoNonFiscale the supplier number is replaced by the
             ' registration number, so the description and header carry the internal number.
-            If intTipoDocumento = Enumeratore.DDT_Carico Or intTipoDocumento = Enumeratore.NotaCredito_F Then
+            If intTipoDocumento = Enumeratore.DDT_Carico Or intTipoDocumento = Enumeratore.CaricoNonFiscale Then
                 NumFatturaFornitore = Trim(txtNumDoc.Text)
             End If
 
@@ -298,7 +298,7 @@ Partial Public Class Form_FattCaricoMagazzino
                                intAnnoReg, CInt(Trim(txtNumDoc.Text)), SiglaDoc, strNumCompletoDOc, intAnnoDocumento, DataDocumento, cmbPagamento.Text, "", "", "", "", "", "", numScontoTot, numTot4DirittoFissoImponibile, numTot4DirittoFissoImposta, numTot4DirittoFissoIVato, tot4segno, "", Trim(txtNoteGeneriche.Text), datDataUltimoSaldoTot, strRimborso4DirittoFisso, intIDTipoPagam, intIDUtenteConnesso, 0, Trim(txtSpesa.Text), numAliqIvaSp, numImpSp, Trim(cmbNotePieDiPagina.Text), numUnion, numDifferenza, sngSpeseGen, sngTotSconto, CSng(numValuta), CSng(numValutazione), CSng(numTassoCambio), numSaldatoparz, numDaSaldare, numAcconto, boolSaldato, NumFatturaFornitore, datDataDocumentoFornit, "", datScadenza, IdentificCassa, strOraModifica, False, intIDCatCliente, boolVariazIVA, boolVariazPagamento, intIDCentroCosto, "", numIDBancaNs, intIDMagazzino, 0, SconTotImpTot4dec, SconTotImpIvatoTot4dec, opzInsPrzIvato.Checked, strlibero1, strlibero2, strlibero3, intIdSpesa, "")
 
             ' Included orders have their references updated before the lines are rewritten.
-            If intTipoDocumento <> Enumeratore.NotaCredito_F And intTipoDocumento <> Enumeratore.DDT_Carico Then AggRiferimNegliOrdiniInclusidopoEliminazioneOMOdifica(intIDDoc, intTipoDocumento)
+            If intTipoDocumento <> Enumeratore.CaricoNonFiscale And intTipoDocumento <> Enumeratore.DDT_Carico Then AggRiferimNegliOrdiniInclusidopoEliminazioneOMOdifica(intIDDoc, intTipoDocumento)
 
             ' Runs before the stored lines and stock movements are deleted.
             ScorriDettegliDocPerProcedura(intIDDoc)
@@ -316,7 +316,7 @@ Partial Public Class Form_FattCaricoMagazzino
                 AggiornaListiniMOdificati()
             End If
 
-            If intTipoDocumento <> Enumeratore.NotaCredito_F And intTipoDocumento <> Enumeratore.DDT_Carico Then
+            If intTipoDocumento <> Enumeratore.CaricoNonFiscale And intTipoDocumento <> Enumeratore.DDT_Carico Then
 
                 ' Payments and accounting entries for this document are removed before
                 ' ScriviNeiPagamenti writes them again, so the payments are not duplicated.

@@ -204,7 +204,7 @@ Partial Public Class Form_FattCaricoMagazzino
             If TipologiaPagamenti_Inserita() Then
                 ' OrElse short-circuits, so type 15 never runs the duplicate query or shows its
                 ' message.
-                If intTipoDocumento = Enumeratore.NotaCredito_F OrElse SQL_VerifEsistFatturaFornitore(True) = False Then
+                If intTipoDocumento = Enumeratore.CaricoNonFiscale OrElse SQL_VerifEsistFatturaFornitore(True) = False Then
                     'REGISTRAZIONE NUOVO DOCUMENTO
                     If Registra Then
                         Call RegistraNuovoDoc()
@@ -256,7 +256,7 @@ Partial Public Class Form_FattCaricoMagazzino
 
         ' For types 15 and 21 the supplier invoice number is the registration number: registration
         ' 125 saves "125" as invoice number and description number.
-        If intTipoDocumento = Enumeratore.NotaCredito_F Or intTipoDocumento = Enumeratore.DDT_Carico Then
+        If intTipoDocumento = Enumeratore.CaricoNonFiscale Or intTipoDocumento = Enumeratore.DDT_Carico Then
             strNumeroFatt = Trim(txtNumDoc.Text)
         End If
 
@@ -390,7 +390,7 @@ Partial Public Class Form_FattCaricoMagazzino
         Dim datDataSaldoTotDoc As Date? = Nothing
         ' Only types other than 15 and 21 read a balance date; it is later passed to
         ' SQL_AggiornaDataSaldoTotNeiDoc.
-        If intTipoDocumento <> Enumeratore.NotaCredito_F AndAlso intTipoDocumento <> Enumeratore.DDT_Carico AndAlso TryLeggiDataSaldoDocumento(datDataSaldoTotDoc) = False Then Exit Sub
+        If intTipoDocumento <> Enumeratore.CaricoNonFiscale AndAlso intTipoDocumento <> Enumeratore.DDT_Carico AndAlso TryLeggiDataSaldoDocumento(datDataSaldoTotDoc) = False Then Exit Sub
 
         ' When the insert limit for this type is reached, a message is shown, an attempt to open a
         ' web page ignores any error, and nothing is saved.
@@ -461,7 +461,7 @@ Partial Public Class Form_FattCaricoMagazzino
         End If
         ' Payments are written before the balance date, references and attachments; types 15 and
         ' 21 get none of these.
-        If intTipoDocumento <> Enumeratore.NotaCredito_F And intTipoDocumento <> Enumeratore.DDT_Carico Then
+        If intTipoDocumento <> Enumeratore.CaricoNonFiscale And intTipoDocumento <> Enumeratore.DDT_Carico Then
             ScriviNeiPagamenti(intIDFattura, strDescrizioneDocumento)
 
             'INSERIAMO LA DATA SALDO_TOT SE DOCUMENTO SALDATO

@@ -327,7 +327,7 @@ Partial Public Class Form_FattCaricoMagazzino
             ' Type 14 nets incoming minus outgoing; every other type nets outgoing minus incoming.
             ' E.g. Dare paid 600 and Avere paid 100 give 500 paid, or -500 under type 14.
             Select Case intTipoDocumento
-                Case 10, Enumeratore.NotaCredito_F, Enumeratore.DDT_Carico
+                Case 10, Enumeratore.CaricoNonFiscale, Enumeratore.DDT_Carico
                     totSaldato = SaldatoDare - SaldatoAvere
                     totDaSaldare = DaSaldareDare - DaSaldareAvere
                     TotRate = TotaleRateDare - TotaleRateAvere

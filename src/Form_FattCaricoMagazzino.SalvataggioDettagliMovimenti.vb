@@ -113,7 +113,7 @@ Partial Public Class Form_FattCaricoMagazzino
         'inizializzo DocIncluso a 0
         DocIncluso = 0
         'scrivo la causale del documento
-        If intTipoDocumento = Enumeratore.NotaCredito_F Or intTipoDocumento = Enumeratore.DDT_Carico Then
+        If intTipoDocumento = Enumeratore.CaricoNonFiscale Or intTipoDocumento = Enumeratore.DDT_Carico Then
             ' For types 15 and 21 the description uses txtNumDoc, e.g. "<strNomeDocumento> N° 12
             ' del <date>". It becomes the movement causale.
             NomeDocumento = strNomeDocumento & " N° " & txtNumDoc.Text & " del " & dteDataFattura.Text
@@ -379,7 +379,7 @@ Partial Public Class Form_FattCaricoMagazzino
             'inserisco la registrazione di valori nella tabella dei dettagli
             'inserisco i dati nella tabella
 
-            If intTipoDocumento = 10 Or intTipoDocumento = Enumeratore.NotaCredito_F Then
+            If intTipoDocumento = 10 Or intTipoDocumento = Enumeratore.CaricoNonFiscale Then
                 ' Only types 10, 15 and 21 set the two flags.
                 CaricaMag = flCaricaMagazzino
                 ScaricoProduzioneEstera = False
@@ -469,7 +469,7 @@ Partial Public Class Form_FattCaricoMagazzino
                     tipoMovimento = "CARICO"
                     QtaGiacCaricoScarico = intQuantità
                     QtaTanto = 0.0
-                ElseIf intTipoDocumento = Enumeratore.NotaCredito_F Then '''''''''entrata merce
+                ElseIf intTipoDocumento = Enumeratore.CaricoNonFiscale Then '''''''''entrata merce
                     tipoMovimento = "CARICO"
                     QtaGiacCaricoScarico = intQuantità
                     QtaTanto = 0.0
@@ -618,7 +618,7 @@ Partial Public Class Form_FattCaricoMagazzino
             ' Sets the direction once more for the bulk insert, since the loop only sets it when
             ' the backup service is on. Other types keep its last value.
             tipoMovimento = "CARICO"
-        ElseIf intTipoDocumento = Enumeratore.NotaCredito_F Then
+        ElseIf intTipoDocumento = Enumeratore.CaricoNonFiscale Then
             tipoMovimento = "CARICO"
         ElseIf intTipoDocumento = Enumeratore.DDT_Carico Then
             tipoMovimento = "SCARICO"
@@ -687,7 +687,7 @@ Partial Public Class Form_FattCaricoMagazzino
             End If
 
             Dim strCampoDaMovimentare As String = ""
-            If intTipoDocumento = 10 OrElse intTipoDocumento = Enumeratore.NotaCredito_F Then
+            If intTipoDocumento = 10 OrElse intTipoDocumento = Enumeratore.CaricoNonFiscale Then
                 ' Types 10 and 15 filter on the load column, and types 14 and 21 on the unload
                 ' column.
                 strCampoDaMovimentare = "D.Carica"

@@ -284,7 +284,7 @@ Partial Public Class Form_FattCaricoMagazzino
 
             End If
 
-        ElseIf intTipoDocumento = Enumeratore.NotaCredito_F Or intTipoDocumento = Enumeratore.DDT_Carico Then    'ORDINI A FORNITORE  oact ------------
+        ElseIf intTipoDocumento = Enumeratore.CaricoNonFiscale Or intTipoDocumento = Enumeratore.DDT_Carico Then    'ORDINI A FORNITORE  oact ------------
 
             '****** visualizzazione colonne e opzioni *******oact 
             'oact  - LE COLONNE VISIBILI NEL CICLO ATTIVO VENGONO INIZIALIZZATE IN FORM DDTRIEPILOGO     *************
@@ -311,7 +311,7 @@ Partial Public Class Form_FattCaricoMagazzino
             opzAggPrzForn.Checked = False
 
             'MOSTRO LE COLONNE RICHIESTE
-            opzInsPrzIvato.Checked = _MostraPrezziIvatiInDoc(Enumeratore.NotaCredito_F)
+            opzInsPrzIvato.Checked = _MostraPrezziIvatiInDoc(Enumeratore.CaricoNonFiscale)
 
             ' Types 15 and 21 both read the settings stored under "15", so type 21 shares type
             ' 15's column layout.
@@ -428,7 +428,7 @@ Partial Public Class Form_FattCaricoMagazzino
         If cl.sqlScalar_bit("SELECT CentriDiCosto FROM TAB_PARAMETRI WHERE IDAzienda ='" & intIDAziendaCorrente & "'") Then
             If intTipoDocumento = 10 Then
                 dgDettagli.Columns("CentroDiCosto").Visible = _MostraColInFattAcq("vis_CentroDiCosto")
-            ElseIf intTipoDocumento = Enumeratore.NotaCredito_F Or intTipoDocumento = Enumeratore.DDT_Carico Then
+            ElseIf intTipoDocumento = Enumeratore.CaricoNonFiscale Or intTipoDocumento = Enumeratore.DDT_Carico Then
                 dgDettagli.Columns("CentroDiCosto").Visible = _MostraColonna("vis_CentroDiCosto", "15")
             Else
                 dgDettagli.Columns("CentroDiCosto").Visible = True
