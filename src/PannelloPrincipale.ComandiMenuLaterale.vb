@@ -19,7 +19,7 @@ Partial Public Class PannelloPrincipale
             If Not IO.File.Exists(PathSW) Then
                 Dim risp = MessageBox.Show("Il file TeleassistenzaFG.exe non è presente nel percorso applicazione" & vbCrLf & vbCrLf & "Avvio download file", "Applicazione non presente", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
                 If risp = Windows.Forms.DialogResult.OK Then
-                    Dim risorsa As String = "http://www.teleassistenza-download.example/assistenza/"
+                    Dim risorsa As String = "https://www.teleassistenza-download.example/assistenza/"
                     Dim frm As New frmDownloadAgg
                     With frm
                         .Owner = Me
