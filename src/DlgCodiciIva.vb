@@ -261,10 +261,15 @@ Public Class DlgCodiciIva
     End Sub
 
     Private Sub DGridCodiciIVA_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dgGrid.RowEnter
-        ' Keeps intIDCodiceIva in step with keyboard moves and rebinds, but leaves Registra and
-        ' the edit boxes unchanged.
+        ' Keeps intIDCodiceIva in step with keyboard moves and rebinds, and leaves Registra
+        ' unchanged. In edit mode the boxes follow the row too, so Save writes the row's own values.
         intIDCodiceIva = Convert.ToInt32(dgGrid.Item(0, e.RowIndex).Value)
         txtID.Text = Convert.ToInt32(dgGrid.Item(0, e.RowIndex).Value)
+        If Registra = False Then
+            txtCodice.Text = dgGrid.Item(1, e.RowIndex).Value
+            txtAliquota.Text = Convert.ToString(dgGrid.Item("AliquotaIva", e.RowIndex).Value)
+            txtDescrizione.Text = Convert.ToString(dgGrid.Item(3, e.RowIndex).Value)
+        End If
     End Sub
 
     Private Sub txtCodice_GotFocus(sender As Object, e As EventArgs) Handles txtCodice.GotFocus
