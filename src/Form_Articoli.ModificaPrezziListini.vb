@@ -650,8 +650,11 @@ Partial Public Class Form_Articoli
         Dim intCounter As Integer
 
         ' Index 0 means the article's purchase price, parsed from txtPrzAcq4Dec with the current
-        ' culture. Indexes 1 to 10 read dgList_Prz4Dec from row intCounter, which is never
-        ' assigned here and so stays 0; any other index returns 0.
+        ' culture. Indexes 1 to 10 read dgList_Prz4Dec from row intCounter, the row whose
+        ' dgList_IDListino equals the index (row 0 when none does); any other index returns 0.
+        For intRiga As Integer = 0 To dgListiniPrezzi.Rows.Count - 1
+            If CInt(dgListiniPrezzi.Item("dgList_IDListino", intRiga).Value) = indicePrzBase Then intCounter = intRiga : Exit For
+        Next
         Select Case indicePrzBase
             Case 0
                 PrezzoBase = Convert.ToDecimal(txtPrzAcq4Dec.Text)
