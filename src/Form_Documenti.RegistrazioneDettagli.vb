@@ -834,15 +834,15 @@ Partial Public Class Form_Documenti
                     ImportoTotIvato = CalcImportoTotaleRiga(ImportoTotale, ImpostaTotale)
 
 
-                    ' The filter matches by document and article only. If the same article is on
-                    ' two rows, for example with quantities 2 and 5, the row processed last writes
-                    ' its totals onto both movements.
+                    ' The filter matches by document, article and detail row, so the same article
+                    ' on two rows, for example with quantities 2 and 5, keeps each row's totals on
+                    ' its own movement.
                     Update2 = "UPDATE MovimentazioneArticoli SET " &
                    "[PrezzoUnitario] = @PrezzoUnitario " &
                     ",[PrzUnitarioIvato] = @PrzUnitarioIvato " &
                    ",[ImportoTotale] = @ImportoTotale " &
                       ",[ImportoTotIvato] = @ImportoTotIvato " &
-                    " WHERE IDDocumento = " & intIDDoc & " AND IDArticolo = " & IDArtRiga & ""
+                    " WHERE IDDocumento = " & intIDDoc & " AND IDArticolo = " & IDArtRiga & " AND IDDettDoc = @IDDettDoc"
 
                     'eseguo la query
                     Using connection As New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
@@ -854,6 +854,7 @@ Partial Public Class Form_Documenti
                         cmd1.Parameters.AddWithValue("@PrzUnitarioIvato", PrzUnitarioIvato)
                         cmd1.Parameters.AddWithValue("@ImportoTotale", ImportoTotalePerc)
                         cmd1.Parameters.AddWithValue("@ImportoTotIvato", ImportoTotIvato)
+                        cmd1.Parameters.AddWithValue("@IDDettDoc", DataSet1.Tables(0).Rows(a).Item("IDRiga"))
 
                         connection.Open()
                         ' The affected-row count is only written to the console. A count of zero
