@@ -710,16 +710,16 @@ AggiungiBuono:   '--------------------------------------------
 
             SelezionaRigaInserita(intNumeroRIga)
 
-            ' When the shared CollectionArtInDoc holds items, the index is moved on by one before
-            ' the read-only, orange and green styling is applied.
-            If VariabiliGlobali.CollectionArtInDoc.Count > 0 Then intNumeroRIga += 1
-
             dgDettagli.Rows(intNumeroRIga).ReadOnly = True
             dgDettagli.Rows(intNumeroRIga).DefaultCellStyle.BackColor = Color.Orange
             dgDettagli.Rows(intNumeroRIga).Cells(nCol_Descrizione).Style.ForeColor = Color.Green
             ' scrive "Seriale" o "Lotto" o "Scadenza" se sono vuoti  
             FormattaCellaLottiEScadenze(intNumeroRIga, 0)
             FormattaCellaPrezziEImporti(intNumeroRIga)
+
+            ' As in the article inserts, the index moves on by one only after the new row is styled,
+            ' when the shared CollectionArtInDoc holds items.
+            If VariabiliGlobali.CollectionArtInDoc.Count > 0 Then intNumeroRIga += 1
 
         End With
     End Sub
