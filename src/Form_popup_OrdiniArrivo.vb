@@ -111,8 +111,9 @@ Public Class Form_popup_OrdiniArrivo
     Private Sub btnImport_Click(sender As System.Object, e As System.EventArgs) Handles btnImport.Click
         Me.Cursor = Cursors.WaitCursor
         Dim OrdiniWeb As New OrdiniWeb
-        ' Because the popup owns it, the orders window closes when the popup closes.
-        OrdiniWeb.Owner = Me
+        ' The popup's own owner owns it, so the orders window stays open when the popup fades
+        ' and closes.
+        OrdiniWeb.Owner = Me.Owner
         OrdiniWeb.Show()
         Me.Cursor = Cursors.Default
     End Sub
