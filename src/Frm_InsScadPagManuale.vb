@@ -155,10 +155,10 @@ Public Class Frm_InsScadPagManuale
 
 #Region "FUNZIONI DI GESTIONE"
     Private Sub btnConfermaPagato_Click(sender As Object, e As EventArgs) Handles btnConfermaPagato.Click
-        ' Any other mode closes the form without writing. Me.Close also runs after
-        ' InserisciPagamento returns early from a validation message.
+        ' Any other mode closes the form without writing. When InserisciPagamento stops at a
+        ' validation message, the form stays open with the data entered.
         If TipoAggiornamento = "INSERIMENTO" Then
-            InserisciPagamento()
+            If Not InserisciPagamento() Then Exit Sub
         End If
 
         Me.Close()
@@ -169,7 +169,7 @@ Public Class Frm_InsScadPagManuale
     ''' SQL_RegistraPagamenti's parameter list, inserts a new row with id 0, and then asks the
     ''' owning overview to reload.
     ''' </summary>
-    Sub InserisciPagamento()
+    Function InserisciPagamento() As Boolean
         Dim intBancaRiferimento As Integer = 0
         Dim strModalitaPagamento As String
 
@@ -181,21 +181,21 @@ Public Class Frm_InsScadPagManuale
             MessageBox.Show("Tipologia conto non selezionata!", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             txtDescrizioneConto.Focus()
 
-            Exit Sub
+            Return False
         End If
 
         If Len2(txtDescrizionePag.Text) = 0 Then
             MessageBox.Show("Inserire una descrizione!", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             txtDescrizionePag.Focus()
 
-            Exit Sub
+            Return False
         End If
 
         If Len2(txtImportoScadenza.Text) = 0 Then
             MessageBox.Show("Inserire l'Importo del pagamento", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             txtImportoScadenza.Focus()
 
-            Exit Sub
+            Return False
         End If
 
         ' Convert.ToDecimal parses with the current culture. The KeyPress filter turns "." into
@@ -205,7 +205,7 @@ Public Class Frm_InsScadPagManuale
             MessageBox.Show("Importo non valido", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             txtImportoScadenza.Focus()
 
-            Exit Sub
+            Return False
         End If
 
         '*** ASSEGNA VARIABILI PER ALIMENTAZIONE TABELLA PAGAMENTI ***
@@ -292,7 +292,7 @@ Public Class Frm_InsScadPagManuale
             Else
                 MessageBox.Show("Data versamento assegni errata", "Errore di inserimento Data", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtDataVersAssegno.Focus()
-                Exit Sub
+                Return False
             End If
 
             If chkAssegnoIncassato.Checked = True Then
@@ -371,7 +371,8 @@ Public Class Frm_InsScadPagManuale
         ' The form must be shown with an Owner, since Owner.Name is read unconditionally. The list
         ' reloads only when that owner is named "SituazionePagamenti".
         If Owner.Name = "SituazionePagamenti" Then CType(Owner, SituazionePagamenti).Filtra()
-    End Sub
+        Return True
+    End Function
 
     Private Sub Modificapagamento()
     End Sub
