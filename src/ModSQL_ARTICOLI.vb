@@ -235,10 +235,9 @@ Module ModSQL_ARTICOLI
         If VariabiliGlobali.clUSB.USB_Serv_Backup_Active = True Then
             Param.Add("@colBACK", _colBack)
         End If
-        cl._ExecuteNonQueryParam(StrSQL, Param, "")
-
-        str = "SELECT MAX(IDArticolo) AS UltimoID FROM ARTICOLI WHERE IDAzienda='" & VariabiliGlobali.intIDAziendaCorrente & "'"
-        intIDArt = cl._sqlScalar_int(str, Nothing)
+        ' The new ID is read in the same batch as the insert, so another user's article
+        ' inserted meanwhile is never returned.
+        intIDArt = cl._ScalarIntParam(StrSQL & "; SELECT SCOPE_IDENTITY()", Param)
 
         Return intIDArt
 
