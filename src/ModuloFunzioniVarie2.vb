@@ -509,17 +509,14 @@ Module ModuloFunzioniVarie2
     Function VerEsistenzaNomeCOl(ByVal dg As System.Windows.Forms.DataGridView, ByVal nomeColonna As String) As Boolean
 
         Try
-            ' The result reflects visibility, so a column that exists but is hidden also gives
-            ' False.
-            If dg.Columns(nomeColonna).Visible = True Then
+            ' The result reflects presence in the grid, visible or hidden.
+            If dg.Columns.Contains(nomeColonna) Then
                 Return True
             Else
                 Return False
             End If
 
         Catch ex As Exception
-            ' An unknown name makes Columns return Nothing and the Visible read throw, so a
-            ' missing column shows the exception text to the user before False is returned.
             MessageBox.Show(ex.Message)
             Return False
         End Try
