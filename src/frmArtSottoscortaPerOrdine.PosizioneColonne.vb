@@ -343,7 +343,7 @@ Partial Public Class frmArtSottoscortaPerOrdine
             dgDettagli.Item("colTipoConto", numRiga).Value = Descriz & "  (Apri...)"
         End If
 
-        dgDettagli.Item("colTipoConto", numRiga).Value = intID
+        dgDettagli.Item("IDTipoConto", numRiga).Value = intID
 
     End Sub
 
