@@ -35,8 +35,8 @@ Public Class frmModServizi
     Public intIDTipoCOnto As Integer
     Public intIDCOdIva As Integer
     ''' <summary>
-    ''' Net price. On Salva it is read again from txtImporto, so it holds the rounded displayed
-    ''' value, not the four-decimal one.
+    ''' Net price. On Salva it is read again from the hidden four-decimal box, or from txtImporto
+    ''' when that box is empty.
     ''' </summary>
     Public valImporto As Decimal
     Public valCOmpenso As Decimal
@@ -411,8 +411,8 @@ Public Class frmModServizi
     ''' <summary>
     ''' Reads the controls into the public fields, then writes them into row _numRIga of the owner's
     ''' grid. The VAT and account-type ids and descriptions go through the owner's own methods.
-    ''' Example: with SQL_intNumDecPrz at 2 and 10,12345 typed, txtImporto shows 10,12, so
-    ''' PrzUnit4dec receives 10,1200.
+    ''' Example: with SQL_intNumDecPrz at 2 and a gross of 100,00 typed at 22%, txtImporto shows
+    ''' 81,97 and PrzUnit4dec receives the hidden box's 81,9672.
     ''' </summary>
     Private Sub btnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
         strDescrizione = Trim(txtDescrizione.Text)
@@ -424,8 +424,10 @@ Public Class frmModServizi
 
         If Len2(txtImporto.Text) = 0 Then
             valImporto = 0
-        Else
+        ElseIf Len2(txtPrzAcq4Dec.Text) = 0 Then
             valImporto = txtImporto.Text
+        Else
+            valImporto = txtPrzAcq4Dec.Text
         End If
 
         If FormChiamante = "Form_Documenti" Then
