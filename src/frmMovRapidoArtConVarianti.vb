@@ -180,9 +180,9 @@ Public Class frmMovRapidoArtConVarianti
         cmbRagSociale.Text = Nothing
         txtIDNominativo.Text = Nothing
         lblQta.Text = "Qtà da Caricare"
-        ' Binds rows with bitCliente set. Right after binding, the combo's current row gives
+        ' Binds rows with bitFornitore set. Right after binding, the combo's current row gives
         ' txtIDNominativo an ID, so confirming without touching the combo uses that row.
-        PopolacmbClienti()
+        PopolacmbFornitori()
         txtIDNominativo.Text = cmbRagSociale.SelectedValue
         cmbTipoConto.SelectedValue = intIDContoAcq
         panTipoCOnto.Enabled = True
@@ -190,7 +190,7 @@ Public Class frmMovRapidoArtConVarianti
     End Sub
 
     ''' <summary>
-    ''' Switches to unload mode. It works like the load handler, but binds rows with bitFornitore
+    ''' Switches to unload mode. It works like the load handler, but binds rows with bitCliente
     ''' set, keeps the price update disabled and preselects the sales account.
     ''' </summary>
     Private Sub opzScarico_Click(sender As Object, e As EventArgs) Handles opzScarico.Click
@@ -208,7 +208,7 @@ Public Class frmMovRapidoArtConVarianti
         cmbRagSociale.Text = Nothing
         txtIDNominativo.Text = Nothing
         lblQta.Text = "Qtà da scaricare"
-        PopolacmbFornitori()
+        PopolacmbClienti()
         txtIDNominativo.Text = cmbRagSociale.SelectedValue
         cmbTipoConto.SelectedValue = intIDContoVend
         panTipoCOnto.Enabled = True
