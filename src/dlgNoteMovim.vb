@@ -69,6 +69,7 @@ Public Class dlgNoteMovim
             End If
 
         End While
+        SQLQueryDBDatareader.Close()
 
     End Sub
 
