@@ -1181,12 +1181,12 @@ Public Class ClDatiDocumento
             End If
             myCommandMAX.Connection.Close()
 
-            ' Only reached on success. On an exception the method returns 1 and leaves
-            ' _NumProgressivoFile unchanged.
+            ' Only reached on success. An exception goes on to the caller and leaves
+            ' _NumProgressivoFile unchanged, so no number that may be in use is returned.
             _NumProgressivoFile = valNum
             NuovoNumProgressivo = valNum
         Catch ex As Exception
-            NuovoNumProgressivo = 1
+            Throw
         End Try
     End Function
     ''' <summary>
