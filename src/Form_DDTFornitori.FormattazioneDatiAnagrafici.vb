@@ -361,8 +361,8 @@ Partial Public Class Form_DDTFornitori
                 command.Parameters.AddWithValue("@Piva", strPiva)
                 command.Parameters.AddWithValue("@CodiceFiscale", strCodice)
                 command.Parameters.AddWithValue("@IDDocumento", strIDDocumento)
-                ' A database error is shown in an auto-closing message. The code after the Using
-                ' still overwrites the text boxes, hides the panel and shows the success message.
+                ' A database error is shown in an auto-closing message and ends the update, so the
+                ' text boxes, the panel and the timer stay as they were.
                 Try
                     connection.Open()
                     Dim rowsAffected As Integer = command.ExecuteNonQuery()
@@ -370,6 +370,7 @@ Partial Public Class Form_DDTFornitori
                     connection.Close()
                 Catch ex As Exception
                     MessageBoxAutoClose.Show(ex.Message, "Attenzione")
+                    Exit Sub
                 End Try
             End Using
 
