@@ -118,7 +118,8 @@ Public Class PagamentiCassaTabelleTests
     End Sub
 
     ' Job: manual due dates from the payments overview (btnAggiungiPagamento). An unpaid income and an unpaid
-    ' expense keep their amount as residue and are totalled in Avere and in Dare; a zero amount is refused.
+    ' expense keep their amount as residue and are totalled in Avere and in Dare; a zero amount is refused and
+    ' its form stays open, so the expense is typed into the same form.
     <Fact>
     Public Sub ScadenzeManualiConResiduoNeiTotali()
         Dim idCliente = NuovoCliente("TPC-S1", "TPC Scadenze Manuali")
@@ -140,7 +141,7 @@ Public Class PagamentiCassaTabelleTests
             mano.Start()
             s.Show()
             s.txtIDAnagr.Text = idCliente.ToString()
-            For i = 1 To 3
+            For i = 1 To 2
                 s.btnAggiungiPagamento.PerformClick()
             Next
             Assert.Equal("Attenzione: OK", r.Testi.Single())
