@@ -181,17 +181,25 @@ Public Class PagamentiCassaTabelleTests
         Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM TabDocumenti WHERE IDDocumento = " & idDoc & " AND Pagato = 1", Nothing))
     End Sub
 
-    ' Job: web orders open; Load clears this workstation's article selection column ("select_" and the disk
-    ' serial, as the article list names it) and the cloud service's refusal is shown, with no SQL error.
+    ' Job: web orders open from the arriving-orders popup (as the panel shows it); Load clears this workstation's
+    ' article selection column ("select_" and the disk serial, as the article list names it) and the cloud service's
+    ' refusal is shown, with no SQL error; the popup closing at the end of its fade leaves the orders window open.
     <Fact>
     Public Sub OrdiniWebApronoEAzzeranoLaSelezione()
         Dim colonna = "select_" & ModuloFunzioniVarie2.GetHddID()
         If verificaEsistColonnaInDB("ARTICOLI", colonna) = 0 Then CreaColonnaInDB("ARTICOLI", colonna, "bit NULL")
         cl._sql_comando("INSERT INTO ARTICOLI (CodiceArticolo, Descrizione, [" & colonna & "]) VALUES ('TPC-W1', 'TPC Articolo web', 'True')")
-        Using r As New RispostaModali
-            Dim f As New OrdiniWeb
-            f.Show()
+        Using r As New RispostaModali, pannello As New Form
+            pannello.Show()
+            Dim popup As New Form_popup_OrdiniArrivo With {.StartPosition = FormStartPosition.Manual, .TopMost = True, .Owner = pannello}
+            popup.Show()
+            popup.btnImport.PerformClick()
+            Dim f = Application.OpenForms.OfType(Of OrdiniWeb)().Single()
             Application.DoEvents()
+            popup.Close()
+            Application.DoEvents()
+            ' Windows closes an owned window with its owner, Mono does not: the owner is checked too.
+            Assert.True(Not f.IsDisposed AndAlso f.Visible AndAlso f.Owner Is pannello)
             f.Close()
             Assert.DoesNotContain(r.Testi, Function(t) t.Contains("SQL") OrElse t.Contains("syntax") OrElse t.Contains("column"))
         End Using

@@ -468,4 +468,35 @@ Public Class TabelleBaseTests
             Assert.Equal("TSP Roma", CStr(itin.dgViaggiSpedizioni("col_Destinazione", f._numRiga).Value))
         End Using
     End Sub
+
+    ' Job: VAT codes (DlgCodiciIva, as the panel opens it): a row clicked for editing, its boxes changed, then a
+    ' keyboard move to another row and Save answered Yes: that row keeps its own code, rate and description.
+    <Fact>
+    Public Sub CodiceIvaSpostatoConTastieraTieneIPropriValori()
+        Dim utentePrima = UtenteConTuttiIPrivilegi()
+        For Each riga In {("TCI4", 4D, "TCI quattro"), ("TCI5", 5D, "TCI cinque")}
+            cl._ExecuteNonQueryParam("INSERT INTO TabellaCodiciIva (CodiceIva, AliquotaIva, Descrizione, predefinita, Natura, AswCodIVA) VALUES (@c, @a, @d, 0, '', '')",
+                New Dictionary(Of String, Object) From {{"@c", riga.Item1}, {"@a", riga.Item2}, {"@d", riga.Item3}}, "")
+        Next
+        Try
+            Using r As New RispostaModali, f As New DlgCodiciIva With {.Owner = New Form}
+                r.Risposta = AddressOf RispostaModali.PremiSi
+                f.Show()
+                Dim righe = f.dgGrid.Rows.Cast(Of DataGridViewRow)()
+                Dim a = righe.First(Function(x) Trim(x.Cells(1).Value) = "TCI4"), b = righe.First(Function(x) Trim(x.Cells(1).Value) = "TCI5")
+                f.dgGrid.CurrentCell = a.Cells(1)
+                PagamentiCassaTabelleTests.Esegui(f, "DBGridCodiciIVA_Click")
+                f.txtCodice.Text = "TCIX" : f.txtDescrizione.Text = "TCI cambiata"
+                f.dgGrid.CurrentCell = b.Cells(1)
+                f.btnInsert.PerformClick()
+                Application.DoEvents()
+                Dim dopo = cl._DataSet("SELECT CodiceIva, AliquotaIva, Descrizione FROM TabellaCodiciIva WHERE Descrizione LIKE 'TCI %' ORDER BY IDCodiceIva", "I").Tables(0)
+                Assert.Equal({"TCI4 4 TCI quattro", "TCI5 5 TCI cinque"}, dopo.Rows.Cast(Of DataRow)().Select(Function(x) $"{x(0)} {CDec(x(1)):0.##} {x(2)}").ToArray())
+                Assert.Empty(r.Testi)
+            End Using
+        Finally
+            cl._sql_comando("DELETE FROM TabellaCodiciIva WHERE CodiceIva IN ('TCI4', 'TCI5', 'TCIX')", "")
+            intIDUtenteConnesso = utentePrima
+        End Try
+    End Sub
 End Class
