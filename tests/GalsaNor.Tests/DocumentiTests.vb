@@ -65,6 +65,70 @@ Public Class DocumentiTests
         End Using
     End Sub
 
+    ' Job: a DDT saved in Form_Documenti as the panel opens it, with the same article subject to tax deduction (its
+    ' stock unloaded at the list price) on two rows of 2 and 5: each row's movement keeps its own total at list 1's 10.
+    <Fact>
+    Public Sub DDTStessoArticoloConDetrazioneSuDueRighe()
+        ArticoliMagazzinoTests.ParametriAzienda()
+        Dim clsS As New ClScrittureContabili : clsS.Update_Contabilità()
+        Dim scheda = AnagraficheTests.RegistraNominativo(1, "TDOC-C9105", "TDOC Cliente Detrazione", "01234567897")
+        Dim idAnag = CInt(scheda.txtIDAnagrafica.Text)
+        scheda.Close()
+        Dim idArt = ArticoliMagazzinoTests.RegistraArticolo("TDOC-DF", "Condizionatore TDOC", "", 1, 0)
+        cl._sql_comando("UPDATE ARTICOLI SET SoggDetrFiscale = 1, ScaricaPrzListinoConDetrFisc = 1 WHERE IDArticolo = " & idArt)
+        Dim idIva = cl._sqlScalar_int("SELECT IDCodiceIva FROM TabellaCodiciIva WHERE CodiceIva = 'i22'", Nothing)
+        cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, percRicarico, sconto1, ImportoFisso, IDCodiceIva, IDPrzBase, AggAutomDaPrzBase, PrzBaseSelezionato) " &
+                        "VALUES (1, " & idArt & ", 10, 12.2, 0, 0, 0, " & idIva & ", 0, 0, 0)")
+        Using r As New RispostaModali, d As New Form_Documenti With {.Owner = New Form}
+            d.SelezionaTipoDoc(1, Nothing) : d.NuovoDocumento() : d.Show()
+            d.FiltraDatiCliente(idAnag)
+            For Each qta In {2, 5}
+                d.InserisciArticoloInRiga(qta, 1, idArt, "", Nothing, 0, 0, "", "", 0, "", Nothing, 0)
+            Next
+            ' The archive's cash payment (TabModalitaPagamento 11).
+            d.cmbPagamento.SelectedValue = 11
+            PagamentiCassaTabelleTests.Esegui(d, "btnRegistra_Click", EventArgs.Empty)
+            Dim id = CInt(Val(d.txtIDDoc.Text))
+            Assert.True(id > 0, String.Join(" | ", r.Testi))
+            Dim totali = cl._DataSet("SELECT ImportoTotale FROM MovimentazioneArticoli WHERE IDDocumento = " & id & " ORDER BY Scaricato", "M").Tables(0)
+            Assert.Equal({20D, 50D}, totali.Rows.Cast(Of DataRow)().Select(Function(x) CDec(x("ImportoTotale"))).ToArray())
+        End Using
+    End Sub
+
+    ' Job: a purchase voucher read by its barcode (InserisciBuonoInRiga, as the barcode box does for a voucher) in a
+    ' DDT after two articles picked together in the article list (each ticked one held in CollectionArtInDoc): the
+    ' voucher's own row, the third, is the read-only orange one; the article rows are left as they were.
+    <Fact>
+    Public Sub BuonoDopoArticoliSceltiInsiemeEvidenziato()
+        ArticoliMagazzinoTests.ParametriAzienda()
+        Dim scheda = AnagraficheTests.RegistraNominativo(1, "TDOC-C9106", "TDOC Cliente Buono", "01234567897")
+        Dim idAnag = CInt(scheda.txtIDAnagrafica.Text)
+        scheda.Close()
+        Dim idIva = cl._sqlScalar_int("SELECT IDCodiceIva FROM TabellaCodiciIva WHERE CodiceIva = 'i22'", Nothing)
+        cl._sql_comando("INSERT INTO TabRegBuonoAcquisti (IDAnagrafica, Data, Barcode, IDCodiceIva, AliquotaIva, TotaleCredito, TotaleCreditoIvato, TotaleResiduo, TotaleResiduoIvato) " &
+                        "VALUES (" & idAnag & ", '2026-03-10', 'TDOC-BUONO-9106', " & idIva & ", 22, 50, 61, 50, 61)")
+        Try
+            Using r As New RispostaModali, d As New Form_Documenti With {.Owner = New Form}
+                d.SelezionaTipoDoc(1, Nothing) : d.NuovoDocumento() : d.Show()
+                d.FiltraDatiCliente(idAnag)
+                CollectionArtInDoc.Clear()
+                For Each codice In {"TDOC-B1", "TDOC-B2"}
+                    Dim id = ArticoliMagazzinoTests.RegistraArticolo(codice, "Articolo " & codice, "", 1, 0)
+                    CollectionArtInDoc.Add(id, CStr(id))
+                Next
+                d.AggiornaDataGrid(1, 1, CInt(CollectionArtInDoc(1)))
+                d.InserisciBuonoInRiga("TDOC-BUONO-9106")
+                Dim righe = d.dgDettagli.Rows.Cast(Of DataGridViewRow)().ToArray()
+                Assert.Equal({False, False, True}, righe.Select(Function(x) x.ReadOnly).ToArray())
+                Assert.Equal({False, False, True}, righe.Select(Function(x) x.DefaultCellStyle.BackColor = Drawing.Color.Orange).ToArray())
+                Assert.Equal({0, 0, cl._sqlScalar_int("SELECT IDBuono FROM TabRegBuonoAcquisti WHERE Barcode = 'TDOC-BUONO-9106'", Nothing)},
+                             righe.Select(Function(x) Convert.ToInt32(x.Cells("colIDBuono").Value)).ToArray())
+            End Using
+        Finally
+            CollectionArtInDoc.Clear()
+        End Try
+    End Sub
+
     ' Job: instalments of an invoice written to the due-date table (TabPagamenti) as Form_Pagamento does.
     <Fact>
     Public Sub RatePagamentoRegistrateNelloScadenzario()
