@@ -134,16 +134,34 @@ Public Class ArticoliMagazzinoTests
             ' No stock yet, so the load's colour list is empty: a size and no colour is refused.
             Assert.Equal({"Attenzione: OK"}, Carica(id, "2", taglia:="M"))
             Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM MovimentazioneArticoli WHERE IDArticolo = " & id, Nothing))
-            ' Nero M 6 and Blu L 4 as the new stock typed in the quick movement.
+            ' Nero M 6 as the new stock typed in the quick movement; Blu L 4 as a load from a supplier (its "Carico"
+            ' lists suppliers, its "Scarico" customers).
+            Dim nominativi = {("ART Fornitore T20", "bitFornitore"), ("ART Cliente T20", "bitCliente")}.Select(
+                Function(n)
+                    cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, RagSociale, TipoContatto, IDTipologia, IDAzienda, " & n.Item2 & ", bitDisabilita) VALUES ('" &
+                                    n.Item1 & "', '" & n.Item1 & "', 2, 1, " & VariabiliGlobali.intIDAziendaCorrente & ", 1, 0)")
+                    Return cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA", Nothing)
+                End Function).ToArray()
             For Each v In {("ART Nero", "M", "6"), ("ART Blu", "L", "4")}
                 Using r As New RispostaModali, proprietario As New Form
                     Dim rapido As New frmMovRapidoArtConVarianti With {.Owner = proprietario}
                     rapido.Inizializza(proprietario, "T-shirt varianti", schema, id, colori(v.Item1), v.Item1, v.Item2, 0, 0, 0, 0, 0D)
                     rapido.Show()
+                    Dim elenco = Function() rapido.cmbRagSociale.Items.Cast(Of DataRowView)().Select(Function(x) CInt(x("IDAnagrafica"))).ToArray()
+                    If v.Item1 = "ART Blu" Then
+                        rapido.opzCarico.PerformClick()
+                        Assert.Contains(nominativi(0), elenco()) : Assert.DoesNotContain(nominativi(1), elenco())
+                        rapido.cmbRagSociale.SelectedValue = nominativi(0)
+                    End If
                     rapido.txtNuovaQta.Text = v.Item3
                     rapido.btnConferma.PerformClick()
+                    If v.Item1 = "ART Blu" Then
+                        rapido.opzScarico.PerformClick()
+                        Assert.Contains(nominativi(1), elenco()) : Assert.DoesNotContain(nominativi(0), elenco())
+                    End If
                 End Using
             Next
+            Assert.Equal(nominativi(0), cl._sqlScalar_int("SELECT IDAnagrafica FROM MovimentazioneArticoli WHERE Caricato = 4 AND IDArticolo = " & id, Nothing))
             Carica(id, "2", taglia:="M", colore:="ART Nero")
             Carica(id, "3", taglia:="L", colore:="ART Blu")
             Scarica(id, "1", taglia:="M", colore:="ART Nero")
@@ -654,6 +672,7 @@ Public Class ArticoliMagazzinoTests
         For Each id In ids
             Carica(id, "2")
         Next
+        Dim conto As Integer
         Using sit As New Form_SituazioniScorte, r As New RispostaModali
             sit.Show()
             ' The two rows ticked (dgElenco_CellContentClick adds each article to CollectionArtInDoc).
@@ -667,12 +686,25 @@ Public Class ArticoliMagazzinoTests
             For riga = 0 To 1
                 f.ModificaFornitoreRifInDg(forn, "ORD-T17 Fornitore", riga)
             Next
+            ' The first row's account type changed in the service dialog (frmModServizi, seeded from the row as the grid's
+            ' supplier cell seeds it on a service row): the link shows the account's name, its ID goes to IDTipoConto.
+            Dim g = f.dgDettagli
+            conto = cl._sqlScalar_int("SELECT MIN(IDTipoConto) FROM Tab_TipoConto WHERE IDTipoConto <> " & CInt(g("IDTipoConto", 0).Value), Nothing)
+            Using s As New frmModServizi With {.Owner = f, ._numRIga = 0, .strDescrizione = CStr(g("Descrizione", 0).Value), .strUM = CStr(g("UnitàM", 0).Value),
+                                                .intIDFornitoreServizio = forn, .strFornitoreServizio = "ORD-T17 Fornitore", .intIDTipoCOnto = CInt(g("IDTipoConto", 0).Value),
+                                                .intIDCOdIva = CInt(g("IDCodIva", 0).Value), .valImporto = CDec(g("PrzUnit4dec", 0).Value)}
+                s.Show()
+                s.cmbTipoConto.SelectedValue = conto
+                s.btnUpdate.PerformClick()
+            End Using
+            Assert.Equal(cl.sqlScalar_str("SELECT Descrizione FROM Tab_TipoConto WHERE IDTipoConto = " & conto).Trim() & "  (Apri...)", CStr(g("colTipoConto", 0).Value))
             f.btnConferma.PerformClick()
             Assert.DoesNotContain(r.Testi, Function(t) t.StartsWith("Errore"))
         End Using
         CollectionArtInDoc.Clear()
         Assert.Equal(2, cl._sqlScalar_int("SELECT COUNT(*) FROM TabDocumenti_Dettaglio D JOIN TabDocumenti T ON T.IDDocumento = D.IDDocumento " &
                                           "WHERE T.TipoDocumento = 4 AND T.IDAnagrafica = " & forn & " AND D.CodiceArticolo LIKE 'ORD-T1%'", Nothing))
+        Assert.Equal(conto, cl._sqlScalar_int("SELECT IDTipoConto FROM TabDocumenti_Dettaglio WHERE CodiceArticolo = 'ORD-T17'", Nothing))
     End Sub
 
     ' Job: a list price generated by hand (FrmGeneraPrzListino as ApriFormImpostaListino opens it on a row of the article

@@ -12,6 +12,7 @@ Public Class DifferenzeMonoTests
 
     ' Job: a price typed into an article's price list (Form_Articoli as ApriArticoloInAnagarafica opens it) is saved. The grid's
     ' CellValueChanged handler writes its own row, and Mono raises the event again even for a value that doesn't change.
+    ' A markup typed on list 3, priced from list 2 (30), works on list 2's price: 33.
     <Fact>
     Public Sub PrezzoDigitatoNelListinoSalvato()
         Using r As New RispostaModali
@@ -19,8 +20,9 @@ Public Class DifferenzeMonoTests
             Dim idIva = cl._sqlScalar_int("SELECT MAX(IDCodiceIva) FROM TabellaCodiciIva WHERE CodiceIva = 'TMD22'", Nothing)
             Dim id = ModSQL_ARTICOLI.SQL_Registra_ARTICOLO(1, "TMD-1", "", "", 0, "TMD Lampada", "PZ", idIva, 0, 20D, 24.4D, "", "", 0, False, "", "", "",
                 0, 0, 0, "", "", 0D, 0, 0, 0, 0, "", 22D, 0D, "", 0, "", 0D, 0D, False, False, 0, False, 0, False, 0, "", 0, "", "", 0, 0, 0, 0, 0D, 0D, 0D, 0D, False, False)
-            cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, percRicarico, sconto1, ImportoFisso, IDCodiceIva, IDPrzBase, AggAutomDaPrzBase, PrzBaseSelezionato) " &
-                            "VALUES (1, " & id & ", 0, 0, 0, 0, 0, " & idIva & ", 0, 0, 0)")
+            cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, percRicarico, sconto1, sconto2, sconto3, ImportoFisso, IDCodiceIva, IDPrzBase, AggAutomDaPrzBase, PrzBaseSelezionato) " &
+                            "VALUES (1, " & id & ", 0, 0, 0, 0, 0, 0, 0, " & idIva & ", 0, 0, 0), (2, " & id & ", 30, 36.6, 0, 0, 0, 0, 0, " & idIva & ", 0, 0, 0), " &
+                            "(3, " & id & ", 0, 0, 0, 0, 0, 0, 0, " & idIva & ", 2, 0, 1)")
             Dim f As New Form_Articoli With {.Owner = New Form}
             Try
                 f.AttivaFiltroInCmb = 0 : f.PopolaComboBox() : f.AttivaFiltroInCmb = 1
@@ -36,8 +38,14 @@ Public Class DifferenzeMonoTests
                 Application.DoEvents()
                 Dim ivato = CDec(Modulo_IvaPredefinita.CalcoloIVA(25D, idIva))
                 Assert.Equal({25D, ivato}, {CDec(g("dgList_Prezzo", riga).Value), CDec(g("dgList_PrezzoIvato", riga).Value)})
+                Dim riga3 = g.Rows.Cast(Of DataGridViewRow)().Single(Function(x) CInt(x.Cells("dgList_IDListino").Value) = 3).Index
+                g.CurrentCell = g("dgList_percRic", riga3)
+                g.BeginEdit(True) : g.EditingControl.Text = "10" : g.EndEdit()
+                Application.DoEvents()
+                Assert.Equal(33D, CDec(g("dgList_Prezzo", riga3).Value))
                 f.btnRegArt.PerformClick()
                 Assert.Equal(25D, cl._sqlScalar_dec("SELECT Prezzo FROM TabListiniPrezzi WHERE IDListino = 1 AND IDArticolo = " & id))
+                Assert.Equal(33D, cl._sqlScalar_dec("SELECT Prezzo FROM TabListiniPrezzi WHERE IDListino = 3 AND IDArticolo = " & id))
                 Assert.Equal(ivato, cl._sqlScalar_dec("SELECT PrezzoIvato FROM TabListiniPrezzi WHERE IDListino = 1 AND IDArticolo = " & id))
             Finally
                 f.Dispose()
