@@ -55,7 +55,7 @@ Public Class DifferenzeMonoTests
 
     ' Job: a manual due date (Frm_InsScadPagManuale, from the due-dates overview's "Aggiungi pagamento"): the dialog gets an empty
     ' balance date and today for its date pickers, the account typed by its code, the description and amount; confirmed, it is
-    ' written to TabPagamenti. Once confirmed with no account: refused.
+    ' written to TabPagamenti. Once confirmed with no account: refused, and the same dialog stays open for the entry.
     <Fact>
     Public Sub ScadenzaManualeRegistrata()
         Dim prima = cl._sqlScalar_int("SELECT COUNT(*) FROM TabPagamenti", Nothing)
@@ -79,6 +79,7 @@ Public Class DifferenzeMonoTests
                                         d.txtImportoScadenza.Text = voci(CInt(d.Tag)).Item2
                                     End If
                                     d.btnConfermaPagato.PerformClick()
+                                    d.Tag = Nothing
                                 End Sub))
                         ElseIf d Is Nothing Then
                             finestra.Close()
@@ -89,9 +90,7 @@ Public Class DifferenzeMonoTests
             Dim s As New SituazionePagamenti
             Try
                 s.Show()
-                For i = 0 To 1
-                    s.btnAggiungiPagamento.PerformClick()
-                Next
+                s.btnAggiungiPagamento.PerformClick()
             Finally
                 s.Dispose()
             End Try
