@@ -162,6 +162,8 @@ Public Class ArticoliMagazzinoTests
                 End Using
             Next
             Assert.Equal(nominativi(0), cl._sqlScalar_int("SELECT IDAnagrafica FROM MovimentazioneArticoli WHERE Caricato = 4 AND IDArticolo = " & id, Nothing))
+            ' The demo version's contact limit counts every row: the two are not left for other tests.
+            cl._sql_comando("DELETE FROM ANAGRAFICA WHERE IDAnagrafica IN (" & String.Join(", ", nominativi) & ")")
             Carica(id, "2", taglia:="M", colore:="ART Nero")
             Carica(id, "3", taglia:="L", colore:="ART Blu")
             Scarica(id, "1", taglia:="M", colore:="ART Nero")

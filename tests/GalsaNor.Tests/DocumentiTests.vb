@@ -93,6 +93,8 @@ Public Class DocumentiTests
             Dim totali = cl._DataSet("SELECT ImportoTotale FROM MovimentazioneArticoli WHERE IDDocumento = " & id & " ORDER BY Scaricato", "M").Tables(0)
             Assert.Equal({20D, 50D}, totali.Rows.Cast(Of DataRow)().Select(Function(x) CDec(x("ImportoTotale"))).ToArray())
         End Using
+        ' The demo version's contact limit counts every row: the customer is not left for other tests.
+        cl._sql_comando("DELETE FROM ANAGRAFICA WHERE IDAnagrafica = " & idAnag)
     End Sub
 
     ' Job: a purchase voucher read by its barcode (InserisciBuonoInRiga, as the barcode box does for a voucher) in a
@@ -126,6 +128,7 @@ Public Class DocumentiTests
             End Using
         Finally
             CollectionArtInDoc.Clear()
+            cl._sql_comando("DELETE FROM ANAGRAFICA WHERE IDAnagrafica = " & idAnag)
         End Try
     End Sub
 
