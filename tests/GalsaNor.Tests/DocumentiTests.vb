@@ -99,7 +99,9 @@ Public Class DocumentiTests
 
     ' Job: a purchase voucher read by its barcode (InserisciBuonoInRiga, as the barcode box does for a voucher) in a
     ' DDT after two articles picked together in the article list (each ticked one held in CollectionArtInDoc): the
-    ' voucher's own row, the third, is the read-only orange one; the article rows are left as they were.
+    ' voucher's own row, the third, is the read-only orange one; the article rows are left as they were. Then, with
+    ' VAT-inclusive entry, the first row's gross typed as 100 in the service dialog (frmModServizi, seeded as the
+    ' grid's double click seeds it) keeps its four-decimal net, 81,9672.
     <Fact>
     Public Sub BuonoDopoArticoliSceltiInsiemeEvidenziato()
         ArticoliMagazzinoTests.ParametriAzienda()
@@ -125,6 +127,16 @@ Public Class DocumentiTests
                 Assert.Equal({False, False, True}, righe.Select(Function(x) x.DefaultCellStyle.BackColor = Drawing.Color.Orange).ToArray())
                 Assert.Equal({0, 0, cl._sqlScalar_int("SELECT IDBuono FROM TabRegBuonoAcquisti WHERE Barcode = 'TDOC-BUONO-9106'", Nothing)},
                              righe.Select(Function(x) Convert.ToInt32(x.Cells("colIDBuono").Value)).ToArray())
+
+                d.opzInsPrzIvato.Checked = True
+                Using s As New frmModServizi With {.Owner = d, ._numRIga = 0, .strDescrizione = "Servizio TDOC", .intIDCOdIva = idIva,
+                                                    .valImporto = CDec(d.dgDettagli("PrzUnit4dec", 0).Value)}
+                    s.Show()
+                    s.txtImportoIvato.Text = "100"
+                    PagamentiCassaTabelleTests.Esegui(s, "txtImportoIvato_LostFocus")
+                    s.btnUpdate.PerformClick()
+                End Using
+                Assert.Equal(81.9672D, CDec(d.dgDettagli("PrzUnit4dec", 0).Value))
             End Using
         Finally
             CollectionArtInDoc.Clear()
