@@ -137,7 +137,6 @@ Module ModSQL_ARTICOLI
                                           ByVal valAltezza As Decimal, ByVal valLunghezza As Decimal, ByVal valProfondità As Decimal, ByVal valDiametro As Decimal, ByVal bitECommerce As Boolean, ByVal _colBack As Boolean, Optional ByVal strCodRDM As String = Nothing) As Integer
 
         Dim StrSQL As String
-        Dim str As String
         Dim intIDArt As Integer
         Dim valCostoMedio As Decimal
         valCostoMedio = valPrezzoFornitore
