@@ -299,43 +299,43 @@ Partial Public Class Form_DDTFornitori
         Return strNewDocIncluso
     End Function
     ''' <summary>
-    ''' Adds a delivered quantity to a line of an included document and recomputes what is still to
-    ''' deliver, from the line's total Quantità.
+    ''' Adds a delivered quantity to each line of an included document with the article and
+    ''' recomputes what is still to deliver, from that line's total Quantità.
     ''' </summary>
     Public Sub AggiornaDettagliQtaInDocInclusi(ByVal intIDDocIncluso As Integer, ByVal inIDArt As Integer, ByVal valQtaInFattura As Single)
         Dim sWhere As String
         Dim decQtaConsegnata As Single
         Dim Quantità As Single
-        ' The same filter selects the line to read and the line to update, so the values written
-        ' belong to the rows that were read.
+        ' The same filter, narrowed to each line's IDRiga, selects the lines to read and the line
+        ' to update, so the values written belong to the row that was read.
         sWhere = " WHERE IDDocumento = '" & intIDDocIncluso & "' AND IDArticolo = '" & inIDArt & "'"
 
         Dim dsDocDett_1 As DataSet = SQL_DSTabDocumentoDettaglio(sWhere, Nothing)
         For i = 0 To dsDocDett_1.Tables(0).Rows.Count - 1
             decQtaConsegnata = dsDocDett_1.Tables(0).Rows(i)("QtaConsegnata")
             Quantità = dsDocDett_1.Tables(0).Rows(i)("Quantità")
-        Next
-        ' Worked example: a line with Quantità 10 and QtaConsegnata 4 that receives 3 becomes
-        ' QtaConsegnata 7 and QtaDaConsegnare 3. If no row matches, the UPDATE below, which uses
-        ' the same filter, changes nothing.
-        Dim decQtaConsegnataAggiornata As Single = decQtaConsegnata + valQtaInFattura
-        Dim decQtaDaCOnsegnareAggiornata As Single = Quantità - decQtaConsegnataAggiornata
-        ' The new quantities go in as parameters, while the row filter reuses the text built in
-        ' sWhere.
-        Dim StrSql As String = "UPDATE TabDocumenti_Dettaglio " _
-                    & "SET [QtaConsegnata] = @QtaConsegnata ," _
-                    & "[QtaDaConsegnare] = @QtaDaConsegnare " & sWhere
+            ' Worked example: a line with Quantità 10 and QtaConsegnata 4 that receives 3 becomes
+            ' QtaConsegnata 7 and QtaDaConsegnare 3. If no row matches, nothing is updated.
+            Dim decQtaConsegnataAggiornata As Single = decQtaConsegnata + valQtaInFattura
+            Dim decQtaDaCOnsegnareAggiornata As Single = Quantità - decQtaConsegnataAggiornata
+            ' The new quantities and the line go in as parameters, while the row filter reuses the
+            ' text built in sWhere.
+            Dim StrSql As String = "UPDATE TabDocumenti_Dettaglio " _
+                        & "SET [QtaConsegnata] = @QtaConsegnata ," _
+                        & "[QtaDaConsegnare] = @QtaDaConsegnare " & sWhere & " AND IDRiga = @IDRiga"
 
-        ' Using closes the connection even if ExecuteNonQuery throws; the exception itself still
-        ' goes to the caller.
-        Using cn As New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
-            Dim cm As New SqlClient.SqlCommand(StrSql, cn)
-            cm.Parameters.AddWithValue("@QtaConsegnata", decQtaConsegnataAggiornata)
-            cm.Parameters.AddWithValue("@QtaDaConsegnare", decQtaDaCOnsegnareAggiornata)
-            cn.Open()
-            cm.ExecuteNonQuery()
-            cn.Close()
-        End Using
+            ' Using closes the connection even if ExecuteNonQuery throws; the exception itself still
+            ' goes to the caller.
+            Using cn As New SqlClient.SqlConnection(DB_connessione.GetConnectionString)
+                Dim cm As New SqlClient.SqlCommand(StrSql, cn)
+                cm.Parameters.AddWithValue("@QtaConsegnata", decQtaConsegnataAggiornata)
+                cm.Parameters.AddWithValue("@QtaDaConsegnare", decQtaDaCOnsegnareAggiornata)
+                cm.Parameters.AddWithValue("@IDRiga", dsDocDett_1.Tables(0).Rows(i)("IDRiga"))
+                cn.Open()
+                cm.ExecuteNonQuery()
+                cn.Close()
+            End Using
+        Next
 
     End Sub
 
