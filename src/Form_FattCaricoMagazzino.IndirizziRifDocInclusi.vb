@@ -463,29 +463,30 @@ Partial Public Class Form_FattCaricoMagazzino
         Dim sngQtaDocievasa As Single
         Dim strWhereClause = " WHERE IDDocumento = '" & intIDDocIncluso & "' AND IDArticolo = '" & inIDArt & "'"
         Dim dats As DataSet = SQL_DSTabDocumentoDettaglio(strWhereClause, Nothing)
-        ' When several lines share the same article, the values of the last one read are used, and
-        ' the update below writes the same result to all of them.
+        ' Each line with the article gets the quantity added to its own values, and the update
+        ' below is narrowed to that line by its IDRiga.
         For i As Integer = 0 To dats.Tables(0).Rows.Count - 1
             sngQtaGiàConsegnata = dats.Tables(0).Rows(i).Item("QtaConsegnata")
             sngQtaDocievasa = dats.Tables(0).Rows(i).Item("Quantità")
-        Next
-        ' Delivered quantity can exceed the ordered one, which makes QtaDaConsegnare negative;
-        ' ScriviRifDocIncluso treats that as fully delivered.
-        Dim sngNuovoImpostoAConsegnare As Single = sngQtaGiàConsegnata + valQtaInFattura
-        Dim sngNuovaQtaDaConsegnare As Single = sngQtaDocievasa - sngNuovoImpostoAConsegnare
-        Dim sqlUpdate As String = "UPDATE TabDocumenti_Dettaglio SET " &
-        "[QtaConsegnata] = @QtaConsegnata " &
-        ",[QtaDaConsegnare] = @QtaDaConsegnare " &
-        strWhereClause
-        Using cnDet As New System.Data.SqlClient.SqlConnection(DB_connessione.GetConnectionString())
+            ' Delivered quantity can exceed the ordered one, which makes QtaDaConsegnare negative;
+            ' ScriviRifDocIncluso treats that as fully delivered.
+            Dim sngNuovoImpostoAConsegnare As Single = sngQtaGiàConsegnata + valQtaInFattura
+            Dim sngNuovaQtaDaConsegnare As Single = sngQtaDocievasa - sngNuovoImpostoAConsegnare
+            Dim sqlUpdate As String = "UPDATE TabDocumenti_Dettaglio SET " &
+            "[QtaConsegnata] = @QtaConsegnata " &
+            ",[QtaDaConsegnare] = @QtaDaConsegnare " &
+            strWhereClause & " AND IDRiga = @IDRiga"
+            Using cnDet As New System.Data.SqlClient.SqlConnection(DB_connessione.GetConnectionString())
 
-            Dim cmdDet As New System.Data.SqlClient.SqlCommand(sqlUpdate, cnDet)
-            cmdDet.Parameters.AddWithValue("@QtaConsegnata", sngNuovoImpostoAConsegnare)
-            cmdDet.Parameters.AddWithValue("@QtaDaConsegnare", sngNuovaQtaDaConsegnare)
-            cnDet.Open()
-            cmdDet.ExecuteNonQuery()
-            cnDet.Close()
-        End Using
+                Dim cmdDet As New System.Data.SqlClient.SqlCommand(sqlUpdate, cnDet)
+                cmdDet.Parameters.AddWithValue("@QtaConsegnata", sngNuovoImpostoAConsegnare)
+                cmdDet.Parameters.AddWithValue("@QtaDaConsegnare", sngNuovaQtaDaConsegnare)
+                cmdDet.Parameters.AddWithValue("@IDRiga", dats.Tables(0).Rows(i).Item("IDRiga"))
+                cnDet.Open()
+                cmdDet.ExecuteNonQuery()
+                cnDet.Close()
+            End Using
+        Next
     End Sub
     ''' <summary>
     ''' Walks every row of dgDocInclusi and always writes strDescrizioneDocumento as the status,
