@@ -1292,17 +1292,18 @@ Module ModSQL_AggDocumenti
             sinQtaConsegnata = dsDettaglioIncluso.Tables(0).Rows(p).Item("QtaConsegnata")
             Dim qtaOrd As Single = dsDettaglioIncluso.Tables(0).Rows(p).Item("Quantità")
             sinQtaDaconsegnare = dsDettaglioIncluso.Tables(0).Rows(p).Item("QtaDaConsegnare")
+            Dim newQtaCons As Single = sinQtaConsegnata - valQtaInFattura
+            Dim newQtaDaCons As Single = sinQtaDaconsegnare + valQtaInFattura
+
+            Dim strQUeryDocDettaglio As String = "UPDATE TabDocumenti_Dettaglio SET [QtaConsegnata] = @QtaConsegnata " &
+                    ",[QtaDaConsegnare] = @QtaDaConsegnare " &
+                    "" & strFiltroParam & " AND IDRiga = @IDRiga"
+
+            cmd("@QtaConsegnata") = newQtaCons
+            cmd("@QtaDaConsegnare") = newQtaDaCons
+            cmd("@IDRiga") = dsDettaglioIncluso.Tables(0).Rows(p).Item("IDRiga")
+            cl._ExecuteNonQueryParam(strQUeryDocDettaglio, cmd)
         Next
-        Dim newQtaCons As Single = sinQtaConsegnata - valQtaInFattura
-        Dim newQtaDaCons As Single = sinQtaDaconsegnare + valQtaInFattura
-
-        Dim strQUeryDocDettaglio As String = "UPDATE TabDocumenti_Dettaglio SET [QtaConsegnata] = @QtaConsegnata " &
-                ",[QtaDaConsegnare] = @QtaDaConsegnare " &
-                "" & strFiltroParam
-
-        cmd.Add("@QtaConsegnata", newQtaCons)
-        cmd.Add("@QtaDaConsegnare", newQtaDaCons)
-        cl._ExecuteNonQueryParam(strQUeryDocDettaglio, cmd)
 
     End Sub
 
