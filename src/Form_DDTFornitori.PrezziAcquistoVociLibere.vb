@@ -200,7 +200,8 @@ Partial Public Class Form_DDTFornitori
             Dim sqlSelPrezzo As SqlClient.SqlDataReader = VariabiliGlobali.cl._command_for_SqlDataReader(strSelPrezzo).ExecuteReader(CommandBehavior.CloseConnection)
 
             ' Each column is read into the locals declared above; if several rows match, the last
-            ' one read wins.
+            ' one read wins. A list with no row keeps the flag False, not the previous list's.
+            CalcoloListiniSNcond = False
             While sqlSelPrezzo.Read
                 ValorePercRicarico = sqlSelPrezzo("percRicarico")
                 ValoreimportoSpesa = sqlSelPrezzo("ImportoFisso")
