@@ -400,17 +400,17 @@ Partial Public Class Form_FattCaricoMagazzino
         Dim irighe As Integer, iID_Pagamento As Integer
         irighe = 0
         ' The document ID is quoted into the SQL text, so the query matches it as a string
-        ' literal.
-        cercaNumPagamenti = "SELECT IDPagamento FROM TabPagamenti " & "WHERE IDDocumento = " & "'" & CStr(intIDDoc) & "'"
+        ' literal. Only this document type's payments are read, in the order they were saved.
+        cercaNumPagamenti = "SELECT IDPagamento FROM TabPagamenti " & "WHERE IDDocumento = " & "'" & CStr(intIDDoc) & "' AND TipoDocumento = '" & intTipoDocumento & "' ORDER BY IDPagamento"
 
         Dim myData3 As SqlDataReader
         ' CloseConnection makes closing the reader also close its connection.
         myData3 = VariabiliGlobali.cl._command_for_SqlDataReader(cercaNumPagamenti, Nothing, Nothing, 0).ExecuteReader(CommandBehavior.CloseConnection)
         Try
-            Do While myData3.Read()
+            Do While myData3.Read() AndAlso irighe < dgRatePagamenti.RowCount
                 iID_Pagamento = CInt(myData3("IDPagamento"))
-                ' The nth record read goes into the nth grid row, so the count and order of returned
-                ' rows must match the grid; extra records would index past the last row.
+                ' The nth record read goes into the nth grid row; records past the last row are not
+                ' read.
                 dgRatePagamenti("dgIDPagamento", irighe).Value = iID_Pagamento
                 irighe = irighe + 1
             Loop
