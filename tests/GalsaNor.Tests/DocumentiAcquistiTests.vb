@@ -356,6 +356,69 @@ Public Class DocumentiAcquistiTests
         End Using
     End Sub
 
+    ' Job: a new supplier DDT as the panel opens it (NuovoDDTDaFornitore) that delivers 3 of an article which its included
+    ' order (type 4) holds on two lines, of 10 and 2, its references written as the save writes them (ScriviRifDocIncluso):
+    ' the line of 10 has 7 still to deliver, and the order is not marked as delivered.
+    <Fact>
+    Public Sub DDTFornitoreConsegnaDaOrdineConArticoloSuDueRighe()
+        Dim utentePrima = TabelleBaseTests.UtenteConTuttiIPrivilegi()
+        Dim art = ArticoliMagazzinoTests.RegistraArticolo("TD58-A", "TD58 Articolo in ordine", "", 1, 0)
+        Dim ordine = DocumentiTests.RegistraTestata(4, "", 0, "TD58 Fornitore", 58001, 12D, 2.64D)
+        DocumentiTests.RegistraRiga(ordine, 4, "TD58-A", 22D, 1, 10, 1D)
+        DocumentiTests.RegistraRiga(ordine, 4, "TD58-A", 22D, 1, 2, 1D)
+        cl._sql_comando("UPDATE TabDocumenti_Dettaglio SET IDArticolo = " & art & ", QtaConsegnata = 0, QtaDaConsegnare = Quantità WHERE IDDocumento = " & ordine)
+        Dim ddt = DocumentiTests.RegistraTestata(11, "", 0, "TD58 Fornitore", 58002, 3D, 0.66D)
+        DocumentiTests.RegistraRiga(ddt, 11, "TD58-A", 22D, 1, 3, 1D)
+        cl._sql_comando("UPDATE TabDocumenti_Dettaglio SET IDArticolo = " & art & ", IDDocIncluso = " & ordine & ", IDTipoDocIncluso = 4 WHERE IDDocumento = " & ddt)
+        Using r As New RispostaModali, panel As New Form
+            AperturaForm.NuovoDDTDaFornitore(panel)
+            Dim f = Application.OpenForms.OfType(Of Form_DDTFornitori)().Single()
+            Try
+                f.InserisciRifDocIncluso(0, ordine, 4, "TD58 Fornitore", "Ordine a fornitore", "58001/TDOC", "10/03/2026", 0, 14.64D, 0D)
+                f.ScriviRifDocIncluso(ddt, 11)
+                Assert.Equal(7D, cl._sqlScalar_dec("SELECT QtaDaConsegnare FROM TabDocumenti_Dettaglio WHERE IDDocumento = " & ordine & " AND Quantità = 10"))
+                Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM TabDocumenti WHERE Evaso = 1 AND IDDocumento = " & ordine, Nothing))
+            Finally
+                f.Dispose()
+                intIDUtenteConnesso = utentePrima
+                cl._sql_comando("DELETE FROM TabDocumenti_Dettaglio WHERE IDDocumento IN (" & ordine & ", " & ddt & ")")
+                cl._sql_comando("DELETE FROM TabDocumenti WHERE IDDocumento IN (" & ordine & ", " & ddt & ")")
+                cl._sql_comando("DELETE FROM ARTICOLI WHERE IDArticolo = " & art)
+            End Try
+        End Using
+    End Sub
+
+    ' Job: a new supplier DDT as the panel opens it (NuovoDDTDaFornitore): an article's new purchase price, checked
+    ' against its lists and applied as the save does it (VerificaModificaPrezzo, AggiornaListiniMOdificati), reprices
+    ' list 1, which follows the base price, and leaves list 2, which has no row for the article, as it was at the till.
+    <Fact>
+    Public Sub DDTFornitorePrezzoNuovoSoloNeiListiniDellArticolo()
+        Dim utentePrima = TabelleBaseTests.UtenteConTuttiIPrivilegi()
+        Dim art = ArticoliMagazzinoTests.RegistraArticolo("TD58-L", "TD58 Articolo a listino", "", 1, 0)
+        cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, percRicarico, sconto1, ImportoFisso, IDCodiceIva, IDPrzBase, AggAutomDaPrzBase) " &
+                        "VALUES (1, " & art & ", 15, 15, 50, 0, 0, 0, 0, 1)")
+        cl._sql_comando("INSERT INTO ARTICOLI_POS_VB (IDArticolo, bitCategPos, Listino1, Listino2) VALUES (" & art & ", 0, 15, 20)")
+        Using r As New RispostaModali, panel As New Form
+            ' The progress window runs the update and closes itself.
+            r.Risposta = Function(w) TypeOf w Is frmProcessListini
+            AperturaForm.NuovoDDTDaFornitore(panel)
+            Dim f = Application.OpenForms.OfType(Of Form_DDTFornitori)().Single()
+            Try
+                f.VerificaModificaPrezzo(art, 12D)
+                f.AggiornaListiniMOdificati()
+                Assert.Equal(18D, cl._sqlScalar_dec("SELECT Prezzo FROM TabListiniPrezzi WHERE IDListino = 1 AND IDArticolo = " & art))
+                Assert.Equal(18D, cl._sqlScalar_dec("SELECT Listino1 FROM ARTICOLI_POS_VB WHERE IDArticolo = " & art))
+                Assert.Equal(20D, cl._sqlScalar_dec("SELECT Listino2 FROM ARTICOLI_POS_VB WHERE IDArticolo = " & art))
+            Finally
+                f.Dispose()
+                intIDUtenteConnesso = utentePrima
+                cl._sql_comando("DELETE FROM ARTICOLI_POS_VB WHERE IDArticolo = " & art)
+                cl._sql_comando("DELETE FROM TabListiniPrezzi WHERE IDArticolo = " & art)
+                cl._sql_comando("DELETE FROM ARTICOLI WHERE IDArticolo = " & art)
+            End Try
+        End Using
+    End Sub
+
     ' Job: a new supplier invoice as the panel opens it (NuovaFatturaFornitore): an amount pasted with a period as
     ' its decimal mark ("12.5") reads as 12,5 when the box is left, and an amount shown with its thousands
     ' ("1.234,50") keeps its value.
