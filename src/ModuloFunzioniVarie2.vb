@@ -628,7 +628,7 @@ Module ModuloFunzioniVarie2
 
         Try
 
-            Ris = cl._sqlScalar_int(sTemp, Nothing)
+            Ris = cl._sqlScalar_snl(sTemp, Nothing)
             SQL_SommaQtaDaConsegnare = Ris
 
         Catch ex As Exception
