@@ -36,9 +36,8 @@ Partial Public Class FrmSituazioneAssegni
 
             Next
 
-            ' When the combined customers/suppliers option is checked, neither branch runs and the
-            ' six side labels keep their previous texts, so the balances below are computed from
-            ' those older values.
+            ' When the combined customers/suppliers option is checked, the six side labels are
+            ' filled by the overload that sums each side with its own SUM queries.
             If opzCliente.Checked = True Then
 
                 lblTotImportoAssegniDare.Text = FormatNumber(0, SQL_intNumDecTotDoc)
@@ -60,6 +59,10 @@ Partial Public Class FrmSituazioneAssegni
 
                 lblAssegniDaIncassareAvere.Text = FormatNumber(0, SQL_intNumDecTotDoc)
                 lblAssegniDaIncassareDare.Text = FormatNumber(decTotAssegniDaIncassare, SQL_intNumDecTotDoc)
+
+            Else
+
+                CalcTotaliPerFiltro(DSTot, substring, Nothing, strCondPagAssegni)
 
             End If
 
