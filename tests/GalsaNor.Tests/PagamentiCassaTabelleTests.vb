@@ -155,6 +155,33 @@ Public Class PagamentiCassaTabelleTests
         s.Close()
     End Sub
 
+    ' Rule beneath the cheques overview (FrmSituazioneAssegni, as the panel opens it): with customers and suppliers
+    ' together, the totals worked out for a filter put a customer's cheque of 100 in Avere and a supplier's of 40 in
+    ' Dare, instead of keeping the customer-only figures the form opened with.
+    <Fact>
+    Public Sub AssegniClientiEFornitoriNeiTotali()
+        Dim filtro = " AND (TabPagamenti.RagSociale_Nominativo = 'TPC Assegni Misti')"
+        For Each d In {(2, 100D), (3, 40D)}
+            cl._sql_comando("INSERT INTO TabDocumenti (IDAnagrafica, TipoDocumento, TotaleIvato, TotaleSaldato, TotaleSaldoResiduo, Pagato) VALUES (0, " & d.Item1 & ", " & Str(d.Item2) & ", 0, " & Str(d.Item2) & ", 0)")
+            Dim idDoc = cl._sqlScalar_int("SELECT MAX(IDDocumento) FROM TabDocumenti WHERE TipoDocumento = " & d.Item1, Nothing)
+            cl._sql_comando("INSERT INTO TabPagamenti (IDAnagrafica, TipoDocumento, IDDocumento, NumeroDocumento, DataFattura, ImportoDocumento, ImportoRata, ImportoSaldato, ImportoResiduo, " &
+                            "Saldato, Entrata, Uscita, Acconto, IDTipoConto, IDBancaAzienda, RagSociale_Nominativo, DescrizionePagamento, TipoPagamento, AssegnoIncassato, DataScadenzaRata) VALUES (0, " &
+                            d.Item1 & ", " & idDoc & ", '1', '2024-01-10', " & Str(d.Item2) & ", " & Str(d.Item2) & ", 0, " & Str(d.Item2) & ", 0, 0, 0, 0, 0, 0, 'TPC Assegni Misti', 'Assegno', 'Assegno', 0, '2024-02-10')")
+        Next
+        Using r As New RispostaModali, f As New FrmSituazioneAssegni
+            f.Show()
+            f.opzClienti_Fornitori.Checked = True
+            f.CalcTotaliPerFiltro(cl._DataSet("SELECT ImportoRata, AssegnoIncassato FROM TabPagamenti WHERE IDPagamento > 0" & filtro, "TabPagamenti"), filtro,
+                                  "AND (TabPagamenti.TipoPagamento IN ('Assegno', 'Assegno circolare')) ")
+            Assert.Equal(FormatNumber(100D, SQL_intNumDecTotDoc), f.lblTotImportoAssegniAvere.Text)
+            Assert.Equal(FormatNumber(40D, SQL_intNumDecTotDoc), f.lblTotImportoAssegniDare.Text)
+            Assert.Equal(FormatNumber(60D, SQL_intNumDecTotDoc), f.lblTotaleImporto.Text)
+            Assert.Empty(r.Testi)
+        End Using
+        cl._sql_comando("DELETE FROM TabDocumenti WHERE IDDocumento IN (SELECT IDDocumento FROM TabPagamenti WHERE RagSociale_Nominativo = 'TPC Assegni Misti')")
+        cl._sql_comando("DELETE FROM TabPagamenti WHERE RagSociale_Nominativo = 'TPC Assegni Misti'")
+    End Sub
+
     ' Job: multiple settlement (FrmSaldoMultiploScadenze) of the first of two instalments (60 and 40) of a
     ' document, the first already partly paid (a detail row of 20): the document is paid 60, keeps a residue
     ' of 40 and stays unpaid.

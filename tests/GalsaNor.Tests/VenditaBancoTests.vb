@@ -189,6 +189,41 @@ Public Class VenditaBancoTests
         End Using
     End Sub
 
+    ' Rule beneath "Genera Fattura" from a customer order: an order already turned into a DDT but with 0.4 of a row
+    ' still to deliver is still an order to invoice, so entering its row in the archive (as the panel opens it)
+    ' leaves "Genera Fattura" and "Genera DDT" usable.
+    <Fact>
+    Public Sub OrdineConFrazioneDaConsegnareResta()
+        Using r As New RispostaModali
+            Dim ordine = DocumentiTests.RegistraTestata(5, "", 0, "TVB Cliente Ordine", 9303, 10D, 2.2D)
+            Dim ddt = DocumentiTests.RegistraTestata(1, "", 0, "TVB Cliente Ordine", 9304, 6D, 1.32D)
+            DocumentiTests.RegistraRiga(ordine, 5, "TVB-O1", 22D, 0, 1, 10D)
+            cl._sql_comando("UPDATE TabDocumenti SET IDDocGenerato = " & ddt & ", IDTipoDocGenerato = 1 WHERE IDDocumento = " & ordine)
+            cl._sql_comando("UPDATE TabDocumenti_Dettaglio SET QtaDaConsegnare = 0.4 WHERE IDDocumento = " & ordine)
+            Dim panel As New Form
+            ApriArchivioDoc(panel, 5)
+            Dim f = Application.OpenForms.OfType(Of ArchivioDocumenti)().Single()
+            Try
+                Dim prima = f.dgElenco.DataSource
+                f.opzAdOggi.PerformClick()
+                f.FiltraRecord()
+                StatisticheTests.Attendi(Function() f.dgElenco.DataSource IsNot prima, 10)
+                Dim riga = f.dgElenco.Rows.Cast(Of DataGridViewRow)().Single(Function(x) CInt(x.Cells("IDDocumento").Value) = ordine)
+                f.btnGeneraFatt.Enabled = False
+                f.dgElenco.CurrentCell = Nothing
+                f.dgElenco.CurrentCell = riga.Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+                Application.DoEvents()
+                Assert.True(f.btnGeneraFatt.Enabled)
+                Assert.True(f.btnGeneraDDT.Enabled)
+            Finally
+                f.Dispose()
+                panel.Dispose()
+                cl._sql_comando("DELETE FROM TabDocumenti_Dettaglio WHERE IDDocumento = " & ordine)
+                cl._sql_comando("DELETE FROM TabDocumenti WHERE IDDocumento IN (" & ordine & ", " & ddt & ")")
+            End Try
+        End Using
+    End Sub
+
     ' Job: "Elimina riga" on the till with rows but no current cell removes nothing (the row is not selected).
     <Fact>
     Public Sub EliminaRigaSenzaCellaCorrente()
