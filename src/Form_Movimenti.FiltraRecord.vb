@@ -376,10 +376,10 @@ Partial Public Class Form_Movimenti
                     Case 1
                         _connString = " ORDER BY MovimentazioneArticoli.DataOperazione DESC"
                     Case 2
-                        _connString = " ORDER BY TabDocumenti.NumeroDocumento"
+                        _connString = " ORDER BY (SELECT TabDocumenti.NumeroDocumento FROM TabDocumenti WHERE TabDocumenti.IDDocumento = MovimentazioneArticoli.IDDocumento)"
 
                     Case 3
-                        _connString = " ORDER BY TabDocumenti.NumeroDocumento DESC "
+                        _connString = " ORDER BY (SELECT TabDocumenti.NumeroDocumento FROM TabDocumenti WHERE TabDocumenti.IDDocumento = MovimentazioneArticoli.IDDocumento) DESC "
 
                     Case 4
                         _connString = " ORDER BY MovimentazioneArticoli.RagSociale_DescNominativo"

@@ -106,6 +106,51 @@ Public Class ArticoliMagazzinoTests
         Assert.Equal(2, cl._sqlScalar_int("SELECT COUNT(*) FROM MovimentazioneArticoli WHERE IDArticolo = " & id, Nothing))
     End Sub
 
+    ' Job: the movement list (Form_Movimenti as the panel's Movimenti button opens it) filtered by an article's code
+    ' and ordered by document number, ascending and then descending, with and without paging: two loads of
+    ' documents 2 and 1 are both listed, the load of document 1 first when ascending.
+    <Fact>
+    Public Sub MovimentiOrdinatiPerNumeroDocumento()
+        Dim id = RegistraArticolo("ART-T40", "Movimenti per documento", "", 1, 0)
+        Carica(id, "1")
+        Carica(id, "2")
+        Dim movimenti = cl._DataSet("SELECT IDMovArticoli FROM MovimentazioneArticoli WHERE IDArticolo = " & id & " ORDER BY IDMovArticoli", "M").Tables(0).Rows.Cast(Of DataRow)().Select(Function(x) CInt(x("IDMovArticoli"))).ToArray()
+        Dim documenti As New List(Of Integer)
+        For Each numero In {2, 1}
+            cl._sql_comando("INSERT INTO TabDocumenti (NumeroDocumento, NoteGeneriche) VALUES (" & numero & ", 'TMOV-ORD')")
+            documenti.Add(cl._sqlScalar_int("SELECT MAX(IDDocumento) FROM TabDocumenti WHERE NoteGeneriche = 'TMOV-ORD'", Nothing))
+            cl._sql_comando("UPDATE MovimentazioneArticoli SET IDDocumento = " & documenti.Last() & " WHERE IDMovArticoli = " & movimenti(documenti.Count - 1))
+        Next
+        strCartellaArchivio = "Configurazione" ' as the main panel's start leaves it
+        Dim f As New Form_Movimenti
+        Try
+            Using r As New RispostaModali
+                f.Show()
+                f.opzUgualeACodArt.Checked = True
+                f.txtCodArticolo.Text = "ART-T40"
+                For Each paginazione In {False, True}
+                    If f.chkAttivaPaginazione.Checked <> paginazione Then
+                        f.chkAttivaPaginazione.Checked = paginazione
+                        PagamentiCassaTabelleTests.Esegui(f, "chkAttivaPaginazione_Click", EventArgs.Empty)
+                    End If
+                    For Each ordine In {2, 3}
+                        f.cmbOrdinaPer.SelectedIndex = ordine
+                        For i = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+                        Dim elencati = f.dgMovimenti.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CInt(CType(x.DataBoundItem, DataRowView)("IDMovArticoli"))).ToArray()
+                        Assert.Equal(If(ordine = 2, {movimenti(1), movimenti(0)}, {movimenti(0), movimenti(1)}), elencati)
+                    Next
+                Next
+                If f.chkAttivaPaginazione.Checked Then
+                    f.chkAttivaPaginazione.Checked = False
+                    PagamentiCassaTabelleTests.Esegui(f, "chkAttivaPaginazione_Click", EventArgs.Empty)
+                End If
+            End Using
+        Finally
+            f.Close()
+            cl._sql_comando("DELETE FROM TabDocumenti WHERE NoteGeneriche = 'TMOV-ORD'")
+        End Try
+    End Sub
+
     ' Job: a size-and-colour article (type 4) loaded with Carico and unloaded with Scarica after loads from its
     ' variant grid's quick movement (frmMovRapidoArtConVarianti): every movement carries the article's size
     ' scheme (ARTICOLI.IDTaglia), on which the variant grid and the load's and unload's colour lists and colour
