@@ -103,7 +103,9 @@ Public Class Form_AggiornaGarsaviaClienti
         e.KeyChar = Chr(s)
     End Sub
     Private Sub txtGarsavia_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtGarsavia.Validated
-        Dim temp As String = txtGarsavia.Text.Replace(".", ",")
+        ' A dot is read as the decimal comma only when the text has no comma yet, so a pasted "12.5"
+        ' becomes 12,5 while a formatted "1.234,50" keeps its thousands separator.
+        Dim temp As String = If(txtGarsavia.Text.IndexOf(",") < 0, txtGarsavia.Text.Replace(".", ","), txtGarsavia.Text)
 
         Dim importo As Decimal
         ' An empty field or a lone comma becomes 0, so the box always ends up holding a formatted
@@ -113,7 +115,7 @@ Public Class Form_AggiornaGarsaviaClienti
         ElseIf txtGarsavia.Text = "," Then
             importo = 0
         Else
-            importo = txtGarsavia.Text
+            importo = temp
         End If
 
         txtGarsavia.Text = FormatNumber(importo, SQL_intNumDecTotDoc)

@@ -121,6 +121,34 @@ Public Class AnagraficheTests
         Assert.Equal(1, cl._sqlScalar_int("SELECT Listino FROM ANAGRAFICA WHERE IDAnagrafica = " & idPrimo, Nothing))
     End Sub
 
+    ' Job: the Garsavia amount given to the customers ticked in the contact list (Form_AggiornaGarsaviaClienti as
+    ' its "Aggiorna Garsavia" link opens it), the box left then confirmed: an amount pasted with a dot (12.5) is
+    ' 12,5, and one grouped in thousands as the box writes it (1.250,00) stays 1250.
+    <Fact>
+    Public Sub GarsaviaConPuntoOMigliaiaAiClientiSelezionati()
+        Dim c = RegistraNominativo(1, "TGARS-C1", "Garstest Cliente", "")
+        Dim id = CInt(c.txtIDAnagrafica.Text)
+        c.Close()
+        Try
+            For Each importo In {"12.5", "1.250,00"}
+                Dim f As New Form_AggiornaGarsaviaClienti
+                f.CollElemSelezionati.Add(id)
+                Using r As New RispostaModali
+                    r.Risposta = AddressOf RispostaModali.PremiSi
+                    f.Show()
+                    f.txtGarsavia.Text = importo
+                    GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtGarsavia, {EventArgs.Empty})
+                    f.btnConferma.PerformClick()
+                    Application.DoEvents()
+                End Using
+                Assert.Equal(If(importo = "12.5", 12.5D, 1250D), cl._sqlScalar_dec("SELECT Garsavia FROM ANAGRAFICA WHERE IDAnagrafica = " & id))
+            Next
+        Finally
+            ' The demo version's contact limit counts every row: the customer is not left for other tests.
+            cl._sql_comando("DELETE FROM ANAGRAFICA WHERE IDAnagrafica = " & id)
+        End Try
+    End Sub
+
     ' Fidelity points of a sale (FidelityManager.CalcolaPuntiEVendite, as the till calls it after a sale): a document
     ' worked out again keeps its one points row and the customer's points total: 40 stored plus 4 for 45 at 10 a point.
     <Fact>
