@@ -625,6 +625,9 @@ Public Class frmMovRapidoArtConVarianti
             SQL_AggiornaGiacenzaInTabArticoli(intIDArticolo)
 
         End If
+        ' The dialog stays open after a load or unload, so the shown stock and the adjustment's
+        ' baseline are read again from the movements just written.
+        FiltraGiacenza()
 
     End Sub
 

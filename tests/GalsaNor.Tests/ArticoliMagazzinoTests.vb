@@ -234,6 +234,46 @@ Public Class ArticoliMagazzinoTests
         End Try
     End Sub
 
+    ' Job: the variant grid's quick movement (frmMovRapidoArtConVarianti) left open after a load of 5 from a
+    ' supplier, then switched to adjustment with 3 as the new stock: the variant's stock is 3.
+    <Fact>
+    Public Sub MovimentoRapidoRettificaDopoUnCaricoNellaStessaFinestra()
+        ParametriAzienda()
+        cl._sql_comando("INSERT INTO TabTaglie (DescrizioneTaglia, Taglia1, Taglia2, Taglia3, Taglia4, Visibile) VALUES ('ART58 S-M-L-XL', 'S', 'M', 'L', 'XL', 1)")
+        Dim schema = cl._sqlScalar_int("SELECT MAX(IDTaglia) FROM TabTaglie WHERE DescrizioneTaglia = 'ART58 S-M-L-XL'", Nothing)
+        Dim id = RegistraArticolo("ART-T58", "Felpa varianti", "", 4, 0)
+        cl._sql_comando("UPDATE ARTICOLI SET IDTaglia = " & schema & " WHERE IDArticolo = " & id)
+        Dim categoria = cl._sqlScalar_int("SELECT MIN(ID) FROM TabCategoriaColori", Nothing)
+        cl._ExecuteNonQueryParam("INSERT INTO TabColori (DescrizioneColore, Abilitato, IDCategColore, HexColor) VALUES ('ART58 Verde', 1, @c, '#00FF00')",
+            New Dictionary(Of String, Object) From {{"@c", categoria}}, "")
+        Dim colore = cl._sqlScalar_int("SELECT MAX(IDColore) FROM TabColori WHERE DescrizioneColore = 'ART58 Verde'", Nothing)
+        cl._sql_comando("INSERT INTO TabColoriAbilitatiXTaglie (IDColore, IDTaglia, IDArticolo, Abilitato, IDCategoriaColore) VALUES (" &
+                        colore & ", " & schema & ", " & id & ", 1, " & categoria & ")")
+        cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, RagSociale, TipoContatto, IDTipologia, IDAzienda, bitFornitore, bitDisabilita) VALUES ('ART Fornitore T58', 'ART Fornitore T58', 2, 1, " &
+                        VariabiliGlobali.intIDAziendaCorrente & ", 1, 0)")
+        Dim fornitore = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA", Nothing)
+        Dim predef = cl._sqlScalar_int("SELECT ISNULL(IDMagazzinoPredef, 0) FROM TAB_PARAMETRI", Nothing)
+        cl._sql_comando("UPDATE TAB_PARAMETRI SET IDMagazzinoPredef = " & IDMagTest)
+        Try
+            Using r As New RispostaModali, proprietario As New Form
+                Dim rapido As New frmMovRapidoArtConVarianti With {.Owner = proprietario}
+                rapido.Inizializza(proprietario, "Felpa varianti", schema, id, colore, "ART58 Verde", "M", 0, 0, 0, 0, 0D)
+                rapido.Show()
+                rapido.opzCarico.PerformClick()
+                rapido.cmbRagSociale.SelectedValue = fornitore
+                rapido.txtNuovaQta.Text = "5"
+                rapido.btnConferma.PerformClick()
+                rapido.opzRettifica.PerformClick()
+                rapido.txtNuovaQta.Text = "3"
+                rapido.btnConferma.PerformClick()
+            End Using
+            Assert.Equal(3, cl._sqlScalar_int("SELECT SUM(Caricato - Scaricato) FROM MovimentazioneArticoli WHERE Taglia = 'M' AND Colore = 'ART58 Verde' AND IDArticolo = " & id, Nothing))
+        Finally
+            cl._sql_comando("DELETE FROM ANAGRAFICA WHERE IDAnagrafica = " & fornitore)
+            cl._sql_comando("UPDATE TAB_PARAMETRI SET IDMagazzinoPredef = " & If(predef = 0, "NULL", CStr(predef)))
+        End Try
+    End Sub
+
     ' Rules of a load: a quantity of zero, a serial article with more than one unit or with a
     ' serial already loaded, a lot article with no expiry date and a service article are refused
     ' and write nothing; one unit with a new serial is loaded.
