@@ -493,12 +493,13 @@ Partial Public Class Form_Articoli
 
             drList.Item("IDArticolo") = intIDart
             drList.Item("Descrizione") = descrizione
-            ' Prz4Dec keeps the price exactly as given. Prezzo and PrezzoIvato both get the same
-            ' base price, rounded to the price decimals through FormatNumber and then converted
-            ' back to Decimal by the column. For example, 10.12345 with 2 decimals becomes 10.12.
+            ' Prz4Dec keeps the price exactly as given. Prezzo gets the same base price, rounded to
+            ' the price decimals through FormatNumber and then converted back to Decimal by the
+            ' column. For example, 10.12345 with 2 decimals becomes 10.12. PrezzoIvato gets that
+            ' base price with the row's VAT code added.
             drList.Item("Prz4Dec") = valPrezzoImp
             drList.Item("Prezzo") = FormatNumber(valPrezzoImp, ModSQL_TabParametri.SQL_intNumDecPrz)
-            drList.Item("PrezzoIvato") = FormatNumber(valPrezzoImp, ModSQL_TabParametri.SQL_intNumDecPrz)
+            drList.Item("PrezzoIvato") = FormatNumber(Modulo_IvaPredefinita.CalcoloIVA(valPrezzoImp, intIDCodIva), ModSQL_TabParametri.SQL_intNumDecPrz)
 
             ' The markup comes from the price list, while the fixed amount and the three discounts
             ' are the same for every row.

@@ -819,6 +819,29 @@ Public Class ArticoliMagazzinoTests
         End Using
     End Sub
 
+    ' Job: an article on 22% VAT bought at 10, opened in the article record and duplicated (Duplica): the new
+    ' article's price lists start from the purchase price, each VAT-inclusive price with its list's VAT code added.
+    <Fact>
+    Public Sub DuplicaArticoloListiniConIlPrezzoIvato()
+        strCartellaArchivio = "Configurazione"
+        ParametriAzienda()
+        Dim idIva = cl._sqlScalar_int("SELECT IDCodiceIva FROM TabellaCodiciIva WHERE CodiceIva = 'i22'", Nothing)
+        Dim id = ModSQL_ARTICOLI.SQL_Registra_ARTICOLO(1, "ART-DUP58", "", "", 0, "Articolo da duplicare", "PZ", idIva, 0, 10D, 12.2D, "", "", 0, False, "", "", "",
+            0, 0, 0, "", "", 0D, 0, 0, 0, 0, "", 22D, 0D, "", 0, "", 0D, 0D, False, False, 0, False, 0, False, 0, "", 0, "", "", 0, 0, 0, 0, 0D, 0D, 0D, 0D, False, False)
+        Using f As New Form_Articoli With {.Owner = New Form}, r As New RispostaModali
+            f.AttivaFiltroInCmb = 0 : f.PopolaComboBox() : f.AttivaFiltroInCmb = 1
+            f.ImpostazioniInizialiMagazzino(id) : f.FIltraArticolo(id)
+            f.Show()
+            Application.DoEvents()
+            f.MnuInseriscieDuplica.PerformClick()
+            Application.DoEvents()
+            Dim righe = f.dgListiniPrezzi.Rows.Cast(Of DataGridViewRow)().ToList()
+            Assert.NotEmpty(righe)
+            Assert.Equal(12.2D, CDec(righe.Single(Function(x) CInt(x.Cells("dgList_IDListino").Value) = 1).Cells("dgList_PrezzoIvato").Value))
+            Assert.All(righe, Sub(x) Assert.Equal(Modulo_IvaPredefinita.CalcoloIVA(10D, CInt(x.Cells("IDCodIvaListino").Value)), CDec(x.Cells("dgList_PrezzoIvato").Value)))
+        End Using
+    End Sub
+
     ' Job: the articles' CSV file as FrmEsportaArticoli writes it (ExpCsv): a value holding the separator stays one
     ' field, and a row whose last cell is empty keeps all its fields under the header.
     <Fact>
