@@ -872,11 +872,12 @@ Partial Public Class ImportaArticoli
 
 
                             ' If the article already has barcode rows, the one with Tipologia
-                            ' 'Articolo' is set to strBarcode. That value may be empty because the
-                            ' column is unmapped, the cell is blank or the barcode already exists.
+                            ' 'Articolo' is set to a non-empty strBarcode. That value may be empty
+                            ' because the column is unmapped, the cell is blank or the barcode
+                            ' already exists; the row then keeps its barcode, as ARTICOLI does.
                             ' Without existing rows, a new row is added only for a non-empty
                             ' barcode.
-                            If cl.sqlScalar_bit("SELECT COUNT(*) FROM BARCODE_VARIANTI WHERE IDArticolo = '" & IntIDArt & "'") = True Then
+                            If Len2(strBarcode) <> 0 AndAlso cl.sqlScalar_bit("SELECT COUNT(*) FROM BARCODE_VARIANTI WHERE IDArticolo = '" & IntIDArt & "'") = True Then
 
                                 cl._sql_comando("UPDATE BARCODE_VARIANTI SET [Barcode] = '" & Trim(Apici(strBarcode)) & "' WHERE IDArticolo = '" & IntIDArt & "' AND Tipologia = 'Articolo'", "")
 

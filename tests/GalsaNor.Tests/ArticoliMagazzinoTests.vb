@@ -872,6 +872,44 @@ Public Class ArticoliMagazzinoTests
         Assert.Equal(24.4D, CDec(riga("PrezzoFornitoreIvato")))
     End Sub
 
+    ' Job: a sheet imported with the import button (code, description and barcode mapped) whose first row is an
+    ' article already on file with its own barcode and whose second row is a new article with that same barcode:
+    ' the barcode stays the first article's alone.
+    <Fact>
+    Public Sub ImportaArticoloEsistenteColSuoBarcodeENuovoConLoStesso()
+        Const barcode As String = "8001234500581"
+        Dim id = RegistraArticolo("ART-IMP58", "Articolo con barcode", barcode, 1, 0)
+        Mod_GestBarcodeEVarianti.Sql_InserisciInTabBARCODE_VARIANTI_Articoli(id, barcode)
+        Dim foglio As New DataTable
+        For Each c In {"Codice", "Descrizione", "Barcode"}
+            foglio.Columns.Add(c)
+        Next
+        foglio.Rows.Add("ART-IMP58", "Articolo reimportato", barcode)
+        foglio.Rows.Add("ART-IMP58B", "Articolo nuovo stesso barcode", barcode)
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "articoli-" & Guid.NewGuid().ToString("N") & ".xlsx")
+        IO.File.WriteAllText(file, "")
+        Using r As New RispostaModali, f As New ImportaArticoli
+            f.Show()
+            f.opzVisualizzaFileExcel.Checked = False
+            f.txtPercorsoFile.Text = file
+            f.DataGridView1.DataSource = foglio
+            f.poopolaNOmiDiCoonna()
+            f.cmbCodArticolo.Text = "Codice" : f.cmbDescrizione.Text = "Descrizione" : f.cmbBarcode.Text = "Barcode"
+            f.btnImportaDati.PerformClick()
+            ' The run ends with its completion box (its title empty), answered here; no error box before it.
+            Dim fine = DateTime.Now.AddSeconds(60)
+            Do Until (f.lblCompletato.Visible AndAlso r.Testi.Count > 0) OrElse DateTime.Now > fine
+                Application.DoEvents() : Threading.Thread.Sleep(50)
+            Loop
+            Assert.Equal({": OK"}, r.Testi)
+        End Using
+        IO.File.Delete(file)
+        Assert.Equal("Articolo reimportato", cl.sqlScalar_str("SELECT Descrizione FROM ARTICOLI WHERE IDArticolo = " & id).Trim())
+        Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM ARTICOLI WHERE CodiceArticolo = 'ART-IMP58B'", Nothing))
+        Assert.Equal(1, cl._sqlScalar_int("SELECT COUNT(*) FROM ARTICOLI WHERE Barcode = '" & barcode & "'", Nothing))
+        Assert.Equal(id, cl._sqlScalar_int("SELECT IDArticolo FROM ARTICOLI WHERE Barcode = '" & barcode & "'", Nothing))
+    End Sub
+
     ' Job: an article's new barcode from the barcode counter (AutoGeneraBarcode), CODE128 B, once the counter has
     ' nine digits: the year and the counter, the counter not padded.
     <Fact>
