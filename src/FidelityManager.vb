@@ -200,8 +200,9 @@ Public Class FidelityManager
             Dim puntiPrecedenti As Integer = cl._sqlScalar_int(querySommaDoc, Nothing)
 
             ' A count of 0 means this document has no points row yet, so one is inserted.
-            ' Otherwise every row with this IDDocumento is rewritten with the fresh values, so
-            ' recomputing a document replaces its points instead of adding a second row.
+            ' Otherwise only the document's first row is rewritten with the fresh values, so
+            ' recomputing a document replaces its points instead of adding a second row, and the
+            ' later rows Add_Remove_Point adds for a redemption keep their own points.
             If cl._sqlScalar_int(queryCheckDoc, Nothing) = 0 Then
                 ' The points row stores the idAnagrafica argument, whereas the ANAGRAFICA totals
                 ' below are updated for IdCliente read from the document.
@@ -216,8 +217,8 @@ Public Class FidelityManager
                 End Using
             Else
                 ' IDDocumento appears both in SET and in WHERE with the same value, so the matched
-                ' rows keep their document id.
-                Dim queryUpdate As String = "UPDATE TabPuntiTessera SET IDDocumento = @IDDocumento, IDAnagrafica = @IDAnagrafica, Descrizione = @Descrizione, TotPunti = @TotPunti, ImportoDoc = @ImportoDoc WHERE IDDocumento = @IDDocumento"
+                ' row keeps its document id.
+                Dim queryUpdate As String = "UPDATE TabPuntiTessera SET IDDocumento = @IDDocumento, IDAnagrafica = @IDAnagrafica, Descrizione = @Descrizione, TotPunti = @TotPunti, ImportoDoc = @ImportoDoc WHERE IdPunti = (SELECT MIN(IdPunti) FROM TabPuntiTessera WHERE IDDocumento = @IDDocumento)"
                 Using command As New SqlCommand(queryUpdate, connection)
                     command.Parameters.AddWithValue("@IDDocumento", idDoc)
                     command.Parameters.AddWithValue("@IDAnagrafica", idAnagrafica)
@@ -304,8 +305,8 @@ Public Class FidelityManager
             ' Insert new record
             Dim queryInsert As String = "INSERT INTO TabPuntiTessera ([IDDocumento],[IDAnagrafica],[TotPunti],[Descrizione],[ImportoDoc]) VALUES (@IDDocumento,@IDAnagrafica,@TotPunti,@Descrizione,@ImportoDoc)"
             ' Always inserts, with no check for an existing row, so several manual rows can share
-            ' one IDDocumento, and a later CalcolaPuntiEVendite for that document rewrites all of
-            ' them. intPunti is stored with its sign as given.
+            ' one IDDocumento; a later CalcolaPuntiEVendite for that document rewrites only the
+            ' document's first row. intPunti is stored with its sign as given.
             Using command As New SqlCommand(queryInsert, connection)
                 command.Parameters.AddWithValue("@IDDocumento", intIDDoc)
                 command.Parameters.AddWithValue("@IDAnagrafica", intIDAnagrafica)

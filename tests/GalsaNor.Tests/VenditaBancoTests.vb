@@ -276,6 +276,46 @@ Public Class VenditaBancoTests
         End Using
     End Sub
 
+    ' Job: fidelity points of a till sale (FidelityManager.CalcolaPuntiEVendite, as the till runs it after a sale), 25 for 250
+    ' at 10 a point; the prize then taken in the redemption dialog (frmRiscattaPunti, first option: 20 points off for a voucher);
+    ' the sale saved again: its points are worked out again, and the 20 points taken off stay off, 5 left on the card.
+    <Fact>
+    Public Sub PuntiScalatiRestanoDopoIlRicalcoloDellaVendita()
+        Dim prima = cl._DataSet("SELECT ImportoPerPunto, NumPuntiPerPremio, ImportoDaRiscattare FROM TAB_PARAMETRI", "TAB_PARAMETRI").Tables(0).Rows(0)
+        Dim valore = Function(c As String) If(IsDBNull(prima(c)), "NULL", CStr(CInt(prima(c))))
+        Dim f = AnagraficheTests.RegistraNominativo(1, "TVB-F1", "TVB Cliente Punti", "")
+        Dim id = CInt(f.txtIDAnagrafica.Text)
+        f.Close()
+        Try
+            cl._sql_comando("UPDATE TAB_PARAMETRI SET ImportoPerPunto = 10, NumPuntiPerPremio = 20, ImportoDaRiscattare = 5")
+            cl._sql_comando("INSERT INTO TabDocumenti (IDAnagrafica, TotaleIvato) VALUES (" & id & ", 250)")
+            Dim doc = cl._sqlScalar_int("SELECT MAX(IDDocumento) FROM TabDocumenti WHERE IDAnagrafica = " & id, Nothing)
+            Using r As New RispostaModali
+                Dim fid As New FidelityManager
+                fid.CalcolaPuntiEVendite(doc, id, "Vendita TVB")
+                Dim somma = fid.CalcTotaliPuntiPerClienteFunction(id)
+                Assert.Equal(25, somma)
+                Using riscatto As New frmRiscattaPunti(id, somma, "Vendita TVB", doc, 8, 250D, 0D) With {.Owner = New Form}
+                    riscatto.Show()
+                    riscatto.check1.Checked = True
+                    riscatto.btnConferma.PerformClick()
+                End Using
+                fid.CalcolaPuntiEVendite(doc, id, "Vendita TVB")
+                Assert.Empty(r.Testi)
+            End Using
+            Dim punti = cl._DataSet("SELECT TotPunti FROM TabPuntiTessera WHERE IDDocumento = " & doc & " ORDER BY IdPunti", "P").Tables(0)
+            Assert.Equal({25, -20}, punti.Rows.Cast(Of DataRow)().Select(Function(x) CInt(x("TotPunti"))).ToArray())
+            Assert.Equal(5, cl._sqlScalar_int("SELECT TotPunti FROM ANAGRAFICA WHERE IDAnagrafica = " & id, Nothing))
+        Finally
+            cl._sql_comando("UPDATE TAB_PARAMETRI SET ImportoPerPunto = " & valore("ImportoPerPunto") & ", NumPuntiPerPremio = " &
+                            valore("NumPuntiPerPremio") & ", ImportoDaRiscattare = " & valore("ImportoDaRiscattare"))
+            cl._sql_comando("DELETE FROM TabPuntiTessera WHERE IDAnagrafica = " & id)
+            cl._sql_comando("DELETE FROM TabDocumenti WHERE IDAnagrafica = " & id)
+            ' The demo version's contact limit counts every row: the customer is not left for other tests.
+            cl._sql_comando("DELETE FROM ANAGRAFICA WHERE IDAnagrafica = " & id)
+        End Try
+    End Sub
+
     ' Job: a quick-payment button on the till pays with its own mode: with no instalments yet the combo takes it and the
     ' instalment is made in it; over existing instalments, the warning not confirmed, mode and instalments stay.
     <Fact>
