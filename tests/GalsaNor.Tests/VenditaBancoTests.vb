@@ -204,11 +204,12 @@ Public Class VenditaBancoTests
             ApriArchivioDoc(panel, 5)
             Dim f = Application.OpenForms.OfType(Of ArchivioDocumenti)().Single()
             Try
-                Dim prima = f.dgElenco.DataSource
+                ' The list is loaded by an Async LoadData, the opening's own load too: the order's row is awaited.
+                Dim righe = Function() f.dgElenco.Rows.Cast(Of DataGridViewRow)().Where(Function(x) CInt(x.Cells("IDDocumento").Value) = ordine)
                 f.opzAdOggi.PerformClick()
                 f.FiltraRecord()
-                StatisticheTests.Attendi(Function() f.dgElenco.DataSource IsNot prima, 10)
-                Dim riga = f.dgElenco.Rows.Cast(Of DataGridViewRow)().Single(Function(x) CInt(x.Cells("IDDocumento").Value) = ordine)
+                StatisticheTests.Attendi(Function() righe().Any())
+                Dim riga = righe().Single()
                 f.btnGeneraFatt.Enabled = False
                 f.dgElenco.CurrentCell = Nothing
                 f.dgElenco.CurrentCell = riga.Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
