@@ -151,6 +151,25 @@ Public Class ArticoliMagazzinoTests
         End Try
     End Sub
 
+    ' An article in sizes S/M/L/XL (DlgTaglie's scheme, named descrizioneSchema) with the given colours ticked for it in
+    ' the colour list: its scheme's ID, its own ID and each colour's ID.
+    Private Shared Function ArticoloConTaglieEColori(codice As String, descrizione As String, descrizioneSchema As String, nomiColori As String()) As (schema As Integer, id As Integer, colori As Dictionary(Of String, Integer))
+        cl._sql_comando("INSERT INTO TabTaglie (DescrizioneTaglia, Taglia1, Taglia2, Taglia3, Taglia4, Visibile) VALUES ('" & descrizioneSchema & "', 'S', 'M', 'L', 'XL', 1)")
+        Dim schema = cl._sqlScalar_int("SELECT MAX(IDTaglia) FROM TabTaglie WHERE DescrizioneTaglia = '" & descrizioneSchema & "'", Nothing)
+        Dim id = RegistraArticolo(codice, descrizione, "", 4, 0)
+        cl._sql_comando("UPDATE ARTICOLI SET IDTaglia = " & schema & " WHERE IDArticolo = " & id)
+        Dim categoria = cl._sqlScalar_int("SELECT MIN(ID) FROM TabCategoriaColori", Nothing)
+        Dim colori As New Dictionary(Of String, Integer)
+        For Each nome In nomiColori
+            cl._ExecuteNonQueryParam("INSERT INTO TabColori (DescrizioneColore, Abilitato, IDCategColore, HexColor) VALUES (@d, 1, @c, '#000000')",
+                New Dictionary(Of String, Object) From {{"@d", nome}, {"@c", categoria}}, "")
+            colori(nome) = cl._sqlScalar_int("SELECT MAX(IDColore) FROM TabColori WHERE DescrizioneColore = '" & nome & "'", Nothing)
+            cl._sql_comando("INSERT INTO TabColoriAbilitatiXTaglie (IDColore, IDTaglia, IDArticolo, Abilitato, IDCategoriaColore) VALUES (" &
+                            colori(nome) & ", " & schema & ", " & id & ", 1, " & categoria & ")")
+        Next
+        Return (schema, id, colori)
+    End Function
+
     ' Job: a size-and-colour article (type 4) loaded with Carico and unloaded with Scarica after loads from its
     ' variant grid's quick movement (frmMovRapidoArtConVarianti): every movement carries the article's size
     ' scheme (ARTICOLI.IDTaglia), on which the variant grid and the load's and unload's colour lists and colour
@@ -158,20 +177,9 @@ Public Class ArticoliMagazzinoTests
     <Fact>
     Public Sub CaricoEScaricoDiTaglieEColoriNellaGrigliaVarianti()
         ParametriAzienda()
-        ' A T-shirt in sizes S/M/L/XL (DlgTaglie's scheme), two colours ticked for it in the colour list.
-        cl._sql_comando("INSERT INTO TabTaglie (DescrizioneTaglia, Taglia1, Taglia2, Taglia3, Taglia4, Visibile) VALUES ('ART S-M-L-XL', 'S', 'M', 'L', 'XL', 1)")
-        Dim schema = cl._sqlScalar_int("SELECT MAX(IDTaglia) FROM TabTaglie WHERE DescrizioneTaglia = 'ART S-M-L-XL'", Nothing)
-        Dim id = RegistraArticolo("ART-T20", "T-shirt varianti", "", 4, 0)
-        cl._sql_comando("UPDATE ARTICOLI SET IDTaglia = " & schema & " WHERE IDArticolo = " & id)
-        Dim categoria = cl._sqlScalar_int("SELECT MIN(ID) FROM TabCategoriaColori", Nothing)
-        Dim colori As New Dictionary(Of String, Integer)
-        For Each nome In {"ART Nero", "ART Blu"}
-            cl._ExecuteNonQueryParam("INSERT INTO TabColori (DescrizioneColore, Abilitato, IDCategColore, HexColor) VALUES (@d, 1, @c, '#000000')",
-                New Dictionary(Of String, Object) From {{"@d", nome}, {"@c", categoria}}, "")
-            colori(nome) = cl._sqlScalar_int("SELECT MAX(IDColore) FROM TabColori WHERE DescrizioneColore = '" & nome & "'", Nothing)
-            cl._sql_comando("INSERT INTO TabColoriAbilitatiXTaglie (IDColore, IDTaglia, IDArticolo, Abilitato, IDCategoriaColore) VALUES (" &
-                            colori(nome) & ", " & schema & ", " & id & ", 1, " & categoria & ")")
-        Next
+        ' A T-shirt in sizes S/M/L/XL, two colours ticked for it in the colour list.
+        Dim variante = ArticoloConTaglieEColori("ART-T20", "T-shirt varianti", "ART S-M-L-XL", {"ART Nero", "ART Blu"})
+        Dim schema = variante.schema, id = variante.id, colori = variante.colori
         ' The company's default warehouse, on which the variant grid, its quick movement, Carico and Scarica open.
         Dim predef = cl._sqlScalar_int("SELECT ISNULL(IDMagazzinoPredef, 0) FROM TAB_PARAMETRI", Nothing)
         cl._sql_comando("UPDATE TAB_PARAMETRI SET IDMagazzinoPredef = " & IDMagTest)
@@ -239,16 +247,8 @@ Public Class ArticoliMagazzinoTests
     <Fact>
     Public Sub MovimentoRapidoRettificaDopoUnCaricoNellaStessaFinestra()
         ParametriAzienda()
-        cl._sql_comando("INSERT INTO TabTaglie (DescrizioneTaglia, Taglia1, Taglia2, Taglia3, Taglia4, Visibile) VALUES ('ART58 S-M-L-XL', 'S', 'M', 'L', 'XL', 1)")
-        Dim schema = cl._sqlScalar_int("SELECT MAX(IDTaglia) FROM TabTaglie WHERE DescrizioneTaglia = 'ART58 S-M-L-XL'", Nothing)
-        Dim id = RegistraArticolo("ART-T58", "Felpa varianti", "", 4, 0)
-        cl._sql_comando("UPDATE ARTICOLI SET IDTaglia = " & schema & " WHERE IDArticolo = " & id)
-        Dim categoria = cl._sqlScalar_int("SELECT MIN(ID) FROM TabCategoriaColori", Nothing)
-        cl._ExecuteNonQueryParam("INSERT INTO TabColori (DescrizioneColore, Abilitato, IDCategColore, HexColor) VALUES ('ART58 Verde', 1, @c, '#00FF00')",
-            New Dictionary(Of String, Object) From {{"@c", categoria}}, "")
-        Dim colore = cl._sqlScalar_int("SELECT MAX(IDColore) FROM TabColori WHERE DescrizioneColore = 'ART58 Verde'", Nothing)
-        cl._sql_comando("INSERT INTO TabColoriAbilitatiXTaglie (IDColore, IDTaglia, IDArticolo, Abilitato, IDCategoriaColore) VALUES (" &
-                        colore & ", " & schema & ", " & id & ", 1, " & categoria & ")")
+        Dim variante = ArticoloConTaglieEColori("ART-T58", "Felpa varianti", "ART58 S-M-L-XL", {"ART58 Verde"})
+        Dim schema = variante.schema, id = variante.id, colore = variante.colori("ART58 Verde")
         cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, RagSociale, TipoContatto, IDTipologia, IDAzienda, bitFornitore, bitDisabilita) VALUES ('ART Fornitore T58', 'ART Fornitore T58', 2, 1, " &
                         VariabiliGlobali.intIDAziendaCorrente & ", 1, 0)")
         Dim fornitore = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA", Nothing)
