@@ -877,8 +877,8 @@ Public Class FrmAggiornaListini
                     ' and index n above 0 takes this article's Prezzo in the list shown at
                     ' position n of cmbCopiaPrezziDa. When the option is unchecked, the article's current Prezzo in the
                     ' target list is used, so the markup builds on the existing price. If the
-                    ' source row is missing, the subquery yields NULL and so does the computed
-                    ' price.
+                    ' source row is missing or has no price, the subquery yields NULL, and the
+                    ' UPDATE below leaves the target row as it is.
                     If indicePrzBase = 0 Then
 
                         'ARTICOLI INSERITI PRENDONO IL PREZZO FORNITORE
@@ -964,7 +964,7 @@ Public Class FrmAggiornaListini
                 ' The markup, fixed amount and discounts are written as quoted text, and SQL
                 ' Server converts them to the column types. The Boolean flags are concatenated as
                 ' 'True' or 'False'. The WHERE clause limits the statement to this article's row
-                ' in the target list.
+                ' in the target list, and only when the source subquery gives a price.
                 CommandText = "UPDATE TabListiniPrezzi " _
                     & " SET [Prezzo] = " & virgolaprezzo _
                     & ",[PrezzoIvato] = " & VirgolaPrezzoIvato _
@@ -979,7 +979,8 @@ Public Class FrmAggiornaListini
                     & "',[Manuale] = '" & boolManuale _
                     & "',[PrzBaseSelezionato] = '" & System.Convert.ToBoolean(boolPrzBase) _
                     & "',[AliquotaIva] = " & VirgolaAliquotaIva _
-                    & "  WHERE IDListino = '" & intIDListino & "' AND IDArticolo = '" & intIDArt & "'"
+                    & "  WHERE IDListino = '" & intIDListino & "' AND IDArticolo = '" & intIDArt & "'" _
+                    & " AND " & strFonte & " IS NOT NULL"
 
                 Dim Command As New SqlCommand(CommandText, Conn)
                 Command.ExecuteNonQuery()
