@@ -177,9 +177,10 @@ Partial Public Class Form_Articoli
                     End If
 
                     ' For a row that does not follow a base price, the base becomes the row's
-                    ' current dgList_Prz4Dec value. The new price therefore builds on whatever
-                    ' that cell holds at the moment of the edit.
-                    If Not InCorso Then decPrzBase = CDec(dgListiniPrezzi.Item("dgList_Prz4Dec", intRigaCorrente).Value)
+                    ' current dgList_Prz4Dec value, read above as decPrzAcquisto (zero for an
+                    ' empty cell). The new price therefore builds on whatever that cell holds at
+                    ' the moment of the edit.
+                    If Not InCorso Then decPrzBase = decPrzAcquisto
 
                     decPrezzoMediaivato = CalcolaListinoPrezzi(decPrzBase, decPercRinc, decSconto1, decSconto2,
                         decSconto3, decRicFisso)
@@ -441,7 +442,12 @@ Partial Public Class Form_Articoli
         Do Until IndiceRigaListini = dgListiniPrezzi.RowCount
 
             Dim intIDListino = CInt(dgListiniPrezzi.Item("dgList_IDListino", IndiceRigaListini).Value)
-            Dim decPrz4Dec = CDec(dgListiniPrezzi.Item("dgList_Prz4Dec", IndiceRigaListini).Value)
+            Dim decPrz4Dec As Decimal
+            If Not IsDBNull(dgListiniPrezzi.Item("dgList_Prz4Dec", IndiceRigaListini).Value) Then
+                decPrz4Dec = CDec(dgListiniPrezzi.Item("dgList_Prz4Dec", IndiceRigaListini).Value)
+            Else
+                decPrz4Dec = Convert.ToDecimal(0)
+            End If
             Dim decPrezzoIvato As Decimal
 
             Dim PrczInModificaUmix As Boolean
