@@ -479,7 +479,11 @@ Partial Public Class Form_Articoli
                 Else
                     decPercMediaListino = Convert.ToDecimal(0)
                 End If
-                decRicFisso = CDec(dgListiniPrezzi.Item("dgList_RicFisso", IndiceRigaListini).Value)
+                If Not IsDBNull(dgListiniPrezzi.Item("dgList_RicFisso", IndiceRigaListini).Value) Then
+                    decRicFisso = CDec(dgListiniPrezzi.Item("dgList_RicFisso", IndiceRigaListini).Value)
+                Else
+                    decRicFisso = Convert.ToDecimal(0)
+                End If
 
                 If Not IsDBNull(dgListiniPrezzi.Item("dgList_sc1", IndiceRigaListini).Value) Then
                     decSc1 = Convert.ToDecimal(dgListiniPrezzi.Item("dgList_sc1", IndiceRigaListini).Value)
@@ -487,8 +491,16 @@ Partial Public Class Form_Articoli
                     decSc1 = Convert.ToDecimal(0)
                 End If
 
-                decSc2 = Convert.ToDecimal(dgListiniPrezzi.Item("dgList_sc2", IndiceRigaListini).Value)
-                decSc3 = Convert.ToDecimal(dgListiniPrezzi.Item("dgList_sc3", IndiceRigaListini).Value)
+                If Not IsDBNull(dgListiniPrezzi.Item("dgList_sc2", IndiceRigaListini).Value) Then
+                    decSc2 = Convert.ToDecimal(dgListiniPrezzi.Item("dgList_sc2", IndiceRigaListini).Value)
+                Else
+                    decSc2 = Convert.ToDecimal(0)
+                End If
+                If Not IsDBNull(dgListiniPrezzi.Item("dgList_sc3", IndiceRigaListini).Value) Then
+                    decSc3 = Convert.ToDecimal(dgListiniPrezzi.Item("dgList_sc3", IndiceRigaListini).Value)
+                Else
+                    decSc3 = Convert.ToDecimal(0)
+                End If
             Else
                 decPercMediaListino = Nothing
                 decRicFisso = Nothing
@@ -581,7 +593,11 @@ Partial Public Class Form_Articoli
             ' ApriFormImpostaListino.
             If intColonnaCorrente = dgListiniPrezzi.Rows(intRigaCorrente).Cells("dgList_GeneraPrezzi").ColumnIndex Then
                 decPercRinc = Convert.ToDecimal(dgListiniPrezzi.Item("dgList_percRic", intRigaCorrente).Value)
-                decRicFisso = Convert.ToDecimal(dgListiniPrezzi.Item("dgList_RicFisso", intRigaCorrente).Value)
+                If Not IsDBNull(dgListiniPrezzi.Item("dgList_RicFisso", intRigaCorrente).Value) Then
+                    decRicFisso = Convert.ToDecimal(dgListiniPrezzi.Item("dgList_RicFisso", intRigaCorrente).Value)
+                Else
+                    decRicFisso = 0D
+                End If
 
                 decSconto1 = Convert.ToSingle(dgListiniPrezzi.Item("dgList_sc1", intRigaCorrente).Value)
 
