@@ -842,6 +842,87 @@ Public Class ArticoliMagazzinoTests
         End Using
     End Sub
 
+    ' Job: an article opened in the article record whose list 1 and 3 rows have an empty price and list 2 row, which
+    ' follows the base price, an empty fixed amount and second and third discount (NULL in TabListiniPrezzi): a markup
+    ' of 10 typed on list 1 prices it from zero, 9 typed as the price of list 2, then Save writes all three.
+    <Fact>
+    Public Sub ListiniConCelleVuoteRicaricoESalvataggio()
+        strCartellaArchivio = "Configurazione"
+        ParametriAzienda()
+        Dim idIva = cl._sqlScalar_int("SELECT IDCodiceIva FROM TabellaCodiciIva WHERE CodiceIva = 'i22'", Nothing)
+        Dim id = ModSQL_ARTICOLI.SQL_Registra_ARTICOLO(1, "ART-LST60", "", "", 0, "Articolo listini vuoti", "PZ", idIva, 0, 10D, 12.2D, "", "", 0, False, "", "", "",
+            0, 0, 0, "", "", 0D, 0, 0, 0, 0, "", 22D, 0D, "", 0, "", 0D, 0D, False, False, 0, False, 0, False, 0, "", 0, "", "", 0, 0, 0, 0, 0D, 0D, 0D, 0D, False, False)
+        cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, percRicarico, sconto1, sconto2, sconto3, ImportoFisso, IDCodiceIva, IDPrzBase, AggAutomDaPrzBase, PrzBaseSelezionato) " &
+                        "VALUES (1, " & id & ", NULL, NULL, 0, 0, 0, 0, 0, " & idIva & ", 0, 0, 0), (2, " & id & ", 8, 9.76, 0, 0, NULL, NULL, NULL, " & idIva & ", 0, 0, 1), " &
+                        "(3, " & id & ", NULL, NULL, 0, 0, 0, 0, 0, " & idIva & ", 0, 0, 0)")
+        Try
+            Using f As New Form_Articoli With {.Owner = New Form}, r As New RispostaModali
+                f.AttivaFiltroInCmb = 0 : f.PopolaComboBox() : f.AttivaFiltroInCmb = 1
+                f.ImpostazioniInizialiMagazzino(id) : f.FIltraArticolo(id)
+                f.Show()
+                Application.DoEvents()
+                Dim g = f.dgListiniPrezzi
+                Dim riga = Function(listino As Integer) g.Rows.Cast(Of DataGridViewRow)().Single(Function(x) CInt(x.Cells("dgList_IDListino").Value) = listino).Index
+                g.CurrentCell = g("dgList_percRic", riga(1))
+                g.BeginEdit(True) : g.EditingControl.Text = "10" : g.EndEdit()
+                Assert.Equal(0D, CDec(g("dgList_Prezzo", riga(1)).Value))
+                Assert.Equal("Prezzo", g.Columns("dgList_Prz4Dec").DataPropertyName)
+                g.CurrentCell = g("dgList_Prezzo", riga(2))
+                g.BeginEdit(True) : g.EditingControl.Text = "9" : g.EndEdit()
+                f.btnRegArt.PerformClick()
+            End Using
+            Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM TabListiniPrezzi WHERE Prezzo IS NULL AND IDArticolo = " & id, Nothing))
+            Assert.Equal(9D, cl._sqlScalar_dec("SELECT Prezzo FROM TabListiniPrezzi WHERE IDListino = 2 AND IDArticolo = " & id))
+        Finally
+            cl._sql_comando("DELETE FROM ARTICOLI_POS_VB WHERE IDArticolo = " & id)
+            cl._sql_comando("DELETE FROM TabListiniPrezzi WHERE IDArticolo = " & id)
+            cl._sql_comando("DELETE FROM ARTICOLI WHERE IDArticolo = " & id)
+        End Try
+    End Sub
+
+    ' Job: "Aggiorna listini" (FrmAggiornaListini as the articles list's link opens it) on two ticked articles, list 1
+    ' priced from list 2 ("copia prezzo da") with a markup of 10%: the article priced 10 in list 2 gets 11 in list 1,
+    ' the one without a list 2 row keeps its list 1 price of 7 and its VAT price.
+    <Fact>
+    Public Sub AggiornaListiniCopiaDaUnListinoCheLArticoloNonHa()
+        ParametriAzienda()
+        Dim idIva = cl._sqlScalar_int("SELECT IDCodiceIva FROM TabellaCodiciIva WHERE CodiceIva = 'i22'", Nothing)
+        Dim ids = {RegistraArticolo("ART-AGL59A", "Articolo in due listini", "", 1, 0), RegistraArticolo("ART-AGL59B", "Articolo nel solo listino 1", "", 1, 0)}
+        cl._sql_comando("INSERT INTO TabListiniPrezzi (IDListino, IDArticolo, Prezzo, PrezzoIvato, percRicarico, sconto1, sconto2, sconto3, ImportoFisso, IDCodiceIva, IDPrzBase, AggAutomDaPrzBase, PrzBaseSelezionato) " &
+                        "VALUES (1, " & ids(0) & ", 5, 6.1, 0, 0, 0, 0, 0, " & idIva & ", 0, 0, 0), (2, " & ids(0) & ", 10, 12.2, 0, 0, 0, 0, 0, " & idIva & ", 0, 0, 0), " &
+                        "(1, " & ids(1) & ", 7, 8.54, 0, 0, 0, 0, 0, " & idIva & ", 0, 0, 0)")
+        Dim arrotonda = cl.sqlScalar_bit("SELECT bitArrotondaListiniVendita FROM TAB_PARAMETRI")
+        cl._sql_comando("UPDATE TAB_PARAMETRI SET bitArrotondaListiniVendita = 0")
+        Dim listino1 = Function(art As Integer, campo As String) cl._sqlScalar_dec("SELECT " & campo & " FROM TabListiniPrezzi WHERE IDListino = 1 AND IDArticolo = " & art)
+        CollectionArtInDoc.Clear()
+        For Each id In ids
+            CollectionArtInDoc.Add(id, CStr(id))
+        Next
+        Try
+            Using r As New RispostaModali, f As New FrmAggiornaListini With {.Owner = New Form}
+                f.InizializzaForm(CollectionArtInDoc, 0)
+                f.Show()
+                f.cmbListinoDaAggiornare.SelectedValue = 1
+                f.cmbCopiaPrezziDa.SelectedIndex = f.cmbCopiaPrezziDa.Items.IndexOf("Listino 2")
+                f.txtPercRicarico.Text = "10,00%"
+                f.btnOK.PerformClick()
+                StatisticheTests.Attendi(Function() f.lblCompletatoVB.Visible OrElse r.Testi.Count > 0, 60)
+                Assert.True(f.lblCompletatoVB.Visible)
+            End Using
+            Assert.Equal(11D, listino1(ids(0), "Prezzo"))
+            Assert.Equal(7D, listino1(ids(1), "Prezzo"))
+            Assert.Equal(8.54D, listino1(ids(1), "PrezzoIvato"))
+        Finally
+            CollectionArtInDoc.Clear()
+            cl._sql_comando("UPDATE TAB_PARAMETRI SET bitArrotondaListiniVendita = " & If(arrotonda, 1, 0))
+            For Each id In ids
+                cl._sql_comando("DELETE FROM ARTICOLI_POS_VB WHERE IDArticolo = " & id)
+                cl._sql_comando("DELETE FROM TabListiniPrezzi WHERE IDArticolo = " & id)
+                cl._sql_comando("DELETE FROM ARTICOLI WHERE IDArticolo = " & id)
+            Next
+        End Try
+    End Sub
+
     ' Job: the articles' CSV file as FrmEsportaArticoli writes it (ExpCsv): a value holding the separator stays one
     ' field, and a row whose last cell is empty keeps all its fields under the header.
     <Fact>
