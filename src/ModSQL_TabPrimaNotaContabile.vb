@@ -207,16 +207,11 @@ Module ModSQL_TabPrimaNotaContabile
         End Select
 
         Try
-            ' The insert runs inside the Try, so a database error is caught and turns into the 0
-            ' return below.
-            cl._ExecuteNonQueryParam(SQL_INSERT, params, "")
-
+            ' A database error in the insert is shown by _ScalarIntParam, which then returns 0.
             'trova il id che ha la nota appena creata
-            Dim Select_UltimoID_TabListiniPrezzi As String = $"SELECT MAX(IDPrimaNotaContabile) AS UltimoID FROM TabPrimaNotaContabile "
-            ' The new row's id is read back as the highest IDPrimaNotaContabile in the whole
-            ' table, not filtered by company. This assumes the row just inserted holds the largest
-            ' id.
-            Return cl._sqlScalar_int(Select_UltimoID_TabListiniPrezzi, Nothing)
+            ' SCOPE_IDENTITY() runs in the same batch as the insert, so it is this row's id even if
+            ' another user adds an entry meanwhile.
+            Return cl._ScalarIntParam(SQL_INSERT & "; SELECT SCOPE_IDENTITY()", params)
 
         Catch ex As Exception
             ' A failed insert returns 0, the same value an unrecognised movement type returns, so
@@ -329,14 +324,10 @@ Module ModSQL_TabPrimaNotaContabile
         End Select
 
         Try
-            cl._ExecuteNonQueryParam(SQL_INSERT, params, "")
-
             'trova il id che ha la nota appena creata
 
-            Dim Select_UltimoID_TabListiniPrezzi As String = "SELECT MAX(IDPrimaNotaContabile) AS UltimoID FROM TabPrimaNotaContabile "
-
-            ' As above, the new id is taken as the highest IDPrimaNotaContabile in the table.
-            Return cl._sqlScalar_int(Select_UltimoID_TabListiniPrezzi, Nothing)
+            ' As above, the new id is read with SCOPE_IDENTITY() in the insert's own batch.
+            Return cl._ScalarIntParam(SQL_INSERT & "; SELECT SCOPE_IDENTITY()", params)
 
         Catch ex As Exception
             MessageBox.Show("Errore in: SQL_INSERTInTabListiniPrezzi " & vbCrLf & ex.Message)
