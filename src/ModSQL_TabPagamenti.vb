@@ -497,9 +497,8 @@ Module ModSQL_TabPagamenti
         }
 
         Try
-            'Esegue la query sul database
-            cl._ExecuteNonQueryParam(strSQL, Parameter, "")
-            Return cl._sqlScalar_int("SELECT MAX(IDDettPagamento) AS UltimoID FROM TabPagamentiDettagli")
+            'Esegue la query sul database e legge il ID del dettaglio appena creato nello stesso batch
+            Return cl._ScalarIntParam(strSQL & "; SELECT SCOPE_IDENTITY()", Parameter)
 
         Catch ex As Exception
             'Gestisce eventuali errori durante l'operazione
