@@ -1390,7 +1390,7 @@ Public Class ClDatiDocumento
         Dim str As String
         str = "INSERT INTO TabElencoFatturePA ([IDDocumento],[DescrizioneDoc],[CodTipoDocumento],[DataDoc] ,[NumDoc] ,[XMLGenerato],[XMLInviato] ,[DataCreazioneXML],[DataInvioXML],[NumProgressivo] ,[Note] ,[CausaleFatturaPA] ,[CIG] ,[CUP],[CondizioniPagamento] ,[DocDiRiferimento],[EsigibilitàIVA],[CausalePagamRitenuta] ,[TipoRitenuta],[NumDocRiferim] ,[DataDocRiferim] ,[FormatoTrasmissione]  ,[CodiceValuta],[BolloVirtuale],[ImportoBollo]  ,[TipoCassa],[AlCassa] ,[ImportoContributoCassa],[ImponibileCassa] ,[AliquotaIVA],[RitenutaCassa] ,[NaturaCassa],[RifAmministrazioneCassa], [CodRifAmministrativoCedente]) VALUES (@IDDocumento, @DescrizioneDoc, @CodTipoDocumento, @DataDoc, @NumDoc, @XMLGenerato, @XMLInviato, @DataCreazioneXML, @DataInvioXML, @NumProgressivo, @Note, @CausaleFatturaPA, @CIG , @CUP, @CondizioniPagamento, @DocDiRiferimento,@EsigibilitàIVA,@CausalePagamRitenuta, @TipoRitenuta,@NumDocRiferim, @DataDocRiferim, @FormatoTrasmissione, @CodiceValuta, @BolloVirtuale, @ImportoBollo , @TipoCassa, @AlCassa, @ImportoContributoCassa, @ImponibileCassa, @AliquotaIVA ,@RitenutaCassa, @NaturaCassa, @RifAmministrazioneCassa, @CodRifAmministrativoCedente)"
 
-        Dim myCommandINSERT As SqlCommand = cl._command_for_SqlCommand(str)
+        Dim myCommandINSERT As SqlCommand = cl._command_for_SqlCommand(str & "; SELECT SCOPE_IDENTITY()")
 
         myCommandINSERT.Parameters.AddWithValue("@IDDocumento", intIDDocumento)
         myCommandINSERT.Parameters.AddWithValue("@DescrizioneDoc", strDescrizioneDoc)
@@ -1447,15 +1447,10 @@ Public Class ClDatiDocumento
         ' The connection is opened only for the insert and closed right after it.
         myCommandINSERT.Connection.Open()
 
-        myCommandINSERT.ExecuteNonQuery()
+        '---------Recupero id: SCOPE_IDENTITY() runs in the insert's own batch, so the returned
+        ' ID is this row's even if another workstation adds a register row meanwhile.
+        RegistrafatturaPA = Convert.ToInt32(myCommandINSERT.ExecuteScalar())
         myCommandINSERT.Connection.Close()
-        '---------Recupero id 
-
-        Dim strSQL_MAXID As String
-        ' The returned value is the highest ID in the whole table. It matches the new row only if
-        ' no other row was added in between.
-        strSQL_MAXID = "SELECT MAX(ID) AS UltimoID FROM TabElencoFatturePA"
-        RegistrafatturaPA = cl._sqlScalar_int(strSQL_MAXID, Nothing)
 
     End Function
 
