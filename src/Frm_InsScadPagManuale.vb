@@ -65,8 +65,8 @@ Public Class Frm_InsScadPagManuale
 #Region "VISUALIZZAZIONE DATI"
     ''' <summary>
     ''' Loads an existing payment into the controls and records TipoAgg, which decides what Conferma
-    ''' does. Call it after PopolaTipoPagamentoFattPA, because the cheque section reads the combo's
-    ''' current selection. The amount fields use SQL_intNumDecTotDoc decimals.
+    ''' does. Call it after PopolaTipoPagamentoFattPA, because strTipoPagamento is selected among the
+    ''' combo's items. The amount fields use SQL_intNumDecTotDoc decimals.
     ''' </summary>
     Sub VisualizzaDati(ByVal intIDDoc As Integer, ByVal intTipoDoc As Integer, ByVal strCLiente As String, ByVal strDescrDoc As String, ByVal dteDataDocumento As Date, ByVal strNumDoc As String, ByVal dteDataScad As Date, ByVal valImpRata As Decimal, ByVal intIDmodPag As Integer, ByVal intIDTipoConto As Integer, ByVal dteDataPagam As String, ByVal strAccreditoIn As String, ByVal bitSaldato As Boolean, ByVal ImportoDoc As Decimal, ByVal TipoAgg As String, ByVal ValImportoSaldatoDoc As Decimal, ByVal ValSaldoResiduoDoc As Decimal, ByVal ImpRataSaldato As Decimal, ByVal bitEntrata As Boolean, ByVal bitUscita As Boolean, ByVal strdataSaldoDoc As String, ByVal intIDBancaNsAzienda As Integer, ByVal strNotePag As String, ByVal strTipoPagamento As String, ByVal strDataVersamentoAssegni As String, ByVal bitAssegnoIncassato As Boolean)
         intIDmodPagamento = intIDmodPag
@@ -111,9 +111,9 @@ Public Class Frm_InsScadPagManuale
         txtImportoRata.Text = FormatNumber(valImpRata, SQL_intNumDecTotDoc)
         txtImportoScadenza.Text = FormatNumber(valImpRata, SQL_intNumDecTotDoc)
 
-        ' The cheque panel is driven by whatever cmbTipoPagamento currently shows, because this
-        ' method never sets that combo. Only in the cheque case are the cashed flag and the
-        ' deposit date restored.
+        ' The payment type selects its item in the combo, which then drives the cheque panel.
+        ' Only in the cheque case are the cashed flag and the deposit date restored.
+        cmbTipoPagamento.Text = strTipoPagamento
         If cmbTipoPagamento.Text = "Assegno" Or cmbTipoPagamento.Text = "Assegno circolare" Then
             panStatoAssegni.Enabled = True
             panStatoAssegni.BackColor = Color.LightGreen
