@@ -1261,10 +1261,10 @@ Public Class ClDatiDocumento
                 ' comma culture, or 00012.5 under a dot culture.
                 resultString = New String("0"c, TotMancanti) & New String("#"c, posDecimali) & ".##"
             Else
-                ' Whole numbers ignore TotMancanti and are padded only to their own length, so 150
-                ' stays 150. For -150 the text is four characters long, so the pattern 0000
-                ' produces -0150.
-                resultString = New String("0"c, str.ToString.Length)
+                ' Whole numbers get TotMancanti zeros before their own digits, the sign not counted:
+                ' 150 with TotMancanti 3 gives the pattern 000000 and the output 000150, -150 gives
+                ' -000150.
+                resultString = New String("0"c, TotMancanti + str.TrimStart("-"c).Length)
             End If
 
             Dim fmt As String = "{0,20:" & resultString & "}"
