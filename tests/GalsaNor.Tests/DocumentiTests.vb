@@ -474,6 +474,15 @@ Public Class DocumentiTests
         End Using
     End Sub
 
+    ' Rule beneath the e-invoice data (ClDatiDocumento.AggiungiZeriIniziali): a whole number gets the zeros asked for
+    ' before its digits, as a number with decimals does, and its minus sign is not counted as a digit.
+    <Fact>
+    Public Sub ZeriInizialiDiUnNumeroIntero()
+        Dim c As New ClDatiDocumento
+        Assert.Equal("000150", c.AggiungiZeriIniziali(150D, 3))
+        Assert.Equal("-000150", c.AggiungiZeriIniziali(-150D, 3))
+    End Sub
+
     ' Job: the chart of accounts' "Nuovo" with a base account as the current row (DlgTipoConto as the panel's menu opens it):
     ' RegistraConto opens with the row's section and type, and the account typed there is saved.
     <Fact>

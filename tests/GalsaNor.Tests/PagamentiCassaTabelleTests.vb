@@ -155,6 +155,21 @@ Public Class PagamentiCassaTabelleTests
         s.Close()
     End Sub
 
+    ' Job: a cheque due date opened in Frm_InsScadPagManuale (PopolaTipoPagamentoFattPA, then VisualizzaDati, as its
+    ' caller does): the combo shows its payment type "Assegno", so the cashed flag and the deposit date are restored.
+    <Fact>
+    Public Sub ScadenzaConAssegnoApertaConStatoAssegno()
+        Using r As New RispostaModali, m As New Frm_InsScadPagManuale
+            m.PopolaTipoPagamentoFattPA()
+            m.VisualizzaDati(0, 2, "TPC Assegno", "Fattura", New Date(2026, 3, 10), "5", New Date(2026, 4, 10), 100D, 0, 0, "", "Banca", False,
+                             100D, "MODIFICA", 0D, 100D, 0D, True, False, "", 0, "", "Assegno", "15/04/2026", True)
+            m.Show()
+            Assert.Equal("Assegno", m.cmbTipoPagamento.Text)
+            Assert.True(m.chkAssegnoIncassato.Checked)
+            Assert.Equal("15/04/2026", m.txtDataVersAssegno.Text)
+        End Using
+    End Sub
+
     ' Rule beneath the cheques overview (FrmSituazioneAssegni, as the panel opens it): with customers and suppliers
     ' together, the totals worked out for a filter put a customer's cheque of 100 in Avere and a supplier's of 40 in
     ' Dare, instead of keeping the customer-only figures the form opened with.
