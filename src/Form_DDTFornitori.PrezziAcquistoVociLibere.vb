@@ -78,8 +78,9 @@ Partial Public Class Form_DDTFornitori
         ' puts the moved row ahead of the row that was at 2, which shifts down to 3.
         dgDettagli.Rows.Insert(intRiga - 1, riga)
         dgDettagli.Rows(intRiga - 1).Selected = True
-        ' Makes the Descrizione cell of the moved row the selected cell, so the highlight follows
-        ' the row.
+        ' Makes the Descrizione cell of the moved row the current and selected cell, so the
+        ' highlight, the next move and a delete follow the row.
+        dgDettagli.CurrentCell = dgDettagli.Item(dgDettagli.Columns("Descrizione").Index, intRiga - 1)
         dgDettagli.Item(dgDettagli.Columns("Descrizione").Index, intRiga - 1).Selected = True
         intRiga = intRiga - 1
         dgDettagli.Refresh()
@@ -104,6 +105,7 @@ Partial Public Class Form_DDTFornitori
         ' makes old row 2 become row 1, and inserting at 2 puts the moved row just below it.
         dgDettagli.Rows.Insert(intRiga + 1, riga)
         dgDettagli.Rows(intRiga + 1).Selected = True
+        dgDettagli.CurrentCell = dgDettagli.Item(dgDettagli.Columns("Descrizione").Index, intRiga + 1)
         dgDettagli.Item(dgDettagli.Columns("Descrizione").Index, intRiga + 1).Selected = True
         intRiga = intRiga + 1
         dgDettagli.Refresh()

@@ -224,7 +224,9 @@ Partial Public Class Form_Documenti
         dgDettagli.Rows.Insert(intNumRiga - 1, currentRow)
         dgDettagli.Rows(intNumRiga - 1).Selected = True
 
-        ' Also selects the Descrizione cell of the moved row.
+        ' Also makes the Descrizione cell of the moved row the current cell and selects it, so the
+        ' next move or delete acts on this row.
+        dgDettagli.CurrentCell = dgDettagli(dgDettagli.Columns("Descrizione").Index, intNumRiga - 1)
         dgDettagli(dgDettagli.Columns("Descrizione").Index, intNumRiga - 1).Selected = True
 
         intNumRiga = intNumRiga - 1
@@ -253,6 +255,7 @@ Partial Public Class Form_Documenti
         dgDettagli.Rows.Insert(intNumRiga + 1, currentRow)
         dgDettagli.Rows(intNumRiga + 1).Selected = True
 
+        dgDettagli.CurrentCell = dgDettagli(dgDettagli.Columns("Descrizione").Index, intNumRiga + 1)
         dgDettagli(dgDettagli.Columns("Descrizione").Index, intNumRiga + 1).Selected = True
         intNumRiga = intNumRiga + 1
         dgDettagli.Refresh()

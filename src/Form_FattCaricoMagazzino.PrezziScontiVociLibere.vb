@@ -145,8 +145,9 @@ Partial Public Class Form_FattCaricoMagazzino
             dgDettagli.Rows.Remove(row)
             dgDettagli.Rows.Insert(row_Index - 1, row)
             dgDettagli.Rows(row_Index - 1).Selected = True
-            ' The Descrizione cell of the moved line is selected as well, so the highlight follows
-            ' the line to its new position.
+            ' The Descrizione cell of the moved line becomes the current cell and is selected as
+            ' well, so the highlight, the next move and a delete follow the line to its new position.
+            dgDettagli.CurrentCell = dgDettagli(dgDettagli.Columns.Item("Descrizione").Index, (row_Index - 1))
             dgDettagli(dgDettagli.Columns.Item("Descrizione").Index, (row_Index - 1)).Selected = True
             row_Index = row_Index - 1
             dgDettagli.Refresh()
@@ -176,6 +177,7 @@ Partial Public Class Form_FattCaricoMagazzino
             dgDettagli.Rows.Remove(row)
             dgDettagli.Rows.Insert(row_Index + 1, row)
             dgDettagli.Rows(row_Index + 1).Selected = True
+            dgDettagli.CurrentCell = dgDettagli(dgDettagli.Columns.Item("Descrizione").Index, (row_Index + 1))
             dgDettagli(dgDettagli.Columns.Item("Descrizione").Index, (row_Index + 1)).Selected = True
             row_Index = row_Index + 1
             dgDettagli.Refresh()

@@ -282,6 +282,46 @@ Public Class DocumentiAcquistiTests
         End Using
     End Sub
 
+    ' Job: a new supplier DDT as the panel opens it (NuovoDDTDaFornitore), four lines typed in rows added by its
+    ' button: the second, moved down twice by the grid's menu (Riga giù), goes last and stays the current line, so
+    ' the menu's Elimina then removes it.
+    <Fact>
+    Public Sub DDTFornitoreSpostaRigaCentraleInBassoDueVolte()
+        cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, RagSociale, TipoContatto, bitFornitore, IDAzienda, IDTipologia, bitDisabilita) VALUES ('TD64 Fornitore', 'TD64 Fornitore', 2, 1, " & intIDAziendaCorrente & ", 1, 0)")
+        Dim forn = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA WHERE DescrizioneNominativo = 'TD64 Fornitore'", Nothing)
+        Dim utentePrima = TabelleBaseTests.UtenteConTuttiIPrivilegi()
+        Using r As New RispostaModali, panel As New Form
+            r.Risposta = Function(w)
+                             If TypeOf w IsNot Form_RicercaNominativi Then Return RispostaModali.PremiSi(w)
+                             Dim el = DirectCast(w, Form_RicercaNominativi)
+                             el.dgElencoNominativi.CurrentCell = el.dgElencoNominativi.Rows.Cast(Of DataGridViewRow)().First(Function(x) CInt(x.Cells("IDAnagrafica_").Value) = forn).Cells("IDAnagrafica_")
+                             el.SelezionaVoce()
+                             Return True
+                         End Function
+            AperturaForm.NuovoDDTDaFornitore(panel)
+            Dim f = Application.OpenForms.OfType(Of Form_DDTFornitori)().Single()
+            Try
+                f.btnVisFornitori.PerformClick()
+                f.txtNumDDT.Text = "TD64-1"
+                For i = 0 To 3
+                    f.btnInsRigaVuota.PerformClick()
+                    f.dgDettagli.Item("Descrizione", i).Value = "TD64 riga " & (i + 1)
+                Next
+                f.dgDettagli.CurrentCell = f.dgDettagli.Item("Descrizione", 1)
+                f.MnuSpostaRigaGiù.PerformClick()
+                f.MnuSpostaRigaGiù.PerformClick()
+                Assert.Equal("TD64 riga 2", CStr(f.dgDettagli.Item("Descrizione", 3).Value))
+                f.MnuElimina.PerformClick()
+                Assert.Equal({"TD64 riga 1", "TD64 riga 3", "TD64 riga 4"}, f.dgDettagli.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CStr(x.Cells("Descrizione").Value)).ToArray())
+                Assert.Empty(r.Testi)
+            Finally
+                f.Dispose()
+                intIDUtenteConnesso = utentePrima
+                cl._sql_comando("DELETE FROM ANAGRAFICA WHERE IDAnagrafica = " & forn)
+            End Try
+        End Using
+    End Sub
+
     ' Job: a customer return (type 16) duplicated as the archive does it (DuplicaDocumentoDiVendita) opens as a new
     ' return, type 16, not as a supplier DDT (11).
     <Fact>
