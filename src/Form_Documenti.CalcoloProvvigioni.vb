@@ -33,8 +33,9 @@ Partial Public Class Form_Documenti
         Dim rTotProvvFissaDaAggiungere As Decimal
         Dim valRigaSconto As Decimal
         ' One row counter per grid loop. Each starts at zero and is not reset during the call, so
-        ' a loop whose counter has already reached RowCount runs no rows when a later rule reaches
-        ' it. The four fixed-amount loops share E_RowFisso.
+        ' a percentage loop whose counter has already reached RowCount runs no rows when a later
+        ' rule with the same condition reaches it. The four fixed-amount loops share E_RowFisso,
+        ' which each fixed-amount rule sets back to zero, so every such rule walks all the rows.
         Dim E_RowIntNoCond As Integer
         Dim E_RowIntImporto As Integer
         Dim E_RowRigaNoCond As Integer
@@ -285,6 +286,7 @@ Partial Public Class Form_Documenti
                         Case "Importo Fisso"
                             ' Shows the fixed-amount column that was hidden at the start.
                             Me.dgDettagli.Columns("col_ProvvigioneFissa").Visible = True
+                            E_RowFisso = 0
                             Select Case CondizioneProvv
                                 Case "Nessuna Condizione"
                                     valRigaSconto = 0

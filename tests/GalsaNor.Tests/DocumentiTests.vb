@@ -681,6 +681,49 @@ Public Class DocumentiTests
         End Using
     End Sub
 
+    ' Job: a DDT in Form_Documenti as the panel opens it, with an agent (CaricaDatiAgente) paid by a commission category
+    ' holding two fixed-amount rules, goods of category A and then a row discount of at least 10: "Applica" adds 2 x 3
+    ' for the category A article and 5 x 2 for the other one, whose row has a discount of 10, so 16.
+    <Fact>
+    Public Sub ProvvigioneFissaDaDueRegoleDellaCategoria()
+        ArticoliMagazzinoTests.ParametriAzienda()
+        For Each nome In {"TDOC Categoria A", "TDOC Categoria B"}
+            cl._sql_comando("INSERT INTO CATEGORIE (IDAzienda, categoria) VALUES (" & intIDAziendaCorrente & ", '" & nome & "')")
+        Next
+        Dim catA = cl._sqlScalar_int("SELECT MAX(IDcategorie) FROM CATEGORIE WHERE categoria = 'TDOC Categoria A'", Nothing)
+        Dim catB = cl._sqlScalar_int("SELECT MAX(IDcategorie) FROM CATEGORIE WHERE categoria = 'TDOC Categoria B'", Nothing)
+        Dim artA = ArticoliMagazzinoTests.RegistraArticolo("TDOC-PA", "TDOC Provvigione A", "", 1, 0, catA)
+        Dim artB = ArticoliMagazzinoTests.RegistraArticolo("TDOC-PB", "TDOC Provvigione B", "", 1, 0, catB)
+        cl._sql_comando("UPDATE ARTICOLI SET ImportoProvvigione = 2 WHERE IDArticolo = " & artA)
+        cl._sql_comando("UPDATE ARTICOLI SET ImportoProvvigione = 5 WHERE IDArticolo = " & artB)
+        cl._sql_comando("INSERT INTO TabCategoriaProvvigione (CodCategProvv, DescrizioneCategProvv) VALUES ('TDOC-P', 'TDOC Fisse')")
+        Dim regola = "INSERT INTO TabCategoriaDettProvvigione (CodCateg, CalcoloProvvSu, TipoCalcolo, CondizioneProvvig, ValTotImportoCondiz, ValScontoRigaCondiz, PercProvvigDaApplicare, IDCategoriaArt, Abilitato) " &
+                     "VALUES ('TDOC-P', 'Riga Documento', 'Importo Fisso', '{0}', 0, {1}, 0, {2}, 1)"
+        cl._sql_comando(String.Format(regola, "Se Categoria Merce è uguale a", 0, catA))
+        cl._sql_comando(String.Format(regola, "Se Sconto Riga Documento è Maggiore / Uguale a", 10, 0))
+        cl._sql_comando("INSERT INTO ANAGRAFICA (DescrizioneNominativo, RagSociale, TipoContatto, IDAzienda, IDTipologia, bitDisabilita, TipoCalcoloProvv, CodCategProvv) " &
+                        "VALUES ('TDOC Agente Fisse', 'TDOC Agente Fisse', 3, " & intIDAziendaCorrente & ", 1, 0, 'CategorieProvv', 'TDOC-P')")
+        Dim agente = cl._sqlScalar_int("SELECT MAX(IDAnagrafica) FROM ANAGRAFICA WHERE DescrizioneNominativo = 'TDOC Agente Fisse'", Nothing)
+        Try
+            Using r As New RispostaModali, d As New Form_Documenti With {.Owner = New Form}
+                d.SelezionaTipoDoc(1, Nothing) : d.NuovoDocumento() : d.Show()
+                d.CaricaDatiAgente(agente)
+                d.InserisciArticoloInRiga(3, 1, artA, "", Nothing, 0, 0, "", "", 0, "", Nothing, 0)
+                d.InserisciArticoloInRiga(2, 1, artB, "", Nothing, 0, 0, "", "", 0, "", Nothing, 0)
+                d.dgDettagli.Item("Sconto1", 1).Value = 10
+                PagamentiCassaTabelleTests.Esegui(d, "btnApplicaTipologia_Click", EventArgs.Empty)
+                Assert.Equal(16D, CDec(d.txtCalcTotProvvPerCategorie.Text))
+                Assert.Empty(r.Testi)
+            End Using
+        Finally
+            cl._sql_comando("DELETE FROM ANAGRAFICA WHERE IDAnagrafica = " & agente)
+            cl._sql_comando("DELETE FROM TabCategoriaDettProvvigione WHERE CodCateg = 'TDOC-P'")
+            cl._sql_comando("DELETE FROM TabCategoriaProvvigione WHERE CodCategProvv = 'TDOC-P'")
+            cl._sql_comando("DELETE FROM ARTICOLI WHERE IDArticolo IN (" & artA & ", " & artB & ")")
+            cl._sql_comando("DELETE FROM CATEGORIE WHERE IDcategorie IN (" & catA & ", " & catB & ")")
+        End Try
+    End Sub
+
     ' Job: the measures window of a document line (insMisureArt): a comma typed first in a discount box leaves the
     ' discounted price at the list price.
     <Fact>
