@@ -426,8 +426,8 @@ Partial Public Class VBTouch_Screen
     End Sub
 
     ''' <summary>
-    ''' Same save-and-restore pattern for the country. When a choice is made, the field is set from
-    ''' the lookup of code "IT".
+    ''' Same save-and-restore pattern for the country. When a choice is made, the field is set to
+    ''' the description of the chosen country.
     ''' </summary>
     Private Sub btnNazioneD_Click(sender As Object, e As EventArgs) Handles btnNazioneD.Click
         'riservato all'utente
@@ -443,7 +443,7 @@ Partial Public Class VBTouch_Screen
                 Exit Sub
             End If
 
-            Me.cmbNazione_D.Text = SQL_RicavaStatoDaCodISO("IT")
+            Me.cmbNazione_D.Text = Trim(SQL_DescrizioneInTab_CodiciISOStati("WHERE IDStato = " & intElementoSel))
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
