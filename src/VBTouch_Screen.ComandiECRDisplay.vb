@@ -585,10 +585,9 @@ Partial Public Class VBTouch_Screen
                     InserisciArticoloInRiga(QtaInsArticolo, intIDMagazzino, intIDArt, bitPrzManualePulsanti, ValprzImponManPulsanti, Nothing, dtDataMovScontrino, 0, 0, Nothing, Nothing, 0, "", dtDataScaricoPeso, 0)
                 Else
                     ' When the setting to increase quantities in documents is on, the item is
-                    ' merged into a matching line; the quantity goes through CInt, so 2.5 becomes
-                    ' 2.
+                    ' merged into a matching line, with its quantity as entered (2.5 stays 2.5).
                     If verificaIncremQtaNeiDoc() = True Then
-                        VerificaArticoloInDatagrid(intIDArt, CInt(QtaInsArticolo), intIDMagazzino, bitPrzManualePulsanti, ValprzImponManPulsanti, 0, "")
+                        VerificaArticoloInDatagrid(intIDArt, QtaInsArticolo, intIDMagazzino, bitPrzManualePulsanti, ValprzImponManPulsanti, 0, "")
                     Else
                         InserisciArticoloInRiga(QtaInsArticolo, intIDMagazzino, intIDArt, bitPrzManualePulsanti, ValprzImponManPulsanti, Nothing, dtDataMovScontrino, 0, 0, Nothing, Nothing, 0, "", dtDataScaricoPeso, 0)
                     End If
@@ -611,7 +610,7 @@ Partial Public Class VBTouch_Screen
                     ElseIf bitmodificaInRiga = False Then
 
                         If verificaIncremQtaNeiDoc() = True Then
-                            VerificaArticoloInDatagrid(intIDArt, CInt(QtaInsArticolo), intIDMagazzino, bitPrzManualePulsanti, ValprzImponManPulsanti, intIDFornitore, strUltFornit)
+                            VerificaArticoloInDatagrid(intIDArt, QtaInsArticolo, intIDMagazzino, bitPrzManualePulsanti, ValprzImponManPulsanti, intIDFornitore, strUltFornit)
                         Else
                             InserisciArticoloInRiga(QtaInsArticolo, intIDMagazzino, intIDArt, bitPrzManualePulsanti, ValprzImponManPulsanti, Nothing, dtDataMovScontrino, 0, 0, Nothing, Nothing, intIDFornitore, strUltFornit, dtDataScaricoPeso, 0)
                         End If

@@ -9,7 +9,7 @@ Partial Public Class VBTouch_Screen
     ''' article and warehouse that is not a return row, that row's quantity grows. Otherwise a new
     ''' row is inserted, carrying the manual price and supplier reference passed in.
     ''' </summary>
-    Public Sub VerificaArticoloInDatagrid(intIDArt As Int32, qtaDaInserire As Int32, intIDMag As Int32, bitPrzManualePulsanti As Boolean, ValprzImponManPulsanti As Decimal, ValintIDFornRif As Int32, ValstrFornRif As String)
+    Public Sub VerificaArticoloInDatagrid(intIDArt As Int32, qtaDaInserire As Decimal, intIDMag As Int32, bitPrzManualePulsanti As Boolean, ValprzImponManPulsanti As Decimal, ValintIDFornRif As Int32, ValstrFornRif As String)
         ' The checkbox state is read from stored settings under the given names, not from a
         ' control on this form.
         Dim bitInsValoriNellaCella As Boolean = _VisStatoCheckBox("chkInsValoriInCella", "selezionaArt") 'se false potrebbero avere prezzi modificati rispetto al listino
