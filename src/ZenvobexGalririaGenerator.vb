@@ -78,10 +78,11 @@ Public Class ZenvobexRecordDettaglio
         sb.Append(UnitaMisura.PadRight(2))
         ' Amounts carry two implied decimals: the value times 100 is written without a decimal
         ' point, e.g. quantity 12.5 becomes 1250 and then "0001250"; any further fraction is
-        ' rounded off.
-        sb.Append((Quantita * 100).ToString("0000000"))
-        sb.Append((PrezzoUnitarioNetto * 100).ToString("000000000"))
-        sb.Append((PrezzoTotaleNetto * 100).ToString("0000000000"))
+        ' rounded off. A negative value (a discount or return row) keeps the field's width, its
+        ' minus sign in the first position, e.g. -12.5 gives "-001250".
+        sb.Append((Quantita * 100).ToString("0000000;-000000"))
+        sb.Append((PrezzoUnitarioNetto * 100).ToString("000000000;-00000000"))
+        sb.Append((PrezzoTotaleNetto * 100).ToString("0000000000;-000000000"))
         sb.Append(PezziPerCollo.ToString("0000"))
         ' TipoIva, TipoMovimento, TipoCessione and TipoValuta are appended as given, so each must
         ' be exactly one character to keep the widths.
