@@ -507,4 +507,28 @@ Public Class DocumentiAcquistiTests
         Assert.All(righe, Sub(riga) Assert.Equal(128, riga.Length))
     End Sub
 
+    ' Job: the supplier file (ZENVOBEX) from an e-invoice with a discount row (price -5): the row's amounts keep their
+    ' widths, the minus sign in their first position, and the VAT rate after them stays in its place.
+    <Fact>
+    Public Sub ZenvobexRigaDiScontoNegativa()
+        Dim cartella = IO.Path.Combine(IO.Path.GetTempPath(), "td16-zenvobex")
+        IO.Directory.CreateDirectory(cartella)
+        Dim xmlFile = IO.Path.Combine(cartella, "sconto.xml")
+        Dim outputFile = IO.Path.Combine(cartella, "sconto_ZENVOBEX.txt")
+        If IO.File.Exists(outputFile) Then IO.File.Delete(outputFile)
+        IO.File.WriteAllText(xmlFile, "<?xml version=""1.0"" encoding=""UTF-8""?><p:FatturaElettronica versione=""FPR12"" xmlns:p=""http://ivaservizi.agenziaentrate.gov.it/docs/xsd/fatture/v1.2"">" &
+            "<FatturaElettronicaHeader><CessionarioCommittente><DatiAnagrafici><Anagrafica><Denominazione>Ditta Prova</Denominazione></Anagrafica></DatiAnagrafici>" &
+            "<Sede><Indirizzo>Via Roma 1</Indirizzo></Sede></CessionarioCommittente></FatturaElettronicaHeader>" &
+            "<FatturaElettronicaBody><DatiGenerali><DatiGeneraliDocumento><TipoDocumento>TD01</TipoDocumento><Data>2026-12-10</Data><Numero>124</Numero></DatiGeneraliDocumento></DatiGenerali><DatiBeniServizi>" &
+            "<DettaglioLinee><NumeroLinea>1</NumeroLinea><Descrizione>Vite</Descrizione><Quantita>2.00</Quantita><PrezzoUnitario>10.00</PrezzoUnitario><PrezzoTotale>20.00</PrezzoTotale><AliquotaIVA>22.00</AliquotaIVA></DettaglioLinee>" &
+            "<DettaglioLinee><NumeroLinea>2</NumeroLinea><Descrizione>Sconto</Descrizione><Quantita>1.00</Quantita><PrezzoUnitario>-5.00</PrezzoUnitario><PrezzoTotale>-5.00</PrezzoTotale><AliquotaIVA>22.00</AliquotaIVA></DettaglioLinee>" &
+            "</DatiBeniServizi></FatturaElettronicaBody></p:FatturaElettronica>")
+        Dim gen As New ZenvobexGalririaGenerator(IO.Path.Combine(cartella, "ZenvobexLog.txt"))
+        gen.Genera(xmlFile, outputFile, "42", "C1")
+        Dim righe = IO.File.ReadAllLines(outputFile)
+        Assert.Equal(3, righe.Length)
+        Assert.Equal({"0000100", "-00000500", "-000000500", "22"}, {righe(2).Substring(54, 7), righe(2).Substring(61, 9), righe(2).Substring(70, 10), righe(2).Substring(85, 2)})
+        Assert.All(righe, Sub(riga) Assert.Equal(128, riga.Length))
+    End Sub
+
 End Class

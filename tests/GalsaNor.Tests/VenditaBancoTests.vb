@@ -225,6 +225,60 @@ Public Class VenditaBancoTests
         End Using
     End Sub
 
+    ' Job: a weighed article entered twice on the till (VerificaTipologiaArt, as its key does), 0.3 each time, with the setting
+    ' that adds to the article's row (IncrementaQtaInRigaDoc) on: one row of 0.6.
+    <Fact>
+    Public Sub PesataSommataNellaRiga()
+        Dim prima = cl._DataSet("SELECT IncrementaQtaInRigaDoc FROM TAB_PARAMETRI", "TAB_PARAMETRI").Tables(0).Rows(0)(0)
+        Dim articolo = PreparaArticolo("TVB-K1")
+        Using r As New RispostaModali
+            Dim f As New VBTouch_Screen
+            Try
+                cl._sql_comando("UPDATE TAB_PARAMETRI SET IncrementaQtaInRigaDoc = 1")
+                f.ValorizzaNumCol()
+                f.Inizializza(8)
+                f.NuovoDocumento()
+                f.Show()
+                f.VerificaTipologiaArt(articolo, 1, 0.3F, False, 0D)
+                f.VerificaTipologiaArt(articolo, 1, 0.3F, False, 0D)
+                Assert.Equal(1, f.dgDettagli.RowCount)
+                Assert.Equal(0.6D, CDec(f.dgDettagli.Item("Quantità", 0).Value))
+            Finally
+                f.Dispose()
+                cl._sql_comando("UPDATE TAB_PARAMETRI SET IncrementaQtaInRigaDoc = " & If(IsDBNull(prima), "NULL", If(CBool(prima), "1", "0")))
+                cl._sql_comando("DELETE FROM TabListiniPrezzi WHERE IDArticolo = " & articolo)
+                cl._sql_comando("DELETE FROM ARTICOLI WHERE IDArticolo = " & articolo)
+            End Try
+        End Using
+    End Sub
+
+    ' Job: the recipient's country button on the till (btnNazioneD) with a country picked in its list (DlgCodiciStati, as a
+    ' double-click on the row does): the field takes the country picked.
+    <Fact>
+    Public Sub NazioneDestinatarioScelta()
+        Dim francia = cl.sqlScalar_str("SELECT Descrizione FROM Tab_CodiciISOStati WHERE CodISO = 'FR'").Trim()
+        Using r As New RispostaModali
+            r.Risposta = Function(w)
+                             Dim elenco = TryCast(w, DlgCodiciStati)
+                             If elenco Is Nothing Then Return False
+                             elenco.dgGrid.CurrentCell = elenco.dgGrid.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells(1).Value).Trim() = francia).Cells(1)
+                             elenco.SelezionaVoce()
+                             Return True
+                         End Function
+            Dim f As New VBTouch_Screen
+            Try
+                f.ValorizzaNumCol()
+                f.Inizializza(8)
+                f.NuovoDocumento()
+                f.Show()
+                PagamentiCassaTabelleTests.Esegui(f, "btnNazioneD_Click")
+                Assert.Equal(francia, f.cmbNazione_D.Text)
+            Finally
+                f.Dispose()
+            End Try
+        End Using
+    End Sub
+
     ' Job: "Elimina riga" on the till with rows but no current cell removes nothing (the row is not selected).
     <Fact>
     Public Sub EliminaRigaSenzaCellaCorrente()
