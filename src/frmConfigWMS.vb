@@ -68,8 +68,8 @@ Public Class frmConfigWMS
 
     ''' <summary>
     ''' Runs when a server is picked. The database list is cleared before refilling, so databases
-    ''' from two servers never mix. There is no Try here, so a failed connection raises out of
-    ''' cmbserver_SelectedIndexChanged.
+    ''' from two servers never mix. A failed connection, such as an unreachable server or a refused
+    ''' Windows login, is shown in a message box, and the list gets no databases from that server.
     ''' </summary>
     Public Sub connection()
         con = New SqlConnection("Data Source=" & Trim(cmbserver.Text) & ";Database=Master;integrated security=SSPI;")
@@ -83,6 +83,8 @@ Public Class frmConfigWMS
                 cmbdatabase.Items.Add(dread.Item(0))
             End While
             dread.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
             con.Dispose()
         End Try

@@ -95,4 +95,18 @@ Public Class AvvioTests
             End Try
         End Using
     End Sub
+
+    ' Job: the WMS connection settings (frmConfigWMS, as the panel's WMS button opens it): picking a server where
+    ' nothing listens shows the refusal in the form's box, with no exception, and lists no database.
+    <Fact>
+    Public Sub ConfigurazioneWMSServerNonRaggiungibile()
+        Using r As New RispostaModali, f As New frmConfigWMS
+            f.Show()
+            Dim box = r.Testi.Count
+            f.cmbserver.Items.Add("127.1,1")
+            f.cmbserver.SelectedIndex = f.cmbserver.Items.Count - 1
+            Assert.Equal(box + 1, r.Testi.Count)
+            Assert.Empty(f.cmbdatabase.Items)
+        End Using
+    End Sub
 End Class
