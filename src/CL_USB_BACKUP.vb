@@ -236,7 +236,7 @@ Public Class CL_USB_BACKUP
     ''' <summary>
     ''' Writes one stock movement row into MovimentazioneArticoli of the database named by
     ''' USB_ConnStringDb. Totals are computed first, then each argument is bound to a named
-    ''' parameter, and any failure during the insert is swallowed.
+    ''' parameter, and any failure during the insert is shown in a message box.
     ''' </summary>
     Public Sub SQL_InserisciMovimentiInMagazzino(ByVal dteDataOperazione As Date, _
                  ByVal intIDCateg As Integer, ByVal strCategoria As String, _
@@ -447,8 +447,8 @@ Public Class CL_USB_BACKUP
             End If
             command.Parameters.AddWithValue("@IDFormato", intIDFormato)
 
-            ' Any failure, including the open, is caught and only closes the connection, so the
-            ' caller gets no signal that the row was not written. On success the affected-row
+            ' Any failure, including the open, closes the connection and is shown in a message
+            ' box, as the local insert in Modulo_AggQtaDisp does. On success the affected-row
             ' count goes to the console.
             Try
                 connection.Open()
@@ -456,6 +456,7 @@ Public Class CL_USB_BACKUP
                 Console.WriteLine("RowsAffected: {0}", RowsAffected)
             Catch ex As Exception
                 connection.Close()
+                MessageBox.Show($"Errore nella Sub SQL_InserisciMovimentiInMagazzino: {ex.Message}", "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End Using
     End Sub

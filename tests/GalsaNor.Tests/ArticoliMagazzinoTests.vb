@@ -516,6 +516,23 @@ Public Class ArticoliMagazzinoTests
         Assert.Equal(6D, cl._sqlScalar_dec("SELECT SUM(Scaricato) FROM MovimentazioneArticoli WHERE TipoMovimento = 'SCARICO' AND IDArticolo = " & id))
     End Sub
 
+    ' Rule: a stock movement for the USB backup archive (CL_USB_BACKUP.SQL_InserisciMovimentiInMagazzino, as the
+    ' load, unload and adjustment jobs call it when the backup service is on) that can't be written, here as the
+    ' backup server does not answer, is shown in the program's box, as a failed local movement is.
+    <Fact>
+    Public Sub MovimentoNelBackupUSBNonScrittoMostraLErrore()
+        cl._sql_comando_BelbeRel("INSERT INTO TabUSB_Backup (connStringBackup, ServBackupAttivo, USB_INSERT_OK) VALUES ('Data Source=127.1,1;Initial Catalog=BackupUSB;User ID=sa;Password=sa;Connect Timeout=2', 1, 1)")
+        Try
+            Using r As New RispostaModali
+                clUSB.SQL_InserisciMovimentiInMagazzino(Date.Today, 0, "", 1, "USB-T01", "Movimento backup", 0, "", 2, 0, 1D, "Rettifica", Date.Today.Year, 0, 0, 0, 0, 0, IDMagTest, 1, 0, 22D, 0, "CARICO",
+                    Nothing, Nothing, 1, 0, 0, 0, 0D, Nothing, Nothing, 0, "", 0, "", 0, 0, 0, "", "", 0, "", Nothing, False, "", 0)
+                Assert.Single(r.Testi)
+            End Using
+        Finally
+            cl._sql_comando_BelbeRel("DELETE FROM TabUSB_Backup WHERE connStringBackup LIKE '%BackupUSB%'")
+        End Try
+    End Sub
+
     ' Rule: Form_SituazioniScorte "- Sotto scorta" lists an article whose stock is at or below its
     ' minimum quantity, and not one above it.
     <Fact>
