@@ -6,9 +6,9 @@ Partial Public Class OrdiniWeb
 
 #Region "IMPORTA ORDINI WEB"
     Private Sub thread_import_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles thread_import.DoWork
-        ' Any exception raised below ends the whole run and is discarded by the empty Catch, so
-        ' orders handled before it stay imported and the remaining ones are fetched again on the
-        ' next run.
+        ' Any exception raised below ends the whole run and is rethrown, so the completion handler
+        ' shows it; orders handled before it stay imported and the remaining ones are fetched again
+        ' on the next run.
         Try
             Dim dtsOrdini As DataSet = New DataSet
             Dim intIDOrdine As Integer
@@ -414,6 +414,7 @@ Partial Public Class OrdiniWeb
             End If
             Exit Sub
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     ''' <summary>

@@ -221,13 +221,15 @@ Partial Public Class OrdiniWeb
         End Try
     End Sub
     ''' <summary>
-    ''' On cancellation only a message appears. The in-progress flag, the button caption and the
-    ''' order list are updated only when the import finishes normally.
+    ''' On cancellation or an error only a message appears. The in-progress flag, the button caption
+    ''' and the order list are updated only when the import finishes normally.
     ''' </summary>
     Private Sub thread_import_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles thread_import.RunWorkerCompleted
 
         If e.Cancelled() Then
             MessageBox.Show("Operazione Cancellata", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        ElseIf e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
 
             lblCompletato.Text = "Importazione Completata!"

@@ -267,6 +267,26 @@ Public Class PagamentiCassaTabelleTests
         Assert.Equal(0, cl._sqlScalar_int("SELECT COUNT(*) FROM TAB_PARAMETRI WHERE UserLoginOrdiniWeb = 'tpcutente'", Nothing))
     End Sub
 
+    ' Job: web orders import (OrdiniWeb's "Importa Ordini"). With the cloud service out of reach, the import
+    ' ends on its error: a box shows it, and the window does not say that the import is complete.
+    <Fact>
+    Public Sub OrdiniWebImportazioneSenzaServizioMostraLErrore()
+        Using r As New RispostaModali
+            Dim f As New OrdiniWeb
+            f.Show()
+            Dim box = r.Testi.Count
+            f.btnImport.PerformClick()
+            Dim attesa = Diagnostics.Stopwatch.StartNew()
+            While (f.thread_import.IsBusy OrElse attesa.ElapsedMilliseconds < 1000) AndAlso attesa.ElapsedMilliseconds < 60000
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+            Assert.NotEqual("Importazione Completata!", f.lblCompletato.Text)
+            Assert.Contains(r.Testi.Skip(box), Function(t) t.StartsWith("Attenzione"))
+            f.Close()
+        End Using
+    End Sub
+
     ' Job: sizes. Two sizes added through dlgNuovaTaglia are listed by DlgTaglie, the last one current; an empty
     ' description is refused.
     <Fact>
