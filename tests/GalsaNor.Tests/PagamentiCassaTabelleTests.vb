@@ -276,11 +276,7 @@ Public Class PagamentiCassaTabelleTests
             f.Show()
             Dim box = r.Testi.Count
             f.btnImport.PerformClick()
-            Dim attesa = Diagnostics.Stopwatch.StartNew()
-            While (f.thread_import.IsBusy OrElse attesa.ElapsedMilliseconds < 1000) AndAlso attesa.ElapsedMilliseconds < 60000
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            End While
+            StatisticheTests.Attendi(Function() Not f.thread_import.IsBusy, 60)
             Assert.NotEqual("Importazione Completata!", f.lblCompletato.Text)
             Assert.Contains(r.Testi.Skip(box), Function(t) t.StartsWith("Attenzione"))
             f.Close()
